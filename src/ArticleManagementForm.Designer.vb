@@ -1,0 +1,1260 @@
+Partial Class ArticleManagementForm
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container()
+        Dim SuperToolTip1 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem1 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem1 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip2 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem2 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem2 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip3 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem3 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem3 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim ToolTipTitleItem4 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArticleManagementForm))
+        Dim SuperToolTip4 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem5 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem4 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Me.SetSession(New DevExpress.Xpo.Session(Me._components))
+        Me.SetMainGrid(New DevExpress.XtraGrid.GridControl())
+        Me.SetRecords(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetMainView(New DevExpress.XtraGrid.Views.Grid.GridView())
+        Me.SetColumn01(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn02(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn03(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn04(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn05(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn06(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetArticleLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetOrdersCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetColumn07(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn08(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn09(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn10(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn11(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn12(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColorColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn13(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn14(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn15(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn16(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn17(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn18(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn19(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetSizeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn20(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn28(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetRepositoryLookup01(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetRecords3(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetColumn29(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetRepositoryLookup02(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetRecords4(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetColumn30(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetRepositoryLookup03(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetRecords5(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetColumn33(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetSupplierLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetStockCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetArticleColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetTotalColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetProviderLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetItemsCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetStockColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetLayout(New DevExpress.XtraLayout.LayoutControl())
+        Me.SetApplyButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetButton05(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetButton03(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetButton04(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetButton01(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetButton02(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetSearch(New DevExpress.XtraEditors.SearchControl())
+        Me.SetSecondaryGrid(New DevExpress.XtraGrid.GridControl())
+        Me.SetSecondaryRecords(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetSecondarySession(New DevExpress.Xpo.Session(Me._components))
+        Me.SetSecondaryView(New DevExpress.XtraGrid.Views.Grid.GridView())
+        Me.SetColumn21(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn22(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn23(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn24(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn25(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn26(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn31(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn32(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColumn27(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetSupplierColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetCodeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetDescriptionColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetQuantityColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetPriceColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetVatColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetCupColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetGenderColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetOrderedColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetLookup(New DevExpress.XtraEditors.LookUpEdit())
+        Me.SetFilteredRecords(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetRootGroup2(New DevExpress.XtraLayout.LayoutControlGroup())
+        Me.SetItem01(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetGroup01(New DevExpress.XtraLayout.LayoutControlGroup())
+        Me.SetItem02(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetGroup02(New DevExpress.XtraLayout.LayoutControlGroup())
+        Me.SetItem03(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetItem04(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetSpacer(New DevExpress.XtraLayout.EmptySpaceItem())
+        Me.SetItem07(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetItem08(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetItem09(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetApplyItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetSpacerItem(New DevExpress.XtraLayout.EmptySpaceItem())
+        Me.SetSplitter(New DevExpress.XtraLayout.SplitterItem())
+        Me.SetItem05(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetItem06(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetBarManager(New DevExpress.XtraBars.BarManager(Me._components))
+        Me.SetToolBar(New DevExpress.XtraBars.Bar())
+        Me.SetReorderButtonItem(New DevExpress.XtraBars.BarButtonItem())
+        Me.SetTopDock(New DevExpress.XtraBars.BarDockControl())
+        Me.SetLeftDock(New DevExpress.XtraBars.BarDockControl())
+        Me.SetRightDock(New DevExpress.XtraBars.BarDockControl())
+        Me.SetBottomDock(New DevExpress.XtraBars.BarDockControl())
+        Me.SetFlyoutPanel(New DevExpress.Utils.FlyoutPanel())
+        Me.SetFlyoutPanelControl(New DevExpress.Utils.FlyoutPanelControl())
+        Me.SetLayoutControl(New DevExpress.XtraLayout.LayoutControl())
+        Me.SetConfirmButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetCancelButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetRootGroup(New DevExpress.XtraLayout.LayoutControlGroup())
+        Me.SetButtonItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetReorderItem(New DevExpress.XtraLayout.LayoutControlItem())
+        CType(Me.GetSession(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetMainGrid(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetRecords(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetMainView(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetArticleLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetOrdersCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetRepositoryLookup01(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetRecords3(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetRepositoryLookup02(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetRecords4(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetRepositoryLookup03(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetRecords5(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSupplierLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetStockCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetProviderLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetItemsCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetLayout(), System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GetLayout().SuspendLayout()
+        CType(Me.GetSearch().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSecondaryGrid(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSecondaryRecords(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSecondarySession(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSecondaryView(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetLookup().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetFilteredRecords(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetRootGroup2(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetItem01(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetGroup01(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetItem02(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetGroup02(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetItem03(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetItem04(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSpacer(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetItem07(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetItem08(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetItem09(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetApplyItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSpacerItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSplitter(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetItem05(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetItem06(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetBarManager(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetFlyoutPanel(), System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GetFlyoutPanel().SuspendLayout()
+        CType(Me.GetFlyoutPanelControl(), System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GetFlyoutPanelControl().SuspendLayout()
+        CType(Me.GetLayoutControl(), System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GetLayoutControl().SuspendLayout()
+        CType(Me.GetRootGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetButtonItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetReorderItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Session
+        '
+        Me.GetSession().AutoCreateOption = DevExpress.Xpo.DB.AutoCreateOption.None
+        Me.GetSession().IsObjectModifiedOnNonPersistentPropertyChange = Nothing
+        Me.GetSession().TrackPropertiesModifications = False
+        '
+        'MainGrid
+        '
+        Me.GetMainGrid().Cursor = System.Windows.Forms.Cursors.Default
+        Me.GetMainGrid().DataSource = Me.GetRecords()
+        Me.GetMainGrid().Location = New System.Drawing.Point(17, 292)
+        Me.GetMainGrid().MainView = Me.GetMainView()
+        Me.GetMainGrid().Name = ResourceStringResolver.GetString(358627301)
+        Me.GetMainGrid().RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.GetRepositoryLookup01(), Me.GetRepositoryLookup02(), Me.GetRepositoryLookup03(), Me.GetSupplierLookUp(), Me.GetArticleLookUp(), Me.GetProviderLookUp()})
+        Me.GetMainGrid().Size = New System.Drawing.Size(752, 142)
+        Me.GetMainGrid().TabIndex = 0
+        Me.GetMainGrid().ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GetMainView()})
+        '
+        'Records
+        '
+        Me.GetRecords().CriteriaString = ResourceStringResolver.GetString(359019285)
+        Me.GetRecords().ObjectType = GetType(CALTEVEX.COM.dati.articolo)
+        Me.GetRecords().Session = Me.GetSession()
+        '
+        'MainView
+        '
+        Me.GetMainView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn01(), Me.GetColumn02(), Me.GetColumn03(), Me.GetColumn04(), Me.GetColumn05(), Me.GetColumn06(), Me.GetColumn07(), Me.GetColumn08(), Me.GetColumn09(), Me.GetColumn10(), Me.GetColumn11(), Me.GetColumn12(), Me.GetColorColumn(), Me.GetColumn13(), Me.GetColumn14(), Me.GetColumn15(), Me.GetColumn16(), Me.GetColumn17(), Me.GetColumn18(), Me.GetColumn19(), Me.GetSizeColumn(), Me.GetColumn20(), Me.GetColumn28(), Me.GetColumn29(), Me.GetColumn30(), Me.GetColumn33(), Me.GetArticleColumn(), Me.GetTotalColumn(), Me.GetStockColumn()})
+        Me.GetMainView().GridControl = Me.GetMainGrid()
+        Me.GetMainView().Name = ResourceStringResolver.GetString(359010837)
+        Me.GetMainView().OptionsBehavior.AllowAddRows = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GetMainView().OptionsBehavior.AllowDeleteRows = DevExpress.Utils.DefaultBoolean.[False]
+        Me.GetMainView().OptionsBehavior.Editable = False
+        Me.GetMainView().OptionsBehavior.[ReadOnly] = True
+        Me.GetMainView().OptionsDetail.EnableMasterViewMode = False
+        Me.GetMainView().OptionsFind.FindFilterColumns = ResourceStringResolver.GetString(359019345)
+        Me.GetMainView().OptionsSelection.MultiSelect = True
+        Me.GetMainView().OptionsSelection.MultiSelectMode = DevExpress.XtraGrid.Views.Grid.GridMultiSelectMode.CheckBoxRowSelect
+        Me.GetMainView().OptionsView.ShowGroupPanel = False
+        '
+        'Column01
+        '
+        Me.GetColumn01().FieldName = ResourceStringResolver.GetString(358704922)
+        Me.GetColumn01().Name = ResourceStringResolver.GetString(358725307)
+        Me.GetColumn01().OptionsColumn.ReadOnly = True
+        '
+        'Column02
+        '
+        Me.GetColumn02().FieldName = ResourceStringResolver.GetString(358711935)
+        Me.GetColumn02().Name = ResourceStringResolver.GetString(358725266)
+        Me.GetColumn02().OptionsColumn.ReadOnly = True
+        '
+        'Column03
+        '
+        Me.GetColumn03().FieldName = ResourceStringResolver.GetString(358619135)
+        Me.GetColumn03().Name = ResourceStringResolver.GetString(358725366)
+        Me.GetColumn03().OptionsColumn.ReadOnly = True
+        Me.GetColumn03().OptionsColumn.ShowInCustomizationForm = False
+        '
+        'Column04
+        '
+        Me.GetColumn04().FieldName = ResourceStringResolver.GetString(358618943)
+        Me.GetColumn04().Name = ResourceStringResolver.GetString(358725335)
+        Me.GetColumn04().OptionsColumn.ReadOnly = True
+        Me.GetColumn04().Visible = True
+        Me.GetColumn04().VisibleIndex = 2
+        Me.GetColumn04().Width = 235
+        '
+        'Column05
+        '
+        Me.GetColumn05().FieldName = ResourceStringResolver.GetString(358619109)
+        Me.GetColumn05().Name = ResourceStringResolver.GetString(358725371)
+        Me.GetColumn05().OptionsColumn.ReadOnly = True
+        Me.GetColumn05().Visible = True
+        Me.GetColumn05().VisibleIndex = 1
+        Me.GetColumn05().Width = 62
+        '
+        'Column06
+        '
+        Me.GetColumn06().ColumnEdit = Me.GetArticleLookUp()
+        Me.GetColumn06().FieldName = ResourceStringResolver.GetString(358725143)
+        Me.GetColumn06().Name = ResourceStringResolver.GetString(358755214)
+        Me.GetColumn06().OptionsColumn.ReadOnly = True
+        '
+        'ArticleLookUp
+        '
+        Me.GetArticleLookUp().AutoHeight = False
+        Me.GetArticleLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetArticleLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632942), ResourceStringResolver.GetString(358725242), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358725206), ResourceStringResolver.GetString(358725191), 62, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetArticleLookUp().DataSource = Me.GetOrdersCollection()
+        Me.GetArticleLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetArticleLookUp().Name = ResourceStringResolver.GetString(358983131)
+        Me.GetArticleLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
+        '
+        'OrdersCollection
+        '
+        Me.GetOrdersCollection().ObjectType = GetType(CALTEVEX.COM.dati.produttori)
+        Me.GetOrdersCollection().Session = Me.GetSession()
+        '
+        'Column07
+        '
+        Me.GetColumn07().FieldName = ResourceStringResolver.GetString(358729061)
+        Me.GetColumn07().Name = ResourceStringResolver.GetString(359019186)
+        Me.GetColumn07().OptionsColumn.ReadOnly = True
+        Me.GetColumn07().OptionsColumn.ShowInCustomizationForm = False
+        '
+        'Column08
+        '
+        Me.GetColumn08().FieldName = ResourceStringResolver.GetString(358618881)
+        Me.GetColumn08().Name = ResourceStringResolver.GetString(358729662)
+        Me.GetColumn08().OptionsColumn.ReadOnly = True
+        Me.GetColumn08().OptionsColumn.ShowInCustomizationForm = False
+        '
+        'Column09
+        '
+        Me.GetColumn09().FieldName = ResourceStringResolver.GetString(358632907)
+        Me.GetColumn09().Name = ResourceStringResolver.GetString(358755932)
+        Me.GetColumn09().OptionsColumn.ReadOnly = True
+        Me.GetColumn09().OptionsColumn.ShowInCustomizationForm = False
+        '
+        'Column10
+        '
+        Me.GetColumn10().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
+        Me.GetColumn10().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GetColumn10().FieldName = ResourceStringResolver.GetString(358724842)
+        Me.GetColumn10().Name = ResourceStringResolver.GetString(358724807)
+        Me.GetColumn10().OptionsColumn.ReadOnly = True
+        '
+        'Column11
+        '
+        Me.GetColumn11().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
+        Me.GetColumn11().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GetColumn11().FieldName = ResourceStringResolver.GetString(358724632)
+        Me.GetColumn11().Name = ResourceStringResolver.GetString(358724734)
+        Me.GetColumn11().OptionsColumn.ReadOnly = True
+        '
+        'Column12
+        '
+        Me.GetColumn12().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
+        Me.GetColumn12().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GetColumn12().FieldName = ResourceStringResolver.GetString(358724685)
+        Me.GetColumn12().Name = ResourceStringResolver.GetString(358724518)
+        Me.GetColumn12().OptionsColumn.ReadOnly = True
+        '
+        'ColorColumn
+        '
+        Me.GetColorColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
+        Me.GetColorColumn().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GetColorColumn().FieldName = ResourceStringResolver.GetString(358724579)
+        Me.GetColorColumn().Name = ResourceStringResolver.GetString(358724569)
+        '
+        'Column13
+        '
+        Me.GetColumn13().FieldName = ResourceStringResolver.GetString(358724373)
+        Me.GetColumn13().Name = ResourceStringResolver.GetString(358724358)
+        Me.GetColumn13().OptionsColumn.ReadOnly = True
+        Me.GetColumn13().OptionsColumn.ShowInCustomizationForm = False
+        '
+        'Column14
+        '
+        Me.GetColumn14().FieldName = ResourceStringResolver.GetString(358724470)
+        Me.GetColumn14().Name = ResourceStringResolver.GetString(358724472)
+        Me.GetColumn14().OptionsColumn.ReadOnly = True
+        Me.GetColumn14().OptionsColumn.ShowInCustomizationForm = False
+        '
+        'Column15
+        '
+        Me.GetColumn15().FieldName = ResourceStringResolver.GetString(358724457)
+        Me.GetColumn15().Name = ResourceStringResolver.GetString(358724440)
+        Me.GetColumn15().OptionsColumn.ReadOnly = True
+        Me.GetColumn15().OptionsColumn.ShowInCustomizationForm = False
+        '
+        'Column16
+        '
+        Me.GetColumn16().FieldName = ResourceStringResolver.GetString(358724278)
+        Me.GetColumn16().Name = ResourceStringResolver.GetString(358724261)
+        Me.GetColumn16().OptionsColumn.ReadOnly = True
+        Me.GetColumn16().Visible = True
+        Me.GetColumn16().VisibleIndex = 6
+        Me.GetColumn16().Width = 49
+        '
+        'Column17
+        '
+        Me.GetColumn17().FieldName = ResourceStringResolver.GetString(358632968)
+        Me.GetColumn17().Name = ResourceStringResolver.GetString(358724255)
+        Me.GetColumn17().OptionsColumn.ReadOnly = True
+        '
+        'Column18
+        '
+        Me.GetColumn18().Caption = ResourceStringResolver.GetString(359019183)
+        Me.GetColumn18().FieldName = ResourceStringResolver.GetString(359019162)
+        Me.GetColumn18().Name = ResourceStringResolver.GetString(359019162)
+        Me.GetColumn18().OptionsColumn.ReadOnly = True
+        Me.GetColumn18().UnboundExpression = ResourceStringResolver.GetString(359019145)
+        Me.GetColumn18().UnboundType = DevExpress.Data.UnboundColumnType.[Decimal]
+        Me.GetColumn18().Visible = True
+        Me.GetColumn18().VisibleIndex = 10
+        Me.GetColumn18().Width = 67
+        '
+        'Column19
+        '
+        Me.GetColumn19().Caption = ResourceStringResolver.GetString(358691673)
+        Me.GetColumn19().FieldName = ResourceStringResolver.GetString(359019016)
+        Me.GetColumn19().Name = ResourceStringResolver.GetString(358730142)
+        Me.GetColumn19().OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GetColumn19().OptionsColumn.ReadOnly = True
+        Me.GetColumn19().UnboundExpression = ResourceStringResolver.GetString(359019129)
+        Me.GetColumn19().UnboundType = DevExpress.Data.UnboundColumnType.[Decimal]
+        Me.GetColumn19().Visible = True
+        Me.GetColumn19().VisibleIndex = 8
+        Me.GetColumn19().Width = 49
+        '
+        'SizeColumn
+        '
+        Me.GetSizeColumn().Caption = ResourceStringResolver.GetString(358724018)
+        Me.GetSizeColumn().FieldName = ResourceStringResolver.GetString(358724000)
+        Me.GetSizeColumn().Name = ResourceStringResolver.GetString(358724000)
+        Me.GetSizeColumn().UnboundExpression = ResourceStringResolver.GetString(358723997)
+        Me.GetSizeColumn().UnboundType = DevExpress.Data.UnboundColumnType.[Decimal]
+        Me.GetSizeColumn().Visible = True
+        Me.GetSizeColumn().VisibleIndex = 9
+        Me.GetSizeColumn().Width = 47
+        '
+        'Column20
+        '
+        Me.GetColumn20().Caption = ResourceStringResolver.GetString(359019073)
+        Me.GetColumn20().FieldName = ResourceStringResolver.GetString(359018928)
+        Me.GetColumn20().Name = ResourceStringResolver.GetString(359018915)
+        Me.GetColumn20().Visible = True
+        Me.GetColumn20().VisibleIndex = 7
+        Me.GetColumn20().Width = 44
+        '
+        'Column28
+        '
+        Me.GetColumn28().Caption = ResourceStringResolver.GetString(358691982)
+        Me.GetColumn28().ColumnEdit = Me.GetRepositoryLookup01()
+        Me.GetColumn28().FieldName = ResourceStringResolver.GetString(358723599)
+        Me.GetColumn28().Name = ResourceStringResolver.GetString(358723708)
+        Me.GetColumn28().OptionsColumn.AllowEdit = False
+        Me.GetColumn28().OptionsColumn.ReadOnly = True
+        Me.GetColumn28().Visible = True
+        Me.GetColumn28().VisibleIndex = 3
+        Me.GetColumn28().Width = 47
+        '
+        'RepositoryLookup01
+        '
+        Me.GetRepositoryLookup01().AutoHeight = False
+        Me.GetRepositoryLookup01().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetRepositoryLookup01().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358723692), ResourceStringResolver.GetString(358723692), 70, DevExpress.Utils.FormatType.Numeric, "", False, DevExpress.Utils.HorzAlignment.Far, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358723674), ResourceStringResolver.GetString(358723658), 61, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetRepositoryLookup01().DataSource = Me.GetRecords3()
+        Me.GetRepositoryLookup01().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetRepositoryLookup01().Name = ResourceStringResolver.GetString(358727608)
+        Me.GetRepositoryLookup01().ValueMember = ResourceStringResolver.GetString(358619135)
+        '
+        'Records3
+        '
+        Me.GetRecords3().ObjectType = GetType(CALTEVEX.COM.dati.taglia)
+        Me.GetRecords3().Session = Me.GetSession()
+        '
+        'Column29
+        '
+        Me.GetColumn29().Caption = ResourceStringResolver.GetString(358691896)
+        Me.GetColumn29().ColumnEdit = Me.GetRepositoryLookup02()
+        Me.GetColumn29().FieldName = ResourceStringResolver.GetString(358727643)
+        Me.GetColumn29().Name = ResourceStringResolver.GetString(358727624)
+        Me.GetColumn29().OptionsColumn.AllowEdit = False
+        Me.GetColumn29().OptionsColumn.ReadOnly = True
+        Me.GetColumn29().Visible = True
+        Me.GetColumn29().VisibleIndex = 4
+        Me.GetColumn29().Width = 47
+        '
+        'RepositoryLookup02
+        '
+        Me.GetRepositoryLookup02().AutoHeight = False
+        Me.GetRepositoryLookup02().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetRepositoryLookup02().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near, DevExpress.Data.ColumnSortOrder.Ascending)})
+        Me.GetRepositoryLookup02().DataSource = Me.GetRecords4()
+        Me.GetRepositoryLookup02().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetRepositoryLookup02().Name = ResourceStringResolver.GetString(358727480)
+        Me.GetRepositoryLookup02().ValueMember = ResourceStringResolver.GetString(358619135)
+        '
+        'Records4
+        '
+        Me.GetRecords4().ObjectType = GetType(CALTEVEX.COM.dati.colore)
+        Me.GetRecords4().Session = Me.GetSession()
+        '
+        'Column30
+        '
+        Me.GetColumn30().ColumnEdit = Me.GetRepositoryLookup03()
+        Me.GetColumn30().FieldName = ResourceStringResolver.GetString(358723796)
+        Me.GetColumn30().Name = ResourceStringResolver.GetString(359018908)
+        Me.GetColumn30().OptionsColumn.AllowEdit = False
+        Me.GetColumn30().OptionsColumn.ReadOnly = True
+        '
+        'RepositoryLookup03
+        '
+        Me.GetRepositoryLookup03().AutoHeight = False
+        Me.GetRepositoryLookup03().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetRepositoryLookup03().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358684836), ResourceStringResolver.GetString(358684836), 31, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetRepositoryLookup03().DataSource = Me.GetRecords5()
+        Me.GetRepositoryLookup03().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetRepositoryLookup03().Name = ResourceStringResolver.GetString(358874663)
+        Me.GetRepositoryLookup03().ValueMember = ResourceStringResolver.GetString(358619135)
+        '
+        'Records5
+        '
+        Me.GetRecords5().ObjectType = GetType(CALTEVEX.COM.dati.tgSistema)
+        Me.GetRecords5().Session = Me.GetSession()
+        '
+        'Column33
+        '
+        Me.GetColumn33().Caption = ResourceStringResolver.GetString(358691842)
+        Me.GetColumn33().ColumnEdit = Me.GetSupplierLookUp()
+        Me.GetColumn33().FieldName = ResourceStringResolver.GetString(358727313)
+        Me.GetColumn33().Name = ResourceStringResolver.GetString(358727297)
+        Me.GetColumn33().Visible = True
+        Me.GetColumn33().VisibleIndex = 5
+        Me.GetColumn33().Width = 47
+        '
+        'SupplierLookUp
+        '
+        Me.GetSupplierLookUp().AutoHeight = False
+        Me.GetSupplierLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetSupplierLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358691842), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetSupplierLookUp().DataSource = Me.GetStockCollection()
+        Me.GetSupplierLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetSupplierLookUp().Name = ResourceStringResolver.GetString(358727408)
+        Me.GetSupplierLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
+        '
+        'StockCollection
+        '
+        Me.GetStockCollection().ObjectType = GetType(CALTEVEX.COM.dati.coppa)
+        Me.GetStockCollection().Session = Me.GetSession()
+        '
+        'ArticleColumn
+        '
+        Me.GetArticleColumn().FieldName = ResourceStringResolver.GetString(358724183)
+        Me.GetArticleColumn().Name = ResourceStringResolver.GetString(358724167)
+        '
+        'TotalColumn
+        '
+        Me.GetTotalColumn().ColumnEdit = Me.GetProviderLookUp()
+        Me.GetTotalColumn().FieldName = ResourceStringResolver.GetString(358727508)
+        Me.GetTotalColumn().Name = ResourceStringResolver.GetString(359018999)
+        '
+        'ProviderLookUp
+        '
+        Me.GetProviderLookUp().AutoHeight = False
+        Me.GetProviderLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetProviderLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358614614), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetProviderLookUp().DataSource = Me.GetItemsCollection()
+        Me.GetProviderLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetProviderLookUp().Name = ResourceStringResolver.GetString(359018980)
+        Me.GetProviderLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
+        '
+        'ItemsCollection
+        '
+        Me.GetItemsCollection().ObjectType = GetType(CALTEVEX.COM.dati.genere)
+        Me.GetItemsCollection().Session = Me.GetSession()
+        '
+        'StockColumn
+        '
+        Me.GetStockColumn().FieldName = ResourceStringResolver.GetString(358632968)
+        Me.GetStockColumn().Name = ResourceStringResolver.GetString(359018964)
+        Me.GetStockColumn().OptionsColumn.AllowEdit = False
+        '
+        'Layout
+        '
+        Me.GetLayout().Controls.Add(Me.GetApplyButton())
+        Me.GetLayout().Controls.Add(Me.GetButton05())
+        Me.GetLayout().Controls.Add(Me.GetButton03())
+        Me.GetLayout().Controls.Add(Me.GetButton04())
+        Me.GetLayout().Controls.Add(Me.GetButton01())
+        Me.GetLayout().Controls.Add(Me.GetButton02())
+        Me.GetLayout().Controls.Add(Me.GetSearch())
+        Me.GetLayout().Controls.Add(Me.GetMainGrid())
+        Me.GetLayout().Controls.Add(Me.GetSecondaryGrid())
+        Me.GetLayout().Controls.Add(Me.GetLookup())
+        Me.GetLayout().Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GetLayout().Location = New System.Drawing.Point(0, 0)
+        Me.GetLayout().Name = ResourceStringResolver.GetString(358643298)
+        Me.GetLayout().OptionsCustomizationForm.DesignTimeCustomizationFormPositionAndSize = New System.Drawing.Rectangle(1134, 216, 250, 350)
+        Me.GetLayout().Root = Me.GetRootGroup2()
+        Me.GetLayout().Size = New System.Drawing.Size(786, 488)
+        Me.GetLayout().TabIndex = 1
+        Me.GetLayout().Text = ResourceStringResolver.GetString(358643298)
+        '
+        'ApplyButton
+        '
+        Me.GetApplyButton().Image = ImageResources.zzc
+        Me.GetApplyButton().Location = New System.Drawing.Point(250, 266)
+        Me.GetApplyButton().Name = ResourceStringResolver.GetString(359018954)
+        Me.GetApplyButton().Size = New System.Drawing.Size(90, 22)
+        Me.GetApplyButton().StyleController = Me.GetLayout()
+        ToolTipTitleItem1.Text = ResourceStringResolver.GetString(359018785)
+        ToolTipItem1.LeftIndent = 6
+        ToolTipItem1.Text = ResourceStringResolver.GetString(359018759)
+        SuperToolTip1.Items.Add(ToolTipTitleItem1)
+        SuperToolTip1.Items.Add(ToolTipItem1)
+        Me.GetApplyButton().SuperTip = SuperToolTip1
+        Me.GetApplyButton().TabIndex = 12
+        Me.GetApplyButton().Text = ResourceStringResolver.GetString(358800169)
+        '
+        'Button05
+        '
+        Me.GetButton05().Image = ImageResources.aabk
+        Me.GetButton05().Location = New System.Drawing.Point(409, 266)
+        Me.GetButton05().Name = ResourceStringResolver.GetString(358885136)
+        Me.GetButton05().Size = New System.Drawing.Size(94, 22)
+        Me.GetButton05().StyleController = Me.GetLayout()
+        Me.GetButton05().TabIndex = 11
+        Me.GetButton05().Text = ResourceStringResolver.GetString(359018857)
+        '
+        'Button03
+        '
+        Me.GetButton03().Image = ImageResources.aadf
+        Me.GetButton03().Location = New System.Drawing.Point(97, 266)
+        Me.GetButton03().Name = ResourceStringResolver.GetString(359018842)
+        Me.GetButton03().Size = New System.Drawing.Size(78, 22)
+        Me.GetButton03().StyleController = Me.GetLayout()
+        ToolTipTitleItem2.Text = ResourceStringResolver.GetString(359018826)
+        ToolTipItem2.LeftIndent = 6
+        ToolTipItem2.Text = ResourceStringResolver.GetString(359018656)
+        SuperToolTip2.Items.Add(ToolTipTitleItem2)
+        SuperToolTip2.Items.Add(ToolTipItem2)
+        Me.GetButton03().SuperTip = SuperToolTip2
+        Me.GetButton03().TabIndex = 10
+        Me.GetButton03().Text = ResourceStringResolver.GetString(359018700)
+        '
+        'Button04
+        '
+        Me.GetButton04().Image = ImageResources.aadf
+        Me.GetButton04().Location = New System.Drawing.Point(17, 266)
+        Me.GetButton04().Name = ResourceStringResolver.GetString(359018546)
+        Me.GetButton04().Size = New System.Drawing.Size(76, 22)
+        Me.GetButton04().StyleController = Me.GetLayout()
+        ToolTipTitleItem3.Text = ResourceStringResolver.GetString(359018826)
+        ToolTipItem3.LeftIndent = 6
+        ToolTipItem3.Text = ResourceStringResolver.GetString(359018516)
+        ToolTipTitleItem4.LeftIndent = 6
+        ToolTipTitleItem4.Text = ResourceStringResolver.GetString(359022522)
+        SuperToolTip3.Items.Add(ToolTipTitleItem3)
+        SuperToolTip3.Items.Add(ToolTipItem3)
+        SuperToolTip3.Items.Add(ToolTipTitleItem4)
+        Me.GetButton04().SuperTip = SuperToolTip3
+        Me.GetButton04().TabIndex = 9
+        '
+        'Button01
+        '
+        Me.GetButton01().Image = CType(resources.GetObject(ResourceStringResolver.GetString(358741833)), System.Drawing.Image)
+        Me.GetButton01().Location = New System.Drawing.Point(5, 445)
+        Me.GetButton01().Name = ResourceStringResolver.GetString(358741664)
+        Me.GetButton01().Size = New System.Drawing.Size(386, 38)
+        Me.GetButton01().StyleController = Me.GetLayout()
+        Me.GetButton01().TabIndex = 8
+        Me.GetButton01().Text = ResourceStringResolver.GetString(358757637)
+        '
+        'Button02
+        '
+        Me.GetButton02().Image = CType(resources.GetObject(ResourceStringResolver.GetString(359022481)), System.Drawing.Image)
+        Me.GetButton02().Location = New System.Drawing.Point(395, 445)
+        Me.GetButton02().Name = ResourceStringResolver.GetString(359022579)
+        Me.GetButton02().Size = New System.Drawing.Size(386, 38)
+        Me.GetButton02().StyleController = Me.GetLayout()
+        Me.GetButton02().TabIndex = 7
+        Me.GetButton02().Text = ResourceStringResolver.GetString(358810362)
+        '
+        'Search
+        '
+        Me.GetSearch().Client = Me.GetMainGrid()
+        Me.GetSearch().Location = New System.Drawing.Point(507, 266)
+        Me.GetSearch().Name = ResourceStringResolver.GetString(358634409)
+        Me.GetSearch().Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Repository.ClearButton(), New DevExpress.XtraEditors.Repository.SearchButton()})
+        Me.GetSearch().Properties.Client = Me.GetMainGrid()
+        Me.GetSearch().Properties.NullValuePrompt = ResourceStringResolver.GetString(359022571)
+        Me.GetSearch().Size = New System.Drawing.Size(262, 20)
+        Me.GetSearch().StyleController = Me.GetLayout()
+        Me.GetSearch().TabIndex = 6
+        '
+        'SecondaryGrid
+        '
+        Me.GetSecondaryGrid().Cursor = System.Windows.Forms.Cursors.Default
+        Me.GetSecondaryGrid().DataSource = Me.GetSecondaryRecords()
+        Me.GetSecondaryGrid().Location = New System.Drawing.Point(17, 55)
+        Me.GetSecondaryGrid().MainView = Me.GetSecondaryView()
+        Me.GetSecondaryGrid().Name = ResourceStringResolver.GetString(358807290)
+        Me.GetSecondaryGrid().Size = New System.Drawing.Size(752, 169)
+        Me.GetSecondaryGrid().TabIndex = 5
+        Me.GetSecondaryGrid().ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GetSecondaryView()})
+        '
+        'SecondaryRecords
+        '
+        Me.GetSecondaryRecords().ObjectType = GetType(CaltevexCom.tmp.ordine)
+        Me.GetSecondaryRecords().Session = Me.GetSecondarySession()
+        '
+        'SecondarySession
+        '
+        Me.GetSecondarySession().IsObjectModifiedOnNonPersistentPropertyChange = Nothing
+        Me.GetSecondarySession().TrackPropertiesModifications = False
+        '
+        'SecondaryView
+        '
+        Me.GetSecondaryView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn21(), Me.GetColumn22(), Me.GetColumn23(), Me.GetColumn24(), Me.GetColumn25(), Me.GetColumn26(), Me.GetColumn31(), Me.GetColumn32(), Me.GetColumn27(), Me.GetSupplierColumn(), Me.GetCodeColumn(), Me.GetDescriptionColumn(), Me.GetQuantityColumn(), Me.GetPriceColumn(), Me.GetVatColumn(), Me.GetCupColumn(), Me.GetGenderColumn(), Me.GetOrderedColumn()})
+        Me.GetSecondaryView().GridControl = Me.GetSecondaryGrid()
+        Me.GetSecondaryView().Name = ResourceStringResolver.GetString(359022387)
+        Me.GetSecondaryView().OptionsNavigation.AutoFocusNewRow = True
+        Me.GetSecondaryView().OptionsView.ShowFooter = True
+        Me.GetSecondaryView().OptionsView.ShowGroupPanel = False
+        '
+        'Column21
+        '
+        Me.GetColumn21().FieldName = ResourceStringResolver.GetString(358667947)
+        Me.GetColumn21().Name = ResourceStringResolver.GetString(358730791)
+        Me.GetColumn21().OptionsColumn.ShowInCustomizationForm = False
+        '
+        'Column22
+        '
+        Me.GetColumn22().FieldName = ResourceStringResolver.GetString(358800119)
+        Me.GetColumn22().Name = ResourceStringResolver.GetString(358800101)
+        Me.GetColumn22().OptionsColumn.ShowInCustomizationForm = False
+        '
+        'Column23
+        '
+        Me.GetColumn23().FieldName = ResourceStringResolver.GetString(358619109)
+        Me.GetColumn23().Name = ResourceStringResolver.GetString(359022371)
+        Me.GetColumn23().OptionsColumn.AllowEdit = False
+        Me.GetColumn23().Visible = True
+        Me.GetColumn23().VisibleIndex = 0
+        Me.GetColumn23().Width = 65
+        '
+        'Column24
+        '
+        Me.GetColumn24().FieldName = ResourceStringResolver.GetString(358618943)
+        Me.GetColumn24().Name = ResourceStringResolver.GetString(358755257)
+        Me.GetColumn24().OptionsColumn.AllowEdit = False
+        Me.GetColumn24().Visible = True
+        Me.GetColumn24().VisibleIndex = 1
+        Me.GetColumn24().Width = 298
+        '
+        'Column25
+        '
+        Me.GetColumn25().FieldName = ResourceStringResolver.GetString(358963663)
+        Me.GetColumn25().Name = ResourceStringResolver.GetString(359022364)
+        Me.GetColumn25().OptionsColumn.ShowInCustomizationForm = False
+        '
+        'Column26
+        '
+        Me.GetColumn26().FieldName = ResourceStringResolver.GetString(358632968)
+        Me.GetColumn26().Name = ResourceStringResolver.GetString(359022454)
+        Me.GetColumn26().OptionsColumn.AllowEdit = False
+        '
+        'Column31
+        '
+        Me.GetColumn31().Caption = ResourceStringResolver.GetString(358691982)
+        Me.GetColumn31().FieldName = ResourceStringResolver.GetString(358633047)
+        Me.GetColumn31().Name = ResourceStringResolver.GetString(359022444)
+        Me.GetColumn31().Visible = True
+        Me.GetColumn31().VisibleIndex = 2
+        Me.GetColumn31().Width = 39
+        '
+        'Column32
+        '
+        Me.GetColumn32().FieldName = ResourceStringResolver.GetString(358633058)
+        Me.GetColumn32().Name = ResourceStringResolver.GetString(359022427)
+        Me.GetColumn32().Visible = True
+        Me.GetColumn32().VisibleIndex = 3
+        Me.GetColumn32().Width = 160
+        '
+        'Column27
+        '
+        Me.GetColumn27().FieldName = ResourceStringResolver.GetString(358618365)
+        Me.GetColumn27().Name = ResourceStringResolver.GetString(358730739)
+        Me.GetColumn27().Visible = True
+        Me.GetColumn27().VisibleIndex = 5
+        Me.GetColumn27().Width = 99
+        '
+        'SupplierColumn
+        '
+        Me.GetSupplierColumn().FieldName = ResourceStringResolver.GetString(358633048)
+        Me.GetSupplierColumn().Name = ResourceStringResolver.GetString(359022262)
+        Me.GetSupplierColumn().Visible = True
+        Me.GetSupplierColumn().VisibleIndex = 4
+        Me.GetSupplierColumn().Width = 59
+        '
+        'CodeColumn
+        '
+        Me.GetCodeColumn().FieldName = ResourceStringResolver.GetString(358985942)
+        Me.GetCodeColumn().Name = ResourceStringResolver.GetString(359022244)
+        Me.GetCodeColumn().OptionsColumn.ShowInCustomizationForm = False
+        '
+        'DescriptionColumn
+        '
+        Me.GetDescriptionColumn().Caption = ResourceStringResolver.GetString(359022225)
+        Me.GetDescriptionColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
+        Me.GetDescriptionColumn().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GetDescriptionColumn().FieldName = ResourceStringResolver.GetString(358985762)
+        Me.GetDescriptionColumn().Name = ResourceStringResolver.GetString(359012142)
+        Me.GetDescriptionColumn().Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, ResourceStringResolver.GetString(358985762), ResourceStringResolver.GetString(358744324))})
+        '
+        'QuantityColumn
+        '
+        Me.GetQuantityColumn().Caption = ResourceStringResolver.GetString(359022324)
+        Me.GetQuantityColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
+        Me.GetQuantityColumn().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GetQuantityColumn().FieldName = ResourceStringResolver.GetString(358985777)
+        Me.GetQuantityColumn().Name = ResourceStringResolver.GetString(359022305)
+        Me.GetQuantityColumn().Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, ResourceStringResolver.GetString(358985777), ResourceStringResolver.GetString(358744324))})
+        '
+        'PriceColumn
+        '
+        Me.GetPriceColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
+        Me.GetPriceColumn().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GetPriceColumn().FieldName = ResourceStringResolver.GetString(358985744)
+        Me.GetPriceColumn().Name = ResourceStringResolver.GetString(359022289)
+        '
+        'VatColumn
+        '
+        Me.GetVatColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
+        Me.GetVatColumn().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GetVatColumn().FieldName = ResourceStringResolver.GetString(358724579)
+        Me.GetVatColumn().Name = ResourceStringResolver.GetString(359022130)
+        '
+        'CupColumn
+        '
+        Me.GetCupColumn().Caption = ResourceStringResolver.GetString(358931948)
+        Me.GetCupColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
+        Me.GetCupColumn().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GetCupColumn().FieldName = ResourceStringResolver.GetString(358985846)
+        Me.GetCupColumn().Name = ResourceStringResolver.GetString(359022100)
+        Me.GetCupColumn().Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, ResourceStringResolver.GetString(358985846), ResourceStringResolver.GetString(358744324))})
+        Me.GetCupColumn().Visible = True
+        Me.GetCupColumn().VisibleIndex = 6
+        '
+        'GenderColumn
+        '
+        Me.GetGenderColumn().Caption = ResourceStringResolver.GetString(358922036)
+        Me.GetGenderColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
+        Me.GetGenderColumn().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GetGenderColumn().FieldName = ResourceStringResolver.GetString(358977315)
+        Me.GetGenderColumn().Name = ResourceStringResolver.GetString(359022093)
+        Me.GetGenderColumn().Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, ResourceStringResolver.GetString(358977315), ResourceStringResolver.GetString(358744324))})
+        Me.GetGenderColumn().Visible = True
+        Me.GetGenderColumn().VisibleIndex = 7
+        '
+        'OrderedColumn
+        '
+        Me.GetOrderedColumn().FieldName = ResourceStringResolver.GetString(358632862)
+        Me.GetOrderedColumn().Name = ResourceStringResolver.GetString(358884719)
+        '
+        'Lookup
+        '
+        Me.GetLookup().Location = New System.Drawing.Point(52, 5)
+        Me.GetLookup().Name = ResourceStringResolver.GetString(358634370)
+        Me.GetLookup().Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GetLookup().Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Right)})
+        Me.GetLookup().Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632925), ResourceStringResolver.GetString(358724301), 65, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetLookup().Properties.DataSource = Me.GetFilteredRecords()
+        Me.GetLookup().Properties.DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetLookup().Properties.NullText = ResourceStringResolver.GetString(359022191)
+        Me.GetLookup().Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
+        Me.GetLookup().Properties.ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetLookup().Size = New System.Drawing.Size(729, 20)
+        Me.GetLookup().StyleController = Me.GetLayout()
+        Me.GetLookup().TabIndex = 4
+        '
+        'FilteredRecords
+        '
+        Me.GetFilteredRecords().ObjectType = GetType(CALTEVEX.COM.dati.fornitore)
+        Me.GetFilteredRecords().Session = Me.GetSession()
+        '
+        'RootGroup2
+        '
+        Me.GetRootGroup2().CustomizationFormText = ResourceStringResolver.GetString(358631559)
+        Me.GetRootGroup2().EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GetRootGroup2().GroupBordersVisible = False
+        Me.GetRootGroup2().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem01(), Me.GetGroup01(), Me.GetGroup02(), Me.GetSplitter(), Me.GetItem05(), Me.GetItem06()})
+        Me.GetRootGroup2().Location = New System.Drawing.Point(0, 0)
+        Me.GetRootGroup2().Name = ResourceStringResolver.GetString(358631559)
+        Me.GetRootGroup2().Padding = New DevExpress.XtraLayout.Utils.Padding(3, 3, 3, 3)
+        Me.GetRootGroup2().Size = New System.Drawing.Size(786, 488)
+        Me.GetRootGroup2().Text = ResourceStringResolver.GetString(358631559)
+        Me.GetRootGroup2().TextVisible = False
+        '
+        'Item01
+        '
+        Me.GetItem01().Control = Me.GetLookup()
+        Me.GetItem01().CustomizationFormText = ResourceStringResolver.GetString(358724340)
+        Me.GetItem01().Location = New System.Drawing.Point(0, 0)
+        Me.GetItem01().Name = ResourceStringResolver.GetString(358808180)
+        Me.GetItem01().Size = New System.Drawing.Size(780, 24)
+        Me.GetItem01().Text = ResourceStringResolver.GetString(358724340)
+        Me.GetItem01().TextSize = New System.Drawing.Size(44, 13)
+        '
+        'Group01
+        '
+        Me.GetGroup01().CustomizationFormText = ResourceStringResolver.GetString(358945033)
+        Me.GetGroup01().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem02()})
+        Me.GetGroup01().Location = New System.Drawing.Point(0, 24)
+        Me.GetGroup01().Name = ResourceStringResolver.GetString(359022156)
+        Me.GetGroup01().Padding = New DevExpress.XtraLayout.Utils.Padding(9, 9, 4, 4)
+        Me.GetGroup01().Size = New System.Drawing.Size(780, 206)
+        Me.GetGroup01().Text = ResourceStringResolver.GetString(358945033)
+        '
+        'Item02
+        '
+        Me.GetItem02().Control = Me.GetSecondaryGrid()
+        Me.GetItem02().CustomizationFormText = ResourceStringResolver.GetString(359022013)
+        Me.GetItem02().Location = New System.Drawing.Point(0, 0)
+        Me.GetItem02().Name = ResourceStringResolver.GetString(359022013)
+        Me.GetItem02().Size = New System.Drawing.Size(756, 173)
+        Me.GetItem02().Text = ResourceStringResolver.GetString(359022013)
+        Me.GetItem02().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetItem02().TextToControlDistance = 0
+        Me.GetItem02().TextVisible = False
+        '
+        'Group02
+        '
+        Me.GetGroup02().CustomizationFormText = ResourceStringResolver.GetString(358617094)
+        Me.GetGroup02().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem03(), Me.GetItem04(), Me.GetSpacer(), Me.GetItem07(), Me.GetItem08(), Me.GetItem09(), Me.GetApplyItem(), Me.GetSpacerItem()})
+        Me.GetGroup02().Location = New System.Drawing.Point(0, 235)
+        Me.GetGroup02().Name = ResourceStringResolver.GetString(359021997)
+        Me.GetGroup02().Padding = New DevExpress.XtraLayout.Utils.Padding(9, 9, 4, 4)
+        Me.GetGroup02().Size = New System.Drawing.Size(780, 205)
+        Me.GetGroup02().Text = ResourceStringResolver.GetString(358617094)
+        '
+        'Item03
+        '
+        Me.GetItem03().Control = Me.GetSearch()
+        Me.GetItem03().CustomizationFormText = ResourceStringResolver.GetString(359021979)
+        Me.GetItem03().Location = New System.Drawing.Point(490, 0)
+        Me.GetItem03().Name = ResourceStringResolver.GetString(359021979)
+        Me.GetItem03().Size = New System.Drawing.Size(266, 26)
+        Me.GetItem03().Text = ResourceStringResolver.GetString(359021979)
+        Me.GetItem03().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetItem03().TextToControlDistance = 0
+        Me.GetItem03().TextVisible = False
+        '
+        'Item04
+        '
+        Me.GetItem04().Control = Me.GetMainGrid()
+        Me.GetItem04().CustomizationFormText = ResourceStringResolver.GetString(359022067)
+        Me.GetItem04().Location = New System.Drawing.Point(0, 26)
+        Me.GetItem04().Name = ResourceStringResolver.GetString(359022067)
+        Me.GetItem04().Size = New System.Drawing.Size(756, 146)
+        Me.GetItem04().Text = ResourceStringResolver.GetString(359022067)
+        Me.GetItem04().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetItem04().TextToControlDistance = 0
+        Me.GetItem04().TextVisible = False
+        '
+        'Spacer
+        '
+        Me.GetSpacer().AllowHotTrack = False
+        Me.GetSpacer().CustomizationFormText = ResourceStringResolver.GetString(358644756)
+        Me.GetSpacer().Location = New System.Drawing.Point(162, 0)
+        Me.GetSpacer().Name = ResourceStringResolver.GetString(358644756)
+        Me.GetSpacer().Size = New System.Drawing.Size(71, 26)
+        Me.GetSpacer().Text = ResourceStringResolver.GetString(358644756)
+        Me.GetSpacer().TextSize = New System.Drawing.Size(0, 0)
+        '
+        'Item07
+        '
+        Me.GetItem07().Control = Me.GetButton04()
+        Me.GetItem07().CustomizationFormText = ResourceStringResolver.GetString(358644922)
+        Me.GetItem07().Location = New System.Drawing.Point(0, 0)
+        Me.GetItem07().Name = ResourceStringResolver.GetString(358644922)
+        Me.GetItem07().Size = New System.Drawing.Size(80, 26)
+        Me.GetItem07().Text = ResourceStringResolver.GetString(358644922)
+        Me.GetItem07().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetItem07().TextToControlDistance = 0
+        Me.GetItem07().TextVisible = False
+        '
+        'Item08
+        '
+        Me.GetItem08().Control = Me.GetButton03()
+        Me.GetItem08().CustomizationFormText = ResourceStringResolver.GetString(358644883)
+        Me.GetItem08().Location = New System.Drawing.Point(80, 0)
+        Me.GetItem08().Name = ResourceStringResolver.GetString(358644883)
+        Me.GetItem08().Size = New System.Drawing.Size(82, 26)
+        Me.GetItem08().Text = ResourceStringResolver.GetString(358644883)
+        Me.GetItem08().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetItem08().TextToControlDistance = 0
+        Me.GetItem08().TextVisible = False
+        '
+        'Item09
+        '
+        Me.GetItem09().Control = Me.GetButton05()
+        Me.GetItem09().CustomizationFormText = ResourceStringResolver.GetString(358644872)
+        Me.GetItem09().Location = New System.Drawing.Point(392, 0)
+        Me.GetItem09().Name = ResourceStringResolver.GetString(358644872)
+        Me.GetItem09().Size = New System.Drawing.Size(98, 26)
+        Me.GetItem09().Text = ResourceStringResolver.GetString(358644872)
+        Me.GetItem09().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetItem09().TextToControlDistance = 0
+        Me.GetItem09().TextVisible = False
+        '
+        'ApplyItem
+        '
+        Me.GetApplyItem().Control = Me.GetApplyButton()
+        Me.GetApplyItem().CustomizationFormText = ResourceStringResolver.GetString(358644961)
+        Me.GetApplyItem().Location = New System.Drawing.Point(233, 0)
+        Me.GetApplyItem().Name = ResourceStringResolver.GetString(358644961)
+        Me.GetApplyItem().Size = New System.Drawing.Size(94, 26)
+        Me.GetApplyItem().Text = ResourceStringResolver.GetString(358644961)
+        Me.GetApplyItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetApplyItem().TextToControlDistance = 0
+        Me.GetApplyItem().TextVisible = False
+        '
+        'SpacerItem
+        '
+        Me.GetSpacerItem().AllowHotTrack = False
+        Me.GetSpacerItem().CustomizationFormText = ResourceStringResolver.GetString(358643858)
+        Me.GetSpacerItem().Location = New System.Drawing.Point(327, 0)
+        Me.GetSpacerItem().Name = ResourceStringResolver.GetString(358643858)
+        Me.GetSpacerItem().Size = New System.Drawing.Size(65, 26)
+        Me.GetSpacerItem().Text = ResourceStringResolver.GetString(358643858)
+        Me.GetSpacerItem().TextSize = New System.Drawing.Size(0, 0)
+        '
+        'Splitter
+        '
+        Me.GetSplitter().AllowHotTrack = True
+        Me.GetSplitter().CustomizationFormText = ResourceStringResolver.GetString(358761997)
+        Me.GetSplitter().Location = New System.Drawing.Point(0, 230)
+        Me.GetSplitter().Name = ResourceStringResolver.GetString(358761997)
+        Me.GetSplitter().Size = New System.Drawing.Size(780, 5)
+        '
+        'Item05
+        '
+        Me.GetItem05().Control = Me.GetButton02()
+        Me.GetItem05().CustomizationFormText = ResourceStringResolver.GetString(358645100)
+        Me.GetItem05().Location = New System.Drawing.Point(390, 440)
+        Me.GetItem05().Name = ResourceStringResolver.GetString(358645100)
+        Me.GetItem05().Size = New System.Drawing.Size(390, 42)
+        Me.GetItem05().Text = ResourceStringResolver.GetString(358645100)
+        Me.GetItem05().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetItem05().TextToControlDistance = 0
+        Me.GetItem05().TextVisible = False
+        '
+        'Item06
+        '
+        Me.GetItem06().Control = Me.GetButton01()
+        Me.GetItem06().CustomizationFormText = ResourceStringResolver.GetString(358645061)
+        Me.GetItem06().Location = New System.Drawing.Point(0, 440)
+        Me.GetItem06().Name = ResourceStringResolver.GetString(358645061)
+        Me.GetItem06().Size = New System.Drawing.Size(390, 42)
+        Me.GetItem06().Text = ResourceStringResolver.GetString(358645061)
+        Me.GetItem06().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetItem06().TextToControlDistance = 0
+        Me.GetItem06().TextVisible = False
+        '
+        'BarManager
+        '
+        Me.GetBarManager().Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.GetToolBar()})
+        Me.GetBarManager().DockControls.Add(Me.GetTopDock())
+        Me.GetBarManager().DockControls.Add(Me.GetLeftDock())
+        Me.GetBarManager().DockControls.Add(Me.GetRightDock())
+        Me.GetBarManager().DockControls.Add(Me.GetBottomDock())
+        Me.GetBarManager().Form = Me
+        Me.GetBarManager().Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.GetReorderButtonItem()})
+        Me.GetBarManager().MaxItemId = 1
+        Me.GetBarManager().StatusBar = Me.GetToolBar()
+        '
+        'ToolBar
+        '
+        Me.GetToolBar().BarName = ResourceStringResolver.GetString(358725846)
+        Me.GetToolBar().CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Bottom
+        Me.GetToolBar().DockCol = 0
+        Me.GetToolBar().DockRow = 0
+        Me.GetToolBar().DockStyle = DevExpress.XtraBars.BarDockStyle.Bottom
+        Me.GetToolBar().LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.GetReorderButtonItem())})
+        Me.GetToolBar().OptionsBar.AllowQuickCustomization = False
+        Me.GetToolBar().OptionsBar.DrawDragBorder = False
+        Me.GetToolBar().OptionsBar.UseWholeRow = True
+        Me.GetToolBar().Text = ResourceStringResolver.GetString(358725846)
+        '
+        'ReorderButtonItem
+        '
+        Me.GetReorderButtonItem().Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.GetReorderButtonItem().Caption = ResourceStringResolver.GetString(358938398)
+        Me.GetReorderButtonItem().Glyph = ImageResources.zys
+        Me.GetReorderButtonItem().Id = 0
+        Me.GetReorderButtonItem().Name = ResourceStringResolver.GetString(359022060)
+        ToolTipTitleItem5.Text = ResourceStringResolver.GetString(359022043)
+        ToolTipItem4.LeftIndent = 6
+        ToolTipItem4.Text = ResourceStringResolver.GetString(359021875)
+        SuperToolTip4.Items.Add(ToolTipTitleItem5)
+        SuperToolTip4.Items.Add(ToolTipItem4)
+        Me.GetReorderButtonItem().SuperTip = SuperToolTip4
+        '
+        'TopDock
+        '
+        Me.GetTopDock().CausesValidation = False
+        Me.GetTopDock().Dock = System.Windows.Forms.DockStyle.Top
+        Me.GetTopDock().Location = New System.Drawing.Point(0, 0)
+        Me.GetTopDock().Size = New System.Drawing.Size(786, 0)
+        '
+        'LeftDock
+        '
+        Me.GetLeftDock().CausesValidation = False
+        Me.GetLeftDock().Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.GetLeftDock().Location = New System.Drawing.Point(0, 488)
+        Me.GetLeftDock().Size = New System.Drawing.Size(786, 27)
+        '
+        'RightDock
+        '
+        Me.GetRightDock().CausesValidation = False
+        Me.GetRightDock().Dock = System.Windows.Forms.DockStyle.Left
+        Me.GetRightDock().Location = New System.Drawing.Point(0, 0)
+        Me.GetRightDock().Size = New System.Drawing.Size(0, 488)
+        '
+        'BottomDock
+        '
+        Me.GetBottomDock().CausesValidation = False
+        Me.GetBottomDock().Dock = System.Windows.Forms.DockStyle.Right
+        Me.GetBottomDock().Location = New System.Drawing.Point(786, 0)
+        Me.GetBottomDock().Size = New System.Drawing.Size(0, 488)
+        '
+        'FlyoutPanel
+        '
+        Me.GetFlyoutPanel().Controls.Add(Me.GetFlyoutPanelControl())
+        Me.GetFlyoutPanel().Location = New System.Drawing.Point(0, 0)
+        Me.GetFlyoutPanel().Name = ResourceStringResolver.GetString(358740824)
+        Me.GetFlyoutPanel().OwnerControl = Me.GetMainGrid()
+        Me.GetFlyoutPanel().Size = New System.Drawing.Size(214, 93)
+        Me.GetFlyoutPanel().TabIndex = 6
+        '
+        'FlyoutPanelControl
+        '
+        Me.GetFlyoutPanelControl().Controls.Add(Me.GetLayoutControl())
+        Me.GetFlyoutPanelControl().Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GetFlyoutPanelControl().FlyoutPanel = Me.GetFlyoutPanel()
+        Me.GetFlyoutPanelControl().Location = New System.Drawing.Point(0, 0)
+        Me.GetFlyoutPanelControl().Name = ResourceStringResolver.GetString(358740663)
+        Me.GetFlyoutPanelControl().Size = New System.Drawing.Size(214, 93)
+        Me.GetFlyoutPanelControl().TabIndex = 0
+        '
+        'LayoutControl
+        '
+        Me.GetLayoutControl().Controls.Add(Me.GetConfirmButton())
+        Me.GetLayoutControl().Controls.Add(Me.GetCancelButton())
+        Me.GetLayoutControl().Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GetLayoutControl().Location = New System.Drawing.Point(2, 2)
+        Me.GetLayoutControl().Name = ResourceStringResolver.GetString(358644406)
+        Me.GetLayoutControl().Root = Me.GetRootGroup()
+        Me.GetLayoutControl().Size = New System.Drawing.Size(210, 89)
+        Me.GetLayoutControl().TabIndex = 0
+        Me.GetLayoutControl().Text = ResourceStringResolver.GetString(358644406)
+        '
+        'ConfirmButton
+        '
+        Me.GetConfirmButton().Image = ImageResources.zyt
+        Me.GetConfirmButton().Location = New System.Drawing.Point(7, 48)
+        Me.GetConfirmButton().Name = ResourceStringResolver.GetString(359021943)
+        Me.GetConfirmButton().Size = New System.Drawing.Size(196, 34)
+        Me.GetConfirmButton().StyleController = Me.GetLayoutControl()
+        Me.GetConfirmButton().TabIndex = 5
+        Me.GetConfirmButton().Text = ResourceStringResolver.GetString(359021929)
+        '
+        'CancelButton
+        '
+        Me.GetCancelButton().Image = ImageResources.zyt
+        Me.GetCancelButton().Location = New System.Drawing.Point(7, 7)
+        Me.GetCancelButton().Name = ResourceStringResolver.GetString(359021749)
+        Me.GetCancelButton().Size = New System.Drawing.Size(196, 33)
+        Me.GetCancelButton().StyleController = Me.GetLayoutControl()
+        Me.GetCancelButton().TabIndex = 4
+        Me.GetCancelButton().Text = ResourceStringResolver.GetString(359021737)
+        '
+        'RootGroup
+        '
+        Me.GetRootGroup().CustomizationFormText = ResourceStringResolver.GetString(358746363)
+        Me.GetRootGroup().EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GetRootGroup().GroupBordersVisible = False
+        Me.GetRootGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetButtonItem(), Me.GetReorderItem()})
+        Me.GetRootGroup().Location = New System.Drawing.Point(0, 0)
+        Me.GetRootGroup().Name = ResourceStringResolver.GetString(358746363)
+        Me.GetRootGroup().Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 5, 5)
+        Me.GetRootGroup().Size = New System.Drawing.Size(210, 89)
+        Me.GetRootGroup().Text = ResourceStringResolver.GetString(358746363)
+        Me.GetRootGroup().TextVisible = False
+        '
+        'ButtonItem
+        '
+        Me.GetButtonItem().Control = Me.GetCancelButton()
+        Me.GetButtonItem().CustomizationFormText = ResourceStringResolver.GetString(358644961)
+        Me.GetButtonItem().Location = New System.Drawing.Point(0, 0)
+        Me.GetButtonItem().MinSize = New System.Drawing.Size(83, 26)
+        Me.GetButtonItem().Name = ResourceStringResolver.GetString(359021815)
+        Me.GetButtonItem().Padding = New DevExpress.XtraLayout.Utils.Padding(2, 2, 2, 4)
+        Me.GetButtonItem().Size = New System.Drawing.Size(200, 39)
+        Me.GetButtonItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
+        Me.GetButtonItem().Text = ResourceStringResolver.GetString(359021815)
+        Me.GetButtonItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetButtonItem().TextToControlDistance = 0
+        Me.GetButtonItem().TextVisible = False
+        '
+        'ReorderItem
+        '
+        Me.GetReorderItem().Control = Me.GetConfirmButton()
+        Me.GetReorderItem().CustomizationFormText = ResourceStringResolver.GetString(359021803)
+        Me.GetReorderItem().Location = New System.Drawing.Point(0, 39)
+        Me.GetReorderItem().MinSize = New System.Drawing.Size(83, 26)
+        Me.GetReorderItem().Name = ResourceStringResolver.GetString(359021803)
+        Me.GetReorderItem().Padding = New DevExpress.XtraLayout.Utils.Padding(2, 2, 4, 2)
+        Me.GetReorderItem().Size = New System.Drawing.Size(200, 40)
+        Me.GetReorderItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
+        Me.GetReorderItem().Text = ResourceStringResolver.GetString(359021803)
+        Me.GetReorderItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetReorderItem().TextToControlDistance = 0
+        Me.GetReorderItem().TextVisible = False
+        '
+        'ArticleManagementForm
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.GetLayout())
+        Me.Controls.Add(Me.GetFlyoutPanel())
+        Me.Controls.Add(Me.GetRightDock())
+        Me.Controls.Add(Me.GetBottomDock())
+        Me.Controls.Add(Me.GetLeftDock())
+        Me.Controls.Add(Me.GetTopDock())
+        Me.Name = ResourceStringResolver.GetString(358622805)
+        Me.Size = New System.Drawing.Size(786, 515)
+        CType(Me.GetSession(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetMainGrid(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetRecords(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetMainView(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetArticleLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetOrdersCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetRepositoryLookup01(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetRecords3(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetRepositoryLookup02(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetRecords4(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetRepositoryLookup03(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetRecords5(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSupplierLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetStockCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetProviderLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetItemsCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetLayout(), System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GetLayout().ResumeLayout(False)
+        CType(Me.GetSearch().Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSecondaryGrid(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSecondaryRecords(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSecondarySession(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSecondaryView(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetLookup().Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetFilteredRecords(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetRootGroup2(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetItem01(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetGroup01(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetItem02(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetGroup02(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetItem03(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetItem04(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSpacer(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetItem07(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetItem08(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetItem09(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetApplyItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSpacerItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSplitter(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetItem05(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetItem06(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetBarManager(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetFlyoutPanel(), System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GetFlyoutPanel().ResumeLayout(False)
+        CType(Me.GetFlyoutPanelControl(), System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GetFlyoutPanelControl().ResumeLayout(False)
+        CType(Me.GetLayoutControl(), System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GetLayoutControl().ResumeLayout(False)
+        CType(Me.GetRootGroup(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetButtonItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetReorderItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

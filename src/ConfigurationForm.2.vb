@@ -1,0 +1,389 @@
+Imports DevExpress.XtraLayout.Utils
+
+Partial Public NotInheritable Class ConfigurationForm
+    Inherits MainForm
+
+    Friend WithEvents _enableSwitch As DevExpress.XtraEditors.ToggleSwitch
+    Friend WithEvents _enableSwitchItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents _summaryCodeTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents _summaryCodeItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents _autoPrintCheck As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents _autoPrintCheckItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents _discountSwitch As DevExpress.XtraEditors.ToggleSwitch
+    Friend WithEvents _discountSwitchItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents _codeTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents _codeTextEditItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents _printModeComboBox As DevExpress.XtraEditors.ImageComboBoxEdit
+    Friend WithEvents _printModeComboBoxItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents _paymentRadioGroup As DevExpress.XtraEditors.RadioGroup
+    Friend WithEvents _paymentRadioGroupItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents _roundingCheck As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents _primaryButtonEdit As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents _secondaryButtonEdit As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents _settingsGroup As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents _primaryButtonItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents _secondaryButtonItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents _extraItem As DevExpress.XtraLayout.LayoutControlItem
+
+    Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The flag stays True while stored settings are copied into the controls and is cleared
+        ' once loading ends, so anything reading it can tell load-time values from user edits.
+        _isDirty = True
+        LoadAllSettings()
+        _isDirty = False
+        ' This item is shown only with feature 32, the same licence check that decides whether the
+        ' custom data path is loaded.
+        If LicenseManager.HasFeature32() Then
+            GetLayoutItem19.Visibility = LayoutVisibility.Always
+        Else
+            GetLayoutItem19.Visibility = LayoutVisibility.Never
+        End If
+        GetSettingsTabGroup.SelectedTabPageIndex = 0
+        ' Group 3 is hidden on every open, whatever the licence allows.
+        GetLayoutGroup3.Visibility = LayoutVisibility.Never
+    End Sub
+
+    Private Sub LoadAllSettings()
+        LoadGeneralSettings()
+        LoadReceiptSettings()
+        LoadPrintSettings()
+        LoadDisplaySettings()
+        LoadDiscountSettings()
+        LoadFooterSettings()
+        LoadCustomerSettings()
+        LoadAdvancedSettings()
+        LoadOperatorSettings()
+        LoadTotalsSettings()
+        LoadSchedulerSettings()
+    End Sub
+
+    Private Sub LoadGeneralSettings()
+
+        Try
+
+            GetSmtpHostEdit.EditValue = MailSettings.GetSmtpHost()
+            GetSmtpPortEdit.EditValue = MailSettings.GetSmtpPort()
+
+            Try
+                ' Items(index) throws when the stored mode is outside the list. The failure is
+                ' reported, and the combo falls back to its first entry.
+                GetSecurityModeCombo.EditValue = GetSecurityModeCombo.Properties.Items(MailSettings.GetSecurityMode)
+            Catch ex As Exception
+                Dim log = New ErrorReporter(ResourceStringResolver.GetString(358942177), ex, ResourceStringResolver.GetString(358942153))
+                log.SetDetails(ResourceStringResolver.GetString(358941983) & MailSettings.GetSecurityMode)
+                log.SendReport()
+                GetSecurityModeCombo.SelectedIndex = 0
+            End Try
+
+            Try
+                ' Unlike the security mode, a bad stored method gets no fallback, so the combo
+                ' keeps whatever it held before.
+                GetAuthMethodCombo.EditValue = GetAuthMethodCombo.Properties.Items(MailSettings.GetAuthMethod)
+            Catch ex As Exception
+                Dim log = New ErrorReporter(ResourceStringResolver.GetString(358942177), ex, ResourceStringResolver.GetString(358942071))
+                log.SetDetails(ResourceStringResolver.GetString(358942033) & MailSettings.GetAuthMethod)
+                log.SendReport()
+            End Try
+
+            GetSmtpUserEdit.EditValue = MailSettings.GetUsername()
+            GetSmtpPasswordEdit.EditValue = MailSettings.GetPassword()
+        Catch ex As Exception
+            ' In read-only mode, a failure in the outer block is dropped without a dialog.
+            If _isReadOnly Then Return
+            Dim log = New ErrorReporter(ResourceStringResolver.GetString(358942177), ex, ResourceStringResolver.GetString(358941870))
+            log.ShowErrorDialog(True)
+        End Try
+
+    End Sub
+
+    Private Sub LoadReceiptSettings()
+
+        GetAppIdEdit.EditValue = AppPaths.LoadStoredAppId()
+        GetStoredFolderEdit.EditValue = AppPaths.GetStoredFolder()
+
+        GetCheckBox14.Checked = AppPaths.IsFlagEnabled
+        GetFocusTargetCombo.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadFocusTarget
+        GetTalkingReceiptCombo.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.scontrinoParlante
+        GetLabelCountEdit.EditValue = ArticleStock.GetDefaultLabelCount()
+        GetPrintFormatCombo.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat
+
+        Try
+
+            If CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat = CaltevexCom.ctlEmissioneDocumento.DocumentAction.stampanteCFeRemota Then
+                ' The stored port name loses its first three characters and the rest is read as a
+                ' 1-based number, so "COM3" gives index 2. A short or non-numeric name throws and
+                ' ends up in the error dialog below.
+                GetPortCombo.SelectedIndex = Integer.Parse(FiscalPrinter.LoadPortName().Substring(3)) - 1
+                GetSpinEdit2.EditValue = FiscalPrinter.LoadCreditCardCode
+                GetSpinEdit3.EditValue = FiscalPrinter.LoadBancomatCode
+                GetSpinEdit7.EditValue = FiscalPrinter.LoadChequeCode
+
+                Dim driverType As Short = FiscalPrinter.LoadPrinterModel()
+                ' Model 2 selects the second entry, and every other model selects the first.
+                If driverType = 2 Then
+                    GetComboBoxEdit1.SelectedIndex = 1
+                Else
+                    GetComboBoxEdit1.SelectedIndex = 0
+                End If
+            ElseIf CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat = CaltevexCom.ctlEmissioneDocumento.DocumentAction.ticketSmart Then
+                If ReceiptPrinter4.GetPrintMode() = 1 Then
+                    GetComboBoxEdit1.SelectedIndex = 1
+                Else
+                    GetComboBoxEdit1.SelectedIndex = 0
+                End If
+
+                GetSpinEdit2.EditValue = ReceiptPrinter4.GetCreditCardCode
+                GetSpinEdit3.EditValue = ReceiptPrinter4.GetBancomatCode
+                GetSpinEdit7.EditValue = ReceiptPrinter4.GetChequeCode
+            ElseIf CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat = CaltevexCom.ctlEmissioneDocumento.DocumentAction.resetOrderSmart Then
+                GetStoredFolderEdit.EditValue = AppPaths.GetStoredFolder()
+            ElseIf CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat = CaltevexCom.ctlEmissioneDocumento.DocumentAction.stampanteCFeTimbro Then
+                If ReceiptPrinter6.ReadPrintMode = 1 Then
+                    GetComboBoxEdit1.SelectedIndex = 1
+                Else
+                    GetComboBoxEdit1.SelectedIndex = 0
+                End If
+            Else
+                ' The stored index is 1-based, while the combo is 0-based.
+                GetPortCombo.SelectedIndex = ReceiptWriter.GetStoredIndex - 1
+            End If
+
+            ' Only this format shows the printer status, and it is read after the port has been
+            ' selected.
+            If CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat = CaltevexCom.ctlEmissioneDocumento.DocumentAction.stampanteAXFiscale Then
+                GetPrinterStatusEdit.Text = ReceiptWriter.GetStatusText
+            End If
+        Catch ex As Exception
+            Dim log = New ErrorReporter(ResourceStringResolver.GetString(358941936), ex, ResourceStringResolver.GetString(358941918))
+            log.ShowErrorDialog(True)
+        End Try
+
+        ' This check runs outside the try block, so the receipt path is still filled when the
+        ' printer settings above fail. Entries 4 and 5 read their path from different printers,
+        ' and any other format leaves the editor unchanged.
+        If GetPrintFormatCombo.SelectedIndex = 4 Then
+            GetReceiptPathEdit.EditValue = ReceiptPrinter6.ReadReceiptPath()
+        ElseIf GetPrintFormatCombo.SelectedIndex = 5 Then
+            GetReceiptPathEdit.EditValue = ReceiptPrinter7.GetOutputFileName()
+        End If
+
+        GetReceiptTextEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadReceiptText
+        GetPrintCfReceiptEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.leggiCFeStampaScontrino
+        GetComboBox03.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadReceiptStyle
+
+        If LicenseManager.HasFeature32() Then
+
+            GetButtonBox18.EditValue = AppPaths.GetCustomDataPath()
+            ' This keeps the loaded path for later comparison. Without feature 32 it stays
+            ' Nothing.
+            _currentCustomerText = GetButtonBox18.EditValue
+
+        End If
+
+        If LabelCatalog.LoadFlag() Then
+            GetSwitch44.IsOn = True
+            ' _isLoaded is only ever set to True here, and the Else branch leaves it as it was.
+            _isLoaded = True
+        Else
+            GetSwitch44.IsOn = False
+        End If
+
+        GetCheckBox49.Checked = AppPaths.IsOptionEnabled
+
+    End Sub
+
+    Private Sub LoadPrintSettings()
+
+        GetCheckBox52.Checked = AppHelpers.GetTestMode()
+        GetButtonBox55.EditValue = AppHelpers.GetPrinterName()
+        GetCheckBox64.Checked = AppHelpers.GetSyncOnStartup()
+        GetSwitch71.IsOn = AppHelpers.GetSyncOnExit()
+        GetDefaultCategoryEdit.EditValue = AppHelpers.GetDefaultCategoryId()
+        ' The mode is converted to Short because the image combo matches EditValue against item
+        ' values by type as well as number.
+        _printModeComboBox.EditValue = CShort(DocumentFactory.GetStoredMode())
+
+    End Sub
+
+    Private Sub LoadDisplaySettings()
+
+        GetFlagACheck.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA
+        ' The stored limit is divided by 1000 for display, so 2500 shows as 2.5.
+        GetSpinBox20.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadDefaultLimit / 1000
+        GetCheckEdit1.Checked = CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode
+        GetCheckEdit3.Checked = CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo
+        GetReceiptBarcodeSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode
+        GetCheckBox22.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagB
+        GetToggleSwitch2.IsOn = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagC
+        GetSinglePaymentButtonEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico
+        GetRowHeightEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.altezzaRighe
+        _discountSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.verificaScontoMassimo
+        _paymentRadioGroup.EditValue = CaltevexCom.ctlEmissioneDocumento.stampaBuonoSeScontrinoNegativo
+
+    End Sub
+
+    Private Sub LoadDiscountSettings()
+
+        GetCopyCountSpin.Value = InvoiceController.LoadCopyCount()
+        GetSpinEdit1.Value = SavedDocumentService.GetPrintCopiesSetting()
+        GetNextNumberSpin.Value = InvoiceController.LoadNextNumber
+        GetSpinBox05.Value = SavedDocumentService.GetDocumentCounter
+        GetStoredPrinterEdit.EditValue = InvoiceController.LoadStoredPrinter()
+        _roundingCheck.Checked = InvoiceController.LoadSendFlag()
+
+        ' When the flag is set, both printer editors show the invoice printer instead of their own
+        ' stored printers.
+        If _roundingCheck.Checked Then
+            _secondaryButtonEdit.EditValue = InvoiceController.LoadStoredPrinter()
+            _primaryButtonEdit.EditValue = InvoiceController.LoadStoredPrinter()
+        Else
+            _secondaryButtonEdit.EditValue = SavedDocumentService.GetDefaultPrinter()
+            _primaryButtonEdit.EditValue = QuoteWorkflow.GetPrinterSetting()
+        End If
+
+        Dim idListinoPreferito = InvoiceController.LoadStoredGuid()
+        ' An empty stored Guid falls back to the application Guid, so the lookup is never left
+        ' blank here.
+        If idListinoPreferito = Guid.Empty Then
+            GetLookUpEdit1.EditValue = AppPaths.GetAppGuid()
+        Else
+            GetLookUpEdit1.EditValue = idListinoPreferito
+        End If
+
+        Dim idListinoPrincipale = InvoiceController.LoadOtherGuid
+        ' An empty Guid leaves the second lookup at its current value.
+        If idListinoPrincipale <> Guid.Empty Then GetLookUpEdit2.EditValue = idListinoPrincipale
+
+        GetAutoSendSwitch.IsOn = ElectronicInvoiceExporter.IsAutoSendEnabled()
+        GetInvoiceFolderEdit.EditValue = ElectronicInvoiceExporter.GetInvoiceOutputFolder()
+        GetProgressiveNumberEdit.EditValue = ElectronicInvoiceExporter.GetNextProgressiveNumber()
+
+        If LicenseManager.HasFeature4096() Then
+            GetLoginEdit.EditValue = ConfigClient.GetLogin()
+            GetPasswordEdit.Tag = ConfigClient.GetPassword()
+            ' The password is decoded with an integer read by late binding from the object just
+            ' stored in Tag. The member name comes from the resource table.
+            GetPasswordEdit.Text = DateFormatter.DecodeText(ConfigClient.GetEncryptedPassword, CInt(CallByName(GetPasswordEdit.Tag, ResourceStringResolver.GetString(358941763), CallType.Get)))
+            _autoPrintCheck.Checked = ConfigClient.GetDebugMode()
+            _codeTextEdit.Text = ConfigClient.GetLogPath()
+        End If
+
+        GetBoolFlagSwitch.IsOn = InvoiceController.LoadBoolFlag()
+
+    End Sub
+
+    Private Sub LoadFooterSettings()
+
+        GetClientCodeEdit.Text = PostRequest.LoadClientCode()
+        GetAccessTokenEdit.Text = PostRequest.LoadAccessToken()
+        GetStoredCodeEdit.Text = PostRequest.LoadStoredCode()
+
+    End Sub
+
+    Private Sub LoadCustomerSettings()
+
+        GetCheckBox25.Checked = AffiliateCommissions.ReadBoolSetting()
+        GetSpinBox26.EditValue = AffiliateCommissions.ReadDecimalSetting()
+        GetEmailSubjectEdit.Text = AffiliateCommissions.ReadEmailSubject()
+        GetMemoBox31.Text = AffiliateCommissions.ReadEmailBodyTemplate
+        GetComboBox35.SelectedIndex = AffiliateCommissions.ReadNotificationMode
+        GetLookUpBox39.EditValue = AffiliateCommissions.ReadIntSetting()
+        GetLookUpBox37.EditValue = AffiliateCommissions.ReadSecondaryIntSetting()
+
+        GetLookUpBox39.EditValue = GetLookUpBox39.Properties.GetKeyValueByDisplayText(22)
+        GetLookUpBox39.ItemIndex = 0
+        GetLookUpBox39.Properties.GetDataSourceRowByKeyValue(22)
+
+        GetLookUpBox37.ItemIndex = GetLookUpBox37.Properties.GetDataSourceRowIndex(ResourceStringResolver.GetString(358618881), AffiliateCommissions.ReadSecondaryIntSetting())
+
+    End Sub
+
+    Private Sub LoadAdvancedSettings()
+
+        ' As with the print mode, the value is converted to Short so it matches the radio group's
+        ' item values.
+        GetRadioBox59.EditValue = CShort(AdvancedOptions.GetSelectionMode())
+        GetTextBox58.EditValue = AdvancedOptions.GetTextSetting()
+        GetCheckEdit2.Checked = OrderManager.GetFlagSetting
+        GetEndpointEdit1.EditValue = EndpointProvider.GetFirstEndpoint()
+        GetEndpointEdit2.EditValue = EndpointProvider.GetSecondEndpoint
+        GetEndpointEdit3.EditValue = EndpointProvider.GetThirdEndpoint
+        _summaryCodeTextEdit.EditValue = AdvancedOptions.GetSummaryCode()
+
+    End Sub
+
+    Private Sub LoadTotalsSettings()
+
+        GetSpinBox73.EditValue = ContractService.NextContractNumber
+        GetSpinBox74.EditValue = ContractService.GetPreviewValue
+        GetSpinBox77.EditValue = ContractService.GetPrintCopies
+        ' A version of zero or less shows an empty editor instead of the number.
+        If TempDocumentRegistry.GetStoredVersion > 0 Then
+            GetStoredVersionEdit.EditValue = TempDocumentRegistry.GetStoredVersion
+        Else
+            GetStoredVersionEdit.EditValue = Nothing
+        End If
+
+    End Sub
+
+    Private Sub LoadOperatorSettings()
+
+        ' The value is converted to Short to match the image combo's item values.
+        GetImageComboBox3.EditValue = CShort(ArticleStock.GetStockMode)
+        GetCheckBox08.Checked = TagliaService.GetFirstOption
+        GetCheckBox51.Checked = TagliaService.GetSecondOption
+        _currentProfile = SalesDiscounts.LoadDisplayMode
+        ' The switch is on for every display mode except barcodeGS1.
+        If Me._currentProfile = SalesDiscounts.DisplayMode.barcodeGS1 Then
+            GetSwitch69.IsOn = False
+        Else
+            GetSwitch69.IsOn = True
+        End If
+        GetButtonEdit1.EditValue = ImageHelper.GetSettingsFolder()
+        GetSpinEdit5.EditValue = ImageHelper.GetThumbnailWidth()
+        GetSpinEdit4.EditValue = ImageHelper.GetThumbnailHeight()
+
+        GetToggleSwitch1.IsOn = ArticleStock.GetFlagSetting
+
+        Dim baseVal As Integer
+
+        baseVal = ArticleStock.GetLabelRows
+        ' A stored row count that fails the 0 to 25 check is replaced by 15, so the track bar
+        ' never receives an out-of-range value.
+        If DateFormatter.IsBetween(baseVal, 0, 25) Then
+            GetTrackBar1.Value = baseVal
+        Else
+            GetTrackBar1.Value = 15
+        End If
+
+        Dim livelloPrioritaSconti = ArticleStock.GetMinimumStockSetting
+        ' A negative minimum means the option is off. The spin editor is disabled and keeps its
+        ' previous value.
+        If livelloPrioritaSconti < 0 Then
+            GetToggleSwitch3.IsOn = False
+            GetSpinEdit6.Enabled = False
+        Else
+            GetToggleSwitch3.IsOn = True
+            GetSpinEdit6.Enabled = True
+            GetSpinEdit6.EditValue = livelloPrioritaSconti
+        End If
+
+        GetStartOffsetCombo.EditValue = ArticleStock.GetStartOffset
+        GetImageComboBox2.EditValue = ArticleStock.GetShowDiscountsSetting
+
+        ' The button is disabled for NESSUNA but never re-enabled here, so it depends on its
+        ' designer default.
+        If GetStartOffsetCombo.EditValue = ArticleStock.StockBlockMode.NESSUNA Then
+            GetSimpleButton1.Enabled = False
+        End If
+
+        GetPrintBarcodesSwitch.IsOn = ArticleStock.GetPrintBarcodesSetting
+        GetSettingEnabledSwitch.IsOn = OrderManager.GetSettingEnabled
+
+    End Sub
+
+    Private Sub SyncPrimaryButtonEnabled(sender As Object, e As EventArgs)
+        GetSpinEdit6.Enabled = GetToggleSwitch3.Enabled
+    End Sub
+
+End Class

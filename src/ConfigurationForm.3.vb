@@ -1,0 +1,633 @@
+Partial Public NotInheritable Class ConfigurationForm
+    Inherits MainForm
+
+#Region "Procedure Private"
+
+    Private Sub ApplyEmissionSettings()
+
+        ArticleStock.SetStockMode(GetImageComboBox3().EditValue)
+
+        ' Only stock modes 1 and 2 store their extra fields. Other modes keep the previous
+        ' decimal, separator and digit values.
+        Select Case CInt(GetImageComboBox3().EditValue)
+
+            Case 1
+                ArticleStock.SetDecimalPlacesSetting(GetSpinEdit9().EditValue)
+
+            Case 2
+                ArticleStock.SetCodeSeparator(GetCodeSeparatorTextEdit().Text)
+                ArticleStock.SetCodeDigits(GetSpinEdit8().EditValue)
+
+        End Select
+
+        TagliaService.SetPrimaryOption(GetCheckBox08().Checked)
+
+        TagliaService.SetSecondaryOption(GetCheckBox51().Checked)
+
+        ' Besides saving the mode, this relabels the first element of the main form's menu tile,
+        ' so the menu matches without a restart.
+        If GetSwitch69().IsOn Then
+
+            SalesDiscounts.SaveDisplayMode(SalesDiscounts.DisplayMode.Extended)
+            CType(Startup.GetMainForm().GetMenuTileItem(), DevExpress.XtraBars.Docking2010.Views.WindowsUI.BaseTile).Elements(0).Text = ResourceStringResolver.GetString(358615579)
+
+        Else
+
+            SalesDiscounts.SaveDisplayMode(SalesDiscounts.DisplayMode.Standard)
+            CType(Startup.GetMainForm().GetMenuTileItem(), DevExpress.XtraBars.Docking2010.Views.WindowsUI.BaseTile).Elements(0).Text = ResourceStringResolver.GetString(358627481)
+
+        End If
+
+        ImageHelper.SetSettingsFolder(GetButtonEdit1().EditValue.ToString.Trim)
+
+        ImageHelper.SetThumbnailWidth(GetSpinEdit5().EditValue)
+        ImageHelper.SetThumbnailHeight(GetSpinEdit4().EditValue)
+
+        ArticleStock.SetFlagSetting(GetToggleSwitch1().IsOn)
+
+        ArticleStock.SetLabelRows(GetTrackBar1().Value)
+
+        If GetToggleSwitch3().IsOn Then
+            ArticleStock.SetMinimumStockSetting(GetSpinEdit6().EditValue)
+        Else
+            ' -1 is stored when the minimum-stock switch is off.
+            ArticleStock.SetMinimumStockSetting(-1)
+        End If
+
+        ArticleStock.SetStartOffset(GetStartOffsetSpinEdit().EditValue)
+        ArticleStock.SetShowDiscountsSetting(GetImageComboBox2().EditValue)
+
+        ArticleStock.SetPrintBarcodesSetting(GetPrintBarcodesSwitch().IsOn)
+
+        OrderManager.SetSettingEnabled(GetOrderSettingSwitch().IsOn)
+
+    End Sub
+    Private Sub ApplyDocumentOptions()
+
+        AdvancedOptions.SetLaunchMode(GetRadioBox59().EditValue)
+        AdvancedOptions.SetLaunchPath(GetTextBox58().EditValue)
+        OrderManager.SetFlagSetting(GetCheckEdit2().Checked)
+
+        EndpointProvider.SetUserName(GetEndpointUserTextEdit().EditValue.ToString)
+        EndpointProvider.SetAddress(GetEndpointAddressTextEdit().EditValue.ToString)
+        EndpointProvider.SetPath(GetEndpointPathTextEdit().EditValue.ToString)
+
+        AdvancedOptions.SetLaunchArguments(GetValueTextEdit().EditValue)
+
+    End Sub
+    ''' <summary>
+    ''' In read-only mode only the data folder is written and every other Apply step is skipped.
+    ''' Every path returns True, so OkButtonClick closes the form unless an exception escapes.
+    ''' </summary>
+    Private Function SaveAll() As Boolean
+
+        If _isReadOnly Then
+
+            ApplyDataFolder()
+            DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358941620), ResourceStringResolver.GetString(358941693), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
+            Return True
+
+        End If
+
+        ' Each step writes its settings at once. If a later step throws, the earlier ones stay
+        ' saved and the form stays open.
+        ApplyConnectionSettings()
+        ApplyPrinterSettings()
+        ApplyFiscalSettings()
+        ApplyReceiptOptions()
+        ApplyCustomerOptions()
+        ApplyHeaderTexts()
+        ApplyPrintOptions()
+        ApplyDocumentOptions()
+        ApplyEmissionSettings()
+        ApplyTerminalOptions()
+        ' The data folder runs after all other settings are written, so cancelling its
+        ' confirmation dialog still keeps everything saved above.
+        ApplyDataFolder()
+        ApplySchedule()
+
+        Return True
+
+    End Function
+    Private Sub ApplyConnectionSettings()
+
+        MailSettings.SetSmtpHost(GetSmtpHostTextEdit().EditValue.ToString)
+        MailSettings.SetSmtpPort(GetSmtpPortSpinEdit().EditValue.ToString)
+
+        ' The stored value is the position of the selected item in the combo list, or -1 when it
+        ' is not in the list. Reordering the items changes what stored numbers mean.
+        MailSettings.SetSecurityMode(GetSecurityModeComboBox().Properties.Items.IndexOf(GetSecurityModeComboBox().EditValue))
+        MailSettings.SetAuthMethod(GetAuthTypeComboBox().Properties.Items.IndexOf(GetAuthTypeComboBox().EditValue))
+
+        MailSettings.SetUsername(GetSmtpUserTextEdit().Text)
+        MailSettings.SetPassword(GetSmtpPasswordTextEdit().Text)
+
+    End Sub
+    Private Sub ApplyPrinterSettings()
+
+        SettingsProvider.GetSettings()
+
+        AppPaths.SetStoredFolder(GetFolderButtonEdit().EditValue)
+
+        AppPaths.SetFlagEnabled(GetCheckBox14().Checked)
+
+        CaltevexCom.ctlEmissioneDocumento.SaveFocusTarget(GetFocusTargetComboBox().SelectedIndex)
+
+        CaltevexCom.ctlEmissioneDocumento.scontrinoParlante = GetSpokenReceiptComboBox().SelectedIndex
+
+        ArticleStock.SetDefaultLabelCount(GetLabelCountSpinEdit().EditValue)
+
+        CaltevexCom.ctlEmissioneDocumento.SavePrintFormat(GetPrinterTypeComboBox().SelectedIndex)
+
+        ' The printer type index selects which printer settings are saved. Types 2, 7 and 9 only
+        ' warn about a missing path and save nothing. Reordering the combo items changes which
+        ' branch runs.
+        If GetPrinterTypeComboBox().SelectedIndex = 1 Then
+
+            ' The resolved resource text is stripped from the port value before it is stored.
+            ReceiptWriter.SetStoredIndex(GetPrinterPortComboBox().EditValue.ToString.Replace(ResourceStringResolver.GetString(358941636), String.Empty))
+            ReceiptWriter.SetStatusText(GetStatusTextEdit().Text)
+
+        ElseIf GetPrinterTypeComboBox().SelectedIndex = 2 Then
+
+            If String.IsNullOrWhiteSpace(ReceiptPrinter3.GetDriverPath()) OrElse Not IO.File.Exists(ReceiptPrinter3.GetDriverPath()) Then
+                DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358941642), ResourceStringResolver.GetString(358941326), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+
+            End If
+
+
+        ElseIf GetPrinterTypeComboBox().SelectedIndex = 3 Then
+
+            ' Only port indexes 0 to 8 are stored. The counters below are applied even when the
+            ' port is rejected.
+            If GetPrinterPortComboBox().SelectedIndex < 0 OrElse GetPrinterPortComboBox().SelectedIndex > 8 Then
+                DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358941409), ResourceStringResolver.GetString(358941076), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            Else
+                FiscalPrinter.SavePortName(GetPrinterPortComboBox().EditValue)
+            End If
+
+            ApplyReceiptCounters()
+
+
+        ElseIf GetPrinterTypeComboBox().SelectedIndex = 10 Then
+
+            ApplyReceiptCounters()
+
+
+        ElseIf GetPrinterTypeComboBox().SelectedIndex = 5 Then
+
+            ReceiptPrinter7.SetOutputFileName(GetOutputFileTextEdit().Text)
+
+        ElseIf GetPrinterTypeComboBox().SelectedIndex = 7 Then
+            If String.IsNullOrWhiteSpace(ExportPaths.GetViewerPath) Then
+                DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358941176), ResourceStringResolver.GetString(358940929), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            End If
+        ElseIf GetPrinterTypeComboBox().SelectedIndex = 9 Then
+            If String.IsNullOrWhiteSpace(ReceiptPrinter5.GetReportPath) Then
+                DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358941035), ResourceStringResolver.GetString(358940858), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            End If
+
+        ElseIf GetPrinterTypeComboBox().SelectedIndex = 4 Then
+
+            ' Any index other than 1, including none, stores mode 0.
+            If GetComboBoxEdit1().SelectedIndex = 1 Then
+                ReceiptPrinter6.SavePrintMode(1)
+            Else
+                ReceiptPrinter6.SavePrintMode(0)
+            End If
+
+            ReceiptPrinter6.SaveReceiptPath(GetOutputFileTextEdit().Text)
+
+        ElseIf GetPrinterTypeComboBox().SelectedIndex = 0 Then
+
+            ' Any index other than 1 stores mode 2 here.
+            If GetComboBoxEdit1().SelectedIndex = 1 Then
+                ReceiptPrinter4.SetPrintMode(1)
+            Else
+                ReceiptPrinter4.SetPrintMode(2)
+            End If
+
+            Try
+                ' Values above 1 are stored. Anything else forces 1, written only when the stored
+                ' code differs. A non-numeric or empty value makes CInt throw, which shows an
+                ' error, sends a report and leaves the code unchanged.
+                If CInt(GetSpinEdit2().EditValue) > 1 Then
+                    ReceiptPrinter4.SetCreditCardCode(GetSpinEdit2().EditValue)
+                Else
+                    If ReceiptPrinter4.GetCreditCardCode <> 1 Then
+                        ReceiptPrinter4.SetCreditCardCode(1)
+                    End If
+                End If
+            Catch ex As Exception
+                DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358940805), ResourceStringResolver.GetString(358940864), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+
+                Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
+                lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetSpinEdit2().EditValue))
+                lerr.SendReport()
+            End Try
+
+            Try
+                If CInt(GetSpinEdit3().EditValue) > 1 Then
+                    ReceiptPrinter4.SetBancomatCode(GetSpinEdit3().EditValue)
+                Else
+                    If ReceiptPrinter4.GetBancomatCode() <> 1 Then
+                        ReceiptPrinter4.SetBancomatCode(1)
+                    End If
+                End If
+            Catch ex As Exception
+                DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358944701), ResourceStringResolver.GetString(358944759), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+                Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
+                lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetSpinEdit3().EditValue))
+                lerr.SendReport()
+
+            End Try
+
+        End If
+
+        CaltevexCom.ctlEmissioneDocumento.SaveReceiptText(GetReceiptTextEdit().Text)
+
+        CaltevexCom.ctlEmissioneDocumento.leggiCFeStampaScontrino = GetReadTaxCodeCheckEdit().EditValue
+
+        If GetComboBox03().SelectedIndex = 0 Then
+            CaltevexCom.ctlEmissioneDocumento.SaveReceiptStyle(CaltevexCom.ctlEmissioneDocumento.DocInsertPosition.tagliorapido)
+        Else
+            CaltevexCom.ctlEmissioneDocumento.SaveReceiptStyle(CaltevexCom.ctlEmissioneDocumento.DocInsertPosition.goccia)
+        End If
+
+        If GetSwitch44().IsOn Then
+
+            ' When the form is marked loaded, an On switch saves nothing here, and the flag keeps
+            ' its stored value.
+            If _isLoaded = False Then
+
+                Dim reset As Boolean = False
+
+                Using session As New DevExpress.Xpo.Session
+
+                    Dim ditte_coll As New DevExpress.Xpo.XPCollection(Of CaltevexCom.dati.staff)(session)
+
+                    ' The flag is refused when there are no staff records, or when the single
+                    ' record still holds the default credentials.
+                    If ditte_coll.Count <= 1 Then
+
+                        If ditte_coll.Count = 1 Then
+
+                            If ditte_coll(0).userName = ResourceStringResolver.GetString(358702599) AndAlso ditte_coll(0).passWord = CryptoHelper.ComputeTextHash(ResourceStringResolver.GetString(358702603)) Then
+
+                                reset = True
+                            End If
+
+                        Else
+                            reset = True
+                        End If
+                    End If
+
+                End Using
+
+                If reset Then
+
+                    DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358944726), ResourceStringResolver.GetString(358944597), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
+
+                Else
+
+                    If DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358944439), ResourceStringResolver.GetString(358944163), System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question, DevExpress.Utils.DefaultBoolean.True) = System.Windows.Forms.DialogResult.Yes Then
+                        Try
+                            Process.Start(ResourceStringResolver.GetString(358944155))
+                        Catch ex As Exception
+                            Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358944222), ex, ResourceStringResolver.GetString(358944020))
+                            lerr.ShowErrorDialog(True)
+                        End Try
+
+                    End If
+
+                    ' Saved whatever the user answers to the question above. In the refused case
+                    ' it is never saved.
+                    LabelCatalog.SaveFlag(GetSwitch44().IsOn)
+
+                End If
+
+            End If
+
+        Else
+            LabelCatalog.SaveFlag(GetSwitch44().IsOn)
+        End If
+
+        AppPaths.SetOptionEnabled(GetCheckBox49().Checked)
+
+
+    End Sub
+    Private Sub ApplyReceiptCounters()
+
+        ' Combo index 1 maps to model 2, and every other index, including -1, maps to model 1.
+        If GetComboBoxEdit1().SelectedIndex = 1 Then
+            FiscalPrinter.SavePrinterModel(2)
+        Else
+            FiscalPrinter.SavePrinterModel(1)
+        End If
+
+        Try
+
+            ' CShort throws OverflowException outside -32768..32767, as does CInt on a non-numeric
+            ' value. The stored code then stays unchanged after the error report.
+            FiscalPrinter.SaveCreditCardCode(CShort(CInt(GetSpinEdit2().EditValue)))
+
+        Catch ex As Exception
+
+            DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358940805), ResourceStringResolver.GetString(358940864), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
+            lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetSpinEdit2().EditValue))
+            lerr.SendReport()
+
+        End Try
+
+
+        Try
+
+            FiscalPrinter.SaveBancomatCode(CShort(CInt(GetSpinEdit3().EditValue)))
+
+        Catch ex As Exception
+
+            DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358944701), ResourceStringResolver.GetString(358944759), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
+            lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetSpinEdit3().EditValue))
+            lerr.SendReport()
+
+        End Try
+
+        Try
+            ' Any failed conversion silently stores 2 instead of reporting.
+            FiscalPrinter.SaveChequeCode(CShort(CInt(GetSpinEdit7().EditValue)))
+        Catch
+            FiscalPrinter.SaveChequeCode(2)
+        End Try
+
+    End Sub
+    Private Sub ApplyFiscalSettings()
+
+        AppHelpers.SetTestMode(GetCheckBox52().Checked)
+        AppHelpers.SetPrinterName(GetButtonBox55().EditValue)
+        AppHelpers.SetSyncOnStartup(GetCheckBox64().Checked)
+
+        AppHelpers.SetSyncOnExit(GetSwitch71().IsOn)
+
+        Try
+            ' A value that is not a Guid throws and is ignored, keeping the previous category. An
+            ' empty lookup converts to Guid.Empty and is saved.
+            AppHelpers.SetDefaultCategoryId(CType(GetCategoryLookUpEdit().EditValue, Guid))
+        Catch
+
+        End Try
+
+        DocumentFactory.SaveStoredMode(GetActivationRadioGroup().EditValue)
+
+    End Sub
+    Private Sub ApplyReceiptOptions()
+
+        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagA(GetGiftReceiptCheckEdit().Checked)
+        ' Stored as thousandths in an Integer, for example 2.5 becomes 2500. CInt rounds to even
+        ' at the half, so 0.0005 becomes 0. Values above about 2147483.647 overflow.
+        CaltevexCom.ctlEmissioneDocumento.SaveDefaultLimit(CInt(CDec(GetSpinBox20().EditValue) * 1000))
+
+        CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode = GetCheckEdit1().Checked
+        CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode = GetReceiptBarcodeSwitch().IsOn
+        CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo = GetCheckEdit3().Checked
+
+        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagB(GetCheckBox22().Checked)
+        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagC(GetToggleSwitch2().IsOn)
+
+        CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico = GetSinglePaymentCheckEdit().EditValue
+
+        CaltevexCom.ctlEmissioneDocumento.altezzaRighe = GetRowHeightSpinEdit().EditValue
+
+        CaltevexCom.ctlEmissioneDocumento.verificaScontoMassimo = GetDiscountSwitch().IsOn
+
+        CaltevexCom.ctlEmissioneDocumento.stampaBuonoSeScontrinoNegativo = GetPaymentRadioGroup().EditValue
+
+    End Sub
+    Private Sub ApplyCustomerOptions()
+
+        InvoiceController.SaveCopyCount(GetCopyCountSpinEdit().EditValue)
+
+        SavedDocumentService.SetPrintCopiesSetting(GetSpinEdit1().EditValue)
+        InvoiceController.SaveNextNumber(GetNextNumberSpinEdit().EditValue)
+        InvoiceController.SaveStoredPrinter(GetStoredPrinterTextEdit().EditValue)
+        InvoiceController.SaveSendFlag(GetRoundingCheck().Checked)
+        ' With this box checked, the two printer settings are not written and keep their previous
+        ' values.
+        If GetRoundingCheck().Checked = False Then
+            SavedDocumentService.SetDefaultPrinter(GetSecondaryButtonEdit().EditValue)
+            QuoteWorkflow.SetPrinterSetting(GetPrimaryButtonEdit().EditValue)
+        End If
+
+        SavedDocumentService.SetDocumentCounter(GetSpinBox05().EditValue)
+
+        ' Nothing converts to Guid.Empty, so the CType does not throw. Selecting the application's
+        ' own Guid leaves the previously stored value in place.
+        If CType(GetLookUpEdit1().EditValue, Guid) <> AppPaths.GetAppGuid AndAlso Not GetLookUpEdit1().EditValue Is Nothing Then
+            InvoiceController.SaveStoredGuid(GetLookUpEdit1().EditValue)
+
+        End If
+
+        If Not GetLookUpEdit2().EditValue Is Nothing Then
+            InvoiceController.SaveOtherGuid(GetLookUpEdit2().EditValue)
+        End If
+
+        ElectronicInvoiceExporter.SetAutoSendEnabled(GetAutoSendSwitch().IsOn)
+
+        ElectronicInvoiceExporter.SetInvoiceOutputFolder(GetInvoiceFolderButtonEdit().EditValue)
+        ElectronicInvoiceExporter.SetProgressiveNumber(GetProgressiveSpinEdit().EditValue)
+
+
+
+        ' Without the licensed feature, the login settings are never saved. A filled-in login only
+        ' triggers an information message.
+        If LicenseManager.HasFeature4096() Then
+
+            ConfigClient.SetLogin(GetLoginTextEdit().Text)
+            ' The password is read from Tag, not Text, so the editor's display text is never
+            ' stored.
+            ConfigClient.SetPassword(CStr(GetPasswordTextEdit().Tag))
+            ConfigClient.SetDebugMode(GetAutoPrintCheck().Checked)
+            ConfigClient.SetLogPath(GetLogPathTextEdit().Text)
+
+
+        ElseIf String.IsNullOrWhiteSpace(GetLoginTextEdit().Text) = False Then
+            DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358943927), ResourceStringResolver.GetString(358943941), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
+
+        End If
+
+        InvoiceController.SaveBoolFlag(GetDoubleReceiptSwitch().IsOn)
+
+    End Sub
+    Private Sub ApplyHeaderTexts()
+
+        PostRequest.SaveClientCode(GetClientCodeTextEdit().Text)
+        PostRequest.SaveAccessToken(GetAccessTokenTextEdit().Text)
+        PostRequest.SaveStoredCode(GetStoredCodeTextEdit().Text)
+
+    End Sub
+    Private Sub ApplyPrintOptions()
+
+        AffiliateCommissions.WriteBoolSetting(GetCheckBox25().Checked)
+        AffiliateCommissions.WriteDecimalSetting(GetSpinBox26().EditValue)
+        AffiliateCommissions.WriteEmailBodyTemplate(GetMemoBox31().Text)
+        AffiliateCommissions.WriteEmailSubject(GetEmailSubjectTextEdit().Text)
+
+        ' SelectedIndex is stored as is, so -1 is saved when nothing is selected.
+        AffiliateCommissions.WriteNotificationMode(GetComboBox35().SelectedIndex)
+
+        AffiliateCommissions.WriteIntSetting(GetLookUpBox39().EditValue)
+        AffiliateCommissions.WriteSecondaryIntSetting(GetLookUpBox37().EditValue)
+
+    End Sub
+    Private Sub ApplyTerminalOptions()
+
+        ContractService.SaveContractNumber(GetSpinBox73().EditValue)
+        ContractService.SetPreviewValue(GetSpinBox74().EditValue)
+        ContractService.SetPrintCopies(GetSpinBox77().EditValue)
+
+
+        ' An empty spin edit is stored as -1.
+        If GetStoredVersionSpinEdit().EditValue Is Nothing Then
+            TempDocumentRegistry.SetStoredVersion(-1)
+
+        Else
+            TempDocumentRegistry.SetStoredVersion(GetStoredVersionSpinEdit().Value)
+
+        End If
+
+    End Sub
+    Private Sub ApplyDataFolder()
+
+        If Not _isReadOnly Then
+
+            If LicenseManager.HasFeature32() Then
+
+                ' A change is detected by comparing with the folder held at load. Equal text means
+                ' no dialog and no save. The editor must hold a value, or ToString throws.
+                If _currentCustomerText <> GetButtonBox18().EditValue.ToString() Then
+                    Dim acv = New ConfirmationForm()
+
+                    Try
+                        If acv.ShowDialog() = DialogResult.OK Then
+
+                            Try
+                                ' The path is saved before the folders are opened. If opening
+                                ' fails, the warning appears but the new path is already stored.
+                                AppPaths.SetCustomDataPath(GetButtonBox18().EditValue)
+                                ViewHelpers.OpenFolder(GetButtonBox18().EditValue, True)
+
+                                ' With no previous custom folder, the database path is opened as
+                                ' the old location.
+                                If String.IsNullOrWhiteSpace(_currentCustomerText) Then
+                                    ViewHelpers.OpenFolder(AppPaths.GetDatabasePath, True)
+                                Else
+                                    ViewHelpers.OpenFolder(_currentCustomerText, True)
+                                End If
+
+                            Catch ex As Exception
+                                DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358943765), ResourceStringResolver.GetString(358943737), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
+                            End Try
+
+                        End If
+                    Finally
+                        If acv IsNot Nothing Then acv.Dispose()
+                    End Try
+                End If
+
+            End If
+
+        Else
+
+            ' In read-only mode the path is stored with no license check and no confirmation.
+            AppPaths.SetCustomDataPath(GetButtonBox18().EditValue)
+        End If
+
+    End Sub
+
+#End Region
+
+#Region "Procedure Form"
+
+    Private Sub OkButtonClick(sender As Object, e As EventArgs)
+
+        Try
+            If Not SaveAll() Then
+                Exit Sub
+            End If
+
+        Catch ex As Exception
+            ' Any exception from the save steps is shown here and the form stays open, so the user
+            ' can correct the value and retry.
+            Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358943684), ex, ResourceStringResolver.GetString(358943520))
+            lerr.ShowErrorDialog(True)
+            Exit Sub
+
+        End Try
+
+        ' A modal form returns OK through DialogResult. A non-modal one closes itself.
+        If [Modal] Then
+            DialogResult = DialogResult.OK
+        Else
+            Close()
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' Nothing is written here. Settings already saved by an earlier OK remain.
+    ''' </summary>
+    Private Sub CancelButtonClick(sender As Object, e As EventArgs)
+        If [Modal] Then
+            DialogResult = DialogResult.Cancel
+        Else
+            Close()
+        End If
+    End Sub
+    Private Sub FolderButtonPressed(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+        Dim acv = New FolderBrowserDialog()
+
+        Try
+            ' EditValue must not be Nothing, or ToString throws before the dialog opens.
+            acv.SelectedPath = GetFolderButtonEdit().EditValue.ToString()
+
+            If acv.ShowDialog() = DialogResult.OK Then
+                GetFolderButtonEdit().EditValue = acv.SelectedPath
+            End If
+        Finally
+            If acv IsNot Nothing Then acv.Dispose()
+        End Try
+    End Sub
+    Private Sub PrinterButtonPressed(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+
+        ' The sender must be a ButtonEdit, so the chosen printer name goes back into whichever
+        ' edit raised the event.
+        Dim btnEdit As DevExpress.XtraEditors.ButtonEdit = CType(sender, DevExpress.XtraEditors.ButtonEdit)
+
+        Dim acv = New PrintDialog()
+
+        Try
+
+            Dim pd = New Printing.PrintDocument()
+
+            Try
+                ' The dialog edits this document's PrinterSettings, so the chosen name is read
+                ' back from pd after OK.
+                pd.PrinterSettings.PrinterName = btnEdit.EditValue
+                acv.Document = pd
+                If acv.ShowDialog(Me) = DialogResult.OK Then
+                    btnEdit.EditValue = pd.PrinterSettings.PrinterName
+
+                End If
+            Finally
+                If pd IsNot Nothing Then pd.Dispose()
+            End Try
+
+        Finally
+            If acv IsNot Nothing Then acv.Dispose()
+        End Try
+
+    End Sub
+
+#End Region
+
+End Class

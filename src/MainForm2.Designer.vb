@@ -1,0 +1,62 @@
+Partial Public NotInheritable Class MainForm2
+    Inherits DevExpress.XtraEditors.XtraForm
+
+#Region "Windows Form Designer generated code"
+    Friend WithEvents _documentManager As DevExpress.XtraBars.Docking2010.DocumentManager
+    Friend WithEvents _windowsUIView As DevExpress.XtraBars.Docking2010.Views.WindowsUI.WindowsUIView
+    Friend WithEvents TileContainer1 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileContainer
+    Friend WithEvents TileContainer2 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileContainer
+    Friend WithEvents Tile1 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Tile2 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document1 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile3 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document2 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile4 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document3 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile5 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document4 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile6 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document5 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile7 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document6 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile8 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document7 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Page1 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Page
+    Friend WithEvents Tile9 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document8 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile10 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents TileContainer3 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileContainer
+    Friend WithEvents Tile11 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Tile12 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Tile13 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Tile14 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document9 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile15 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document10 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Page2 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Page
+    Friend WithEvents TileContainer4 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileContainer
+    Friend WithEvents Tile16 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Tile17 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document11 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile18 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document12 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile19 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document13 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile20 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document14 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents TileContainer5 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileContainer
+    Friend WithEvents Tile21 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Page3 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Page
+    Friend WithEvents Tile22 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document15 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile23 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Tile24 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document16 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents TileContainer6 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileContainer
+    Friend WithEvents Tile25 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Tile26 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Tile27 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+    Friend WithEvents Document17 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Document
+    Friend WithEvents Tile28 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
+#End Region
+End Class

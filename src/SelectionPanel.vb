@@ -1,0 +1,83 @@
+''' <summary>
+''' Each button only raises an event; the host screen does the work.
+''' </summary>
+Public NotInheritable Class SelectionPanel
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Public Event ActionRequested As ActionHandler
+    Public Event ValueSelected As ValueSelectedHandler
+    Public Event CloseRequested As CloseHandler
+    Public Event ConfirmRequested As ConfirmHandler
+    Public Event ExportRequested As ExportHandler
+    Public Event RefreshRequested As RefreshHandler
+
+    Public Sub New()
+        InitializeComponent()
+
+        ' The panel owns this DataSet and disposes it in Dispose.
+        familyData = ReportDataBuilder.CreateDataSet
+
+        ReportDataBuilder.LoadReportFiles(familyData)
+
+        ' The lookup binds to the table's DefaultView, so this filter limits the list to rows
+        ' whose CODICEFAMIGLIA is 15.
+        familyData.Tables(0).DefaultView.RowFilter = "CODICEFAMIGLIA=" & 15
+
+        Me.LookUpEdit.Properties.DataSource = familyData.Tables(0)
+        Me.LookUpEdit.Properties.Columns.Add(New DevExpress.XtraEditors.Controls.LookUpColumnInfo("DESCRIZIONE", "Famiglia"))
+        Me.LookUpEdit.Properties.DisplayMember = "DESCRIZIONE"
+        ' EditValue holds the row's CODICEELEMENTO, so ValueSelected passes that code, not the
+        ' shown description.
+        Me.LookUpEdit.Properties.ValueMember = "CODICEELEMENTO"
+    End Sub
+
+    ''' <summary>
+    ''' Hides the catalogue and product-view buttons; they cannot be shown again from here.
+    ''' </summary>
+    Friend Sub HideBottomGroup()
+        Me.BottomGroup.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+    End Sub
+
+    Private Sub ActionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton.Click
+        RaiseEvent ActionRequested()
+    End Sub
+
+    Private Sub AddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
+
+        If Me.LookUpEdit.EditValue Is Nothing Then
+            DevExpress.XtraEditors.XtraMessageBox.Show("Seleziona il codice famiglia.", "Attenzione", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
+            Return
+        End If
+
+        ' A blank value raises nothing and shows no message.
+        If Not String.IsNullOrWhiteSpace(Me.LookUpEdit.EditValue.ToString) Then
+            RaiseEvent ValueSelected(Me.LookUpEdit.EditValue.ToString)
+        End If
+
+    End Sub
+
+    Private Sub CloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
+        RaiseEvent CloseRequested()
+    End Sub
+
+    Private Sub ConfirmButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfirmButton.Click
+        RaiseEvent ConfirmRequested()
+    End Sub
+
+    Private Sub ExportButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportButton.Click
+        RaiseEvent ExportRequested()
+    End Sub
+
+    Private Sub RefreshButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshButton.Click
+        RaiseEvent RefreshRequested()
+    End Sub
+
+    Private familyData As Data.DataSet
+
+    Public Delegate Sub RefreshHandler()
+    Public Delegate Sub ConfirmHandler()
+    Public Delegate Sub CloseHandler()
+    Public Delegate Sub ExportHandler()
+    Public Delegate Sub ActionHandler()
+    Public Delegate Sub ValueSelectedHandler(ByVal selectedValue As String)
+End Class

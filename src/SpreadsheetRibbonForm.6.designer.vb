@@ -1,0 +1,74 @@
+Imports DevExpress.XtraSpreadsheet.UI
+
+Partial Public NotInheritable Class SpreadsheetRibbonForm
+    Inherits MainForm
+
+    Friend WithEvents StaticBarItem As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RenameTableItem As DevExpress.XtraSpreadsheet.UI.RenameTableItem
+    Friend WithEvents TextEdit As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents CommandCheck26 As SpreadsheetCommandBarCheckItem
+    Friend WithEvents CommandCheck27 As SpreadsheetCommandBarCheckItem
+    Friend WithEvents CommandCheck28 As SpreadsheetCommandBarCheckItem
+    Friend WithEvents CommandCheck29 As SpreadsheetCommandBarCheckItem
+    Friend WithEvents CommandCheck30 As SpreadsheetCommandBarCheckItem
+    Friend WithEvents CommandCheck31 As SpreadsheetCommandBarCheckItem
+    Friend WithEvents CommandCheck32 As SpreadsheetCommandBarCheckItem
+    Friend WithEvents TableStylesGalleryItem As GalleryTableStylesItem
+    Friend WithEvents ChartToolsCategory As ChartToolsRibbonPageCategory
+    Friend WithEvents ChartsDesignTab As ChartsDesignRibbonPage
+    Friend WithEvents ChartsDesignTypeGroup As ChartsDesignTypeRibbonPageGroup
+    Friend WithEvents ChartsDesignDataGroup As ChartsDesignDataRibbonPageGroup
+    Friend WithEvents ChartsDesignLayoutsGroup As ChartsDesignLayoutsRibbonPageGroup
+    Friend WithEvents ChartsDesignStylesGroup As ChartsDesignStylesRibbonPageGroup
+    Friend WithEvents ChartsLayoutTab As ChartsLayoutRibbonPage
+    Friend WithEvents ChartsLayoutLabelsGroup As ChartsLayoutLabelsRibbonPageGroup
+    Friend WithEvents ChartsLayoutAxesGroup As ChartsLayoutAxesRibbonPageGroup
+    Friend WithEvents ChartsLayoutAnalysisGroup As ChartsLayoutAnalysisRibbonPageGroup
+    Friend WithEvents ChartsFormatTab As ChartsFormatRibbonPage
+    Friend WithEvents ChartsFormatArrangeGroup As ChartsFormatArrangeRibbonPageGroup
+    Friend WithEvents TableToolsCategory As TableToolsRibbonPageCategory
+    Friend WithEvents TableDesignTab As TableToolsDesignRibbonPage
+    Friend WithEvents TablePropertiesGroup As TablePropertiesRibbonPageGroup
+    Friend WithEvents TableToolsGroup As TableToolsRibbonPageGroup
+    Friend WithEvents TableStyleOptionsGroup As TableStyleOptionsRibbonPageGroup
+    Friend WithEvents TableStylesGroup As TableStylesRibbonPageGroup
+    Friend WithEvents PictureToolsCategory As PictureToolsRibbonPageCategory
+    Friend WithEvents PictureFormatTab As PictureFormatRibbonPage
+    Friend WithEvents PictureFormatArrangeGroup As PictureFormatArrangeRibbonPageGroup
+    Friend WithEvents DrawingToolsCategory As DrawingToolsRibbonPageCategory
+    Friend WithEvents DrawingFormatTab As DrawingFormatRibbonPage
+    Friend WithEvents DrawingFormatArrangeGroup As DrawingFormatArrangeRibbonPageGroup
+    Friend WithEvents FileTab As FileRibbonPage
+    Friend WithEvents CommonGroup As CommonRibbonPageGroup
+    Friend WithEvents HomeTab As HomeRibbonPage
+    Friend WithEvents ClipboardGroup As ClipboardRibbonPageGroup
+    Friend WithEvents FontGroup As FontRibbonPageGroup
+    Friend WithEvents AlignmentGroup As AlignmentRibbonPageGroup
+    Friend WithEvents NumberGroup As NumberRibbonPageGroup
+    Friend WithEvents StylesGroup As StylesRibbonPageGroup
+    Friend WithEvents CellsGroup As CellsRibbonPageGroup
+    Friend WithEvents EditingGroup As EditingRibbonPageGroup
+    Friend WithEvents InsertTab As InsertRibbonPage
+    Friend WithEvents TablesGroup As TablesRibbonPageGroup
+    Friend WithEvents IllustrationsGroup As IllustrationsRibbonPageGroup
+    Friend WithEvents ChartsGroup As ChartsRibbonPageGroup
+    Friend WithEvents LinksGroup As LinksRibbonPageGroup
+    Friend WithEvents SymbolsGroup As SymbolsRibbonPageGroup
+    Friend WithEvents PageLayoutTab As PageLayoutRibbonPage
+    Friend WithEvents PageSetupGroup As PageSetupRibbonPageGroup
+    Friend WithEvents PageSetupShowGroup As PageSetupShowRibbonPageGroup
+    Friend WithEvents PageSetupPrintGroup As PageSetupPrintRibbonPageGroup
+    Friend WithEvents ArrangeGroup As ArrangeRibbonPageGroup
+    Friend WithEvents FormulasTab As FormulasRibbonPage
+    Friend WithEvents FunctionLibraryGroup As FunctionLibraryRibbonPageGroup
+    Friend WithEvents FormulaDefinedNamesGroup As FormulaDefinedNamesRibbonPageGroup
+    Friend WithEvents FormulaAuditingGroup As FormulaAuditingRibbonPageGroup
+    Friend WithEvents FormulaCalculationGroup As FormulaCalculationRibbonPageGroup
+    Friend WithEvents DataTab As DataRibbonPage
+    Friend WithEvents SortAndFilterGroup As SortAndFilterRibbonPageGroup
+    Friend WithEvents ReviewTab As ReviewRibbonPage
+    Friend WithEvents ChangesGroup As ChangesRibbonPageGroup
+    Friend WithEvents ViewTab As ViewRibbonPage
+    Friend WithEvents ShowGroup As ShowRibbonPageGroup
+    Friend WithEvents ZoomGroup As ZoomRibbonPageGroup
+End Class
