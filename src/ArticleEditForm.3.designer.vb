@@ -66,5 +66,4 @@ Partial NotInheritable Class ArticleEditForm
     Friend WithEvents _channelGridItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _channelButtonsItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _channelFooterItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _channelSpacerItem As DevExpress.XtraLayout.EmptySpaceItem
 End Class

@@ -7,10 +7,8 @@ Partial Public NotInheritable Class ArticleEditForm
     Friend WithEvents _nameEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents _descriptionEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents _familyLookUp As DevExpress.XtraEditors.LookUpEdit
-    Friend WithEvents _categoryLookUp As DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents _brandLookUp As DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents _shortNameEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _mainGroup As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents _brandCollection As DevExpress.Xpo.XPCollection
     Friend WithEvents _categoryCollection As DevExpress.Xpo.XPCollection
     Friend WithEvents _taxRateLookUp As DevExpress.XtraEditors.LookUpEdit
@@ -33,7 +31,6 @@ Partial Public NotInheritable Class ArticleEditForm
     Friend WithEvents _pricingGroup As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents _codeItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _nameItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _descriptionItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _shortNameItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _barcodeItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _activeItem As DevExpress.XtraLayout.LayoutControlItem

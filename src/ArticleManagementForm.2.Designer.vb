@@ -39,7 +39,6 @@ Partial Class ArticleManagementForm
     Friend WithEvents _buttonLayoutGroup As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents _clearButtonItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _applyButtonItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _spacerItem As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents _splitterItem As DevExpress.XtraLayout.SplitterItem
     Friend WithEvents _column21 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _column22 As DevExpress.XtraGrid.Columns.GridColumn
@@ -67,7 +66,6 @@ Partial Class ArticleManagementForm
     Friend WithEvents _sizeLookUp As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Friend WithEvents _colorLookUp As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Friend WithEvents _column30 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _supplierLookUp As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Friend WithEvents _column31 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _column32 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _column33 As DevExpress.XtraGrid.Columns.GridColumn

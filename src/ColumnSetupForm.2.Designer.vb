@@ -76,5 +76,4 @@ Partial Class ColumnSetupForm
     Friend WithEvents _lookUpFirst As DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents _xpCollectionFirst As DevExpress.Xpo.XPCollection
     Friend WithEvents _xpSession As DevExpress.Xpo.Session
-    Friend WithEvents _resultGroupA As DevExpress.XtraLayout.LayoutControlGroup
 End Class

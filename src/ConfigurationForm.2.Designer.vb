@@ -1,7 +1,6 @@
 Partial Class ConfigurationForm
     Inherits MainForm
 
-    Friend WithEvents _scheduleRetryItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _scheduleLimitSpinEdit As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents _scheduleLimitItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _scheduleOwnerCollection As DevExpress.Xpo.XPCollection

@@ -83,5 +83,4 @@ Partial NotInheritable Class DataEntryForm2
     Friend WithEvents _itemFilter As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _tabsDetails As DevExpress.XtraLayout.TabbedControlGroup
     Friend WithEvents _groupDetailsTab As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents _groupNotesTab As DevExpress.XtraLayout.LayoutControlGroup
 End Class

@@ -20,8 +20,6 @@ Partial Class DocumentsUserControl
     Friend WithEvents _orderIdColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _orderDateColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _customerColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _amountColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _statusColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _regionColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _productColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _quantityColumn As DevExpress.XtraGrid.Columns.GridColumn
@@ -50,7 +48,6 @@ Partial Class DocumentsUserControl
     Friend WithEvents _barDockBottom As DevExpress.XtraBars.BarDockControl
     Friend WithEvents _barDockLeft As DevExpress.XtraBars.BarDockControl
     Friend WithEvents _barDockRight As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents _printButton As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents _printItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _exportColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _saveButton As DevExpress.XtraEditors.SimpleButton

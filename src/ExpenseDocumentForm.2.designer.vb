@@ -49,7 +49,6 @@ Partial NotInheritable Class ExpenseDocumentForm
     Friend WithEvents _codeItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _titleItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _fileNameItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _spacerItem As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents _quantityEdit As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents _quantityItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _bottomSpacerItem As DevExpress.XtraLayout.EmptySpaceItem
@@ -73,5 +72,4 @@ Partial NotInheritable Class ExpenseDocumentForm
     Friend WithEvents _addTaxItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _deleteTaxItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _printButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _paymentLookUpItem As DevExpress.XtraLayout.LayoutControlItem
 End Class

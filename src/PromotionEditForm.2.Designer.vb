@@ -25,9 +25,6 @@ Partial Class PromotionEditForm
     Friend WithEvents _typeItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _quantityItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _discountItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _detailsGroup As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents _minValueItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _maxValueItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _listGroup As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents _listItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _itemsGrid As DevExpress.XtraGrid.GridControl
@@ -38,11 +35,7 @@ Partial Class PromotionEditForm
     Friend WithEvents _deleteButtonItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _spacerItem As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents _detailCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _codeColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _descriptionColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _startDateColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _endDateColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _typeColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _quantityColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _discountColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _minValueColumn As DevExpress.XtraGrid.Columns.GridColumn

@@ -50,15 +50,11 @@ Partial Public NotInheritable Class RepairEditForm
     Friend WithEvents _articleDescriptionEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents _articleCodeItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _articleDescriptionItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _addArticleButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _addArticleItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _articleLookUp As DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents _articlesCollection As DevExpress.Xpo.XPCollection
     Friend WithEvents _articleLookUpItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _removeArticleButton As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents _editArticleButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _articlesGrid As DevExpress.XtraGrid.GridControl
-    Friend WithEvents _articlesView As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents _filesGroup As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents _filesGridItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _filesToolbarItem As DevExpress.XtraLayout.LayoutControlItem

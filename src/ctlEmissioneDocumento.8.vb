@@ -11,10 +11,6 @@ Partial Public Class ctlEmissioneDocumento
     Inherits XtraUserControl
     Implements IActivatable
 
-    ''' <summary>
-    ''' This is shared, so it affects every instance of the control.
-    ''' </summary>
-    Public Shared Property verificaScontoMassimo As Boolean
 
 #Region " aggiunta articolo "
 

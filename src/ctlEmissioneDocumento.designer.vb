@@ -64,6 +64,5 @@ Partial Class ctlEmissioneDocumento
     Friend WithEvents _helpItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _flyoutPanel As DevExpress.Utils.FlyoutPanel
     Friend WithEvents _flyoutPanelControl As DevExpress.Utils.FlyoutPanelControl
-    Friend WithEvents _flyoutHost As DocumentSource
 
 End Class
