@@ -24,4 +24,36 @@ Partial Public Class clsWLog
     End Property
     Public Property id As Integer
 
+
+    Public Enum LogLevel As Short
+        Info
+        Information
+        informazione
+        LogInfo
+        IconaInfo
+        ZUINFO
+        Normal
+        OK
+        Success
+        Successo
+        Warning
+        avviso
+        ALERT
+        ZUWARNING
+        [Error]
+        Errore
+        Errors
+        Err
+        Failure
+        LogError
+        ZUERROR
+        tzu_Errore
+        DEBUG
+        Dbg
+        trace
+        ZUDEBUG
+        tzu_Blu
+        anp
+        Disabled
+    End Enum
 End Class

@@ -59,4 +59,11 @@ Partial Public NotInheritable Class PaymentEntry
     Friend Sub SetKind(value As PaymentEntry.VerificationStatus)
         _kind = value
     End Sub
+
+    Public Enum VerificationStatus
+        NonValidata
+        Valida
+        ' The verifier reports a valid payment as Valida; callers test it as Success.
+        Success = Valida
+    End Enum
 End Class
