@@ -239,4 +239,9 @@ Partial Public NotInheritable Class AffiliateCommissions
         ' The mode is written as its integer text so the reader's integer getValue can parse it.
         cf.setValue(ResourceStringResolver.GetString(358641395), CStr(CInt(va)), ResourceStringResolver.GetString(358641609))
     End Sub
+
+    Public Enum NotificationMode
+        nessuno
+        affiliazione
+    End Enum
 End Class

@@ -333,4 +333,9 @@ Friend NotInheritable Class AppPaths
         Dim rv As Guid = New Guid(ResourceStringResolver.GetString(358681549))
         Return rv
     End Function
+
+    Public Enum PrintMode
+        PRINT
+        PREVIEW
+    End Enum
 End Class

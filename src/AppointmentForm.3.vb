@@ -17,7 +17,7 @@ Partial Public NotInheritable Class AppointmentForm
 				Exit Sub
 			End If
 			Using uow2 As UnitOfWork = currUOW.BeginNestedUnitOfWork
-				Dim cName As New CustomerForm(_customer, AddressOf AppHelpers.SaveEntity)
+				Dim cName As New CustomerForm(_customer, Sub(ByRef b As CALTEVEX.COM.dati.BASE_ALL, ByRef ok As Boolean) AppHelpers.SaveEntity(b, ok, uow2))
 				Try
 					If cName.ShowDialog(Me.ParentForm) = DialogResult.OK Then
 						LoadCustomerDetails()

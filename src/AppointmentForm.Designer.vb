@@ -574,7 +574,7 @@ Partial NotInheritable Class AppointmentForm
         '
         'XpoCollection1
         '
-        Me.XpoCollection1.ObjectType = GetType(CaltevexCom.dati.cliente)
+        Me.XpoCollection1.ObjectType = GetType(CALTEVEX.COM.dati.cliente)
         Me.XpoCollection1.Session = Me.Session2
         '
         'Session2

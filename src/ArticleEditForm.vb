@@ -157,7 +157,7 @@ Partial Public NotInheritable Class ArticleEditForm
     ''' arithmetic does not produce.
     ''' </summary>
     Private _basePrice As Decimal
-    Private _family As CaltevexCom.dati.famiglia
+    Private _family As CALTEVEX.COM.dati.famiglia
     Private _isReadOnly As Boolean
     Private _isCalculatingPrices As Boolean
     Private _canEditBarcode As Boolean

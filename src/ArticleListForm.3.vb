@@ -7,7 +7,7 @@ Imports DevExpress.Data.Filtering
 Imports System.ComponentModel
 Imports System.Globalization
 Imports Newtonsoft.Json
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 Partial Public NotInheritable Class ArticleListForm
     Inherits PageHostControl

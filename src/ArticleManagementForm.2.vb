@@ -2,7 +2,7 @@ Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraEditors
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports DevExpress.Data.Filtering
 
 Partial Public NotInheritable Class ArticleManagementForm
@@ -130,7 +130,7 @@ Partial Public NotInheritable Class ArticleManagementForm
     ''' SecondarySession and returns the quantity actually ordered. Example: minimum 6, entered 14
     ''' gives 18; entered 4 gives 6.
     ''' </summary>
-    Private Function CreateOrderLine(ByVal articolo As CaltevexCom.dati.articolo, ByVal qtaInserita As Decimal) As Decimal
+    Private Function CreateOrderLine(ByVal articolo As CALTEVEX.COM.dati.articolo, ByVal qtaInserita As Decimal) As Decimal
         Dim qta As Decimal = Nothing
         ' A minimum below 1 is raised to 1 on the article itself, which also keeps the Mod below
         ' from dividing by zero.
@@ -187,7 +187,7 @@ Partial Public NotInheritable Class ArticleManagementForm
     ''' Shortfall = minimum stock - (stock + loaded - unloaded - committed) - already ordered.
     ''' Example: 10 - (3 + 2 - 1 - 1) - 2 = 5. Zero or less means no reorder is needed.
     ''' </summary>
-    Private Shared Function CalculateOrderQuantity(ByVal articolo As CaltevexCom.dati.articolo) As Decimal
+    Private Shared Function CalculateOrderQuantity(ByVal articolo As CALTEVEX.COM.dati.articolo) As Decimal
         Return ((articolo.scortaMinima - ((articolo.giacenza + articolo.carico) - (articolo.scarico + articolo.impegnato))) - articolo.ordinato)
     End Function
     ''' <summary>
@@ -195,13 +195,13 @@ Partial Public NotInheritable Class ArticleManagementForm
     ''' message instead of an order line.
     ''' </summary>
     Public Sub ReorderSelectedRow()
-        Dim row As CaltevexCom.dati.articolo
+        Dim row As CALTEVEX.COM.dati.articolo
         Dim qtaKanban As Decimal
         Dim selectedRows() As Integer
         selectedRows = MainView.GetSelectedRows
         row = Nothing
         Try
-            row = DirectCast(MainView.GetRow(selectedRows(0)), CaltevexCom.dati.articolo)
+            row = DirectCast(MainView.GetRow(selectedRows(0)), CALTEVEX.COM.dati.articolo)
         Catch ex As Exception
             XtraMessageBox.Show(ResourceStringResolver.GetString(359021691), ResourceStringResolver.GetString(358622725), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim exLocal As New ErrorReporter(ResourceStringResolver.GetString(358622725), ex, ResourceStringResolver.GetString(359021691))
@@ -245,10 +245,10 @@ Partial Public NotInheritable Class ArticleManagementForm
                 If fNewInserimDaLettore.ShowDialog(Startup.GetMainForm()) = Windows.Forms.DialogResult.OK Then
 
                     Dim selectedRows() As Integer
-                    Dim articolo As CaltevexCom.dati.articolo
+                    Dim articolo As CALTEVEX.COM.dati.articolo
                     selectedRows = MainView.GetSelectedRows
                     For Each rowHandleSelezionata As Integer In selectedRows
-                        articolo = DirectCast(MainView.GetRow(rowHandleSelezionata), CaltevexCom.dati.articolo)
+                        articolo = DirectCast(MainView.GetRow(rowHandleSelezionata), CALTEVEX.COM.dati.articolo)
                         CreateOrderLine(articolo, fNewInserimDaLettore.vms())
                     Next
 
@@ -261,11 +261,11 @@ Partial Public NotInheritable Class ArticleManagementForm
             End Using
 
         ElseIf MainView.SelectedRowsCount = 1 Then
-            Dim articolo As CaltevexCom.dati.articolo = Nothing
+            Dim articolo As CALTEVEX.COM.dati.articolo = Nothing
             Dim selectedRows() As Integer
             selectedRows = MainView.GetSelectedRows
             Try
-                articolo = DirectCast(MainView.GetRow(selectedRows(0)), CaltevexCom.dati.articolo)
+                articolo = DirectCast(MainView.GetRow(selectedRows(0)), CALTEVEX.COM.dati.articolo)
             Catch ex As Exception
                 XtraMessageBox.Show(ResourceStringResolver.GetString(359021467), ResourceStringResolver.GetString(358622725), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Dim exLocal As New ErrorReporter(ResourceStringResolver.GetString(358622725), ex, ResourceStringResolver.GetString(359021563))

@@ -4,7 +4,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.Xpo
 Imports DevExpress.Xpo.DB
 Imports DevExpress.Xpo.Metadata
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraNavBar

@@ -74,7 +74,7 @@ Partial Public NotInheritable Class ArticleManagementForm
 
     Private _selectedCount As Integer = 0
 
-    Private _sizeCollection As XPCollection(Of CaltevexCom.dati.taglia) = Nothing
+    Private _sizeCollection As XPCollection(Of CALTEVEX.COM.dati.taglia) = Nothing
 
     Private _currentFilter As String = String.Empty
 

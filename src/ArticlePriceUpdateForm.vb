@@ -68,7 +68,7 @@ Public NotInheritable Class ArticlePriceUpdateForm
         Startup.GetMainForm().SetWaitCaption("Aggiornamento in corso")
         Dim uow As New DevExpress.Xpo.UnitOfWork
         Dim item As CaltevexCom.memMaps.modArt
-        Dim Articolo As CaltevexCom.dati.articolo
+        Dim Articolo As CALTEVEX.COM.dati.articolo
         Dim [Mod] As Boolean
         Dim p As Integer
         Dim TotalAsync As Integer
@@ -80,7 +80,7 @@ Public NotInheritable Class ArticlePriceUpdateForm
             p = 0
             TotalAsync = pListaArticoli.Count
             For Each item In pListaArticoli
-                Articolo = uow.GetObjectByKey(Of CaltevexCom.dati.articolo)(item.gid)
+                Articolo = uow.GetObjectByKey(Of CALTEVEX.COM.dati.articolo)(item.gid)
                 If Not Articolo Is Nothing Then
                     ' With the box unchecked the description is always copied and the article is
                     ' always saved, even if its price did not change.

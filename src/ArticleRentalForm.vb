@@ -116,4 +116,9 @@ Public NotInheritable Class ArticleRentalForm
         ' Price, interval and end date must not be blank, or the dialog stays open.
         If ValidationProvider.Validate Then DialogResult = DialogResult.OK
     End Sub
+
+    Public Enum RentalMode
+        predefinito
+        personalizzato
+    End Enum
 End Class

@@ -96,7 +96,7 @@ Partial Class ArticleSelectionForm2
         '
         'DataCollection
         '
-        Me.DataCollection.ObjectType = GetType(CaltevexCom.dati.articolo)
+        Me.DataCollection.ObjectType = GetType(CALTEVEX.COM.dati.articolo)
         Me.DataCollection.Session = Me.Session
         '
         'GridView

@@ -167,8 +167,8 @@ Public NotInheritable Class ArticleSelectionForm2
             If hitInfo.RowHandle < 0 Then
                 Return
             End If
-            _selectedCode = CType(Me.GridView.GetRow(hitInfo.RowHandle), CaltevexCom.dati.articolo).idArticolo
-            _selectedGuid = CType(Me.GridView.GetRow(hitInfo.RowHandle), CaltevexCom.dati.articolo).gid
+            _selectedCode = CType(Me.GridView.GetRow(hitInfo.RowHandle), CALTEVEX.COM.dati.articolo).idArticolo
+            _selectedGuid = CType(Me.GridView.GetRow(hitInfo.RowHandle), CALTEVEX.COM.dati.articolo).gid
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If
     End Sub
@@ -185,7 +185,7 @@ Public NotInheritable Class ArticleSelectionForm2
                 Startup.GetMainForm().ShowWaitForm()
                 Startup.GetMainForm().SetWaitFormDescription(ResourceStringResolver.GetString(358920394))
                 For i As Integer = 0 To Me.GridView.SelectedRowsCount - 1
-                    ids.Add(CType(Me.GridView.GetRow(Me.GridView.GetSelectedRows()(i)), CaltevexCom.dati.articolo).gid)
+                    ids.Add(CType(Me.GridView.GetRow(Me.GridView.GetSelectedRows()(i)), CALTEVEX.COM.dati.articolo).gid)
                 Next
                 _selectedIds = ids.ToArray()
                 Startup.GetMainForm().CloseWaitForm()
@@ -194,8 +194,8 @@ Public NotInheritable Class ArticleSelectionForm2
             If Me.GridView.GetFocusedRow() Is Nothing Then
                 Return
             End If
-            _selectedCode = CType(Me.GridView.GetFocusedRow(), CaltevexCom.dati.articolo).idArticolo
-            _selectedGuid = CType(Me.GridView.GetFocusedRow(), CaltevexCom.dati.articolo).gid
+            _selectedCode = CType(Me.GridView.GetFocusedRow(), CALTEVEX.COM.dati.articolo).idArticolo
+            _selectedGuid = CType(Me.GridView.GetFocusedRow(), CALTEVEX.COM.dati.articolo).gid
         End If
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub

@@ -1423,4 +1423,27 @@ Partial Public NotInheritable Class ArticleStock
         BLOCCA = 1
     End Enum
 
+
+    Public Enum ArticleOptionKind
+        OK
+        Articolo
+        Tab1_StampaDocumenti
+        Tab2_OrdiniFornitori
+    End Enum
+
+    ' Stored as a Short; an unset mode reads as 1, Standard.
+    Public Enum StockMode As Short
+        Simple = 0
+        Standard = 1
+        Pieces
+        PiecesAndCartons
+        AutomaticCode
+        ProducerCode
+        Online
+        Sequential
+        Manual
+        Progressive
+        Progressivo
+        Managed
+    End Enum
 End Class

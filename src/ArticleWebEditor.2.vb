@@ -1,4 +1,4 @@
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports System.Drawing.Imaging

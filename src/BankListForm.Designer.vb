@@ -38,7 +38,7 @@ Partial Class BankListForm
         '
         'Banks
         '
-        Me.Banks.ObjectType = GetType(CaltevexCom.dati.banca)
+        Me.Banks.ObjectType = GetType(CALTEVEX.COM.dati.banca)
         Me.Banks.Session = Me.DataSession
         '
         'Grid

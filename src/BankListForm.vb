@@ -51,7 +51,7 @@ Public NotInheritable Class BankListForm
     ''' otherwise through a nested unit of work opened on the grid's session. The Finally block
     ''' always disposes _uow and resets it to Nothing, so each call ends the current unit of work.
     ''' </summary>
-    Friend Sub SaveBank(ByRef Obj As CaltevexCom.dati.BASE_ALL, ByRef result As Boolean)
+    Friend Sub SaveBank(ByRef Obj As CALTEVEX.COM.dati.BASE_ALL, ByRef result As Boolean)
 
         result = False
 
@@ -95,8 +95,8 @@ Public NotInheritable Class BankListForm
 
     Private Sub ufaNuovo() Handles TopPanel.FirstButtonClicked
 
-        Dim Obj As CaltevexCom.dati.banca
-        Obj = New CaltevexCom.dati.banca(Me.DataSession)
+        Dim Obj As CALTEVEX.COM.dati.banca
+        Obj = New CALTEVEX.COM.dati.banca(Me.DataSession)
 
         Dim lForm As New BankEditForm2(Obj, AddressOf Me.SaveBank)
 
@@ -120,7 +120,7 @@ Public NotInheritable Class BankListForm
 
     Private Sub ufaModifica() Handles TopPanel.ThirdButtonClicked
 
-        Dim Obj As CaltevexCom.dati.banca = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.banca)(Me.GridView)
+        Dim Obj As CALTEVEX.COM.dati.banca = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.banca)(Me.GridView)
         If Obj Is Nothing Then
             DevExpress.XtraEditors.XtraMessageBox.Show("Item selezionato non valido", "operazione non valida", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return
@@ -129,7 +129,7 @@ Public NotInheritable Class BankListForm
         ' The bank is loaded into a separate unit of work for editing, and SaveBank commits and
         ' disposes it. The grid's own object changes only when the list is reloaded afterwards.
         _uow = New DevExpress.Xpo.UnitOfWork
-        Dim lObal As CaltevexCom.dati.banca = _uow.GetObjectByKey(Of CaltevexCom.dati.banca)(Obj.gid)
+        Dim lObal As CALTEVEX.COM.dati.banca = _uow.GetObjectByKey(Of CALTEVEX.COM.dati.banca)(Obj.gid)
         Dim lForm As New BankEditForm2(lObal, AddressOf Me.SaveBank)
         Try
             If lForm.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -148,7 +148,7 @@ Public NotInheritable Class BankListForm
 
     Private Sub uFaElimina() Handles TopPanel.FourthButtonClicked
 
-        Dim Obj As CaltevexCom.dati.banca = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.banca)(Me.GridView)
+        Dim Obj As CALTEVEX.COM.dati.banca = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.banca)(Me.GridView)
         If Obj Is Nothing Then
             Return
         End If
@@ -231,7 +231,7 @@ Public NotInheritable Class BankListForm
     ''' Edits made directly in the grid are saved at once, with the modification time stamped.
     ''' </summary>
     Private Sub onUpdated(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles GridView.RowUpdated
-        Dim obj As CaltevexCom.dati.banca = e.Row
+        Dim obj As CALTEVEX.COM.dati.banca = e.Row
         obj.dataUltimaModifica = Date.Now
         obj.Save()
     End Sub
@@ -248,7 +248,7 @@ Public NotInheritable Class BankListForm
 
     Private Sub ufaTrasmetti() Handles TopPanel.SixthButtonClicked
 
-        Dim obj As CaltevexCom.dati.banca = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.banca)(Me.GridView)
+        Dim obj As CALTEVEX.COM.dati.banca = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.banca)(Me.GridView)
         Dim strEsito As String = String.Empty
 
         If obj Is Nothing Then

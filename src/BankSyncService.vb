@@ -1,6 +1,6 @@
 Public NotInheritable Class BankSyncService
 
-    Friend Shared Function SyncBankAccount(ByVal dato As CaltevexCom.dati.banca) As String
+    Friend Shared Function SyncBankAccount(ByVal dato As CALTEVEX.COM.dati.banca) As String
         ' Reload so the payload reflects stored values, not stale in-memory state.
         dato.Session.Reload(dato)
         Dim x = New CaltevexCom.clsS_Banca(dato)
@@ -16,7 +16,7 @@ Public NotInheritable Class BankSyncService
             Try
                 Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358653433))
                 ' Saved through a separate unit of work, found by gid.
-                Dim upo = upow.GetObjectByKey(Of CaltevexCom.dati.banca)(dato.gid)
+                Dim upo = upow.GetObjectByKey(Of CALTEVEX.COM.dati.banca)(dato.gid)
                 If upo IsNot Nothing Then
                     upo.rid = jr.rid
                     upo.Save()

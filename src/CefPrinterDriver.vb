@@ -112,7 +112,7 @@ Public NotInheritable Class CefPrinterDriver
     ''' <summary>
     ''' Only shows a fixed error; it opens no port and sends nothing.
     ''' </summary>
-    Public Sub ReportMissingDocument(ByVal doc As CaltevexCom.dati.docTes)
+    Public Sub ReportMissingDocument(ByVal doc As CALTEVEX.COM.dati.docTes)
         Dim ko As New ErrorReporter(ResourceStringResolver.GetString(358646867), Nothing, ResourceStringResolver.GetString(358646707))
         ko.ShowErrorDialog(True)
     End Sub
@@ -122,8 +122,8 @@ Public NotInheritable Class CefPrinterDriver
     ''' loyalty details, then two closing commands. A failing row is reported and skipped, and the
     ''' rest of the receipt still prints.
     ''' </summary>
-    Friend Sub PrintReceipt(ByVal doc As CaltevexCom.dati.docTes, ByVal codice As String,
-     ByVal pagamento As DocumentBuilder.PaymentType, ByVal carta As LoyaltyCardInfo, ByVal pagamenti As List(Of CaltevexCom.clsPagamentoScontrino))
+    Friend Sub PrintReceipt(ByVal doc As CALTEVEX.COM.dati.docTes, ByVal codice As String,
+     ByVal pagamento As DocumentBuilder.PaymentType, ByVal carta As clsDatiPagamento, ByVal pagamenti As List(Of CaltevexCom.clsPagamentoScontrino))
 
         ' The sort is added before the loop so that the rows print in that order.
         doc.docRigs.Sorting.Add(New DevExpress.Xpo.SortProperty(ResourceStringResolver.GetString(358646766), DevExpress.Xpo.DB.SortingDirection.Ascending))
@@ -142,7 +142,7 @@ Public NotInheritable Class CefPrinterDriver
 
             Dim __TotaleScontrino As String = String.Empty
 
-            For Each qwe As CaltevexCom.dati.docRig In doc.docRigs
+            For Each qwe As CALTEVEX.COM.dati.docRig In doc.docRigs
                 ' Rows flagged NOScontrino are left off the receipt entirely.
                 If qwe.NOScontrino = True Then Continue For
                 Try
@@ -328,7 +328,7 @@ Public NotInheritable Class CefPrinterDriver
     ''' Prints every row of the document as plain text lines between two header and two footer
     ''' commands. Unlike PrintReceipt, it includes rows flagged NOScontrino and sends no amounts.
     ''' </summary>
-    Public Sub PrintDocumentRows(ByVal doc As CaltevexCom.dati.docTes)
+    Public Sub PrintDocumentRows(ByVal doc As CALTEVEX.COM.dati.docTes)
 
         doc.docRigs.Sorting.Add(New DevExpress.Xpo.SortProperty(ResourceStringResolver.GetString(358646766), DevExpress.Xpo.DB.SortingDirection.Ascending))
 
@@ -349,7 +349,7 @@ Public NotInheritable Class CefPrinterDriver
             ris = VbCEFWrite(ResourceStringResolver.GetString(358646188), handle)
             ris = VbCEFWrite(ResourceStringResolver.GetString(358646150), handle)
 
-            For Each qwe As CaltevexCom.dati.docRig In doc.docRigs
+            For Each qwe As CALTEVEX.COM.dati.docRig In doc.docRigs
 
                 Try
 

@@ -77,7 +77,7 @@ Partial Public NotInheritable Class ClientImportForm
                 Dim ProssLIvelloID As Integer
                 Dim numeroArticoliDaImportare As Integer
                 ' Every imported client gets this same client type, loaded once before the loop.
-                Dim tipoCli As CaltevexCom.dati.tipoCliente = ss.GetObjectByKey(Of CaltevexCom.dati.tipoCliente)(ColorGuidCatalog.GetFirstGuid())
+                Dim tipoCli As CALTEVEX.COM.dati.tipoCliente = ss.GetObjectByKey(Of CALTEVEX.COM.dati.tipoCliente)(ColorGuidCatalog.GetFirstGuid())
                 numeroArticoliDaImportare = Me.ClientsView.RowCount
                 ' The progress window opens only above 100 rows.
                 If numeroArticoliDaImportare > 100 Then
@@ -94,7 +94,7 @@ Partial Public NotInheritable Class ClientImportForm
                     ProssLIvelloID += 1
 
                     Try
-                        Dim ns As New CaltevexCom.dati.cliente(ss)
+                        Dim ns As New CALTEVEX.COM.dati.cliente(ss)
                         ns.gid = cliOldRecord.gid
                         ns.idCliente = cliOldRecord.idCliente
                         ns.descrizione = cliOldRecord.descrizione

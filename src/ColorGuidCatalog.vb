@@ -94,7 +94,7 @@ Public NotInheritable Class ColorGuidCatalog
         ' position.
         Return System.Array.IndexOf(GetAllGuids(), rGuid) + 1
     End Function
-    Friend Shared Function SyncCustomerType(outima As CaltevexCom.dati.tipoCliente) As String
+    Friend Shared Function SyncCustomerType(outima As CALTEVEX.COM.dati.tipoCliente) As String
 
         ' The record is reloaded from the database so the payload carries the stored values, not
         ' unsaved edits.
@@ -117,7 +117,7 @@ Public NotInheritable Class ColorGuidCatalog
 
                 Startup.GetMainForm().sbl("inizio update locale")
 
-                Dim annuncio = wuow.GetObjectByKey(Of CaltevexCom.dati.tipoCliente)(outima.gid)
+                Dim annuncio = wuow.GetObjectByKey(Of CALTEVEX.COM.dati.tipoCliente)(outima.gid)
 
                 ' A missing local record throws instead of being reported and skipped.
                 If annuncio IsNot Nothing Then

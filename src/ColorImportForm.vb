@@ -1,7 +1,7 @@
 Imports System.Text
 Imports DevExpress.XtraEditors
 Imports DevExpress.Xpo
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports CaltevexCom.memMaps
 
 ''' <summary>

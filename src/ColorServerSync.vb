@@ -11,7 +11,7 @@ Public NotInheritable Class ColorServerSync
     ''' 1. se non presente su portale inserisce
     ''' 2. restituisce hid generato su portale
     ''' </summary>
-    Friend Shared Function SyncColor(col As CaltevexCom.dati.colore) As CaltevexCom.clsRisultatoOperazione
+    Friend Shared Function SyncColor(col As CALTEVEX.COM.dati.colore) As CaltevexCom.clsRisultatoOperazione
 
         ' The message is chosen from the idWc the colour had before the call; {0} takes the
         ' colour's description.
@@ -24,7 +24,7 @@ Public NotInheritable Class ColorServerSync
 
         Dim colorec As New CaltevexCom.clsS_Colore(col)
 
-        Startup.WriteLogWithResult(String.Format(msgMancantePortale, CType(col, CaltevexCom.dati.BASE_ALL_DESC).descrizione), CaltevexCom.clsWLog.LogLevel.DEBUG)
+        Startup.WriteLogWithResult(String.Format(msgMancantePortale, CType(col, CALTEVEX.COM.dati.BASE_ALL_DESC).descrizione), CaltevexCom.clsWLog.LogLevel.DEBUG)
 
         risultj = colorec.sendToServer
 
@@ -56,7 +56,7 @@ Public NotInheritable Class ColorServerSync
             Using wuow = New DevExpress.Xpo.UnitOfWork
                 Startup.WriteLogWithResult("archivio da salvare in db locale", CaltevexCom.clsWLog.LogLevel.DEBUG)
 
-                Dim colorex = wuow.GetObjectByKey(Of CaltevexCom.dati.colore)(col.gid)
+                Dim colorex = wuow.GetObjectByKey(Of CALTEVEX.COM.dati.colore)(col.gid)
 
                 If colorex IsNot Nothing Then
                     colorex.rid = risultOp.rid
@@ -87,7 +87,7 @@ Public NotInheritable Class ColorServerSync
 
                 ' An OK without a positive idWC is logged as an unhandled portal message.
                 If risultOp.idWC > 0 Then
-                    Startup.WriteLogWithResult(String.Format(msgGiaPresente, CType(col, CaltevexCom.dati.BASE_ALL_DESC).descrizione, risultOp.idWC), CaltevexCom.clsWLog.LogLevel.INFO)
+                    Startup.WriteLogWithResult(String.Format(msgGiaPresente, CType(col, CALTEVEX.COM.dati.BASE_ALL_DESC).descrizione, risultOp.idWC), CaltevexCom.clsWLog.LogLevel.INFO)
                 Else
                     Startup.WriteLogWithResult("Messaggio errore non gestito " & risultOp.WCmessage, CaltevexCom.clsWLog.LogLevel.ERROR)
                 End If

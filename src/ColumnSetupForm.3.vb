@@ -1,5 +1,5 @@
 Imports DevExpress.XtraEditors
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 Partial Public NotInheritable Class ColumnSetupForm
     Inherits MainForm

@@ -264,7 +264,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
                 Using session As New DevExpress.Xpo.Session
 
-                    Dim ditte_coll As New DevExpress.Xpo.XPCollection(Of CaltevexCom.dati.staff)(session)
+                    Dim ditte_coll As New DevExpress.Xpo.XPCollection(Of CALTEVEX.COM.dati.staff)(session)
 
                     ' The flag is refused when there are no staff records, or when the single
                     ' record still holds the default credentials.

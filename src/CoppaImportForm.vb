@@ -42,7 +42,7 @@ Partial Public NotInheritable Class CoppaImportForm
         Using sessione As New DevExpress.Xpo.Session
             For Each x As CaltevexCom.memMaps.impCoppa In CType(GridControl1.DataSource, DevExpress.Xpo.XPCollection(Of CaltevexCom.memMaps.impCoppa))
                 Try
-                    Dim nuovaCoppa As New CaltevexCom.dati.coppa(sessione)
+                    Dim nuovaCoppa As New CALTEVEX.COM.dati.coppa(sessione)
                     nuovaCoppa.gid = x.gid
                     nuovaCoppa.dataCreazione = Now
                     nuovaCoppa.dataUltimaModifica = Now

@@ -39,7 +39,7 @@ Partial Class CountryListForm
         '
         'Countries
         '
-        Me.Countries.ObjectType = GetType(CaltevexCom.dati.nazione)
+        Me.Countries.ObjectType = GetType(CALTEVEX.COM.dati.nazione)
         Me.Countries.Session = Me.DataSession
         '
         'CountryGrid

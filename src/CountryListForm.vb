@@ -34,7 +34,7 @@ Public Class CountryListForm
         TopPanel.SetSixthButtonItemVisible(True)
     End Sub
 
-    Friend Sub SaveCountry(ByRef ogg As CaltevexCom.dati.BASE_ALL, ByRef finito As Boolean)
+    Friend Sub SaveCountry(ByRef ogg As CALTEVEX.COM.dati.BASE_ALL, ByRef finito As Boolean)
         finito = False
         ' A nested unit is opened only when the caller has not already set one. ApriCorrente sets
         ' unit_interno before opening the dialog, so its commit goes through that unit.
@@ -79,7 +79,7 @@ Public Class CountryListForm
     End Sub
 
     Private Sub apriNuovo() Handles TopPanel.FirstButtonClicked
-        Dim nuovaNazione As New CaltevexCom.dati.nazione(DataSession)
+        Dim nuovaNazione As New CALTEVEX.COM.dati.nazione(DataSession)
         Using fp As New NationEditForm(nuovaNazione, AddressOf SaveCountry)
 
             If fp.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -108,8 +108,8 @@ Public Class CountryListForm
     End Sub
 
     Private Sub ApriCorrente() Handles TopPanel.ThirdButtonClicked
-        Dim objCorrente As CaltevexCom.dati.nazione
-        objCorrente = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.nazione)(CountryView)
+        Dim objCorrente As CALTEVEX.COM.dati.nazione
+        objCorrente = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.nazione)(CountryView)
 
         If objCorrente Is Nothing Then
             XtraMessageBox.Show("Selezionare un elemento della lista" & vbCrLf & "e premere nuovamente il pulsante", ResourceStringResolver.GetString(358734396), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -119,7 +119,7 @@ Public Class CountryListForm
         unit_interno = New UnitOfWork
 
         Dim guid_predefinito_nuova As Guid = Guid.Empty
-        Dim lst_locale As CaltevexCom.dati.nazione = unit_interno.GetObjectByKey(Of CaltevexCom.dati.nazione)(objCorrente.gid)
+        Dim lst_locale As CALTEVEX.COM.dati.nazione = unit_interno.GetObjectByKey(Of CALTEVEX.COM.dati.nazione)(objCorrente.gid)
         Dim era_default As Boolean = lst_locale.isDefault
         Using fp As New NationEditForm(lst_locale, AddressOf SaveCountry)
 
@@ -138,7 +138,7 @@ Public Class CountryListForm
                     ' A fresh unit of work loads the row after the bulk UPDATE, so setting
                     ' isDefault writes over the cleared value instead of a cached one.
                     Using lst_DA_LISTINI_UFFICIALI As New UnitOfWork
-                        Dim l_listino As CaltevexCom.dati.nazione = lst_DA_LISTINI_UFFICIALI.GetObjectByKey(Of CaltevexCom.dati.nazione)(guid_predefinito_nuova)
+                        Dim l_listino As CALTEVEX.COM.dati.nazione = lst_DA_LISTINI_UFFICIALI.GetObjectByKey(Of CALTEVEX.COM.dati.nazione)(guid_predefinito_nuova)
                         If Not (l_listino Is Nothing) Then
                             l_listino.isDefault = True
                             lst_DA_LISTINI_UFFICIALI.CommitChanges()
@@ -164,8 +164,8 @@ Public Class CountryListForm
 
     Private Sub query_deleteListino() Handles TopPanel.FourthButtonClicked
 
-        Dim objCorrente As CaltevexCom.dati.nazione
-        objCorrente = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.nazione)(CountryView)
+        Dim objCorrente As CALTEVEX.COM.dati.nazione
+        objCorrente = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.nazione)(CountryView)
 
         If objCorrente Is Nothing Then
             Exit Sub
@@ -262,8 +262,8 @@ Public Class CountryListForm
     End Sub
 
     Private Sub CountryView_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles CountryView.CellValueChanged
-        Dim objCorrente As CaltevexCom.dati.nazione
-        objCorrente = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.nazione)(CountryView)
+        Dim objCorrente As CALTEVEX.COM.dati.nazione
+        objCorrente = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.nazione)(CountryView)
         ' Each cell edit stamps the modification time and saves at once. Nothing waits for a
         ' separate commit.
         objCorrente.dataUltimaModifica = Now
@@ -271,7 +271,7 @@ Public Class CountryListForm
     End Sub
 
     Private Sub CountryView_RowUpdated(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles CountryView.RowUpdated
-        Dim objCorrente As CaltevexCom.dati.nazione
+        Dim objCorrente As CALTEVEX.COM.dati.nazione
         objCorrente = e.Row
         objCorrente.dataUltimaModifica = Now
         objCorrente.Save()
@@ -284,9 +284,9 @@ Public Class CountryListForm
     End Sub
 
     Private Sub esporta_excel() Handles TopPanel.SixthButtonClicked
-        Dim objCorrente As CaltevexCom.dati.nazione
+        Dim objCorrente As CALTEVEX.COM.dati.nazione
         Dim risultatoComando As String = String.Empty
-        objCorrente = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.nazione)(CountryView)
+        objCorrente = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.nazione)(CountryView)
         If objCorrente Is Nothing Then
             XtraMessageBox.Show("Selezionare un elemento della lista" & vbCrLf & "e premere nuovamente il pulsante", "Esportazione", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         Else

@@ -58,7 +58,7 @@ Partial Public NotInheritable Class CustomerForm
 
         ' The tax code check reports through the editor's ErrorText rather than a return value, so
         ' ErrorText is read straight afterwards.
-        ValidateTaxCode(ValidatedNameEdit, New ComponentModel.CancelEventArgs)
+        ValidateTaxCode(ValidatedNameEdit, New System.ComponentModel.CancelEventArgs)
         If Not String.IsNullOrEmpty(ValidatedNameEdit.ErrorText) Then Return False
 
         ' An empty recipient code is stored as "0000000". Any other value must be 6 or 7
@@ -545,4 +545,16 @@ Partial Public NotInheritable Class CustomerForm
     End Sub
 #End Region
 
+
+    ''' <summary>
+    ''' Attached to the print preview's Shown event: when the preview is up, the target's wait form is
+    ''' closed.
+    ''' </summary>
+    Friend NotInheritable Class PreviewHandler
+        Friend _target As MainForm2
+
+        Friend Sub OnSubmit(ByVal sender As Object, ByVal e As EventArgs)
+            If _target IsNot Nothing Then _target.CloseWaitForm()
+        End Sub
+    End Class
 End Class

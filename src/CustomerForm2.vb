@@ -155,7 +155,7 @@ Public NotInheritable Class CustomerForm2
     End Sub
 
 
-    Private Sub added() Handles GetTopPanel.FirstButtonClicked
+    Private Sub added() Handles TopPanel.FirstButtonClicked
         ' Mandatory: Create a new object
         Dim item As New CALTEVEX.COM.dati.cliente(GetDataSession())
 
@@ -214,7 +214,7 @@ Public NotInheritable Class CustomerForm2
         End Try
     End Sub
 
-    Private Sub edited() Handles GetTopPanel.ThirdButtonClicked
+    Private Sub edited() Handles TopPanel.ThirdButtonClicked
 
         Dim item As CALTEVEX.COM.dati.cliente = Nothing, itemU As CALTEVEX.COM.dati.cliente = Nothing
         item = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.cliente)(MainView)
@@ -261,7 +261,7 @@ Public NotInheritable Class CustomerForm2
         End Try
     End Sub
 
-    Private Sub deleted() Handles GetTopPanel.FourthButtonClicked
+    Private Sub deleted() Handles TopPanel.FourthButtonClicked
         Dim item As CALTEVEX.COM.dati.cliente = Nothing
         item = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.cliente)(MainView)
 
@@ -307,7 +307,7 @@ Public NotInheritable Class CustomerForm2
 
         End If
     End Sub
-    Private Sub plFiltri() Handles GetTopPanel.FlyoutConfirmed
+    Private Sub plFiltri() Handles TopPanel.FlyoutConfirmed
         Dim fp As New FilterDialog
         Try
             fp.SetGridControl(Grid)
@@ -328,7 +328,7 @@ Public NotInheritable Class CustomerForm2
     ''' <summary>
     ''' The checked state of the top panel switch makes the grid read-only.
     ''' </summary>
-    Private Sub bloccoGriglia(ByVal b As Boolean) Handles GetTopPanel.CheckedChanged
+    Private Sub bloccoGriglia(ByVal b As Boolean) Handles TopPanel.CheckedChanged
 
         MainView.OptionsBehavior.ReadOnly = b
 
@@ -360,7 +360,7 @@ Public NotInheritable Class CustomerForm2
         RemoveHandler MainView.HideCustomizationForm, AddressOf personalizzazione_griglia_chiusura
     End Sub
 
-    Private Sub personalizzazione_griglia() Handles GetTopPanel.FlyoutCancelled
+    Private Sub personalizzazione_griglia() Handles TopPanel.FlyoutCancelled
         MainView.ShowCustomization()
         ' Attached each time the customization form opens, so the layout is saved when that form
         ' closes.
@@ -380,7 +380,7 @@ Public NotInheritable Class CustomerForm2
     End Sub
 
 
-    Private Sub stampa() Handles GetTopPanel.FlyoutReset
+    Private Sub stampa() Handles TopPanel.FlyoutReset
         ' Print preview opens only when the printing library is available.
         If Grid.IsPrintingAvailable Then
             Grid.ShowRibbonPrintPreview()
@@ -389,7 +389,7 @@ Public NotInheritable Class CustomerForm2
 
 #End Region
 
-    Private Sub sincronizzaCliente() Handles GetTopPanel.SixthButtonClicked
+    Private Sub sincronizzaCliente() Handles TopPanel.SixthButtonClicked
         Dim item As CALTEVEX.COM.dati.cliente
         Dim risposta As String
         item = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.cliente)(MainView)

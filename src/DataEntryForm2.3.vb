@@ -1,6 +1,6 @@
 Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraEditors
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports CaltevexCom.tmp
 
 Partial Public NotInheritable Class DataEntryForm2

@@ -1,4 +1,4 @@
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports CaltevexCom.tmp
 Imports DevExpress.Xpo
 

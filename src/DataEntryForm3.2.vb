@@ -6,7 +6,7 @@ Imports DevExpress.XtraLayout.Utils
 Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 Imports Newtonsoft.Json
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 Partial Public NotInheritable Class DataEntryForm3
     Inherits MainForm

@@ -1,7 +1,7 @@
 Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraEditors
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports CaltevexCom.tmp
 
 Partial Public NotInheritable Class DataEntryForm3

@@ -1,5 +1,5 @@
 Imports DevExpress.Xpo
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports CaltevexCom.tmp
 
 Partial Public NotInheritable Class DataEntryForm3
@@ -197,7 +197,7 @@ continua:
                 Dim l As New ErrorReporter(ResourceStringResolver.GetString(358864930), ex, ResourceStringResolver.GetString(358865012))
                 l.SendReport()
             End Try
-            Dim mUpload As FidelityResult = Nothing
+            Dim mUpload As clsDatiPagamento = Nothing
             If LoyaltyPoints.GetFlagSetting() Then
                 ' Built before SaveInvoice and passed into it.
                 mUpload = BuildFidelityResult(mTes.gid, mTes.tipoDoc, mTes.dataDoc)

@@ -10,7 +10,7 @@ Partial Public NotInheritable Class DataEntryForm3
 
     Inherits MainForm
 
-    Private Sub SaveInvoice(ByRef doc As docTes, ByVal fidelity As FidelityResult)
+    Private Sub SaveInvoice(ByRef doc As docTes, ByVal fidelity As clsDatiPagamento)
         ' Changes go to a nested unit of work and reach the parent session only at CommitChanges.
         ' Every object assigned here must come from uow, which is why doc is looked up again by
         ' gid.
@@ -231,11 +231,11 @@ Partial Public NotInheritable Class DataEntryForm3
             docPayment.Save()
 
             'vedo se il documento è da mettere in prima nota
-            If mode <> ActivationState.nessun_pagamento Then
+            If mode <> DocumentFactory.ActivationState.nessun_pagamento Then
                 ' In non_pagati mode a paid instalment is still saved above but gets no ledger
                 ' entry. The instalment counter is not advanced for it, so nScadenza numbers only
                 ' the entries actually written: 1, 2, 3 with no gaps.
-                If mode = ActivationState.non_pagati Then
+                If mode = DocumentFactory.ActivationState.non_pagati Then
                     If detail.pagata Then
                         Continue For
                     End If
@@ -271,7 +271,7 @@ Partial Public NotInheritable Class DataEntryForm3
         Next
 
 
-        If mode <> ActivationState.nessun_pagamento Then
+        If mode <> DocumentFactory.ActivationState.nessun_pagamento Then
             If doc.tipoDoc = ResourceStringResolver.GetString(358647629) Then
                 'IL DOCUMENTO SI SETTA COME IN SCHEDA
                 doc.mostraInScheda = True
@@ -319,7 +319,7 @@ Partial Public NotInheritable Class DataEntryForm3
     ''' Returns Nothing when the form is cancelled, when the customer has no type (after a warning),
     ''' or when the card is not eligible and there are no discounts. _customer must already be set.
     ''' </summary>
-    Private Function BuildFidelityResult(ByVal documentGid As Guid, ByVal description As String, ByVal documentDate As Date) As FidelityResult
+    Private Function BuildFidelityResult(ByVal documentGid As Guid, ByVal description As String, ByVal documentDate As Date) As clsDatiPagamento
         Dim points As LoyaltyPoints
         If _isCancelled Then Return Nothing
         If _customer.idTipoCliente Is Nothing Then
@@ -329,7 +329,7 @@ Partial Public NotInheritable Class DataEntryForm3
             points = New LoyaltyPoints(_customer.idCliente, _customer.idTipoCliente.gid, _customer.tessera)
             If points.IsEligible() OrElse _discounts.Count > 0 Then
                 'il cliente dispone di una carta fidelity: recupero i punti aggiunti nella trattativa
-                Dim result = New FidelityResult
+                Dim result = New clsDatiPagamento
                 result.SetFidelityCode(_fidelityCode)
                 result.SetAssignedPoints(points.AssignPoints(documentGid))
                 result.SetArticlePoints(points.ProcessDocumentArticles(documentGid, _discounts))

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports DevExpress.Xpo
 Imports DevExpress.Xpo.DB
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 Public NotInheritable Class DataFolder
 

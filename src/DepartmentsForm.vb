@@ -86,7 +86,7 @@ Partial Public NotInheritable Class DepartmentsForm
 
 #End Region
 
-  Private Sub Inserisci() Handles GetTopPanel.FirstButtonClicked
+  Private Sub Inserisci() Handles TopPanel.FirstButtonClicked
     Dim idt As Boolean = False
     Dim MyDip As Dipartimenti = New Dipartimenti(Me.GetDataSession)
 
@@ -117,7 +117,7 @@ Partial Public NotInheritable Class DepartmentsForm
     End Using
   End Sub
 
-  Private Sub Modifica() Handles GetTopPanel.ThirdButtonClicked
+  Private Sub Modifica() Handles TopPanel.ThirdButtonClicked
       Dim MyDip As Dipartimenti = DirectCast(GridView.GetFocusedRow, Dipartimenti)
 
       If MyDip Is Nothing Then
@@ -168,7 +168,7 @@ Partial Public NotInheritable Class DepartmentsForm
       End Using
   End Sub
 
-  Private Sub Elimina() Handles GetTopPanel.FourthButtonClicked
+  Private Sub Elimina() Handles TopPanel.FourthButtonClicked
     Dim MyDip As Dipartimenti = ViewHelpers.GetFocusedRow(Of Dipartimenti)(GridView)
     If MyDip Is Nothing Then
       DevExpress.XtraEditors.XtraMessageBox.Show(NessunRecordSelezionatoLong, NessunRecordSelezionato, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -195,7 +195,7 @@ Partial Public NotInheritable Class DepartmentsForm
     End If
   End Sub
 
-  Private Sub Filter() Handles GetTopPanel.FlyoutConfirmed
+  Private Sub Filter() Handles TopPanel.FlyoutConfirmed
 
 
     Dim frm = New FilterDialog()
@@ -219,7 +219,7 @@ Partial Public NotInheritable Class DepartmentsForm
     End Try
   End Sub
 
-  Private Sub OnReadOnly(ByVal value As Boolean) Handles GetTopPanel.CheckedChanged
+  Private Sub OnReadOnly(ByVal value As Boolean) Handles TopPanel.CheckedChanged
     GridView.OptionsBehavior.ReadOnly = value
   End Sub
 
@@ -249,7 +249,7 @@ Partial Public NotInheritable Class DepartmentsForm
     RemoveHandler GridView.HideCustomizationForm, AddressOf On_HideCustomizationForm
   End Sub
 
-  Private Sub Column_chooser() Handles GetTopPanel.FlyoutCancelled
+  Private Sub Column_chooser() Handles TopPanel.FlyoutCancelled
     GridView.ShowCustomization()
     AddHandler GridView.HideCustomizationForm, AddressOf On_HideCustomizationForm
 
@@ -265,14 +265,14 @@ Partial Public NotInheritable Class DepartmentsForm
     objectCurrent.Save()
   End Sub
 
-  Private Sub Anteprima() Handles GetTopPanel.FlyoutReset
+  Private Sub Anteprima() Handles TopPanel.FlyoutReset
     If Me.MainGrid.IsPrintingAvailable Then
       Me.MainGrid.ShowRibbonPrintPreview()
 
     End If
   End Sub
 
-  Private Sub Relazioni() Handles GetTopPanel.SixthButtonClicked
+  Private Sub Relazioni() Handles TopPanel.SixthButtonClicked
     Dim myDip As Dipartimenti = ViewHelpers.GetFocusedRow(Of Dipartimenti)(GridView)
     Dim str As String = String.Empty
     If myDip Is Nothing Then

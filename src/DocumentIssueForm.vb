@@ -175,7 +175,7 @@ Public NotInheritable Class DocumentIssueForm
         ShowAppointment(Startup.GetCurrentAppointment(), Nothing)
     End Sub
 
-    Friend Sub ShowAppointment(currAppo As appuntamento, ByVal handler As ActivationHandler)
+    Friend Sub ShowAppointment(currAppo As appuntamento, ByVal handler As IActivatable)
         chiamoUmlocal.LoadAppointment(currAppo, handler)
         ' A minimized window is restored using the same maximize option as on first show.
         If Me.WindowState = FormWindowState.Minimized Then

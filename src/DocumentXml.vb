@@ -2,7 +2,7 @@ Imports System.Xml
 Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports DevExpress.Xpo.Metadata
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports CaltevexCom.tmp
 
 Friend Module DocumentXml

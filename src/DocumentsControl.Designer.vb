@@ -215,7 +215,7 @@ Partial Class DocumentsControl
         '
         'xpcDocumenti
         '
-        Me.xpcDocumenti.ObjectType = GetType(CaltevexCom.dati.savedDocTes)
+        Me.xpcDocumenti.ObjectType = GetType(CALTEVEX.COM.dati.savedDocTes)
         Me.xpcDocumenti.Session = Me.session_starting_doc_start
         '
         'session_starting_doc_start
@@ -317,12 +317,12 @@ Partial Class DocumentsControl
         '
         'xpcPagamenti
         '
-        Me.xpcPagamenti.ObjectType = GetType(CaltevexCom.dati.pagamento)
+        Me.xpcPagamenti.ObjectType = GetType(CALTEVEX.COM.dati.pagamento)
         Me.xpcPagamenti.Session = Me.session_starting_doc_start
         '
         'xpcClienti
         '
-        Me.xpcClienti.ObjectType = GetType(CaltevexCom.dati.cliente)
+        Me.xpcClienti.ObjectType = GetType(CALTEVEX.COM.dati.cliente)
         Me.xpcClienti.Session = Me.session_starting_doc_start
         '
         'layoutControlMain
@@ -837,7 +837,7 @@ Partial Class DocumentsControl
         '
         'xpcDocRows
         '
-        Me.xpcDocRows.ObjectType = GetType(CaltevexCom.dati.savedDocRig)
+        Me.xpcDocRows.ObjectType = GetType(CALTEVEX.COM.dati.savedDocRig)
         Me.xpcDocRows.Session = Me.session_starting_doc_start
         '
         'ActionBarControl

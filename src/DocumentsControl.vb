@@ -1,5 +1,5 @@
 Imports System.IO
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports DevExpress.Xpo
 Imports DevExpress.Xpo.DB
 Imports DevExpress.XtraEditors

@@ -1,7 +1,7 @@
 Imports DevExpress.Xpo
 Imports DevExpress.Xpo.DB
 Imports DevExpress.Data.Filtering
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 Partial Public NotInheritable Class DocumentsUserControl
     Inherits DevExpress.XtraEditors.XtraUserControl

@@ -102,7 +102,7 @@ Partial Public NotInheritable Class DocumentsUserControl
         End Try
     End Sub
 
-    Private Sub ValidateFocusedDocument(a As Object, e As ComponentModel.CancelEventArgs)
+    Private Sub ValidateFocusedDocument(a As Object, e As System.ComponentModel.CancelEventArgs)
         Dim view As GridView = GetRecordView()
         Dim sDoc As docTes = ViewHelpers.GetFocusedRow(Of docTes)(view)
         SetRecordView(view)

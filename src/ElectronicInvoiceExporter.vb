@@ -1070,4 +1070,14 @@ Partial Public NotInheritable Class ElectronicInvoiceExporter
         End Using
     End Sub
 
+
+    Public Enum ResultKind
+        OK
+        L_OK
+        TRIES_PASS
+        TRIES_USER
+        BLOCKED_USER
+        BLOCKED_DAY
+        CHANGE_PASSWORD
+    End Enum
 End Class

@@ -64,14 +64,14 @@ Partial Public NotInheritable Class ExclusionDialog
 #Region "Pulsanti"
     Private Sub HandleConfirm(ByVal sender As Object, ByVal e As EventArgs) Handles CancelButton.Click
         ' A fresh list on every run, so confirming twice does not duplicate entries.
-        _entries = New List(Of dje_qF7R49A8G2JJW76ULHXBK9V9X7ACAX2MZ3CRRQBQ6WLUX86NJ4R2Q_ejd)
+        _entries = New List(Of ModuleMessage)
 
         For Each dasZeigenBagType In GetLayoutControl().Controls
             If TypeOf dasZeigenBagType Is ToggleSwitch Then
                 Dim t As ToggleSwitch = DirectCast(dasZeigenBagType, ToggleSwitch)
                 ' Switches with a blank Tag are never reported, even when off.
                 If Not t.IsOn AndAlso Not String.IsNullOrWhiteSpace(t.Tag) Then
-                    _entries.Add(New dje_qF7R49A8G2JJW76ULHXBK9V9X7ACAX2MZ3CRRQBQ6WLUX86NJ4R2Q_ejd(t.Tag, LabelCatalog.ResolveCategory(t.Tag), LabelCatalog.MapLabel(t.Tag)))
+                    _entries.Add(New ModuleMessage(t.Tag, LabelCatalog.ResolveCategory(t.Tag), LabelCatalog.MapLabel(t.Tag)))
                 End If
             End If
         Next
@@ -82,7 +82,7 @@ Partial Public NotInheritable Class ExclusionDialog
     ''' <summary>
     ''' Returns Nothing until the confirm handler has run.
     ''' </summary>
-    Public Function GetExcludedEntries() As List(Of dje_qF7R49A8G2JJW76ULHXBK9V9X7ACAX2MZ3CRRQBQ6WLUX86NJ4R2Q_ejd)
+    Public Function GetExcludedEntries() As List(Of ModuleMessage)
         Return _entries
     End Function
 

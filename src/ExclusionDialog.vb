@@ -14,7 +14,7 @@ Partial Public NotInheritable Class ExclusionDialog
     ''' keeps a reference to the caller's store, so the store's lifetime belongs to the caller.
     ''' </summary>
     Private _context As PermissionStore
-    Private _entries As List(Of ExclusionEntry)
+    Private _entries As List(Of ModuleMessage)
 
     ''' <summary>
     ''' InitializeComponent runs before _context is assigned. Any handler that fires while the

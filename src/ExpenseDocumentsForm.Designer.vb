@@ -158,7 +158,7 @@ Partial Class ExpenseDocumentsForm
         '
         'DocumentsData
         '
-        Me.DocumentsData.ObjectType = GetType(CaltevexCom.dati.documentoDiSpesa_Tes)
+        Me.DocumentsData.ObjectType = GetType(CALTEVEX.COM.dati.documentoDiSpesa_Tes)
         Me.DocumentsData.Session = Me.GetDataSession
         '
         'LinesView
@@ -263,7 +263,7 @@ Partial Class ExpenseDocumentsForm
         '
         'SuppliersData
         '
-        Me.SuppliersData.ObjectType = GetType(CaltevexCom.dati.fornitore)
+        Me.SuppliersData.ObjectType = GetType(CALTEVEX.COM.dati.fornitore)
         Me.SuppliersData.Session = Me.GetDataSession
         '
         'StatusColumn

@@ -1,5 +1,5 @@
 Imports Newtonsoft.Json.Linq
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports System.IO
 Imports DevExpress.XtraLayout
 Imports DevExpress.XtraGrid.Views.Grid
@@ -236,7 +236,7 @@ Public NotInheritable Class ExpenseDocumentsForm
     ''' The new document lives in the grid session while the dialog saves through SaveEntity. After
     ''' OK, the header and its righe and scadenze are reloaded so the grid shows what was committed.
     ''' </summary>
-    Private Sub AddRow() Handles GetTopPanel.FirstButtonClicked
+    Private Sub AddRow() Handles TopPanel.FirstButtonClicked
 
         Dim a As documentoDiSpesa_Tes = New documentoDiSpesa_Tes(Me.GetDataSession)
 
@@ -316,7 +316,7 @@ Public NotInheritable Class ExpenseDocumentsForm
         End Using
     End Sub
 
-    Private Sub EditRow() Handles GetTopPanel.ThirdButtonClicked
+    Private Sub EditRow() Handles TopPanel.ThirdButtonClicked
 
         Dim _riga As documentoDiSpesa_Tes = ViewHelpers.GetFocusedRow(Of documentoDiSpesa_Tes)(Me.DocumentsView)
 
@@ -334,7 +334,7 @@ Public NotInheritable Class ExpenseDocumentsForm
     ''' the lines and due dates before the header. Declining the file prompt still deletes the
     ''' document.
     ''' </summary>
-    Private Sub DeleteRow() Handles GetTopPanel.FourthButtonClicked
+    Private Sub DeleteRow() Handles TopPanel.FourthButtonClicked
 
         Dim _riga As documentoDiSpesa_Tes = ViewHelpers.GetFocusedRow(Of documentoDiSpesa_Tes)(Me.DocumentsView)
 
@@ -393,7 +393,7 @@ Public NotInheritable Class ExpenseDocumentsForm
     ''' <summary>
     ''' In locked mode the chosen criteria are discarded and only a message is shown.
     ''' </summary>
-    Private Sub ShowFilterDialog() Handles GetTopPanel.FlyoutConfirmed
+    Private Sub ShowFilterDialog() Handles TopPanel.FlyoutConfirmed
 
         Using dialog As New FilterDialog()
 
@@ -412,7 +412,7 @@ Public NotInheritable Class ExpenseDocumentsForm
         End Using
     End Sub
 
-    Private Sub SetReadOnlyMode(mode As Boolean) Handles GetTopPanel.CheckedChanged
+    Private Sub SetReadOnlyMode(mode As Boolean) Handles TopPanel.CheckedChanged
         Me.DocumentsView.OptionsBehavior.ReadOnly = mode
     End Sub
 
@@ -450,7 +450,7 @@ Public NotInheritable Class ExpenseDocumentsForm
     ''' <summary>
     ''' The layout is saved by OnCustomizationHidden when the customization form closes, not here.
     ''' </summary>
-    Private Sub ShowColumnCustomization() Handles GetTopPanel.FlyoutCancelled
+    Private Sub ShowColumnCustomization() Handles TopPanel.FlyoutCancelled
 
         Me.DocumentsView.ShowCustomization()
         AddHandler Me.DocumentsView.HideCustomizationForm, AddressOf OnCustomizationHidden
@@ -464,7 +464,7 @@ Public NotInheritable Class ExpenseDocumentsForm
         row.Save()
     End Sub
 
-    Private Sub PrintGrid() Handles GetTopPanel.FlyoutReset
+    Private Sub PrintGrid() Handles TopPanel.FlyoutReset
 
         If Me.DocumentGrid.IsPrintingAvailable Then
             Me.DocumentGrid.ShowRibbonPrintPreview()

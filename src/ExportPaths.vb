@@ -67,7 +67,7 @@ Public NotInheritable Class ExportPaths
         End Try
         ExportPaths.StartViewer()
     End Sub
-    Friend Sub ExportReceipt(ByVal objPrintedReceipt As CALTEVEX.COM.dati.docTes, ByVal strCustomerDescription As String, ByVal ePayMode As DocumentBuilder.PaymentType, ByVal iCurrentDipartimento As clsDipartimento, ByVal ePagamentoScontrino As List(Of CaltevexCom.clsPagamentoScontrino))
+    Friend Sub ExportReceipt(ByVal objPrintedReceipt As CALTEVEX.COM.dati.docTes, ByVal strCustomerDescription As String, ByVal ePayMode As DocumentBuilder.PaymentType, ByVal iCurrentDipartimento As clsDatiPagamento, ByVal ePagamentoScontrino As List(Of CaltevexCom.clsPagamentoScontrino))
         Dim objRig As CALTEVEX.COM.dati.docRig
         Dim objSw As StreamWriter = New StreamWriter(GetOutputPath(), False)
 

@@ -342,7 +342,7 @@ Partial Class ExtraLoadControl
         '
         'ArticleList
         '
-        Me.ArticleList.ObjectType = GetType(CaltevexCom.dati.articolo)
+        Me.ArticleList.ObjectType = GetType(CALTEVEX.COM.dati.articolo)
         Me.ArticleList.Session = Me.DataSession
         '
         'RootGroup

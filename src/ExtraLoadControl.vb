@@ -3,7 +3,7 @@ Option Explicit On
 Imports DevExpress.XtraEditors
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports DevExpress.Data.Filtering
 Imports CaltevexCom.tmp
 Imports System.Globalization

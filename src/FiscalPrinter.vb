@@ -1,5 +1,5 @@
 Imports System.IO.Ports
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 ''' <summary>
 ''' Each print method opens, uses and closes its own SerialPort with the settings read by the
@@ -44,7 +44,7 @@ Public NotInheritable Class FiscalPrinter
     ''' is reported and skipped, and the receipt carries on. elenco must not be Nothing, because its
     ''' Count is read.
     ''' </summary>
-    Friend Sub PrintReceipt(ByVal tes As docTes, ByVal txtNumScont As String, ByVal tipoPag As DocumentBuilder.PaymentType, ByVal totbuono As LoyaltyCardStatus,
+    Friend Sub PrintReceipt(ByVal tes As docTes, ByVal txtNumScont As String, ByVal tipoPag As DocumentBuilder.PaymentType, ByVal totbuono As clsDatiPagamento,
                             ByVal elenco As List(Of clsPagamentoScontrino))
         Using ser As New SerialPort(mePORT, meBAUD, meParity, meDataBits, meStopP)
             ' Only receipts use XON/XOFF flow control. The other methods keep the port's default

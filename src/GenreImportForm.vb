@@ -2,7 +2,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.Xpo
 Imports DevExpress.Xpo.DB
 Imports DevExpress.Xpo.DB.Exceptions
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports CaltevexCom.memMaps
 
 Partial Public NotInheritable Class GenreImportForm

@@ -2,7 +2,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.Xpo
 Imports CaltevexCom.memMaps
 Imports System.Linq.Expressions
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 Public NotInheritable Class ImportSupplierForm
 	Inherits MainForm

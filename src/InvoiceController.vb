@@ -727,14 +727,14 @@ Public NotInheritable Class InvoiceController
     ''' Guid.Empty as its id. SaveNextNumber writes through the same key pair.
     ''' </summary>
     Friend Shared Function LoadNextNumber() As Integer
-        Using session As New Xpo.Session
+        Using session As New DevExpress.Xpo.Session
             Using counter As New SequenceCounter(session.DataLayer, ResourceStringResolver.GetString(358667833), ResourceStringResolver.GetString(358667823), Guid.Empty)
                 Return counter.GetValue(False)
             End Using
         End Using
     End Function
     Friend Shared Sub SaveNextNumber(value As Integer)
-        Using session As New Xpo.Session
+        Using session As New DevExpress.Xpo.Session
             Using counter As New SequenceCounter(session.DataLayer, ResourceStringResolver.GetString(358667833), ResourceStringResolver.GetString(358667823), Guid.Empty)
                 counter.SetValue(value)
                 counter.Save()
@@ -809,7 +809,7 @@ Public NotInheritable Class InvoiceController
     ''' independent.
     ''' </summary>
     Friend Shared Function LoadLastNumber() As Integer
-        Using session As New Xpo.Session
+        Using session As New DevExpress.Xpo.Session
             Using counter As New SequenceCounter(session.DataLayer, ResourceStringResolver.GetString(358661245), ResourceStringResolver.GetString(358661219), Guid.Empty)
                 Return counter.GetValue(False)
             End Using
@@ -817,7 +817,7 @@ Public NotInheritable Class InvoiceController
     End Function
 
     Friend Shared Sub SaveLastNumber(value As Integer)
-        Using session As New Xpo.Session
+        Using session As New DevExpress.Xpo.Session
             Using counter As New SequenceCounter(session.DataLayer, ResourceStringResolver.GetString(358661245), ResourceStringResolver.GetString(358661219), Guid.Empty)
                 counter.SetValue(value)
                 counter.Save()

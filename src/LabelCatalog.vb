@@ -15,24 +15,24 @@ Public NotInheritable Class LabelCatalog
     Public Sub New()
     End Sub
 
-    Friend Shared Function ResolveCategory(key As String) As VisualizzazioneDati.Severity
+    Friend Shared Function ResolveCategory(key As String) As ModuleMessage.Severity
         ' Order matters. A key found in more than one array gets the severity of the first array
         ' checked, so ExtraTokens (Error) wins over every Warning group, and PrimaryTokens (Info)
         ' wins over everything.
         If PrimaryTokens.Contains(key) Then
-            Return VisualizzazioneDati.Severity.Info
+            Return ModuleMessage.Severity.Info
         ElseIf ExtraTokens.Contains(key) Then
-            Return VisualizzazioneDati.Severity.Error
+            Return ModuleMessage.Severity.Error
         ElseIf SecondaryTokens.Contains(key) Then
-            Return VisualizzazioneDati.Severity.Warning
+            Return ModuleMessage.Severity.Warning
         ElseIf TertiaryTokens.Contains(key) Then
-            Return VisualizzazioneDati.Severity.Warning
+            Return ModuleMessage.Severity.Warning
         ElseIf QuaternaryTokens.Contains(key) Then
-            Return VisualizzazioneDati.Severity.Warning
+            Return ModuleMessage.Severity.Warning
         ElseIf QuinaryTokens.Contains(key) Then
-            Return VisualizzazioneDati.Severity.Warning
+            Return ModuleMessage.Severity.Warning
         ElseIf SenaryTokens.Contains(key) Then
-            Return VisualizzazioneDati.Severity.Warning
+            Return ModuleMessage.Severity.Warning
         Else
             ' Any key outside all seven arrays throws rather than getting a default severity.
             ' Callers must pass only keys from these arrays.
@@ -135,8 +135,8 @@ Public NotInheritable Class LabelCatalog
     ''' This returns True for an empty list. It returns False on the first blocking field and does
     ''' not check the rest. A Nothing list throws when For Each starts.
     ''' </summary>
-    Public Shared Function CanUseStandardCache(fields As List(Of VisualizzazioneDati)) As Boolean
-        For Each item As VisualizzazioneDati In fields
+    Public Shared Function CanUseStandardCache(fields As List(Of ModuleMessage)) As Boolean
+        For Each item As ModuleMessage In fields
 
             If (item.GetFieldName() = PrimaryTokens(0) OrElse item.GetFieldName() = SecondaryTokens(0)) Then
 
@@ -158,8 +158,8 @@ Public NotInheritable Class LabelCatalog
     ''' Blocked by the same two fields as CanUseStandardCache. Only the ExtraTokens entry differs,
     ''' index 1 instead of 2.
     ''' </summary>
-    Public Shared Function CanUseAlternateCache(fields As List(Of VisualizzazioneDati)) As Boolean
-        For Each item As VisualizzazioneDati In fields
+    Public Shared Function CanUseAlternateCache(fields As List(Of ModuleMessage)) As Boolean
+        For Each item As ModuleMessage In fields
 
             If (item.GetFieldName() = PrimaryTokens(0) OrElse item.GetFieldName() = SecondaryTokens(0)) Then
 
@@ -181,8 +181,8 @@ Public NotInheritable Class LabelCatalog
     ''' Blocked by PrimaryTokens(1) or TertiaryTokens(3), plus ExtraTokens(3). For an empty list
     ''' this returns True.
     ''' </summary>
-    Public Shared Function CanUseLegacyMode(fields As List(Of VisualizzazioneDati)) As Boolean
-        For Each item As VisualizzazioneDati In fields
+    Public Shared Function CanUseLegacyMode(fields As List(Of ModuleMessage)) As Boolean
+        For Each item As ModuleMessage In fields
 
             If (item.GetFieldName() = PrimaryTokens(1) OrElse item.GetFieldName() = TertiaryTokens(3)) Then
 
@@ -202,8 +202,8 @@ Public NotInheritable Class LabelCatalog
     ''' <summary>
     ''' Same blocking pair as CanUseLegacyMode. Only ExtraTokens(4) differs.
     ''' </summary>
-    Public Shared Function CanUseFastPath(fields As List(Of VisualizzazioneDati)) As Boolean
-        For Each item As VisualizzazioneDati In fields
+    Public Shared Function CanUseFastPath(fields As List(Of ModuleMessage)) As Boolean
+        For Each item As ModuleMessage In fields
 
             If (item.GetFieldName() = PrimaryTokens(1) OrElse item.GetFieldName() = TertiaryTokens(3)) Then
 
@@ -224,8 +224,8 @@ Public NotInheritable Class LabelCatalog
     ''' Blocked only by PrimaryTokens(0) or SecondaryTokens(10). No ExtraTokens entry blocks it, and
     ''' an empty list returns True.
     ''' </summary>
-    Public Shared Function CanSkipValidation(fields As List(Of VisualizzazioneDati)) As Boolean
-        For Each item As VisualizzazioneDati In fields
+    Public Shared Function CanSkipValidation(fields As List(Of ModuleMessage)) As Boolean
+        For Each item As ModuleMessage In fields
 
             If (item.GetFieldName() = PrimaryTokens(0) OrElse item.GetFieldName() = SecondaryTokens(10)) Then
 
@@ -241,8 +241,8 @@ Public NotInheritable Class LabelCatalog
     ''' <summary>
     ''' ExtraTokens(5) is the only field that blocks this.
     ''' </summary>
-    Public Shared Function CanSkipFallback(fields As List(Of VisualizzazioneDati)) As Boolean
-        For Each item As VisualizzazioneDati In fields
+    Public Shared Function CanSkipFallback(fields As List(Of ModuleMessage)) As Boolean
+        For Each item As ModuleMessage In fields
 
 
             If (item.GetFieldName() = ExtraTokens(5)) Then
@@ -270,4 +270,12 @@ Public NotInheritable Class LabelCatalog
         ValueStore.SaveBool(ResourceStringResolver.GetString(358716410), value)
     End Sub
 
+
+    Public Enum UserRole
+        nessuno
+        noInstall
+        ins_vel_fatt
+        AMMINISTRATORE
+        AMMINISTRAZIONE_SISTEMA
+    End Enum
 End Class

@@ -172,4 +172,9 @@ Partial Public NotInheritable Class LotStockService
     Public Shared Sub SetDefaultRate(value As Double)
     End Sub
 
+
+    Public Enum LotLookupResult
+        eNONE
+        eEXIST
+    End Enum
 End Class

@@ -184,6 +184,11 @@ Partial Public NotInheritable Class XmlSettings
         _mode = value
     End Sub
 
+
+    Public Enum ViewMode
+        Standard
+        Price
+    End Enum
 End Class
 
 Partial Friend NotInheritable Class MailSettings
@@ -318,4 +323,18 @@ Partial Friend NotInheritable Class MailSettings
         obj.setValue(ResourceStringResolver.GetString(358706688), ByValue, ResourceStringResolver.GetString(358706936))
         obj = Nothing
     End Sub
+
+    ' 0, the unset value, is neither: no StartTLS and no SSL.
+    Public Enum MailSecurityMode
+        STARTTLS = 1
+        SSL = 2
+    End Enum
+
+    Public Enum SmtpAuthType
+        None
+        PLAIN
+        LOGIN
+        CRAMMD5
+        XOAUTH2
+    End Enum
 End Class

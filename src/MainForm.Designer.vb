@@ -18,7 +18,7 @@ Partial Class MainForm
     ' It can be modified using the Windows Form Designer.  
     ' Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent()
+    Protected Sub InitializeComponent()
         Me.SuspendLayout()
         '
         'Appearance

@@ -1,4 +1,4 @@
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports System.Reflection
 Imports System.ComponentModel
 Imports DevExpress.Data.Filtering

@@ -1,5 +1,5 @@
 Imports System.IO
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports DevExpress.XtraEditors.ButtonPanel
 Imports DevExpress.XtraTreeList.Nodes
 Imports DevExpress.XtraBars.Docking2010
@@ -105,7 +105,7 @@ Partial Public NotInheritable Class MainForm2
         ' This runs on the worker thread, so it opens a session of its own instead of sharing one
         ' with the UI.
         Using unit As New DevExpress.Xpo.Session
-            Using lst = New DevExpress.Xpo.XPCollection(Of CaltevexCom.dati.docTes)(unit)
+            Using lst = New DevExpress.Xpo.XPCollection(Of CALTEVEX.COM.dati.docTes)(unit)
                 If e.Argument Is Nothing Then
                     lst.Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse(ResourceStringResolver.GetString(358636006), Today, ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO))
                 Else
@@ -122,8 +122,8 @@ Partial Public NotInheritable Class MainForm2
                 ' With no matching documents, an email with no attachments is still sent and the
                 ' worker exits. e.Result stays Nothing, so the completion handler shows nothing.
                 If lst.Count = 0 Then
-                    xml_file_name = String.Format(ResourceStringResolver.GetString(358635849), Today.ToShortDateString, ResourceStringResolver.GetString(358635765), CType(Startup.GetCurrentCompany, CaltevexCom.dati.BASE_ALL_DESC).descrizione, Startup.GetCurrentCompany.city)
-                    EmailSender.SendEmailWithFiles(New String() {}, String.Format(ResourceStringResolver.GetString(358635770), zz, CType(Startup.GetCurrentCompany, CaltevexCom.dati.BASE_ALL_DESC).descrizione), xml_file_name)
+                    xml_file_name = String.Format(ResourceStringResolver.GetString(358635849), Today.ToShortDateString, ResourceStringResolver.GetString(358635765), CType(Startup.GetCurrentCompany, CALTEVEX.COM.dati.BASE_ALL_DESC).descrizione, Startup.GetCurrentCompany.city)
+                    EmailSender.SendEmailWithFiles(New String() {}, String.Format(ResourceStringResolver.GetString(358635770), zz, CType(Startup.GetCurrentCompany, CALTEVEX.COM.dati.BASE_ALL_DESC).descrizione), xml_file_name)
                     Exit Sub
                 End If
                 'Primo stampato
@@ -141,7 +141,7 @@ Partial Public NotInheritable Class MainForm2
                     Dim exportedFilesList As New List(Of String)
                     exportedFilesList.Add(fileName)
                     'Secondo stampato
-                    Using lstChiusura = New DevExpress.Xpo.XPCollection(Of CaltevexCom.dati.chiusura)(unit, DevExpress.Data.Filtering.CriteriaOperator.Parse(ResourceStringResolver.GetString(358635554), Today))
+                    Using lstChiusura = New DevExpress.Xpo.XPCollection(Of CALTEVEX.COM.dati.chiusura)(unit, DevExpress.Data.Filtering.CriteriaOperator.Parse(ResourceStringResolver.GetString(358635554), Today))
                         ' The closing report is attached only when exactly one closing record
                         ' exists for today. With none or several, the email carries the document
                         ' list alone.
@@ -161,7 +161,7 @@ Partial Public NotInheritable Class MainForm2
                                     CType(rpt2.xrTipoPagamento.ReportSource, DevExpress.XtraReports.UI.XtraReport).DataSource = lstVendite
 
                                     rpt2.XrPictureBox1.Image = ReportCompanyData.GetLogo
-                                    Using NDC As New DevExpress.Xpo.XPCollection(Of CaltevexCom.dati.movimentiDiCassa)(unit)
+                                    Using NDC As New DevExpress.Xpo.XPCollection(Of CALTEVEX.COM.dati.movimentiDiCassa)(unit)
                                         NDC.Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse(ResourceStringResolver.GetString(358635645), Today, DateFormatter.GetEndOfDay(Today), New Guid(AppPaths.LoadStoredAppId))
                                         NDC.Load()
                                         CType(rpt2.XrSubreport1.ReportSource, DevExpress.XtraReports.UI.XtraReport).DataSource = NDC
@@ -178,11 +178,11 @@ Partial Public NotInheritable Class MainForm2
                         End If
                     End Using
 
-                    xml_file_name = String.Format(ResourceStringResolver.GetString(358631307), ResourceStringResolver.GetString(358635765), CType(Startup.GetCurrentCompany, CaltevexCom.dati.BASE_ALL_DESC).descrizione, Startup.GetCurrentCompany.via, Startup.GetCurrentCompany.cap, Startup.GetCurrentCompany.city, Startup.GetCurrentCompany.prov)
+                    xml_file_name = String.Format(ResourceStringResolver.GetString(358631307), ResourceStringResolver.GetString(358635765), CType(Startup.GetCurrentCompany, CALTEVEX.COM.dati.BASE_ALL_DESC).descrizione, Startup.GetCurrentCompany.via, Startup.GetCurrentCompany.cap, Startup.GetCurrentCompany.city, Startup.GetCurrentCompany.prov)
                     ' The email goes out only if the first PDF was written. e.Result then carries
                     ' the value returned by SendEmailWithFiles.
                     If File.Exists(fileName) Then
-                        e.Result = EmailSender.SendEmailWithFiles(exportedFilesList.ToArray, String.Format(ResourceStringResolver.GetString(358635770), zz, CType(Startup.GetCurrentCompany, CaltevexCom.dati.BASE_ALL_DESC).descrizione), xml_file_name)
+                        e.Result = EmailSender.SendEmailWithFiles(exportedFilesList.ToArray, String.Format(ResourceStringResolver.GetString(358635770), zz, CType(Startup.GetCurrentCompany, CALTEVEX.COM.dati.BASE_ALL_DESC).descrizione), xml_file_name)
                     End If
 
                     ' The whole loop is in one Try, so a failed delete leaves the remaining files

@@ -5,7 +5,7 @@ Imports d = DevExpress.XtraEditors
 Imports DevExpress.XtraReports
 Imports DevExpress.Office
 Imports DevExpress.XtraRichEdit
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports DevExpress.Xpo
 
 #End Region
@@ -16,7 +16,7 @@ Partial Public NotInheritable Class MainForm2
     ''' <summary>
     ''' Container for designer-created components; Dispose releases it.
     ''' </summary>
-    Private _components As ComponentModel.IContainer = Nothing
+    Private _components As System.ComponentModel.IContainer = Nothing
     Private WithEvents Tile35 As DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile
 
 #Region " var "
@@ -40,7 +40,7 @@ Partial Public NotInheritable Class MainForm2
     Private _statusForm As ArticleListControl = Nothing
     Private WithEvents _appState As DocumentIssueForm = Nothing
     Private WithEvents _navigationHost As ScheduleForm = Nothing
-    Private _dataSession As Xpo.Session = Nothing
+    Private _dataSession As DevExpress.Xpo.Session = Nothing
     Private _contractCollection As XPCollection(Of contratto) = Nothing
     Private _scaricaFattureForm As CaltevexCom.frmTTScaricaFattureFornitori
     Private _checkedTiles As List(Of TileItem) = Nothing
@@ -111,7 +111,7 @@ Partial Public NotInheritable Class MainForm2
                 ' The flag is cleared before the delete, so if deleting throws, the catch below
                 ' leaves it False.
                 Startup.SetIsLogWindowCreated(False)
-                Using session As New Xpo.Session()
+                Using session As New DevExpress.Xpo.Session()
                     ' The collection has no criteria, so it covers every rTblQ record reachable
                     ' through this session.
                     Using queue As New XPCollection(Of rTblQ)(session)

@@ -14,7 +14,7 @@ Public NotInheritable Class MerceologicheImportForm
         Call InitializeComponent()
     End Sub
 
-    Public Sub New(ByVal V_ID_STR_MERCEOLOGICA As [Integer])
+    Public Sub New(ByVal V_ID_STR_MERCEOLOGICA As Integer)
         MyBase.New()
         Try
             Call InitializeComponent()
@@ -87,7 +87,7 @@ Public NotInheritable Class MerceologicheImportForm
             For Each lItem As CaltevexCom.memMaps.impMerceologiche In GridControl1.DataSource
                 Try
 
-                    Dim lObj As New CaltevexCom.dati.Merceologiche(lSession)
+                    Dim lObj As New CALTEVEX.COM.dati.Merceologiche(lSession)
                     lObj.gid = lItem.gid
                     lObj.dataCreazione = Date.Now
                     lObj.dataUltimaModifica = Date.Now

@@ -157,7 +157,7 @@ Partial Class OrderLotsForm
         '
         'LotSource
         '
-        Me.LotSource.ObjectType = GetType(Global.CaltevexCom.dati.lotto)
+        Me.LotSource.ObjectType = GetType(Global.CALTEVEX.COM.dati.lotto)
         Me.LotSource.Session = Me.LotSession
         '
         'LotSession

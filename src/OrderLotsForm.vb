@@ -4,7 +4,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraGrid.Views.Base
 Imports CaltevexCom.tmp
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports DevExpress.Xpo.DB
 Imports System.IO
 Imports DevExpress.Xpo.Metadata

@@ -224,4 +224,10 @@ Partial Friend NotInheritable Class OrderManager
     End Sub
 #End Region
 
+
+    ' ItemPickerDialog's tile Tags 0, 1, 2 are these values; 0 checks no delivered quantity.
+    Public Enum GenerateMode As Short
+        Evadere = 1
+        DaEvadere = 2
+    End Enum
 End Class

@@ -226,7 +226,7 @@ Partial Class OrderManagerControl
         '
         'webOrdineXPCollection
         '
-        Me.webOrdineXPCollection.ObjectType = GetType(CaltevexCom.dati.webOrdine)
+        Me.webOrdineXPCollection.ObjectType = GetType(CALTEVEX.COM.dati.webOrdine)
         Me.webOrdineXPCollection.Session = Me.Session1
         '
         'Session1

@@ -8,7 +8,7 @@ Imports DevExpress.XtraLayout
 Imports DevExpress.Utils
 Imports DevExpress.XtraLayout.Utils
 
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports DevExpress.Xpo
 
 Public NotInheritable Class OrderManagerControl
@@ -228,4 +228,8 @@ Public NotInheritable Class OrderManagerControl
     End Sub
 
 
+
+    Public Enum statoOrdine As Short
+        Pagato = 1
+    End Enum
 End Class

@@ -20,6 +20,9 @@ Public Class PageHostControl
     Protected Friend Overridable Sub onActivate() Implements IActivatable.onActivate
         'Qui si possono aggiungere comportamenti all'attivazione della viewuc.
     End Sub
+    Protected Friend Function GetTopPanel() As SearchToolbarControl
+        Return TopPanel
+    End Function
     Protected Friend Sub ApplyChanges()
         TopPanel.HideSeventhButtonItem()
     End Sub

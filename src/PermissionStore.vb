@@ -13,7 +13,7 @@ Public NotInheritable Class PermissionStore
    Private idUtente As Guid
    Private fnegTipo As LabelCatalog.UserRole
 
-   Private carte As List(Of carta)
+   Private carte As List(Of ModuleMessage)
 
    Private colore As Color
 
@@ -41,14 +41,14 @@ Public NotInheritable Class PermissionStore
             Dim perm As permesso = cs.FindObject(Of permesso)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358711492), Me.idUtente))
 
             If (perm Is Nothing) Then
-               carte = New List(Of carta)
+               carte = New List(Of ModuleMessage)
                Exit Sub
             End If
 
             Using flusso As MemoryStream = New MemoryStream(perm.blocchi)
 
                Dim bf As BinaryFormatter = New BinaryFormatter
-               carte = CType(bf.Deserialize(flusso), List(Of carta))
+               carte = CType(bf.Deserialize(flusso), List(Of ModuleMessage))
 
             End Using
 
@@ -130,7 +130,7 @@ Public NotInheritable Class PermissionStore
 
    End Sub
 
-   Public Shared Sub SaveRecordsFor(ByVal pcarte As List(Of carta), ByVal pstaff As staff)
+   Public Shared Sub SaveRecordsFor(ByVal pcarte As List(Of ModuleMessage), ByVal pstaff As staff)
 
       Try
 
@@ -185,7 +185,7 @@ Public NotInheritable Class PermissionStore
 
    End Sub
 
-   Public Shared Function ToBase64(ByVal pcarte As List(Of carta)) As String
+   Public Shared Function ToBase64(ByVal pcarte As List(Of ModuleMessage)) As String
 
       Using flusso As MemoryStream = New MemoryStream
 
@@ -198,30 +198,30 @@ Public NotInheritable Class PermissionStore
 
    End Function
 
-   Public Shared Function FromBase64(ByVal pcarte As String) As List(Of carta)
+   Public Shared Function FromBase64(ByVal pcarte As String) As List(Of ModuleMessage)
 
       Using flusso As MemoryStream = New MemoryStream(Convert.FromBase64String(pcarte))
 
          Dim bf As BinaryFormatter = New BinaryFormatter
-         Return CType(bf.Deserialize(flusso), List(Of carta))
+         Return CType(bf.Deserialize(flusso), List(Of ModuleMessage))
 
       End Using
 
    End Function
 
-   Friend Function GetPrimaryRecords() As List(Of carta)
+   Friend Function GetPrimaryRecords() As List(Of ModuleMessage)
 
-      Dim result As List(Of carta) = (From singola As carta In Me.carte Where singola.GetSeverity() = carta.Severity.Info).ToList
+      Dim result As List(Of ModuleMessage) = (From singola As ModuleMessage In Me.carte Where singola.GetSeverity() = ModuleMessage.Severity.Info).ToList
 
-      If result Is Nothing Then Return New List(Of carta)
+      If result Is Nothing Then Return New List(Of ModuleMessage)
 
       Return result
 
    End Function
 
-   Friend Function GetSecondaryRecords() As List(Of carta)
+   Friend Function GetSecondaryRecords() As List(Of ModuleMessage)
 
-      Return (From singola As carta In Me.carte Where singola.GetSeverity() = carta.Severity.Warning).ToList
+      Return (From singola As ModuleMessage In Me.carte Where singola.GetSeverity() = ModuleMessage.Severity.Warning).ToList
 
    End Function
 
@@ -273,7 +273,7 @@ Public NotInheritable Class PermissionStore
       colore = value
    End Sub
 
-   Public Function GetRecords() As System.Collections.Generic.List(Of carta)
+   Public Function GetRecords() As System.Collections.Generic.List(Of ModuleMessage)
       Return carte
    End Function
 

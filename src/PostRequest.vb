@@ -350,4 +350,14 @@ Partial Public NotInheritable Class PostRequest
     Friend Function GetLastBody() As String
         Return _lastBody
     End Function
+
+    Public Enum RequestKind
+        TEXT
+        BINARY
+        WAPPUSH_SIGNAL_NONE
+        WAPPUSH_SIGNAL_LOW
+        WAPPUSH_SIGNAL_MEDIUM
+        WAPPUSH_SIGNAL_HIGH
+        cliente
+    End Enum
 End Class

@@ -43,7 +43,7 @@ Partial Public NotInheritable Class PostazioniListForm
         '
         'Stations
         '
-        Me.Stations.ObjectType = GetType(CaltevexCom.dati.postazioni)
+        Me.Stations.ObjectType = GetType(CALTEVEX.COM.dati.postazioni)
         Me.Stations.Session = Me.DataSession
         '
         'LayoutControl

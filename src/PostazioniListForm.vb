@@ -74,7 +74,7 @@ Partial Public NotInheritable Class PostazioniListForm
     ''' Called back by the edit dialog. fAldo reports success. The unit of work is always disposed
     ''' and cleared in Finally, so each call commits at most once.
     ''' </summary>
-    Friend Sub SaveItem(ByRef bpa As CaltevexCom.dati.BASE_ALL, ByRef fAldo As Boolean)
+    Friend Sub SaveItem(ByRef bpa As CALTEVEX.COM.dati.BASE_ALL, ByRef fAldo As Boolean)
         fAldo = False
         If uowFiglio Is Nothing Then
             uowFiglio = Stations.Session.BeginNestedUnitOfWork()
@@ -100,8 +100,8 @@ Partial Public NotInheritable Class PostazioniListForm
     End Sub
 
     Private Sub EditItem() Handles TopPanel.ThirdButtonClicked 'Modifica di una riga
-        Dim ct As CaltevexCom.dati.postazioni = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.postazioni)(GridView)
-        Dim bpa As CaltevexCom.dati.postazioni
+        Dim ct As CALTEVEX.COM.dati.postazioni = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.postazioni)(GridView)
+        Dim bpa As CALTEVEX.COM.dati.postazioni
         bpa = ct
         If bpa Is Nothing Then
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358734557), ResourceStringResolver.GetString(358734396), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -119,10 +119,10 @@ Partial Public NotInheritable Class PostazioniListForm
 
         'Apertura del dialogo.
         uowFiglio = New DevExpress.Xpo.UnitOfWork
-        Dim ImpBase As CaltevexCom.dati.postazioni
+        Dim ImpBase As CALTEVEX.COM.dati.postazioni
         ' The dialog edits a copy loaded by gid in its own unit of work. The grid's objects change
         ' only through the reload after OK.
-        ImpBase = uowFiglio.GetObjectByKey(Of CaltevexCom.dati.postazioni)(bpa.gid)
+        ImpBase = uowFiglio.GetObjectByKey(Of CALTEVEX.COM.dati.postazioni)(bpa.gid)
         Using dlg As New WorkstationEditForm(ImpBase, AddressOf SaveItem)
             If dlg.ShowDialog() = DialogResult.OK Then
                 'E' stata inserita una riga o e' stato modificato il record scelto
@@ -140,8 +140,8 @@ Partial Public NotInheritable Class PostazioniListForm
     End Sub
 
     Private Sub DeleteItem() Handles TopPanel.FourthButtonClicked 'Cancellazione elimina una riga assegnata.
-        Dim ct As CaltevexCom.dati.postazioni = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.postazioni)(GridView)
-        Dim bpa As CaltevexCom.dati.postazioni
+        Dim ct As CALTEVEX.COM.dati.postazioni = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.postazioni)(GridView)
+        Dim bpa As CALTEVEX.COM.dati.postazioni
         bpa = ct
         If bpa Is Nothing Then
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(359017770), ResourceStringResolver.GetString(358900097), MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -230,7 +230,7 @@ Partial Public NotInheritable Class PostazioniListForm
     ''' UOV: aggiunge data ultima modifica se riga aggiornata.
     ''' </summary>
     Private Sub OnRowUpdated(ByVal fAzioneMod As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles GridView.RowUpdated
-        Dim fOrd As CaltevexCom.dati.postazioni = e.Row
+        Dim fOrd As CALTEVEX.COM.dati.postazioni = e.Row
         ' Rows edited directly in the grid get the same timestamp as rows saved through the
         ' dialog.
         fOrd.dataUltimaModifica = Date.Now

@@ -200,13 +200,13 @@ Public NotInheritable Class PriceListArticleForm2
 
     End Sub
 
-    Private Sub OnIsReadOnlyChanged(ByVal arg As Boolean) Handles GetTopPanel.CheckedChanged
+    Private Sub OnIsReadOnlyChanged(ByVal arg As Boolean) Handles TopPanel.CheckedChanged
         ArticleView.OptionsBehavior.ReadOnly = arg
 
     End Sub
 
 
-    Private Sub ChiamaListini() Handles GetTopPanel.FirstButtonClicked
+    Private Sub ChiamaListini() Handles TopPanel.FirstButtonClicked
         Dim W As New ArticlePriceForm
 
         Try
@@ -220,7 +220,7 @@ Public NotInheritable Class PriceListArticleForm2
     End Sub
 
 
-    Private Sub EditItem() Handles GetTopPanel.ThirdButtonClicked
+    Private Sub EditItem() Handles TopPanel.ThirdButtonClicked
         Dim obj As listinoArticolo = ViewHelpers.GetFocusedRow(Of listinoArticolo)(ArticleView)
 
         If obj Is Nothing Then
@@ -259,7 +259,7 @@ Public NotInheritable Class PriceListArticleForm2
 
     End Sub
 
-    Private Sub DeleteList() Handles GetTopPanel.FourthButtonClicked
+    Private Sub DeleteList() Handles TopPanel.FourthButtonClicked
 
         'conto quante righe sono selezionate
         Dim IndexesOfSelectedFiles() As Integer = ArticleView.GetSelectedRows()
@@ -348,7 +348,7 @@ Public NotInheritable Class PriceListArticleForm2
     ''' when the state is allowed and the clock has not expired. A check that throws counts as not
     ''' licensed.
     ''' </summary>
-    Private Sub ItemFilter() Handles GetTopPanel.FlyoutConfirmed
+    Private Sub ItemFilter() Handles TopPanel.FlyoutConfirmed
         Dim W As New FilterDialog
         Try
             W.SetGridControl(Me.ArticleGrid)
@@ -405,7 +405,7 @@ Public NotInheritable Class PriceListArticleForm2
         ArticleView.SaveLayoutToRegistry(AppPaths.BuildTitle(_layoutKey))
     End Sub
 
-    Private Sub ShowCustomizationItem() Handles GetTopPanel.FlyoutCancelled
+    Private Sub ShowCustomizationItem() Handles TopPanel.FlyoutCancelled
         'Show the Customization Form
         ArticleView.ShowCustomization()
         ' Attached on every show. This is balanced by the self-removal in the handler, so handlers
@@ -413,7 +413,7 @@ Public NotInheritable Class PriceListArticleForm2
         AddHandler ArticleView.HideCustomizationForm, AddressOf GridView1_HideCustomizationForm
     End Sub
 
-    Private Sub PrintItem() Handles GetTopPanel.FlyoutReset
+    Private Sub PrintItem() Handles TopPanel.FlyoutReset
         ' Preview opens only when the grid reports that printing is available; otherwise nothing
         ' happens.
         If ArticleGrid.IsPrintingAvailable Then

@@ -56,4 +56,8 @@ Partial Public NotInheritable Class PriceTagCodeParser
         Return Decimal.Multiply(art.listinoVenditaIvato, l)
     End Function
 
+
+    Public Enum ParseMode
+        Standard
+    End Enum
 End Class

@@ -1,4 +1,4 @@
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports System.Data.SqlClient
 Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo

@@ -107,7 +107,7 @@ Partial Class ProducersForm
         '
         'ProducersCollection
         '
-        Me.ProducersCollection.ObjectType = GetType(CaltevexCom.dati.produttori)
+        Me.ProducersCollection.ObjectType = GetType(CALTEVEX.COM.dati.produttori)
         Me.ProducersCollection.Session = Me.DataSession
         '
         'MainView

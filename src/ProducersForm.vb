@@ -1,6 +1,6 @@
 Option Explicit On
 Imports DevExpress.Xpo
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 ''' <summary>
 ''' Gestisce l'anagrafica dei produttori.

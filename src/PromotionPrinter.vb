@@ -213,4 +213,13 @@ Partial Public NotInheritable Class PromotionPrinter
       Return False
    End Function
 
+
+    Public Enum MatchLevel
+        None
+        Libero
+        Promozione
+        TipoCliente
+        sovrapposta
+        nota
+    End Enum
 End Class

@@ -751,7 +751,7 @@ Public NotInheritable Class QuoteWorkflow
             End If
 
 
-            Dim loyalty As LoyaltyReceiptInfo = Nothing
+            Dim loyalty As clsDatiPagamento = Nothing
             If docType = DocumentBuilder.eTipoDocumento.SCONTRINO Then
                 If LoyaltyPoints.GetFlagSetting() Then
                     loyalty = ApplyLoyaltyPoints(ins.gid, ins.tipoDoc, ins.dataDoc)
@@ -777,7 +777,7 @@ Public NotInheritable Class QuoteWorkflow
     ''' or when the license is not OK and more than 10 fidelityPunto records already exist.
     ''' referenceDate stays Nothing.
     ''' </summary>
-    Private Function ApplyLoyaltyPoints(ByVal docId As Guid, ByVal docKind As String, ByVal docDate As Date) As LoyaltyReceiptInfo
+    Private Function ApplyLoyaltyPoints(ByVal docId As Guid, ByVal docKind As String, ByVal docDate As Date) As clsDatiPagamento
         Dim points As LoyaltyPoints
         Dim referenceDate As Date? = Nothing
 
@@ -801,7 +801,7 @@ Public NotInheritable Class QuoteWorkflow
 
         points = New LoyaltyPoints(customer.idCliente, customer.idTipoCliente.gid, customer.tessera)
         If points.IsEligible() Then
-            Dim fnInsertedFidelity = New LoyaltyReceiptInfo()
+            Dim fnInsertedFidelity = New clsDatiPagamento()
             fnInsertedFidelity.SetPointsValue(LoyaltyPoints.GetCustomerPoints(customer, referenceDate))
 
             ' The current points are read into the result before AssignPoints runs. The total

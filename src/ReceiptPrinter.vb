@@ -60,7 +60,7 @@ Friend NotInheritable Class ReceiptPrinter
     Public Sub HandleReceiptSelected(ByVal vo As docTes)
     End Sub
 
-    Public Sub PrintReceipt(ByVal vo As docTes, ByVal codiceC2 As String, ByVal tipoPagamento As DocumentBuilder.PaymentType, ByVal soglieStrategiche As LoyaltyThresholdInfo, ByVal listaPagamenti As List(Of CaltevexCom.clsPagamentoScontrino))
+    Public Sub PrintReceipt(ByVal vo As docTes, ByVal codiceC2 As String, ByVal tipoPagamento As DocumentBuilder.PaymentType, ByVal soglieStrategiche As clsDatiPagamento, ByVal listaPagamenti As List(Of CaltevexCom.clsPagamentoScontrino))
         Dim report As XtraReport = Nothing
         Dim fn As String = String.Empty
 

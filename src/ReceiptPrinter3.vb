@@ -6,7 +6,7 @@ Public NotInheritable Class ReceiptPrinter3
     Friend Shared Sub PrintReceipt(ByVal tes As docTes,
                    ByVal noteFinali As String,
                    ByVal tipoPagamento As DocumentBuilder.PaymentType,
-                   ByVal refPrintClass As dje_qN2Z3H5GUMHA5XV8VKCW9A9MABURERSAWMVDR35N5R24MWRVV3QDA_ejd,
+                   ByVal refPrintClass As clsDatiPagamento,
                    ByVal pagamento As List(Of clsPagamentoScontrino))
 
         ' Append is False, so every command overwrites the same file, which holds one command at a
@@ -202,7 +202,7 @@ exitImportoDefault:
     ''' Adds nothing when ds is Nothing or ylc() is false. Labels are padded to GetMaxSettingLength
     ''' so the values line up, with parentheses turned into spaces and slashes into hyphens.
     ''' </summary>
-    Private Shared Sub AddTotals(ByVal ds As dje_qN2Z3H5GUMHA5XV8VKCW9A9MABURERSAWMVDR35N5R24MWRVV3QDA_ejd,
+    Private Shared Sub AddTotals(ByVal ds As clsDatiPagamento,
                     ByVal keys As List(Of String),
                     ByVal barCode As Boolean,
                     ByVal stampaImportoTotaleScontrino As Boolean)

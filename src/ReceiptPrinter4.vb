@@ -12,7 +12,7 @@ Friend NotInheritable Class ReceiptPrinter4
     Public Sub OnBeforePrint(ByVal doc As dati.docTes)
         Return
     End Sub
-    Public Sub PrintReceipt(ByVal doc As dati.docTes, verificafiscale As String, pag1 As DocumentBuilder.PaymentType, clienteFid As LoyaltyCustomer, ListPagamenti As List(Of CaltevexCom.clsPagamentoScontrino))
+    Public Sub PrintReceipt(ByVal doc As dati.docTes, verificafiscale As String, pag1 As DocumentBuilder.PaymentType, clienteFid As clsDatiPagamento, ListPagamenti As List(Of CaltevexCom.clsPagamentoScontrino))
         Dim padR As Integer
 
         ' Rows are sorted by the article's internal code before the loop, so the file lists items
@@ -36,7 +36,7 @@ Friend NotInheritable Class ReceiptPrinter4
                     If mov.idArticolo Is Nothing Then
                         ' Rows with no article are written as a description-only line. Apostrophes
                         ' become spaces here, as in every description written to the file.
-                        sw.WriteLine(String.Format(Global.ac.str.scaricoNumericoPReportSDC, (mov.desCassa.Replace("'", " "))))
+                        sw.WriteLine(String.Format(Global.CaltevexCom.ac.str.scaricoNumericoPReportSDC, (mov.desCassa.Replace("'", " "))))
                         Continue For
                     End If
                     ' With the flag on, a positive row whose net list price exceeds its list price
@@ -47,13 +47,13 @@ Friend NotInheritable Class ReceiptPrinter4
                         ' Numbers are formatted with the current culture and commas are then
                         ' swapped for dots, so the file always uses a dot as the decimal
                         ' separator.
-                        sw.WriteLine(String.Format(Global.ac.str.movimentoSdcScontoAggiuntoSuPrimoRigo, mov.idDipartimento.idDipartimento, mov.Qta.ToString("0.000").Replace(",", "."), mov.listinoNettoIvato.ToString("0.00").Replace(",", "."), (mov.desCassa.Replace("'", " "))))
-                        sw.WriteLine(str.movimentoSdcSoloDescrizione & ((mov.listinoNettoIvato - mov.listinoIvato) * mov.Qta).ToString("0.00").Replace(",", "."))
+                        sw.WriteLine(String.Format(Global.CaltevexCom.ac.str.movimentoSdcScontoAggiuntoSuPrimoRigo, mov.idDipartimento.idDipartimento, mov.Qta.ToString("0.000").Replace(",", "."), mov.listinoNettoIvato.ToString("0.00").Replace(",", "."), (mov.desCassa.Replace("'", " "))))
+                        sw.WriteLine(ac.str.movimentoSdcSoloDescrizione & ((mov.listinoNettoIvato - mov.listinoIvato) * mov.Qta).ToString("0.00").Replace(",", "."))
                     Else
                         ' The quantity is written as its absolute value; a negative row is marked
                         ' only by the suffix added below.
-                        Dim x As String = String.Format(Global.ac.str.movimentoSdc, mov.idDipartimento.idDipartimento, Math.Abs(mov.Qta).ToString("0.000").Replace(",", "."), mov.listinoIvato.ToString("0.00").Replace(",", "."), (mov.desCassa.Replace("'", " ")))
-                        If mov.Qta < 0 Then x = x & str.scaricoQtaNegativa
+                        Dim x As String = String.Format(Global.CaltevexCom.ac.str.movimentoSdc, mov.idDipartimento.idDipartimento, Math.Abs(mov.Qta).ToString("0.000").Replace(",", "."), mov.listinoIvato.ToString("0.00").Replace(",", "."), (mov.desCassa.Replace("'", " ")))
+                        If mov.Qta < 0 Then x = x & ac.str.scaricoQtaNegativa
                         sw.WriteLine(x)
                     End If
                 Catch ex As Exception
@@ -67,7 +67,7 @@ Friend NotInheritable Class ReceiptPrinter4
 
 
             If clienteFid IsNot Nothing AndAlso clienteFid.HasLoyaltyCard() Then
-                sw.WriteLine(str.scaricoCardFedeltà)
+                sw.WriteLine(ac.str.scaricoCardFedeltà)
                 bonusAdded = True
             End If
 
@@ -76,15 +76,15 @@ Friend NotInheritable Class ReceiptPrinter4
             ' written.
             If ListPagamenti.Count = 1 AndAlso ListPagamenti(0).importo = doc.totDocIvato Then
                 If doc.modalitaPagamento = ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eADEBITO) Then
-                    sw.WriteLine(str.scaricoPagatoADebito)
+                    sw.WriteLine(ac.str.scaricoPagatoADebito)
                 ElseIf doc.modalitaPagamento = ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eBANCOMAT) Then
-                    sw.WriteLine(str.scaricoCodiceFormaPag & GetBancomatCode())
+                    sw.WriteLine(ac.str.scaricoCodiceFormaPag & GetBancomatCode())
                 ElseIf doc.modalitaPagamento = ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eCCREDITO) Then
-                    sw.WriteLine(str.scaricoCodiceFormaPag & GetCreditCardCode())
+                    sw.WriteLine(ac.str.scaricoCodiceFormaPag & GetCreditCardCode())
                 ElseIf doc.modalitaPagamento = ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eADEBITO) Then
-                    sw.WriteLine(str.scaricoCodiceFormaPag & GetDebitLabel())
+                    sw.WriteLine(ac.str.scaricoCodiceFormaPag & GetDebitLabel())
                 ElseIf doc.modalitaPagamento = ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eASSEGNO) Or doc.modalitaPagamento = ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eBONIFICO) Then
-                    sw.WriteLine(str.scaricoCodiceFormaPag & GetChequeCode())
+                    sw.WriteLine(ac.str.scaricoCodiceFormaPag & GetChequeCode())
                 Else
                     sw.WriteLine(ResourceStringResolver.GetString(358669654))
                 End If
@@ -93,22 +93,22 @@ Friend NotInheritable Class ReceiptPrinter4
                 ' and WriteLine adds the amount.
                 For Each ita In ListPagamenti
                     If ita.eTipoPagamento = DocumentBuilder.PaymentType.eADEBITO Then
-                        sw.Write(str.scaricoPagatoADebito)
+                        sw.Write(ac.str.scaricoPagatoADebito)
                     ElseIf ita.eTipoPagamento = DocumentBuilder.PaymentType.eBANCOMAT Then
-                        sw.Write(str.scaricoCodiceFormaPag & GetBancomatCode())
+                        sw.Write(ac.str.scaricoCodiceFormaPag & GetBancomatCode())
                     ElseIf ita.eTipoPagamento = DocumentBuilder.PaymentType.eCCREDITO Then
-                        sw.Write(str.scaricoCodiceFormaPag & GetCreditCardCode())
+                        sw.Write(ac.str.scaricoCodiceFormaPag & GetCreditCardCode())
                     ElseIf ita.eTipoPagamento = DocumentBuilder.PaymentType.eADEBITO Then
-                        sw.Write(str.scaricoCodiceFormaPag & GetDebitLabel())
+                        sw.Write(ac.str.scaricoCodiceFormaPag & GetDebitLabel())
                     ElseIf ita.eTipoPagamento = DocumentBuilder.PaymentType.eASSEGNO Or ita.eTipoPagamento = DocumentBuilder.PaymentType.eBONIFICO Then
-                        sw.Write(str.scaricoCodiceFormaPag & GetChequeCode())
+                        sw.Write(ac.str.scaricoCodiceFormaPag & GetChequeCode())
                     ElseIf ita.eTipoPagamento = DocumentBuilder.PaymentType.eRESTO Then
                         ' Change entries produce no line at all.
                         Continue For
                     Else
                         sw.Write(ResourceStringResolver.GetString(358669654))
                     End If
-                    sw.WriteLine(String.Format(str.scaricoPagato, ita.importo.ToString("0.00").Replace(",", ".")))
+                    sw.WriteLine(String.Format(ac.str.scaricoPagato, ita.importo.ToString("0.00").Replace(",", ".")))
                 Next
             End If
             ' The loyalty summary comes after the payment lines, even though the card was detected
@@ -147,36 +147,36 @@ Friend NotInheritable Class ReceiptPrinter4
     End Sub
     Friend Shared Function GetCreditCardCode() As Integer
         Dim settings As CaltevexCom.DNSettings = SettingsProvider.GetSettings()
-        Dim dnv As String = settings.getValue(str.iniSdcCodicePagamentoCreditCardNotDefined, 1, str.iniSdcSezione)
+        Dim dnv As String = settings.getValue(ac.str.iniSdcCodicePagamentoCreditCardNotDefined, 1, ac.str.iniSdcSezione)
         settings = Nothing
         ' CInt throws if the stored value is not numeric.
         Return CInt(dnv)
     End Function
     Friend Shared Sub SetCreditCardCode(ByVal value As Integer)
         Dim settings As CaltevexCom.DNSettings = SettingsProvider.GetSettings()
-        settings.setValue(str.iniSdcCodicePagamentoCreditCardNotDefined, CStr(value), str.iniSdcSezione)
+        settings.setValue(ac.str.iniSdcCodicePagamentoCreditCardNotDefined, CStr(value), ac.str.iniSdcSezione)
         settings = Nothing
     End Sub
     Friend Shared Function GetBancomatCode() As Integer
         Dim settings As CaltevexCom.DNSettings = SettingsProvider.GetSettings()
-        Dim dnv As String = settings.getValue(str.iniSdcCodicePagamentoBankomat, 1, str.iniSdcSezione)
+        Dim dnv As String = settings.getValue(ac.str.iniSdcCodicePagamentoBankomat, 1, ac.str.iniSdcSezione)
         settings = Nothing
         Return CInt(dnv)
     End Function
     Friend Shared Sub SetBancomatCode(ByVal value As Integer)
         Dim settings As CaltevexCom.DNSettings = SettingsProvider.GetSettings()
-        settings.setValue(str.iniSdcCodicePagamentoBankomat, CStr(value), str.iniSdcSezione)
+        settings.setValue(ac.str.iniSdcCodicePagamentoBankomat, CStr(value), ac.str.iniSdcSezione)
         settings = Nothing
     End Sub
     Public Shared Function GetChequeCode() As Integer
         Dim settings As CaltevexCom.DNSettings = SettingsProvider.GetSettings()
-        Dim dnv As String = settings.getValue(str.iniSdcCodicePagamentoBonificoBancario, 3, str.iniSdcSezione)
+        Dim dnv As String = settings.getValue(ac.str.iniSdcCodicePagamentoBonificoBancario, 3, ac.str.iniSdcSezione)
         settings = Nothing
         Return CInt(dnv)
     End Function
     Public Shared Sub SetChequeCode(ByVal value As Integer)
         Dim settings As CaltevexCom.DNSettings = SettingsProvider.GetSettings()
-        settings.setValue(str.iniSdcCodicePagamentoBonificoBancario, CStr(value), str.iniSdcSezione)
+        settings.setValue(ac.str.iniSdcCodicePagamentoBonificoBancario, CStr(value), ac.str.iniSdcSezione)
         settings = Nothing
     End Sub
     ''' <summary>
@@ -184,18 +184,18 @@ Friend NotInheritable Class ReceiptPrinter4
     ''' </summary>
     Public Shared Function GetDebitLabel() As String
         Dim settings As CaltevexCom.DNSettings = SettingsProvider.GetSettings()
-        Dim dnv As String = settings.getValue(str.iniSdcCodicePagamentoChidere, 2, str.iniSdcSezione)
+        Dim dnv As String = settings.getValue(ac.str.iniSdcCodicePagamentoChidere, 2, ac.str.iniSdcSezione)
         settings = Nothing
         Return dnv
     End Function
     Public Shared Sub SetDebitLabel(ByVal value As String)
         Dim settings As CaltevexCom.DNSettings = SettingsProvider.GetSettings()
-        settings.setValue(str.iniSdcCodicePagamentoChidere, value, str.iniSdcSezione)
+        settings.setValue(ac.str.iniSdcCodicePagamentoChidere, value, ac.str.iniSdcSezione)
         settings = Nothing
     End Sub
     Friend Shared Function GetPrintMode() As Int16
         Dim settings As CaltevexCom.DNSettings = SettingsProvider.GetSettings()
-        Dim dnv As String = settings.getValue(str.iniCodiceCassa, 2, str.iniSdcSezione)
+        Dim dnv As String = settings.getValue(ac.str.iniCodiceCassa, 2, ac.str.iniSdcSezione)
         settings = Nothing
         ' CShort throws if the stored value is not numeric or is outside the Int16 range.
         Return CShort(dnv)
@@ -204,12 +204,12 @@ Friend NotInheritable Class ReceiptPrinter4
         ' Only 1, 2 and 3 are accepted; any other value shows an error and is not saved.
         Dim enVs As Int16() = {1, 2, 3}
         If Not enVs.Contains(value) Then
-            Dim reporter As New ErrorReporter(Global.ac.str.sdcCodiceCassa, Nothing, str.immIcon)
-            reporter.SetDetails(Global.ac.str.valorePassatoNonValido & value)
+            Dim reporter As New ErrorReporter(Global.CaltevexCom.ac.str.sdcCodiceCassa, Nothing, ac.str.immIcon)
+            reporter.SetDetails(Global.CaltevexCom.ac.str.valorePassatoNonValido & value)
             reporter.ShowErrorDialog(True)
         Else
             Dim settings As CaltevexCom.DNSettings = SettingsProvider.GetSettings()
-            settings.setValue(str.iniCodiceCassa, CStr(value), str.iniSdcSezione)
+            settings.setValue(ac.str.iniCodiceCassa, CStr(value), ac.str.iniSdcSezione)
             settings = Nothing
         End If
     End Sub

@@ -68,7 +68,7 @@ Friend NotInheritable Class ReceiptPrinter5
     Friend Sub WritePaymentReceipt(ByVal doc As docTes, _
               ByVal descrizioneScontrino As String, _
               ByVal nextPagamento As DocumentBuilder.PaymentType, _
-              ByVal result As DocumentDiscountResult, _
+              ByVal result As clsDatiPagamento, _
               ByVal listaPagamenti As List(Of CaltevexCom.clsPagamentoScontrino))
 
         'Ordina articoli in base inserimento per stampa documento

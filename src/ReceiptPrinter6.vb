@@ -20,7 +20,7 @@ Public NotInheritable Class ReceiptPrinter6
 	''' <summary>
 	''' Scontrino fiscale
 	''' </summary>
-	Friend Sub PrintFiscalReceipt(ByVal DocumentoFiscale As docTes, ByVal CodiceFiscaleCliente As String, ByVal TipoPagamento As DocumentBuilder.PaymentType, ByVal ScontoPrescontrino As dje_qN2Z3H5GUMHA5XV8VKCW9A9MABURERSAWMVDR35N5R24MWRVV3QDA_ejd, ByVal clsPagamenti As List(Of CaltevexCom.clsPagamentoScontrino))
+	Friend Sub PrintFiscalReceipt(ByVal DocumentoFiscale As docTes, ByVal CodiceFiscaleCliente As String, ByVal TipoPagamento As DocumentBuilder.PaymentType, ByVal ScontoPrescontrino As clsDatiPagamento, ByVal clsPagamenti As List(Of CaltevexCom.clsPagamentoScontrino))
 
 		' inserimento degli articoli
 		DocumentoFiscale.docRigs.Sorting.Add(New SortProperty(ResourceStringResolver.GetString(358646766), DevExpress.Xpo.DB.SortingDirection.Ascending))

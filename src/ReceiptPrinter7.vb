@@ -37,17 +37,17 @@ Friend NotInheritable Class ReceiptPrinter7
             swFido.Close()
         End Using
     End Sub
-    Public Sub WriteInvoiceHeader(testa As CaltevexCom.dati.docTes)
+    Public Sub WriteInvoiceHeader(testa As CALTEVEX.COM.dati.docTes)
 
     End Sub
-    Public Sub WriteReceipt(ByVal testa As CaltevexCom.dati.docTes, ByVal strPayMode As String, ByVal eTIpoPagamento As DocumentBuilder.PaymentType, ByVal condPaga As PaymentCondition, ByVal clientiSCP As List(Of CaltevexCom.clsPagamentoScontrino))
+    Public Sub WriteReceipt(ByVal testa As CALTEVEX.COM.dati.docTes, ByVal strPayMode As String, ByVal eTIpoPagamento As DocumentBuilder.PaymentType, ByVal condPaga As clsDatiPagamento, ByVal clientiSCP As List(Of CaltevexCom.clsPagamentoScontrino))
         ' Rows are written in this sort order. The sort is added to the collection again on every
         ' call.
         testa.docRigs.Sorting.Add(New DevExpress.Xpo.SortProperty(ResourceStringResolver.GetString(358646766), DevExpress.Xpo.DB.SortingDirection.Ascending))
         Using swFido As New IO.StreamWriter(fileFIDA6, False)
             swFido.WriteLine(ResourceStringResolver.GetString(358698048))
             Dim totDirettoSenzaServizio As Decimal = 0
-            For Each r As CaltevexCom.dati.docRig In testa.docRigs
+            For Each r As CALTEVEX.COM.dati.docRig In testa.docRigs
                 ' Rows flagged NOScontrino are left off the receipt and are not counted in the
                 ' total.
                 If True = r.NOScontrino Then Continue For
@@ -148,12 +148,12 @@ Friend NotInheritable Class ReceiptPrinter7
             swFido.Close()
         End Using
     End Sub
-    Public Sub WriteGiftReceipts(testa As CaltevexCom.dati.docTes)
+    Public Sub WriteGiftReceipts(testa As CALTEVEX.COM.dati.docTes)
         testa.docRigs.Sorting.Add(New DevExpress.Xpo.SortProperty(ResourceStringResolver.GetString(358646766), DevExpress.Xpo.DB.SortingDirection.Ascending))
         ' In per-article mode each article row gets its own script. Each script overwrites the
         ' same file after the pause read from LoadDefaultLimit.
         If (CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo = True) Then
-            For Each r As CaltevexCom.dati.docRig In testa.docRigs
+            For Each r As CALTEVEX.COM.dati.docRig In testa.docRigs
                 If r.idArticolo Is Nothing Then Continue For
                 System.Threading.Thread.Sleep(CaltevexCom.ctlEmissioneDocumento.LoadDefaultLimit())
                 Using swFido As New IO.StreamWriter(fileFIDA6, False)
@@ -182,7 +182,7 @@ Friend NotInheritable Class ReceiptPrinter7
             System.Threading.Thread.Sleep(CaltevexCom.ctlEmissioneDocumento.LoadDefaultLimit())
             Using swFido As New IO.StreamWriter(fileFIDA6, False)
                 swFido.WriteLine(ResourceStringResolver.GetString(358697798))
-                For Each r As CaltevexCom.dati.docRig In testa.docRigs
+                For Each r As CALTEVEX.COM.dati.docRig In testa.docRigs
                     Try
                         If r.idArticolo Is Nothing Then
                             swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697909), DateFormatter.ToAscii(r.desCassa)))

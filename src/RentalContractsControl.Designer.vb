@@ -143,7 +143,7 @@ Partial Class RentalContractsControl
         '
         'ContractsCollection
         '
-        Me.ContractsCollection.ObjectType = GetType(CaltevexCom.dati.contratto)
+        Me.ContractsCollection.ObjectType = GetType(CALTEVEX.COM.dati.contratto)
         Me.ContractsCollection.Session = Me.DataSession
         '
         'DataSession
@@ -192,7 +192,7 @@ Partial Class RentalContractsControl
         '
         'CustomersCollection
         '
-        Me.CustomersCollection.ObjectType = GetType(CaltevexCom.dati.cliente)
+        Me.CustomersCollection.ObjectType = GetType(CALTEVEX.COM.dati.cliente)
         Me.CustomersCollection.Session = Me.DataSession
         '
         'ItemStatusColumn
@@ -251,7 +251,7 @@ Partial Class RentalContractsControl
         '
         'CustomerView
         '
-        Me.CustomerView.ObjectType = GetType(CaltevexCom.dati.cliente)
+        Me.CustomerView.ObjectType = GetType(CALTEVEX.COM.dati.cliente)
         Me.CustomerView.Properties.AddRange(New DevExpress.Xpo.ViewProperty() {New DevExpress.Xpo.ViewProperty("num", DevExpress.Xpo.SortDirection.None, "[<blank>]", False, True), New DevExpress.Xpo.ViewProperty("RagioneSociale", DevExpress.Xpo.SortDirection.None, "[num]", False, True), New DevExpress.Xpo.ViewProperty("Contatto", DevExpress.Xpo.SortDirection.None, "[<blank>]", False, True), New DevExpress.Xpo.ViewProperty("Affidabilita", DevExpress.Xpo.SortDirection.None, "[<blank>]", False, True), New DevExpress.Xpo.ViewProperty("Indirizzo", DevExpress.Xpo.SortDirection.None, "[<blank>]", False, True), New DevExpress.Xpo.ViewProperty("Citta", DevExpress.Xpo.SortDirection.None, "[<blank>]", False, True), New DevExpress.Xpo.ViewProperty("gid", DevExpress.Xpo.SortDirection.None, "[RagioneSociale]", False, True)})
         Me.CustomerView.Session = Me.DataSession
         '

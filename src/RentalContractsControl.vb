@@ -15,8 +15,8 @@ Public NotInheritable Class RentalContractsControl
     End Sub
 
     Private Sub EditContractButton_Click(sender As Object, e As EventArgs) Handles EditContractButton.Click
-        Dim contr As CaltevexCom.dati.contratto = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.contratto)(Me.ItemsDetailView)
-        Dim c As CaltevexCom.dati.contratto = contr
+        Dim contr As CALTEVEX.COM.dati.contratto = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.contratto)(Me.ItemsDetailView)
+        Dim c As CALTEVEX.COM.dati.contratto = contr
         If c Is Nothing Then Exit Sub
         Dim frm As New ContractArticlesForm(c)
         If frm.ShowDialog = DialogResult.OK Then
@@ -34,10 +34,10 @@ Public NotInheritable Class RentalContractsControl
     End Sub
 
     Private Sub NewContractButton_Click(sender As Object, e As EventArgs) Handles NewContractButton.Click
-        Dim c As CaltevexCom.dati.cliente = Nothing
+        Dim c As CALTEVEX.COM.dati.cliente = Nothing
         Using frm As New CustomerPickerForm2
             If frm.ShowDialog(Me.ParentForm) = DialogResult.OK Then
-                c = Me.DataSession.GetObjectByKey(Of CaltevexCom.dati.cliente)(frm.GetSelectedGuid())
+                c = Me.DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.cliente)(frm.GetSelectedGuid())
             Else
                 Exit Sub
             End If
@@ -49,7 +49,7 @@ Public NotInheritable Class RentalContractsControl
         End If
         'questo serve a creare un CONTRATTO vuoto e allinearlo a questo cliente	
         'in modo da gestirlo con il documento vuoto
-        Dim contr As CaltevexCom.dati.contratto = New CaltevexCom.dati.contratto(Me.DataSession)
+        Dim contr As CALTEVEX.COM.dati.contratto = New CALTEVEX.COM.dati.contratto(Me.DataSession)
         contr.idCliente = c
         Using frm As New ClientDialog(Nothing, c)
             If frm.ShowDialog() = DialogResult.OK Then
@@ -68,8 +68,8 @@ Public NotInheritable Class RentalContractsControl
     ''' <summary>
     ''' Shared by delete and close, so both free the rented items in the same way.
     ''' </summary>
-    Private Shared Sub aux_liberaArticoli(ByVal c As CaltevexCom.dati.contratto) ' caso di contratto cancellazione forzata
-        Dim ari As CaltevexCom.dati.articoloInNoleggio
+    Private Shared Sub aux_liberaArticoli(ByVal c As CALTEVEX.COM.dati.contratto) ' caso di contratto cancellazione forzata
+        Dim ari As CALTEVEX.COM.dati.articoloInNoleggio
         ' Walks the list backwards because clearing idContratto detaches the item from this
         ' contract's collection, and a forward loop would skip the next item.
         For index = c.articoloInNoleggios.Count - 1 To 0 Step -1
@@ -101,8 +101,8 @@ Public NotInheritable Class RentalContractsControl
     End Sub
     'cancella un contratto
     Private Sub DeleteContractButton_Click(sender As Object, e As EventArgs) Handles DeleteContractButton.Click
-        Dim contr As CaltevexCom.dati.contratto = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.contratto)(Me.ItemsDetailView)
-        Dim c As CaltevexCom.dati.contratto = contr
+        Dim contr As CALTEVEX.COM.dati.contratto = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.contratto)(Me.ItemsDetailView)
+        Dim c As CALTEVEX.COM.dati.contratto = contr
         If c Is Nothing Then Exit Sub
         ' Reads idCliente.RagioneSociale, so the contract must have a customer.
         If DevExpress.XtraEditors.XtraMessageBox.Show(String.Format("Stai eliminando il Contratto Num:{0} del: {1} per: {2}" & vbCrLf & "Sei sicuro?", c.num, c.dataStipula, c.idCliente.RagioneSociale), _
@@ -119,14 +119,14 @@ Public NotInheritable Class RentalContractsControl
     End Sub
 
     Private Sub RefreshButton_Click(sender As Object, e As EventArgs) Handles RefreshButton.Click
-        Dim contr As CaltevexCom.dati.contratto = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.contratto)(Me.ItemsDetailView)
-        Dim c As CaltevexCom.dati.contratto = contr
+        Dim contr As CALTEVEX.COM.dati.contratto = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.contratto)(Me.ItemsDetailView)
+        Dim c As CALTEVEX.COM.dati.contratto = contr
         If c Is Nothing Then Exit Sub
         Dim newUnit As DevExpress.Xpo.Session = Me.DataSession
         ContractService.PrintContract(newUnit, c.gid, String.Empty, True)
         Me.DataSession = newUnit
     End Sub
-    Friend Shared Sub CloseContract(ByVal c As CaltevexCom.dati.contratto)
+    Friend Shared Sub CloseContract(ByVal c As CALTEVEX.COM.dati.contratto)
         aux_liberaArticoli(c)
         ' Closing keeps the contract and stamps the actual return with the current time.
         c.dataRientroEffettiva = DateTime.Now
@@ -134,8 +134,8 @@ Public NotInheritable Class RentalContractsControl
     End Sub
 
     Private Sub CloseContractButton_Click(sender As Object, e As EventArgs) Handles CloseContractButton.Click
-        Dim contr As CaltevexCom.dati.contratto = ViewHelpers.GetFocusedRow(Of CaltevexCom.dati.contratto)(Me.ItemsDetailView)
-        Dim c As CaltevexCom.dati.contratto = contr
+        Dim contr As CALTEVEX.COM.dati.contratto = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.contratto)(Me.ItemsDetailView)
+        Dim c As CALTEVEX.COM.dati.contratto = contr
         If c Is Nothing Then
             DevExpress.XtraEditors.XtraMessageBox.Show("Non hai selezionato un contratto !", "Vendita articoli", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub

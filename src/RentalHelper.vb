@@ -103,4 +103,10 @@ Partial Public NotInheritable Class RentalHelper
 
     End Sub
 
+
+    Public Enum RentalStatus
+        Any
+        DISP
+        RIT
+    End Enum
 End Class

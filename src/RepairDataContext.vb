@@ -1,7 +1,7 @@
 Option Explicit On
 Option Infer Off
 
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 
 Public Class RepairDataContext
@@ -21,7 +21,7 @@ Public Class RepairDataContext
     ''' A row with no idArticolo is a free-text line and passes only its description; any other row
     ''' goes whole as a catalogue item.
     ''' </summary>
-    Protected Sub ProcessRepairRow(ByVal row As CaltevexCom.dati.riparazioneRiga)
+    Protected Sub ProcessRepairRow(ByVal row As CALTEVEX.COM.dati.riparazioneRiga)
         Select Case row.idArticolo Is Nothing
             Case True : DocumentBuilder.ykg(row.descrizione, ConnectedSession)
             Case Else : DocumentBuilder.ykf(row, ConnectedSession, Nothing)

@@ -13,9 +13,9 @@ Partial Public NotInheritable Class RepairForm
         RepairPanel.ConfirmButton.Enabled = False
     End Sub
     Dim _dispidriparazione As RepairsControl = Nothing
-    Dim _JobRiparazione As CaltevexCom.dati.riparazione = Nothing
+    Dim _JobRiparazione As CALTEVEX.COM.dati.riparazione = Nothing
 
-    Friend Sub New(ByVal _addfinestra As RepairsControl, ByVal _JobRiparazione As CaltevexCom.dati.riparazione)
+    Friend Sub New(ByVal _addfinestra As RepairsControl, ByVal _JobRiparazione As CALTEVEX.COM.dati.riparazione)
 
         ' Runs InitializeComponent and disables ConfirmButton before the owner and job are stored,
         ' so only the panel's action events are left to drive the dialog.

@@ -224,7 +224,7 @@ Public NotInheritable Class RepairStateForm
         End If
     End Sub
 
-    Private Sub GridView1_ShowingEditor(sender As Object, e As ComponentModel.CancelEventArgs) Handles GridView.ShowingEditor
+    Private Sub GridView1_ShowingEditor(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles GridView.ShowingEditor
         Dim v = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.riparazioneStato)(GridView)
         ' Blocks inline editing of reserved statuses, matching the checks in edit and delete.
         If RepairInvoicing.RepairStatusKeys().Contains(v.gid) Then e.Cancel = True

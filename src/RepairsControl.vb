@@ -188,7 +188,7 @@ Public NotInheritable Class RepairsControl
 
         Dim newRepair As riparazione = New riparazione(XpoSession)
 
-        Using editForm As RepairEditForm = New RepairEditForm(newRepair, AddressOf Me.SaveRepair)
+        Using editForm As RepairEditForm = New RepairEditForm(newRepair, Sub(ByRef r As CALTEVEX.COM.dati.BASE_ALL, ByRef ok As Boolean) SaveRepair(r, ok))
             If editForm.ShowDialog() = DialogResult.OK Then
                 Try
                     ' Saved again in XpoSession before it is added to the grid list. The edit
@@ -494,7 +494,7 @@ Public NotInheritable Class RepairsControl
         Dim editedRepair As riparazione = editUnitOfWork.GetObjectByKey(Of riparazione)(repair.gid)
 
         ' The form edits the copy loaded in editUnitOfWork, not the grid object.
-        Using editForm As RepairEditForm = New RepairEditForm(editedRepair, AddressOf Me.SaveRepair)
+        Using editForm As RepairEditForm = New RepairEditForm(editedRepair, Sub(ByRef r As CALTEVEX.COM.dati.BASE_ALL, ByRef ok As Boolean) SaveRepair(r, ok))
             If editForm.ShowDialog() = DialogResult.OK Then
 
                 'rileggo sulla transazione principale

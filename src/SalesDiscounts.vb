@@ -131,5 +131,20 @@ Partial Public NotInheritable Class SalesDiscounts
       ValueStore.SaveShort(ResourceStringResolver.GetString(358705607), v)
    End Sub
 
-
+   ' Stored as a Short (SaveDisplayMode); 0, the unset value, is Standard.
+   Public Enum DisplayMode As Short
+       Standard
+       Extended
+       CashRegister
+       No
+       Disabled
+       barcodeGS1
+       chnegozio
+       nascondi
+       canada
+       Alternative
+       ListinoCliente
+       NProdottiNPunti
+       Customer
+   End Enum
 End Class

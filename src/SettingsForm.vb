@@ -96,7 +96,7 @@ Public NotInheritable Class SettingsForm
             ' Runs before any article is updated, on the same session.
             xSes.ExecuteNonQuery(ResourceStringResolver.GetString(358970222))
             For Each xEle In x_aprArt
-                Dim AA As CaltevexCom.dati.articolo = xSes.GetObjectByKey(Of CaltevexCom.dati.articolo)(xEle.Key)
+                Dim AA As CALTEVEX.COM.dati.articolo = xSes.GetObjectByKey(Of CALTEVEX.COM.dati.articolo)(xEle.Key)
                 ' Guids with no local article are skipped; articles absent from the dictionary
                 ' keep their idWC.
                 If AA IsNot Nothing Then

@@ -105,7 +105,7 @@ Public Class SizeForm
         End Try
     End Sub
 
-    Private Sub onInsert() Handles GetTopPanel.FirstButtonClicked
+    Private Sub onInsert() Handles TopPanel.FirstButtonClicked
         Dim LEtype As LicenseStatus = LicenseStatus.NONE
         ' The licence is checked again on every click. If the check fails, LEtype stays NONE and
         ' the one-size limit applies.
@@ -146,7 +146,7 @@ Public Class SizeForm
         End Try
     End Sub
 
-    Private Sub onDelete() Handles GetTopPanel.FourthButtonClicked
+    Private Sub onDelete() Handles TopPanel.FourthButtonClicked
         Dim dato As taglia = ViewHelpers.GetFocusedRow(Of taglia)(GetGridView)
         If dato Is Nothing Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358734557), ResourceStringResolver.GetString(359035186), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -167,7 +167,7 @@ Public Class SizeForm
         End If
     End Sub
 
-    Private Sub onEdit() Handles GetTopPanel.ThirdButtonClicked
+    Private Sub onEdit() Handles TopPanel.ThirdButtonClicked
         Dim dato As taglia = ViewHelpers.GetFocusedRow(Of taglia)(GetGridView)
         If dato Is Nothing Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358734557), ResourceStringResolver.GetString(358734396), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -199,7 +199,7 @@ Public Class SizeForm
         End If
     End Sub
 
-    Private Sub onGetFiltro() Handles GetTopPanel.FlyoutConfirmed
+    Private Sub onGetFiltro() Handles TopPanel.FlyoutConfirmed
         Dim ff As New FilterDialog
         Try
             ff.SetGridControl(Me.GetGridControl)
@@ -220,7 +220,7 @@ Public Class SizeForm
         End Try
     End Sub
 
-    Private Sub setReadonly(ByVal val As Boolean) Handles GetTopPanel.CheckedChanged
+    Private Sub setReadonly(ByVal val As Boolean) Handles TopPanel.CheckedChanged
         GetGridView.OptionsBehavior.ReadOnly = val
     End Sub
 
@@ -247,7 +247,7 @@ Public Class SizeForm
         Me.GetGridView.SaveLayoutToRegistry(AppPaths.BuildTitle(_layoutKey))
     End Sub
 
-    Private Sub onPersonalizzaGrid() Handles GetTopPanel.FlyoutCancelled
+    Private Sub onPersonalizzaGrid() Handles TopPanel.FlyoutCancelled
         Me.GetGridView.ShowCustomization()
         AddHandler Me.GetGridView.HideCustomizationForm, New EventHandler(AddressOf onCuestomizaLayout_restoreLayout)
     End Sub
@@ -262,13 +262,13 @@ Public Class SizeForm
         dato.Save()
     End Sub
 
-    Private Sub vistaRidottaDettagliata() Handles GetTopPanel.FlyoutReset
+    Private Sub vistaRidottaDettagliata() Handles TopPanel.FlyoutReset
         If GetGridControl.IsPrintingAvailable Then
             GetGridControl.ShowRibbonPrintPreview()
         End If
     End Sub
 
-    Private Sub onReload() Handles GetTopPanel.SixthButtonClicked
+    Private Sub onReload() Handles TopPanel.SixthButtonClicked
         Dim dato As taglia = ViewHelpers.GetFocusedRow(Of taglia)(GetGridView)
         If dato Is Nothing Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358732121), ResourceStringResolver.GetString(358731920), MessageBoxButtons.OK, MessageBoxIcon.Error)

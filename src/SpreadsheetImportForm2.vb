@@ -6,7 +6,7 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo.DB
 Imports DevExpress.Xpo
 Imports CaltevexCom.memMaps
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 Public Class SpreadsheetImportForm2
 

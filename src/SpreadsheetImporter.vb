@@ -3,7 +3,7 @@ Imports DevExpress.Spreadsheet
 Imports DevExpress.Xpo
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraSpreadsheet
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports CaltevexCom.memMaps
 Imports System.Text
 

@@ -98,8 +98,8 @@ Friend NotInheritable Class Startup
 
         Dim FontSize As Single = 10
 
-        DevExpress.XtraEditors.WindowsFormsSettings.DefaultFont = New Drawing.Font(ResourceStringResolver.GetString(358627232), FontSize)
-        DevExpress.XtraEditors.WindowsFormsSettings.DefaultMenuFont = New Drawing.Font(ResourceStringResolver.GetString(358627232), FontSize)
+        DevExpress.XtraEditors.WindowsFormsSettings.DefaultFont = New System.Drawing.Font(ResourceStringResolver.GetString(358627232), FontSize)
+        DevExpress.XtraEditors.WindowsFormsSettings.DefaultMenuFont = New System.Drawing.Font(ResourceStringResolver.GetString(358627232), FontSize)
 
         DevExpress.LookAndFeel.UserLookAndFeel.Default.TouchScaleFactor = 1.5
 

@@ -4,7 +4,7 @@ Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraEditors.Controls
 Imports CaltevexCom.memMaps
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 ''' <summary>
 ''' This dialog maps supplier sheet columns to import fields in an in-memory XPO store and matches

@@ -21,7 +21,7 @@ Partial Class ToolbarForm
     'Può essere modificata in Progettazione Windows Form.  
     'Non modificarla nell'editor del codice.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent()
+    Protected Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         _Session = New DevExpress.Xpo.Session(components)
         _pnl_corpo = New HeaderBar()

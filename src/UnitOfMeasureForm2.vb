@@ -71,7 +71,7 @@ Public NotInheritable Class UnitOfMeasureForm2
 		End Try
 
 	End Sub
-	Private Sub onNew() Handles GetTopPanel.FirstButtonClicked
+	Private Sub onNew() Handles TopPanel.FirstButtonClicked
 		Dim newDato As New CALTEVEX.COM.dati.unitaDiMisura(GetDataSession())
 		newDato.gid = Guid.Empty
 		Using dlg As New UnitOfMeasureForm(newDato, AddressOf SaveRecord)
@@ -83,7 +83,7 @@ Public NotInheritable Class UnitOfMeasureForm2
 		End Using
 
 	End Sub
-	Private Sub onDelete() Handles GetTopPanel.FourthButtonClicked
+	Private Sub onDelete() Handles TopPanel.FourthButtonClicked
 		Dim gridView As DevExpress.XtraGrid.Views.Grid.GridView = Me.GetGridView
 		Dim obj As CALTEVEX.COM.dati.unitaDiMisura = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.unitaDiMisura)(gridView)
 		Me.GetGridView = gridView
@@ -105,7 +105,7 @@ Public NotInheritable Class UnitOfMeasureForm2
 		End If
 
 	End Sub
-	Private Sub onEdit() Handles GetTopPanel.ThirdButtonClicked
+	Private Sub onEdit() Handles TopPanel.ThirdButtonClicked
 
 		Dim gridView As DevExpress.XtraGrid.Views.Grid.GridView = Me.GetGridView
 		Dim obj As CALTEVEX.COM.dati.unitaDiMisura = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.unitaDiMisura)(gridView)
@@ -137,7 +137,7 @@ Public NotInheritable Class UnitOfMeasureForm2
 
 	End Sub
 
-	Private Sub onApplicaFiltro() Handles GetTopPanel.FlyoutConfirmed
+	Private Sub onApplicaFiltro() Handles TopPanel.FlyoutConfirmed
 
 		Using dlg As New FilterDialog
 			dlg.SetGridControl(Me.GetGridControl)
@@ -158,7 +158,7 @@ Public NotInheritable Class UnitOfMeasureForm2
         
 	End Sub
 	
-	Private Sub setReadOnly(ByVal bReadOnly As Boolean) Handles GetTopPanel.CheckedChanged
+	Private Sub setReadOnly(ByVal bReadOnly As Boolean) Handles TopPanel.CheckedChanged
 		Me.GetGridView.OptionsBehavior.ReadOnly = bReadOnly
 	End Sub
 	Private Sub GridView2_HideCustomizationForm(ByVal sender As Object, ByVal e As EventArgs)
@@ -185,7 +185,7 @@ Public NotInheritable Class UnitOfMeasureForm2
 		RemoveHandler GetGridView.HideCustomizationForm, AddressOf GridView2_HideCustomizationForm
 	End Sub
 	
-    Private Sub onCustomize() Handles GetTopPanel.FlyoutCancelled
+    Private Sub onCustomize() Handles TopPanel.FlyoutCancelled
 
 		Me.GetGridView.ShowCustomization()
 		AddHandler GetGridView.HideCustomizationForm, AddressOf GridView2_HideCustomizationForm
@@ -198,7 +198,7 @@ Public NotInheritable Class UnitOfMeasureForm2
 		objA.dataUltimaModifica = DateTime.Now
 		objA.Save()
     End Sub
-    Private Sub onStampa() Handles GetTopPanel.FlyoutReset
+    Private Sub onStampa() Handles TopPanel.FlyoutReset
         ' When printing is unavailable, the preview is silently skipped.
         If GetGridControl.IsPrintingAvailable Then
             Me.GetGridControl.ShowRibbonPrintPreview()

@@ -2,7 +2,7 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports DevExpress.Xpo.DB
 Imports DevExpress.XtraEditors
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports CaltevexCom.tmp
 Imports System.Reflection
 
@@ -268,7 +268,7 @@ Public NotInheritable Class WebOrderDocumentService
 
             UpdateOrder(doc.gid, sTipoDoc)
 
-            Dim cashOp As CashOperation = Nothing
+            Dim cashOp As clsDatiPagamento = Nothing
 
             ' Loyalty points, printing and commissions happen only for SCONTRINO; a non-fiscal
             ' receipt is saved and linked only.
@@ -295,7 +295,7 @@ Public NotInheritable Class WebOrderDocumentService
 
     Private Function MakeCashOp(ByVal savedDocGid As Guid,
                                 ByVal tipoDoc As String,
-                                ByVal dataDoc As Date) As CashOperation
+                                ByVal dataDoc As Date) As clsDatiPagamento
 
         ' Returns Nothing when there is no customer, no customer type, no eligibility, or an
         ' unlicensed install with more than 10 loyalty records. For example, 11 records without a
@@ -323,7 +323,7 @@ Public NotInheritable Class WebOrderDocumentService
         Dim fid As New LoyaltyPoints(m_order.cliente.idCliente, m_order.cliente.idTipoCliente.gid, m_order.cliente.tessera)
 
         If fid.IsEligible() Then
-            Dim pt As New CashOperation
+            Dim pt As New clsDatiPagamento
 
             pt.descrizione = LoyaltyPoints.GetCustomerPoints(m_order.cliente, Nothing)
             pt.transactionID = fid.AssignPoints(savedDocGid)
@@ -343,7 +343,7 @@ Public NotInheritable Class WebOrderDocumentService
     End Function
 
     Private Sub StampaDocumento(ByVal documentoa As docTes,
-                                ByVal savedPuntoFidelityA As CashOperation,
+                                ByVal savedPuntoFidelityA As clsDatiPagamento,
                                 ByVal pcp As DocumentBuilder.PaymentType,
                                 ByVal listaPagamenti As List(Of clsPagamentoScontrino))
 

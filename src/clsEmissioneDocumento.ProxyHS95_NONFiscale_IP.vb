@@ -130,7 +130,7 @@ Friend NotInheritable Class ReceiptPrinter2
     Public Sub PrintReceiptDocument(ByVal doc As CALTEVEX.COM.dati.docTes,
                                     ByVal pagamentoNome As String,
                                     ByVal pagamento As DocumentBuilder.PaymentType,
-                                    ByVal datiFiscali As dje_qN2Z3H5GUMHA5XV8VKCW9A9MABURERSAWMVDR35N5R24MWRVV3QDA_ejd,
+                                    ByVal datiFiscali As clsDatiPagamento,
                                     ByVal pagamentoMISTO As List(Of CaltevexCom.clsPagamentoScontrino))
 
         Dim r As CALTEVEX.COM.dati.docRig
@@ -159,7 +159,7 @@ Friend NotInheritable Class ReceiptPrinter2
                             ' toward Importopagamento.
                             If r.idArticolo Is Nothing Then 'questa è la riga extra
 
-                                WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), jy.kjs(jy.kjt(r.desCassa))))
+                                WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.kjs(DateFormatter.kjt(r.desCassa))))
 
                             Else
 
@@ -177,7 +177,7 @@ Friend NotInheritable Class ReceiptPrinter2
                                     ' Decimal commas are turned into dots whatever the current
                                     ' culture, and a further string is removed, so the printer
                                     ' always gets the same number format.
-                                    WriteData(n, String.Format(ResourceStringResolver.GetString(358713918), r.idDipartimento.idDipartimento, r.Qta.ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c), r.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty), jy.kjs(jy.kjt(r.desCassa))))
+                                    WriteData(n, String.Format(ResourceStringResolver.GetString(358713918), r.idDipartimento.idDipartimento, r.Qta.ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c), r.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty), DateFormatter.kjs(DateFormatter.kjt(r.desCassa))))
                                     WriteData(n, String.Format(ResourceStringResolver.GetString(358713878), ((r.listinoNettoIvato - r.listinoIvato) * r.Qta).ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty)))
 
                                 Else
@@ -185,7 +185,7 @@ Friend NotInheritable Class ReceiptPrinter2
                                     ' The quantity is printed without sign. A return (negative
                                     ' quantity) is shown by the prefix added on the next line
                                     ' instead.
-                                    riga = String.Format(ResourceStringResolver.GetString(358713918), r.idDipartimento.idDipartimento, Math.Abs(r.Qta).ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c), r.listinoIvato.ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty), jy.kjs(jy.kjt(r.desCassa)))
+                                    riga = String.Format(ResourceStringResolver.GetString(358713918), r.idDipartimento.idDipartimento, Math.Abs(r.Qta).ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c), r.listinoIvato.ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty), DateFormatter.kjs(DateFormatter.kjt(r.desCassa)))
                                     If r.Qta < 0 Then riga = ResourceStringResolver.GetString(358713883) & riga 'storno
                                     WriteData(n, riga)
 
@@ -364,11 +364,11 @@ Friend NotInheritable Class ReceiptPrinter2
 
                             If r.idArticolo Is Nothing Then
 
-                                WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), jy.kjs(jy.kjt(r.desCassa))))
+                                WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.kjs(DateFormatter.kjt(r.desCassa))))
 
                             Else
 
-                                WriteData(n, String.Format(ResourceStringResolver.GetString(358713631), jy.kjs(jy.kjt(r.idArt)), jy.kjs(jy.kjt(r.desCassa))))
+                                WriteData(n, String.Format(ResourceStringResolver.GetString(358713631), DateFormatter.kjs(DateFormatter.kjt(r.idArt)), DateFormatter.kjs(DateFormatter.kjt(r.desCassa))))
 
                             End If
 
@@ -434,11 +434,11 @@ Friend NotInheritable Class ReceiptPrinter2
 
                             If r.idArticolo Is Nothing Then
 
-                                WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), jy.kjs(jy.kjt(r.desCassa))))
+                                WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.kjs(DateFormatter.kjt(r.desCassa))))
 
                             Else
 
-                                WriteData(n, String.Format(ResourceStringResolver.GetString(358713631), jy.kjs(jy.kjt(r.idArt)), jy.kjs(jy.kjt(r.desCassa))))
+                                WriteData(n, String.Format(ResourceStringResolver.GetString(358713631), DateFormatter.kjs(DateFormatter.kjt(r.idArt)), DateFormatter.kjs(DateFormatter.kjt(r.desCassa))))
 
                             End If
 

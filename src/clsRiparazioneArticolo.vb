@@ -1,4 +1,4 @@
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 ''' <summary>
 ''' One item line in a repair, built either from a stored riparazioneRiga or from an articolo with a

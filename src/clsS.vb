@@ -1,5 +1,5 @@
 Imports DevExpress.Xpo
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 Imports System.Text
 Imports Chilkat
 Imports Newtonsoft.Json

@@ -106,7 +106,7 @@ Partial Public Class ctlEmissioneDocumento
                 End If
             Next
         End If
-        Dim lserili As serialeVendita = Nothing
+        Dim lserili As clsDatiPagamento = Nothing
         If LoyaltyPoints.GetFlagSetting() Then
             lserili = BuildFidelityRedemption(lvenditaTesAppena.gid, lvenditaTesAppena.tipoDoc, lvenditaTesAppena.dataDoc)
         End If

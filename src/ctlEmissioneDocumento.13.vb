@@ -711,4 +711,59 @@ Partial Public Class ctlEmissioneDocumento
 
     End Sub
 
+
+    ' The print format (LoadPrintFormat, unset: vuoto), the device a receipt goes to, and the
+    ' document context of the control.
+    Public Enum DocumentAction
+        vuoto
+        Receipt
+        DOCUMENT
+        Export
+        Xml
+        PaymentReceipt
+        ReceiptFile
+        ReceiptWriter
+        ReceiptPrinter
+        ReceiptPrinter2
+        ReceiptPrinter3
+        ReceiptPrinter6
+        ReceiptPrinter7
+        FiscalPrinter
+        CefPrinter
+        FTEXPORT
+        RT_GENERIC
+        CUSTOM_RT
+        ORION_790
+        ORION_790_XML
+        OLIVETTI_8000
+        OLIVETTI_PRT500A
+        stampanteCFeRemota
+        stampanteCFeTimbro
+        stampanteAXFiscale
+        ticketSmart
+        resetOrderSmart
+        creaComposizione
+        preventivazione
+        fatturazione
+        carico
+        ordini
+        fattureXct
+        fattureCct
+        spesa
+        resoCliente
+    End Enum
+
+    Public Enum DocInsertPosition
+        noAssociazioneACliente
+        Documento
+        Ascending
+        Bottom
+        tagliorapido
+        goccia
+    End Enum
+
+    ' Stored as the index of the configuration's combo box.
+    Public Enum FocusTarget
+        Articolo
+    End Enum
 End Class

@@ -7,7 +7,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraGrid.Views.Grid
 Imports CALTEVEX.COM.dati
-Imports caltevex.com.tmp
+Imports CaltevexCom.tmp
 
 Partial Public Class ctlEmissioneDocumento
     Inherits DevExpress.XtraEditors.XtraUserControl

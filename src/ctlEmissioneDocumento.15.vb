@@ -6,7 +6,7 @@ Imports dn_crypt
 Partial Public Class ctlEmissioneDocumento
     Inherits DevExpress.XtraEditors.XtraUserControl : Implements IActivatable
 
-    Friend Sub LoadAppointment(appointment As CALTEVEX.COM.dati.appuntamento, source As ActivationHandler)
+    Friend Sub LoadAppointment(appointment As CALTEVEX.COM.dati.appuntamento, source As IActivatable)
         ' With no appointment, only the error dialog is shown and the current document stays as it
         ' is.
         If appointment Is Nothing Then

@@ -3,7 +3,7 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraEditors
 Imports System.ComponentModel
 Imports CALTEVEX.COM.dati
-Imports caltevex.com.tmp
+Imports CaltevexCom.tmp
 
 Partial Public Class ctlEmissioneDocumento
     Inherits XtraUserControl

@@ -62,7 +62,7 @@ Partial Public Class ctlEmissioneDocumento
     ''' This needs a customer type. When _autoPrint is set, it refuses when more than 10
     ''' fidelityPunto records exist. It returns Nothing when there is nothing to redeem.
     ''' </summary>
-    Private Function BuildFidelityRedemption(documentGid As Guid, note As String, documentDate As Date) As FidelityRedemption
+    Private Function BuildFidelityRedemption(documentGid As Guid, note As String, documentDate As Date) As clsDatiPagamento
         If _customer.idTipoCliente Is Nothing Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358709227), ResourceStringResolver.GetString(358709007), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return Nothing
@@ -79,7 +79,7 @@ Partial Public Class ctlEmissioneDocumento
         punti = New LoyaltyPoints(_customer.idCliente, _customer.idTipoCliente.gid, _customer.tessera)
         ' An eligible card or any document or coupon line is enough to build a redemption.
         If punti.IsEligible() OrElse (_documentLines.Count > 0 Or _couponLines.Count > 0) Then
-            Dim redemption As New FidelityRedemption()
+            Dim redemption As New clsDatiPagamento()
             redemption.SetDocumentNumber(_documentNumber)
             redemption.SetAssignedPoints(punti.AssignPoints(documentGid))
             redemption.SetArticlePoints(punti.ProcessDocumentArticles(documentGid, _documentLines))

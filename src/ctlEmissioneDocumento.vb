@@ -3,7 +3,7 @@ Imports DevExpress.Xpo
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class ctlEmissioneDocumento
     Inherits DevExpress.XtraEditors.XtraUserControl
-    Implements Global.IActivatable
+    Implements Global.CaltevexCom.IActivatable
 
     ''' <summary>
     ''' Container whose members are released first in Dispose, so any component added to it is
@@ -24,7 +24,7 @@ Partial Public Class ctlEmissioneDocumento
     Private _resultItems As XPCollection(Of testClass)
     Private CurrentQuantity As Decimal
     Private _articleCount As Int32
-    Private _paymentType As Global.DocumentBuilder.PaymentType
+    Private _paymentType As Global.CaltevexCom.DocumentBuilder.PaymentType
     Private _fiscalState As Global.LicenseStatus
     Private _autoPrint As Boolean
     ''' <summary>
@@ -65,21 +65,21 @@ Partial Public Class ctlEmissioneDocumento
     Private _articlePromotions As XPCollection(Of CALTEVEX.COM.dati.promozioneArticolo)
     Private _activePromotions As XPCollection(Of CALTEVEX.COM.dati.promozioneArticolo)
     Private _alternatePromotions As XPCollection(Of CALTEVEX.COM.dati.promozioneArticolo)
-    Private _cache As Dictionary(Of Guid, Global.DocumentBatch)
+    Private _cache As Dictionary(Of Guid, Global.CaltevexCom.DocumentBatch)
     Private _documentNumber As Integer
     Private _discountLineCount As Integer
     Private _articleLineCount As Integer
-    Private _documentLines As List(Of Global.DocumentEntry)
-    Private _couponLines As List(Of Global.CouponLine)
+    Private _documentLines As List(Of Global.CaltevexCom.DocumentEntry)
+    Private _couponLines As List(Of Global.CaltevexCom.CouponLine)
     Private _customerId As Guid
-    Private _captionMode As Global.SalesDiscounts.DisplayMode
+    Private _captionMode As Global.CaltevexCom.SalesDiscounts.DisplayMode
     Private _dialogAccepted As Boolean
     Private _appointmentId As Guid
-    Private _docKind As Global.DocumentBuilder.eTipoDocumento
+    Private _docKind As Global.CaltevexCom.DocumentBuilder.eTipoDocumento
     Private _blockingEnabled As Boolean
     Private _blockingGid As Guid
     Private _isOnline As Boolean
-    Private DocumentSource As Global.ActivationHandler
+    Private DocumentSource As Global.CaltevexCom.IActivatable
     Private _appointment As CALTEVEX.COM.dati.appuntamento
     Private _linkedArticles As List(Of CALTEVEX.COM.dati.articolo)
     Private _customerServices As XPCollection(Of CALTEVEX.COM.dati.clienteServizi)

@@ -142,7 +142,7 @@ Public NotInheritable Class ReceiptWriter
     ''' pagamenti must not be Nothing. The eADEBITO, eASSEGNO and eBONIFICO payment lines read
     ''' documento.idCliente, so it must be set for those types.
     ''' </summary>
-    Friend Shared Sub WriteReceipt(documento As docTes, commento As String, tipoPagamento As DocumentBuilder.PaymentType, pagamento As docPagamento, pagamenti As List(Of clsPagamentoScontrino))
+    Friend Shared Sub WriteReceipt(documento As docTes, commento As String, tipoPagamento As DocumentBuilder.PaymentType, pagamento As clsDatiPagamento, pagamenti As List(Of clsPagamentoScontrino))
 
         '----------------------------------------------------------------------------
         '--- Voci 

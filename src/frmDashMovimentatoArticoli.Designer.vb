@@ -82,7 +82,7 @@ Partial Class frmDashMovimentatoArticoli
         '
         'btnEsci
         '
-        Me.btnEsci.Image = Global.ImageResources.CancelIcon
+        Me.btnEsci.Image = Global.CaltevexCom.ImageResources.CancelIcon
         Me.btnEsci.Location = New System.Drawing.Point(926, 12)
         Me.btnEsci.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.btnEsci.Name = "btnEsci"
@@ -93,7 +93,7 @@ Partial Class frmDashMovimentatoArticoli
         '
         'btnStampa
         '
-        Me.btnStampa.Image = Global.ImageResources.SearchIcon
+        Me.btnStampa.Image = Global.CaltevexCom.ImageResources.SearchIcon
         Me.btnStampa.Location = New System.Drawing.Point(757, 12)
         Me.btnStampa.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.btnStampa.Name = "btnStampa"

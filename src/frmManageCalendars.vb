@@ -183,4 +183,11 @@ Partial Public NotInheritable Class DocumentFactory
 
         Return False
     End Function
+
+    ' Stored as an Integer; 0, the unset value, is NotActive.
+    Public Enum ActivationState
+        NotActive = 0
+        nessun_pagamento
+        non_pagati
+    End Enum
 End Class

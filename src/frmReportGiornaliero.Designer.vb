@@ -67,7 +67,7 @@ Partial Class frmReportGiornaliero
         '
         'ExportButton
         '
-        Me.ExportButton.Image = Global.ImageResources.PrieStampantePiccola32
+        Me.ExportButton.Image = Global.CaltevexCom.ImageResources.PrieStampantePiccola32
         Me.ExportButton.Location = New System.Drawing.Point(374, 135)
         Me.ExportButton.Name = "BtnAnteprima"
         Me.ExportButton.Size = New System.Drawing.Size(152, 38)
@@ -105,7 +105,7 @@ Partial Class frmReportGiornaliero
         '
         Me.PrintButton.Appearance.Font = New System.Drawing.Font("Tahoma", 10.0!)
         Me.PrintButton.Appearance.Options.UseFont = True
-        Me.PrintButton.Image = Global.ImageResources.ESCI1
+        Me.PrintButton.Image = Global.CaltevexCom.ImageResources.ESCI1
         Me.PrintButton.Location = New System.Drawing.Point(183, 135)
         Me.PrintButton.Name = "BtnStampa"
         Me.PrintButton.Size = New System.Drawing.Size(187, 38)
@@ -117,7 +117,7 @@ Partial Class frmReportGiornaliero
         '
         Me.CancelButton.Appearance.Font = New System.Drawing.Font("Tahoma", 10.0!)
         Me.CancelButton.Appearance.Options.UseFont = True
-        Me.CancelButton.Image = Global.ImageResources.CancelIcon
+        Me.CancelButton.Image = Global.CaltevexCom.ImageResources.CancelIcon
         Me.CancelButton.Location = New System.Drawing.Point(12, 135)
         Me.CancelButton.Name = "BtnChiudi"
         Me.CancelButton.Size = New System.Drawing.Size(167, 38)
@@ -155,7 +155,7 @@ Partial Class frmReportGiornaliero
         Me.TitleLabelItem.AppearanceItemCaption.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold)
         Me.TitleLabelItem.AppearanceItemCaption.Options.UseFont = True
         Me.TitleLabelItem.CustomizationFormText = "Data di Stampa :"
-        CType(Me.TitleLabelItem, DevExpress.XtraLayout.LayoutControlItem).Image = Global.ImageResources.TitleImage
+        CType(Me.TitleLabelItem, DevExpress.XtraLayout.LayoutControlItem).Image = Global.CaltevexCom.ImageResources.TitleImage
         Me.TitleLabelItem.Location = New System.Drawing.Point(0, 0)
         Me.TitleLabelItem.Name = "LayoutControlItem4"
         Me.TitleLabelItem.Size = New System.Drawing.Size(518, 36)

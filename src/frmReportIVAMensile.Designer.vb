@@ -109,7 +109,7 @@ Partial Class frmReportIVAMensile
         '
         Me.btnVenEff.Appearance.Font = New System.Drawing.Font("Tahoma", 10.0!)
         Me.btnVenEff.Appearance.Options.UseFont = True
-        Me.btnVenEff.Image = Global.ImageResources.vinosCosti
+        Me.btnVenEff.Image = Global.CaltevexCom.ImageResources.vinosCosti
         Me.btnVenEff.Location = New System.Drawing.Point(257, 143)
         Me.btnVenEff.Name = "btnVenEff"
         Me.btnVenEff.Size = New System.Drawing.Size(241, 38)
@@ -121,7 +121,7 @@ Partial Class frmReportIVAMensile
         '
         Me.btnExit.Appearance.Font = New System.Drawing.Font("Tahoma", 10.0!)
         Me.btnExit.Appearance.Options.UseFont = True
-        Me.btnExit.Image = Global.ImageResources.CancelIcon
+        Me.btnExit.Image = Global.CaltevexCom.ImageResources.CancelIcon
         Me.btnExit.Location = New System.Drawing.Point(12, 143)
         Me.btnExit.Name = "btnExit"
         Me.btnExit.Size = New System.Drawing.Size(241, 38)
@@ -159,7 +159,7 @@ Partial Class frmReportIVAMensile
         Me.SimpleLabelItem1.AppearanceItemCaption.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold)
         Me.SimpleLabelItem1.AppearanceItemCaption.Options.UseFont = True
         Me.SimpleLabelItem1.CustomizationFormText = "SimpleLabelItem1"
-        Me.SimpleLabelItem1.Image = Global.ImageResources.vinosStatistiche
+        Me.SimpleLabelItem1.Image = Global.CaltevexCom.ImageResources.vinosStatistiche
         Me.SimpleLabelItem1.Location = New System.Drawing.Point(0, 0)
         Me.SimpleLabelItem1.Name = "SimpleLabelItem1"
         Me.SimpleLabelItem1.Size = New System.Drawing.Size(490, 36)

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmVendutoPerFornitoreEMarca
-    Inherits Global.MainForm
+    Inherits Global.CaltevexCom.MainForm
 
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -71,7 +71,7 @@ Partial Class frmVendutoPerFornitoreEMarca
         Me.FlyoutPanel = New DevExpress.Utils.FlyoutPanel()
         Me.FlyoutPanelControl = New DevExpress.Utils.FlyoutPanelControl()
         Me.FlyoutLayout = New DevExpress.XtraLayout.LayoutControl()
-        Me.DateRangePicker = New Global.DateRangePanel()
+        Me.DateRangePicker = New Global.CaltevexCom.DateRangePanel()
         Me.FlyoutRootGroup = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.FlyoutPickerItem = New DevExpress.XtraLayout.LayoutControlItem()
         Me.SeventhDataColumn = New DevExpress.XtraGrid.Columns.GridColumn()
@@ -210,7 +210,7 @@ Partial Class frmVendutoPerFornitoreEMarca
         '
         'FilterButton
         '
-        Me.FilterButton.Image = Global.ImageResources.aabl
+        Me.FilterButton.Image = Global.CaltevexCom.ImageResources.aabl
         Me.FilterButton.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
         Me.FilterButton.Location = New System.Drawing.Point(305, 12)
         Me.FilterButton.Name = "SimpleButtonExport2Escel"
@@ -221,7 +221,7 @@ Partial Class frmVendutoPerFornitoreEMarca
         '
         'PrintButton
         '
-        Me.PrintButton.Image = Global.ImageResources.aaeg
+        Me.PrintButton.Image = Global.CaltevexCom.ImageResources.aaeg
         Me.PrintButton.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
         Me.PrintButton.Location = New System.Drawing.Point(847, 12)
         Me.PrintButton.Name = "SimpleButtonFiltroAvanzato"
@@ -232,7 +232,7 @@ Partial Class frmVendutoPerFornitoreEMarca
         '
         'RefreshButton
         '
-        Me.RefreshButton.Image = Global.ImageResources.zyk
+        Me.RefreshButton.Image = Global.CaltevexCom.ImageResources.zyk
         Me.RefreshButton.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
         Me.RefreshButton.Location = New System.Drawing.Point(244, 12)
         Me.RefreshButton.Name = "SimpleButtonAggiorna"
@@ -243,7 +243,7 @@ Partial Class frmVendutoPerFornitoreEMarca
         '
         'FlyoutButton
         '
-        Me.FlyoutButton.Image = Global.ImageResources.zxk
+        Me.FlyoutButton.Image = Global.CaltevexCom.ImageResources.zxk
         Me.FlyoutButton.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
         Me.FlyoutButton.Location = New System.Drawing.Point(192, 12)
         Me.FlyoutButton.Name = "SimpleButtonAiuto"
@@ -736,7 +736,7 @@ Partial Class frmVendutoPerFornitoreEMarca
     Friend WithEvents FlyoutPanel As DevExpress.Utils.FlyoutPanel
     Friend WithEvents FlyoutPanelControl As DevExpress.Utils.FlyoutPanelControl
     Friend WithEvents FlyoutLayout As DevExpress.XtraLayout.LayoutControl
-    Friend WithEvents DateRangePicker As Global.DateRangePanel
+    Friend WithEvents DateRangePicker As Global.CaltevexCom.DateRangePanel
     Friend WithEvents FlyoutRootGroup As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents FlyoutPickerItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents RefreshButton As DevExpress.XtraEditors.SimpleButton

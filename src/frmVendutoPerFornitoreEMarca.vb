@@ -6,7 +6,7 @@ Public Class frmVendutoPerFornitoreEMarca
     Private xpoDataView As DevExpress.Xpo.XPDataView = Nothing
 
     Private Sub frmVendutoPerFornitoreEMarca_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim impostazione As Short = Global.ArticleStock.GetMinimumStockSetting()
+        Dim impostazione As Short = Global.CaltevexCom.ArticleStock.GetMinimumStockSetting()
 
         ' A negative setting keeps the designer formats.
         If impostazione >= 0 Then
@@ -19,9 +19,9 @@ Public Class frmVendutoPerFornitoreEMarca
         ' The default period runs from the first of January of this year to today.
         Me.StartDate.EditValue = New Date(Today.Year, 1, 1)
         Me.EndDate.EditValue = Today
-        Me.SixthDataColumn.Visible = Global.TagliaService.xme()
-        Me.FifthDataColumn.Visible = Global.TagliaService.xme()
-        Me.SeventhDataColumn.Visible = Global.TagliaService.xmg()
+        Me.SixthDataColumn.Visible = Global.CaltevexCom.TagliaService.xme()
+        Me.FifthDataColumn.Visible = Global.CaltevexCom.TagliaService.xme()
+        Me.SeventhDataColumn.Visible = Global.CaltevexCom.TagliaService.xmg()
         Me.resetSQL()
     End Sub
 
@@ -50,16 +50,16 @@ Public Class frmVendutoPerFornitoreEMarca
                                    mdb.DBSCADENZARIO_DATA_DEL_PAGAMENTO, _
                                    mdb.GETDATA_DATA_FINE_FINE_MESE_PREVISIONE_PAGAMENTO}
             ps_value = New Object() {Me.StartDate.EditValue, _
-                                     Global.DateFormatter.kkc(CDate(Me.EndDate.EditValue)), _
-                                     Global.ViewHelpers.PaymentTypeToText(Global.DocumentBuilder.PaymentType.eFATTURATO)}
+                                     Global.CaltevexCom.DateFormatter.kkc(CDate(Me.EndDate.EditValue)), _
+                                     Global.CaltevexCom.ViewHelpers.PaymentTypeToText(Global.CaltevexCom.DocumentBuilder.PaymentType.eFATTURATO)}
         Else
             ps_nam = New String() {mdb.DBSCADENZARIO_DATA_DEL_PAGAMENTO, _
                                    mdb.DBSCADENZARIO_DATA_DEL_PAGAMENTO, _
                                    mdb.GETDATA_DATA_FINE_FINE_MESE_PREVISIONE_PAGAMENTO, _
                                    mdb.ID_FORNITORE}
             ps_value = New Object() {Me.StartDate.EditValue, _
-                                     Global.DateFormatter.kkc(CDate(Me.EndDate.EditValue)), _
-                                     Global.ViewHelpers.PaymentTypeToText(Global.DocumentBuilder.PaymentType.eFATTURATO), _
+                                     Global.CaltevexCom.DateFormatter.kkc(CDate(Me.EndDate.EditValue)), _
+                                     Global.CaltevexCom.ViewHelpers.PaymentTypeToText(Global.CaltevexCom.DocumentBuilder.PaymentType.eFATTURATO), _
                                      Me.SupplierLookUp.EditValue}
         End If
         ' The view's properties depend on the detail check box, so the view is rebuilt on every
@@ -84,13 +84,13 @@ Public Class frmVendutoPerFornitoreEMarca
         ' chosen, matching the clause whereScadenze appends.
         xpoDataView.LoadData(Me.Session.ExecuteQuery(Me.whereScadenze, ps_nam, ps_value))
         ' The filter is set after loading, so excluded codes stay hidden on every reload.
-        xpoDataView.Filter = Global.ArticleStock.ExcludedCodesCriteria()
+        xpoDataView.Filter = Global.CaltevexCom.ArticleStock.ExcludedCodesCriteria()
         Try
             ' EndUpdate sits in Finally so the grid is not left locked if binding fails.
             Me.Grid.BeginUpdate()
             Me.Grid.DataSource = Me.xpoDataView
         Catch ex As Exception
-            Dim lex As New Global.ErrorReporter(DIALOG_ERROR_DEFAULT, ex, "resetSQL")
+            Dim lex As New Global.CaltevexCom.ErrorReporter(DIALOG_ERROR_DEFAULT, ex, "resetSQL")
             lex.ShowErrorDialog(True)
         Finally
             Me.Grid.EndUpdate()
@@ -135,16 +135,16 @@ Public Class frmVendutoPerFornitoreEMarca
     End Sub
 
     Private Sub FilterButton_Click(sender As Object, e As EventArgs) Handles FilterButton.Click
-        Dim f As New Global.FilterDialog
+        Dim f As New Global.CaltevexCom.FilterDialog
         Try
             f.SetGridControl(Me.Grid)
             ' Start the dialog from the filter already active on the grid.
             f.GetFilterControl().FilterCriteria = Me.GridView.ActiveFilterCriteria
-            If f.ShowDialog(Global.Startup.GetMainForm()) = DialogResult.OK Then
-                Dim stato As Global.LicenseManager.LicenseStatus = Global.LicenseManager.GetLicenseStatus()
+            If f.ShowDialog(Global.CaltevexCom.Startup.GetMainForm()) = DialogResult.OK Then
+                Dim stato As Global.CaltevexCom.LicenseManager.LicenseStatus = Global.CaltevexCom.LicenseManager.GetLicenseStatus()
                 ' The licence is checked only after the user confirms; without one, the grid keeps
                 ' its current filter.
-                If stato = Global.LicenseManager.LicenseStatus.LICENSE_EXIPRED Or stato = Global.LicenseManager.LicenseStatus.NO_LICENSE Then
+                If stato = Global.CaltevexCom.LicenseManager.LicenseStatus.LICENSE_EXIPRED Or stato = Global.CaltevexCom.LicenseManager.LicenseStatus.NO_LICENSE Then
                     XtraMessageBox.Show("Licenza scaduta o non presente.", "NegozioFacile", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 Else
                     Me.GridView.ActiveFilterCriteria = f.GetFilterControl().FilterCriteria

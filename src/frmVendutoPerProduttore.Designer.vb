@@ -85,7 +85,7 @@ Partial Class frmVendutoPerProduttore
         '
         'PrintButton
         '
-        Me.PrintButton.Image = Global.ImageResources.printer32x32
+        Me.PrintButton.Image = Global.CaltevexCom.ImageResources.printer32x32
         Me.PrintButton.Location = New System.Drawing.Point(282, 282)
         Me.PrintButton.Name = "btnStampa"
         Me.PrintButton.Size = New System.Drawing.Size(267, 38)
@@ -95,7 +95,7 @@ Partial Class frmVendutoPerProduttore
         '
         'CloseButton
         '
-        Me.CloseButton.Image = Global.ImageResources.CancelIcon
+        Me.CloseButton.Image = Global.CaltevexCom.ImageResources.CancelIcon
         Me.CloseButton.Location = New System.Drawing.Point(12, 282)
         Me.CloseButton.Name = "btnChiudi"
         Me.CloseButton.Size = New System.Drawing.Size(266, 38)

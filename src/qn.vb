@@ -228,6 +228,18 @@ Partial Public NotInheritable Class InventoryOperations
     End Sub
 #End Region
 
+
+    Public Enum InventoryScope
+        SingleProducer
+        AllProducers
+        PER_FORNITORI
+    End Enum
+
+    Public Enum ImportMode
+        setNulla
+        CedoleSpese_1_iva
+        CedoleSpese_2_iva
+    End Enum
 End Class
 
 Public NotInheritable Class ConstantSynchronizer

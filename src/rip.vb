@@ -1,4 +1,4 @@
-Imports CaltevexCom, CaltevexCom.dati
+Imports CaltevexCom, CALTEVEX.COM.dati
 Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraEditors
 
@@ -673,7 +673,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
                 tmpRit.Save()
             End If
 
-            Dim tmpMDP2 As dje_qN2Z3H5GUMHA5XV8VKCW9A9MABURERSAWMVDR35N5R24MWRVV3QDA_ejd = Nothing
+            Dim tmpMDP2 As clsDatiPagamento = Nothing
 
             ' Loyalty points, printing and affiliate commission happen only for SCONTRINO. A
             ' non-fiscal document is created and linked but not printed here.
@@ -711,7 +711,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
     ''' <param name="tipoDoc"></param>
     Private Function CreateLoyaltyEntry(ByVal idDocumento As Guid,
                          ByVal tipoDoc As String,
-                         ByVal dataDoc As Date) As dje_qN2Z3H5GUMHA5XV8VKCW9A9MABURERSAWMVDR35N5R24MWRVV3QDA_ejd
+                         ByVal dataDoc As Date) As clsDatiPagamento
 
         ' Returns Nothing whenever no points are awarded. CreateDocument passes that on to
         ' PrintDocument.
@@ -753,7 +753,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
         If _fid.IsEligible() Then
             '■■■■■■■■ OTTIMO, ALLORA PROCEDO 
             'devo assegnare i punti
-            Dim skhj = New dje_qN2Z3H5GUMHA5XV8VKCW9A9MABURERSAWMVDR35N5R24MWRVV3QDA_ejd
+            Dim skhj = New clsDatiPagamento
 
             skhj.yle(LoyaltyPoints.GetCustomerPoints(CurrentCustomer, dateChanged))
             skhj.ylg(_fid.AssignPoints(idDocumento))

@@ -276,7 +276,7 @@ Partial Class rptFatturaSubRiepilogoIva
         'XpCollection1
         '
         Me.XpCollection1.LoadingEnabled = False
-        Me.XpCollection1.ObjectType = GetType(CaltevexCom.dati.docRig)
+        Me.XpCollection1.ObjectType = GetType(CALTEVEX.COM.dati.docRig)
         Me.XpCollection1.Session = Me.Session1
         '
         'rptFatturaSubRiepilogoIva

@@ -1,4 +1,4 @@
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 Public Class rptFatturaSubRiepilogoIva
 

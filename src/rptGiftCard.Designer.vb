@@ -206,7 +206,7 @@ Partial Class rptGiftCard
         'XpCollection1
         '
         Me.XpCollection1.LoadingEnabled = False
-        Me.XpCollection1.ObjectType = GetType(CaltevexCom.dati.giftCard)
+        Me.XpCollection1.ObjectType = GetType(CALTEVEX.COM.dati.giftCard)
         Me.XpCollection1.Session = Me.Session1
         '
         'XrBarCode1

@@ -722,7 +722,7 @@ Partial Class rptPreventivo
         '
         'XpCollection1
         '
-        Me.XpCollection1.ObjectType = GetType(CaltevexCom.dati.savedDocTes)
+        Me.XpCollection1.ObjectType = GetType(CALTEVEX.COM.dati.savedDocTes)
         Me.XpCollection1.Session = Me.Session1
         '
         'listinoIvatoF

@@ -1,6 +1,6 @@
 Imports DevExpress.XtraReports.UI
 Imports System.Drawing.Printing
-Imports CaltevexCom.dati
+Imports CALTEVEX.COM.dati
 
 Public Class rptPreventivo
 

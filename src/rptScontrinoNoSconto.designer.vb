@@ -298,7 +298,7 @@ Partial Class rptScontrinoNoSconto
         '
         'XpCollection1
         '
-        Me.XpCollection1.ObjectType = GetType(CaltevexCom.dati.docTes)
+        Me.XpCollection1.ObjectType = GetType(CALTEVEX.COM.dati.docTes)
         Me.XpCollection1.Session = Me.Session1
         '
         'prezzoSingolo

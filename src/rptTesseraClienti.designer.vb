@@ -96,7 +96,7 @@ Partial Class rptTesseraClienti
         '
         'XpCollection1
         '
-        Me.XpCollection1.ObjectType = GetType(CaltevexCom.dati.cliente)
+        Me.XpCollection1.ObjectType = GetType(CALTEVEX.COM.dati.cliente)
         Me.XpCollection1.Session = Me.Session1
         '
         'rptTesseraClienti

@@ -24,7 +24,7 @@ Public NotInheritable Class WebCatalogSync
     ''' <summary>
     ''' A blank web description fails with idWC -1 and a logged error. Any other value passes.
     ''' </summary>
-    Friend Shared Function ValidateWebDescription(ByRef tgS As tgSistema) As caltevex.com.clsRisultatoOperazione
+    Friend Shared Function ValidateWebDescription(ByRef tgS As tgSistema) As CaltevexCom.clsRisultatoOperazione
         Dim wValidationResult As New clsRisultatoOperazione
         If String.IsNullOrWhiteSpace(tgS.descrizioneWeb) Then
             wValidationResult.idWC = -1
@@ -39,7 +39,7 @@ Public NotInheritable Class WebCatalogSync
     ''' <summary>
     ''' Sends the settings record to the web catalog and stores the returned rid and idWC.
     ''' </summary>
-    Friend Shared Function SyncWithWebCatalog(tgS As tgSistema) As caltevex.com.clsRisultatoOperazione
+    Friend Shared Function SyncWithWebCatalog(tgS As tgSistema) As CaltevexCom.clsRisultatoOperazione
 
 
         Dim wMsgOK As String : Dim wMsgKO As String

@@ -1,7 +1,7 @@
 ' Stand-in for the outside licensing component LicenseService: there is no licence here, so every check refuses.
 
 ''' <summary>
-''' Status checks refuse by throwing (their callers catch it and take their no-licence path); the
+''' Status checks answer NO_LICENSE; deactivating throws, as there is nothing to deactivate; the
 ''' clock check fails and the licence data is empty. Nothing is read that could make a check pass.
 ''' </summary>
 Public NotInheritable Class LicenseService
@@ -10,8 +10,8 @@ Public NotInheritable Class LicenseService
         EQUAL
     End Enum
 
-    Private Shared Function Refuse() As Integer
-        Throw New UnauthorizedAccessException("No licence.")
+    Private Shared Function Refuse() As LicenseStatus
+        Return LicenseStatus.NO_LICENSE
     End Function
 
     Public Shared Sub SetSubfolderName(name As String)
@@ -22,7 +22,7 @@ Public NotInheritable Class LicenseService
 
     ''' <summary>Deactivating needs a licence to deactivate.</summary>
     Public Shared Sub ead(keepLocal As Boolean)
-        Refuse()
+        Throw New UnauthorizedAccessException("No licence.")
     End Sub
 
     ''' <summary>Clock check against the licence date: without a licence it never holds.</summary>
@@ -43,72 +43,72 @@ Public NotInheritable Class LicenseService
         Return String.Empty
     End Function
 
-    Public Shared Function getCurrentLicenseStatus() As Integer
+    Public Shared Function getCurrentLicenseStatus() As LicenseStatus
         Return Refuse()
     End Function
 
     ' The status checks, under the names the callers use.
-    Public Shared Function eao(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function eao(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function CheckLicense(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function CheckLicense(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function checkLicenseByModuleId(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function checkLicenseByModuleId(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function GetLicenseStatus(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function GetLicenseStatus(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function GetStatus(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function GetStatus(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function GetFeatureStatus(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function GetFeatureStatus(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function CheckStatus(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function CheckStatus(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function CheckAccess(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function CheckAccess(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function VerifyLicense(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function VerifyLicense(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function GetModuleStatus(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function GetModuleStatus(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function GetAccessLevel(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function GetAccessLevel(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function DaConfigurazione(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function DaConfigurazione(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function CheckFeature(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function CheckFeature(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function ufaLivelloAbilitazione(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function ufaLivelloAbilitazione(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function VerificaLicenzaClient(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function VerificaLicenzaClient(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function GetBaseFeaturesLicense(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function GetBaseFeaturesLicense(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function GeneraLicenzaECaricaAbilitazione(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function GeneraLicenzaECaricaAbilitazione(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function getLicense(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function getLicense(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function ValidateLicenza(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function ValidateLicenza(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function GetLicenseState(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function GetLicenseState(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
-    Public Shared Function CREDITI_LIVELLO5(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As Integer
+    Public Shared Function CREDITI_LIVELLO5(productId As UInteger, moduleId As UInteger, flag1 As Boolean, flag2 As Boolean) As LicenseStatus
         Return Refuse()
     End Function
 

@@ -1,0 +1,382 @@
+Imports System.Globalization
+Imports System.IO
+Imports System.Text
+
+''' <summary>
+''' Shared helpers for text, dates, prices and images: texts cut to a length or made plain for the
+''' receipt printers, day and month limits, prices with and without VAT, images to bytes and back.
+''' The code calls several of them under more than one name.
+''' </summary>
+Public NotInheritable Class DateFormatter
+
+#Region "text"
+
+    ''' <summary>The first length characters of the text; Nothing gives an empty text.</summary>
+    Friend Shared Function Truncate(ByVal text As String, ByVal length As Integer) As String
+        If text Is Nothing Then Return String.Empty
+        If length < 0 Then length = 0
+        Return If(text.Length > length, text.Substring(0, length), text)
+    End Function
+
+    Friend Shared Function TruncateText(ByVal text As String, ByVal length As Integer) As String
+        Return Truncate(text, length)
+    End Function
+
+    Friend Shared Function tronca(ByVal text As String, ByVal length As Integer) As String
+        Return Truncate(text, length)
+    End Function
+
+    Friend Shared Function LeftB(ByVal text As String, ByVal length As Integer) As String
+        Return Truncate(text, length)
+    End Function
+
+    Friend Shared Function kjr(ByVal text As String, ByVal length As Integer) As String
+        Return Truncate(text, length)
+    End Function
+
+    ''' <summary>Fills an empty field from the first one: its text cut to the length.</summary>
+    Friend Shared Function AddDays(ByVal text As String, ByVal length As Integer) As String
+        Return Truncate(text, length)
+    End Function
+
+    ''' <summary>The text trimmed and cut to the length, for the web service.</summary>
+    Friend Shared Function stringaPerWeb(ByVal text As String, ByVal length As Integer) As String
+        Return Truncate(If(text, String.Empty).Trim(), length)
+    End Function
+
+    ''' <summary>The last length characters of the text.</summary>
+    Friend Shared Function Right(ByVal text As String, ByVal length As Integer) As String
+        Return Microsoft.VisualBasic.Right(If(text, String.Empty), length)
+    End Function
+
+    ''' <summary>
+    ''' The text as the receipt printers take it: accents dropped, double quotes made single, any
+    ''' other character outside printable ASCII made a blank.
+    ''' </summary>
+    Friend Shared Function ToPrintable(ByVal text As String) As String
+        If String.IsNullOrEmpty(text) Then Return String.Empty
+        Dim sb As New StringBuilder(text.Length)
+        For Each c As Char In text.Normalize(NormalizationForm.FormD)
+            If CharUnicodeInfo.GetUnicodeCategory(c) = UnicodeCategory.NonSpacingMark Then Continue For
+            If c = """"c Then
+                sb.Append("'"c)
+            ElseIf c < " "c OrElse AscW(c) > 126 Then
+                sb.Append(" "c)
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString()
+    End Function
+
+    Friend Shared Function ToAscii(ByVal text As String) As String
+        Return ToPrintable(text)
+    End Function
+
+    Friend Shared Function Normalize(ByVal text As String) As String
+        Return ToPrintable(text)
+    End Function
+
+    Friend Shared Function ElformaString(ByVal text As String) As String
+        Return ToPrintable(text)
+    End Function
+
+    Friend Shared Function UserFriendlystring(ByVal text As String) As String
+        Return ToPrintable(text)
+    End Function
+
+    Friend Shared Function Prepara_x_StampaScontrino(ByVal text As String) As String
+        Return ToPrintable(text)
+    End Function
+
+    Friend Shared Function ToText(ByVal text As String) As String
+        Return ToPrintable(text)
+    End Function
+
+    Friend Shared Function Format(ByVal text As String) As String
+        Return ToPrintable(text)
+    End Function
+
+    Friend Shared Function FormatText(ByVal text As String) As String
+        Return ToPrintable(text)
+    End Function
+
+    Friend Shared Function kjt(ByVal text As String) As String
+        Return ToPrintable(text)
+    End Function
+
+    Friend Shared Function kjv(ByVal text As String) As String
+        Return ToPrintable(text)
+    End Function
+
+    ''' <summary>The printable text without the blanks around it.</summary>
+    Friend Shared Function kjs(ByVal text As String) As String
+        Return ToPrintable(text).Trim()
+    End Function
+
+    ''' <summary>The printable text without the NUL characters a printer line cannot carry.</summary>
+    Friend Shared Function PadZero(ByVal text As String) As String
+        Return If(text, String.Empty).Replace(ChrW(0), String.Empty)
+    End Function
+
+    ''' <summary>A key for web addresses: lower case, plain letters and digits joined by hyphens.</summary>
+    Friend Shared Function GetSlug(ByVal text As String) As String
+        Dim plain As String = ToPrintable(text).ToLowerInvariant()
+        Dim sb As New StringBuilder(plain.Length)
+        For Each c As Char In plain
+            If Char.IsLetterOrDigit(c) Then
+                sb.Append(c)
+            ElseIf sb.Length > 0 AndAlso sb(sb.Length - 1) <> "-"c Then
+                sb.Append("-"c)
+            End If
+        Next
+        Return sb.ToString().TrimEnd("-"c)
+    End Function
+
+    Friend Shared Function FormatKey(ByVal text As String) As String
+        Return GetSlug(text)
+    End Function
+
+    ''' <summary>The text made safe for a URL query value.</summary>
+    Friend Shared Function Encode(ByVal text As String) As String
+        Return Uri.EscapeDataString(If(text, String.Empty))
+    End Function
+
+    ''' <summary>
+    ''' What the password box shows for a stored password: as many characters of the encrypted
+    ''' text as the password has, never the password itself.
+    ''' </summary>
+    Friend Shared Function DecodeText(ByVal encrypted As String, ByVal length As Integer) As String
+        Return Truncate(encrypted, length)
+    End Function
+
+#End Region
+
+#Region "values"
+
+    ''' <summary>True for Nothing, DBNull and an empty text.</summary>
+    Friend Shared Function IsEmpty(ByVal value As Object) As Boolean
+        Return value Is Nothing OrElse TypeOf value Is DBNull OrElse (TypeOf value Is String AndAlso CStr(value).Length = 0)
+    End Function
+
+    Friend Shared Function kjy(ByVal value As Object) As Boolean
+        Return IsEmpty(value)
+    End Function
+
+    ''' <summary>True when minimum &lt;= value &lt;= maximum.</summary>
+    Friend Shared Function IsBetween(ByVal value As Decimal, ByVal minimum As Decimal, ByVal maximum As Decimal) As Boolean
+        Return value >= minimum AndAlso value <= maximum
+    End Function
+
+    Friend Shared Function IsInRange(ByVal value As Decimal, ByVal minimum As Decimal, ByVal maximum As Decimal) As Boolean
+        Return IsBetween(value, minimum, maximum)
+    End Function
+
+    Friend Shared Function IntervalliSEGNO(ByVal value As Decimal, ByVal minimum As Decimal, ByVal maximum As Decimal) As Boolean
+        Return IsBetween(value, minimum, maximum)
+    End Function
+
+    ''' <summary>The item of a checked list whose value is the given one, or Nothing.</summary>
+    Friend Shared Function FindCheckedItem(ByVal items As IEnumerable, ByVal value As Object) As Object
+        For Each item As Object In items
+            If Equals(item.Value, value) Then Return item
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>An amount as the electronic invoice writes it ("1234.50"); a blank text is 0.</summary>
+    Friend Shared Function FromStrToCurr(ByVal text As String) As Decimal
+        If String.IsNullOrWhiteSpace(text) Then Return 0D
+        Return Decimal.Parse(text.Trim(), NumberStyles.Number, CultureInfo.InvariantCulture)
+    End Function
+
+#End Region
+
+#Region "dates"
+
+    ''' <summary>The last moment of the day of the date.</summary>
+    Friend Shared Function GetEndOfDay(ByVal value As Date) As Date
+        Return value.Date.AddDays(1).AddTicks(-1)
+    End Function
+
+    Friend Shared Function FineGiornata(ByVal value As Date) As Date
+        Return GetEndOfDay(value)
+    End Function
+
+    Friend Shared Function getDataTimeEsteso(ByVal value As Date) As Date
+        Return GetEndOfDay(value)
+    End Function
+
+    Friend Shared Function jDateTime(ByVal value As Date) As Date
+        Return GetEndOfDay(value)
+    End Function
+
+    Friend Shared Function kkc(ByVal value As Date) As Date
+        Return GetEndOfDay(value)
+    End Function
+
+    ''' <summary>The first day of the month of the date.</summary>
+    Friend Shared Function kka(ByVal value As Date) As Date
+        Return New Date(value.Year, value.Month, 1)
+    End Function
+
+    ''' <summary>The last moment of the month of the date.</summary>
+    Friend Shared Function kkb(ByVal value As Date) As Date
+        Return kka(value).AddMonths(1).AddTicks(-1)
+    End Function
+
+    ''' <summary>True when the date is not later than today.</summary>
+    Friend Shared Function kkq(ByVal value As Date) As Boolean
+        Return value.Date <= Date.Today
+    End Function
+
+    ''' <summary>A date as the electronic invoice writes it (yyyy-MM-dd); other forms are tried too.</summary>
+    Friend Shared Function ParseDate(ByVal text As String) As Date
+        Dim result As Date
+        If Date.TryParseExact(If(text, String.Empty).Trim(), "yyyy-MM-dd", CultureInfo.InvariantCulture, DateTimeStyles.None, result) Then Return result
+        Return Date.Parse(text, CultureInfo.CurrentCulture)
+    End Function
+
+    Friend Shared Function kks(ByVal text As String) As Date
+        Return ParseDate(text)
+    End Function
+
+    ''' <summary>A date as the invoice service takes it (yyyy-MM-dd).</summary>
+    Friend Shared Function toDataFattureCheck(ByVal value As Date) As String
+        Return value.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>True when the lot is missing or its expiry date is past.</summary>
+    Friend Shared Function IsLotExpired(ByVal lot As Object) As Boolean
+        If lot Is Nothing Then Return True
+        Return CDate(lot.dataScadenza).Date < Date.Today
+    End Function
+
+#End Region
+
+#Region "prices"
+
+    ''' <summary>The price with VAT of a net price.</summary>
+    Friend Shared Function AddVat(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return PriceMath.AddVat(net, vatPercent)
+    End Function
+
+    Friend Shared Function calcolaPrezzo(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return AddVat(net, vatPercent)
+    End Function
+
+    Friend Shared Function getPrezzoIvato(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return AddVat(net, vatPercent)
+    End Function
+
+    Friend Shared Function netto2lordo(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return AddVat(net, vatPercent)
+    End Function
+
+    Friend Shared Function kko(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return AddVat(net, vatPercent)
+    End Function
+
+    ''' <summary>The net price of a price with VAT.</summary>
+    Friend Shared Function RemoveVat(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return PriceMath.RemoveVat(gross, vatPercent)
+    End Function
+
+    Friend Shared Function calcolaPrezzoIvato(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return RemoveVat(gross, vatPercent)
+    End Function
+
+    Friend Shared Function GetNetFromGross(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return RemoveVat(gross, vatPercent)
+    End Function
+
+    Friend Shared Function GetNetPrice(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return RemoveVat(gross, vatPercent)
+    End Function
+
+    Friend Shared Function NetFromGross(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return RemoveVat(gross, vatPercent)
+    End Function
+
+    Friend Shared Function ScorporaIva(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return RemoveVat(gross, vatPercent)
+    End Function
+
+    Friend Shared Function calcolaScorporoIVA(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return RemoveVat(gross, vatPercent)
+    End Function
+
+    Friend Shared Function getPrezzoNetto(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return RemoveVat(gross, vatPercent)
+    End Function
+
+    Friend Shared Function lordo2Netto(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return RemoveVat(gross, vatPercent)
+    End Function
+
+    Friend Shared Function kkp(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
+        Return RemoveVat(gross, vatPercent)
+    End Function
+
+    ''' <summary>The price raised by the percentage.</summary>
+    Friend Shared Function ApplyPercentage(ByVal price As Decimal, ByVal percent As Decimal) As Decimal
+        Return price + price * percent / 100D
+    End Function
+
+#End Region
+
+#Region "images"
+
+    ''' <summary>The image as PNG bytes; Nothing gives Nothing.</summary>
+    Friend Shared Function ImageToBytes(ByVal img As Image) As Byte()
+        If img Is Nothing Then Return Nothing
+        Using ms As New MemoryStream()
+            img.Save(ms, Imaging.ImageFormat.Png)
+            Return ms.ToArray()
+        End Using
+    End Function
+
+    Friend Shared Function ImageToByteArray(ByVal img As Image) As Byte()
+        Return ImageToBytes(img)
+    End Function
+
+    Friend Shared Function kkk(ByVal img As Image) As Byte()
+        Return ImageToBytes(img)
+    End Function
+
+    ''' <summary>The image of the bytes; Nothing or no bytes give Nothing.</summary>
+    Friend Shared Function BytesToImage(ByVal bytes As Byte()) As Image
+        If bytes Is Nothing OrElse bytes.Length = 0 Then Return Nothing
+        Using ms As New MemoryStream(bytes)
+            Return New Bitmap(Image.FromStream(ms))
+        End Using
+    End Function
+
+    Friend Shared Function kkl(ByVal bytes As Byte()) As Image
+        Return BytesToImage(bytes)
+    End Function
+
+#End Region
+
+#Region "receipt xml"
+
+    ''' <summary>Writes a sold row of the receipt: department, quantity, price and description.</summary>
+    Friend Shared Sub scriviNodoDaDocRow(ByVal w As Xml.XmlWriter, ByVal department As Object, ByVal quantity As Decimal, ByVal price As Decimal, ByVal description As String)
+        w.WriteStartElement("riga")
+        w.WriteAttributeString("reparto", Convert.ToString(department, CultureInfo.InvariantCulture))
+        w.WriteAttributeString("qta", quantity.ToString(CultureInfo.InvariantCulture))
+        w.WriteAttributeString("prezzo", price.ToString(CultureInfo.InvariantCulture))
+        w.WriteString(ToPrintable(description))
+        w.WriteEndElement()
+    End Sub
+
+    ''' <summary>Writes a description-only row of the receipt.</summary>
+    Friend Shared Sub scriviNodoDaDocRow_reso(ByVal w As Xml.XmlWriter, ByVal description As String)
+        w.WriteStartElement("riga")
+        w.WriteString(ToPrintable(description))
+        w.WriteEndElement()
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,54 @@
+''' <summary>
+''' The header of the edit windows: a Save and a Cancel button, which raise Save and Cancel.
+''' </summary>
+Public Class HeaderBar
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Public Event Save()
+    Public Event Cancel()
+
+    Public Sub New()
+        Dim cancelButton As New Button With {.Text = "Annulla", .Image = ImageResources.CancelIcon, .ImageAlign = ContentAlignment.MiddleLeft, .Dock = DockStyle.Right, .Width = 110}
+        Dim saveButton As New Button With {.Text = "Salva", .Image = ImageResources.OkIcon, .ImageAlign = ContentAlignment.MiddleLeft, .Dock = DockStyle.Right, .Width = 110}
+        AddHandler cancelButton.Click, Sub() RaiseEvent Cancel()
+        AddHandler saveButton.Click, Sub() RaiseEvent Save()
+        Controls.Add(saveButton)
+        Controls.Add(cancelButton)
+    End Sub
+End Class
+
+''' <summary>
+''' A panel that shows the operator signed in at this terminal; a click on it is the control's Click.
+''' </summary>
+Public Class ClickablePanel
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Private ReadOnly _label As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter}
+
+    Public Sub New()
+        Controls.Add(_label)
+        AddHandler _label.Click, Sub(s, e) OnClick(e)
+    End Sub
+
+    Friend Sub ShowDocument(ByVal operatorData As PermissionStore)
+        If operatorData IsNot Nothing Then
+            _label.Text = operatorData.GetSubjectName()
+            If operatorData.GetHighlightColor() <> Color.Empty Then BackColor = operatorData.GetHighlightColor()
+        End If
+        Visible = True
+    End Sub
+
+    Friend Sub HideDocument()
+        Visible = False
+    End Sub
+End Class
+
+''' <summary>The host of the document control's flyout.</summary>
+Public Class DocumentSource
+    Inherits DevExpress.XtraEditors.XtraUserControl
+End Class
+
+''' <summary>The content of the document control's second flyout.</summary>
+Public Class ActionFlyoutContent
+    Inherits DevExpress.XtraEditors.XtraUserControl
+End Class

@@ -1,0 +1,15 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class CodiciABarre
+        Inherits XPObject
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        <Association("articolo-CodiciABarres")>
+        Public Property idArticolo As articolo
+        Public Property codiceABarre As String
+    End Class
+End Namespace

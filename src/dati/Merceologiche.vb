@@ -1,0 +1,28 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class Merceologiche
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property idMerceologica As Integer
+        Public Property colore As Color
+
+        <Association("Merceologiche-Articolis")>
+        Public ReadOnly Property Articolis As XPCollection(Of articolo)
+            Get
+                Return GetCollection(Of articolo)("Articolis")
+            End Get
+        End Property
+
+        <Association("Merceologiche-famiglie")>
+        Public ReadOnly Property famiglie As XPCollection(Of famiglia)
+            Get
+                Return GetCollection(Of famiglia)("famiglie")
+            End Get
+        End Property
+    End Class
+End Namespace

@@ -1,0 +1,15 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class articoloCategorieWeb
+        Inherits BASE_ALL
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property categoriaWeb As categoriaWeb
+        <Association("articolo-categorieWeb")>
+        Public Property articolo As articolo
+    End Class
+End Namespace

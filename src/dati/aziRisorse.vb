@@ -1,0 +1,16 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class aziRisorse
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property banca As banca
+        Public Property IBAN As String
+        Public Property azienda As Company
+        Public Property predefinita As Boolean
+    End Class
+End Namespace

@@ -1,0 +1,14 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class blocchi_AC
+        Inherits BASE_ALL
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property gidPostazione As Guid
+        Public Property gidArticolo As Guid
+    End Class
+End Namespace

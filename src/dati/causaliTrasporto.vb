@@ -1,0 +1,11 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class causaliTrasporto
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+    End Class
+End Namespace

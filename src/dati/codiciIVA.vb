@@ -1,0 +1,33 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class codiciIVA
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property Percentuale As Decimal
+        Public Property IdIva As Integer
+        Public Property natura As Integer
+        Public Property isDefault As Boolean
+        Public Property riferimentoNormativo As String
+        Public Property esigibilita As Integer
+        Public Property idWC As String
+
+        <Association("codiciIVA-Articolis")>
+        Public ReadOnly Property Articolis As XPCollection(Of articolo)
+            Get
+                Return GetCollection(Of articolo)("Articolis")
+            End Get
+        End Property
+
+        <Association("codiciIVA-famiglie")>
+        Public ReadOnly Property famiglie As XPCollection(Of famiglia)
+            Get
+                Return GetCollection(Of famiglia)("famiglie")
+            End Get
+        End Property
+    End Class
+End Namespace

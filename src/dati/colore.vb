@@ -1,0 +1,20 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class colore
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property idWc As Integer
+
+        <Association("colore-articoli")>
+        Public ReadOnly Property articoli As XPCollection(Of articolo)
+            Get
+                Return GetCollection(Of articolo)("articoli")
+            End Get
+        End Property
+    End Class
+End Namespace

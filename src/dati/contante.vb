@@ -1,0 +1,17 @@
+Imports DevExpress.Xpo
+Imports DevExpress.Xpo.Metadata
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class contante
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property Valore As Decimal
+        <Size(SizeAttribute.Unlimited), ValueConverter(GetType(ImageValueConverter))>
+        Public Property immagine As Image
+        Public Property Tipo As Integer
+    End Class
+End Namespace

@@ -1,0 +1,22 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class docTesPagamento
+        Inherits BASE_ALL
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property importo As Decimal
+        Public Property idTipoPagamento As tipoPagamento
+        Public Property dataScadenza As Date
+        Public Property banca As banca
+        Public Property IBAN As String
+        <Association("docTes-pagamenti")>
+        Public Property docTes As docTes
+        Public Property dataPagamento As Date
+        Public Property pagato As Boolean
+        Public Property tipoPagamento As Integer
+    End Class
+End Namespace

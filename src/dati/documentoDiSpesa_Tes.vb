@@ -1,0 +1,40 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class documentoDiSpesa_Tes
+        Inherits BASE_ALL
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property allegato As String
+        Public Property idFornitore As fornitore
+        Public Property importoIvato As Decimal
+        Public Property dataDocumento As Date
+        Public Property numProtocollo As Integer
+        Public Property numDocumento As String
+        Public Property idInterno As Integer
+        Public Property dataRegistrazione As Date
+        Public Property tipoDocumento As Integer
+        Public Property pagamento As pagamento
+        Public Property importoNetto As Decimal
+        Public Property SDI_ID As String
+        Public Property sezionale As String
+        Public Property TT_Registrata As Boolean
+
+        <Association("documentoDiSpesa_Tes-righe")>
+        Public ReadOnly Property righe As XPCollection(Of documentoDiSpesa_Rig)
+            Get
+                Return GetCollection(Of documentoDiSpesa_Rig)("righe")
+            End Get
+        End Property
+
+        <Association("documentoDiSpesa_Tes-scadenze")>
+        Public ReadOnly Property scadenze As XPCollection(Of documentoDiSpesa_Scadenza)
+            Get
+                Return GetCollection(Of documentoDiSpesa_Scadenza)("scadenze")
+            End Get
+        End Property
+    End Class
+End Namespace

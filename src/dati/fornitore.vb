@@ -1,0 +1,35 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class fornitore
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property idFornitore As Integer
+        Public Property pagamento As pagamento
+        Public Property nazione As nazione
+        Public Property piva As String
+        Public Property cap As String
+        Public Property via As String
+        Public Property city As String
+        Public Property provincia As String
+        Public Property eMail As String
+
+        <Association("fornitore-Articoli")>
+        Public ReadOnly Property Articoli As XPCollection(Of articolo)
+            Get
+                Return GetCollection(Of articolo)("Articoli")
+            End Get
+        End Property
+
+        <Association("fornitore-famiglie")>
+        Public ReadOnly Property famiglie As XPCollection(Of famiglia)
+            Get
+                Return GetCollection(Of famiglia)("famiglie")
+            End Get
+        End Property
+    End Class
+End Namespace

@@ -1,0 +1,31 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class giftCard
+        Inherits BASE_ALL
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property bCode As String
+        Public Property intestatario As String
+        Public Property dataRilascio As Date
+        Public Property validaAl As Date
+        Public Property importoIniziale As Decimal
+
+        <Association("giftCard-giftCardsMovimenti")>
+        Public ReadOnly Property giftCardsMovimenti As XPCollection(Of giftCardsMovimento)
+            Get
+                Return GetCollection(Of giftCardsMovimento)("giftCardsMovimenti")
+            End Get
+        End Property
+
+        <NonPersistent>
+        Public ReadOnly Property bilancio As Decimal
+            Get
+                Return giftCardsMovimenti.Sum(Function(m) m.valore)
+            End Get
+        End Property
+    End Class
+End Namespace

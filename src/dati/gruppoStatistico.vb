@@ -1,0 +1,18 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class gruppoStatistico
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        <Association("gruppoStatistico-articoli")>
+        Public ReadOnly Property articoli As XPCollection(Of articoloGruppoStatistico)
+            Get
+                Return GetCollection(Of articoloGruppoStatistico)("articoli")
+            End Get
+        End Property
+    End Class
+End Namespace

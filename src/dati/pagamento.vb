@@ -1,0 +1,36 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class pagamento
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        <Association("tipoPagamento-pagamenti")>
+        Public Property idTipoPagamento As tipoPagamento
+        Public Property acconto As Decimal
+        Public Property risorsa As aziRisorse
+        Public Property s1 As Short
+        Public Property FM1 As Boolean
+        Public Property s2 As Short
+        Public Property FM2 As Boolean
+        Public Property s3 As Short
+        Public Property FM3 As Boolean
+        Public Property s4 As Short
+        Public Property FM4 As Boolean
+        Public Property s5 As Short
+        Public Property FM5 As Boolean
+        Public Property s6 As Short
+        Public Property FM6 As Boolean
+        Public Property nRate As Short
+
+        <Association("pagamento-clienti")>
+        Public ReadOnly Property clienti As XPCollection(Of cliente)
+            Get
+                Return GetCollection(Of cliente)("clienti")
+            End Get
+        End Property
+    End Class
+End Namespace

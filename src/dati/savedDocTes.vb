@@ -1,0 +1,54 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class savedDocTes
+        Inherits BASE_ALL
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        <Association("cliente-DDT")>
+        Public Property idCliente As cliente
+        Public Property statoPreventivo As Integer
+        Public Property numDoc As Integer
+        Public Property dataDoc As Date
+        Public Property data As Date
+        Public Property tipoDoc As String
+        Public Property acconto As Decimal
+        Public Property totDocIvato As Decimal
+        Public Property dataConferma As Date
+        Public Property documentiCollegati As String
+        Public Property modalitaPagamento As String
+        Public Property pagato As Boolean
+        Public Property note As String
+        Public Property noteInterne As String
+        Public Property totDoc As Decimal
+        Public Property dtOrigine As Guid
+        Public Property idAzienda As Company
+        Public Property idPagamento As pagamento
+        Public Property idVettore As vettore
+        Public Property fatturato As Boolean
+
+        <Association("savedDocTes-savedDocDatis")>
+        Public ReadOnly Property savedDocDatis As XPCollection(Of savedDocDati)
+            Get
+                Return GetCollection(Of savedDocDati)("savedDocDatis")
+            End Get
+        End Property
+
+        <Association("savedDocTes-savedDocRigs")>
+        Public ReadOnly Property savedDocRigs As XPCollection(Of savedDocRig)
+            Get
+                Return GetCollection(Of savedDocRig)("savedDocRigs")
+            End Get
+        End Property
+
+        <Association("savedDocTes-docTesCollection")>
+        Public ReadOnly Property docTesCollection As XPCollection(Of docTes)
+            Get
+                Return GetCollection(Of docTes)("docTesCollection")
+            End Get
+        End Property
+    End Class
+End Namespace

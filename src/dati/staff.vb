@@ -1,0 +1,24 @@
+Imports DevExpress.Xpo
+Imports DevExpress.Xpo.Metadata
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class staff
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property passWord As String
+        Public Property nome As String
+        Public Property ruolo As Integer
+        Public Property colore As Color
+        Public Property attivo As Boolean
+        Public Property nomeVisualizzato As String
+        <Size(SizeAttribute.Unlimited), ValueConverter(GetType(ImageValueConverter))>
+        Public Property tImg As Image
+        <Size(SizeAttribute.Unlimited), ValueConverter(GetType(ImageValueConverter))>
+        Public Property foto As Image
+        Public Property userName As String
+    End Class
+End Namespace

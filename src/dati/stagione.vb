@@ -1,0 +1,18 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class stagione
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        <Association("stagione-articoli")>
+        Public ReadOnly Property articoli As XPCollection(Of articolo)
+            Get
+                Return GetCollection(Of articolo)("articoli")
+            End Get
+        End Property
+    End Class
+End Namespace

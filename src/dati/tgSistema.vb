@@ -1,0 +1,38 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class tgSistema
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property sigla As String
+        Public Property idWC As Integer
+        Public Property descrizioneWeb As String
+        Public Property predefinito As Boolean
+        Public Property slug As String
+
+        <Association("tgSistema-articoli")>
+        Public ReadOnly Property articoli As XPCollection(Of articolo)
+            Get
+                Return GetCollection(Of articolo)("articoli")
+            End Get
+        End Property
+
+        <Association("tgSistema-taglie")>
+        Public ReadOnly Property taglie As XPCollection(Of taglia)
+            Get
+                Return GetCollection(Of taglia)("taglie")
+            End Get
+        End Property
+
+        <Association("tgSistema-famiglie")>
+        Public ReadOnly Property famiglie As XPCollection(Of famiglia)
+            Get
+                Return GetCollection(Of famiglia)("famiglie")
+            End Get
+        End Property
+    End Class
+End Namespace

@@ -1,0 +1,14 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class tipoCliente
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        <Association("listino-tipoClientes")>
+        Public Property listino As listino
+    End Class
+End Namespace

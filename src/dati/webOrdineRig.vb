@@ -1,0 +1,23 @@
+Imports DevExpress.Xpo
+
+Namespace Global.CALTEVEX.COM.dati
+    Public Class webOrdineRig
+        Inherits BASE_ALL_DESC
+
+        Public Sub New(session As Session)
+            MyBase.New(session)
+        End Sub
+
+        Public Property idArticolo As articolo
+        <Association("webOrdine-righe")>
+        Public Property ordineWeb As webOrdine
+        Public Property idIva As codiciIVA
+        Public Property nRig As Integer
+        Public Property sku As String
+        Public Property qta As Integer
+        Public Property listino As Decimal
+        Public Property listinoIvato As Decimal
+        Public Property listinoNetto As Decimal
+        Public Property listinoNettoIvato As Decimal
+    End Class
+End Namespace

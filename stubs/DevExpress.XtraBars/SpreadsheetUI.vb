@@ -1,0 +1,100 @@
+' Stand-in for DevExpress.XtraSpreadsheet.UI and .Design: the spreadsheet ribbon's designer-declared items, pages and groups, as plain BarItems and ribbon parts.
+Imports DevExpress.XtraBars
+Imports DevExpress.XtraBars.Ribbon
+
+Namespace DevExpress.XtraSpreadsheet.UI
+    Public Class SpreadsheetBarController : Inherits System.ComponentModel.Component : End Class
+    Public Class AlignmentRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ArrangeRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class CellsRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ChangeBorderLineColorItem : Inherits BarButtonItem : End Class
+    Public Class ChangeBorderLineStyleItem : Inherits BarButtonItem : End Class
+    Public Class ChangeCellFillColorItem : Inherits BarButtonItem : End Class
+    Public Class ChangeFontColorItem : Inherits BarButtonItem : End Class
+    Public Class ChangeFontNameItem : Inherits BarButtonItem : End Class
+    Public Class ChangeFontSizeItem : Inherits BarButtonItem : End Class
+    Public Class ChangeNumberFormatItem : Inherits BarButtonItem : End Class
+    Public Class ChangeSheetTabColorItem : Inherits BarButtonItem : End Class
+    Public Class ChangesRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ChartToolsRibbonPageCategory : Inherits RibbonPageCategory : End Class
+    Public Class ChartsDesignDataRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ChartsDesignLayoutsRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ChartsDesignRibbonPage : Inherits RibbonPage : End Class
+    Public Class ChartsDesignStylesRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ChartsDesignTypeRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ChartsFormatArrangeRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ChartsFormatRibbonPage : Inherits RibbonPage : End Class
+    Public Class ChartsLayoutAnalysisRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ChartsLayoutAxesRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ChartsLayoutLabelsRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ChartsLayoutRibbonPage : Inherits RibbonPage : End Class
+    Public Class ChartsRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ClipboardRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class CommonRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class DataRibbonPage : Inherits RibbonPage : End Class
+    Public Class DefinedNameListItem : Inherits BarButtonItem : End Class
+    Public Class DrawingFormatArrangeRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class DrawingFormatRibbonPage : Inherits RibbonPage : End Class
+    Public Class DrawingToolsRibbonPageCategory : Inherits RibbonPageCategory : End Class
+    Public Class EditingRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class FileRibbonPage : Inherits RibbonPage : End Class
+    Public Class FontRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class FormulaAuditingRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class FormulaCalculationRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class FormulaDefinedNamesRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class FormulasRibbonPage : Inherits RibbonPage : End Class
+    Public Class FunctionLibraryRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class FunctionsCompatibilityItem : Inherits BarButtonItem : End Class
+    Public Class FunctionsDateAndTimeItem : Inherits BarButtonItem : End Class
+    Public Class FunctionsEngineeringItem : Inherits BarButtonItem : End Class
+    Public Class FunctionsFinancialItem : Inherits BarButtonItem : End Class
+    Public Class FunctionsInformationItem : Inherits BarButtonItem : End Class
+    Public Class FunctionsLogicalItem : Inherits BarButtonItem : End Class
+    Public Class FunctionsLookupAndReferenceItem : Inherits BarButtonItem : End Class
+    Public Class FunctionsMathAndTrigonometryItem : Inherits BarButtonItem : End Class
+    Public Class FunctionsStatisticalItem : Inherits BarButtonItem : End Class
+    Public Class FunctionsTextItem : Inherits BarButtonItem : End Class
+    Public Class FunctionsWebItem : Inherits BarButtonItem : End Class
+    Public Class GalleryChangeStyleItem : Inherits BarButtonItem : End Class
+    Public Class GalleryChartLayoutItem : Inherits BarButtonItem : End Class
+    Public Class GalleryChartStyleItem : Inherits BarButtonItem : End Class
+    Public Class GalleryFormatAsTableItem : Inherits BarButtonItem : End Class
+    Public Class GalleryTableStylesItem : Inherits BarButtonItem : End Class
+    Public Class HomeRibbonPage : Inherits RibbonPage : End Class
+    Public Class IllustrationsRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class InsertRibbonPage : Inherits RibbonPage : End Class
+    Public Class LinksRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class NumberRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class PageLayoutRibbonPage : Inherits RibbonPage : End Class
+    Public Class PageSetupPaperKindItem : Inherits BarButtonItem : End Class
+    Public Class PageSetupPrintRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class PageSetupRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class PageSetupShowRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class PictureFormatArrangeRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class PictureFormatRibbonPage : Inherits RibbonPage : End Class
+    Public Class PictureToolsRibbonPageCategory : Inherits RibbonPageCategory : End Class
+    Public Class RenameTableItem : Inherits BarButtonItem : End Class
+    Public Class ReviewRibbonPage : Inherits RibbonPage : End Class
+    Public Class ShowRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class SortAndFilterRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class SpreadsheetCommandBarButtonGalleryDropDownItem : Inherits BarButtonItem : End Class
+    Public Class SpreadsheetCommandBarButtonItem : Inherits BarButtonItem : End Class
+    Public Class SpreadsheetCommandBarCheckItem : Inherits BarButtonItem : End Class
+    Public Class SpreadsheetCommandBarSubItem : Inherits BarButtonItem : End Class
+    Public Class StylesRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class SymbolsRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class TablePropertiesRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class TableStyleOptionsRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class TableStylesRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class TableToolsDesignRibbonPage : Inherits RibbonPage : End Class
+    Public Class TableToolsRibbonPageCategory : Inherits RibbonPageCategory : End Class
+    Public Class TableToolsRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class TablesRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ViewRibbonPage : Inherits RibbonPage : End Class
+    Public Class WindowRibbonPageGroup : Inherits RibbonPageGroup : End Class
+    Public Class ZoomRibbonPageGroup : Inherits RibbonPageGroup : End Class
+End Namespace
+
+Namespace DevExpress.XtraSpreadsheet.Design
+    Public Class RepositoryItemSpreadsheetFontSizeEdit : Inherits DevExpress.XtraEditors.Repository.RepositoryItemComboBox : End Class
+End Namespace
