@@ -1,70 +1,167 @@
 Partial Class ArticleListForm
     Inherits PageHostControl
 
-    Friend WithEvents xpCollection00 As DevExpress.Xpo.XPCollection
-    Friend WithEvents layoutControl As DevExpress.XtraLayout.LayoutControl
-    Friend WithEvents gridControl As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PrimaryCollection As DevExpress.Xpo.XPCollection
+    Friend WithEvents MainLayoutControl As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents MainGridControl As DevExpress.XtraGrid.GridControl
+    Friend WithEvents MainGridView As DevExpress.XtraGrid.Views.Grid.GridView
 
-    Public WithEvents layoutGroup As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents layoutItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents gridColumn01 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn02 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn03 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn04 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn05 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn06 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn07 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents lookUpEdit01 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents gridColumn08 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn09 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn10 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn11 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn12 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn13 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn14 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn15 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn16 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn17 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn18 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn19 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents xpCollection01 As DevExpress.Xpo.XPCollection
-    Friend WithEvents lookUpEdit02 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents xpCollection02 As DevExpress.Xpo.XPCollection
-    Friend WithEvents xpCollection03 As DevExpress.Xpo.XPCollection
-    Friend WithEvents xpCollection04 As DevExpress.Xpo.XPCollection
-    Friend WithEvents xpCollection05 As DevExpress.Xpo.XPCollection
-    Friend WithEvents lookUpEdit03 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents lookUpEdit04 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents lookUpEdit05 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents textEdit01 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
-    Friend WithEvents textEdit02 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
-    Friend WithEvents textEdit03 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
-    Friend WithEvents gridColumn20 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn21 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents textEdit04 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
-    Friend WithEvents gridColumn22 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn23 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn24 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents xpCollection06 As DevExpress.Xpo.XPCollection
-    Friend WithEvents xpCollection07 As DevExpress.Xpo.XPCollection
-    Friend WithEvents gridColumn25 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents lookUpEdit06 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents gridColumn26 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents lookUpEdit07 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents xpCollection08 As DevExpress.Xpo.XPCollection
-    Friend WithEvents xpCollection09 As DevExpress.Xpo.XPCollection
-    Friend WithEvents gridColumn27 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents lookUpEdit08 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents gridColumn28 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents lookUpEdit09 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents gridColumn29 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents xpCollection10 As DevExpress.Xpo.XPCollection
-    Friend WithEvents lookUpEdit10 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents gridColumn30 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents xpCollection11 As DevExpress.Xpo.XPCollection
-    Friend WithEvents gridColumn31 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents lookUpEdit11 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents gridColumn32 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents gridColumn33 As DevExpress.XtraGrid.Columns.GridColumn
+    Public WithEvents RootLayoutGroup As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents RootLayoutItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ColumnSlot01 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot02 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot03 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot05 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot04 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot06 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot07 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents LookUpEditSlot01 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents ColumnSlot08 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot09 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot10 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot11 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot12 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot13 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents UnitColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot14 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot15 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot16 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot17 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot18 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CollectionSlot01 As DevExpress.Xpo.XPCollection
+    Friend WithEvents LookUpEditSlot02 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents CollectionSlot02 As DevExpress.Xpo.XPCollection
+    Friend WithEvents CollectionSlot03 As DevExpress.Xpo.XPCollection
+    Friend WithEvents CollectionSlot04 As DevExpress.Xpo.XPCollection
+    Friend WithEvents CollectionSlot05 As DevExpress.Xpo.XPCollection
+    Friend WithEvents LookUpEditSlot03 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents LookUpEditSlot04 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents LookUpEditSlot05 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents TextEditSlot02 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents TextEditSlot03 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents TextEditSlot01 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents ColumnSlot19 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot30 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NoteEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents DiscountColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents VatColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot20 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CollectionSlot06 As DevExpress.Xpo.XPCollection
+    Friend WithEvents CollectionSlot07 As DevExpress.Xpo.XPCollection
+    Friend WithEvents ColumnSlot21 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents LookUpEditSlot06 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents ColumnSlot22 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents LookUpEditSlot07 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents CollectionSlot09 As DevExpress.Xpo.XPCollection
+    Friend WithEvents CollectionSlot08 As DevExpress.Xpo.XPCollection
+    Friend WithEvents ColumnSlot23 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents LookUpEditSlot08 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents ColumnSlot24 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents LookUpEditSlot09 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents ColumnSlot25 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CollectionSlot10 As DevExpress.Xpo.XPCollection
+    Friend WithEvents LookUpEditSlot10 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents ColumnSlot26 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CollectionSlot11 As DevExpress.Xpo.XPCollection
+    Friend WithEvents ColumnSlot27 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents LookUpEditSlot11 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents ColumnSlot28 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSlot29 As DevExpress.XtraGrid.Columns.GridColumn
+
+    Friend Function GetArticleCollection() As DevExpress.Xpo.XPCollection
+        Return ArticleCollection
+    End Function
+    Friend Function GetCollectionSlot01() As DevExpress.Xpo.XPCollection
+        Return CollectionSlot01
+    End Function
+    Friend Function GetCollectionSlot02() As DevExpress.Xpo.XPCollection
+        Return CollectionSlot02
+    End Function
+    Friend Function GetCollectionSlot03() As DevExpress.Xpo.XPCollection
+        Return CollectionSlot03
+    End Function
+    Friend Function GetCollectionSlot04() As DevExpress.Xpo.XPCollection
+        Return CollectionSlot04
+    End Function
+    Friend Function GetCollectionSlot05() As DevExpress.Xpo.XPCollection
+        Return CollectionSlot05
+    End Function
+    Friend Function GetCollectionSlot06() As DevExpress.Xpo.XPCollection
+        Return CollectionSlot06
+    End Function
+    Friend Function GetCollectionSlot07() As DevExpress.Xpo.XPCollection
+        Return CollectionSlot07
+    End Function
+    Friend Function GetCollectionSlot08() As DevExpress.Xpo.XPCollection
+        Return CollectionSlot08
+    End Function
+    Friend Function GetCollectionSlot09() As DevExpress.Xpo.XPCollection
+        Return CollectionSlot09
+    End Function
+    Friend Function GetCollectionSlot10() As DevExpress.Xpo.XPCollection
+        Return CollectionSlot10
+    End Function
+    Friend Function GetCollectionSlot11() As DevExpress.Xpo.XPCollection
+        Return CollectionSlot11
+    End Function
+    Friend Function GetDataSession() As DevExpress.Xpo.Session
+        Return DataSession
+    End Function
+    Friend Function GetLookUpEditSlot07() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+        Return LookUpEditSlot07
+    End Function
+    Friend Function GetMainGridControl() As DevExpress.XtraGrid.GridControl
+        Return MainGridControl
+    End Function
+    Friend Function GetMainGridView() As DevExpress.XtraGrid.Views.Grid.GridView
+        Return MainGridView
+    End Function
+    Friend Sub SetMainGridView(ByVal value As DevExpress.XtraGrid.Views.Grid.GridView)
+        MainGridView = value
+    End Sub
+    Friend Function GetMarkupColumn() As DevExpress.XtraGrid.Columns.GridColumn
+        Return OrderColumn
+    End Function
+    Friend Function GetPrimaryCollection() As DevExpress.Xpo.XPCollection
+        Return PrimaryCollection
+    End Function
+    Friend Function GetStockColumn() As DevExpress.XtraGrid.Columns.GridColumn
+        Return ColumnSlot30
+    End Function
+    Friend Function GetSupplierCollection() As DevExpress.Xpo.XPCollection
+        Return SupplierCollection
+    End Function
+    Friend Function GetTotalItem() As DevExpress.XtraBars.BarStaticItem
+        Return TotalItem
+    End Function
+    Friend Function GetUnloadTypeColumn() As DevExpress.XtraGrid.Columns.GridColumn
+        Return InvoiceColumn
+    End Function
+    Friend Function GetDescriptionColumn() As DevExpress.XtraGrid.Columns.GridColumn
+        Return DescriptionColumn
+    End Function
+    Friend Function GetColumnSlot11() As DevExpress.XtraGrid.Columns.GridColumn
+        Return ColumnSlot11
+    End Function
+    Friend Function GetGrossPriceColumn() As DevExpress.XtraGrid.Columns.GridColumn
+        Return GrossColumn
+    End Function
+    Friend Function GetColumnSlot13() As DevExpress.XtraGrid.Columns.GridColumn
+        Return ColumnSlot13
+    End Function
+    Friend Function GetUnitColumn() As DevExpress.XtraGrid.Columns.GridColumn
+        Return UnitColumn
+    End Function
+    Friend Function GetSerialColumn() As DevExpress.XtraGrid.Columns.GridColumn
+        Return SerialColumn
+    End Function
+    Friend Function GetBarcodeColumn() As DevExpress.XtraGrid.Columns.GridColumn
+        Return BarcodeColumn
+    End Function
+    Friend Function GetColumnSlot08() As DevExpress.XtraGrid.Columns.GridColumn
+        Return ColumnSlot08
+    End Function
+    Friend Function GetColumnSlot17() As DevExpress.XtraGrid.Columns.GridColumn
+        Return ColumnSlot17
+    End Function
 End Class

@@ -14,71 +14,71 @@ Imports System.Windows.Forms
 Partial Public NotInheritable Class ArticleListForm
     Inherits PageHostControl
 
-    Friend WithEvents xpCollection12 As DevExpress.Xpo.XPCollection
-    Friend WithEvents lookUpEdit12 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents gridColumn34 As GridColumn
-    Friend WithEvents gridColumn35 As GridColumn
-    Friend WithEvents gridColumn36 As GridColumn
-    Friend WithEvents gridColumn37 As GridColumn
-    Friend WithEvents gridColumn38 As GridColumn
-    Friend WithEvents textEdit05 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
-    Friend WithEvents gridColumn39 As GridColumn
-    Friend WithEvents gridColumn40 As GridColumn
-    Friend WithEvents xpCollection13 As DevExpress.Xpo.XPCollection
-    Friend WithEvents gridColumn41 As GridColumn
-    Friend WithEvents lookUpEdit13 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
-    Friend WithEvents gridColumn42 As GridColumn
-    Friend WithEvents textEdit06 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
-    Friend WithEvents gridColumn43 As GridColumn
-    Friend WithEvents gridColumn44 As GridColumn
-    Friend WithEvents gridColumn45 As GridColumn
-    Friend WithEvents gridColumn46 As GridColumn
-    Friend WithEvents gridColumn47 As GridColumn
-    Friend WithEvents pictureEdit01 As DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
-    Friend WithEvents gridColumn48 As GridColumn
-    Friend WithEvents textEdit07 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
-    Friend WithEvents gridColumn49 As GridColumn
-    Friend WithEvents gridColumn50 As GridColumn
-    Friend WithEvents gridColumn51 As GridColumn
-    Friend WithEvents gridColumn52 As GridColumn
-    Friend WithEvents gridColumn53 As GridColumn
-    Friend WithEvents gridColumn54 As GridColumn
-    Friend WithEvents gridColumn55 As GridColumn
-    Friend WithEvents gridColumn56 As GridColumn
-    Friend WithEvents gridColumn57 As GridColumn
-    Friend WithEvents gridColumn58 As GridColumn
-    Friend WithEvents gridColumn59 As GridColumn
-    Friend WithEvents gridColumn60 As GridColumn
-    Friend WithEvents gridColumn61 As GridColumn
-    Friend WithEvents gridColumn62 As GridColumn
-    Friend WithEvents gridColumn63 As GridColumn
-    Friend WithEvents gridColumn64 As GridColumn
-    Friend WithEvents gridColumn65 As GridColumn
-    Friend WithEvents textEdit08 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
-    Friend WithEvents gridColumn66 As GridColumn
-    Friend WithEvents gridColumn67 As GridColumn
-    Friend WithEvents gridColumn68 As GridColumn
-    Friend WithEvents imageComboBox01 As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
-    Friend WithEvents barManager As DevExpress.XtraBars.BarManager
-    Friend WithEvents bar As DevExpress.XtraBars.Bar
-    Friend WithEvents barStaticItem As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents barButtonItem As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents barDockControl01 As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents barDockControl02 As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents barDockControl03 As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents barDockControl04 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents ArticleCollection As DevExpress.Xpo.XPCollection
+    Friend WithEvents CategoryLookup As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents ColumnSlot31 As GridColumn
+    Friend WithEvents ColumnSlot32 As GridColumn
+    Friend WithEvents ColumnSlot33 As GridColumn
+    Friend WithEvents CodeColumn As GridColumn
+    Friend WithEvents DescriptionColumn As GridColumn
+    Friend WithEvents TextEditSlot04 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents PriceColumn As GridColumn
+    Friend WithEvents QuantityColumn As GridColumn
+    Friend WithEvents SupplierCollection As DevExpress.Xpo.XPCollection
+    Friend WithEvents TotalColumn As GridColumn
+    Friend WithEvents UnitLookup As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents CodeFilterColumn As GridColumn
+    Friend WithEvents RemarksEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents StatusColumn As GridColumn
+    Friend WithEvents DateColumn As GridColumn
+    Friend WithEvents BarcodeColumn As GridColumn
+    Friend WithEvents SerialColumn As GridColumn
+    Friend WithEvents LocationColumn As GridColumn
+    Friend WithEvents ImageEditor As DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
+    Friend WithEvents LotColumn As GridColumn
+    Friend WithEvents QuantityEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents ExpiryColumn As GridColumn
+    Friend WithEvents NetColumn As GridColumn
+    Friend WithEvents GrossColumn As GridColumn
+    Friend WithEvents TaxColumn As GridColumn
+    Friend WithEvents MarginColumn As GridColumn
+    Friend WithEvents WeightColumn As GridColumn
+    Friend WithEvents VolumeColumn As GridColumn
+    Friend WithEvents ColorColumn As GridColumn
+    Friend WithEvents SizeColumn As GridColumn
+    Friend WithEvents SupplierColumn As GridColumn
+    Friend WithEvents BrandColumn As GridColumn
+    Friend WithEvents ModelColumn As GridColumn
+    Friend WithEvents NoteColumn As GridColumn
+    Friend WithEvents CommentColumn As GridColumn
+    Friend WithEvents ReferenceColumn As GridColumn
+    Friend WithEvents CodeNoColumn As GridColumn
+    Friend WithEvents OrderColumn As GridColumn
+    Friend WithEvents DetailEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents LabelColumn As GridColumn
+    Friend WithEvents DeliveryColumn As GridColumn
+    Friend WithEvents InvoiceColumn As GridColumn
+    Friend WithEvents StatusImageBox As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents MainBarManager As DevExpress.XtraBars.BarManager
+    Friend WithEvents ToolBar As DevExpress.XtraBars.Bar
+    Friend WithEvents TotalItem As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents PrintButton As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents TopDock As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BottomDock As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents LeftDock As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents RightDock As DevExpress.XtraBars.BarDockControl
 
 #Region "Metodi"
 
     Private Sub ApplyQuantityFormat(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Me.GridColumnMrp.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.textEdit07.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.ColumnSlot30.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.QuantityEditor.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Dim y As Short = ArticleStock.GetMinimumStockSetting()
         ' A negative setting keeps the designer formats. Otherwise the setting is appended as text
         ' to the resolved prefix, so 3 gives the prefix followed by "3".
         If y >= 0 Then
-            Me.GridColumnMrp.DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) + CStr(CInt(y))
-            Me.textEdit07.EditFormat.FormatString = ResourceStringResolver.GetString(358725758) + CStr(CInt(y))
+            Me.ColumnSlot30.DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) + CStr(CInt(y))
+            Me.QuantityEditor.EditFormat.FormatString = ResourceStringResolver.GetString(358725758) + CStr(CInt(y))
         End If
         ' Only lists of 100 rows or more get here. An allowed state with a valid clock returns
         ' untouched, an allowed state with an expired clock shows a message then repositions, and

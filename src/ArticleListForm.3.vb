@@ -498,7 +498,7 @@ Partial Public NotInheritable Class ArticleListForm
 
 #Region "formattazione condizionale"
 
-    Private Sub dvArticoli_RowCellStyle(sender As System.Object, e As RowCellStyleEventArgs)
+    Private Sub dvArticoli_RowCellStyle(sender As System.Object, e As RowCellStyleEventArgs) Handles MainGridView.RowCellStyle
         If e.Column Is GetUnloadTypeColumn() Then
             ' Reads the type column of the row being drawn, not the focused row.
             Dim _tipo As ArticleStock.ArticleKind = CInt(GetMainGridView().GetRowCellValue(e.RowHandle, GetMainGridView().Columns(ResourceStringResolver.GetString(358641128))))
@@ -514,7 +514,7 @@ Partial Public NotInheritable Class ArticleListForm
 
 #Region "dvartic showediting"
 
-    Private Sub gridArt_ShowEditing(sender As Object, e As CancelEventArgs)
+    Private Sub gridArt_ShowEditing(sender As Object, e As CancelEventArgs) Handles MainGridView.ShowingEditor
         If GetMainGridView().FocusedColumn Is GetUnloadTypeColumn() Then
             Dim _art As articolo
             Dim _dvb As GridView = GetMainGridView()

@@ -12,7 +12,7 @@ Imports CALTEVEX.COM
 Partial Public NotInheritable Class ArticleListForm
     Inherits PageHostControl
 
-    Private Sub FilterSizeLookUp(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub FilterSizeLookUp(ByVal a As Object, ByVal e As EventArgs) Handles MainGridView.ShownEditor
 
         Dim gr = CType(a, GridView)
 
@@ -56,7 +56,7 @@ Partial Public NotInheritable Class ArticleListForm
         End Using
     End Sub
 
-    Private Sub HandleColumnDataSet(ByVal a As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CustomColumnDataEventArgs)
+    Private Sub HandleColumnDataSet(ByVal a As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CustomColumnDataEventArgs) Handles MainGridView.CustomUnboundColumnData
         Dim xv = CType(a, GridView)
         ' Only the stock and markup columns are handled here. Other columns keep their normal
         ' data.

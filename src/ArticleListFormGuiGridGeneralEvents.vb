@@ -67,7 +67,7 @@ Partial Public NotInheritable Class ArticleListForm
         UpdateRowCountCaption()
     End Sub
 
-    Private Sub SaveEditedRow(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs)
+    Private Sub SaveEditedRow(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles MainGridView.RowUpdated
         Dim art As dati.articolo = e.Row
         ' The description branch of OnCellValueChanged sets _isInitialized, so the next row save
         ' skips the timestamp and Save once and clears the flag. Every later row save stamps
@@ -81,7 +81,7 @@ Partial Public NotInheritable Class ArticleListForm
 
     End Sub
 
-    Private Sub OnCellValueChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
+    Private Sub OnCellValueChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles MainGridView.CellValueChanged
         Dim art As dati.articolo, dav As dati.articolo
 
         Dim ew As DevExpress.XtraGrid.Views.Grid.GridView = GetMainGridView()
@@ -346,7 +346,7 @@ Partial Public NotInheritable Class ArticleListForm
                 SaveLinkedArticles(artNew, f.GetRelatedProducts())
                 SaveUpsellItems(artNew, f.GetLinkedArticlesCache())
                 SaveNonVariableAttributes(artNew, f.GetNonVariableAttributes())
-                SaveRentalOptions(artNew, f.GetRentalOptions())
+                salvaOpzioniNoleggio(artNew, f.GetRentalOptions())
                 ' Stock is changed only for a positive quantity. Zero or a negative value adds no
                 ' movement.
                 If f.GetQuantityValue() > 0 Then
@@ -361,7 +361,7 @@ Partial Public NotInheritable Class ArticleListForm
                 End If
                 If artNew.confezione AndAlso artNew.articoloSingolo Is Nothing Then
                     If DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358722728), ResourceStringResolver.GetString(358722804), Windows.Forms.MessageBoxButtons.YesNo, Windows.Forms.MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                        LinkPackageArticle(artNew)
+                        nuovoArticoloWizard(artNew)
                     End If
 
                 End If
@@ -373,7 +373,7 @@ Partial Public NotInheritable Class ArticleListForm
                 End If
 
                 UpdateRowCountCaption()
-                SaveCommonAttributes(artNew, f.GetCheckedColorIds(), f.GetCheckedGuids())
+                salvaGruppoStatistico(artNew, f.GetCheckedColorIds(), f.GetCheckedGuids())
             End If
         End Using
 
@@ -392,7 +392,7 @@ Partial Public NotInheritable Class ArticleListForm
         ' The lookup uses the main session, since the nested unit of work no longer exists.
         If guidNewArticle <> Guid.Empty Then
             artSelezionato = GetDataSession().FindObject(Of dati.articolo)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358661595), guidNewArticle))
-            SelectArticle(artSelezionato)
+            articoloOpen(artSelezionato)
         End If
 
 

@@ -21,8 +21,6 @@ Partial NotInheritable Class ExpenseDocumentForm
     Friend WithEvents _linesGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents _linesView As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents _linesCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _addLineButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _removeLineButton As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents _dateColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _descriptionColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents _amountColumn As DevExpress.XtraGrid.Columns.GridColumn

@@ -286,7 +286,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
         Me.TypeEditor.Focus()
     End Sub
 
-    Private Sub AddExpenseLine(sender As Object, e As EventArgs)
+    Private Sub AddExpenseLine(sender As Object, e As EventArgs) Handles AddLineButton.Click
 
         ' The editor works on a line in a throwaway UnitOfWork that is never committed. Only its
         ' values are copied into a new line in the ItemsCollection session, so a cancelled editor
@@ -348,7 +348,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
         Me.DistributeAmounts()
     End Sub
 
-    Private Sub DeleteExpenseLine(sender As Object, e As EventArgs)
+    Private Sub DeleteExpenseLine(sender As Object, e As EventArgs) Handles RemoveLineButton.Click
         Dim rigaVistaDaCancellare As documentoDiSpesa_Rig = DirectCast(ViewHelpers.GetFocusedRow(Of documentoDiSpesa_Rig)(Me.ItemsGridView), documentoDiSpesa_Rig)
 
         If rigaVistaDaCancellare IsNot Nothing Then

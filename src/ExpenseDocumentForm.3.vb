@@ -15,7 +15,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
     ''' <summary>
     ''' Gestione selezione Allegato
     ''' </summary>
-    Private Sub BrowseAttachment(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    Private Sub BrowseAttachment(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles SearchEditor.ButtonClick
         ' numDocumento is part of the stored file name, so it is required first.
         If String.IsNullOrWhiteSpace(_currentExpense.numDocumento) Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358835407), ResourceStringResolver.GetString(358835297), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -108,7 +108,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
     ''' <summary>
     ''' Gestione Visualizzazione e Stampa Allegato
     ''' </summary>
-    Private Sub OpenAttachment(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenAttachment(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchButton.Click
 
         If _currentExpense.gid <> Guid.Empty Then
             Dim fileAllegato As String = IO.Path.Combine(DataFolder.GetDatabaseFilePath(), _currentExpense.allegato)
@@ -286,7 +286,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
         CreateInstallment(nPartita, tipoPag, Nothing)
     End Sub
 
-    Private Sub OnSupplierChanged(sender As Object, e As EventArgs)
+    Private Sub OnSupplierChanged(sender As Object, e As EventArgs) Handles LookUpEditor.EditValueChanged
         If Not ViewHelpers.IsNullOrDbNull(GetLookUpEditor().EditValue) Then
 
             Dim lookUpFornitore As LookUpEdit = GetLookUpEditor()
@@ -301,7 +301,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
         End If
     End Sub
 
-    Private Sub OnPaymentTypeChanged(sender As Object, e As EventArgs)
+    Private Sub OnPaymentTypeChanged(sender As Object, e As EventArgs) Handles PaymentLookUp.EditValueChanged
         ' Changing payment on a saved document leaves its instalments as they are.
         If _currentExpense.gid <> Guid.Empty Then
             XtraMessageBox.Show("Per generare delle nuove scadenze è necessario cancellarle" & ControlChars.NewLine & _
@@ -422,7 +422,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
     ''' <summary>
     ''' Modifica scadenze
     ''' </summary>
-    Private Sub EditInstallment(Sender As Object, e As EventArgs)
+    Private Sub EditInstallment(Sender As Object, e As EventArgs) Handles SaveButton.Click
 
         Dim vistaScadenze As GridView = GetLinesGridView()
         Dim scadenzaSelez As documentoDiSpesa_Scadenza = ViewHelpers.GetFocusedRow(Of documentoDiSpesa_Scadenza)(vistaScadenze)
@@ -519,7 +519,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
     ''' <summary>
     ''' Gestisce la cancellazione delle scadenze
     ''' </summary>
-    Private Sub DeleteInstallment(Sender As Object, e As EventArgs)
+    Private Sub DeleteInstallment(Sender As Object, e As EventArgs) Handles CancelButton.Click
         Dim vistaScadenze As GridView = GetLinesGridView()
         Dim scadenzaGrid As documentoDiSpesa_Scadenza = ViewHelpers.GetFocusedRow(Of documentoDiSpesa_Scadenza)(vistaScadenze)
         SetLinesGridView(vistaScadenze)
@@ -561,7 +561,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
     ''' <summary>
     ''' Gestione aggiunta fornitore
     ''' </summary>
-    Private Sub CreateSupplier(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ProcessNewValueEventArgs)
+    Private Sub CreateSupplier(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ProcessNewValueEventArgs) Handles LookUpEditor.ProcessNewValue
         ' Blank text clears the lookup and creates nothing.
         If String.IsNullOrWhiteSpace(e.DisplayValue.ToString()) Then
             GetLookUpEditor().EditValue = Nothing

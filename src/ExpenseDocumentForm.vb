@@ -15,7 +15,6 @@ Partial Public NotInheritable Class ExpenseDocumentForm
     Private _currencyRepository As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Private _currencyView As DevExpress.Xpo.XPView
     Private _categoriesCollection As DevExpress.Xpo.XPCollection
-    Private _cancelButton As DevExpress.XtraEditors.SimpleButton
     Private _cancelItem As DevExpress.XtraLayout.LayoutControlItem
     Private _discountEdit As DevExpress.XtraEditors.SpinEdit
     Private _buttonSpacer As DevExpress.XtraLayout.EmptySpaceItem

@@ -2,7 +2,7 @@ Imports DevExpress.Xpo
 
 Namespace Global.CALTEVEX.COM.dati
     Public Class agente
-        Inherits BASE_ALL_DESC
+        Inherits BASE_ALL
 
         Public Sub New(session As Session)
             MyBase.New(session)

@@ -53,7 +53,6 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property desVettore As String
         Public Property dataRitiro As Date
         Public Property nColli As String
-        Public Property ragioneSociale2 As String
         Public Property idVettore As vettore
         Public Property riassuntoFidelity As String
     End Class

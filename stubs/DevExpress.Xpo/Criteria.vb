@@ -127,7 +127,7 @@ Namespace DevExpress.Data.Filtering
         End Function
 
         Private Shared Function Normalize(v As Object) As Object
-            If TypeOf v Is DBNull Then Return Nothing
+            If TypeOf v Is DBNull OrElse TypeOf v Is Date AndAlso CDate(v) = Date.MinValue Then Return Nothing
             If TypeOf v Is Xpo.PersistentBase Then
                 Dim o = DirectCast(v, Xpo.PersistentBase)
                 Dim k = o.ClassInfo.KeyProperty
@@ -322,7 +322,7 @@ Namespace DevExpress.Data.Filtering
             Dim v = Operand?.Eval(obj)
             Select Case OperatorType
                 Case UnaryOperatorType.Not : Return Not Fit(Operand, obj)
-                Case UnaryOperatorType.IsNull : Return v Is Nothing OrElse TypeOf v Is DBNull
+                Case UnaryOperatorType.IsNull : Return v Is Nothing OrElse TypeOf v Is DBNull OrElse TypeOf v Is Date AndAlso CDate(v) = Date.MinValue
                 Case UnaryOperatorType.Minus : Return If(v Is Nothing, Nothing, -Convert.ToDecimal(v))
                 Case UnaryOperatorType.BitwiseNot : Return If(v Is Nothing, Nothing, Not Convert.ToInt64(v))
                 Case Else : Return v
@@ -602,11 +602,11 @@ Namespace DevExpress.Data.Filtering
                 End If
                 result = inOp
             ElseIf Accept("Between") IsNot Nothing Then
-                Expect("(")
+                Dim paren = Accept("(") IsNot Nothing
                 Dim b = ParseAdditive()
-                Expect(",")
+                Expect(If(paren, ",", "And"))
                 Dim e = ParseAdditive()
-                Expect(")")
+                If paren Then Expect(")")
                 result = New BetweenOperator(left, b, e)
             End If
             If result Is Nothing Then _p = save : Return left

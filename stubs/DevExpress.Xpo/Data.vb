@@ -52,6 +52,4 @@ Namespace DevExpress.Data
             Return _row?.Invoke(fieldName)
         End Function
     End Class
-
-    Public Delegate Sub CustomSummaryEventHandler(sender As Object, e As CustomSummaryEventArgs)
 End Namespace

@@ -213,7 +213,7 @@ Namespace DevExpress.Xpo
                     Dim m = cols(i), v = row(i)
                     If m.ReferenceType IsNot Nothing Then
                         v = If(v Is Nothing OrElse TypeOf v Is DBNull, Nothing, GetObjectByKey(m.ReferenceType, v))
-                    ElseIf m.Converter IsNot Nothing Then
+                    ElseIf m.Converter IsNot Nothing AndAlso Not m.MemberType.IsInstanceOfType(v) Then
                         v = m.Converter.ConvertFromStorageType(v)
                     End If
                     m.SetValue(obj, v)
@@ -228,10 +228,14 @@ Namespace DevExpress.Xpo
             Return obj.ClassInfo.Columns.Select(Function(m) ColumnValue(m, obj)).ToArray()
         End Function
 
+        ' A column's value as the store keeps it; a converted one stays as it is until written, and is compared by identity.
         Private Shared Function ColumnValue(m As XPMemberInfo, obj As PersistentBase) As Object
             Dim v = m.GetValue(obj)
-            If m.Converter IsNot Nothing Then v = m.Converter.ConvertToStorageType(v)
-            Return InMemoryDataStore.ToDb(v)
+            Return If(m.Converter IsNot Nothing, v, InMemoryDataStore.ToDb(v))
+        End Function
+
+        Private Shared Function ToStore(m As XPMemberInfo, v As Object) As Object
+            Return If(m.Converter IsNot Nothing, InMemoryDataStore.ToDb(m.Converter.ConvertToStorageType(v)), v)
         End Function
 
         Private Shared Function SameValue(a As Object, b As Object) As Boolean
@@ -289,7 +293,7 @@ Namespace DevExpress.Xpo
 
         ' The objects of a class that the session holds in memory, without asking the store.
         Friend Function InMemoryObjects(ci As XPClassInfo) As IEnumerable(Of PersistentBase)
-            Return ci.StoredClasses().SelectMany(Function(sc) MapOf(sc).Values).Concat(NewObjects.Where(Function(n) ci.ClassType.IsInstanceOfType(n))).Distinct()
+            Return ci.StoredClasses().SelectMany(Function(sc) MapOf(sc).Values).Concat(NewObjects.Where(Function(n) ci.ClassType.IsInstanceOfType(n) AndAlso IsStored(n.ClassInfo))).Distinct()
         End Function
 
         ' The parts of a criterion "[column] = value" that the store can check itself; the criterion is still applied to what it returns.
@@ -302,7 +306,7 @@ Namespace DevExpress.Xpo
                 If p Is Nothing OrElse v Is Nothing Then Continue For
                 Dim m = ci.FindMember(p.PropertyName)
                 Dim t = v.Value?.GetType()
-                If m Is Nothing OrElse Not m.IsPersistent OrElse m.Converter IsNot Nothing OrElse t Is Nothing OrElse Not (t.IsPrimitive OrElse t.IsEnum OrElse t Is GetType(String) OrElse
+                If m Is Nothing OrElse Not m.IsPersistent OrElse m.Converter IsNot Nothing OrElse InMemoryDataStore.ToDb(v.Value) Is DBNull.Value OrElse Not (t.IsPrimitive OrElse t.IsEnum OrElse t Is GetType(String) OrElse
                     t Is GetType(Decimal) OrElse t Is GetType(Date) OrElse t Is GetType(Guid) OrElse TypeOf v.Value Is PersistentBase AndAlso m.ReferenceType IsNot Nothing) Then Continue For
                 result.Add(New KeyValuePair(Of XPMemberInfo, Object)(m, v.Value))
             Next
@@ -420,11 +424,11 @@ Namespace DevExpress.Xpo
                     Dim ci = o.ClassInfo
                     Dim now = Snapshot(o)
                     If o.IsNew Then
-                        Store.Insert(ci, now)
+                        Store.Insert(ci, now.Select(Function(v, c) ToStore(ci.Columns(c), v)).ToArray())
                     Else
                         Dim cols As New List(Of String), vals As New List(Of Object)
                         For c = 0 To now.Length - 1
-                            If o.Stored Is Nothing OrElse Not SameValue(now(c), o.Stored(c)) Then cols.Add(ci.Columns(c).MappingField) : vals.Add(now(c))
+                            If o.Stored Is Nothing OrElse Not SameValue(now(c), o.Stored(c)) Then cols.Add(ci.Columns(c).MappingField) : vals.Add(ToStore(ci.Columns(c), now(c)))
                         Next
                         If cols.Count > 0 Then Store.Update(ci, now(Array.IndexOf(ci.Columns, ci.KeyProperty)), cols, vals)
                     End If

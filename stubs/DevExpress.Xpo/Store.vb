@@ -112,6 +112,7 @@ Namespace DevExpress.Xpo.DB
         Friend ReadOnly ConnectionString As String
         Private ReadOnly _columns As New Dictionary(Of String, HashSet(Of String))(StringComparer.OrdinalIgnoreCase)
         Private ReadOnly _nextKey As New Dictionary(Of String, Long)(StringComparer.OrdinalIgnoreCase)
+        Private ReadOnly _inserts As New Dictionary(Of String, SqliteCommand)(StringComparer.OrdinalIgnoreCase)
         Private _tx As SqliteTransaction
         Private _txDepth As Integer
         Public ReadOnly Property AutoCreateOption As AutoCreateOption Implements IDataStore.AutoCreateOption
@@ -160,6 +161,7 @@ Namespace DevExpress.Xpo.DB
                 Return ToDb(o.ClassInfo.KeyProperty.GetValue(o))
             End If
             If TypeOf v Is Guid Then Return v.ToString()
+            If TypeOf v Is Date AndAlso CDate(v) = Date.MinValue Then Return DBNull.Value ' an unset date is stored as null
             If TypeOf v Is Date Then Return CDate(v).ToString("yyyy-MM-dd HH:mm:ss.fff", Globalization.CultureInfo.InvariantCulture)
             If TypeOf v Is Decimal Then Return CDbl(v)
             If TypeOf v Is Boolean Then Return If(CBool(v), 1L, 0L)
@@ -271,6 +273,7 @@ Namespace DevExpress.Xpo.DB
                 If cols.Count = 0 Then
                     If Not CanCreateSchema Then Throw New Exceptions.SchemaCorrectionNeededException("Table " & ci.TableName & " does not exist.")
                     Dim defs = ci.Columns.Select(Function(m) Q(m.MappingField) & " " & SqlType(If(m.Converter?.StorageType, m.MemberType)) & If(m.IsKey, " PRIMARY KEY", ""))
+                    DropInserts()
                     Execute("CREATE TABLE " & Q(ci.TableName) & " (" & String.Join(", ", defs) & ")")
                     For Each m In ci.Columns
                         cols.Add(m.MappingField)
@@ -282,11 +285,19 @@ Namespace DevExpress.Xpo.DB
             For Each m In ci.Columns
                 If cols.Contains(m.MappingField) Then Continue For
                 If Not CanCreateSchema Then Throw New Exceptions.SchemaCorrectionNeededException("Column " & m.MappingField & " of " & ci.TableName & " does not exist.")
+                DropInserts()
                 Execute("ALTER TABLE " & Q(ci.TableName) & " ADD COLUMN " & Q(m.MappingField) & " " & SqlType(If(m.Converter?.StorageType, m.MemberType)))
                 cols.Add(m.MappingField)
             Next
             Return True
         End Function
+
+        Private Sub DropInserts()
+            For Each c In _inserts.Values
+                c.Dispose()
+            Next
+            _inserts.Clear()
+        End Sub
 
         Private Sub CreateIndexes(ci As XPClassInfo)
             For Each m In ci.Columns
@@ -317,20 +328,31 @@ Namespace DevExpress.Xpo.DB
             Return result
         End Function
 
+        ' Inserts through one prepared command per table: the provider maps parameters in time growing with the square of their number.
         Friend Sub Insert(ci As XPClassInfo, values As Object())
             EnsureTable(ci)
-            Dim props = ci.Columns
-            Execute("INSERT INTO " & Q(ci.TableName) & " (" & String.Join(", ", props.Select(Function(m) Q(m.MappingField))) & ") VALUES (" &
-                    String.Join(", ", Enumerable.Range(0, props.Count).Select(Function(i) "@p" & i)) & ")",
-                    Enumerable.Range(0, props.Count).Select(Function(i) "@p" & i), values)
+            Dim cmd As SqliteCommand = Nothing
+            If Not _inserts.TryGetValue(ci.TableName, cmd) Then
+                Dim props = ci.Columns
+                cmd = Command("INSERT INTO " & Q(ci.TableName) & " (" & String.Join(", ", props.Select(Function(m) Q(m.MappingField))) & ") VALUES (" &
+                              String.Join(", ", props.Select(Function(m) "?")) & ")", Nothing, values)
+                _inserts(ci.TableName) = cmd
+            End If
+            cmd.Transaction = _tx
+            For i = 0 To values.Length - 1
+                cmd.Parameters(i).Value = ToDb(values(i))
+            Next
+            Try
+                cmd.ExecuteNonQuery()
+            Catch ex As SqliteException When ex.ErrorCode = SQLiteErrorCode.Constraint
+                Throw New Exceptions.ConstraintViolationException(cmd.CommandText, ex.Message, ex)
+            End Try
         End Sub
 
         Friend Sub Update(ci As XPClassInfo, key As Object, columns As List(Of String), values As List(Of Object))
             EnsureTable(ci)
-            Dim names = Enumerable.Range(0, columns.Count).Select(Function(i) "@p" & i).ToList()
-            names.Add("@k")
-            Execute("UPDATE " & Q(ci.TableName) & " SET " & String.Join(", ", columns.Select(Function(c, i) Q(c) & " = @p" & i)) & " WHERE " & Q(ci.KeyProperty.MappingField) & " = @k",
-                    names, values.Concat({key}))
+            Execute("UPDATE " & Q(ci.TableName) & " SET " & String.Join(", ", columns.Select(Function(c) Q(c) & " = ?")) & " WHERE " & Q(ci.KeyProperty.MappingField) & " = ?",
+                    Nothing, values.Concat({key}))
         End Sub
 
         Friend Sub Delete(ci As XPClassInfo, key As Object)
@@ -366,7 +388,7 @@ Namespace DevExpress.Xpo.DB
             _tx.Dispose()
             _tx = Nothing
             _txDepth = 0
-            If Not commit Then _columns.Clear() : _nextKey.Clear()
+            If Not commit Then _columns.Clear() : _nextKey.Clear() : DropInserts()
         End Sub
 
         Public Function GetStorageTables(ParamArray tables As String()) As DBTable() Implements IDataStoreSchemaExplorer.GetStorageTables
@@ -395,6 +417,7 @@ Namespace DevExpress.Xpo.DB
         End Function
 
         Public Sub Dispose() Implements IDisposable.Dispose
+            DropInserts()
             Connection.Dispose()
         End Sub
     End Class

@@ -56,9 +56,6 @@ Namespace DevExpress.XtraEditors
         Inherits Form
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New LookAndFeel.UserLookAndFeel
-        Public Property FormBorderEffect As Integer
-        Public Property AllowFormSkin As Boolean = True
-        Public Property ShowMdiChildCaptionInParentTitle As Boolean
         Public Property HtmlText As String
     End Class
 
@@ -92,23 +89,11 @@ Namespace DevExpress.XtraEditors
         Public Shadows Property BorderStyle As BorderStyles
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New LookAndFeel.UserLookAndFeel
-        Public Property ContentImage As Image
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
-    Public Class GroupControl
-        Inherits PanelControl
-        Public Property ShowCaption As Boolean = True
-        Public Property CaptionLocation As Locations
-        Public ReadOnly Property AppearanceCaption As New AppearanceObject
-        Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            If ShowCaption Then TextRenderer.DrawText(e.Graphics, Text, Font, New Point(4, 2), ForeColor)
-        End Sub
-    End Class
-
     ''' <summary>Label with DevExpress appearance settings.</summary>
     Public Class LabelControl
         Inherits Label
@@ -125,8 +110,6 @@ Namespace DevExpress.XtraEditors
         Public Property ImageAlignToText As ImageAlignToText
         Public Property IndentBetweenImageAndText As Integer
         Public Property ShowLineShadow As Boolean
-        Public Property LineVisible As Boolean
-        Public Property LineOrientation As Integer
         Public Property ToolTip As String
         Public Property SuperTip As SuperToolTip
         Public ReadOnly Property LookAndFeel As New LookAndFeel.UserLookAndFeel
@@ -140,7 +123,6 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property ButtonStyle As BorderStyles
         Public Property AllowFocus As Boolean = True
-        Public Property AutoWidthInLayoutControl As Boolean
         Public Property PaintStyle As Integer
         Public Sub New()
             Controls.Add(Inner)
@@ -198,7 +180,6 @@ Namespace DevExpress.XtraEditors
         Inherits SimpleButton
         Private _checked As Boolean
         Public Property GroupIndex As Integer = -1
-        Public Property AllowAllUnchecked As Boolean
         Public Event CheckedChanged As EventHandler
         Public Property Checked As Boolean
             Get
@@ -227,14 +208,11 @@ Namespace DevExpress.XtraEditors
         Inherits SimpleButton
         Public Property DropDownControl As Object
         Public Property DropDownArrowStyle As DropDownArrowStyle
-        Public Property ActAsDropDown As Boolean
-        Public Event ShowDropDownControl As EventHandler
         Protected Overrides Sub OnClick(e As EventArgs)
             MyBase.OnClick(e)
-            If DropDownArrowStyle <> DropDownArrowStyle.SplitButton OrElse ActAsDropDown Then ShowDropDown()
+            If DropDownArrowStyle <> DropDownArrowStyle.SplitButton Then ShowDropDown()
         End Sub
         Public Sub ShowDropDown()
-            RaiseEvent ShowDropDownControl(Me, EventArgs.Empty)
             Dim menu = TryCast(DropDownControl, ContextMenuStrip)
             If menu IsNot Nothing Then
                 menu.Show(Me, New Point(0, Height))
@@ -244,12 +222,7 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    ''' <summary>A control that filters its data by a find text (implemented by the grid).</summary>
-    Public Interface ISearchControlClient
-        Sub ApplyFindFilter(text As String)
-    End Interface
-
-    ''' <summary>Search box: after FindDelay its text is applied to the Client as a find filter.</summary>
+    ''' <summary>Search box: FindDelay after typing, its text becomes the find filter of the Client (a grid).</summary>
     Public Class SearchControl
         Inherits ButtonEdit
         Private WithEvents timer As New Timer
@@ -278,9 +251,13 @@ Namespace DevExpress.XtraEditors
         Private Sub timer_Tick(sender As Object, e As EventArgs) Handles timer.Tick
             timer.Stop() : ApplyFind()
         End Sub
+        ''' <summary>Applies the text as the find filter of the client grid's main view.</summary>
         Public Sub ApplyFind()
-            Dim c = TryCast(Client, ISearchControlClient)
-            If c IsNot Nothing Then c.ApplyFindFilter(Convert.ToString(EditValue))
+            If Client Is Nothing Then Return
+            Try
+                Client.MainView.ApplyFindFilter(Convert.ToString(EditValue))
+            Catch ex As MissingMemberException
+            End Try
         End Sub
         Public Sub ClearFilter()
             EditValue = Nothing : ApplyFind()
@@ -293,8 +270,6 @@ Namespace DevExpress.XtraEditors
         Implements ISupportInitialize
         Public Property StyleController As Object
         Public ReadOnly Property Appearance As New AppearanceObject
-        Public Property HotTrackItems As Boolean
-        Public Property HighlightedItemStyle As Integer
         Public Property MenuManager As Object
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -350,12 +325,6 @@ Namespace DevExpress.XtraEditors
             Dim it = TryCast(Items(e.Index), CheckedListBoxItem)
             If it IsNot Nothing Then it.CheckState = e.NewValue
         End Sub
-        Public Sub CheckAll()
-            For i = 0 To Items.Count - 1 : SetItemChecked(i, True) : Next
-        End Sub
-        Public Sub UnCheckAll()
-            For i = 0 To Items.Count - 1 : SetItemChecked(i, False) : Next
-        End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
@@ -368,13 +337,9 @@ Namespace DevExpress.XtraEditors
         Public Shared Property ScrollUIMode As ScrollUIMode
         Public Shared Property DefaultFont As Font = Control.DefaultFont
         Public Shared Property DefaultMenuFont As Font = Control.DefaultFont
-        Public Shared Property TouchUIMode As DefaultBoolean
-        Public Shared Property AnimationMode As Integer
         Public Shared Sub SetDPIAware()
         End Sub
         Public Shared Sub EnableFormSkins()
-        End Sub
-        Public Shared Sub ForceDirectXPaint()
         End Sub
     End Class
 
@@ -413,7 +378,6 @@ Namespace DevExpress.XtraEditors.Filtering
         Inherits EventArgs
         Public Property CurrentNode As Object
         Public Property Editor As Object
-        Public Property CustomRepositoryItem As Repository.RepositoryItem
     End Class
     Public Delegate Sub ShowValueEditorEventHandler(sender As Object, e As ShowValueEditorEventArgs)
 End Namespace

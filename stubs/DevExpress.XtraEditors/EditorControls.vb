@@ -119,7 +119,6 @@ Namespace DevExpress.XtraEditors.Controls
         Public Property ToolTip As String
         Public Property SuperTip As SuperToolTip
         Public Property Tag As Object
-        Public Property IsDefaultButton As Boolean
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property Index As Integer
     End Class
@@ -329,16 +328,6 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
     Public Delegate Sub ProcessNewValueEventHandler(sender As Object, e As ProcessNewValueEventArgs)
 
-    Public Class CustomDisplayTextEventArgs
-        Inherits EventArgs
-        Public Sub New(value As Object, text As String)
-            Me.Value = value : DisplayText = text
-        End Sub
-        Public ReadOnly Property Value As Object
-        Public Property DisplayText As String
-    End Class
-    Public Delegate Sub CustomDisplayTextEventHandler(sender As Object, e As CustomDisplayTextEventArgs)
-
     Public Class OpenLinkEventArgs
         Inherits EventArgs
         Public Sub New(link As Object)
@@ -390,10 +379,6 @@ Namespace DevExpress.XtraEditors.Mask
         Public Property MaskType As MaskType
         Public Property EditMask As String = ""
         Public Property UseMaskAsDisplayFormat As Boolean
-        Public Property ShowPlaceHolders As Boolean = True
-        Public Property IgnoreMaskBlank As Boolean = True
-        Public Property SaveLiteral As Boolean = True
-        Public Property BeepOnError As Boolean
         Public Property PlaceHolder As Char = "_"c
         Public Sub BeginUpdate()
         End Sub

@@ -16,10 +16,7 @@ Namespace DevExpress.XtraEditors
         Inherits Control
         Public Property StyleController As Object
         Public Property ToolTip As String
-        Public Property ToolTipTitle As String
-        Public Property ToolTipIconType As Integer
         Public Property SuperTip As SuperToolTip
-        Public Property ToolTipController As Object
         Public Property AllowHtmlTextInToolTip As DefaultBoolean = DefaultBoolean.Default
         Public Property MenuManager As Object
         Public ReadOnly Property LookAndFeel As New LookAndFeel.UserLookAndFeel
@@ -37,15 +34,10 @@ Namespace DevExpress.XtraEditors
         Public Event EditValueChanging As ChangingEventHandler
         Public Event ParseEditValue As ConvertEditValueEventHandler
         Public Event FormatEditValue As ConvertEditValueEventHandler
-        Public Event CustomDisplayText As CustomDisplayTextEventHandler
-        Public Event InvalidValue As InvalidValueExceptionEventHandler
         Public Event Modified As EventHandler
 
-        Public Sub New()
-            Me.New(Nothing)
-        End Sub
         ''' <summary>An editor that uses the given settings (a new repository item when Nothing).</summary>
-        Public Sub New(item As RepositoryItem)
+        Public Sub New(Optional item As RepositoryItem = Nothing)
             _props = If(item, CreateRepositoryItem())
             If item Is Nothing Then _props.OwnerEdit = Me
             AddHandler _props.PropertiesChanged, Sub(s, e) OnPropertiesChanged()
@@ -60,16 +52,8 @@ Namespace DevExpress.XtraEditors
                 Return _props
             End Get
         End Property
-        Public Overridable ReadOnly Property EditorTypeName As String
-            Get
-                Return [GetType]().Name
-            End Get
-        End Property
         Public Property EnterMoveNextControl As Boolean
         Public Property IsModified As Boolean
-        Public Property OldEditValue As Object
-        Public Property InplaceType As Integer
-        Public Property CausesValidation2 As Boolean
         Public Property [ReadOnly] As Boolean
             Get
                 Return _props.ReadOnly
@@ -86,12 +70,6 @@ Namespace DevExpress.XtraEditors
                 _errorText = If(value, "")
                 errors.SetError(Me, _errorText)
             End Set
-        End Property
-        Public Property ErrorIcon As Image
-        Public ReadOnly Property IsEditorActive As Boolean
-            Get
-                Return ContainsFocus
-            End Get
         End Property
 
         Public Overridable Property EditValue As Object
@@ -111,7 +89,6 @@ Namespace DevExpress.XtraEditors
             RaiseEvent EditValueChanging(Me, e)
             _props.RaiseEditValueChanging(Me, e)
             If e.Cancel Then RefreshDisplay() : Return
-            OldEditValue = _value
             _value = e.NewValue
             IsModified = True
             RefreshDisplay()
@@ -126,10 +103,7 @@ Namespace DevExpress.XtraEditors
         Public Overridable Function GetDisplayText(value As Object) As String
             Dim fe As New ConvertEditValueEventArgs(value)
             RaiseEvent FormatEditValue(Me, fe)
-            Dim text = If(fe.Handled, Convert.ToString(fe.Value), _props.GetDisplayText(value))
-            Dim ce As New CustomDisplayTextEventArgs(value, text)
-            RaiseEvent CustomDisplayText(Me, ce)
-            Return ce.DisplayText
+            Return If(fe.Handled, Convert.ToString(fe.Value), _props.GetDisplayText(value))
         End Function
         ''' <summary>The value for a text the user typed: ParseEditValue, then the editor's own parsing.</summary>
         Protected Function ParseText(text As String) As Object
@@ -140,8 +114,6 @@ Namespace DevExpress.XtraEditors
             Try
                 Return ConvertText(text)
             Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException OrElse TypeOf ex Is InvalidCastException
-                Dim ie As New InvalidValueExceptionEventArgs(ex.Message, text, ex)
-                RaiseEvent InvalidValue(Me, ie)
                 Return EditValue
             End Try
         End Function
@@ -209,8 +181,6 @@ Namespace DevExpress.XtraEditors
         End Sub
         Public Overridable Sub Reset()
             EditValue = Nothing
-        End Sub
-        Public Sub SendKey(e As Object)
         End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -314,8 +284,6 @@ Namespace DevExpress.XtraEditors
             If p Is Nothing Then Return
             MaskBox.MaxLength = If(p.MaxLength > 0, p.MaxLength, 32767)
             MaskBox.UseSystemPasswordChar = p.UseSystemPasswordChar
-            If p.PasswordChar <> Nothing Then MaskBox.PasswordChar = p.PasswordChar
-            MaskBox.CharacterCasing = p.CharacterCasing
         End Sub
         Public Overrides Property Text As String
             Get
@@ -353,12 +321,6 @@ Namespace DevExpress.XtraEditors
         End Property
         Public Overrides Sub SelectAll()
             MaskBox.SelectAll()
-        End Sub
-        Public Sub DeselectAll()
-            MaskBox.DeselectAll()
-        End Sub
-        Public Sub ScrollToCaret()
-            MaskBox.ScrollToCaret()
         End Sub
         Protected Overrides Sub OnGotFocus(e As EventArgs)
             MyBase.OnGotFocus(e) : MaskBox.Focus()
@@ -445,7 +407,6 @@ Namespace DevExpress.XtraEditors
         Private dropDown As ToolStripDropDown
         Public Event QueryPopUp As CancelEventHandler
         Public Event Popup As EventHandler
-        Public Event CloseUp As EventHandler
         Public Event Closed As EventHandler
         Public Sub New(Optional item As RepositoryItem = Nothing)
             MyBase.New(item)
@@ -488,7 +449,6 @@ Namespace DevExpress.XtraEditors
             dropDown = New ToolStripDropDown With {.Padding = Padding.Empty}
             dropDown.Items.Add(New ToolStripControlHost(content) With {.AutoSize = False, .Size = content.Size, .Margin = Padding.Empty, .Padding = Padding.Empty})
             AddHandler dropDown.Closed, Sub(s, e)
-                                            RaiseEvent CloseUp(Me, EventArgs.Empty)
                                             RaiseEvent Closed(Me, EventArgs.Empty)
                                             Properties.RaiseCloseUp(Me, EventArgs.Empty)
                                         End Sub
@@ -499,9 +459,6 @@ Namespace DevExpress.XtraEditors
         End Sub
         Public Sub ClosePopup()
             dropDown?.Close()
-        End Sub
-        Public Sub CancelPopup()
-            ClosePopup()
         End Sub
         ''' <summary>A list drop-down: picking an entry calls pick with its index.</summary>
         Protected Function ListPopup(entries As IEnumerable(Of String), selected As Integer, pick As Action(Of Integer)) As Control
@@ -530,7 +487,6 @@ Namespace DevExpress.XtraEditors
     Public Class ComboBoxEdit
         Inherits PopupBaseEdit
         Public Event SelectedIndexChanged As EventHandler
-        Public Event SelectedValueChanged As EventHandler
         Public Sub New(Optional item As RepositoryItem = Nothing)
             MyBase.New(item)
         End Sub
@@ -554,19 +510,9 @@ Namespace DevExpress.XtraEditors
                 EditValue = If(value >= 0 AndAlso value < Properties.Items.Count, Properties.Items(value), Nothing)
             End Set
         End Property
-        Public Property SelectedItem As Object
-            Get
-                Dim i = SelectedIndex
-                Return If(i >= 0, Properties.Items(i), Nothing)
-            End Get
-            Set(value As Object)
-                EditValue = value
-            End Set
-        End Property
         Protected Overrides Sub OnEditValueChanged()
             MyBase.OnEditValueChanged()
             RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
-            RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
             Properties.RaiseSelectedIndexChanged(Me, EventArgs.Empty)
         End Sub
         Protected Overrides Function CreatePopupControl() As Control
@@ -604,15 +550,6 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As Integer)
                 EditValue = If(value >= 0 AndAlso value < Properties.Items.Count, Properties.Items(value).Value, Nothing)
-            End Set
-        End Property
-        Public Property SelectedItem As Object
-            Get
-                Return Properties.Items.GetItem(EditValue)
-            End Get
-            Set(value As Object)
-                Dim it = TryCast(value, ImageComboBoxItem)
-                EditValue = If(it Is Nothing, value, it.Value)
             End Set
         End Property
         Protected Overrides Sub OnEditValueChanged()
@@ -659,9 +596,6 @@ Namespace DevExpress.XtraEditors
                                        End Sub
             Return list
         End Function
-        Public Sub SetEditValue2(value As Object)
-            EditValue = value
-        End Sub
         Public Overrides Property EditValue As Object
             Get
                 Return MyBase.EditValue
@@ -674,16 +608,6 @@ Namespace DevExpress.XtraEditors
                 MyBase.EditValue = value
             End Set
         End Property
-        Public Sub CheckAll()
-            For Each it In Properties.GetItems() : it.CheckState = CheckState.Checked : Next
-            MyBase.EditValue = Properties.GetCheckedItems()
-        End Sub
-        Public Sub SetEditValue(value As Object)
-            EditValue = value
-        End Sub
-        Public Sub RefreshEditValue()
-            MyBase.EditValue = Properties.GetCheckedItems()
-        End Sub
     End Class
 
     ''' <summary>Lookup: the user picks a row of Properties.DataSource; EditValue is its ValueMember, the text its DisplayMember.</summary>
@@ -719,9 +643,6 @@ Namespace DevExpress.XtraEditors
                 EditValue = If(value >= 0 AndAlso value < rows.Count, Properties.GetKeyValue(rows(value)), Nothing)
             End Set
         End Property
-        Public Function GetColumnValue(fieldName As String) As Object
-            Return DataAccess.Value(GetSelectedDataRow(), fieldName)
-        End Function
         ''' <summary>Typed text: the row shown with it, else ProcessNewValue decides.</summary>
         Protected Overrides Function ConvertText(text As String) As Object
             If text.Trim() = "" Then Return Nothing
@@ -873,14 +794,6 @@ Namespace DevExpress.XtraEditors
                 EditValue = value
             End Set
         End Property
-        Public Property DateOnly As Date
-            Get
-                Return DateTime.Date
-            End Get
-            Set(value As Date)
-                EditValue = value.Date
-            End Set
-        End Property
         Protected Overrides Function ConvertText(text As String) As Object
             If text.Trim() = "" Then Return Nothing
             Dim d As Date
@@ -992,36 +905,8 @@ Namespace DevExpress.XtraEditors
         End Sub
         Protected Overrides Sub OnMouseWheel(e As MouseEventArgs)
             MyBase.OnMouseWheel(e)
-            If Properties.AllowMouseWheel AndAlso Focused Then Spin(e.Delta > 0)
+            If Focused Then Spin(e.Delta > 0)
         End Sub
-    End Class
-
-    ''' <summary>Numeric editor (calculator drop-down not shown): the value is a Decimal.</summary>
-    Public Class CalcEdit
-        Inherits PopupBaseEdit
-        Public Sub New(Optional item As RepositoryItem = Nothing)
-            MyBase.New(item)
-        End Sub
-        Protected Overrides Function CreateRepositoryItem() As RepositoryItem
-            Return New RepositoryItemCalcEdit()
-        End Function
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)> Public Shadows ReadOnly Property Properties As RepositoryItemCalcEdit
-            Get
-                Return CType(MyBase.Properties, RepositoryItemCalcEdit)
-            End Get
-        End Property
-        Public Property Value As Decimal
-            Get
-                Return If(EditValue Is Nothing OrElse EditValue Is DBNull.Value OrElse Not IsNumeric(EditValue), 0D, CDec(EditValue))
-            End Get
-            Set(v As Decimal)
-                EditValue = v
-            End Set
-        End Property
-        Protected Overrides Function ConvertText(text As String) As Object
-            If text.Trim() = "" Then Return Nothing
-            Return Decimal.Parse(text, Globalization.NumberStyles.Any)
-        End Function
     End Class
 
     ''' <summary>Multi-line text editor.</summary>
@@ -1029,7 +914,7 @@ Namespace DevExpress.XtraEditors
         Inherits TextEdit
         Public Sub New(Optional item As RepositoryItem = Nothing)
             MyBase.New(item)
-            MaskBox.Multiline = True
+            MaskBox.Multiline = True : MaskBox.AcceptsReturn = True
             Size = New Size(100, 96)
         End Sub
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem
@@ -1045,7 +930,6 @@ Namespace DevExpress.XtraEditors
             Dim p = TryCast(MyBase.Properties, RepositoryItemMemoEdit)
             If p Is Nothing OrElse MaskBox Is Nothing Then Return
             MaskBox.WordWrap = p.WordWrap : MaskBox.ScrollBars = p.ScrollBars
-            MaskBox.AcceptsReturn = p.AcceptsReturn : MaskBox.AcceptsTab = p.AcceptsTab
         End Sub
         Public ReadOnly Property Lines As String()
             Get
@@ -1102,7 +986,6 @@ Namespace DevExpress.XtraEditors
         Protected ReadOnly Box As New CheckBox With {.Dock = DockStyle.Fill}
         Private syncing As Boolean
         Public Event CheckedChanged As EventHandler
-        Public Event CheckStateChanged As EventHandler
         Public Sub New(Optional item As RepositoryItem = Nothing)
             MyBase.New(item)
             Controls.Add(Box)
@@ -1144,7 +1027,6 @@ Namespace DevExpress.XtraEditors
             RefreshDisplay()
             MyBase.OnEditValueChanged()
             RaiseEvent CheckedChanged(Me, EventArgs.Empty)
-            RaiseEvent CheckStateChanged(Me, EventArgs.Empty)
             Properties.RaiseCheckedChanged(Me, EventArgs.Empty)
         End Sub
         Protected Overrides Sub RefreshDisplay()
@@ -1167,15 +1049,11 @@ Namespace DevExpress.XtraEditors
                 Properties.Caption = value
             End Set
         End Property
-        Public Sub Toggle()
-            Checked = Not Checked
-        End Sub
     End Class
 
     ''' <summary>On/off switch (a check box showing OnText/OffText).</summary>
     Public Class ToggleSwitch
         Inherits CheckEdit
-        Public Event Toggled As EventHandler
         Public Sub New(Optional item As RepositoryItem = Nothing)
             MyBase.New(item)
             Box.Appearance = Appearance.Button
@@ -1204,8 +1082,6 @@ Namespace DevExpress.XtraEditors
         End Function
         Protected Overrides Sub OnEditValueChanged()
             MyBase.OnEditValueChanged()
-            RaiseEvent Toggled(Me, EventArgs.Empty)
-            Properties.RaiseToggled(Me, EventArgs.Empty)
         End Sub
     End Class
 
@@ -1277,7 +1153,6 @@ Namespace DevExpress.XtraEditors
     Public Class PictureEdit
         Inherits BaseEdit
         Private ReadOnly box As New PictureBox With {.Dock = DockStyle.Fill}
-        Public Event ImageChanged As EventHandler
         Public Sub New(Optional item As RepositoryItem = Nothing)
             MyBase.New(item)
             Controls.Add(box)
@@ -1316,10 +1191,6 @@ Namespace DevExpress.XtraEditors
                 Case PictureSizeMode.Zoom, PictureSizeMode.Squeeze : box.SizeMode = PictureBoxSizeMode.Zoom
                 Case Else : box.SizeMode = PictureBoxSizeMode.CenterImage
             End Select
-        End Sub
-        Protected Overrides Sub OnEditValueChanged()
-            MyBase.OnEditValueChanged()
-            RaiseEvent ImageChanged(Me, EventArgs.Empty)
         End Sub
         ''' <summary>Lets the user choose a picture file.</summary>
         Public Sub LoadImage()
@@ -1364,7 +1235,6 @@ Namespace DevExpress.XtraEditors
             If bar Is Nothing Then Return
             Dim p = Properties
             bar.Minimum = Math.Min(p.Minimum, p.Maximum) : bar.Maximum = Math.Max(p.Minimum, p.Maximum)
-            bar.TickFrequency = p.TickFrequency : bar.SmallChange = p.SmallChange : bar.LargeChange = p.LargeChange
             bar.Value = Math.Min(bar.Maximum, Math.Max(bar.Minimum, Value))
         End Sub
     End Class
@@ -1451,9 +1321,5 @@ Namespace DevExpress.XtraEditors
         Public Function GetTokenList() As List(Of TokenEditToken)
             Return Convert.ToString(EditValue).Split({Properties.EditValueSeparatorChar, ";"c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(t) t.Trim()).Where(Function(t) t <> "").Select(Function(t) If(Properties.Tokens.FirstOrDefault(Function(k) Convert.ToString(k.Value) = t), New TokenEditToken(t))).ToList()
         End Function
-        Public Sub AddToken(value As Object)
-            Dim t = Convert.ToString(EditValue)
-            EditValue = If(t.Trim() = "", "", t & Properties.EditValueSeparatorChar & " ") & Convert.ToString(value)
-        End Sub
     End Class
 End Namespace

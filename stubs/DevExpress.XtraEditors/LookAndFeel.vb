@@ -12,15 +12,9 @@ Namespace DevExpress.LookAndFeel
         Public Shared ReadOnly Property [Default] As New UserLookAndFeel
         Public Property SkinName As String = ""
         Public Property Style As LookAndFeelStyle = LookAndFeelStyle.Skin
-        Public Property UseDefaultLookAndFeel As Boolean = True
-        Public Property UseWindowsXPTheme As Boolean
-        Public Property TouchUIMode As Utils.DefaultBoolean = Utils.DefaultBoolean.Default
         Public Property TouchScaleFactor As Single = 1
         Public Sub SetSkinStyle(skinName As String, Optional paletteName As String = Nothing)
             Me.SkinName = skinName
-        End Sub
-        Public Sub SetDefaultStyle()
-            SkinName = ""
         End Sub
     End Class
 End Namespace
@@ -28,8 +22,6 @@ End Namespace
 Namespace DevExpress.Skins
     Public NotInheritable Class SkinManager
         Public Shared Sub EnableFormSkins()
-        End Sub
-        Public Shared Sub EnableMdiFormSkins()
         End Sub
     End Class
 End Namespace

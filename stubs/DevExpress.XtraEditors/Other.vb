@@ -36,11 +36,6 @@ Namespace DevExpress.XtraSplashScreen
                 Return current
             End Get
         End Property
-        Public ReadOnly Property IsSplashFormVisible As Boolean
-            Get
-                Return form IsNot Nothing AndAlso Not form.IsDisposed AndAlso form.Visible
-            End Get
-        End Property
         ''' <summary>Any of ShowForm([parentForm,] formType[, useFadeIn, useFadeOut[, throwExceptionIfAlreadyOpened]]).</summary>
         Public Shared Sub ShowForm(ParamArray args() As Object)
             Dim owner = args.OfType(Of Form)().FirstOrDefault()
@@ -95,9 +90,6 @@ Namespace DevExpress.XtraTab
         Implements ISupportInitialize
         Private previous As XtraTabPage
         Public Event SelectedPageChanged As TabPageChangedEventHandler
-        Public ReadOnly Property AppearancePage As New Utils.AppearanceObject
-        Public Property HeaderLocation As Integer
-        Public Property ShowTabHeader As Utils.DefaultBoolean
         Public Property SelectedTabPage As XtraTabPage
             Get
                 Return TryCast(SelectedTab, XtraTabPage)
@@ -127,7 +119,6 @@ Namespace DevExpress.XtraTab
     Public Class XtraTabPage
         Inherits TabPage
         Public Property Image As Image
-        Public Property PageVisible As Boolean = True
         Public ReadOnly Property Appearance As New Utils.AppearanceObject
     End Class
 End Namespace
@@ -145,7 +136,6 @@ Namespace DevExpress.XtraWizard
         Public ReadOnly Property Direction As Direction
         Public Property Valid As Boolean = True
         Public Property ErrorText As String
-        Public Property ErrorIconType As MessageBoxIcon
     End Class
     Public Delegate Sub WizardPageValidatingEventHandler(sender As Object, e As WizardPageValidatingEventArgs)
     Public Class WizardPageChangingEventArgs
@@ -183,12 +173,15 @@ Namespace DevExpress.XtraWizard
         Inherits Panel
         Public Event PageInit As EventHandler
         Public Event PageValidating As WizardPageValidatingEventHandler
-        Public Event PageCommit As EventHandler
-        Public Event PageRollback As EventHandler
-        Public Property AllowNext As Boolean = True
-        Public Property AllowBack As Boolean = True
-        Public Property AllowCancel As Boolean = True
-        Public Property AllowFinish As Boolean = True
+        Private _allowNext As Boolean = True
+        Public Property AllowNext As Boolean
+            Get
+                Return _allowNext
+            End Get
+            Set(value As Boolean)
+                _allowNext = value : Wizard?.ShowPage()
+            End Set
+        End Property
         Public Property Wizard As WizardControl
         Friend Sub RaisePageInit()
             RaiseEvent PageInit(Me, EventArgs.Empty)
@@ -196,8 +189,7 @@ Namespace DevExpress.XtraWizard
         Friend Function RaiseValidating(direction As Direction) As Boolean
             Dim e As New WizardPageValidatingEventArgs(direction)
             RaiseEvent PageValidating(Me, e)
-            If Not e.Valid AndAlso Not String.IsNullOrEmpty(e.ErrorText) Then MessageBox.Show(FindForm(), e.ErrorText, Text, MessageBoxButtons.OK, If(e.ErrorIconType = MessageBoxIcon.None, MessageBoxIcon.Warning, e.ErrorIconType))
-            If e.Valid Then RaiseEvent PageCommit(Me, EventArgs.Empty) Else RaiseEvent PageRollback(Me, EventArgs.Empty)
+            If Not e.Valid AndAlso Not String.IsNullOrEmpty(e.ErrorText) Then MessageBox.Show(FindForm(), e.ErrorText, Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return e.Valid
         End Function
     End Class
@@ -245,8 +237,6 @@ Namespace DevExpress.XtraWizard
         Public Event NextClick As WizardCommandButtonClickEventHandler
         Public Event PrevClick As WizardCommandButtonClickEventHandler
         Public Event FinishClick As CancelEventHandler
-        Public Event CancelClick As CancelEventHandler
-        Public Event HelpClick As EventHandler
         Public Sub New()
             Pages = New WizardPageCollection(Me)
             bar.Controls.AddRange({btnCancel, btnNext, btnBack})
@@ -261,16 +251,10 @@ Namespace DevExpress.XtraWizard
         Public Property PreviousText As String = "< Back"
         Public Property CancelText As String = "Cancel"
         Public Property FinishText As String = "Finish"
-        Public Property HelpText As String
         Public Property HeaderImage As Image
         Public Property Image As Image
         Public Property ImageLayout As ImageLayout
-        Public Property ImageWidth As Integer
         Public Property UseCancelButton As Boolean = True
-        Public Property UseNextButton As Boolean = True
-        Public Property UseHelpButton As Boolean
-        Public Property WizardStyle As Integer
-        Public Property AllowPagePadding As Boolean = True
         Public ReadOnly Property Appearance As New Utils.AppearanceObject
         Public Property SelectedPage As BaseWizardPage
             Get
@@ -314,17 +298,13 @@ Namespace DevExpress.XtraWizard
             Next
             If sel Is Nothing Then Return
             sel.BringToFront()
-            Dim wp = TryCast(sel, WizardPage)
-            header.Text = sel.Text & If(wp IsNot Nothing AndAlso Not String.IsNullOrEmpty(wp.DescriptionText), Environment.NewLine & wp.DescriptionText, "")
-            header.Visible = TypeOf sel Is WizardPage
+            Dim detail = If(TryCast(sel, WizardPage)?.DescriptionText, If(TryCast(sel, WelcomeWizardPage)?.IntroductionText, TryCast(sel, CompletionWizardPage)?.FinishText))
+            header.Text = sel.Text & If(String.IsNullOrEmpty(detail), "", Environment.NewLine & detail)
             btnBack.Text = PreviousText : btnCancel.Text = CancelText
             btnNext.Text = If(IsLastPage, FinishText, NextText)
-            btnBack.Enabled = SelectedPageIndex > 0 AndAlso sel.AllowBack
-            btnNext.Enabled = If(IsLastPage, sel.AllowFinish, sel.AllowNext)
-            btnCancel.Visible = UseCancelButton : btnCancel.Enabled = sel.AllowCancel
-        End Sub
-        Public Sub UpdateButtons()
-            ShowPage()
+            btnBack.Enabled = SelectedPageIndex > 0
+            btnNext.Enabled = IsLastPage OrElse sel.AllowNext
+            btnCancel.Visible = UseCancelButton
         End Sub
         Public Function GoNext() As Boolean
             Dim sel = SelectedPage
@@ -351,20 +331,12 @@ Namespace DevExpress.XtraWizard
             If Not e.Cancel Then CloseForm(DialogResult.OK)
         End Sub
         Public Sub Cancel()
-            Dim e As New CancelEventArgs()
-            RaiseEvent CancelClick(Me, e)
-            If Not e.Cancel Then CloseForm(DialogResult.Cancel)
+            CloseForm(DialogResult.Cancel)
         End Sub
         Private Sub CloseForm(result As DialogResult)
             Dim f = FindForm()
             If f Is Nothing Then Return
             If f.Modal Then f.DialogResult = result Else f.Close()
-        End Sub
-        Public Sub SetNextPage()
-            GoNext()
-        End Sub
-        Public Sub SetPreviousPage()
-            GoBack()
         End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -390,9 +362,6 @@ Namespace DevExpress.XtraNavBar
         Public Property Caption As String
         Public Property Name As String
         Public Property Expanded As Boolean
-        Public Property ControlContainer As NavBarGroupControlContainer
-        Public Property GroupClientHeight As Integer
-        Public Property GroupStyle As Integer
     End Class
     Public Class NavBarGroupControlContainer
         Inherits Panel

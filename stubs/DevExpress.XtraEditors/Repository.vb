@@ -19,11 +19,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property AllowHtmlDraw As DefaultBoolean = DefaultBoolean.Default
         Public Property EditValueChangedFiringMode As EditValueChangedFiringMode
         Public Property EditValueChangedDelay As Integer
-        Public Property ExportMode As Integer
         Public ReadOnly Property Appearance As New AppearanceObject
-        Public ReadOnly Property AppearanceFocused As New AppearanceObject
-        Public ReadOnly Property AppearanceDisabled As New AppearanceObject
-        Public ReadOnly Property AppearanceReadOnly As New AppearanceObject
         Public ReadOnly Property AppearanceDropDown As New AppearanceObject
         Public ReadOnly Property DisplayFormat As New FormatInfo
         Public ReadOnly Property EditFormat As New FormatInfo
@@ -44,7 +40,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Event EditValueChanging As ChangingEventHandler
         Public Event ParseEditValue As ConvertEditValueEventHandler
         Public Event FormatEditValue As ConvertEditValueEventHandler
-        Public Event CustomDisplayText As CustomDisplayTextEventHandler
         Public Event KeyDown As KeyEventHandler
         Public Event KeyUp As KeyEventHandler
         Public Event KeyPress As KeyPressEventHandler
@@ -91,14 +86,11 @@ Namespace DevExpress.XtraEditors.Repository
             RaiseEvent Validating(sender, e)
         End Sub
 
-        ''' <summary>Text shown for a value: FormatEditValue, the format, then CustomDisplayText.</summary>
+        ''' <summary>Text shown for a value: FormatEditValue, else the format.</summary>
         Public Overridable Function GetDisplayText(value As Object) As String
             Dim fe As New ConvertEditValueEventArgs(value)
             RaiseEvent FormatEditValue(If(CObj(OwnerEdit), Me), fe)
-            Dim text = If(fe.Handled, Convert.ToString(fe.Value), FormatValue(fe.Value))
-            Dim ce As New CustomDisplayTextEventArgs(value, text)
-            RaiseEvent CustomDisplayText(If(CObj(OwnerEdit), Me), ce)
-            Return ce.DisplayText
+            Return If(fe.Handled, Convert.ToString(fe.Value), FormatValue(fe.Value))
         End Function
         Protected Overridable Function FormatValue(value As Object) As String
             If value Is Nothing OrElse value Is DBNull.Value Then Return ""
@@ -108,11 +100,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Overridable Function CreateEditor() As BaseEdit
             Return New TextEdit(Me)
         End Function
-        Public Overridable ReadOnly Property EditorTypeName As String
-            Get
-                Return CreateEditor().GetType().Name
-            End Get
-        End Property
         Public Sub BeginUpdate()
         End Sub
         Public Sub EndUpdate()
@@ -130,14 +117,11 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property Mask As New Mask.MaskProperties
         Public Property MaxLength As Integer
         Public Property UseSystemPasswordChar As Boolean
-        Public Property PasswordChar As Char
-        Public Property CharacterCasing As CharacterCasing
         Public Property NullValuePrompt As String
         Public Property NullValuePromptShowForEmptyValue As Boolean
         Public Property ValidateOnEnterKey As Boolean
         Public Property HideSelection As Boolean = True
         Public Property AllowNullInput As DefaultBoolean = DefaultBoolean.Default
-        Public Property ContextImage As Image
         Public Overrides Function CreateEditor() As BaseEdit
             Return New TextEdit(Me)
         End Function
@@ -160,7 +144,6 @@ Namespace DevExpress.XtraEditors.Repository
             AddHandler Buttons.CollectionChanged, Sub(s, e) OnPropertiesChanged()
         End Sub
         Public ReadOnly Property Buttons As New EditorButtonCollection
-        Public Property ButtonsStyle As BorderStyles
         Public Property TextEditStyle As TextEditStyles
             Get
                 Return _style
@@ -191,15 +174,9 @@ Namespace DevExpress.XtraEditors.Repository
             If Buttons.Count = 1 AndAlso Buttons(0).Kind = ButtonPredefines.Combo Then Buttons.Clear()
         End Sub
         Public Property PopupFormSize As Size
-        Public Property PopupFormMinSize As Size
-        Public Property PopupSizeable As Boolean = True
-        Public Property ShowPopupCloseButton As Boolean = True
         Public Property ImmediatePopup As Boolean
-        Public Property ShowDropDown As Integer
-        Public Property CloseUpKey As KeyShortcut
         Public Event QueryPopUp As CancelEventHandler
         Public Event Popup As EventHandler
-        Public Event CloseUp As EventHandler
         Public Event Closed As EventHandler
         Public Sub RaiseQueryPopUp(sender As Object, e As CancelEventArgs)
             RaiseEvent QueryPopUp(sender, e)
@@ -208,7 +185,6 @@ Namespace DevExpress.XtraEditors.Repository
             RaiseEvent Popup(sender, e)
         End Sub
         Public Sub RaiseCloseUp(sender As Object, e As EventArgs)
-            RaiseEvent CloseUp(sender, e)
             RaiseEvent Closed(sender, e)
         End Sub
     End Class
@@ -219,16 +195,11 @@ Namespace DevExpress.XtraEditors.Repository
             AddHandler Items.CollectionChanged, Sub(s, e) OnPropertiesChanged()
         End Sub
         Public ReadOnly Property Items As New ComboBoxItemCollection
-        Public Property DropDownRows As Integer = 7
         Public Property Sorted As Boolean
         Public Property AutoComplete As Boolean = True
-        Public Property CycleOnDblClick As Boolean = True
-        Public Property CaseSensitiveSearch As Boolean
         Public Event SelectedIndexChanged As EventHandler
-        Public Event SelectedValueChanged As EventHandler
         Public Sub RaiseSelectedIndexChanged(sender As Object, e As EventArgs)
             RaiseEvent SelectedIndexChanged(sender, e)
-            RaiseEvent SelectedValueChanged(sender, e)
         End Sub
         Public Overrides Function CreateEditor() As BaseEdit
             Return New ComboBoxEdit(Me)
@@ -244,7 +215,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property SmallImages As Object
         Public Property LargeImages As Object
         Public Property GlyphAlignment As HorzAlignment
-        Public Property DropDownRows As Integer = 7
         Public Event SelectedIndexChanged As EventHandler
         Public Sub RaiseSelectedIndexChanged(sender As Object, e As EventArgs)
             RaiseEvent SelectedIndexChanged(sender, e)
@@ -265,7 +235,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property DataSource As Object
         Public Property DisplayMember As String
         Public Property ValueMember As String
-        Public Property SelectAllItemVisible As Boolean = True
         Public Function GetItems() As CheckedListBoxItemCollection
             If DataSource IsNot Nothing AndAlso Items.Count = 0 Then
                 For Each row In DataAccess.Rows(DataSource)
@@ -355,8 +324,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property SearchMode As SearchMode = SearchMode.AutoComplete
         Public Property AutoSearchColumnIndex As Integer
         Public Property PopupFilterMode As PopupFilterMode
-        Public Property AcceptEditorTextAsNewValue As DefaultBoolean = DefaultBoolean.Default
-        Public Property ThrowExceptionOnInvalidLookUpEditValueType As Boolean
         Public Event ProcessNewValue As ProcessNewValueEventHandler
         Public Sub RaiseProcessNewValue(sender As Object, e As ProcessNewValueEventArgs)
             RaiseEvent ProcessNewValue(sender, e)
@@ -380,10 +347,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Function GetRowByKeyValue(keyValue As Object) As Object
             Return GetDataSourceRowByKeyValue(keyValue)
         End Function
-        Public Function GetDisplayValueByKeyValue(keyValue As Object) As Object
-            Dim row = GetDataSourceRowByKeyValue(keyValue)
-            Return If(row Is Nothing, Nothing, DataAccess.Value(row, If(DisplayMember = "", ValueMember, DisplayMember)))
-        End Function
         Public Function GetRowByDisplayText(text As String) As Object
             Return GetRows().FirstOrDefault(Function(r) String.Equals(GetRowDisplayText(r), text, StringComparison.CurrentCultureIgnoreCase))
         End Function
@@ -401,14 +364,7 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemLookUpEdit
         Inherits RepositoryItemLookUpEditBase
         Public ReadOnly Property Columns As New LookUpColumnInfoCollection
-        Public Property ShowHeader As Boolean = True
         Public Property ShowFooter As Boolean = True
-        Public Property ShowLines As Boolean = True
-        Public Property DropDownRows As Integer = 7
-        Public Property DropDownItemHeight As Integer
-        Public Property BestFitMode As Integer
-        Public Property HeaderClickMode As Integer
-        Public Property SortColumnIndex As Integer
         Public Overrides Function CreateEditor() As BaseEdit
             Return New LookUpEdit(Me)
         End Function
@@ -418,15 +374,12 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItemLookUpEditBase
         ''' <summary>The grid view shown in the pop-up (a GridView of the grid library).</summary>
         Public Property View As Object
-        Public Property PopupView As Object
         Public Overrides Function CreateEditor() As BaseEdit
             Return New GridLookUpEdit(Me)
         End Function
     End Class
     Public Class RepositoryItemSearchLookUpEdit
         Inherits RepositoryItemGridLookUpEdit
-        Public Property ShowClearButton As Boolean = True
-        Public Property ShowAddNewButton As Boolean
         Public Overrides Function CreateEditor() As BaseEdit
             Return New SearchLookUpEdit(Me)
         End Function
@@ -449,11 +402,8 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property MinValue As Date
         Public Property MaxValue As Date
         Public Property VistaDisplayMode As DefaultBoolean = DefaultBoolean.Default
-        Public Property VistaEditTime As DefaultBoolean = DefaultBoolean.Default
         Public Property CalendarTimeEditing As DefaultBoolean = DefaultBoolean.Default
         Public Property CalendarView As CalendarView
-        Public Property ShowToday As Boolean = True
-        Public Property ShowClear As Boolean = True
         Public Overrides Function CreateEditor() As BaseEdit
             Return New DateEdit(Me)
         End Function
@@ -465,8 +415,6 @@ Namespace DevExpress.XtraEditors.Repository
             DisplayFormat.FormatType = FormatType.DateTime : DisplayFormat.FormatString = "T"
             EditFormat.FormatType = FormatType.DateTime : EditFormat.FormatString = "T"
         End Sub
-        Public Property TimeEditStyle As Integer
-        Public Property ShowDropDown As Integer
         Public Overrides Function CreateEditor() As BaseEdit
             Return New TimeEdit(Me)
         End Function
@@ -485,35 +433,27 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property MaxValue As Decimal
         Public Property IsFloatValue As Boolean = True
         Public Property SpinStyle As SpinStyles
-        Public Property AllowMouseWheel As Boolean = True
         Public Overrides Function CreateEditor() As BaseEdit
             Return New SpinEdit(Me)
         End Function
     End Class
 
+    ''' <summary>Calculator edit settings: edited as a number, like a spin editor.</summary>
     Public Class RepositoryItemCalcEdit
-        Inherits RepositoryItemPopupBase
+        Inherits RepositoryItemSpinEdit
         Public Property Precision As Integer = 6
-        Public Property ShowCloseButton As Boolean
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New CalcEdit(Me)
-        End Function
     End Class
 
     Public Class RepositoryItemMemoEdit
         Inherits RepositoryItemTextEdit
         Public Property WordWrap As Boolean = True
         Public Property ScrollBars As ScrollBars = ScrollBars.Vertical
-        Public Property AcceptsReturn As Boolean = True
-        Public Property AcceptsTab As Boolean
-        Public Property LinesCount As Integer
         Public Overrides Function CreateEditor() As BaseEdit
             Return New MemoEdit(Me)
         End Function
     End Class
     Public Class RepositoryItemMemoExEdit
         Inherits RepositoryItemMemoEdit
-        Public Property ShowIcon As Boolean = True
         Public Property PopupFormSize As Size
         Public Overrides Function CreateEditor() As BaseEdit
             Return New MemoExEdit(Me)
@@ -537,9 +477,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property AllowGrayed As Boolean
         Public Property CheckStyle As CheckStyles
         Public Property GlyphAlignment As HorzAlignment
-        Public Property GlyphVerticalAlignment As VertAlignment
         Public Property RadioGroupIndex As Integer = -1
-        Public Property NullStyle As Integer
         Public Event CheckedChanged As EventHandler
         Public Sub RaiseCheckedChanged(sender As Object, e As EventArgs)
             RaiseEvent CheckedChanged(sender, e)
@@ -556,10 +494,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property OnText As String = "On"
         Public Property OffText As String = "Off"
         Public Property ShowText As Boolean = True
-        Public Event Toggled As EventHandler
-        Public Sub RaiseToggled(sender As Object, e As EventArgs)
-            RaiseEvent Toggled(sender, e)
-        End Sub
         Public Overrides Function CreateEditor() As BaseEdit
             Return New ToggleSwitch(Me)
         End Function
@@ -580,9 +514,7 @@ Namespace DevExpress.XtraEditors.Repository
                 _columns = v : OnPropertiesChanged()
             End Set
         End Property
-        Public Property ItemsLayout As Integer
         Public Property GlyphAlignment As HorzAlignment
-        Public Property EnableFocusRect As Boolean
         Public Event SelectedIndexChanged As EventHandler
         Public Sub RaiseSelectedIndexChanged(sender As Object, e As EventArgs)
             RaiseEvent SelectedIndexChanged(sender, e)
@@ -601,8 +533,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property SingleClick As Boolean
         Public Property StartLinkOnClickingEmptySpace As Boolean = True
         Public Property Caption As String
-        Public Property LinkColor As Color = Color.Blue
-        Public Property BrowserWindowStyle As Diagnostics.ProcessWindowStyle
         Public Event OpenLink As OpenLinkEventHandler
         Public Sub RaiseOpenLink(sender As Object, e As OpenLinkEventArgs)
             RaiseEvent OpenLink(sender, e)
@@ -615,6 +545,7 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemPictureEdit
         Inherits RepositoryItem
         Private _mode As PictureSizeMode
+        Public Property ShowZoomSubMenu As DefaultBoolean
         Public Property SizeMode As PictureSizeMode
             Get
                 Return _mode
@@ -624,11 +555,6 @@ Namespace DevExpress.XtraEditors.Repository
             End Set
         End Property
         Public Property ShowMenu As Boolean = True
-        Public Property PictureAlignment As ContentAlignment = ContentAlignment.MiddleCenter
-        Public Property PictureStoreMode As Integer
-        Public Property ShowZoomSubMenu As DefaultBoolean
-        Public Property ZoomPercent As Double = 100
-        Public Property ShowEditMenuItem As DefaultBoolean
         Public Overrides Function CreateEditor() As BaseEdit
             Return New PictureEdit(Me)
         End Function
@@ -638,10 +564,6 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItem
         Public Property Minimum As Integer
         Public Property Maximum As Integer = 10
-        Public Property TickFrequency As Integer = 1
-        Public Property SmallChange As Integer = 1
-        Public Property LargeChange As Integer = 5
-        Public Property ShowValueToolTip As Boolean
         Public Overrides Function CreateEditor() As BaseEdit
             Return New TrackBarControl(Me)
         End Function
@@ -651,8 +573,6 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItemPopupBase
         Public Property ColorAlignment As HorzAlignment
         Public Property StoreColorAsInteger As Boolean
-        Public Property ShowSystemColors As Boolean = True
-        Public Property ShowWebColors As Boolean = True
         Public Overrides Function CreateEditor() As BaseEdit
             Return New ColorEdit(Me)
         End Function
@@ -685,17 +605,12 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property FindDelay As Integer = 1000
         Public Property Client As Object
         Public Property AllowAutoApply As Boolean = True
-        Public Property ShowClearButton As Boolean = True
-        Public Property ShowSearchButton As Boolean = True
-        Public Property ShowMRUButton As Boolean
     End Class
 
     Public Class RepositoryItemTokenEdit
         Inherits RepositoryItemTextEdit
         Public ReadOnly Property Tokens As New List(Of TokenEditToken)
         Public Property EditValueSeparatorChar As Char = ","c
-        Public Property EditMode As Integer
-        Public Property ShowDropDown As Boolean
         Public Overrides Function CreateEditor() As BaseEdit
             Return New TokenEdit(Me)
         End Function

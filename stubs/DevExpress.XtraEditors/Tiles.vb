@@ -42,7 +42,6 @@ Namespace DevExpress.XtraEditors
     ''' <summary>Appearance of a tile in its states (settings without effect).</summary>
     Public Class TileItemAppearances
         Public ReadOnly Property Normal As New AppearanceObject
-        Public ReadOnly Property Hovered As New AppearanceObject
         Public ReadOnly Property Pressed As New AppearanceObject
         Public ReadOnly Property Selected As New AppearanceObject
     End Class
@@ -76,7 +75,6 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Group As TileGroup
         Public Property Cancel As Boolean
     End Class
-    Public Delegate Sub TileItemDragEventHandler(sender As Object, e As TileItemDragEventArgs)
 
     ''' <summary>A tile: its elements' texts and first image make the button; a click raises ItemClick.</summary>
     Public Class TileItem
@@ -84,7 +82,6 @@ Namespace DevExpress.XtraEditors
         Private _checked As Boolean, _size As TileItemSize, _visible As Boolean = True, _enabled As Boolean = True
         Friend Shown As Button
         Public Event ItemClick As TileItemClickEventHandler
-        Public Event ItemDoubleClick As TileItemClickEventHandler
         Public Event CheckedChanged As TileItemClickEventHandler
         Public Property Name As String
         Public Property Text As String
@@ -93,8 +90,6 @@ Namespace DevExpress.XtraEditors
         Public Property Group As TileGroup
         Public ReadOnly Property AppearanceItem As New TileItemAppearances
         Public ReadOnly Property Elements As New List(Of TileItemElement)
-        Public Property BackgroundImage As Image
-        Public Property TextShowMode As Integer
         Public Property SuperTip As SuperToolTip
         Public Property ItemSize As TileItemSize
             Get
@@ -136,14 +131,11 @@ Namespace DevExpress.XtraEditors
             RaiseEvent ItemClick(Me, e)
             Group?.Control?.RaiseItemClick(e)
         End Sub
-        Friend Sub RaiseDoubleClick()
-            RaiseEvent ItemDoubleClick(Me, New TileItemEventArgs(Me))
-        End Sub
         ''' <summary>Shows the current texts, image, size and state on the tile's button.</summary>
         Public Sub Refresh()
             If Shown Is Nothing Then Return
             Shown.Text = String.Join(Environment.NewLine, Elements.Where(Function(e) Not String.IsNullOrEmpty(e.Text)).Select(Function(e) e.Text).DefaultIfEmpty(If(Text, "")))
-            Shown.Image = If(Elements.Select(Function(e) e.Image).FirstOrDefault(Function(i) i IsNot Nothing), BackgroundImage)
+            Shown.Image = Elements.Select(Function(e) e.Image).FirstOrDefault(Function(i) i IsNot Nothing)
             Shown.TextImageRelation = TextImageRelation.ImageAboveText
             Shown.Size = New Size(If(ItemSize = TileItemSize.Wide OrElse ItemSize = TileItemSize.Large, 250, 120), If(ItemSize = TileItemSize.Large, 250, 120))
             Shown.FlatAppearance.BorderSize = If(Checked, 3, 1)
@@ -210,16 +202,12 @@ Namespace DevExpress.XtraEditors
         Inherits FlowLayoutPanel
         Implements ComponentModel.ISupportInitialize
         Public Event ItemClick As TileItemClickEventHandler
-        Public Event ItemCheckedChanged As TileItemClickEventHandler
-        Public Event StartItemDragging As TileItemDragEventHandler
-        Public Event EndItemDragging As TileItemDragEventHandler
         Public Sub New()
             Groups = New TileGroupCollection(Me)
             AutoScroll = True
         End Sub
         Public ReadOnly Property Groups As TileGroupCollection
         Public ReadOnly Property AppearanceItem As New TileItemAppearances
-        Public ReadOnly Property AppearanceGroupText As New AppearanceObject
         Public Property DragSize As Size
         Public Property MaxId As Integer
         Public Property ScrollMode As TileControlScrollMode
@@ -229,15 +217,7 @@ Namespace DevExpress.XtraEditors
         Public Property IndentBetweenItems As Integer
         Public Property ItemSize As Integer
         Public Property ItemBackgroundImageScaleMode As TileItemImageScaleMode
-        Public Property AllowDrag As Boolean
-        Public Property AllowItemHover As Boolean
-        Public Property AllowSelectedItem As Boolean
-        Public Property ItemCheckMode As Integer
         Public Property ShowText As Boolean
-        Public Property LayoutMode As Integer
-        Public Property Orientation As Orientation
-        Public Property HorizontalContentAlignment As HorzAlignment
-        Public Property VerticalContentAlignment As VertAlignment
         Friend Sub RaiseItemClick(e As TileItemEventArgs)
             RaiseEvent ItemClick(Me, e)
         End Sub
@@ -249,7 +229,6 @@ Namespace DevExpress.XtraEditors
                     Dim item = it
                     Dim b As New Button With {.FlatStyle = FlatStyle.Flat, .Margin = New Padding(Math.Max(2, IndentBetweenItems \ 2))}
                     AddHandler b.Click, Sub(s, e) item.PerformItemClick()
-                    AddHandler b.DoubleClick, Sub(s, e) item.RaiseDoubleClick()
                     item.Shown = b : item.Refresh()
                     Controls.Add(b)
                 Next

@@ -30,15 +30,6 @@ Namespace DevExpress.Utils
         Wrap
         NoWrap
     End Enum
-    Public Enum Trimming
-        [Default]
-        None
-        Character
-        Word
-        EllipsisCharacter
-        EllipsisWord
-        EllipsisPath
-    End Enum
     Public Enum Locations
         [Default]
         Top
@@ -75,7 +66,6 @@ Namespace DevExpress.Utils
         Public Property HAlignment As HorzAlignment
         Public Property VAlignment As VertAlignment
         Public Property WordWrap As WordWrap
-        Public Property Trimming As Trimming
     End Class
     ''' <summary>Look settings (no effect on drawing).</summary>
     Public Class AppearanceObject
@@ -204,14 +194,10 @@ Namespace DevExpress.Utils
     Public Class FlyoutPanelOptions
         Public Property AnchorType As Win.PopupToolWindowAnchor
         Public Property CloseOnOuterClick As Boolean
-        Public Property HorzIndent As Integer
-        Public Property VertIndent As Integer
         Public Property Location As Point
     End Class
     Public Class FlyoutPanelButtonOptions
         Public Property ButtonPanelContentAlignment As ContentAlignment
-        Public Property ShowButtonPanel As Boolean
-        Public Property ButtonPanelHeight As Integer
         Public ReadOnly Property Buttons As New List(Of XtraEditors.ButtonPanel.IBaseButton)
     End Class
     ''' <summary>Panel shown as a pop-up beside its owner control.</summary>
@@ -225,23 +211,30 @@ Namespace DevExpress.Utils
         Public Property OwnerControl As Control
         Public ReadOnly Property Options As New FlyoutPanelOptions
         Public ReadOnly Property OptionsButtonPanel As New FlyoutPanelButtonOptions
-        Public ReadOnly Property OptionsBeakPanel As New FlyoutPanelOptions
-        Public Overloads Property AutoSizeMode As AutoSizeMode
-        Public Property AnimationType As Integer
         Private host As ToolStripDropDown
+        Public Sub New()
+            Visible = False
+        End Sub
         Public Function ShowBeakForm(Optional immediate As Boolean = False) As Boolean
             Return ShowPopup(immediate)
         End Function
         Public Function ShowBeakForm(location As Point, Optional immediate As Boolean = False) As Boolean
-            Return ShowPopup(immediate)
+            Return ShowPopup(immediate, location)
         End Function
-        Public Function ShowPopup(Optional immediate As Boolean = False) As Boolean
+        ''' <summary>Shows the panel in a drop-down under the owner control (or at the given screen point).</summary>
+        Public Function ShowPopup(Optional immediate As Boolean = False, Optional at As Point? = Nothing) As Boolean
             If host Is Nothing Then
                 host = New ToolStripDropDown With {.AutoClose = Options.CloseOnOuterClick, .Padding = Padding.Empty}
                 host.Items.Add(New ToolStripControlHost(Me) With {.AutoSize = False, .Size = Size, .Margin = Padding.Empty})
             End If
             Visible = True
-            If OwnerControl IsNot Nothing Then host.Show(OwnerControl, New Point(0, OwnerControl.Height)) Else host.Show(Cursor.Position)
+            If at.HasValue Then
+                host.Show(at.Value)
+            ElseIf OwnerControl IsNot Nothing Then
+                host.Show(OwnerControl, New Point(0, OwnerControl.Height))
+            Else
+                host.Show(Cursor.Position)
+            End If
             Return True
         End Function
         Public Function HideBeakForm(Optional immediate As Boolean = False) As Boolean

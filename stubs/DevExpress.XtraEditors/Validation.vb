@@ -40,17 +40,11 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
         GreaterOrEqual
         LessOrEqual
     End Enum
-    Public Enum ValidationMode
-        [Default]
-        Auto
-        Manual
-    End Enum
 
     ''' <summary>A rule: Validate(control, value) says whether the value is valid.</summary>
     Public MustInherit Class ValidationRule
         Public Property ErrorText As String = "Invalid value"
         Public Property ErrorType As ErrorType = ErrorType.Default
-        Public Property CaseSensitive As Boolean
         Public MustOverride Function Validate(control As Control, value As Object) As Boolean
         Protected Function Compare(a As Object, b As Object) As Integer
             If (a Is Nothing OrElse a Is DBNull.Value) AndAlso (b Is Nothing OrElse b Is DBNull.Value) Then Return 0
@@ -58,7 +52,7 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
             If b Is Nothing OrElse b Is DBNull.Value Then Return 1
             If IsNumeric(a) AndAlso IsNumeric(b) Then Return CDec(a).CompareTo(CDec(b))
             If TypeOf a Is Date AndAlso IsDate(b) Then Return CDate(a).CompareTo(CDate(b))
-            Return String.Compare(a.ToString(), b.ToString(), Not CaseSensitive)
+            Return String.Compare(a.ToString(), b.ToString(), True)
         End Function
     End Class
 
@@ -76,7 +70,7 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
         Public ReadOnly Property Values As New List(Of Object)
         Public Overrides Function Validate(control As Control, value As Object) As Boolean
             Dim s = If(value Is Nothing OrElse value Is DBNull.Value, "", value.ToString())
-            Dim cmp = If(CaseSensitive, StringComparison.CurrentCulture, StringComparison.CurrentCultureIgnoreCase)
+            Dim cmp = StringComparison.CurrentCultureIgnoreCase
             Dim v1 = Convert.ToString(Value1)
             Select Case ConditionOperator
                 Case ConditionOperator.IsBlank : Return s.Trim() = ""
@@ -122,16 +116,6 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
         End Function
     End Class
 
-    Public Class ValidationFailedEventArgs
-        Inherits EventArgs
-        Public Sub New(control As Control, errorText As String)
-            InvalidControl = control : Me.ErrorText = errorText
-        End Sub
-        Public ReadOnly Property InvalidControl As Control
-        Public Property ErrorText As String
-    End Class
-    Public Delegate Sub ValidationFailedEventHandler(sender As Object, e As ValidationFailedEventArgs)
-
     ''' <summary>Keeps a rule per control; Validate() checks them and marks the invalid controls with an error icon.</summary>
     Public Class DXValidationProvider
         Inherits Component
@@ -143,14 +127,11 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
         Private ReadOnly rules As New Dictionary(Of Control, ValidationRule)
         Private ReadOnly invalid As New List(Of Control)
         Private ReadOnly errors As New ErrorProvider With {.BlinkStyle = ErrorBlinkStyle.NeverBlink}
-        Public Event ValidationFailed As ValidationFailedEventHandler
-        Public Event ValidationSucceeded As ValidationFailedEventHandler
         Public Sub New()
         End Sub
         Public Sub New(container As IContainer)
             container?.Add(Me)
         End Sub
-        Public Property ValidationMode As ValidationMode
         Public Sub SetValidationRule(control As Control, rule As ValidationRule)
             If control Is Nothing Then Return
             If rule Is Nothing Then rules.Remove(control) Else rules(control) = rule
@@ -178,21 +159,14 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
             invalid.Remove(control)
             If valid Then
                 errors.SetError(control, "")
-                RaiseEvent ValidationSucceeded(Me, New ValidationFailedEventArgs(control, ""))
             Else
                 invalid.Add(control)
                 errors.SetError(control, rule.ErrorText)
-                RaiseEvent ValidationFailed(Me, New ValidationFailedEventArgs(control, rule.ErrorText))
             End If
             Return valid
         End Function
         Public Function GetInvalidControls() As List(Of Control)
             Return invalid.ToList()
         End Function
-        Public Sub RemoveControlError(control As Control)
-            invalid.Remove(control) : errors.SetError(control, "")
-        End Sub
-        Public Sub ValidateHiddenControls()
-        End Sub
     End Class
 End Namespace

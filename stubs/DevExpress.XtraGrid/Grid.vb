@@ -117,7 +117,8 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         ''' <summary>Shows the detail lists of a master row, one tab a relation, each in its level's view.</summary>
-        Friend Sub ShowDetails(master As ColumnView, details As List(Of KeyValuePair(Of String, IEnumerable)))
+        Friend Sub ShowDetails(details As List(Of KeyValuePair(Of String, IEnumerable)))
+            If details.Count = 0 AndAlso DetailTabs.TabPages.Count = 0 Then Return
             For Each page As TabPage In DetailTabs.TabPages
                 page.Controls.Clear()
             Next
@@ -143,23 +144,32 @@ Namespace DevExpress.XtraGrid
         End Sub
     End Class
 
-    ''' <summary>Filters and unbound expressions, evaluated by the criteria stand-in (its evaluation is Friend: reached by reflection).</summary>
+    ''' <summary>Filters and unbound expressions, evaluated by the criteria stand-in.</summary>
     Friend NotInheritable Class CriteriaEvaluator
-        Private Shared ReadOnly FitMethod As Reflection.MethodInfo = GetType(CriteriaOperator).GetMethod("Fit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
-        Private Shared ReadOnly EvalMethod As Reflection.MethodInfo = GetType(CriteriaOperator).GetMethod("Eval", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Private Shared ReadOnly Parsed As New Dictionary(Of String, CriteriaOperator)
 
         Friend Shared Function Fit(criteria As CriteriaOperator, row As Object) As Boolean
-            Return FitMethod Is Nothing OrElse CBool(FitMethod.Invoke(Nothing, {criteria, row}))
+            Try
+                Return CriteriaOperator.Fit(criteria, row)
+            Catch ex As Exception
+                Return True ' a criteria that can't be evaluated on this row filters nothing out
+            End Try
         End Function
 
         Friend Shared Function Evaluate(expression As String, row As Object) As Object
             Dim c As CriteriaOperator = Nothing
             If Not Parsed.TryGetValue(expression, c) Then
-                c = CriteriaOperator.Parse(expression)
+                Try
+                    c = CriteriaOperator.Parse(expression)
+                Catch ex As CriteriaParseException
+                End Try
                 Parsed(expression) = c
             End If
-            Return If(c Is Nothing OrElse EvalMethod Is Nothing, Nothing, EvalMethod.Invoke(c, {row}))
+            Try
+                Return If(c Is Nothing, Nothing, c.Eval(row))
+            Catch ex As Exception
+                Return Nothing
+            End Try
         End Function
     End Class
 
@@ -238,6 +248,9 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property AllowIncrementalSearch As Boolean = True
         Public Property Printable As DefaultBoolean = DefaultBoolean.Default
         Public Property AllowGroup As DefaultBoolean = DefaultBoolean.Default
+        Public Property AllowFilter As Boolean = True
+        Public Property AllowAutoFilter As Boolean = True
+        Public Property Visible As DefaultBoolean = DefaultBoolean.Default
     End Class
 
     ''' <summary>A column of a view, showing the field of that name (or unbound data).</summary>
@@ -256,6 +269,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public ReadOnly Property DisplayFormat As New FormatInfo()
         Public ReadOnly Property OptionsColumn As New OptionsColumn()
         Public ReadOnly Property OptionsFilter As New OptionsColumn()
+        Public ReadOnly Property OptionsEditForm As New OptionsColumn()
         Public ReadOnly Property AppearanceCell As New AppearanceObject()
         Public ReadOnly Property AppearanceHeader As New AppearanceObject()
         Public ReadOnly Property Summary As New List(Of GridSummaryItem)

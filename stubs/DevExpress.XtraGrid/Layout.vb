@@ -98,7 +98,7 @@ Namespace DevExpress.XtraLayout
         Public Property Padding As Padding
         Public Property BestFitWeight As Integer
         Public Property Image As Image
-        Public Property Enabled As Boolean = True
+        Private _enabled As Boolean = True
         Public Property Tag As Object
         Public ReadOnly Property AppearanceItemCaption As New AppearanceObject()
         Public Property Parent As LayoutControlGroup
@@ -118,6 +118,21 @@ Namespace DevExpress.XtraLayout
             End Get
             Set(value As Boolean)
                 _textVisible = value : Changed()
+            End Set
+        End Property
+
+        ''' <summary>Enables or disables the controls of the item (of all items of a group).</summary>
+        Public Property Enabled As Boolean
+            Get
+                Return _enabled
+            End Get
+            Set(value As Boolean)
+                _enabled = value
+                Dim c = TryCast(Me, LayoutControlItem)?.Control
+                If c IsNot Nothing Then c.Enabled = value
+                For Each i In If(TryCast(Me, LayoutControlGroup)?.Items, Enumerable.Empty(Of BaseLayoutItem)())
+                    i.Enabled = value
+                Next
             End Set
         End Property
 
@@ -345,7 +360,7 @@ Namespace DevExpress.XtraLayout
                 Dim prev = SelectedTabPage
                 _selected = value
                 Changed()
-                RaiseEvent SelectedPageChanged(Me, New LayoutTabPageChangedEventArgs(SelectedTabPage, prev))
+                If value >= 0 AndAlso value < Items.Count Then RaiseEvent SelectedPageChanged(Me, New LayoutTabPageChangedEventArgs(SelectedTabPage, prev))
             End Set
         End Property
 
@@ -354,7 +369,7 @@ Namespace DevExpress.XtraLayout
                 Return If(_selected >= 0 AndAlso _selected < Items.Count, TryCast(Items(_selected), LayoutControlGroup), Nothing)
             End Get
             Set(value As LayoutControlGroup)
-                SelectedTabPageIndex = Items.IndexOf(value)
+                If Items.Contains(value) Then SelectedTabPageIndex = Items.IndexOf(value)
             End Set
         End Property
     End Class
@@ -395,6 +410,7 @@ Namespace DevExpress.XtraLayout
         Private _root As LayoutControlGroup
         Private ReadOnly _captions As New Dictionary(Of BaseLayoutItem, Label)
         Private ReadOnly _tabs As New Dictionary(Of TabbedControlGroup, TabControl)
+        Private _syncingTabs As Boolean
         Public ReadOnly Property OptionsView As New LayoutOptions()
         Public ReadOnly Property OptionsFocus As New LayoutOptions()
         Public ReadOnly Property OptionsItemText As New LayoutOptions()
@@ -520,23 +536,29 @@ Namespace DevExpress.XtraLayout
             label.Bounds = bounds
         End Sub
 
+        ''' <summary>The tabs of a tabbed group: one for each of its pages that is not hidden.</summary>
         Private Function TabStrip(group As TabbedControlGroup) As TabControl
             Dim strip As TabControl = Nothing
             If Not _tabs.TryGetValue(group, strip) Then
                 strip = New TabControl()
                 _tabs(group) = strip
                 Controls.Add(strip)
-                AddHandler strip.SelectedIndexChanged, Sub() group.SelectedTabPageIndex = strip.SelectedIndex
-                AddHandler strip.Selecting, Sub(s, e) e.Cancel = e.TabPageIndex >= 0 AndAlso Not group.TabPages(e.TabPageIndex).PageEnabled
+                AddHandler strip.SelectedIndexChanged, Sub() If Not _syncingTabs AndAlso strip.SelectedTab IsNot Nothing Then group.SelectedTabPage = CType(strip.SelectedTab.Tag, LayoutControlGroup)
+                AddHandler strip.Selecting, Sub(s, e) e.Cancel = Not _syncingTabs AndAlso e.TabPage IsNot Nothing AndAlso Not CType(e.TabPage.Tag, LayoutControlGroup).PageEnabled
             End If
-            Do While strip.TabPages.Count > group.Items.Count
+            _syncingTabs = True
+            Dim pages = group.Items.OfType(Of LayoutControlGroup)().Where(Function(p) p.Visibility = LayoutVisibility.Always OrElse p.Visibility = LayoutVisibility.OnlyInRuntime).ToList()
+            Do While strip.TabPages.Count > pages.Count
                 strip.TabPages.RemoveAt(strip.TabPages.Count - 1)
             Loop
-            For i = 0 To group.Items.Count - 1
+            For i = 0 To pages.Count - 1
                 If i >= strip.TabPages.Count Then strip.TabPages.Add("")
-                strip.TabPages(i).Text = group.Items(i).Text
+                strip.TabPages(i).Text = pages(i).Text
+                strip.TabPages(i).Tag = pages(i)
             Next
-            If group.SelectedTabPageIndex < strip.TabPages.Count Then strip.SelectedIndex = group.SelectedTabPageIndex
+            Dim selected = pages.IndexOf(group.SelectedTabPage)
+            If selected >= 0 AndAlso strip.SelectedIndex <> selected Then strip.SelectedIndex = selected
+            _syncingTabs = False
             Return strip
         End Function
 

@@ -105,11 +105,10 @@ Namespace DevExpress.XtraGrid.Views.Base
 
     Public Class CustomColumnDataEventArgs
         Inherits EventArgs
-        Public Sub New(column As GridColumn, listSourceRowIndex As Integer, row As Object, value As Object, isGetData As Boolean)
-            Me.Column = column : Me.ListSourceRowIndex = listSourceRowIndex : Me.Row = row : Me.Value = value : Me.IsGetData = isGetData
+        Public Sub New(column As GridColumn, row As Object, value As Object, isGetData As Boolean)
+            Me.Column = column : Me.Row = row : Me.Value = value : Me.IsGetData = isGetData
         End Sub
         Public ReadOnly Property Column As GridColumn
-        Public ReadOnly Property ListSourceRowIndex As Integer
         Public ReadOnly Property Row As Object
         Public Property Value As Object
         Public ReadOnly Property IsGetData As Boolean
@@ -177,6 +176,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private _focused As Integer = NoRow
         Private _dirtyRow As Integer = NoRow
         Private _editor As BaseEdit, _editRow As Integer, _editColumn As GridColumn
+        Private ReadOnly _viewInfos As New Dictionary(Of RepositoryItem, Object)
         Private ReadOnly _footer As New Label() With {.Dock = DockStyle.Bottom, .Height = 20, .Visible = False}
 
         Public ReadOnly Property OptionsView As New ViewOptions()
@@ -276,7 +276,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
             bl = TryCast(_list, IBindingList)
             If bl IsNot Nothing Then AddHandler bl.ListChanged, AddressOf OnListChanged
-            If Columns.Count = 0 AndAlso _list IsNot Nothing Then PopulateColumns()
             LayoutChanged()
             RefreshData()
         End Sub
@@ -299,6 +298,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Columns.Add(New GridColumn() With {.FieldName = pd.Name, .Name = "col" & pd.Name, .VisibleIndex = Columns.Count})
             Next
             _lock -= 1
+            LayoutChanged()
         End Sub
 
         Private Function FieldType(fieldName As String) As Type
@@ -339,7 +339,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             If column Is Nothing OrElse row Is Nothing Then Return Nothing
             If column.UnboundType = UnboundColumnType.Bound Then Return GetFieldValue(row, column.FieldName)
             If Not String.IsNullOrEmpty(column.UnboundExpression) Then Return CriteriaEvaluator.Evaluate(column.UnboundExpression, row)
-            Dim e As New CustomColumnDataEventArgs(column, If(_list?.IndexOf(row), -1), row, Nothing, True)
+            Dim e As New CustomColumnDataEventArgs(column, row, Nothing, True)
             RaiseEvent CustomUnboundColumnData(Me, e)
             Return e.Value
         End Function
@@ -373,6 +373,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Overrides Sub RefreshData()
             If _lock > 0 Then Return
+            If Columns.Count = 0 AndAlso _list IsNot Nothing Then PopulateColumns()
             Dim focusedRow = GetFocusedRow()
             Dim rows = If(_list Is Nothing, New List(Of Object), _list.Cast(Of Object)().Where(AddressOf Fits).ToList())
             Dim keys = Columns.Where(Function(c) c.GroupIndex >= 0).OrderBy(Function(c) c.GroupIndex).Concat(_sortColumns.Where(Function(c) c.SortOrder <> ColumnSortOrder.None)).Distinct().ToList()
@@ -389,6 +390,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Next
             If ordered IsNot Nothing Then rows = ordered.ToList()
             HideEditor()
+            ApplyOptions()
             _rows = rows
             _refreshing = True
             Table.RowCount = 0
@@ -434,14 +436,18 @@ Namespace DevExpress.XtraGrid.Views.Base
                 If c.DisplayFormat.FormatType <> FormatType.None Then dc.DefaultCellStyle.Format = c.DisplayFormat.FormatString.Replace("{0:", "").Replace("}", "")
                 Table.Columns.Add(dc)
             Next
-            Table.MultiSelect = OptionsSelection.MultiSelect
-            Table.ColumnHeadersVisible = OptionsView.ShowColumnHeaders
-            Table.AutoSizeColumnsMode = If(OptionsView.ColumnAutoWidth, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
-            Table.ReadOnly = OptionsBehavior.ReadOnly OrElse Not OptionsBehavior.Editable
+            ApplyOptions()
             _refreshing = True
             If Table.Columns.Count > 0 AndAlso Table.RowCount <> _rows.Count Then Table.RowCount = _rows.Count
             _refreshing = False
             SyncCurrentCell()
+        End Sub
+
+        Private Sub ApplyOptions()
+            Table.MultiSelect = OptionsSelection.MultiSelect
+            Table.ColumnHeadersVisible = OptionsView.ShowColumnHeaders
+            Table.AutoSizeColumnsMode = If(OptionsView.ColumnAutoWidth, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
+            Table.ReadOnly = OptionsBehavior.ReadOnly OrElse Not OptionsBehavior.Editable
         End Sub
 
         Private Function CanEdit(c As GridColumn) As Boolean
@@ -491,7 +497,15 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private Sub OnCellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
             Dim c = ColumnAt(e.ColumnIndex)
             If c Is Nothing OrElse e.RowIndex < 0 Then Return
-            Dim a As New RowCellCustomDrawEventArgs(e.RowIndex, c, New GridCellInfo(c.ColumnEdit), e.CellBounds, e.Graphics, Convert.ToString(e.FormattedValue))
+            If CustomDrawCellEvent Is Nothing Then Return
+            Dim cell As New GridCellInfo(c.ColumnEdit)
+            If TypeOf c.ColumnEdit Is RepositoryItemButtonEdit Then
+                If Not _viewInfos.TryGetValue(c.ColumnEdit, cell.ViewInfo) Then
+                    cell.ViewInfo = New XtraEditors.ViewInfo.ButtonEditViewInfo(CType(c.ColumnEdit.CreateEditor(), ButtonEdit))
+                    _viewInfos(c.ColumnEdit) = cell.ViewInfo
+                End If
+            End If
+            Dim a As New RowCellCustomDrawEventArgs(e.RowIndex, c, cell, e.CellBounds, e.Graphics, Convert.ToString(e.FormattedValue))
             RaiseEvent CustomDrawCell(Me, a)
             e.Handled = a.Handled
         End Sub
@@ -533,7 +547,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             If column.UnboundType = UnboundColumnType.Bound Then
                 SetFieldValue(row, column.FieldName, value)
             Else
-                RaiseEvent CustomUnboundColumnData(Me, New CustomColumnDataEventArgs(column, If(_list?.IndexOf(row), -1), row, value, False))
+                RaiseEvent CustomUnboundColumnData(Me, New CustomColumnDataEventArgs(column, row, value, False))
             End If
             _dirtyRow = rowHandle
             If rowHandle < Table.RowCount Then Table.InvalidateRow(rowHandle)
@@ -659,6 +673,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Property
 
         Public Sub SelectRow(rowHandle As Integer)
+            Table.MultiSelect = OptionsSelection.MultiSelect
             If IsValidRowHandle(rowHandle) Then Table.Rows(rowHandle).Selected = True
         End Sub
 
@@ -808,7 +823,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     If le.ChildList IsNot Nothing Then details.Add(New KeyValuePair(Of String, IEnumerable)(ne.RelationName, le.ChildList))
                 Next
             End If
-            GridControl.ShowDetails(Me, details)
+            GridControl.ShowDetails(details)
             If details.Count > 0 Then RaiseEvent MasterRowExpanded(Me, New CustomMasterRowEventArgs(_focused, 0))
         End Sub
 
