@@ -1,6 +1,10 @@
 Imports CALTEVEX.COM.dati
 
 Public NotInheritable Class AmountEditDialog
+
+    Friend Function GetDateEdit() As DevExpress.XtraEditors.DateEdit
+        Return DateEdit
+    End Function
     Private credito_ As Decimal = 0
     Private debito_ As Decimal = 0
 

@@ -334,6 +334,14 @@ Friend NotInheritable Class AppPaths
         Return rv
     End Function
 
+    ''' <summary>The report subtypes of the reports table (compared in upper case).</summary>
+    Friend Const SOTTOTIPO_REPORT_LBL_EAN As String = "LBL_EAN"
+    Friend Const SOTTOTIPO_REPORT_LBL_FRONT As String = "LBL_FRONT"
+    Friend Const SOTTOTIPO_REPORT_STAMPA_SCONTRINO As String = "STAMPA_SCONTRINO"
+    Friend Const SOTTOTIPO_REPORT_STAMPA_SCONTRINO_NO_SCONTO As String = "STAMPA_SCONTRINO_NO_SCONTO"
+    Friend Const SOTTOTIPO_REPORT_STAMPA_SCONTRINO_CORTESIA As String = "STAMPA_SCONTRINO_CORTESIA"
+    Friend Const SOTTOTIPO_REPORT_STATIS_VEND_PER_PRODUTT As String = "STATIS_VEND_PER_PRODUTT"
+
     Public Enum PrintMode
         PRINT
         PREVIEW

@@ -141,7 +141,7 @@ Partial Public NotInheritable Class ArticleListForm
 
 #Region "Duplica"
 
-    Private Sub duplicaArtico()
+    Private Sub duplicaArtico() Handles TopPanel.SecondButtonClicked
         Dim art As articolo
         Dim _artGrd As GridView = GetMainGridView()
         art = ViewHelpers.GetFocusedRow(Of articolo)(_artGrd)
@@ -162,7 +162,7 @@ Partial Public NotInheritable Class ArticleListForm
 
 #Region "Apri articolo"
 
-    Private Sub ApriArtico()
+    Private Sub ApriArtico() Handles TopPanel.ThirdButtonClicked
         _nestedUnitOfWork = GetPrimaryCollection().Session.BeginNestedUnitOfWork
         Dim art As articolo
         Dim _artGrd As GridView = GetMainGridView()
@@ -288,7 +288,7 @@ Partial Public NotInheritable Class ArticleListForm
 
 #Region "Elimina Articolo"
 
-    Private Sub dropArticoloEx()
+    Private Sub dropArticoloEx() Handles TopPanel.FourthButtonClicked
 
         Dim _Art As articolo
         Dim cg As articoliCollegati
@@ -394,7 +394,7 @@ Partial Public NotInheritable Class ArticleListForm
 
     End Sub
 
-    Private Sub lkDrllDwArtGrid_Click()
+    Private Sub lkDrllDwArtGrid_Click() Handles TopPanel.FlyoutConfirmed
         Using LkScad As New FilterDialog()
             LkScad.AddValueEditorHandler(AddressOf lkDrllDwArtGrid_ShowValueEditor)
             LkScad.SetGridControl(GetMainGridControl())

@@ -37,7 +37,7 @@ Partial Public NotInheritable Class ArticleListForm
     End Sub
 
 
-    Private Sub EditArticle()
+    Private Sub EditArticle() Handles TopPanel.FifthButtonClicked
         Dim view = GetMainGridView()
         Dim r = ViewHelpers.GetFocusedRow(Of dati.articolo)(view)
         SetMainGridView(view)
@@ -195,14 +195,14 @@ Partial Public NotInheritable Class ArticleListForm
         End If
     End Sub
 
-    Private Sub ShowPrintPreview()
+    Private Sub ShowPrintPreview() Handles TopPanel.FlyoutReset
         If GetMainGridControl().IsPrintingAvailable Then
             GetMainGridControl().ShowRibbonPrintPreview()
         End If
     End Sub
 
 
-    Private Sub RunArticleAction()
+    Private Sub RunArticleAction() Handles TopPanel.SixthButtonClicked
 
         Dim view = GetMainGridView()
         Dim r = ViewHelpers.GetFocusedRow(Of dati.articolo)(view)
@@ -246,7 +246,7 @@ Partial Public NotInheritable Class ArticleListForm
         End If
 
     End Sub
-    Private Sub ShowFilteredRows(ByVal a As Object, ByVal e As ItemClickEventArgs)
+    Private Sub ShowFilteredRows(ByVal a As Object, ByVal e As ItemClickEventArgs) Handles PrintButton.ItemClick
         Dim v As ArrayList = CType(GetMainGridView().DataController.GetAllFilteredAndSortedRows, ArrayList)
 
         ' Unlicensed copies get at most the first five rows in filtered and sorted order, and the

@@ -277,7 +277,7 @@ Partial Public NotInheritable Class ArticleListForm
 
     End Sub
 
-    Private Sub ShowColumnCustomization()
+    Private Sub ShowColumnCustomization() Handles TopPanel.FlyoutCancelled
 
         GetMainGridView().ShowCustomization()
         ' The handler is attached after the form is shown. It detaches itself on the first hide.
@@ -285,12 +285,12 @@ Partial Public NotInheritable Class ArticleListForm
 
     End Sub
 
-    Private Sub SetGridReadOnly(ByVal vv As Boolean)
+    Private Sub SetGridReadOnly(ByVal vv As Boolean) Handles TopPanel.CheckedChanged
         GetMainGridView().OptionsBehavior.ReadOnly = vv
     End Sub
 
     '''BOX DI AGGIUNTA RAPIDA
-    Private Sub AddArticle()
+    Private Sub AddArticle() Handles TopPanel.FirstButtonClicked
         Dim vistanominativa As LicenseStatus
 
         vistanominativa = LicenseStatus.DESCRITTIVO

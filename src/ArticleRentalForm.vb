@@ -3,6 +3,14 @@ Imports Newtonsoft.Json
 
 Public NotInheritable Class ArticleRentalForm
 
+    Friend Function GetQuantityEdit() As DevExpress.XtraEditors.SpinEdit
+        Return QuantityEdit
+    End Function
+
+    Friend Function GetDescriptionEdit() As DevExpress.XtraEditors.TextEdit
+        Return DescriptionEdit
+    End Function
+
     Public Sub New(articolo As articolo)
 
         ' This call is required by the designer.

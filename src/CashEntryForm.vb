@@ -1,4 +1,16 @@
 Partial Class CashEntryForm
+
+    Friend Function GetTabGroup() As DevExpress.XtraLayout.TabbedControlGroup
+        Return TabGroup
+    End Function
+
+    Friend Function GetCashPage() As DevExpress.XtraLayout.LayoutControlGroup
+        Return CashPage
+    End Function
+
+    Friend Function GetListPage() As DevExpress.XtraLayout.LayoutControlGroup
+        Return ListPage
+    End Function
     Private _Totale As Decimal
     Private _contanteFotografico As Decimal
     Private _layoutChanged As Boolean

@@ -235,6 +235,11 @@ Public Class ConfigClient
     End Function
 
 
+    ''' <summary>The callers' name for SaveEncodedFile(path, timestamp).</summary>
+    Protected Friend Function __n680bedbba63e792af336fcc0(path As String, conTimestamp As Boolean) As String
+        Return SaveEncodedFile(path, conTimestamp)
+    End Function
+
     Protected Friend Overridable Function SaveEncodedFile(barcode As String) As String
 
         Return SaveEncodedFile(barcode, False)
@@ -569,6 +574,7 @@ Public Class ConfigClient
 
         Tests
         Prod
+        Json
 
     End Enum
 

@@ -129,7 +129,7 @@ Partial Class DataEntryForm
         '
         'Records
         '
-        Me.Records.ObjectType = GetType(Company)
+        Me.Records.ObjectType = GetType(dati.Company)
         Me.Records.Session = Me.GetSession()
         '
         'TitleEdit
@@ -516,5 +516,5 @@ Partial Class DataEntryForm
     Friend WithEvents NotesItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents Records As DevExpress.Xpo.XPCollection
     Friend WithEvents SpacerGroup As DevExpress.XtraLayout.LayoutControlGroup
-    Private m_azi As Company
+    Private m_azi As dati.Company
 End Class

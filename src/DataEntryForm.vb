@@ -7,7 +7,7 @@ Public NotInheritable Class DataEntryForm
         InitializeComponent()
 
         If Records.Count = 0 Then
-            m_azi = New Company(GetSession())
+            m_azi = New dati.Company(GetSession())
             Records.Add(m_azi)
         Else
             m_azi = Records(0)

@@ -289,7 +289,7 @@ Partial Public NotInheritable Class DataEntryForm2
 
 #Region " Preventivo - Concessione Risorse "
 
-    Private Sub OnSaveClicked(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnSaveClicked(ByVal sender As Object, ByVal e As EventArgs) Handles btn_save.Click, btn_saveOnCash.Click, btn_saveAndPrint.Click
         '------------------------------------------------------------------
         'Save Preventivo
         '------------------------------------------------------------------

@@ -105,11 +105,11 @@ Partial Public NotInheritable Class DataEntryForm2
         End Try
     End Sub
 
-    Private Sub UpdateTotal(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateTotal(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAmount.EditValueChanged, txtExtra.EditValueChanged
         Me.txtTotal.EditValue = PriceMath.ComputeDiscountPercent(CDec(Me.txtAmount.EditValue), CDec(Me.txtExtra.EditValue))
     End Sub
 
-    Private Sub EditDocumentClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditDocumentClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_editDocument.Click
         Dim errorField As String = String.Empty
         Using paymentDialog As New PaymentForm2
             paymentDialog.SetBaseAmount(CDec(Me.txtAmount.EditValue))

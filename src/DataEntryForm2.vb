@@ -54,6 +54,7 @@ Partial Public NotInheritable Class DataEntryForm2
         MyBase.New()
         'inizializza
         InitializeComponent()
+        JoinControls()
         'carica OGGETTO dal ID passato
         Dim doc As savedDocTes = docCliente.Session.GetObjectByKey(Of savedDocTes)(documentoID)
         ' The document type passed here is always PREVENTIVO, whatever type the stored document

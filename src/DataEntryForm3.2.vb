@@ -205,7 +205,7 @@ Partial Public NotInheritable Class DataEntryForm3
             ' A new document's number is generated and locked so it stays in sequence.
             GetTextEdit1().ReadOnly = True
 
-            InitNewDocumentDefaults()
+            loadPagamentoDefault()
             Dim storedGuid As Guid = InvoiceController.LoadStoredGuid()
             ' With no stored value, the application's own identifier is used as the default.
             If storedGuid = Guid.Empty Then
@@ -220,7 +220,7 @@ Partial Public NotInheritable Class DataEntryForm3
         GetTextEdit14().ReadOnly = True
 
         'intestazione
-        RefreshHeader()
+        loadDefaultDatiFatturazione()
 
         ' The customer must already be set here. Bank and IBAN are cleared when the customer has
         ' no bank, so values from a previous customer do not carry over.
@@ -235,7 +235,7 @@ Partial Public NotInheritable Class DataEntryForm3
         ' Payment data and layout are refreshed last, after the header and bank fields they depend
         ' on are filled.
         LoadPaymentData()
-        UpdateLayout()
+        openTabBasedOnSettings()
 
     End Sub
 

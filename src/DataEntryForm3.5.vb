@@ -232,7 +232,7 @@ continua:
             l.ShowErrorDialog(True)
             Exit Sub
         End If
-        ResetState()
+        saveTabSelected()
         Startup.GetMainForm().CloseWaitForm()
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub

@@ -45,7 +45,7 @@ Partial Public NotInheritable Class DataEntryForm3
             dati.dataUltimaModifica = Date.Now
             dati.idDocTes = uow.GetObjectByKey(Of docTes)(doc.gid)
             dati.tipoDocumento = GetCurrencyLookUp().Text
-            FillInvoiceHeader(dati)
+            compilaDatiFattura(dati)
             dati.nomeAgente = String.Empty
             If _payment Is Nothing Then
                 dati.desPagamento = String.Empty
@@ -147,7 +147,7 @@ Partial Public NotInheritable Class DataEntryForm3
             dati.dataUltimaModifica = Date.Now
             dati.idDocTes = uow.GetObjectByKey(Of savedDocTes)(doc.gid)
             dati.tipoDocumento = DocumentBuilder.GetDocumentTypeDescription(dati.idDocTes.tipoDoc)
-            FillSavedHeader(dati)
+            compilaSavedDocDati(dati)
             dati.nomeAgente = String.Empty
             dati.desPagamento = String.Empty
             dati.desBanca = String.Empty

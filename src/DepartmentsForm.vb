@@ -5,6 +5,14 @@ Imports CALTEVEX.COM.dati
 Partial Public NotInheritable Class DepartmentsForm
   Inherits PageHostControl
 
+  ' Message texts the code names; as in StringConstants.vb, each holds its own name.
+  Private Const ErrorString As String = "ErrorString"
+  Private Const ErrorLongString As String = "ErrorLongString"
+  Private Const NessunRecordSelezionato As String = "NessunRecordSelezionato"
+  Private Const NessunRecordSelezionatoLong As String = "NessunRecordSelezionatoLong"
+  Private Const Conferma As String = "Conferma"
+  Private Const FiltroNonDisponibile As String = "FiltroNonDisponibile"
+
   Private _licenseStatus As LicenseStatus = LicenseStatus.Unlicensed
   Private bIsDemo As Boolean = True
   Private oUOW As UnitOfWork = Nothing

@@ -2,6 +2,14 @@ Imports DevExpress.XtraReports.UI
 
 Public NotInheritable Class DocumentReport5
 
+    Friend Function GetFooterLinesSubreport() As DevExpress.XtraReports.UI.XRSubreport
+        Return FooterLinesSubreport
+    End Function
+
+    Friend Function GetFooterTotalsSubreport() As DevExpress.XtraReports.UI.XRSubreport
+        Return FooterTotalsSubreport
+    End Function
+
     Private Sub Detail_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles DetailBand.BeforePrint
         With CType(GetCurrentRow, CaltevexCom.clsFE_Riga)
             If .PrezzoUnitario = 0 AndAlso .sconto = 0 Then

@@ -1,6 +1,11 @@
 Imports System.Text
 
 Partial Public NotInheritable Class ErrorReporter
+
+	''' <summary>The user's choice in the error window.</summary>
+	Public Enum ReportChoice
+		Send
+	End Enum
 	''' <summary>
 	''' Gathers an error's context, shows it in a dialog or posts it encrypted to the error service.
 	''' </summary>

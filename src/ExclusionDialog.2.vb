@@ -3,6 +3,22 @@ Imports DevExpress.XtraEditors
 Partial Public NotInheritable Class ExclusionDialog
     Inherits MainForm
 
+    Friend Function GetLayoutControl() As DevExpress.XtraLayout.LayoutControl
+        Return LayoutControl
+    End Function
+
+    Friend Function GetLayoutGroup03() As DevExpress.XtraLayout.LayoutControlGroup
+        Return LayoutGroup3
+    End Function
+
+    Friend Function GetLayoutGroup04() As DevExpress.XtraLayout.LayoutControlGroup
+        Return LayoutGroup4
+    End Function
+
+    Friend Function GetLayoutGroup05() As DevExpress.XtraLayout.LayoutControlGroup
+        Return LayoutGroup5
+    End Function
+
     Friend WithEvents LayoutItem38 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutItem39 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents ToggleSwitch38 As DevExpress.XtraEditors.ToggleSwitch

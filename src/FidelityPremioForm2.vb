@@ -1,6 +1,11 @@
 Imports DevExpress.XtraEditors
 
 Public NotInheritable Class FidelityPremioForm2
+
+    Friend Function GetStatusBar() As DevExpress.XtraBars.Bar
+        Return _Bar2
+    End Function
+
     Private _premio As CALTEVEX.COM.dati.fidelityPremio
     Private _reperiti As Boolean = False
     Private _scegliRepCassa As Boolean = True

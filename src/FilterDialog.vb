@@ -28,4 +28,20 @@ Public NotInheritable Class FilterDialog
         RaiseEvent ShowingEditor(CType(sender, DevExpress.XtraEditors.FilterControl), e)
     End Sub
 
+    Friend Function GetFilterControl() As DevExpress.XtraEditors.FilterControl
+        Return FilterControl
+    End Function
+
+    Friend Sub SetGridControl(ByVal grid As DevExpress.XtraGrid.GridControl)
+        mGrid = grid
+    End Sub
+
+    Friend Sub AddValueEditorHandler(ByVal handler As ValueEditorHandler)
+        AddHandler ShowingEditor, handler
+    End Sub
+
+    Friend Sub RemoveValueEditorHandler(ByVal handler As ValueEditorHandler)
+        RemoveHandler ShowingEditor, handler
+    End Sub
+
 End Class

@@ -2,6 +2,10 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraPrinting
 
 Partial Public NotInheritable Class GridExportForm
+
+    Friend Function GetGridControl() As DevExpress.XtraGrid.GridControl
+        Return GridControl
+    End Function
     Sub New()
         ' This call is required by the designer.
         InitializeComponent()

@@ -14,6 +14,16 @@ Public NotInheritable Class ImageButtonPanel
     Friend Event btn_ok_click()
     Friend Event btn_annulla_click()
     Public Event btn_info_click()
+    ''' <summary>The three buttons top to bottom: cancel, OK, info.</summary>
+    Friend Sub AddTopButtonClickedHandler(ByVal handler As btn_annulla_clickEventHandler)
+        AddHandler btn_annulla_click, handler
+    End Sub
+    Friend Sub AddMiddleButtonClickedHandler(ByVal handler As btn_ok_clickEventHandler)
+        AddHandler btn_ok_click, handler
+    End Sub
+    Friend Sub AddBottomButtonClickedHandler(ByVal handler As btn_info_clickEventHandler)
+        AddHandler btn_info_click, handler
+    End Sub
     Friend Sub SetBottomButtonVisible(ByVal v As Boolean)
         Me.btn_Info.Visible = v
     End Sub

@@ -5,6 +5,10 @@ Imports DevExpress.XtraEditors.Controls
 
 Public NotInheritable Class ImportWizardForm
 
+    Friend Function GetFileEdit() As DevExpress.XtraEditors.ButtonEdit
+        Return ttcPathToDatabase
+    End Function
+
     ''' <summary>memorizza il valore del file selezionato;</summary>
     Private _selectedFilePath As String = String.Empty
 

@@ -5,6 +5,11 @@ Imports System.Globalization
 Imports DevExpress.XtraEditors.Controls
 
 Public NotInheritable Class LottoEditForm
+
+    ''' <summary>The quantity of stock to load with the lot.</summary>
+    Friend Function GetAmountEdit() As DevExpress.XtraEditors.TextEdit
+        Return TextEdit2
+    End Function
     Private _mylotto As lotto
     Private _importo_documento As Decimal
     Private _livello As LicenseStatus = LicenseStatus.CHIUSO

@@ -91,7 +91,7 @@ Partial Public NotInheritable Class MainForm2
             Case "fmpSupplier"
                 e.Control = New SupplierForm
             Case "fmp_azienda"
-                e.Control = New ctlAzienda
+                e.Control = New CompanyDetailsControl
             Case "fmpCompanyExtra"
                 e.Control = New CompanyExtraControl
             Case "fmpCCC"
@@ -212,7 +212,7 @@ Partial Public NotInheritable Class MainForm2
                 ' An unknown tag is reported, then a company screen is shown, so e.Control is
                 ' never left empty.
                 DevExpress.XtraEditors.XtraMessageBox.Show("Missing Tag Control" & e.Document.Tag.ToString)
-                e.Control = New ctlAzienda
+                e.Control = New CompanyDetailsControl
         End Select
     End Sub
 

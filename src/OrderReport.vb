@@ -2,6 +2,10 @@
 Public NotInheritable Class OrderReport
     Inherits DevExpress.XtraReports.UI.XtraReport
 
+    Friend Function GetNestedDetailBand() As DevExpress.XtraReports.UI.DetailBand
+        Return XrDetailBand1
+    End Function
+
     ''' <summary>
     ''' This constructor sets no criteria, so the collection is not limited to one order.
     ''' </summary>

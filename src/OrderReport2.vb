@@ -5,6 +5,10 @@ Imports CALTEVEX.COM.dati
 Partial Public Class OrderReport2
     Inherits DevExpress.XtraReports.UI.XtraReport
 
+    Friend Function GetGroupDetail() As DevExpress.XtraReports.UI.DetailBand
+        Return GroupDetail
+    End Function
+
     Public Sub New()
         InitializeComponent()
 

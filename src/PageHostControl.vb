@@ -23,6 +23,9 @@ Public Class PageHostControl
     Protected Friend Function GetTopPanel() As SearchToolbarControl
         Return TopPanel
     End Function
+    Protected Friend Function GetDataSession() As DevExpress.Xpo.Session
+        Return DataSession
+    End Function
     Protected Friend Sub ApplyChanges()
         TopPanel.HideSeventhButtonItem()
     End Sub

@@ -1,5 +1,18 @@
 Public NotInheritable Class PasswordDialog
 
+    ''' <summary>The password typed (the callers' names for it).</summary>
+    Friend ReadOnly Property PasswordEdit As DevExpress.XtraEditors.TextEdit
+        Get
+            Return txtPassword
+        End Get
+    End Property
+
+    Friend ReadOnly Property TextEdit1 As DevExpress.XtraEditors.TextEdit
+        Get
+            Return txtPassword
+        End Get
+    End Property
+
     Public Sub New()
 
         ' Chiamata richiesta da Progettazione Windows Form.

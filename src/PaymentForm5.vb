@@ -5,6 +5,14 @@ Imports DevExpress.Xpo
 
 Public NotInheritable Class PaymentForm5
 
+    Friend Function GetNoteEdit() As DevExpress.XtraEditors.TextEdit
+        Return NoteEdit
+    End Function
+
+    Friend Function GetNotesEdit() As DevExpress.XtraEditors.MemoEdit
+        Return NotesEdit
+    End Function
+
     Dim X_documentoPadre As CALTEVEX.COM.dati.pagamento
     Dim mbStarted As Boolean = False
     Dim kk_importoDocumento As Decimal = 0

@@ -277,4 +277,46 @@ Public NotInheritable Class PermissionStore
       Return carte
    End Function
 
+   ''' <summary>The denied items that the permission checks of LabelCatalog look through.</summary>
+   Friend Function GetRoles() As List(Of ModuleMessage)
+      Return carte
+   End Function
+
+   Friend Function GetLabelList() As List(Of ModuleMessage)
+      Return carte
+   End Function
+
+   Friend Function GetPermissionList() As List(Of ModuleMessage)
+      Return carte
+   End Function
+
+   Friend Function GetPermissions() As List(Of ModuleMessage)
+      Return carte
+   End Function
+
+   Friend Function xln() As List(Of ModuleMessage)
+      Return carte
+   End Function
+
+   Friend Function DB_UID() As List(Of ModuleMessage)
+      Return carte
+   End Function
+
+   ''' <summary>The hidden tiles of the main window.</summary>
+   Friend Function xla() As List(Of ModuleMessage)
+      Return GetPrimaryRecords()
+   End Function
+
+   Friend Function GetRole() As LabelCatalog.UserRole
+      Return fnegTipo
+   End Function
+
+   Friend Function xlj() As LabelCatalog.UserRole
+      Return fnegTipo
+   End Function
+
+   Friend Function GetGid() As Guid
+      Return idUtente
+   End Function
+
 End Class

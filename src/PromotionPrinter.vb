@@ -83,6 +83,8 @@ Partial Public NotInheritable Class PromotionPrinter
    Friend Enum PromotionType
       BuyXGetY
       Sconto
+      ' The percentage promotion, as the promotions list names it.
+      Percentuale_promo = Sconto
    End Enum
    Friend Shared Function GetPromotionTypeItems() As ArrayList
       Dim lista As New ArrayList

@@ -618,4 +618,102 @@ exitImportoDefault:
         da.setValue(ResourceStringResolver.GetString(358710961), CStr(par), ResourceStringResolver.GetString(358711293))
     End Sub
 
+    ''' <summary>
+    ''' The receipt settings of the settings dialog, stored in the driver section under their own names.
+    ''' </summary>
+    Friend Shared Property Telefono As Integer
+        Get
+            Return CInt(SettingsProvider.GetSettings().getValue("Telefono", 0, ResourceStringResolver.GetString(358711293)))
+        End Get
+        Set(value As Integer)
+            SettingsProvider.GetSettings().setValue("Telefono", CStr(value), ResourceStringResolver.GetString(358711293))
+        End Set
+    End Property
+
+    Friend Shared Property Fax As String
+        Get
+            Return CStr(SettingsProvider.GetSettings().getValue("Fax", String.Empty, ResourceStringResolver.GetString(358711293)))
+        End Get
+        Set(value As String)
+            SettingsProvider.GetSettings().setValue("Fax", value, ResourceStringResolver.GetString(358711293))
+        End Set
+    End Property
+
+    Friend Shared Property Info As String
+        Get
+            Return CStr(SettingsProvider.GetSettings().getValue("Info", String.Empty, ResourceStringResolver.GetString(358711293)))
+        End Get
+        Set(value As String)
+            SettingsProvider.GetSettings().setValue("Info", value, ResourceStringResolver.GetString(358711293))
+        End Set
+    End Property
+
+    Friend Shared Property Intestazione As String
+        Get
+            Return CStr(SettingsProvider.GetSettings().getValue("Intestazione", String.Empty, ResourceStringResolver.GetString(358711293)))
+        End Get
+        Set(value As String)
+            SettingsProvider.GetSettings().setValue("Intestazione", value, ResourceStringResolver.GetString(358711293))
+        End Set
+    End Property
+
+    Friend Shared Property Img As String
+        Get
+            Return CStr(SettingsProvider.GetSettings().getValue("Img", String.Empty, ResourceStringResolver.GetString(358711293)))
+        End Get
+        Set(value As String)
+            SettingsProvider.GetSettings().setValue("Img", value, ResourceStringResolver.GetString(358711293))
+        End Set
+    End Property
+
+    Friend Shared Property Margin As Integer
+        Get
+            Return CInt(SettingsProvider.GetSettings().getValue("Margin", 0, ResourceStringResolver.GetString(358711293)))
+        End Get
+        Set(value As Integer)
+            SettingsProvider.GetSettings().setValue("Margin", CStr(value), ResourceStringResolver.GetString(358711293))
+        End Set
+    End Property
+
+    Friend Shared Property DaysForPriceList As Integer
+        Get
+            Return CInt(SettingsProvider.GetSettings().getValue("DaysForPriceList", 0, ResourceStringResolver.GetString(358711293)))
+        End Get
+        Set(value As Integer)
+            SettingsProvider.GetSettings().setValue("DaysForPriceList", CStr(value), ResourceStringResolver.GetString(358711293))
+        End Set
+    End Property
+
+    Friend Shared Property ReceiptLines As Integer
+        Get
+            Return CInt(SettingsProvider.GetSettings().getValue("ReceiptLines", 0, ResourceStringResolver.GetString(358711293)))
+        End Get
+        Set(value As Integer)
+            SettingsProvider.GetSettings().setValue("ReceiptLines", CStr(value), ResourceStringResolver.GetString(358711293))
+        End Set
+    End Property
+
+    Friend Shared Property OptimezePrinterStatus As Boolean
+        Get
+            Return CBool(SettingsProvider.GetSettings().getValue("OptimezePrinterStatus", False, ResourceStringResolver.GetString(358711293)))
+        End Get
+        Set(value As Boolean)
+            SettingsProvider.GetSettings().setValue("OptimezePrinterStatus", CStr(value), ResourceStringResolver.GetString(358711293))
+        End Set
+    End Property
+
+    ''' <summary>The driver program: the emulator's exe.</summary>
+    Friend Shared Function GetDriverPath() As String
+        Return GetEmulatorExePath()
+    End Function
+
+    ''' <summary>The folder the receipt commands are written to.</summary>
+    Friend Shared Function GetOutputFolder() As String
+        Return GetWorkingFolder()
+    End Function
+
+    Friend Shared Sub PrintDocument(ByVal tes As docTes)
+        PrintGiftReceipt(tes)
+    End Sub
+
 End Class

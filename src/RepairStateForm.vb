@@ -1,6 +1,11 @@
 Public NotInheritable Class RepairStateForm
     Inherits PageHostControl
 
+    ' Message texts the code names; as in StringConstants.vb, each holds its own name.
+    Private Const _GRID_SELECT_TO_EDIT As String = "_GRID_SELECT_TO_EDIT"
+    Private Const _WARNING As String = "_WARNING"
+    Private Const _EDIT_NOTALLOW_BECAUSEIDEGOOD As String = "_EDIT_NOTALLOW_BECAUSEIDEGOOD"
+
     ''' <summary>
     ''' Holds the raw licence result; the Boolean below is what actually gates editing.
     ''' </summary>

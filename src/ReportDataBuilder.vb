@@ -5,6 +5,10 @@ Imports System.IO
 ''' subfolders of the backup root.
 ''' </summary>
 Public NotInheritable Class ReportDataBuilder
+
+    ' Sample values of the privacy report's parameters; as in StringConstants.vb, each holds its own name.
+    Friend Const PRIVACY_NOMETITOLARITRATT As String = "PRIVACY_NOMETITOLARITRATT"
+    Friend Const PRIVACY_RAGSOCTITOLARITRATT As String = "PRIVACY_RAGSOCTITOLARITRATT"
     'NON Ereditato
     Private cntx As AppPaths.DocumentKind
 

@@ -86,6 +86,38 @@ Public NotInheritable Class SearchToolbarControl
         Return SearchInput.EditValue
     End Function
 
+    Friend Function GetSearchCombo() As DevExpress.XtraEditors.SearchControl
+        Return SearchInput
+    End Function
+    Friend Function GetSearchText() As String
+        Return SearchInput.Text
+    End Function
+    Friend Function GetLayoutControl() As DevExpress.XtraLayout.LayoutControl
+        Return LayoutControl
+    End Function
+    Friend Function GetButtonsLayout() As DevExpress.XtraLayout.LayoutControl
+        Return LayoutControl
+    End Function
+    Friend Function GetRootGroup() As DevExpress.XtraLayout.LayoutControlGroup
+        Return RootGroup
+    End Function
+    Friend Function GetFourthButtonItem() As DevExpress.XtraLayout.LayoutControlItem
+        Return FourthButtonItem
+    End Function
+    ''' <summary>The add button of the toolbar.</summary>
+    Friend ReadOnly Property navigatoreDbAggiungi As DevExpress.XtraEditors.SimpleButton
+        Get
+            Return FirstButton
+        End Get
+    End Property
+    ''' <summary>Shows the searched grid's rows again after its list changed.</summary>
+    Friend Sub RefreshView()
+        TryCast(SearchInput.Client, DevExpress.XtraGrid.GridControl)?.RefreshDataSource()
+    End Sub
+    Friend Sub Reposition()
+        RefreshView()
+    End Sub
+
     Private Sub FirstButton_Click(sender As System.Object, e As System.EventArgs) Handles FirstButton.Click
         RaiseEvent FirstButtonClicked()
     End Sub
@@ -118,15 +150,15 @@ Public NotInheritable Class SearchToolbarControl
     ''' The flyout is hidden before the host is notified, so the host always reacts with the panel
     ''' closed.
     ''' </summary>
-    Private Sub FlyoutContent_TopButtonClicked() Handles FlyoutContent.TopButtonClickedHandler
+    Private Sub FlyoutContent_TopButtonClicked() Handles FlyoutContent.btn_annulla_click
         FlyoutPanel.HideBeakForm()
         RaiseEvent FlyoutCancelled()
     End Sub
-    Private Sub FlyoutContent_MiddleButtonClicked() Handles FlyoutContent.MiddleButtonClickedHandler
+    Private Sub FlyoutContent_MiddleButtonClicked() Handles FlyoutContent.btn_ok_click
         FlyoutPanel.HideBeakForm()
         RaiseEvent FlyoutConfirmed()
     End Sub
-    Private Sub FlyoutContent_BottomButtonClicked() Handles FlyoutContent.BottomButtonClickedHandler
+    Private Sub FlyoutContent_BottomButtonClicked() Handles FlyoutContent.btn_info_click
         FlyoutPanel.HideBeakForm()
         RaiseEvent FlyoutReset()
     End Sub

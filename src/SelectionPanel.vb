@@ -11,6 +11,25 @@ Public NotInheritable Class SelectionPanel
     Public Event ExportRequested As ExportHandler
     Public Event RefreshRequested As RefreshHandler
 
+    Friend Sub SubscribeActionRequested(ByVal handler As ActionHandler)
+        AddHandler ActionRequested, handler
+    End Sub
+    Friend Sub SubscribeValueSelected(ByVal handler As ValueSelectedHandler)
+        AddHandler ValueSelected, handler
+    End Sub
+    Friend Sub SubscribeCloseRequested(ByVal handler As CloseHandler)
+        AddHandler CloseRequested, handler
+    End Sub
+    Friend Sub SubscribeConfirmRequested(ByVal handler As ConfirmHandler)
+        AddHandler ConfirmRequested, handler
+    End Sub
+    Friend Sub SubscribeExportRequested(ByVal handler As ExportHandler)
+        AddHandler ExportRequested, handler
+    End Sub
+    Friend Sub SubscribeRefreshRequested(ByVal handler As RefreshHandler)
+        AddHandler RefreshRequested, handler
+    End Sub
+
     Public Sub New()
         InitializeComponent()
 

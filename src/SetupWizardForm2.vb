@@ -1,6 +1,10 @@
 Imports DevExpress.XtraEditors
 
 Public NotInheritable Class SetupWizardForm2
+
+    Friend Function GetFileEdit() As DevExpress.XtraEditors.ButtonEdit
+        Return tbFile
+    End Function
     Private subFile As String = String.Empty
 
     Public Sub New()

@@ -170,4 +170,109 @@ Public NotInheritable Class TagliaService
 
     End Function
 
+#Region "Options"
+    Private Shared Function Flag(ByVal key As String, ByVal defaultValue As Boolean) As Boolean
+        Return ValueStore.LoadBool(key, defaultValue)
+    End Function
+    ' Size management: the first option of the configuration and of the setup wizard.
+    Friend Shared Function GetFirstOption() As Boolean
+        Return Flag("gestioneTaglie", False)
+    End Function
+    Friend Shared Sub SetPrimaryOption(ByVal value As Boolean)
+        ValueStore.SaveBool("gestioneTaglie", value)
+    End Sub
+    Friend Shared Sub SetAltFlag(ByVal value As Boolean)
+        SetPrimaryOption(value)
+    End Sub
+    ' Cup management: the second option.
+    Friend Shared Function GetSecondOption() As Boolean
+        Return Flag("gestioneCoppe", False)
+    End Function
+    Friend Shared Sub SetSecondaryOption(ByVal value As Boolean)
+        ValueStore.SaveBool("gestioneCoppe", value)
+    End Sub
+    Friend Shared Sub SetOptionChecked(ByVal value As Boolean)
+        SetSecondaryOption(value)
+    End Sub
+    Friend Shared Function xme() As Boolean
+        Return GetFirstOption()
+    End Function
+    Friend Shared Function IsEnabled() As Boolean
+        Return GetFirstOption()
+    End Function
+    Friend Shared Function IsSizeEnabled() As Boolean
+        Return GetFirstOption()
+    End Function
+    Friend Shared Function IsSizeManagementEnabled() As Boolean
+        Return GetFirstOption()
+    End Function
+    Friend Shared Function IsAbbigliamento() As Boolean
+        Return GetFirstOption()
+    End Function
+    Friend Shared Function kAbilitatoRicaricoEScontoPromozionaleNCS_CAS() As Boolean
+        Return GetFirstOption()
+    End Function
+    Friend Shared Function xmg() As Boolean
+        Return GetSecondOption()
+    End Function
+    Friend Shared Function IsCupManagementEnabled() As Boolean
+        Return GetSecondOption()
+    End Function
+    Friend Shared Function IsCoppaEnabled() As Boolean
+        Return GetSecondOption()
+    End Function
+    Friend Shared Function IsCategoryEnabled() As Boolean
+        Return GetSecondOption()
+    End Function
+    Friend Shared Function IsVarianteNegozio() As Boolean
+        Return GetSecondOption()
+    End Function
+    Friend Shared Function kAbilitatoVisioneColoreEPersonalizzaTTaglie() As Boolean
+        Return GetSecondOption()
+    End Function
+    Friend Shared Function GetShowHierarchy() As Boolean
+        Return Flag("mostraGerarchiaTaglie", False)
+    End Function
+    Friend Shared Function IncludeNoteRowsDefault() As Boolean
+        Return Flag("includiRigheNote", False)
+    End Function
+    Friend Shared Function UseThermalLayout() As Boolean
+        Return Flag("stampaTermica", False)
+    End Function
+    Friend Shared Function HasOutlet() As Boolean
+        Return Flag("outlet", False)
+    End Function
+    Friend Shared Function StandAloneEnabled() As Boolean
+        Return Flag("standAlone", False)
+    End Function
+    Friend Shared Function can_vedere() As Boolean
+        Return Flag("vediFornitori", True)
+    End Function
+    Friend Shared Function can_vedere_prezzi() As Boolean
+        Return Flag("vediPrezziCosto", True)
+    End Function
+    ' Edition features: only with a licence.
+    Friend Shared Function IsProfessionalMode() As Boolean
+        Return LicenseManager.IsLicensed()
+    End Function
+    Friend Shared Function IsAdvancedMode() As Boolean
+        Return LicenseManager.IsLicensed()
+    End Function
+#End Region
+
+    Friend Shared Function CountSizes() As Integer
+        Using xpoSession As Session = New Session
+            Return CInt(xpoSession.Evaluate(Of taglia)(CriteriaOperator.Parse("Count()"), Nothing))
+        End Using
+    End Function
+    Friend Shared Function GetNextSortOrder(ByVal sistema As Object) As Integer
+        Return nextID(CType(sistema, Guid))
+    End Function
+    Friend Shared Function xmi(ByVal curObj As taglia) As CaltevexCom.clsRisultatoOperazione
+        Return syncTaglieOne(curObj)
+    End Function
+    Friend Shared Function SyncTaglia(ByVal curObj As taglia) As CaltevexCom.clsRisultatoOperazione
+        Return syncTaglieOne(curObj)
+    End Function
+
 End Class

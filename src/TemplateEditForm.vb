@@ -12,6 +12,12 @@ Imports DevExpress.XtraEditors.Repository
 
 Public NotInheritable Class TemplateEditForm
 
+    ' Message texts the code names; as in StringConstants.vb, each holds its own name.
+    Private Const int_luler As String = "int_luler"
+    Private Const nlm_02_0010 As String = "nlm_02_0010"
+    Private Const codice_che_mi_ricorda_dove_sto_nell_ID As String = "codice_che_mi_ricorda_dove_sto_nell_ID"
+    Private Const nlm_01_0006 As String = "nlm_01_0006"
+
     Private ReadOnly objMain As CALTEVEX.COM.dati.msgTemplate
 
     Friend Sub New(ByVal muo As CALTEVEX.COM.dati.msgTemplate, delegato As RecordCheckHandler)

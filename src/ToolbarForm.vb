@@ -71,5 +71,26 @@ Public Class ToolbarForm
         OnPrintRequested()
     End Sub
 
+    ''' <summary>The form's session and bar manager, as the derived designers name them.</summary>
+    Protected Friend Function GetSession() As DevExpress.Xpo.Session
+        Return _Session
+    End Function
+
+    Protected Friend Function GetBarManager() As DevExpress.XtraBars.BarManager
+        Return _BarManager1
+    End Function
+
+    Protected Friend ReadOnly Property Session As DevExpress.Xpo.Session
+        Get
+            Return _Session
+        End Get
+    End Property
+
+    Protected Friend ReadOnly Property BarManager As DevExpress.XtraBars.BarManager
+        Get
+            Return _BarManager1
+        End Get
+    End Property
+
     Protected Friend Delegate Sub RecordCheckHandler(ByRef item As CALTEVEX.COM.dati.BASE_ALL, ByRef result As Boolean)
 End Class

@@ -2,6 +2,14 @@
 Partial Class ValueEditForm
     Inherits ToolbarForm
 
+    Friend Function GetFromDateItem() As DevExpress.XtraBars.BarStaticItem
+        Return _BarStaticItemDate1
+    End Function
+
+    Friend Function GetToDateItem() As DevExpress.XtraBars.BarStaticItem
+        Return _BarStaticItemDate2
+    End Function
+
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

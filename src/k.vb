@@ -45,4 +45,37 @@ Public NotInheritable Class DateRanges
         base.dataUltimaModifica = DateTime.Now
     End Sub
 
+    ''' <summary>The names the callers give InitBase: a new record gets its gid and dates.</summary>
+    Friend Shared Sub ApplyDefaults(ByVal base As BASE_ALL)
+        InitBase(base)
+    End Sub
+
+    Friend Shared Sub AssignNewGid(ByVal base As BASE_ALL)
+        InitBase(base)
+    End Sub
+
+    Friend Shared Sub InitializeRecord(ByVal base As BASE_ALL)
+        InitBase(base)
+    End Sub
+
+    Friend Shared Sub ltm(ByVal base As BASE_ALL)
+        InitBase(base)
+    End Sub
+
+    Friend Shared Function DefaultStart() As Date
+        Return FirstDayOfCurrentMonth()
+    End Function
+
+    Friend Shared Function DefaultEnd() As Date
+        Return LastDayOfCurrentMonth()
+    End Function
+
+    Friend Shared Function RangeStart(ByVal dat As DateTime) As DateTime
+        Return StartOfDay(dat)
+    End Function
+
+    Friend Shared Function RangeEnd(ByVal dat As DateTime) As DateTime
+        Return EndOfDay(dat)
+    End Function
+
 End Class

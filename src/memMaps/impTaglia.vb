@@ -5,6 +5,10 @@ Namespace memMaps
     ''' </summary>
     Public Class impTaglia
         Inherits DevExpress.Xpo.XPObject
+
+        ' The grid column of gidSistema, and the staging table's name, as the import form names them.
+        Public Const sGidSistema As String = "gidSistema"
+        Public Const nomeTabella As String = "impTaglia"
         Public Sub New(session As DevExpress.Xpo.Session)
             MyBase.New(session)
         End Sub

@@ -85,6 +85,8 @@ Namespace DevExpress.Xpo
         Function GetValue(name As String) As Object
     End Interface
 
+    Public Delegate Sub AsyncLoadObjectsCallback(result As Object(), ex As Exception)
+
     ' The list behind collections and views: loads on first use, filters, and tells bound grids of its changes.
     Public MustInherit Class XPBaseCollection
         Inherits Component
@@ -226,8 +228,10 @@ Namespace DevExpress.Xpo
             Dim i = Items
         End Sub
 
-        Public Sub LoadAsync()
+        ''' <summary>Loads at once, then hands the loaded objects to the callback.</summary>
+        Public Sub LoadAsync(Optional callback As AsyncLoadObjectsCallback = Nothing)
             Load()
+            callback?.Invoke(Items.ToArray(), Nothing)
         End Sub
 
         Public Sub Reload()
@@ -253,6 +257,13 @@ Namespace DevExpress.Xpo
 
         Public Function [Object](index As Integer) As Object
             Return Item(index)
+        End Function
+
+        ''' <summary>The collection's object whose key equals the given one, or Nothing.</summary>
+        Public Function Lookup(key As Object) As Object
+            SyncItems()
+            Dim k = XPDictionary.Default.GetClassInfo(ObjectType).KeyProperty
+            Return Items.FirstOrDefault(Function(o) Equals(k.GetValue(o), key))
         End Function
 
         Public Function Add(newObject As Object) As Integer Implements IList.Add

@@ -175,6 +175,9 @@ Namespace DevExpress.Xpo
         Private _oid As Integer = -1
         Public Sub New()
         End Sub
+        Public Sub New(session As Session, classInfo As XPClassInfo)
+            MyBase.New(session)
+        End Sub
         Public Sub New(session As Session)
             MyBase.New(session)
         End Sub

@@ -62,6 +62,7 @@ Namespace DevExpress.XtraBars
         Private _visibility As BarItemVisibility
         Private _enabled As Boolean = True
         Private _glyph As Image
+        Private _superTip As DevExpress.Utils.SuperToolTip
 
         Public Property Id As Integer
         Public Property Name As String
@@ -110,6 +111,15 @@ Namespace DevExpress.XtraBars
                 Sync()
             End Set
         End Property
+        Public Property SuperTip As DevExpress.Utils.SuperToolTip
+            Get
+                Return _superTip
+            End Get
+            Set(value As DevExpress.Utils.SuperToolTip)
+                _superTip = value
+                Sync()
+            End Set
+        End Property
 
         Public Sub PerformClick()
             RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me, Nothing))
@@ -145,6 +155,7 @@ Namespace DevExpress.XtraBars
             v.Text = If(Caption, "")
             v.Image = Glyph
             v.Enabled = Enabled
+            v.ToolTipText = _superTip?.ToString()
             v.Visible = Visibility <> BarItemVisibility.Never AndAlso Visibility <> BarItemVisibility.OnlyInCustomizing
         End Sub
     End Class

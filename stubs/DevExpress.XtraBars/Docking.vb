@@ -438,6 +438,17 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
     End Class
 
     ''' <summary>Shows one container (tiles as buttons) or one document's control at a time, under a header with a back button.</summary>
+    ''' <summary>Navigation commands of a view.</summary>
+    Public Class WindowsUIViewController
+        Private ReadOnly _view As WindowsUIView
+        Friend Sub New(view As WindowsUIView)
+            _view = view
+        End Sub
+        Public Sub Back()
+            _view.GoBack()
+        End Sub
+    End Class
+
     Public Class WindowsUIView
         Inherits BaseView
 
@@ -467,6 +478,11 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Public Property UseSplashScreen As DefaultBoolean
         Public Property ActiveContentContainer As IContentContainer
         Public Property ActiveDocument As BaseDocument
+        Public ReadOnly Property Controller As WindowsUIViewController
+            Get
+                Return New WindowsUIViewController(Me)
+            End Get
+        End Property
 
         Public Event QueryControl As EventHandler(Of QueryControlEventArgs)
         Public Event ControlReleasing As EventHandler(Of ControlReleasingEventArgs)
@@ -524,7 +540,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             End If
         End Sub
 
-        Private Sub GoBack()
+        Friend Sub GoBack()
             If ActiveDocument IsNot Nothing Then
                 ReleaseDocument()
                 If TypeOf ActiveContentContainer Is Page Then

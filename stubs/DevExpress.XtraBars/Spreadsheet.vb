@@ -325,7 +325,14 @@ Namespace DevExpress.Spreadsheet
         End Sub
 
         Public Function LoadDocument(fileName As String, Optional format As DocumentFormat = DocumentFormat.Undefined) As Boolean
-            Dim wb = New XLWorkbook(fileName)
+            Return Load(New XLWorkbook(fileName))
+        End Function
+
+        Public Function LoadDocument(stream As IO.Stream, Optional format As DocumentFormat = DocumentFormat.Undefined) As Boolean
+            Return Load(New XLWorkbook(stream))
+        End Function
+
+        Private Function Load(wb As XLWorkbook) As Boolean
             Xl?.Dispose()
             Xl = wb
             If Xl.Worksheets.Count = 0 Then Xl.AddWorksheet("Sheet1")
@@ -370,6 +377,13 @@ Namespace DevExpress.XtraSpreadsheet
 
         Public Function LoadDocument(fileName As String, Optional format As DevExpress.Spreadsheet.DocumentFormat = DevExpress.Spreadsheet.DocumentFormat.Undefined) As Boolean
             Document.LoadDocument(fileName, format)
+            ShowSheet()
+            RaiseEvent DocumentLoaded(Me, EventArgs.Empty)
+            Return True
+        End Function
+
+        Public Function LoadDocument(stream As IO.Stream, Optional format As DevExpress.Spreadsheet.DocumentFormat = DevExpress.Spreadsheet.DocumentFormat.Undefined) As Boolean
+            Document.LoadDocument(stream, format)
             ShowSheet()
             RaiseEvent DocumentLoaded(Me, EventArgs.Empty)
             Return True

@@ -220,6 +220,14 @@ Namespace DevExpress.XtraEditors
                 DropDownControl.ShowPopup(PointToScreen(New Point(0, Height)))
             End If
         End Sub
+        Public Sub HideDropDown()
+            Dim menu = TryCast(DropDownControl, ContextMenuStrip)
+            If menu IsNot Nothing Then
+                menu.Close()
+            ElseIf DropDownControl IsNot Nothing Then
+                DropDownControl.HidePopup()
+            End If
+        End Sub
     End Class
 
     ''' <summary>Search box: FindDelay after typing, its text becomes the find filter of the Client (a grid).</summary>
@@ -357,15 +365,15 @@ Namespace DevExpress.XtraEditors
     ''' <summary>Criteria editor: the criteria are typed as text; FilterCriteria holds what was set or typed.</summary>
     Public Class FilterControl
         Inherits TextBox
-        Private _criteria As Object
+        Private _criteria As Data.Filtering.CriteriaOperator
         Public Property SourceControl As Object
         Public Event BeforeShowValueEditor As Filtering.ShowValueEditorEventHandler
-        Public Property FilterCriteria As Object
+        Public Property FilterCriteria As Data.Filtering.CriteriaOperator
             Get
-                Return If(_criteria IsNot Nothing AndAlso Convert.ToString(_criteria) = Text, _criteria, If(Text = "", Nothing, CObj(Text)))
+                Return If(_criteria IsNot Nothing AndAlso _criteria.ToString() = Text, _criteria, If(Text = "", Nothing, Data.Filtering.CriteriaOperator.Parse(Text)))
             End Get
-            Set(value As Object)
-                _criteria = value : Text = Convert.ToString(value)
+            Set(value As Data.Filtering.CriteriaOperator)
+                _criteria = value : Text = If(value?.ToString(), "")
             End Set
         End Property
         Public Sub ApplyFilter()

@@ -257,6 +257,9 @@ Namespace DevExpress.XtraEditors.Controls
         Public Overloads Sub Add(value As Object, description As String)
             Add(New CheckedListBoxItem(value, description))
         End Sub
+        Public Function GetCheckedValues() As List(Of Object)
+            Return Me.Where(Function(i) i.CheckState = CheckState.Checked).Select(Function(i) i.Value).ToList()
+        End Function
     End Class
 
     Public Class LookUpColumnInfo

@@ -1175,6 +1175,14 @@ Namespace DevExpress.XtraEditors
                 EditValue = value
             End Set
         End Property
+        ''' <summary>Shows the image of a file, read at once (the file stays free); an unreadable file shows none.</summary>
+        Public Sub LoadAsync(url As String)
+            Try
+                Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(url)))
+            Catch ex As Exception When TypeOf ex Is IO.IOException OrElse TypeOf ex Is ArgumentException OrElse TypeOf ex Is UnauthorizedAccessException
+                Image = Nothing
+            End Try
+        End Sub
         Protected Overrides Sub RefreshDisplay()
             If box Is Nothing Then Return
             Dim v = EditValue

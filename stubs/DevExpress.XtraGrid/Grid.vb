@@ -108,6 +108,10 @@ Namespace DevExpress.XtraGrid
             _mainView?.RefreshData()
         End Sub
 
+        Public Sub RefreshDataSource()
+            _mainView?.RefreshData()
+        End Sub
+
         Public Sub BeginUpdate()
             _mainView?.BeginUpdate()
         End Sub
@@ -283,6 +287,10 @@ Namespace DevExpress.XtraGrid.Columns
                 _caption = value : View?.LayoutChanged()
             End Set
         End Property
+
+        Public Function GetTextCaption() As String
+            Return Caption
+        End Function
 
         Public Property ColumnEdit As RepositoryItem
             Get

@@ -451,9 +451,46 @@ Namespace DevExpress.XtraLayout
         Public Sub RestoreLayoutFromStream(stream As IO.Stream)
         End Sub
 
+        Private Iterator Function AllItems(group As LayoutControlGroup) As IEnumerable(Of BaseLayoutItem)
+            For Each i In group.Items
+                Yield i
+                If TypeOf i Is LayoutControlGroup Then
+                    For Each c In AllItems(DirectCast(i, LayoutControlGroup))
+                        Yield c
+                    Next
+                End If
+            Next
+        End Function
+
+        ''' <summary>Keeps each named item's visibility, place and size in the file the grid views use for the key.</summary>
+        Public Sub SaveLayoutToRegistry(key As String)
+            IO.File.WriteAllLines(XtraGrid.Views.Base.ColumnView.LayoutFile(key & Name), AllItems(_root).Where(Function(i) Not String.IsNullOrEmpty(i.Name)).Select(Function(i) String.Join(vbTab, i.Name, CInt(i.Visibility), i.Location.X, i.Location.Y, i.Width, i.Height)))
+        End Sub
+
+        Public Sub RestoreLayoutFromRegistry(key As String)
+            Dim file = XtraGrid.Views.Base.ColumnView.LayoutFile(key & Name)
+            If Not IO.File.Exists(file) Then Return
+            Dim items = AllItems(_root).ToList()
+            SuspendLayout()
+            For Each parts In IO.File.ReadAllLines(file).Select(Function(l) l.Split(ControlChars.Tab)).Where(Function(p) p.Length = 6)
+                Dim item = items.FirstOrDefault(Function(i) i.Name = parts(0))
+                If item Is Nothing Then Continue For
+                item.Visibility = CType(CInt(parts(1)), LayoutVisibility)
+                item.Location = New Point(CInt(parts(2)), CInt(parts(3)))
+                item.Size = New Size(CInt(parts(4)), CInt(parts(5)))
+            Next
+            ResumeLayout(True)
+        End Sub
+
         Public Event HideCustomization As EventHandler
 
-        ''' <summary>Shows a list of the items to show or hide.</summary>
+        Private ReadOnly _wrappers As New Dictionary(Of Type, Type)
+
+        Public Sub RegisterCustomPropertyGridWrapper(itemType As Type, wrapperType As Type)
+            _wrappers(itemType) = wrapperType
+        End Sub
+
+        ''' <summary>Shows a list of the items to show or hide; the selected item's properties through the wrapper registered for its type.</summary>
         Public Sub ShowCustomizationForm()
             Dim items As New List(Of BaseLayoutItem)
             Dim walk As Action(Of LayoutControlGroup) = Sub(g)
@@ -468,6 +505,20 @@ Namespace DevExpress.XtraLayout
                     list.Items.Add(If(String.IsNullOrEmpty(i.Text), i.Name, i.Text), i.Visibility = LayoutVisibility.Always)
                 Next
                 f.Controls.Add(list)
+                If _wrappers.Count > 0 Then
+                    Dim props As New PropertyGrid() With {.Dock = DockStyle.Right, .Width = 260}
+                    f.Width += props.Width
+                    f.Controls.Add(props)
+                    AddHandler list.SelectedIndexChanged,
+                        Sub()
+                            Dim wrapperType As Type = Nothing
+                            Dim item = If(list.SelectedIndex >= 0, items(list.SelectedIndex), Nothing)
+                            If item Is Nothing OrElse Not _wrappers.TryGetValue(item.GetType(), wrapperType) Then props.SelectedObject = Nothing : Return
+                            Dim w = CType(Activator.CreateInstance(wrapperType), BasePropertyGridObjectWrapper)
+                            w.WrappedObject = item
+                            props.SelectedObject = w
+                        End Sub
+                End If
                 f.ShowDialog()
                 For n = 0 To items.Count - 1
                     items(n).Visibility = If(list.GetItemChecked(n), LayoutVisibility.Always, LayoutVisibility.OnlyInCustomization)

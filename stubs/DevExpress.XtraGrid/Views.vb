@@ -160,6 +160,14 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             EndUpdate()
         End Sub
+
+        Public Sub BeginDataUpdate()
+            BeginUpdate()
+        End Sub
+
+        Public Sub EndDataUpdate()
+            EndUpdate()
+        End Sub
     End Class
 
     ''' <summary>A view of rows and columns: all the data work of the grid's views.</summary>
@@ -847,14 +855,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
         End Sub
 
-        Public Sub BeginDataUpdate()
-            BeginUpdate()
-        End Sub
-
-        Public Sub EndDataUpdate()
-            EndUpdate()
-        End Sub
-
         Public Sub ExpandAllGroups()
         End Sub
 
@@ -908,7 +908,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         ''' <summary>The "registry" key names a file of the user's application data.</summary>
-        Private Shared Function LayoutFile(key As String) As String
+        Friend Shared Function LayoutFile(key As String) As String
             Dim dir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "GridLayouts")
             IO.Directory.CreateDirectory(dir)
             Using md5 = Security.Cryptography.MD5.Create()

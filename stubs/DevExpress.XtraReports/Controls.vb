@@ -22,6 +22,10 @@ Namespace DevExpress.XtraReports.UI
                 Add(i)
             Next
         End Sub
+        Public Sub SetChildIndex(item As T, index As Integer)
+            If Not Remove(item) Then Return
+            Insert(Math.Max(0, Math.Min(index, Count)), item)
+        End Sub
     End Class
 
     Public Class StylePriority
