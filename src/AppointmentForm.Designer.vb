@@ -992,5 +992,6 @@ Partial NotInheritable Class AppointmentForm
         CType(Me.ValidationProvider1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
+        WireEvents()
     End Sub
 End Class

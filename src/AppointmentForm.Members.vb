@@ -1,4 +1,6 @@
 ' The fields that AppointmentForm's designer code uses, and the members its other pieces call.
+Imports CALTEVEX.COM.dati
+
 Partial Public NotInheritable Class AppointmentForm
 
     Friend AppointmentDescriptioTxt As DevExpress.XtraEditors.MemoEdit
@@ -72,4 +74,143 @@ Partial Public NotInheritable Class AppointmentForm
     Friend idArticolo As DevExpress.XtraEditors.TextEdit
     Friend kleRipartisci As DevExpress.XtraBars.Bar
     Friend txtDescrArt As DevExpress.XtraEditors.TextEdit
+
+    ' The same controls and sessions under the names the other pieces use.
+    Private Function StatusEdit() As DevExpress.XtraScheduler.UI.AppointmentStatusEdit
+        Return AppointmentStatusComboBox
+    End Function
+    Private Function LabelEdit() As DevExpress.XtraScheduler.UI.AppointmentLabelEdit
+        Return AppointmentLabelComboBox
+    End Function
+    Private Function ResourceEdit() As DevExpress.XtraScheduler.UI.AppointmentResourceEdit
+        Return AppointmentResourcesEdit
+    End Function
+    Private Function CustomerLookupEdit() As DevExpress.XtraEditors.SearchLookUpEdit
+        Return GridLookUpEdit1
+    End Function
+    Private Function NuovoClienteLookUpEdit() As DevExpress.XtraEditors.SearchLookUpEdit
+        Return GridLookUpEdit1
+    End Function
+    Private Function CustomerCodeEdit() As DevExpress.XtraEditors.TextEdit
+        Return TextEdit2
+    End Function
+    Private Function TextBox1() As DevExpress.XtraEditors.TextEdit
+        Return TextEdit2
+    End Function
+    Private Function TextBox2() As DevExpress.XtraEditors.MemoEdit
+        Return AppointmentDescriptioTxt
+    End Function
+    Private Function DescriptionEdit() As DevExpress.XtraEditors.MemoEdit
+        Return AppointmentDescriptioTxt
+    End Function
+    Private Function StartDateEdit() As DevExpress.XtraEditors.DateEdit
+        Return AppointmentSubjectDateEdit
+    End Function
+    Private Function EndDateEdit() As DevExpress.XtraEditors.DateEdit
+        Return AppointmentEventType
+    End Function
+    Private Function NoteEdit() As DevExpress.XtraEditors.MemoEdit
+        Return LegendaTxt
+    End Function
+    Private Function FirstDocumentDateEdit() As DevExpress.XtraEditors.TextEdit
+        Return Locationtxt
+    End Function
+    Private Function FirstDocumentUserEdit() As DevExpress.XtraEditors.TextEdit
+        Return Descriptiontxt
+    End Function
+    Private Function AppointmentsCountEdit() As DevExpress.XtraEditors.TextEdit
+        Return txtDescrArt
+    End Function
+    Private Function AttendedCountEdit() As DevExpress.XtraEditors.TextEdit
+        Return idArticolo
+    End Function
+    Private Function SaveButton() As DevExpress.XtraEditors.SimpleButton
+        Return cmdincarico
+    End Function
+    Private Function salva() As DevExpress.XtraEditors.SimpleButton
+        Return cmdincarico
+    End Function
+    Private Function CustomerButton() As DevExpress.XtraEditors.SimpleButton
+        Return cmdnuovo
+    End Function
+    Private Function ActivityButton() As DevExpress.XtraEditors.SimpleButton
+        Return cmdanagArt
+    End Function
+    Private Function DetailButton() As DevExpress.XtraEditors.SimpleButton
+        Return cmdanag
+    End Function
+    Private Function InfoControl() As DevExpress.XtraEditors.SimpleButton
+        Return AppointmentSubjectTxt
+    End Function
+    Private Function RecurrenceButton() As DevExpress.XtraEditors.SimpleButton
+        Return cmdPacchetto
+    End Function
+    Private Function DELAPATT() As DevExpress.XtraEditors.SimpleButton
+        Return cmdCreaIncarico
+    End Function
+    Private Function ArticlesGrid() As DevExpress.XtraGrid.GridControl
+        Return gridappGoto
+    End Function
+    Private Function ArticlesGridView() As DevExpress.XtraGrid.Views.Grid.GridView
+        Return GridView1
+    End Function
+    Private Function ArticlesCollection() As DevExpress.Xpo.XPCollection
+        Return XpCollection1
+    End Function
+    Private Function LookupCollection() As DevExpress.Xpo.XPCollection
+        Return XpoCollection1
+    End Function
+    Private Function ClientesView() As DevExpress.Xpo.XPCollection
+        Return XpoCollection1
+    End Function
+    Private Function MainLayoutControl() As DevExpress.XtraLayout.LayoutControl
+        Return XtraLayoutControl1
+    End Function
+    Private Function ValidationProvider() As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider
+        Return ValidationProvider1
+    End Function
+    Private Function ArticlesUnitOfWork() As DevExpress.Xpo.Session
+        Return Session1
+    End Function
+    Private Function MainUnitOfWork() As DevExpress.Xpo.Session
+        Return _dataSession
+    End Function
+    Private Function currUOW() As DevExpress.Xpo.Session
+        Return _dataSession
+    End Function
+    ' The articles get a unit of work of their own on the given session's data layer (none for Nothing).
+    Private Sub ResetArticlesSession(s As DevExpress.Xpo.Session)
+        Session1 = If(s Is Nothing, Nothing, New DevExpress.Xpo.UnitOfWork(s.DataLayer))
+    End Sub
+
+    ' Autocomplete keys: the customer code with the customer's key, and the card number.
+    Private Function BuildCustomerKey(c As cliente) As System.Web.UI.Pair
+        Return New System.Web.UI.Pair(c.idCliente, c.gid)
+    End Function
+    Private Function GetCustomerKeyLabel(p As System.Web.UI.Pair) As String
+        Return CStr(p.First)
+    End Function
+    Private Function HasCard(c As cliente) As Boolean
+        Return Not String.IsNullOrWhiteSpace(c.tessera)
+    End Function
+    Private Function SelectCustomer(c As cliente) As cliente
+        Return c
+    End Function
+    Private Function GetCardNumber(c As cliente) As String
+        Return c.tessera
+    End Function
+
+    ' The events the handlers of the other pieces need; called at the end of InitializeComponent.
+    Private Sub WireEvents()
+        AddHandler cmdincarico.Click, AddressOf SaveAppointment
+        AddHandler cmdnuovo.Click, AddressOf OnEditCustomerClick
+        AddHandler cmdanagArt.Click, AddressOf SelectArticle
+        AddHandler cmdanag.Click, AddressOf AddArticleClick
+        AddHandler AppointmentSubjectTxt.Click, AddressOf SelectQuantity
+        AddHandler cmdCreaIncarico.Click, AddressOf OnDeleteAppointmentClick
+        AddHandler gridappGoto.PreviewKeyDown, AddressOf HandleGridKeyDown
+        AddHandler GridLookUpEdit1.EditValueChanged, AddressOf CustomerChanged
+        AddHandler TextEdit2.Validated, AddressOf SearchCustomer
+        AddHandler TextEdit2.KeyDown, AddressOf OnSearchKeyDown
+    End Sub
 End Class

@@ -295,7 +295,7 @@ Partial Public NotInheritable Class ArticleManagementForm
     End Sub
 
 
-    Private Sub OnGridPreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs)
+    Private Sub OnGridPreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles _mainGrid.PreviewKeyDown
         If e.KeyCode = Windows.Forms.Keys.Delete Then
             Dim g As GridControl = DirectCast(sender, GridControl)
             Dim v As GridView = DirectCast(g.MainView, GridView)

@@ -18,7 +18,7 @@ Partial Public NotInheritable Class ArticleManagementForm
             GetOrderLines().Remove(GetSecondaryView().GetFocusedRow)
         End If
     End Sub
-    Private Sub CreateOrderFromItems(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub CreateOrderFromItems(ByVal a As Object, ByVal e As EventArgs) Handles _button01.Click
         'salva ordine
         If GetOrderLines().Count < 1 Then
             XtraMessageBox.Show("Nessun articolo inserito !", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -146,7 +146,7 @@ Partial Public NotInheritable Class ArticleManagementForm
 
     End Sub
 
-    Private Sub ConfirmClearOrderItems(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub ConfirmClearOrderItems(ByVal a As Object, ByVal e As EventArgs) Handles _button02.Click
         If XtraMessageBox.Show("Svuotare l'ordine corrente ?", "Ordini", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             ClearOrderItems()
         End If
@@ -160,7 +160,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         onActivate()
     End Sub
 
-    Private Sub ApplySupplierFilter(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub ApplySupplierFilter(ByVal a As Object, ByVal e As EventArgs) Handles Lookup.EditValueChanged
         Dim forn As fornitore = GetSession().GetObjectByKey(Of fornitore)(GetLookup().EditValue)
         Dim f As CriteriaOperator = Nothing
 
@@ -188,13 +188,13 @@ Partial Public NotInheritable Class ArticleManagementForm
         End Try
     End Sub
 
-    Private Sub ClearSupplierEdit(ByVal a As Object, ByVal e As ButtonPressedEventArgs)
+    Private Sub ClearSupplierEdit(ByVal a As Object, ByVal e As ButtonPressedEventArgs) Handles Lookup.ButtonClick
         If e.Button.Kind = DevExpress.XtraEditors.Controls.ButtonPredefines.Right Then
             GetLookup().EditValue = Nothing
         End If
     End Sub
 
-    Private Sub ApplyReorderQuantities(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub ApplyReorderQuantities(ByVal a As Object, ByVal e As EventArgs) Handles ApplyButton.Click
         If GetMainView().SelectedRowsCount = 0 Then
             XtraMessageBox.Show("Nessuna riga selezionata", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return
@@ -232,7 +232,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         End If
     End Sub
 
-    Private Sub ResetAlphaFilter(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub ResetAlphaFilter(ByVal a As Object, ByVal e As EventArgs) Handles _button03.Click
         ReorderRows(String.Empty)
     End Sub
 
@@ -258,7 +258,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         End If
     End Sub
 
-    Private Sub OpenFilterDialog(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub OpenFilterDialog(ByVal a As Object, ByVal e As EventArgs) Handles _button04.Click
         Dim o As New FilterDialog
 
         Try
@@ -302,7 +302,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         End Try
     End Sub
 
-    Private Sub SearchByBarcode(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub SearchByBarcode(ByVal a As Object, ByVal e As EventArgs) Handles _search.EditValueChanged
         ' A barcode lookup runs only when the text is not blank and the find filter matched no
         ' rows.
         If (Not String.IsNullOrWhiteSpace(GetSearch().Text)) AndAlso GetMainView().RowCount = 0 Then
@@ -337,7 +337,7 @@ Partial Public NotInheritable Class ArticleManagementForm
 
     End Sub
 
-    Private Sub HighlightMismatchedCells(ByVal a As Object, ByVal e As RowCellStyleEventArgs)
+    Private Sub HighlightMismatchedCells(ByVal a As Object, ByVal e As RowCellStyleEventArgs) Handles MainView.RowCellStyle
         If e.Column.FieldName = "reintegro" Then
             Try
                 ' Highlights the reorder cell when it differs from the value in the same row. A
@@ -354,11 +354,11 @@ Partial Public NotInheritable Class ArticleManagementForm
         End If
 
     End Sub
-    Private Sub ShowBeakHelp(ByVal a As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowBeakHelp(ByVal a As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles ReorderButtonItem.ItemClick
         GetFlyoutPanel().ShowBeakForm(MousePosition)
     End Sub
 
-    Private Sub ShowPrimaryGridCustomization(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub ShowPrimaryGridCustomization(ByVal a As Object, ByVal e As EventArgs) Handles _button05.Click
         GetFlyoutPanel().HideBeakForm()
         GetSecondaryView().ShowCustomization()
         'mi salvo il avire corrente
@@ -406,7 +406,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         AddHandler GetMainView().HideCustomizationForm, AddressOf SaveGridLayoutOnHide
     End Sub
 
-    Private Sub RecalculateOrderLine(ByVal a As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
+    Private Sub RecalculateOrderLine(ByVal a As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles vistaAnagrafiche.CellValueChanged
         ' Recalculates only when the edited cell belongs to the inserted-quantity column.
         If GetSecondaryView().FocusedColumn Is GetInsertedQuantityColumn() Then
             Dim view As GridView = GetSecondaryView()
@@ -448,7 +448,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         ConfirmRemoveFocusedRow()
     End Sub
 
-    Private Sub HandleRowNavigationKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleRowNavigationKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MainView.KeyDown
         ' With exactly one selected row, the selection is cleared and focus moves, so the
         ' selection follows the focus. With several selected rows, focus stays put and the focused
         ' row is added to the selection. Setting Handled stops the grid's own arrow-key

@@ -255,7 +255,7 @@ Partial Public NotInheritable Class CustomerForm
     Private Sub OnTabChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraLayout.LayoutTabPageChangedEventArgs)
         If TabsGroup.SelectedTabPageIndex = 1 Then
             xpcSedi.Session = Customer.Session
-            xpcSedi.Criteria = CriteriaOperator.Parse("Cliente=?", Customer)
+            xpcSedi.Criteria = CriteriaOperator.Parse("idCliente=?", Customer)
             xpcSedi.LoadingEnabled = True
             xpcSedi.Reload()
         ElseIf TabsGroup.SelectedTabPage.Name = GetLayoutGroup22.Name Then

@@ -1933,5 +1933,6 @@ Partial Class DocumentsUserControl
         CType(Me.PaymentRecords, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
+        WireEvents()
     End Sub
 End Class

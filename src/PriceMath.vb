@@ -170,13 +170,13 @@ Public NotInheritable Class PriceMath
             Case PriceMath.RoundingMode.DOWN
                 ' CType to Long rounds the cent amount half to even, then \ 5 drops it to the
                 ' 5-cent step below: 1.67 gives 167 \ 5 = 33, so 1.65.
-                ret = CType(pMercePrice * 100, Long) \ 5 / 20
+                ret = (CType(pMercePrice * 100, Long) \ 5) / 20
             Case PriceMath.RoundingMode.NearestTen ' 10 cents
                 ret = Math.Round(pMercePrice / 0.1, MidpointRounding.AwayFromZero) * 0.1
             Case PriceMath.RoundingMode.UpTen ' 10 cents
                 ret = Math.Ceiling(pMercePrice * 10) / 10
             Case PriceMath.RoundingMode.DownTen ' 10 cents
-                ret = CType(pMercePrice * 100, Long) \ 10 / 10
+                ret = (CType(pMercePrice * 100, Long) \ 10) / 10
             Case Else
                 ret = pMercePrice
 

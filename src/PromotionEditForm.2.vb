@@ -211,7 +211,7 @@ Partial Public NotInheritable Class PromotionEditForm
         Return True
     End Function
 
-    Private Sub OnModeSelectionChanged(sender As Object, e As EventArgs)
+    Private Sub OnModeSelectionChanged(sender As Object, e As EventArgs) Handles _choiceRadio.SelectedIndexChanged
         Select Case GetModeRadioGroup.SelectedIndex
             Case 0
                 GetExtrasGroup.Enabled = False

@@ -8,7 +8,7 @@ Partial Public NotInheritable Class PromotionEditForm
     Inherits ToolbarForm
 
 #Region "promozioni articoli"
-    Private Sub AddArticlesWithPricing(sender As Object, e As EventArgs)
+    Private Sub AddArticlesWithPricing(sender As Object, e As EventArgs) Handles _saveButton2.Click
         Dim articoli As New DevExpress.Xpo.XPCollection(Me.DataSession, GetType(CALTEVEX.COM.dati.articolo), ArticleStock.ExcludedOrNotSoldCriteria())
         Using articoli
             Using selezione As New ArticleSelectionForm2(articoli, True)
@@ -109,7 +109,7 @@ Partial Public NotInheritable Class PromotionEditForm
         End Using
     End Sub
 
-    Private Sub DeleteSelectedPromotionArticles(sender As Object, e As EventArgs)
+    Private Sub DeleteSelectedPromotionArticles(sender As Object, e As EventArgs) Handles _resetButton2.Click
         'elimina
         If (Me.GetOrderGridView().SelectedRowsCount < 1) Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358911910), ResourceStringResolver.GetString(358911877), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
@@ -162,7 +162,7 @@ Partial Public NotInheritable Class PromotionEditForm
         e.Handled = True
     End Sub
 
-    Private Sub RecalculateOnCellChange(sender As Object, e As CellValueChangedEventArgs)
+    Private Sub RecalculateOnCellChange(sender As Object, e As CellValueChangedEventArgs) Handles _orderGridView.CellValueChanged
         Dim vista As GridView = Me.GetOrderGridView()
         Dim promoArticolo As CALTEVEX.COM.dati.promozioneArticolo = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.promozioneArticolo)(vista)
         Me.SetOrderGridView(vista)
@@ -187,7 +187,7 @@ Partial Public NotInheritable Class PromotionEditForm
 
 #End Region
 
-    Private Sub FillEmptyTextFromFirst(sender As Object, e As EventArgs)
+    Private Sub FillEmptyTextFromFirst(sender As Object, e As EventArgs) Handles _titleEdit.Leave
         'date
         If (String.IsNullOrWhiteSpace(Me.GetTitleEdit().Text)) Then
             Exit Sub
@@ -201,7 +201,7 @@ Partial Public NotInheritable Class PromotionEditForm
 
     End Sub
 
-    Private Sub ApplyPromotionToArticles(sender As Object, e As EventArgs)
+    Private Sub ApplyPromotionToArticles(sender As Object, e As EventArgs) Handles _cancelButton.Click
         ' A promotion with no articles is not printed, and an informational message is shown
         ' instead.
         If (Me.CurrentPromotion.articoli.Count > 0) Then
@@ -224,7 +224,7 @@ Partial Public NotInheritable Class PromotionEditForm
         Me.GetWeightSpinEdit().Enabled = enabled
     End Sub
 
-    Private Sub SetSubTypeFromSelection(sender As Object, e As EventArgs)
+    Private Sub SetSubTypeFromSelection(sender As Object, e As EventArgs) Handles _archivedCheck.CheckedChanged, _flagCheck.CheckedChanged, _approvedCheck.CheckedChanged
 
         ' The grid group is hidden first, so it shows only for sub-type 2. The half-price check
         ' takes precedence if both checks are set.
@@ -243,7 +243,7 @@ Partial Public NotInheritable Class PromotionEditForm
     ''' Prize goods skip the match-level check, pricing and fidelity points. Every selected article
     ''' that resolves is added under its own group code.
     ''' </summary>
-    Private Sub AddArticlesWithoutPricing(sender As Object, e As EventArgs)
+    Private Sub AddArticlesWithoutPricing(sender As Object, e As EventArgs) Handles CloseButton.Click
         'premio merce
         Using articoli As New DevExpress.Xpo.XPCollection(Me.DataSession, GetType(CALTEVEX.COM.dati.articolo), ArticleStock.ExcludedOrNotSoldCriteria())
             Using selezione As New ArticleSelectionForm2(articoli, True)
@@ -283,7 +283,7 @@ Partial Public NotInheritable Class PromotionEditForm
         End Using
     End Sub
 
-    Private Sub RemoveSelectedPromotionRows(sender As Object, e As EventArgs)
+    Private Sub RemoveSelectedPromotionRows(sender As Object, e As EventArgs) Handles SaveButton.Click
         'elimina premio merce
         If (Me.GetPrizeGridView().SelectedRowsCount < 1) Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358911910), ResourceStringResolver.GetString(358911795), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
@@ -335,7 +335,7 @@ Partial Public NotInheritable Class PromotionEditForm
         RemoveHandler Me.GetOrderGridView().HideCustomizationForm, New EventHandler(AddressOf SaveGridLayoutOnHide)
     End Sub
 
-    Private Sub ShowGridCustomization(sender As Object, e As EventArgs)
+    Private Sub ShowGridCustomization(sender As Object, e As EventArgs) Handles ResetButton.Click
         Me.GetOrderGridView().ShowCustomization()
         ' Each call attaches one more handler, which is detached only after a save.
         AddHandler Me.GetOrderGridView().HideCustomizationForm, New EventHandler(AddressOf SaveGridLayoutOnHide)

@@ -26,7 +26,7 @@ Partial Public NotInheritable Class RepairEditForm
     Friend WithEvents NewClientButton As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents NewClientItem As DevExpress.XtraLayout.LayoutControlItem
 
-    Private Sub CustomerLookupKeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CustomerLookupKeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles _stateLookUp.KeyDown
         If e.KeyCode = Keys.F8 Then
             ' F8 opens the customer picker. Cancelling it leaves the current customer unchanged.
             Using picker As New CustomerPickerForm2
@@ -37,7 +37,7 @@ Partial Public NotInheritable Class RepairEditForm
         End If
     End Sub
 
-    Private Sub InitializeDefaults(sender As Object, e As EventArgs)
+    Private Sub InitializeDefaults(sender As Object, e As EventArgs) Handles MyBase.Load
         ' A new job (empty gid) gets the default status preselected. An existing job only needs
         ' the customer's phone numbers filled in.
         If Me.Repair.gid = Guid.Empty Then
@@ -51,7 +51,7 @@ Partial Public NotInheritable Class RepairEditForm
         End If
     End Sub
 
-    Private Sub ScheduleFocus(sender As Object, e As EventArgs)
+    Private Sub ScheduleFocus(sender As Object, e As EventArgs) Handles Me.Shown
         ' BeginInvoke posts the call to the message queue, so focus is set only after the current
         ' event has finished.
         Me.BeginInvoke(New MethodInvoker(AddressOf FocusLookupBox))
@@ -225,7 +225,7 @@ Partial Public NotInheritable Class RepairEditForm
     ''' DataSession. After OK, the form's copy and the customer list are reloaded so they show the
     ''' saved values, and then the phone boxes are refreshed.
     ''' </summary>
-    Private Sub EditCustomerClick(sender As System.Object, e As System.EventArgs)
+    Private Sub EditCustomerClick(sender As System.Object, e As System.EventArgs) Handles _searchButton.Click
         Dim mcliente As CALTEVEX.COM.dati.cliente = GetCustomerByKey()
         If mcliente IsNot Nothing Then
 
@@ -259,7 +259,7 @@ Partial Public NotInheritable Class RepairEditForm
     ''' <summary>
     ''' An empty entry clears the category instead of creating one.
     ''' </summary>
-    Private Sub CategoryLookup_ProcessNewValue(sender As Object, e As ProcessNewValueEventArgs)
+    Private Sub CategoryLookup_ProcessNewValue(sender As Object, e As ProcessNewValueEventArgs) Handles _countryLookup.ProcessNewValue
         If e.DisplayValue.ToString = String.Empty Then
             Me.GetCountryLookup().EditValue = Nothing
             Return
@@ -316,7 +316,7 @@ Partial Public NotInheritable Class RepairEditForm
 
     End Sub
 
-    Private Sub ProducerLookup_ProcessNewValue(sender As Object, e As ProcessNewValueEventArgs)
+    Private Sub ProducerLookup_ProcessNewValue(sender As Object, e As ProcessNewValueEventArgs) Handles _regionLookup.ProcessNewValue
         ' Empty text is ignored, and the producer is left as it was.
         If e.DisplayValue.ToString = String.Empty Then Return
 
@@ -421,7 +421,7 @@ Partial Public NotInheritable Class RepairEditForm
     End Sub
 
 
-    Private Sub CustomerLookup_ProcessNewValue(sender As Object, e As ProcessNewValueEventArgs)
+    Private Sub CustomerLookup_ProcessNewValue(sender As Object, e As ProcessNewValueEventArgs) Handles _stateLookUp.ProcessNewValue
         If e.DisplayValue.ToString = String.Empty Then Return
 
         Dim c As String = String.Format(ResourceStringResolver.GetString(358918322), e.DisplayValue, ResourceStringResolver.GetString(358635765))
@@ -436,7 +436,7 @@ Partial Public NotInheritable Class RepairEditForm
         End If
     End Sub
 
-    Private Sub LabLookup_ProcessNewValue(sender As Object, e As ProcessNewValueEventArgs)
+    Private Sub LabLookup_ProcessNewValue(sender As Object, e As ProcessNewValueEventArgs) Handles _groupLookup.ProcessNewValue
         If e.DisplayValue.ToString = String.Empty Then Return
 
         If XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358918394), e.DisplayValue.ToString), ResourceStringResolver.GetString(358804780), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
@@ -486,7 +486,7 @@ Partial Public NotInheritable Class RepairEditForm
         End If
     End Sub
 
-    Private Sub CustomerLookupEditValueChanged(sender As Object, e As EventArgs)
+    Private Sub CustomerLookupEditValueChanged(sender As Object, e As EventArgs) Handles _stateLookUp.EditValueChanged
         ' Keeps the phone boxes in step with the selected customer, and clears them when the
         ' selection is removed.
         LoadCustomerInfo()

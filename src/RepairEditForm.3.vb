@@ -84,7 +84,7 @@ Partial Public NotInheritable Class RepairEditForm
 
 #Region "DETTAGLI RIPARAZIONE"
 
-    Private Sub AddArticleClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub AddArticleClick(ByVal sender As Object, ByVal e As EventArgs) Handles _saveButton.Click
 
         Using win As New ArticleSelectionForm2
             win.EnableMultiSelect(ctlEmissioneDocumento.LoadBoolFlagC())
@@ -119,7 +119,7 @@ Partial Public NotInheritable Class RepairEditForm
     ''' <summary>
     ''' aggiunge un dettaglio alla lista
     ''' </summary>
-    Private Sub AddArticleByCode(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub AddArticleByCode(ByVal sender As Object, ByVal e As EventArgs) Handles _clearButton.Click
         ' Blank or whitespace-only input does nothing, so pressing the key on an empty box shows
         ' no error.
         If String.IsNullOrWhiteSpace(cmpCodiceABarre.Text) Then Return
@@ -158,7 +158,7 @@ Partial Public NotInheritable Class RepairEditForm
         End If
     End Sub
 
-    Private Sub StampArticleModified(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs)
+    Private Sub StampArticleModified(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles _recordsGridView.RowUpdated
         Dim riga As clsRiparazioneArticolo = ViewHelpers.GetFocusedRow(Of clsRiparazioneArticolo)(GetRecordsGridView)
         If riga IsNot Nothing Then riga.dataModifica = DateTime.Now
     End Sub
@@ -207,11 +207,11 @@ Partial Public NotInheritable Class RepairEditForm
             End Using
         End If
     End Sub
-    Private Sub NewArticleClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub NewArticleClick(ByVal sender As Object, ByVal e As EventArgs) Handles _cancelButton.Click
         CreateNewArticle()
     End Sub
 
-    Private Sub ArticleCellChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
+    Private Sub ArticleCellChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles _recordsGridView.CellValueChanged
 
         If e.Column.Name = GetDateColumn.Name Then
             Dim riga As clsRiparazioneArticolo = ViewHelpers.GetFocusedRow(Of clsRiparazioneArticolo)(GetRecordsGridView)
@@ -232,7 +232,7 @@ Partial Public NotInheritable Class RepairEditForm
     ''' <summary>
     ''' Cancella on delete il file
     ''' </summary>
-    Private Sub RemoveFileClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RemoveFileClick(ByVal sender As Object, ByVal e As EventArgs) Handles _openListButton.Click
         Dim riga As clsRiparazioneFile = ViewHelpers.GetFocusedRow(Of clsRiparazioneFile)(grdFileView)
         If riga IsNot Nothing Then
             If XtraMessageBox.Show(My.Resources.Messaggi.msg_cancella_file, My.Resources.Messaggi.msg_titolo_conferma, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Return
@@ -245,7 +245,7 @@ Partial Public NotInheritable Class RepairEditForm
         End If
     End Sub
 
-    Private Sub AddFilesClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub AddFilesClick(ByVal sender As Object, ByVal e As EventArgs) Handles _openLinkButton.Click
         Using dlg As New OpenFileDialog
             dlg.Filter = ViewHelpers.GetLabelText() & My.Resources.Fornitori.supportati & ViewHelpers.GetTitleText() & My.Resources.Fornitori.sql_vuoto
             dlg.CheckPathExists = True
@@ -270,7 +270,7 @@ Partial Public NotInheritable Class RepairEditForm
         FileRows.Add(f)
     End Sub
 
-    Private Sub OpenFileClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OpenFileClick(ByVal sender As Object, ByVal e As EventArgs) Handles _historyButtonRepository.ButtonClick
         'recupero il selezionato
         Dim riga As clsRiparazioneFile = ViewHelpers.GetFocusedRow(Of clsRiparazioneFile)(grdFileView)
         If riga IsNot Nothing Then

@@ -598,4 +598,18 @@ Partial Public NotInheritable Class SetupWizardForm
         _wizard = value
     End Sub
 
+
+    ' What the start reads from the wizard once it closes with OK.
+    Friend Function GetTextValue() As String
+        Return GetFolderTextEdit().Text
+    End Function
+    Friend Function GetAltFlag() As Boolean
+        Return CBool(GetLanguageSelector().EditValue)
+    End Function
+    Friend Function IsOptionChecked() As Boolean
+        Return GetAcceptCheck().Checked
+    End Function
+    Friend Function GetSelectedKind() As Short
+        Return CShort(GetModeSelector().EditValue)
+    End Function
 End Class

@@ -9,6 +9,7 @@ Namespace Global.CALTEVEX.COM.dati
             MyBase.New(session)
         End Sub
 
+        Public Property deleted As Boolean
         Public Property passWord As String
         Public Property nome As String
         Public Property ruolo As Integer

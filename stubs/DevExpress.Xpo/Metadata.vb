@@ -176,7 +176,7 @@ Namespace DevExpress.Xpo.Metadata
         Private Shared Function IsStorable(t As Type) As Boolean
             t = If(Nullable.GetUnderlyingType(t), t)
             Return t.IsPrimitive OrElse t.IsEnum OrElse t Is GetType(String) OrElse t Is GetType(Decimal) OrElse t Is GetType(Date) OrElse
-                t Is GetType(Guid) OrElse t Is GetType(Byte()) OrElse t Is GetType(TimeSpan) OrElse GetType(PersistentBase).IsAssignableFrom(t)
+                t Is GetType(Guid) OrElse t Is GetType(Byte()) OrElse t Is GetType(TimeSpan) OrElse t Is GetType(Color) OrElse t Is GetType(Object) OrElse GetType(PersistentBase).IsAssignableFrom(t)
         End Function
 
         Public ReadOnly Property MemberType As Type
@@ -215,7 +215,21 @@ Namespace DevExpress.Xpo.Metadata
             If u Is GetType(Boolean) AndAlso TypeOf v Is String Then Return v.ToString() <> "0" AndAlso Not v.ToString().Equals("False", StringComparison.OrdinalIgnoreCase)
             If u Is GetType(Date) AndAlso TypeOf v Is String Then Return Date.Parse(v.ToString(), Globalization.CultureInfo.InvariantCulture)
             If u Is GetType(TimeSpan) Then Return TimeSpan.FromTicks(Convert.ToInt64(v))
+            If u Is GetType(Color) Then Return Color.FromArgb(Convert.ToInt32(v))
             Return Convert.ChangeType(v, u, Globalization.CultureInfo.InvariantCulture)
+        End Function
+
+        ' An Object property's column holds its value with its type, e.g. "System.Int16:5" (a byte array in base64).
+        Friend Shared Function ToTagged(v As Object) As Object
+            If v Is Nothing Then Return Nothing
+            Return v.GetType().FullName & ":" & If(TypeOf v Is Byte(), Convert.ToBase64String(DirectCast(v, Byte())), Convert.ToString(v, Globalization.CultureInfo.InvariantCulture))
+        End Function
+
+        Friend Shared Function FromTagged(v As Object) As Object
+            Dim s = TryCast(v, String), i = If(s Is Nothing, -1, s.IndexOf(":"c))
+            Dim t = If(i > 0, Type.GetType(s.Substring(0, i)), Nothing)
+            If t Is Nothing Then Return v
+            Return If(t Is GetType(Byte()), Convert.FromBase64String(s.Substring(i + 1)), ConvertTo(s.Substring(i + 1), t))
         End Function
 
         Public Overrides Function ToString() As String

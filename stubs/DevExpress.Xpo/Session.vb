@@ -215,6 +215,8 @@ Namespace DevExpress.Xpo
                         v = If(v Is Nothing OrElse TypeOf v Is DBNull, Nothing, GetObjectByKey(m.ReferenceType, v))
                     ElseIf m.Converter IsNot Nothing AndAlso Not m.MemberType.IsInstanceOfType(v) Then
                         v = m.Converter.ConvertFromStorageType(v)
+                    ElseIf m.MemberType Is GetType(Object) Then
+                        v = XPMemberInfo.FromTagged(v)
                     End If
                     m.SetValue(obj, v)
                 Next
@@ -231,7 +233,7 @@ Namespace DevExpress.Xpo
         ' A column's value as the store keeps it; a converted one stays as it is until written, and is compared by identity.
         Private Shared Function ColumnValue(m As XPMemberInfo, obj As PersistentBase) As Object
             Dim v = m.GetValue(obj)
-            Return If(m.Converter IsNot Nothing, v, InMemoryDataStore.ToDb(v))
+            Return If(m.Converter IsNot Nothing, v, InMemoryDataStore.ToDb(If(m.MemberType Is GetType(Object), XPMemberInfo.ToTagged(v), v)))
         End Function
 
         Private Shared Function ToStore(m As XPMemberInfo, v As Object) As Object
@@ -306,7 +308,7 @@ Namespace DevExpress.Xpo
                 If p Is Nothing OrElse v Is Nothing Then Continue For
                 Dim m = ci.FindMember(p.PropertyName)
                 Dim t = v.Value?.GetType()
-                If m Is Nothing OrElse Not m.IsPersistent OrElse m.Converter IsNot Nothing OrElse InMemoryDataStore.ToDb(v.Value) Is DBNull.Value OrElse Not (t.IsPrimitive OrElse t.IsEnum OrElse t Is GetType(String) OrElse
+                If m Is Nothing OrElse Not m.IsPersistent OrElse m.Converter IsNot Nothing OrElse m.MemberType Is GetType(Object) OrElse InMemoryDataStore.ToDb(v.Value) Is DBNull.Value OrElse Not (t.IsPrimitive OrElse t.IsEnum OrElse t Is GetType(String) OrElse
                     t Is GetType(Decimal) OrElse t Is GetType(Date) OrElse t Is GetType(Guid) OrElse TypeOf v.Value Is PersistentBase AndAlso m.ReferenceType IsNot Nothing) Then Continue For
                 result.Add(New KeyValuePair(Of XPMemberInfo, Object)(m, v.Value))
             Next

@@ -166,6 +166,7 @@ Namespace DevExpress.Xpo.DB
             If TypeOf v Is Decimal Then Return CDbl(v)
             If TypeOf v Is Boolean Then Return If(CBool(v), 1L, 0L)
             If TypeOf v Is TimeSpan Then Return CType(v, TimeSpan).Ticks
+            If TypeOf v Is Color Then Return If(CType(v, Color).IsEmpty, DBNull.Value, CObj(CType(v, Color).ToArgb())) ' an empty colour is stored as null
             If v.GetType().IsEnum Then Return Convert.ToInt64(v)
             Return v
         End Function
@@ -176,7 +177,7 @@ Namespace DevExpress.Xpo.DB
                 Dim k = XPDictionary.Default.GetClassInfo(t).KeyProperty
                 Return If(k Is Nothing, "TEXT", SqlType(k.MemberType))
             End If
-            If t Is GetType(String) OrElse t Is GetType(Guid) OrElse t Is GetType(Char) Then Return "TEXT"
+            If t Is GetType(String) OrElse t Is GetType(Guid) OrElse t Is GetType(Char) OrElse t Is GetType(Object) Then Return "TEXT"
             If t Is GetType(Date) Then Return "DATETIME"
             If t Is GetType(Byte()) Then Return "BLOB"
             If t Is GetType(Decimal) OrElse t Is GetType(Double) OrElse t Is GetType(Single) Then Return "REAL"

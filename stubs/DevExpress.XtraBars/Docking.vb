@@ -375,7 +375,11 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
 
     Public MustInherit Class ContentContainer
         Inherits Component
-        Implements IContentContainer
+        Implements IContentContainer, ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Friend View As WindowsUIView
         Public Property Name As String Implements IContentContainer.Name
         Public Property Caption As String Implements IContentContainer.Caption

@@ -508,6 +508,9 @@ Namespace DevExpress.XtraScheduler
         Public Sub GotoTimeInterval(interval As TimeInterval)
             Owner.Start = interval.Start.Date
         End Sub
+        Public Sub ReloadData()
+            Owner?.Storage?.RefreshData()
+        End Sub
     End Class
 
     Public Class SchedulerViews

@@ -218,6 +218,28 @@ Namespace DevExpress.XtraReports.UI
         Inherits XRControl
     End Class
 
+    ''' <summary>Formatted text: prints the plain text of its RTF (text that is not RTF prints as it is).</summary>
+    Public Class XRRichText
+        Inherits XRControl
+        Private _rtf As String
+        Public Property Rtf As String
+            Get
+                Return _rtf
+            End Get
+            Set(value As String)
+                _rtf = value
+                Using box As New RichTextBox()
+                    Try
+                        box.Rtf = value
+                        Text = box.Text
+                    Catch ex As ArgumentException
+                        Text = If(value, "")
+                    End Try
+                End Using
+            End Set
+        End Property
+    End Class
+
     Public Class XRTableCell
         Inherits XRLabel
         Public Property Weight As Double
