@@ -137,7 +137,7 @@ Public NotInheritable Class ArticleCatalogControl
 
         Try
             collection.Criteria = ArticleStock.ParsedCustomCriteria()
-            Dim selector As New ArticleSelectionForm2(collection, 1)
+            Dim selector As New ArticleSelectionForm2(collection, True)
             Try
                 If selector.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.OK Then
                     ' Exit Sub here still runs both Finally blocks, so the selector and the

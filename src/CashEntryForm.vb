@@ -132,11 +132,11 @@ Partial Class CashEntryForm
         If TrialPanel.GetItemCount() = 0 Then
             TabGroup.SelectedTabPage = ListPage
 
-            If Startup.GetMainForm().sck() AndAlso Startup.GetMainForm().scl().tjf() Then
+            If Startup.GetMainForm().sck() AndAlso Startup.GetMainForm().scl().GetNoMoneyWarned() Then
                 Return
             End If
             ' Set before the question, so it holds whatever the answer.
-            Startup.GetMainForm().scl().tjg(True)
+            Startup.GetMainForm().scl().SetNoMoneyWarned(True)
             If DevExpress.XtraEditors.XtraMessageBox.Show("VUOI SCARICARE IL DB PRECARICATO?", "DB PRECARICATO", System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
 
                 Try

@@ -648,4 +648,11 @@ Partial Public NotInheritable Class ExpenseDocumentForm
         Return _isLoaded
     End Function
 
+    ' documentoDiSpesa_Tes.tipoDocumento (an imported TD01 invoice is 0).
+    Friend Enum enTipoDocumento
+        FATTURA_IMMEDIATA
+        FATTURA_ACCOMPAGNATORIA
+        FATTURA_ENTE_PUBBLICO
+    End Enum
+
 End Class

@@ -7,14 +7,30 @@ Public Class HeaderBar
     Public Event Save()
     Public Event Cancel()
 
+    Private ReadOnly saveButton As New Button With {.Text = "Salva", .Image = ImageResources.OkIcon, .ImageAlign = ContentAlignment.MiddleLeft, .Dock = DockStyle.Right, .Width = 110}
+
     Public Sub New()
         Dim cancelButton As New Button With {.Text = "Annulla", .Image = ImageResources.CancelIcon, .ImageAlign = ContentAlignment.MiddleLeft, .Dock = DockStyle.Right, .Width = 110}
-        Dim saveButton As New Button With {.Text = "Salva", .Image = ImageResources.OkIcon, .ImageAlign = ContentAlignment.MiddleLeft, .Dock = DockStyle.Right, .Width = 110}
         AddHandler cancelButton.Click, Sub() RaiseEvent Cancel()
         AddHandler saveButton.Click, Sub() RaiseEvent Save()
         Controls.Add(saveButton)
         Controls.Add(cancelButton)
     End Sub
+
+    ''' <summary>The Save button, which an edit window disables when its record can't be saved.</summary>
+    Friend Function GetActionButton() As Button
+        Return saveButton
+    End Function
+
+    Friend ReadOnly Property RefreshButton As Button
+        Get
+            Return saveButton
+        End Get
+    End Property
+
+    Friend Function GetPanelControl() As Control
+        Return Me
+    End Function
 End Class
 
 ''' <summary>

@@ -43,7 +43,7 @@ Public NotInheritable Class LateBindingHelper
         Return result
     End Function
 
-    Public Function CreateInstance(ByVal typeName As String, ByVal args() As Object) As Object
+    Public Function CreateInstance(ByVal typeName As String, ByVal ParamArray args() As Object) As Object
         Dim result As Object
         ' Public constructors are tried in declared order. The first one whose Invoke succeeds
         ' with args wins.
@@ -59,7 +59,7 @@ Public NotInheritable Class LateBindingHelper
         Return Nothing
     End Function
 
-    Public Function InvokeMethod(ByVal target As Object, ByVal methodName As String, ByVal args() As Object) As Object
+    Public Function InvokeMethod(ByVal target As Object, ByVal methodName As String, ByVal ParamArray args() As Object) As Object
         Return InvokeMethod2(target, methodName, args)
     End Function
 
@@ -68,7 +68,7 @@ Public NotInheritable Class LateBindingHelper
         Return InvokeMethodFromType2(target.GetType(), target, methodName, args)
     End Function
 
-    Public Function InvokeMethodFromType(ByVal targetType As Type, ByVal target As Object, ByVal methodName As String, ByVal args() As Object) As Object
+    Public Function InvokeMethodFromType(ByVal targetType As Type, ByVal target As Object, ByVal methodName As String, ByVal ParamArray args() As Object) As Object
         Return InvokeMethodFromType2(targetType, target, methodName, args)
     End Function
 

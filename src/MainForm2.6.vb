@@ -328,6 +328,8 @@ Partial Public NotInheritable Class MainForm2
             e.Cancel = True
             Return
         End If
+        ' Already exiting: Application.Exit raises FormClosing again on Mono.
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Return
         Application.Exit()
     End Sub
 

@@ -140,7 +140,7 @@ Public NotInheritable Class PaymentForm4
                     sDoc.Save()
                     ' Marks the saved document as the connection's last document before the lines
                     ' are built.
-                    Startup.GetMainForm().GetConnection().SetLastDocument(sDoc.gid)
+                    Startup.GetMainForm().GetConnection().SetAccontoScontrinoId(sDoc.gid)
                     m_idDoc = sDoc.gid
 
                     Dim qb As BatchParameters

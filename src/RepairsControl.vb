@@ -215,10 +215,10 @@ Public NotInheritable Class RepairsControl
                 End Try
 
                 'inserisco o aggiorno le Articoli criteri della riparazione
-                SaveRepairArticles(editForm.epb(), newRepair)
+                SaveRepairArticles(editForm.Articles, newRepair)
 
                 'inserisco o aggiorno le documenti della riparazione
-                SaveRepairDocuments(editForm.epc(), newRepair)
+                SaveRepairDocuments(editForm.Files, newRepair)
 
                 Using repairForm As RepairForm = New RepairForm(Me, newRepair)
                     repairForm.ShowDialog(Me.ParentForm)
@@ -524,22 +524,22 @@ Public NotInheritable Class RepairsControl
                 End Try
 
                 'cancello le righe della riparazione
-                If editForm.epd().Count > 0 Then
+                If editForm.DeletedArticleIds.Count > 0 Then
                     ' Deleted rows and attachments are handled before the insert and update
                     ' passes.
-                    DeleteRepairRows(editForm.epd())
+                    DeleteRepairRows(editForm.DeletedArticleIds)
                 End If
 
                 'cancello i docuenti della riparazione
-                If editForm.epe().Count > 0 Then
-                    DeleteRepairDocuments(editForm.epe())
+                If editForm.DeletedFileIds.Count > 0 Then
+                    DeleteRepairDocuments(editForm.DeletedFileIds)
                 End If
 
                 'inserisco o aggiorno le articoli della riparazione
-                SaveRepairArticles(editForm.epb(), repair)
+                SaveRepairArticles(editForm.Articles, repair)
 
                 'inserisco o aggiorno le documenti della riparazione
-                SaveRepairDocuments(editForm.epc(), repair)
+                SaveRepairDocuments(editForm.Files, repair)
 
             Else
                 ' Cancel throws away anything the dialog wrote in this unit of work.

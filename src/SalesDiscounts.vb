@@ -147,4 +147,9 @@ Partial Public NotInheritable Class SalesDiscounts
        NProdottiNPunti
        Customer
    End Enum
+
+   ' How the discount dialog applies an amount (DiscountDialog2.verificaImporto).
+   Public Enum DiscountMode
+       scontoListino
+   End Enum
 End Class

@@ -13,7 +13,7 @@ Partial Public Class SavedDocumentDialog
         Dim ovv As savedDocTes = CType(ViewHelpers.GetFocusedRow(Of savedDocTes)(DocumentsView), savedDocTes)
         If Startup.GetMainForm().scl() IsNot Nothing Then
             If ovv IsNot Nothing Then
-                Using sess As New Session(Startup.GetMainForm().scl().tje())
+                Using sess As New Session(Startup.GetMainForm().scl().GetDataLayer())
                     Using xpc1 As New XPCollection(Of tmpDoc)(sess)
                         If xpc1.Count > 0 Then
                             If XtraMessageBox.Show(ResourceStringResolver.GetString(358766118), ResourceStringResolver.GetString(358766010), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
@@ -66,8 +66,8 @@ Partial Public Class SavedDocumentDialog
                     End Using
                 End Using
                 ' This runs after both sessions are disposed, so every line is already written
-                ' when tjk gets the key.
-                Startup.GetMainForm().scl().tjk(ovv.gid)
+                ' when SetProcessingAcconto gets the key.
+                Startup.GetMainForm().scl().SetProcessingAcconto(ovv.gid)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             End If
         Else

@@ -10,6 +10,8 @@ Public NotInheritable Class StaffListForm
     Dim currentLicense As LicenseStatus = LicenseStatus.Unlicensed
     Dim bCanAddRow As Boolean = True
     Dim myUow As DevExpress.Xpo.UnitOfWork = Nothing
+    Private Const myname As String = NameOf(StaffListForm)
+    Private Shared ReadOnly DELETED_ZERO_ID As String = Guid.Empty.ToString()
 
     Public Sub New()
         MyBase.New()

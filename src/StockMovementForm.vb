@@ -192,7 +192,7 @@ Public NotInheritable Class StockMovementForm
             Exit Sub
         End If
         'non può essere un servizio
-        If Me.articoloSelezionato.tipo = articoloTipo.servizio Then
+        If Me.articoloSelezionato.tipo = ArticleStock.ArticleKind.SERVIZIO Then
 
             XtraMessageBox.Show("Non è possibile effettuare l'aggiunta a magazzino in quanto si tratta di un servizio", "tutorias negotia", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub

@@ -17,7 +17,8 @@ Partial Public Class ctlEmissioneDocumento
 
         'B15.14.1
 
-        Startup.GetMainForm().ShowWaitForm(ResourceStringResolver.GetString(358740207))
+        Startup.GetMainForm().ShowWaitForm()
+        Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358740207))
 
         Dim xpqCodici = GetSession().Query(Of CodiciABarre)()
 

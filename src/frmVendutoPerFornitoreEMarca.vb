@@ -4,6 +4,7 @@ Imports DevExpress.XtraEditors.Controls
 
 Public Class frmVendutoPerFornitoreEMarca
     Private xpoDataView As DevExpress.Xpo.XPDataView = Nothing
+    Private Const DIALOG_ERROR_DEFAULT As String = "DIALOG_ERROR_DEFAULT"
 
     Private Sub frmVendutoPerFornitoreEMarca_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim impostazione As Short = Global.CaltevexCom.ArticleStock.GetMinimumStockSetting()

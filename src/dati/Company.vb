@@ -21,7 +21,7 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property regimeFiscale As regimeFiscale
         Public Property piva As String
         Public Property numeroREA As String
-        Public Property capitaleSociale As String
+        Public Property capitaleSociale As Decimal
         Public Property socioUnico As Integer
         Public Property inLiquidazione As Integer
         Public Property CCP As String

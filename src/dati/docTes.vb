@@ -36,7 +36,7 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property note As String
         Public Property uma As String
         Public Property dPESO As Decimal
-        Public Property dtOrigine_MP As Date
+        Public Property dtOrigine_MP As Short
         Public Property sdt_collegato As Guid
         Public Property isAcconto As Boolean
         Public Property FE_FName As String

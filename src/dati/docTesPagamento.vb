@@ -15,7 +15,7 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property IBAN As String
         <Association("docTes-pagamenti")>
         Public Property docTes As docTes
-        Public Property dataPagamento As Date
+        Public Property dataPagamento As Date?
         Public Property pagato As Boolean
         Public Property tipoPagamento As Integer
     End Class

@@ -264,6 +264,11 @@ Namespace DevExpress.XtraBars
     ''' <summary>A panel shown as a drop-down by a button; HidePopup closes the drop-down that hosts it.</summary>
     Public Class PopupControlContainer
         Inherits Panel
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Public Sub New()
             Visible = False

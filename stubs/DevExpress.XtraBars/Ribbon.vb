@@ -189,7 +189,8 @@ Namespace DevExpress.XtraBars.Ribbon
         Private ReadOnly _images As New ImageList With {.ColorDepth = ColorDepth.Depth32Bit, .ImageSize = New Size(96, 96)}
 
         Friend Sub New()
-            Groups = New GalleryItemGroupCollection(Me) From {New GalleryItemGroup}
+            Groups = New GalleryItemGroupCollection(Me)
+            Groups.Add(New GalleryItemGroup)
             View.LargeImageList = _images
             AddHandler View.SelectedIndexChanged, Sub()
                                                       For Each it As ListViewItem In View.Items

@@ -1,0 +1,74 @@
+''' <summary>
+''' Makes a rental contract for a customer: dates, amount, instalment period and notes; the rows of
+''' the document being issued (if any) become the contract's rented articles. OK saves it, and
+''' GetSelectedDocument (tdoc) returns the new contract.
+''' </summary>
+Public Class ClientDialog
+    Inherits SimpleDialog
+
+    Friend tdoc As CALTEVEX.COM.dati.contratto
+    Private ReadOnly _rows As IEnumerable(Of CaltevexCom.tmp.tmpDoc)
+    Private ReadOnly _customer As CALTEVEX.COM.dati.cliente
+    Private ReadOnly StartDateEdit As New DevExpress.XtraEditors.DateEdit
+    Private ReadOnly EndDateEdit As New DevExpress.XtraEditors.DateEdit
+    Private ReadOnly AmountEdit As New DevExpress.XtraEditors.SpinEdit
+    Private ReadOnly PeriodEdit As New DevExpress.XtraEditors.SpinEdit
+    Private ReadOnly NoteEdit As New DevExpress.XtraEditors.MemoEdit With {.Height = 60}
+
+    Public Sub New(ByVal rows As IEnumerable(Of CaltevexCom.tmp.tmpDoc), ByVal customer As CALTEVEX.COM.dati.cliente)
+        _rows = rows
+        _customer = customer
+        Text = "Contratto di noleggio"
+        AddRow("Cliente", New Label With {.Text = If(customer Is Nothing, String.Empty, customer.RagioneSociale), .AutoSize = True})
+        AddRow("Data stipula", StartDateEdit)
+        AddRow("Data fine", EndDateEdit)
+        AddRow("Importo", AmountEdit)
+        AddRow("Cadenza (mesi)", PeriodEdit)
+        AddRow("Note", NoteEdit)
+        ClientSize = New Size(480, 320)
+        StartDateEdit.EditValue = Date.Today
+        EndDateEdit.EditValue = Date.Today.AddYears(1)
+        If rows IsNot Nothing Then AmountEdit.EditValue = rows.Sum(Function(r) r.totRigoIvato)
+        AddHandler OkButton.Click, AddressOf SaveContract
+        OkButton.DialogResult = DialogResult.None
+    End Sub
+
+    Friend Sub SetDocumentDate(ByVal documentDate As Date)
+        StartDateEdit.EditValue = documentDate
+    End Sub
+
+    Friend Function GetSelectedDocument() As CALTEVEX.COM.dati.contratto
+        Return tdoc
+    End Function
+
+    Private Sub SaveContract(ByVal sender As Object, ByVal e As EventArgs)
+        Using uow As New DevExpress.Xpo.UnitOfWork()
+            Dim contract As New CALTEVEX.COM.dati.contratto(uow)
+            contract.gid = Guid.NewGuid()
+            contract.dataCreazione = Date.Now
+            contract.dataUltimaModifica = Date.Now
+            If _customer IsNot Nothing Then contract.idCliente = uow.GetObjectByKey(Of CALTEVEX.COM.dati.cliente)(_customer.gid)
+            contract.dataStipula = CDate(StartDateEdit.EditValue)
+            contract.dataFine = CDate(EndDateEdit.EditValue)
+            contract.importo = CDec(If(AmountEdit.EditValue, 0D))
+            contract.cadenza = CInt(If(PeriodEdit.EditValue, 0))
+            contract.note = NoteEdit.Text
+            contract.num = New DevExpress.Xpo.XPCollection(Of CALTEVEX.COM.dati.contratto)(uow).Select(Function(c) c.num).DefaultIfEmpty(0).Max() + 1
+            If _rows IsNot Nothing Then
+                For Each row In _rows.Where(Function(r) r.gidArticolo <> Guid.Empty)
+                    Dim item As New CALTEVEX.COM.dati.articoloInNoleggio(uow)
+                    item.gid = Guid.NewGuid()
+                    item.dataCreazione = Date.Now
+                    item.dataUltimaModifica = Date.Now
+                    item.idContratto = contract
+                    item.idArticolo = uow.GetObjectByKey(Of CALTEVEX.COM.dati.articolo)(row.gidArticolo)
+                    item.valore = row.listino
+                    item.valoreIvato = row.listinoIvato
+                Next
+            End If
+            uow.CommitChanges()
+            tdoc = contract
+        End Using
+        DialogResult = DialogResult.OK
+    End Sub
+End Class

@@ -1,0 +1,103 @@
+''' <summary>
+''' The web service settings: host, key and secret, the texts shown for the shop, and the user,
+''' address and path of the endpoint. All are stored in the settings file, in their own section.
+''' </summary>
+Friend NotInheritable Class EndpointProvider
+    Private Const Section As String = "EndpointProvider"
+
+    Private Shared Function Read(ByVal key As String) As String
+        Return CStr(SettingsProvider.GetSettings().getValue(key, String.Empty, Section))
+    End Function
+
+    Private Shared Sub Store(ByVal key As String, ByVal value As String)
+        SettingsProvider.GetSettings().setValue(key, value, Section)
+    End Sub
+
+    Friend Shared Function GetTitle() As String
+        Return Read("Title")
+    End Function
+    Friend Shared Sub SetTitle(ByVal value As String)
+        Store("Title", value)
+    End Sub
+    Friend Shared Function GetDescription() As String
+        Return Read("Description")
+    End Function
+    Friend Shared Sub SetDescription(ByVal value As String)
+        Store("Description", value)
+    End Sub
+    Friend Shared Function GetCaption() As String
+        Return Read("Caption")
+    End Function
+    Friend Shared Sub SetCaption(ByVal value As String)
+        Store("Caption", value)
+    End Sub
+    Friend Shared Function GetHost() As String
+        Return Read("Host")
+    End Function
+    Friend Shared Sub SetHost(ByVal value As String)
+        Store("Host", value)
+    End Sub
+    Friend Shared Function GetKey() As String
+        Return Read("Key")
+    End Function
+    Friend Shared Sub SetKey(ByVal value As String)
+        Store("Key", value)
+    End Sub
+    Friend Shared Function GetSecret() As String
+        Return Read("Secret")
+    End Function
+    Friend Shared Sub SetSecret(ByVal value As String)
+        Store("Secret", value)
+    End Sub
+
+    ''' <summary>The endpoint's user, address and path, as the configuration window shows and saves them.</summary>
+    Friend Shared Function GetFirstEndpoint() As String
+        Return Read("UserName")
+    End Function
+    Friend Shared Sub SetUserName(ByVal value As String)
+        Store("UserName", value)
+    End Sub
+    Friend Shared Function GetSecondEndpoint() As String
+        Return Read("Address")
+    End Function
+    Friend Shared Sub SetAddress(ByVal value As String)
+        Store("Address", value)
+    End Sub
+    Friend Shared Function GetThirdEndpoint() As String
+        Return Read("Path")
+    End Function
+    Friend Shared Sub SetPath(ByVal value As String)
+        Store("Path", value)
+    End Sub
+
+    ''' <summary>The key and secret that sign the service requests.</summary>
+    Friend Shared Function GetApiKey() As String
+        Return GetKey()
+    End Function
+    Friend Shared Function GetSecretKey() As String
+        Return GetSecret()
+    End Function
+
+    ''' <summary>The host the service paths are appended to; empty when the service is not set up.</summary>
+    Friend Shared Function GetBaseAddress() As String
+        Return GetHost()
+    End Function
+    Friend Shared Function GetDefaultUrl() As String
+        Return GetHost()
+    End Function
+    Friend Shared Function GetHttpRoot() As String
+        Return GetHost()
+    End Function
+    Friend Shared Function GetServiceUrl() As String
+        Return GetHost()
+    End Function
+    Friend Shared Function GetEndpointUrl() As String
+        Return GetHost()
+    End Function
+    Friend Shared Function rqp() As String
+        Return GetHost()
+    End Function
+    Friend Shared Function rqx() As String
+        Return GetHost()
+    End Function
+End Class
