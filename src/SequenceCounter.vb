@@ -51,8 +51,8 @@ Friend NotInheritable Class SequenceCounter
     Private Function Getfiltro() As CriteriaOperator
         ' An empty Guid selects the shared counter, stored with no postazione. Any other id
         ' selects that workstation's own row under the same key.
-        If _IdPostazione = Guid.Empty Then Return CriteriaOperator.Parse("key == ? And postazione Is Null", _Key)
-        Return CriteriaOperator.Parse("key == ? And postazione == ?", _Key, _IdPostazione)
+        If _IdPostazione = Guid.Empty Then Return CriteriaOperator.Parse("idCostante == ? And postazione Is Null", _Key)
+        Return CriteriaOperator.Parse("idCostante == ? And postazione == ?", _Key, _IdPostazione)
     End Function
 
     ''' <summary>

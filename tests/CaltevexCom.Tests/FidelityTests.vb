@@ -1,0 +1,65 @@
+' Loyalty: the prize catalogue and referral commissions.
+Public Class FidelityTests
+
+    ' Loyalty prize catalogue: a new prize is saved only once it has a VAT code and a till department, and an article prize needs its article.
+    <Fact>
+    Public Sub PrizeIsSavedOnlyWithVatDepartmentAndArticle()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim prize As New fidelityPremio(uow)
+            Using edit As New FidelityPremioForm2(prize, Nothing)
+                edit.Show()
+                edit.DescriptionEdit.EditValue = "Mug"
+                edit.CassaDescriptionEdit.EditValue = "MUG"
+                edit.AmountEdit.EditValue = 100
+                edit.TypeComboBox.SelectedIndex = 1
+                edit.ValidateChildren()
+                edit.ConfirmDialog()
+                Assert.Equal(Guid.Empty, prize.gid)
+                Assert.NotEmpty(edit.ArticleLookUp.ErrorText)
+                Assert.NotEmpty(edit.TaxCodeLookUp.ErrorText)
+                Assert.NotEmpty(edit.DepartmentLookUp.ErrorText)
+                prize.codiceIVA = New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D}
+                prize.repCassa = New Dipartimenti(uow) With {.gid = Guid.NewGuid()}
+                prize.articolo = New articolo(uow) With {.gid = Guid.NewGuid()}
+                edit.ConfirmDialog()
+                Assert.NotEqual(Guid.Empty, prize.gid)
+            End Using
+            uow.CommitChanges()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Dim saved = Assert.Single(New XPCollection(Of fidelityPremio)(uow))
+            Assert.Equal("Mug", saved.descrizione)
+            Assert.Equal(1, saved.tipo)
+        End Using
+    End Sub
+
+    ' Referrals: a sale to a referred customer records the referrer's commission, each row rounded to cents on its own; a refund records none.
+    <Fact>
+    Public Sub SaleToReferredCustomerRecordsRoundedCommissionForTheReferrer()
+        UseFreshStore()
+        AffiliateCommissions.WriteDecimalSetting(10D)
+        AffiliateCommissions.WriteNotificationMode(AffiliateCommissions.NotificationMode.nessuno)
+        Using uow As New UnitOfWork()
+            Dim referrer As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 1}
+            Dim buyer As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 2, .presentatoDa = referrer}
+            Dim sale As New docTes(uow) With {.gid = Guid.NewGuid(), .idCliente = buyer, .data = Date.Today}
+            Dim r1 As New docRig(uow) With {.gid = Guid.NewGuid(), .idArt = "A1", .listinoIvato = 12.35D, .Qta = 3D, .idDocTes = sale}
+            Dim r2 As New docRig(uow) With {.gid = Guid.NewGuid(), .idArt = "A2", .listinoIvato = 1.05D, .Qta = 1D, .idDocTes = sale}
+            Dim refund As New docTes(uow) With {.gid = Guid.NewGuid(), .idCliente = buyer, .data = Date.Today}
+            Dim r3 As New docRig(uow) With {.gid = Guid.NewGuid(), .idArt = "A1", .listinoIvato = 12.35D, .Qta = -1D, .idDocTes = refund}
+            AffiliateCommissions.RecordAffiliateCommission(sale)
+            AffiliateCommissions.RecordAffiliateCommission(refund)
+            uow.CommitChanges()
+        End Using
+
+        Using uow As New UnitOfWork()
+            Dim ris = Assert.Single(New XPCollection(Of affiliazioniRisultato)(uow))
+            Assert.Equal(3.82D, ris.importo)
+            Assert.Equal(1, ris.cliente.idCliente)
+            Assert.Equal(2, ris.affiliato.idCliente)
+        End Using
+    End Sub
+
+End Class
