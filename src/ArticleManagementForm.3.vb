@@ -250,7 +250,7 @@ Partial Public NotInheritable Class ArticleManagementForm
                 If t IsNot Nothing Then
                     ' The collection is kept in a field so it can be disposed after the filter
                     ' dialog closes.
-                    _sizeCollection = New XPCollection(Of taglia)(GetSession(), CriteriaOperator.Parse("GCRecord is null and tgSistema = ?", t))
+                    _sizeCollection = New XPCollection(Of taglia)(GetSession(), CriteriaOperator.Parse("GCRecord is null and sistema = ?", t))
                     lu.Properties.DataSource = _sizeCollection
                 End If
 

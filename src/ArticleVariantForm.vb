@@ -99,9 +99,9 @@ Public NotInheritable Class ArticleVariantForm
         If Not Me.SystemLookUp.EditValue Is Nothing Then
             ' The size list shows only sizes of the selected system and is reloaded on every
             ' change of system.
-            Me.SizeCollection.Criteria = CriteriaOperator.Parse("tgSistema=?", SystemLookUp.GetSelectedDataRow)
+            Me.SizeCollection.Criteria = CriteriaOperator.Parse("sistema=?", SystemLookUp.GetSelectedDataRow)
         Else
-            Me.SizeCollection.Criteria = CriteriaOperator.Parse("tgSistema=?", System.Guid.Empty)
+            Me.SizeCollection.Criteria = CriteriaOperator.Parse("sistema=?", System.Guid.Empty)
         End If
         Me.SizeCollection.Reload()
     End Sub

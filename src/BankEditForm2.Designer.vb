@@ -66,7 +66,7 @@ Partial Class BankEditForm2
         '
         'DescriptionEdit
         '
-        Me.DescriptionEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.BankCollection, "nomeBanca", True))
+        Me.DescriptionEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.BankCollection, "descrizione", True))
         Me.DescriptionEdit.EnterMoveNextControl = True
         Me.DescriptionEdit.Location = New System.Drawing.Point(93, 12)
         Me.DescriptionEdit.MenuManager = Me.GetBarManager()

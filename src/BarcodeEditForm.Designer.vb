@@ -68,7 +68,7 @@ Partial Class BarcodeEditForm
         '
         'CodeEdit
         '
-        Me.CodeEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Barcodes, "ultimoMovimento", True))
+        Me.CodeEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Barcodes, "codiceABarre", True))
         Me.CodeEdit.EnterMoveNextControl = True
         Me.CodeEdit.Location = New System.Drawing.Point(117, 58)
         Me.CodeEdit.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
@@ -99,7 +99,7 @@ Partial Class BarcodeEditForm
         Me.ArticleLookUp.Properties.Appearance.Options.UseFont = True
         Me.ArticleLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.ArticleLookUp.Properties.DataSource = Me.Articles
-        Me.ArticleLookUp.Properties.DisplayMember = "ultimoMovimento"
+        Me.ArticleLookUp.Properties.DisplayMember = "descrizione"
         Me.ArticleLookUp.Properties.ImmediatePopup = True
         Me.ArticleLookUp.Properties.NullText = ""
         Me.ArticleLookUp.Properties.PopupFilterMode = DevExpress.XtraEditors.PopupFilterMode.StartsWith
@@ -137,7 +137,7 @@ Partial Class BarcodeEditForm
         '
         'GridColumn2
         '
-        Me.GridColumn2.FieldName = "ultimoMovimento"
+        Me.GridColumn2.FieldName = "descrizione"
         Me.GridColumn2.Name = "GridColumn2"
         Me.GridColumn2.Visible = True
         Me.GridColumn2.VisibleIndex = 1

@@ -188,8 +188,8 @@ Partial Public NotInheritable Class ExpenseDocumentForm
                             ' days. DateAdd by month keeps the day but clamps it to the month's
                             ' last day, so the 31st plus one month in a 30-day month lands on the
                             ' 30th.
-                            Dim nMesiScadenza As Integer = CShort(pagamentoDoc.GetMemberValue("nGiorni" & CStr(i))) \ 30
-                            Dim nGiorniScadenza As Integer = CShort(pagamentoDoc.GetMemberValue("nGiorni" & CStr(i))) Mod 30
+                            Dim nMesiScadenza As Integer = CShort(pagamentoDoc.GetMemberValue("s" & CStr(i))) \ 30
+                            Dim nGiorniScadenza As Integer = CShort(pagamentoDoc.GetMemberValue("s" & CStr(i))) Mod 30
 
                             dataScadenza = DateAdd(DateInterval.Month, nMesiScadenza, CDate(GetDocumentDateEdit().EditValue))
 
@@ -199,7 +199,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
                                 ' date. Object(i - 2) is the previous instalment only because this
                                 ' loop starts on an empty collection and every iteration appends
                                 ' exactly one instalment, dated or not.
-                                If i > 1 AndAlso CBool(pagamentoDoc.GetMemberValue("giorniFissi" & CStr(i - 1))) Then
+                                If i > 1 AndAlso CBool(pagamentoDoc.GetMemberValue("FM" & CStr(i - 1))) Then
                                     Dim scadenzaPrec As documentoDiSpesa_Scadenza = CType(GetLinesCollection().Object(i - 2), documentoDiSpesa_Scadenza)
                                     dataScadenza = DateAdd(DateInterval.Day, nGiorniScadenza, scadenzaPrec.dataScadenza)
                                 Else
@@ -207,7 +207,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
                                 End If
                             End If
 
-                            If CBool(pagamentoDoc.GetMemberValue("giorniFissi" & CStr(i))) Then
+                            If CBool(pagamentoDoc.GetMemberValue("FM" & CStr(i))) Then
                                 ' giorniFissi pushes the date to the last day of its month, so the
                                 ' 12th of a 30-day month becomes the 30th.
                                 dataScadenza = New Date(dataScadenza.Year, dataScadenza.Month, Date.DaysInMonth(dataScadenza.Year, dataScadenza.Month))

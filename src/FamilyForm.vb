@@ -528,7 +528,7 @@ Public NotInheritable Class FamilyForm
                 'costruzione xpo 
                 xpc_filtroGradoTaglia = New DevExpress.Xpo.XPCollection(Of taglia)(GetDataSession())
 
-                xpc_filtroGradoTaglia.Criteria = CriteriaOperator.Parse("tgSistema=?", lFamigli.tgSistema)
+                xpc_filtroGradoTaglia.Criteria = CriteriaOperator.Parse("sistema=?", lFamigli.tgSistema)
 
                 'assegnazione
                 lookup.Properties.DataSource = xpc_filtroGradoTaglia

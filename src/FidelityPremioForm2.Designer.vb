@@ -191,7 +191,7 @@ Partial Class FidelityPremioForm2
         '
         'AmountEdit
         '
-        Me.AmountEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PremioCollection, "prezzoIvato", True))
+        Me.AmountEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.PremioCollection, "contributo", True))
         Me.AmountEdit.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.AmountEdit.Location = New System.Drawing.Point(86, 84)
         Me.AmountEdit.MenuManager = Me.GetBarManager

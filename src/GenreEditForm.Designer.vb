@@ -83,7 +83,7 @@ Partial Class GenreEditForm
         '
         'NameEdit
         '
-        Me.NameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.GenereCollection, "gnome", True))
+        Me.NameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.GenereCollection, "descrizione", True))
         Me.NameEdit.Location = New System.Drawing.Point(83, 12)
         Me.NameEdit.MenuManager = Me.BarManager
         Me.NameEdit.Name = "NameEdit"
@@ -117,7 +117,7 @@ Partial Class GenreEditForm
         '
         'CodeEdit
         '
-        Me.CodeEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.GenereCollection, "abbr", True))
+        Me.CodeEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.GenereCollection, "abbreviazione", True))
         Me.CodeEdit.Location = New System.Drawing.Point(83, 36)
         Me.CodeEdit.MenuManager = Me.BarManager
         Me.CodeEdit.Name = "CodeEdit"

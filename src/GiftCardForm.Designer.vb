@@ -140,7 +140,7 @@ Partial Class GiftCardForm
         '
         'txtDataEcoh
         '
-        Me.txtDataEcoh.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.giftCoh, "dataScadenza", True))
+        Me.txtDataEcoh.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.giftCoh, "validaAl", True))
         Me.txtDataEcoh.EditValue = Nothing
         Me.txtDataEcoh.Location = New System.Drawing.Point(87, 38)
         Me.txtDataEcoh.MenuManager = Me.GetBarManager()
@@ -187,7 +187,7 @@ Partial Class GiftCardForm
         '
         'TextEdit5
         '
-        Me.TextEdit5.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.giftCoh, "Contatore", True))
+        Me.TextEdit5.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.giftCoh, "importoIniziale", True))
         Me.TextEdit5.Location = New System.Drawing.Point(440, 38)
         Me.TextEdit5.MenuManager = Me.GetBarManager()
         Me.TextEdit5.Name = "TextEdit5"

@@ -66,7 +66,7 @@ Partial Public NotInheritable Class ListinoEditForm
         '
         'NameEdit
         '
-        Me.NameEdit.DataBindings.Add(New System.Windows.Forms.Binding("Tag", Me.ListinoCollection, "nome", True))
+        Me.NameEdit.DataBindings.Add(New System.Windows.Forms.Binding("Tag", Me.ListinoCollection, "descrizione", True))
         Me.NameEdit.Location = New System.Drawing.Point(68, 12)
         Me.NameEdit.MenuManager = Me.GetBarManager()
         Me.NameEdit.Name = "TextEdit1"
@@ -79,7 +79,7 @@ Partial Public NotInheritable Class ListinoEditForm
         '
         'TypeEdit
         '
-        Me.TypeEdit.DataBindings.Add(New System.Windows.Forms.Binding("SelectedIndex", Me.ListinoCollection, "isRivenditore", True))
+        Me.TypeEdit.DataBindings.Add(New System.Windows.Forms.Binding("SelectedIndex", Me.ListinoCollection, "tipoListino", True))
         Me.TypeEdit.Location = New System.Drawing.Point(68, 36)
         Me.TypeEdit.MenuManager = Me.GetBarManager()
         Me.TypeEdit.Name = "ComboBoxEdit1"

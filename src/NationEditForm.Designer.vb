@@ -91,7 +91,7 @@ Partial Public NotInheritable Class NationEditForm
         '
         'sigla_istatTextEdit
         '
-        Me.sigla_istatTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.nazioneXPCollection, "sigla_istat", True))
+        Me.sigla_istatTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.nazioneXPCollection, "sigla", True))
         Point = New System.Drawing.Point(105, 40)
         Me.sigla_istatTextEdit.Location = Point
         Me.sigla_istatTextEdit.MenuManager = Me.GetBarManager()

@@ -96,7 +96,7 @@ Partial Class SizeEditForm
         '
         'ParentLookUp
         '
-        Me.ParentLookUp.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.SizeCollection, "tgSistema", True))
+        Me.ParentLookUp.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.SizeCollection, "sistema", True))
         Me.ParentLookUp.Location = New System.Drawing.Point(100, 36)
         Me.ParentLookUp.MenuManager = Me.GetBarManager()
         Me.ParentLookUp.Name = "LookUpEdit1"

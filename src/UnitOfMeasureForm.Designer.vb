@@ -76,7 +76,7 @@
         '
         'TextEditRAGIONE_SOCIALE
         '
-        Me.TextEditRAGIONE_SOCIALE.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpoUnitaDiMisura, "codice", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.TextEditRAGIONE_SOCIALE.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpoUnitaDiMisura, "idUma", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextEditRAGIONE_SOCIALE.Location = New System.Drawing.Point(137, 60)
         Me.TextEditRAGIONE_SOCIALE.MenuManager = Me.GetBarManager()
         Me.TextEditRAGIONE_SOCIALE.Name = "TextEditRAGIONE_SOCIALE"

@@ -73,7 +73,7 @@ Partial Class UnitOfMeasureForm2
 		'
 		'colCodice
 		'
-		Me.GetSecondColumn.FieldName = "codice"
+		Me.GetSecondColumn.FieldName = "idUma"
 		Me.GetSecondColumn.Name = "colCodice"
 		'
 		'colDescrizione

@@ -10,6 +10,7 @@ Namespace Global.CALTEVEX.COM.dati
 
         Public Property idMerceologica As Integer
         Public Property colore As Color
+        Public Property Attivo As Boolean
 
         <Association("Merceologiche-Articolis")>
         Public ReadOnly Property Articolis As XPCollection(Of articolo)

@@ -98,6 +98,8 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property nColli As Integer?
         Public Property prezzoScontato As Decimal?
         Public Property prezzoScontatoIvato As Decimal?
+        Public Property abilitato As Boolean
+        Public Property idMagazzino As String
 
         <Association("articolo-collegati")>
         Public ReadOnly Property collegati As XPCollection(Of articoliCollegati)

@@ -9,5 +9,6 @@ Namespace Global.CALTEVEX.COM.dati
         End Sub
 
         Public Property ABI As String
+        Public Property localita As String
     End Class
 End Namespace

@@ -14,5 +14,6 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property tipo As Integer
         Public Property desCassa As String
         Public Property contributo As Decimal
+        Public Property fcf As Decimal
     End Class
 End Namespace

@@ -13,6 +13,9 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property dataRilascio As Date
         Public Property validaAl As Date
         Public Property importoIniziale As Decimal
+        Public Property descrizione As String
+        Public Property categoria As String
+        Public Property note As String
 
         <Association("giftCard-giftCardsMovimenti")>
         Public ReadOnly Property giftCardsMovimenti As XPCollection(Of giftCardsMovimento)

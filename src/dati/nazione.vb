@@ -10,6 +10,7 @@ Namespace Global.CALTEVEX.COM.dati
 
         Public Property isDefault As Boolean
         Public Property sigla As String
+        Public Property eu As Boolean
 
         <Association("nazione-clienti")>
         Public ReadOnly Property clienti As XPCollection(Of cliente)

@@ -17,6 +17,9 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property totaleListinoIvato As Decimal
         Public Property totaleListinoNetto As Decimal
         Public Property note As String
+        Public Property commessa As String
+        Public Property data_emissione As Date
+        Public Property eSerie As String
         Public Property IsLoading As Boolean
 
         <Association("ordineTes-ordineRigs")>
