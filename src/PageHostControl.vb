@@ -54,11 +54,11 @@ Public Class PageHostControl
         End If
 
         'Disattiva colonne nascoste.
-        grid.Columns("ColourData").Visible = False
+        grid.Columns("gid").Visible = False
         ' Hiding alone is not enough: also remove it from the customization and expression editors
         ' so the user cannot bring it back.
-        grid.Columns("ColourData").OptionsColumn.ShowInCustomizationForm = False
-        grid.Columns("ColourData").OptionsColumn.ShowInExpressionEditor = False
+        grid.Columns("gid").OptionsColumn.ShowInCustomizationForm = False
+        grid.Columns("gid").OptionsColumn.ShowInExpressionEditor = False
 
         'Disabilita editazione.
         grid.Columns(ResourceStringResolver.GetString(358704922)).OptionsColumn.ReadOnly = True
