@@ -431,7 +431,7 @@ Namespace DevExpress.Xpo
         End Sub
 
         Private Function GetItemProperties(listAccessors As PropertyDescriptor()) As PropertyDescriptorCollection Implements ITypedList.GetItemProperties
-            Return ItemProperties()
+            Return New PlaceholderProperties(ItemProperties())
         End Function
 
         Private Function GetListName(listAccessors As PropertyDescriptor()) As String Implements ITypedList.GetListName

@@ -12,6 +12,7 @@ Namespace DevExpress.XtraEditors
     End Enum
 
     ''' <summary>A control with the common DevExpress settings (style, tool tips, look and feel).</summary>
+    <TypeDescriptionProvider(GetType(Xpo.PlaceholderPropertiesProvider))>
     Public Class BaseControl
         Inherits Control
         Public Property StyleController As Object

@@ -349,9 +349,10 @@ Namespace DevExpress.XtraGrid.Columns
             _view = view
         End Sub
 
+        ''' <summary>The column of the field; for a field that no column shows (a hidden-string placeholder), a column of no view.</summary>
         Default Public Overloads ReadOnly Property Item(fieldName As String) As GridColumn
             Get
-                Return ColumnByFieldName(fieldName)
+                Return If(ColumnByFieldName(fieldName), New GridColumn() With {.FieldName = fieldName})
             End Get
         End Property
 

@@ -233,7 +233,7 @@ Namespace DevExpress.XtraLayout
         Private _control As Control
         Public Property ControlAlignment As ContentAlignment
         Public Property FillControlToClientArea As Boolean = True
-        Public ReadOnly Property DataBindings As New ControlBindingsCollection(New Control())
+        Public ReadOnly Property DataBindings As New ControlBindingsCollection(New XtraEditors.BaseControl())
 
         Public Property Control As Control
             Get

@@ -1,0 +1,100 @@
+' Stand-in for XPO (DevExpress.Xpo): the program hides many member names from a reader, so a
+' binding may name a member (a hidden-string placeholder) that neither the record nor the control
+' holds. Such a name is found as a property that keeps its value beside the object: the binding
+' connects, the window opens, and what is bound under that name is kept but reaches no field.
+Imports System.ComponentModel
+Imports System.Runtime.CompilerServices
+
+Namespace DevExpress.Xpo
+    ''' <summary>Properties for binding: a name that none of them holds is found as a placeholder property.</summary>
+    Friend Class PlaceholderProperties
+        Inherits PropertyDescriptorCollection
+
+        Public Sub New(properties As PropertyDescriptorCollection)
+            MyBase.New(properties.Cast(Of PropertyDescriptor)().ToArray())
+        End Sub
+
+        Public Overrides Function Find(name As String, ignoreCase As Boolean) As PropertyDescriptor
+            Return If(MyBase.Find(name, ignoreCase), New PlaceholderProperty(name))
+        End Function
+    End Class
+
+    Friend Class PlaceholderProperty
+        Inherits PropertyDescriptor
+        Private Shared ReadOnly values As New ConditionalWeakTable(Of Object, Dictionary(Of String, Object))
+
+        Public Sub New(name As String)
+            MyBase.New(name, Nothing)
+        End Sub
+
+        Public Overrides ReadOnly Property ComponentType As Type
+            Get
+                Return GetType(Object)
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property IsReadOnly As Boolean
+            Get
+                Return False
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property PropertyType As Type
+            Get
+                Return GetType(Object)
+            End Get
+        End Property
+
+        Public Overrides Function CanResetValue(component As Object) As Boolean
+            Return False
+        End Function
+
+        Public Overrides Function GetValue(component As Object) As Object
+            Dim value As Object = Nothing
+            If component IsNot Nothing Then values.GetOrCreateValue(component).TryGetValue(Name, value)
+            Return value
+        End Function
+
+        Public Overrides Sub ResetValue(component As Object)
+        End Sub
+
+        Public Overrides Sub SetValue(component As Object, value As Object)
+            If component Is Nothing Then Return
+            values.GetOrCreateValue(component)(Name) = value
+            OnValueChanged(component, EventArgs.Empty)
+        End Sub
+
+        Public Overrides Function ShouldSerializeValue(component As Object) As Boolean
+            Return False
+        End Function
+    End Class
+
+    ''' <summary>Type description for controls whose bindings may name a placeholder property.</summary>
+    Friend Class PlaceholderPropertiesProvider
+        Inherits TypeDescriptionProvider
+
+        Public Sub New()
+            MyBase.New(TypeDescriptor.GetProvider(GetType(Object)))
+        End Sub
+
+        Public Overrides Function GetTypeDescriptor(objectType As Type, instance As Object) As ICustomTypeDescriptor
+            Return New Descriptor(MyBase.GetTypeDescriptor(objectType, instance))
+        End Function
+
+        Private Class Descriptor
+            Inherits CustomTypeDescriptor
+
+            Public Sub New(parent As ICustomTypeDescriptor)
+                MyBase.New(parent)
+            End Sub
+
+            Public Overrides Function GetProperties() As PropertyDescriptorCollection
+                Return New PlaceholderProperties(MyBase.GetProperties())
+            End Function
+
+            Public Overrides Function GetProperties(attributes As Attribute()) As PropertyDescriptorCollection
+                Return New PlaceholderProperties(MyBase.GetProperties(attributes))
+            End Function
+        End Class
+    End Class
+End Namespace
