@@ -81,11 +81,12 @@ Namespace DevExpress.XtraEditors
                 SetEditValue(value)
             End Set
         End Property
-        ''' <summary>Changes the value: EditValueChanging (may cancel), then EditValueChanged.</summary>
+        ''' <summary>Changes the value: EditValueChanging (may cancel), then EditValueChanged; none while the settings initialize.</summary>
         Protected Sub SetEditValue(value As Object)
             If DataAccess.SameValue(value, _value) AndAlso (value Is Nothing) = (_value Is Nothing) Then
                 _value = value : RefreshDisplay() : Return
             End If
+            If _props.IsLoading Then _value = value : RefreshDisplay() : Return
             Dim e As New ChangingEventArgs(_value, value)
             RaiseEvent EditValueChanging(Me, e)
             _props.RaiseEditValueChanging(Me, e)

@@ -105,9 +105,13 @@ Namespace DevExpress.XtraEditors.Repository
         Public Sub EndUpdate()
             OnPropertiesChanged()
         End Sub
+        ''' <summary>True between BeginInit and EndInit: the designer's values raise no change events.</summary>
+        Public ReadOnly Property IsLoading As Boolean
         Public Overridable Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _IsLoading = True
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _IsLoading = False
             OnPropertiesChanged()
         End Sub
     End Class
@@ -171,6 +175,7 @@ Namespace DevExpress.XtraEditors.Repository
             Buttons.Add(New EditorButton(ButtonPredefines.Combo))
         End Sub
         Public Overrides Sub BeginInit()
+            MyBase.BeginInit()
             If Buttons.Count = 1 AndAlso Buttons(0).Kind = ButtonPredefines.Combo Then Buttons.Clear()
         End Sub
         Public Property PopupFormSize As Size
@@ -426,6 +431,7 @@ Namespace DevExpress.XtraEditors.Repository
             Buttons.Add(New EditorButton(ButtonPredefines.Combo))
         End Sub
         Public Overrides Sub BeginInit()
+            MyBase.BeginInit()
             If Buttons.Count = 1 AndAlso Buttons(0).Kind = ButtonPredefines.Combo Then Buttons.Clear()
         End Sub
         Public Property Increment As Decimal = 1D
