@@ -39,15 +39,15 @@ Public NotInheritable Class SelectionPanel
         ReportDataBuilder.LoadReportFiles(familyData)
 
         ' The lookup binds to the table's DefaultView, so this filter limits the list to rows
-        ' whose CODICEFAMIGLIA is 15.
-        familyData.Tables(0).DefaultView.RowFilter = "CODICEFAMIGLIA=" & 15
+        ' whose report type is 15 (SCHEDA_RIPARAZIONE).
+        familyData.Tables(0).DefaultView.RowFilter = "[" & ResourceStringResolver.GetString(358710675) & "]=" & 15
 
         Me.LookUpEdit.Properties.DataSource = familyData.Tables(0)
-        Me.LookUpEdit.Properties.Columns.Add(New DevExpress.XtraEditors.Controls.LookUpColumnInfo("DESCRIZIONE", "Famiglia"))
-        Me.LookUpEdit.Properties.DisplayMember = "DESCRIZIONE"
-        ' EditValue holds the row's CODICEELEMENTO, so ValueSelected passes that code, not the
-        ' shown description.
-        Me.LookUpEdit.Properties.ValueMember = "CODICEELEMENTO"
+        Me.LookUpEdit.Properties.Columns.Add(New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358685094), "Famiglia"))
+        Me.LookUpEdit.Properties.DisplayMember = ResourceStringResolver.GetString(358685094)
+        ' EditValue holds the row's layout file path (DBNull for built-in layouts), so
+        ' ValueSelected passes that path, not the shown description.
+        Me.LookUpEdit.Properties.ValueMember = ResourceStringResolver.GetString(358710718)
     End Sub
 
     ''' <summary>
