@@ -1,0 +1,74 @@
+' Screens of articles, promotions and repairs: each opens as the program opens it, with its controls in place.
+Imports System.Windows.Forms
+
+Public Class ArticleScreensTests
+
+    ' The repair card layouts the panel's lookup offers.
+    Private Shared Function CardLayouts(panel As SelectionPanel) As DataView
+        Return CType(panel.LookUpEdit.Properties.DataSource, DataTable).DefaultView
+    End Function
+
+    ' Repair jobs list (main window page): the page opens and its panel offers the built-in repair card layout.
+    <Fact>
+    Public Sub RepairsPageOpensWithTheRepairCardLayoutInItsPanel()
+        UseFreshStore()
+        Using host As New Form()
+            Dim page As New RepairsControl With {.Dock = DockStyle.Fill}
+            host.Controls.Add(page)
+            host.Show()
+            Application.DoEvents()
+            Dim row = Assert.Single(CardLayouts(page.MenuPanel).Cast(Of DataRowView)())
+            Assert.Equal(ReportTypeResolver.eTIPI_REPORT.SCHEDA_RIPARAZIONE, row(ResourceStringResolver.GetString(358710675)))
+            Assert.Equal(ResourceStringResolver.GetString(358710718), page.MenuPanel.LookUpEdit.Properties.ValueMember)
+        End Using
+    End Sub
+
+    ' Print after a new repair: the dialog RepairsControl opens for the new job shows its panel with the card layout.
+    <Fact>
+    Public Sub NewRepairDialogOpensWithItsPanel()
+        UseFreshStore()
+        Using uow As New UnitOfWork(), page As New RepairsControl()
+            Using f As New RepairForm(page, New riparazione(uow))
+                f.Show()
+                Application.DoEvents()
+                Assert.True(f.RepairPanel.Visible)
+                Assert.Equal(1, CardLayouts(f.RepairPanel).Count)
+            End Using
+        End Using
+    End Sub
+
+    ' Promotions CRUD+ (new promotion): the edit window opens for a new promotion with the designer's sub-type choice checked.
+    <Fact>
+    Public Sub NewPromotionEditWindowOpens()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim promotion As New promozione(uow) With {.gid = Guid.Empty}
+            Using f As New PromotionEditForm(promotion, Sub(ByRef r As BASE_ALL, ByRef ok As Boolean) ok = True)
+                f.Show()
+                Application.DoEvents()
+                Assert.True(f.GetArchivedCheck().Checked)
+                Assert.True(f.GetArchivedCheck().Visible)
+            End Using
+        End Using
+    End Sub
+
+    ' Articles with variants (article list): the window opens on the chosen saved article and shows its code and description.
+    <Fact>
+    Public Sub ArticleVariantWindowShowsTheChosenArticle()
+        UseFreshStore()
+        Dim id As Guid
+        Using uow As New UnitOfWork()
+            Dim a As New articolo(uow) With {.idArticolo = "MAG01", .descrizione = "Maglia"}
+            a.Save()
+            uow.CommitChanges()
+            id = a.gid
+        End Using
+        Using uow As New UnitOfWork()
+            Using f As New ArticleVariantForm(uow.GetObjectByKey(Of articolo)(id))
+                Assert.Equal("MAG01", f.ArticleIdEdit.Text)
+                Assert.Equal("Maglia", f.DescriptionEdit.Text)
+            End Using
+        End Using
+    End Sub
+
+End Class
