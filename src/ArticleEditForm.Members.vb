@@ -420,7 +420,7 @@ Partial Class ArticleEditForm
         _textEdit40 = NewPriceEdit("TextEdit40", AddressOf OnWebPriceLeave)
         _textEdit39 = NewPriceEdit("TextEdit39", AddressOf OnWebPriceWithVatLeave)
         _textEdit45 = NewPriceEdit("TextEdit45", Nothing)
-        _textEdit46 = NewPriceEdit("TextEdit46", Nothing)
+        _textEdit46 = NewPriceEdit("TextEdit46", AddressOf RecalculateSalePrice)
         _textEdit48 = NewPriceEdit("TextEdit48", Nothing)
         ItemsGrid = NewGrid("ItemsGrid", ItemsGridView)
         ItemsGrid.DataSource = Lookups
@@ -470,11 +470,15 @@ Partial Class ArticleEditForm
         AddHandler ItemsGridView.CellValueChanged, AddressOf OnPriceGridCellChanged
         AddHandler BrowseButtonEdit.ButtonPressed, AddressOf OnSingleArticleButtonPressed
         AddHandler VisibleToggle.EditValueChanged, AddressOf OnToggleChanged
+        AddHandler _nameEdit.Validating, AddressOf ValidateCode
+        AddHandler _nameEdit.Leave, AddressOf ApplyProducerFromCode
+        AddHandler NameTextEdit.Validating, AddressOf ValidateUniqueCode
+        AddHandler _emailEdit.Leave, AddressOf CopyNameToDescription
 
         ' The layout.
         Stack(MainGroup, Item(CategoryLookup, CategoryLookupItem), Item(RegionLookup, RegionLookupItem), Item(CountryLookup, CountryLookupItem), Item(ClassLookup, VariantTwoItem))
         Stack(leftGroup, Item(_relativeQtyEdit, _quantityItem), Item(_gridControl60, _linkedItem), NewButtonItem("AddRelatedProduct", AddressOf AddRelatedProduct),
-              NewButtonItem("RemoveRelatedProduct", AddressOf RemoveRelatedProduct))
+              NewButtonItem("RemoveRelatedProduct", AddressOf RemoveRelatedProduct), NewButtonItem("UpdatePurchasePrice", AddressOf UpdatePurchasePrice))
         Stack(DetailGroup, Item(BrowseButtonEdit), Item(_unitEdit), Item(_notesEdit), Item(SortOrderSpin))
         Stack(_rightGroup, Item(VisibleToggle), Item(_publishSwitch), Item(_shippingSwitch))
         Stack(_contentGroup, Item(_nameEdit, _nameItem), Item(NameTextEdit, NameTextEditItem), Item(_codeEdit), Item(_articleCodeEdit), Item(_emailEdit), Item(_phoneEdit), Item(_detailsEdit), Item(_typeEdit),
