@@ -712,7 +712,7 @@ Partial Class PromotionEditForm
         Return _statusSwitch
     End Function
     Friend Function GetHalfPriceCheck() As DevExpress.XtraEditors.CheckEdit
-        Return _activeCheck
+        Return _archivedCheck
     End Function
     Friend Function GetConsiderationCheck() As DevExpress.XtraEditors.CheckEdit
         Return ActiveCheckBox

@@ -52,6 +52,24 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
+    ' Promotions CRUD+ (sub-type): picking the first sub-type radio sets sub-type 0 and hides the article grid, as a saved promotion of sub-type 0 is shown.
+    <Fact>
+    Public Sub FirstSubTypeRadioSetsSubTypeZero()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim promotion As New promozione(uow) With {.gid = Guid.Empty}
+            Using f As New PromotionEditForm(promotion, Sub(ByRef r As BASE_ALL, ByRef ok As Boolean) ok = True)
+                f.Show()
+                Application.DoEvents()
+                f.GetPercentOption().Checked = False
+                Assert.Equal(2, CInt(promotion.subTipo))
+                f.GetPercentOption().Checked = True
+                Assert.Equal(0, CInt(promotion.subTipo))
+                Assert.Equal(DevExpress.XtraLayout.Utils.LayoutVisibility.Never, f.GetGridGroup().Visibility)
+            End Using
+        End Using
+    End Sub
+
     ' Articles with variants (article list): the window opens on the chosen saved article and shows its code and description.
     <Fact>
     Public Sub ArticleVariantWindowShowsTheChosenArticle()
