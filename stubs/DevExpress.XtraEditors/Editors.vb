@@ -1025,8 +1025,14 @@ Namespace DevExpress.XtraEditors
                 CheckState = If(value, CheckState.Checked, CheckState.Unchecked)
             End Set
         End Property
+        ''' <summary>A radio-style check that gets checked unchecks the others of its RadioGroupIndex in the same container.</summary>
         Protected Overrides Sub OnEditValueChanged()
             RefreshDisplay()
+            If Checked AndAlso Properties.RadioGroupIndex >= 0 AndAlso Parent IsNot Nothing Then
+                For Each other In Parent.Controls.OfType(Of CheckEdit)()
+                    If other IsNot Me AndAlso other.Properties.RadioGroupIndex = Properties.RadioGroupIndex Then other.Checked = False
+                Next
+            End If
             MyBase.OnEditValueChanged()
             RaiseEvent CheckedChanged(Me, EventArgs.Empty)
             Properties.RaiseCheckedChanged(Me, EventArgs.Empty)
