@@ -70,6 +70,30 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
+    ' Promotions CRUD+ (edit): a saved promotion of sub-type 2 opens with its sub-type radio alone checked, its sub-type kept and the article grid shown.
+    <Fact>
+    Public Sub SavedPromotionOpensWithItsSubType()
+        UseFreshStore()
+        Dim id As Guid
+        Using uow As New UnitOfWork()
+            Dim saved As New promozione(uow) With {.descrizione = "Saldi", .tipo = 1, .subTipo = 2}
+            saved.Save()
+            uow.CommitChanges()
+            id = saved.gid
+        End Using
+        Using uow As New UnitOfWork()
+            Dim promotion = uow.GetObjectByKey(Of promozione)(id)
+            Using f As New PromotionEditForm(promotion, Sub(ByRef r As BASE_ALL, ByRef ok As Boolean) ok = True)
+                f.Show()
+                Application.DoEvents()
+                Assert.True(f.GetGiftOption().Checked)
+                Assert.False(f.GetPercentOption().Checked)
+                Assert.Equal(2, CInt(promotion.subTipo))
+                Assert.Equal(DevExpress.XtraLayout.Utils.LayoutVisibility.Always, f.GetGridGroup().Visibility)
+            End Using
+        End Using
+    End Sub
+
     ' Articles with variants (article list): the window opens on the chosen saved article and shows its code and description.
     <Fact>
     Public Sub ArticleVariantWindowShowsTheChosenArticle()
