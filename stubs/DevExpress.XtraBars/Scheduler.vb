@@ -670,8 +670,14 @@ Namespace DevExpress.XtraScheduler
             Return e.WorkTimes
         End Function
 
+        ' The days and their work times are laid out once the control has a window, as a drawn view is.
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            RefreshList()
+        End Sub
+
         Private Sub RefreshList()
-            If _updates > 0 OrElse _active Is Nothing Then Return
+            If _updates > 0 OrElse _active Is Nothing OrElse Not IsHandleCreated Then Return
             Dim [to] = _start.AddDays(If(_active.Days = 5, 7, Math.Max(1, _active.Days)))
             _list.BeginUpdate()
             _list.Items.Clear()
