@@ -161,7 +161,17 @@ Namespace DevExpress.Utils
                 list.ImageSize = value
             End Set
         End Property
+        Private _stream As Object
+        ''' <summary>The designer's stored images: a streamer's images join the list.</summary>
         Public Property ImageStream As Object
+            Get
+                Return _stream
+            End Get
+            Set(value As Object)
+                _stream = value
+                If TypeOf value Is ImageCollectionStreamer Then list.Images.AddRange(DirectCast(value, ImageCollectionStreamer).Images)
+            End Set
+        End Property
         Public Sub InsertGalleryImage(name As String, galleryName As String, image As Image, index As Integer)
             If image IsNot Nothing Then list.Images.Add(name, image)
         End Sub
@@ -173,8 +183,12 @@ Namespace DevExpress.Utils
             Return c?.list
         End Operator
     End Class
+    ''' <summary>An image collection's images, as a designer's resources keep them (serialized).</summary>
+    <Serializable>
     Public Class ImageCollectionStreamer
+        Friend ReadOnly Images As Image()
         Public Sub New(owner As Object)
+            Images = If(TryCast(owner, ImageCollection)?.Images.Cast(Of Image)().ToArray(), New Image() {})
         End Sub
     End Class
 
