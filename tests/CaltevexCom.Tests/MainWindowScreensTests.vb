@@ -1,0 +1,112 @@
+' The main window and the screens it opens (documents, order manager, log, setup, configuration, appointments), opened behind the licence check as the program opens them.
+Imports System.Windows.Forms
+Imports DevExpress.XtraBars.Docking2010.Views.WindowsUI
+
+Public Class MainWindowScreensTests
+
+    ' What Startup does after the licence check: the data layer and the company record.
+    Private Shared Sub StartBehindTheLicence()
+        UseFreshStore()
+        Using X As New Session()
+            Dim c As New Company(X) With {.gid = Guid.NewGuid(), .dataCreazione = Now, .dataUltimaModifica = Now}
+            c.Save()
+            Startup.SetCurrentCompany(c)
+        End Using
+    End Sub
+
+    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
+    End Function
+
+    ' Clicks the button that the tile view shows for the tile, as a user does.
+    Private Shared Sub ClickTile(main As MainForm2, tile As BaseTile)
+        AllControls(main).OfType(Of Button)().Single(Function(b) b.Tag Is tile).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ' Job: the main window opens (with its schedule window, hidden) and a tile opens its screen.
+    <Fact>
+    Public Sub MainWindowOpensAndATileOpensItsScreen()
+        StartBehindTheLicence()
+        Dim main As New MainForm2()
+        Try
+            main.Show()
+            Application.DoEvents()
+            Assert.NotNull(main.GetNavigationHost())
+            Assert.False(main.GetNavigationHost().Visible)
+            ClickTile(main, main.Tile78)
+            Assert.Same(main.GetTileContainer01(), main.GetWindowsUIView().ActiveContentContainer)
+            ClickTile(main, main.Tile1)
+            Assert.IsType(Of VatCodeForm)(main.GetWindowsUIView().ActiveDocument.Control)
+        Finally
+            main.Hide()
+        End Try
+    End Sub
+
+    ' Job: the order manager tile opens the order manager with its status images under the designer's names.
+    <Fact>
+    Public Sub OrderManagerTileOpensWithItsStatusImages()
+        StartBehindTheLicence()
+        Dim main As New MainForm2()
+        Try
+            main.Show()
+            Application.DoEvents()
+            ClickTile(main, main.Tile98)
+            ClickTile(main, main.Tile57)
+            Dim orders = Assert.IsType(Of OrderManagerControl)(main.GetWindowsUIView().ActiveDocument.Control)
+            Assert.Equal(7, orders.imgList.Images.Count)
+            Assert.Equal("help_16x16.png", orders.imgList.Images.Keys(6))
+        Finally
+            main.Hide()
+        End Try
+    End Sub
+
+    ' Job: the log window opens with its four bullet images.
+    <Fact>
+    Public Sub LogWindowOpensWithItsBulletImages()
+        StartBehindTheLicence()
+        Using log As New LogForm()
+            log.Show()
+            Application.DoEvents()
+            Assert.Equal({"bullet-red.png", "bullet-orange.png", "bullet-blue.png", "bullet-green.png"}, log.Images.Images.Keys.Cast(Of String)())
+            log.Hide()
+        End Using
+    End Sub
+
+    ' Job: the first-run setup wizard opens on its pages with the default mode chosen.
+    <Fact>
+    Public Sub SetupWizardOpensOnItsPages()
+        StartBehindTheLicence()
+        Using wizard As New SetupWizardForm()
+            Assert.Equal(6, wizard.GetWizard().Pages.Count)
+            Assert.Equal(1S, wizard.GetSelectedKind())
+        End Using
+    End Sub
+
+    ' Job: the configuration window opens with its calendar editors and buttons in its layout.
+    <Fact>
+    Public Sub ConfigurationWindowHoldsItsCalendarEditors()
+        StartBehindTheLicence()
+        Using config As New ConfigurationForm()
+            Dim inLayout = AllControls(config).ToList()
+            Assert.Contains(config.GetWorkDayStartEdit(), inLayout)
+            Assert.Contains(config.GetWorkDayEndEdit(), inLayout)
+            Assert.Contains(config.GetWeekDaysEdit(), inLayout)
+            Assert.Contains(inLayout, Function(c) c.Name = "OkButton")
+        End Using
+    End Sub
+
+    ' Job: the scheduler opens an appointment in its edit window, which shows the appointment's values.
+    <Fact>
+    Public Sub AppointmentWindowShowsTheAppointment()
+        StartBehindTheLicence()
+        Using schedule As New ScheduleForm()
+            Dim apt As New DevExpress.XtraScheduler.Appointment With {.Start = Today.AddHours(9), .[End] = Today.AddHours(10), .Description = "taglio"}
+            Using edit As New AppointmentForm(schedule.Scheduler, apt, True, schedule.DataSession, False)
+                Assert.Equal("taglio", edit.AppointmentDescriptioTxt.Text)
+                Assert.Equal(Today.AddHours(9), edit.AppointmentSubjectDateEdit.DateTime)
+            End Using
+        End Using
+    End Sub
+
+End Class
