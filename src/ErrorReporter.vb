@@ -33,9 +33,8 @@ Partial Public NotInheritable Class ErrorReporter
 			' Placeholder type name when no exception was given.
 			exTFN = "-----"
 		End If
-		Dim runningAssembly As Reflection.Assembly = Reflection.Assembly.GetEntryAssembly()
 		AppName = AppStartupHelpers.GetLoginForm().Info.Title
-		AppVersion = runningAssembly.GetName().Version
+		AppVersion = AppStartupHelpers.GetLoginForm().Info.Version
 		AppCompany = "ixlavo"
 	End Sub
 
