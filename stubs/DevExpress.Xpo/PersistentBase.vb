@@ -143,6 +143,7 @@ Namespace DevExpress.Xpo
         End Sub
     End Class
 
+    <TypeDescriptionProvider(GetType(PlaceholderRecordPropertiesProvider))>
     Public Class XPBaseObject
         Inherits PersistentBase
         Public Sub New()

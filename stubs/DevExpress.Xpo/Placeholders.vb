@@ -9,13 +9,18 @@ Namespace DevExpress.Xpo
     ''' <summary>Properties for binding: a name that none of them holds is found as a placeholder property.</summary>
     Friend Class PlaceholderProperties
         Inherits PropertyDescriptorCollection
+        Private ReadOnly onlyPlaceholders As Boolean
 
-        Public Sub New(properties As PropertyDescriptorCollection)
+        Public Sub New(properties As PropertyDescriptorCollection, Optional onlyPlaceholders As Boolean = False)
             MyBase.New(properties.Cast(Of PropertyDescriptor)().ToArray())
+            Me.onlyPlaceholders = onlyPlaceholders
         End Sub
 
+        ''' <summary>With onlyPlaceholders, only a placeholder name (the number of a hidden string) is found as a placeholder property.</summary>
         Public Overrides Function Find(name As String, ignoreCase As Boolean) As PropertyDescriptor
-            Return If(MyBase.Find(name, ignoreCase), New PlaceholderProperty(name))
+            Dim found = MyBase.Find(name, ignoreCase)
+            If found Is Nothing AndAlso (Not onlyPlaceholders OrElse (name <> "" AndAlso name.All(AddressOf Char.IsDigit))) Then found = New PlaceholderProperty(name)
+            Return found
         End Function
     End Class
 
@@ -73,28 +78,46 @@ Namespace DevExpress.Xpo
     Friend Class PlaceholderPropertiesProvider
         Inherits TypeDescriptionProvider
 
+        Private ReadOnly onlyPlaceholders As Boolean
+
         Public Sub New()
+            Me.New(False)
+        End Sub
+
+        Protected Sub New(onlyPlaceholders As Boolean)
             MyBase.New(TypeDescriptor.GetProvider(GetType(Object)))
+            Me.onlyPlaceholders = onlyPlaceholders
         End Sub
 
         Public Overrides Function GetTypeDescriptor(objectType As Type, instance As Object) As ICustomTypeDescriptor
-            Return New Descriptor(MyBase.GetTypeDescriptor(objectType, instance))
+            Return New Descriptor(MyBase.GetTypeDescriptor(objectType, instance), onlyPlaceholders)
         End Function
 
         Private Class Descriptor
             Inherits CustomTypeDescriptor
+            Private ReadOnly onlyPlaceholders As Boolean
 
-            Public Sub New(parent As ICustomTypeDescriptor)
+            Public Sub New(parent As ICustomTypeDescriptor, onlyPlaceholders As Boolean)
                 MyBase.New(parent)
+                Me.onlyPlaceholders = onlyPlaceholders
             End Sub
 
             Public Overrides Function GetProperties() As PropertyDescriptorCollection
-                Return New PlaceholderProperties(MyBase.GetProperties())
+                Return New PlaceholderProperties(MyBase.GetProperties(), onlyPlaceholders)
             End Function
 
             Public Overrides Function GetProperties(attributes As Attribute()) As PropertyDescriptorCollection
-                Return New PlaceholderProperties(MyBase.GetProperties(attributes))
+                Return New PlaceholderProperties(MyBase.GetProperties(attributes), onlyPlaceholders)
             End Function
         End Class
+    End Class
+
+    ''' <summary>Type description for records: Mono's binding looks the bound member up on the record itself, so a placeholder name is found there too.</summary>
+    Friend Class PlaceholderRecordPropertiesProvider
+        Inherits PlaceholderPropertiesProvider
+
+        Public Sub New()
+            MyBase.New(True)
+        End Sub
     End Class
 End Namespace
