@@ -22,6 +22,11 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property SDI_ID As String
         Public Property sezionale As String
         Public Property TT_Registrata As Boolean
+        Public Property codice As String
+        Public Property numero_fatturaCliente As String
+        Public Property tipo_spesa As Short
+        Public Property spostamento_iva As Decimal
+        Public Property fuoriScadenza As Decimal
 
         <Association("documentoDiSpesa_Tes-righe")>
         Public ReadOnly Property righe As XPCollection(Of documentoDiSpesa_Rig)
