@@ -271,6 +271,9 @@ Namespace DevExpress.XtraEditors.Controls
         Public Sub New(fieldName As String, width As Integer)
             Me.New(fieldName, fieldName, width)
         End Sub
+        Public Sub New(fieldName As String, width As Integer, caption As String)
+            Me.New(fieldName, caption, width)
+        End Sub
         Public Sub New(fieldName As String, caption As String, width As Integer, formatType As FormatType, formatString As String, visible As Boolean, alignment As HorzAlignment, ParamArray more() As Object)
             Me.New(fieldName, caption, width)
             Me.FormatType = formatType : Me.FormatString = formatString : Me.Visible = visible : Me.Alignment = alignment
