@@ -570,6 +570,7 @@ Namespace DevExpress.Xpo
     End Module
 
     ' A record of a view: values by position or by name.
+    <TypeDescriptionProvider(GetType(ViewRecordProvider))>
     Public Class ViewRecord
         Implements IRecord
         Friend ReadOnly Names As String()
@@ -750,6 +751,39 @@ Namespace DevExpress.Xpo
         Friend Overrides Function ItemProperties() As PropertyDescriptorCollection
             Return New PropertyDescriptorCollection(Properties.Select(Function(p) New RecordProperty(p.Name, If(p.ValueType, GetType(Object)))).ToArray())
         End Function
+    End Class
+
+    ' Type description of view records: their columns are their properties, so a row is read by name (lookups, grid cells).
+    Friend Class ViewRecordProvider
+        Inherits TypeDescriptionProvider
+
+        Public Sub New()
+            MyBase.New(TypeDescriptor.GetProvider(GetType(Object)))
+        End Sub
+
+        Public Overrides Function GetTypeDescriptor(objectType As Type, instance As Object) As ICustomTypeDescriptor
+            Dim parent = MyBase.GetTypeDescriptor(objectType, instance)
+            Dim rec = TryCast(instance, ViewRecord)
+            Return If(rec Is Nothing, parent, New Descriptor(parent, rec))
+        End Function
+
+        Private Class Descriptor
+            Inherits CustomTypeDescriptor
+            Private ReadOnly _rec As ViewRecord
+
+            Public Sub New(parent As ICustomTypeDescriptor, rec As ViewRecord)
+                MyBase.New(parent)
+                _rec = rec
+            End Sub
+
+            Public Overrides Function GetProperties() As PropertyDescriptorCollection
+                Return New PropertyDescriptorCollection(_rec.Names.Select(Function(n, i) New RecordProperty(n, If(_rec.Values(i)?.GetType(), GetType(Object)))).ToArray())
+            End Function
+
+            Public Overrides Function GetProperties(attributes As Attribute()) As PropertyDescriptorCollection
+                Return GetProperties()
+            End Function
+        End Class
     End Class
 
     ' A column of view records, for binding.
