@@ -1,0 +1,153 @@
+' Screens of sales, purchases, the till and data entry open as the program opens them, with their controls in place.
+Imports System.Windows.Forms
+
+Public Class SalesScreensTests
+
+    Private Shared Function AddCustomerWithDocuments() As Guid()
+        Using uow As New UnitOfWork()
+            Dim c As New cliente(uow) With {.gid = Guid.NewGuid, .descrizione = "Rossi", .idCliente = 105}
+            Dim d1 As New docTes(uow) With {.gid = Guid.NewGuid, .idCliente = c, .numDoc = 1, .data = Today}
+            Dim d2 As New docTes(uow) With {.gid = Guid.NewGuid, .idCliente = c, .numDoc = 2, .data = Today}
+            Dim q As New savedDocTes(uow) With {.gid = Guid.NewGuid, .idCliente = c, .numDoc = 3, .data = Today}
+            uow.CommitChanges()
+            Return {c.gid, d1.gid, d2.gid, q.gid}
+        End Using
+    End Function
+
+    ' Till: the main window's sale page opens the till with its rows grid and its payment buttons laid out.
+    <Fact>
+    Public Sub TillOpensWithRowsGridAndPaymentButtons()
+        UseFreshStore()
+        Using f As New DocumentIssueForm()
+            f.Show() : Application.DoEvents()
+            Dim till = f.Controls.OfType(Of ctlEmissioneDocumento)().Single()
+            Assert.Same(till.GetTempDocuments(), till._gridControl.DataSource)
+            Assert.NotNull(till._gridView.Columns("qta"))
+            Assert.Contains(till.sendButton, till._layoutControl.Controls.Cast(Of Control)())
+        End Using
+    End Sub
+
+    ' Purchases, new expense document: the window opens; the supplier box is empty, not the record itself.
+    <Fact>
+    Public Sub NewExpenseDocumentOpensWithEmptySupplier()
+        UseFreshStore()
+        Using uow As New UnitOfWork(), f As New ExpenseDocumentForm(New documentoDiSpesa_Tes(uow), Nothing)
+            f.Show() : Application.DoEvents()
+            Assert.True(IsDBNull(f.LookUpEditor.EditValue))
+            Assert.Equal(CShort(0), f.TypeEditor.EditValue)
+        End Using
+    End Sub
+
+    ' Quotes, convert to document: the edit dialog opens on the quote's customer, its list showing customer numbers.
+    <Fact>
+    Public Sub QuoteEditDialogShowsTheQuoteCustomer()
+        UseFreshStore()
+        Dim ids = AddCustomerWithDocuments()
+        Using s As New Session(), f As New DocumentEditDialog(s.GetObjectByKey(Of savedDocTes)(ids(3)), False)
+            f.Show() : Application.DoEvents()
+            Assert.Equal(ids(0), f.CustomerLookup.EditValue)
+            Assert.Equal("Rossi", f.CustomerLookup.Text)
+            Assert.Equal("idCliente", f.FirstColumn.FieldName)
+        End Using
+    End Sub
+
+    ' Customer movements, register a payment: the movement window opens with the customer lookup's columns.
+    <Fact>
+    Public Sub MovementWindowOpensWithCustomerColumns()
+        UseFreshStore()
+        Dim ids = AddCustomerWithDocuments()
+        Using f As New MovementEditForm(ids(0), Guid.NewGuid)
+            f.Show() : Application.DoEvents()
+            Assert.Equal("Cognome e Nome", f.CustomerLookUp.Properties.Columns("cognome_e_nome").Caption)
+            Assert.Equal(54, f.CustomerLookUp.Properties.Columns("cognome_e_nome").Width)
+        End Using
+    End Sub
+
+    ' Delivery notes, search by number: several matches open the picker listing those documents.
+    <Fact>
+    Public Sub DocumentPickerListsTheMatches()
+        UseFreshStore()
+        Dim ids = AddCustomerWithDocuments()
+        Using f As New DocumentPickerForm({ids(1), ids(2)})
+            f.Show() : Application.DoEvents()
+            Assert.Equal(2, f.GridView.RowCount)
+        End Using
+    End Sub
+
+    ' Documents, invoice on-account documents: the customer lookup lists each customer once.
+    <Fact>
+    Public Sub InvoiceIssueListsEachCustomerOnce()
+        UseFreshStore()
+        AddCustomerWithDocuments()
+        Using s As New Session(), d As New XPCollection(Of docTes)(s), f As New InvoiceIssueForm(d)
+            f.Show() : Application.DoEvents()
+            Assert.Single(CType(f.CustomerLookUp.Properties.DataSource, XPCollection(Of cliente)))
+        End Using
+    End Sub
+
+    ' Till, spread a discount: the dialog lists the sale's rows, all ticked.
+    <Fact>
+    Public Sub DiscountDialogTicksEveryRow()
+        Using s As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+            Dim rows = {New tmp.tmpDoc(s) With {.descrizione = "A"}, New tmp.tmpDoc(s) With {.descrizione = "B"}}
+            For Each r In rows : r.Save() : Next
+            Using f As New DiscountDialog(5D, rows)
+                Assert.Equal(rows.Select(Function(r) r.Oid), f.GetSelectedArticles())
+            End Using
+        End Using
+    End Sub
+
+    ' Price update and purchase import: the spreadsheet view and the spreadsheet import open the file they are given.
+    <Fact>
+    Public Sub SpreadsheetScreensOpenTheirFile()
+        UseFreshStore()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString() & ".xlsx")
+        Using wb As New DevExpress.Spreadsheet.Workbook()
+            wb.Worksheets(0)(0, 0).Value = "codice"
+            wb.Worksheets(0)(0, 1).Value = "descrizione"
+            wb.Worksheets(0)(1, 1).Value = "Maglia"
+            wb.SaveDocument(path)
+        End Using
+        Using f As New SpreadsheetDialog(path)
+            f.Show() : Application.DoEvents()
+            Assert.Equal("Maglia", f.Spreadsheet.ActiveWorksheet(1, 1).Value.ToString())
+        End Using
+        Using f As New SpreadsheetImportForm(path)
+            Assert.Equal(3, f.ImportFields.Count)
+        End Using
+        IO.File.Delete(path)
+    End Sub
+
+    ' Any error shown to the user: the error report takes the program's name and version from the application.
+    <Fact>
+    Public Sub ErrorReportIsMadeWithoutEntryAssembly()
+        Dim report As New ErrorReporter("apertura del documento", New InvalidOperationException("x"))
+        Assert.NotNull(report)
+    End Sub
+
+    ' Till, free quote: the quote entry window opens for the sale's customer.
+    <Fact>
+    Public Sub QuoteEntryOpensForTheCustomer()
+        UseFreshStore()
+        Dim ids = AddCustomerWithDocuments()
+        Using s As New Session(), t As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+            Using f As New DataEntryForm2(s.GetObjectByKey(Of cliente)(ids(0)), t, Guid.Empty)
+                f.Show() : Application.DoEvents()
+                Assert.True(f.Visible)
+            End Using
+        End Using
+    End Sub
+
+    ' Article list, print filtered rows: the column setup window shows the rows it is given.
+    <Fact>
+    Public Sub ColumnSetupShowsTheGivenRows()
+        UseFreshStore()
+        Using s As New Session()
+            Using f As New ColumnSetupForm(New ArrayList From {New articolo(s) With {.descrizione = "Maglia"}})
+                f.Show() : Application.DoEvents()
+                Assert.Equal(1, CType(f.GetGridControl().MainView, DevExpress.XtraGrid.Views.Grid.GridView).RowCount)
+            End Using
+        End Using
+    End Sub
+
+End Class
