@@ -127,7 +127,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
         Return StartDateEditor
     End Function
     Friend Function GetCountEdit() As DevExpress.XtraEditors.SpinEdit
-        Return ProtocolNumberEdit
+        Return QuantityEditor
     End Function
     Friend Function GetProtocolNumberEdit() As DevExpress.XtraEditors.SpinEdit
         Return ProtocolNumberEdit
@@ -136,7 +136,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
         Return EndDateEditor
     End Function
     Friend Function GetInstallmentCountItem() As DevExpress.XtraEditors.SpinEdit
-        Return ProtocolNumberEdit
+        Return QuantityEditor
     End Function
     Friend Function GetLinkedDocumentItem() As DevExpress.XtraLayout.LayoutControlItem
         Return SearchItem

@@ -38,6 +38,26 @@ Public Class SalesScreensTests
         End Using
     End Sub
 
+    ' Purchases, edit an expense document: its lines and instalments show, the instalment count is shown and locked.
+    <Fact>
+    Public Sub SavedExpenseDocumentShowsItsInstalmentCount()
+        UseFreshStore()
+        Dim gid = Guid.NewGuid
+        Using uow As New UnitOfWork()
+            Dim t As New documentoDiSpesa_Tes(uow) With {.gid = gid, .numDocumento = "45", .spostamento_iva = 3D}
+            Dim r As New documentoDiSpesa_Rig(uow) With {.gid = Guid.NewGuid, .idDocumentoDiSpesa = t, .desFull = "riga", .qta = 2}
+            Dim s As New documentoDiSpesa_Scadenza(uow) With {.gid = Guid.NewGuid, .idDocumentoDiSpesa = t, .nScadenza = 1, .dataScadenza = Today}
+            uow.CommitChanges()
+        End Using
+        Using uow As New UnitOfWork(), f As New ExpenseDocumentForm(uow.GetObjectByKey(Of documentoDiSpesa_Tes)(gid), Nothing)
+            f.Show() : Application.DoEvents()
+            Assert.Equal(1, CType(f.ItemsGrid.MainView, DevExpress.XtraGrid.Views.Grid.GridView).RowCount)
+            Assert.Equal(1, CInt(f.QuantityEditor.EditValue))
+            Assert.False(f.QuantityEditor.Enabled)
+            Assert.Equal(3D, CDec(f.ProtocolNumberEdit.EditValue))
+        End Using
+    End Sub
+
     ' Quotes, convert to document: the edit dialog opens on the quote's customer, its list showing customer numbers.
     <Fact>
     Public Sub QuoteEditDialogShowsTheQuoteCustomer()
