@@ -153,7 +153,21 @@ Public Class SalesScreensTests
         Using s As New Session(), t As New Session(New SimpleDataLayer(New InMemoryDataStore()))
             Using f As New DataEntryForm2(s.GetObjectByKey(Of cliente)(ids(0)), t, Guid.Empty)
                 f.Show() : Application.DoEvents()
-                Assert.True(f.Visible)
+                Assert.Equal(s.GetObjectByKey(Of cliente)(ids(0)).RagioneSociale, f.txtnomecliente.EditValue)
+                Assert.True(f.txtnomecliente.Visible)
+            End Using
+        End Using
+    End Sub
+
+    ' Appointments, edit the customer: the customer window opens on the customer, showing its name.
+    <Fact>
+    Public Sub CustomerWindowShowsTheCustomer()
+        UseFreshStore()
+        Dim ids = AddCustomerWithDocuments()
+        Using uow As New UnitOfWork()
+            Using f As New CustomerForm(uow.GetObjectByKey(Of cliente)(ids(0)), Sub(ByRef b As BASE_ALL, ByRef ok As Boolean) ok = True)
+                f.Show() : Application.DoEvents()
+                Assert.Equal("Rossi", f.NameEdit.EditValue)
             End Using
         End Using
     End Sub
