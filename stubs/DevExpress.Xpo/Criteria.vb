@@ -98,6 +98,7 @@ Namespace DevExpress.Data.Filtering
                 Return DirectCast(obj, IDictionary)(name)
             End If
             Dim pi = obj.GetType().GetProperty(name, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
+            If pi Is Nothing AndAlso Xpo.PlaceholderProperty.IsPlaceholder(name) Then Return New Xpo.PlaceholderProperty(name).GetValue(obj)
             If pi Is Nothing Then Throw New InvalidPropertyPathException("Property " & name & " not found in " & obj.GetType().Name)
             Dim v = pi.GetValue(obj)
             Return If(TypeOf v Is DBNull, Nothing, v)

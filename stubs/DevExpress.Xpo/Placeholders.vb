@@ -1,7 +1,7 @@
 ' Stand-in for XPO (DevExpress.Xpo): the program hides many member names from a reader, so a
 ' binding may name a member (a hidden-string placeholder) that neither the record nor the control
 ' holds. Such a name is found as a property that keeps its value beside the object: the binding
-' connects, the window opens, and what is bound under that name is kept but reaches no field.
+' connects, the window opens, and what is bound under that name is kept but reaches no field. A criterion that names it reads it there.
 Imports System.ComponentModel
 Imports System.Runtime.CompilerServices
 
@@ -19,7 +19,7 @@ Namespace DevExpress.Xpo
         ''' <summary>With onlyPlaceholders, only a placeholder name (the number of a hidden string) is found as a placeholder property.</summary>
         Public Overrides Function Find(name As String, ignoreCase As Boolean) As PropertyDescriptor
             Dim found = MyBase.Find(name, ignoreCase)
-            If found Is Nothing AndAlso (Not onlyPlaceholders OrElse (name <> "" AndAlso name.All(AddressOf Char.IsDigit))) Then found = New PlaceholderProperty(name)
+            If found Is Nothing AndAlso (Not onlyPlaceholders OrElse PlaceholderProperty.IsPlaceholder(name)) Then found = New PlaceholderProperty(name)
             Return found
         End Function
     End Class
@@ -31,6 +31,11 @@ Namespace DevExpress.Xpo
         Public Sub New(name As String)
             MyBase.New(name, Nothing)
         End Sub
+
+        ''' <summary>Whether a name is a hidden-string placeholder (the number of a hidden string).</summary>
+        Friend Shared Function IsPlaceholder(name As String) As Boolean
+            Return name <> "" AndAlso name.All(AddressOf Char.IsDigit)
+        End Function
 
         Public Overrides ReadOnly Property ComponentType As Type
             Get

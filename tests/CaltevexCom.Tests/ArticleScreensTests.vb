@@ -94,6 +94,22 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
+    ' Articles list (main window page): the list opens on the stored articles and shows them.
+    <Fact>
+    Public Sub ArticleListShowsTheStoredArticle()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim a As New articolo(uow) With {.gid = Guid.NewGuid, .descrizione = "Maglia"}
+            uow.CommitChanges()
+        End Using
+        Using host As New Form(), page As New ArticleListForm With {.Dock = DockStyle.Fill}
+            host.Controls.Add(page)
+            host.Show()
+            Application.DoEvents()
+            Assert.Equal(1, CType(page.MainGridControl.MainView, DevExpress.XtraGrid.Views.Grid.GridView).RowCount)
+        End Using
+    End Sub
+
     ' Articles with variants (article list): the window opens on the chosen saved article and shows its code and description.
     <Fact>
     Public Sub ArticleVariantWindowShowsTheChosenArticle()

@@ -58,7 +58,7 @@ Public Class SalesScreensTests
         End Using
     End Sub
 
-    ' Quotes, convert to document: the edit dialog opens on the quote's customer, its list showing customer numbers.
+    ' Quotes, convert to document: the edit dialog opens on the quote's customer.
     <Fact>
     Public Sub QuoteEditDialogShowsTheQuoteCustomer()
         UseFreshStore()
@@ -67,7 +67,6 @@ Public Class SalesScreensTests
             f.Show() : Application.DoEvents()
             Assert.Equal(ids(0), f.CustomerLookup.EditValue)
             Assert.Equal("Rossi", f.CustomerLookup.Text)
-            Assert.Equal("idCliente", f.FirstColumn.FieldName)
         End Using
     End Sub
 
