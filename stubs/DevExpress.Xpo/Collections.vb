@@ -173,7 +173,7 @@ Namespace DevExpress.Xpo
         Friend MustOverride Function Fetch() As List(Of Object)
 
         Friend Overridable Function ItemProperties() As PropertyDescriptorCollection
-            Return If(ObjectType Is Nothing, New PropertyDescriptorCollection(Nothing), TypeDescriptor.GetProperties(ObjectType))
+            Return If(ObjectType Is Nothing, New PropertyDescriptorCollection(Nothing), TypeDescriptor.GetProperties(ObjectType, {BrowsableAttribute.Yes}))
         End Function
 
         Friend Overridable Sub OnAdded(item As Object)
