@@ -29,7 +29,7 @@ Namespace DevExpress.Xpo
         Private Shared ReadOnly values As New ConditionalWeakTable(Of Object, Dictionary(Of String, Object))
 
         Public Sub New(name As String)
-            MyBase.New(name, Nothing)
+            MyBase.New(name, {New BrowsableAttribute(False)})
         End Sub
 
         ''' <summary>Whether a name is a hidden-string placeholder (the number of a hidden string).</summary>

@@ -58,7 +58,7 @@ Namespace DevExpress.XtraReports.UI
             For Each part In path.Split("."c)
                 If v Is Nothing OrElse TypeOf v Is DBNull Then Return Nothing
                 Dim p = TypeDescriptor.GetProperties(v).Find(part.Trim(), True)
-                If p Is Nothing Then Return NotFound
+                If p Is Nothing OrElse Not p.IsBrowsable Then Return NotFound
                 v = p.GetValue(v)
             Next
             Return v
