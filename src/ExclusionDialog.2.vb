@@ -8,15 +8,15 @@ Partial Public NotInheritable Class ExclusionDialog
     End Function
 
     Friend Function GetLayoutGroup03() As DevExpress.XtraLayout.LayoutControlGroup
-        Return LayoutGroup3
+        Return LayoutGroup03
     End Function
 
     Friend Function GetLayoutGroup04() As DevExpress.XtraLayout.LayoutControlGroup
-        Return LayoutGroup4
+        Return LayoutGroup04
     End Function
 
     Friend Function GetLayoutGroup05() As DevExpress.XtraLayout.LayoutControlGroup
-        Return LayoutGroup5
+        Return LayoutGroup05
     End Function
 
     Friend WithEvents LayoutItem38 As DevExpress.XtraLayout.LayoutControlItem
@@ -73,12 +73,12 @@ Partial Public NotInheritable Class ExclusionDialog
         GetLayoutGroup04().Expanded = False
         GetLayoutGroup03().Expanded = False
         GetLayoutGroup05().Expanded = False
-        Me.LayoutGroup6.Expanded = False
-        Me.LayoutGroup7.Expanded = False
+        Me.FirstGroup.Expanded = False
+        Me.SecondGroup.Expanded = False
     End Sub
 #End Region
 #Region "Pulsanti"
-    Private Sub HandleConfirm(ByVal sender As Object, ByVal e As EventArgs) Handles CancelButton.Click
+    Private Sub HandleConfirm(ByVal sender As Object, ByVal e As EventArgs) Handles ConfirmButton.Click
         ' A fresh list on every run, so confirming twice does not duplicate entries.
         _entries = New List(Of ModuleMessage)
 
