@@ -94,7 +94,7 @@ Partial Class ClientEditForm
         '
         'DescriptionEdit
         '
-        Me.DescriptionEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Clients, "denominazione", True))
+        Me.DescriptionEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Clients, "descrizione", True))
         Me.DescriptionEdit.Location = New System.Drawing.Point(71, 36)
         Me.DescriptionEdit.MenuManager = Me.BarManager
         Me.DescriptionEdit.Name = "tedDescrizione"
@@ -107,7 +107,7 @@ Partial Class ClientEditForm
         '
         'CodeEdit
         '
-        Me.CodeEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Clients, "codice", True))
+        Me.CodeEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Clients, "idCliente", True))
         Me.CodeEdit.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.CodeEdit.Enabled = False
         Me.CodeEdit.Location = New System.Drawing.Point(71, 12)

@@ -91,7 +91,7 @@ Partial Public NotInheritable Class CustomerEditForm
         '
         'DescriptionEdit
         '
-        Me.DescriptionEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.TypeCollection, "nome", True))
+        Me.DescriptionEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.TypeCollection, "descrizione", True))
         Me.DescriptionEdit.Location = New System.Drawing.Point(68, 12)
         Me.DescriptionEdit.MenuManager = Me.GetBarManager()
         Me.DescriptionEdit.Name = "TextEdit1"
