@@ -85,7 +85,7 @@ Partial Class ExpenseDueForm
         '
         'QuantityEdit
         '
-        Me.QuantityEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.DueCollection, "numero", True))
+        Me.QuantityEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.DueCollection, "nScadenza", True))
         Me.QuantityEdit.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.QuantityEdit.EnterMoveNextControl = True
         Me.QuantityEdit.Location = New System.Drawing.Point(94, 12)
@@ -146,7 +146,7 @@ Partial Class ExpenseDueForm
         '
         'AmountEdit
         '
-        Me.AmountEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.DueCollection, "importo", True))
+        Me.AmountEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.DueCollection, "importoIvato", True))
         Me.AmountEdit.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.AmountEdit.EnterMoveNextControl = True
         Me.AmountEdit.Location = New System.Drawing.Point(535, 12)

@@ -134,7 +134,7 @@ Partial Class LottoEditForm
         '
         'DateEdit1
         '
-        Me.DateEdit1.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.xpcLotto, "scadenza", True))
+        Me.DateEdit1.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.xpcLotto, "dataScadenza", True))
         Me.DateEdit1.EditValue = Nothing
         Me.DateEdit1.Location = New System.Drawing.Point(115, 42)
         Me.DateEdit1.MenuManager = Me.GetBarManager()

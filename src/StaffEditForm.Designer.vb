@@ -147,7 +147,7 @@ Partial Class StaffEditForm
         '
         'DisplayNameEdit
         '
-        Me.DisplayNameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StaffCollection, "abbreviazione", True))
+        Me.DisplayNameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.StaffCollection, "nomeVisualizzato", True))
         Me.DisplayNameEdit.Location = New System.Drawing.Point(100, 84)
         Me.DisplayNameEdit.MenuManager = Me.GetBarManager()
         Me.DisplayNameEdit.Name = "DisplayNameEdit"

@@ -66,6 +66,18 @@ Public Class OtherScreensTests
         End Using
     End Sub
 
+    ' Expense instalments: the expense window opens an instalment in its own unit of work; the window shows its number and amount.
+    <Fact>
+    Public Sub ExpenseDueFormShowsTheInstalmentsNumberAndAmount()
+        UseFreshStore()
+        Dim id = Saved(Function(u) New documentoDiSpesa_Scadenza(u) With {.nScadenza = 2S, .importoIvato = 40.5D})
+        Using uow As New UnitOfWork(), f As New ExpenseDueForm(uow.GetObjectByKey(Of documentoDiSpesa_Scadenza)(id), Nothing)
+            f.Show() : Application.DoEvents()
+            Assert.Equal(2, CInt(f.QuantityEdit.EditValue))
+            Assert.Equal(40.5D, CDec(f.AmountEdit.EditValue))
+        End Using
+    End Sub
+
     ' Staff permissions: the dialog opens from the staff window (its groups collapse on Load) and its confirm button hands back the exclusions.
     <Fact>
     Public Sub ExclusionDialogOpensAndConfirms()
