@@ -223,7 +223,7 @@ Partial NotInheritable Class DocumentEditDialog
         '
         Me.CustomersView.CriteriaString = "1 = 1"
         Me.CustomersView.ObjectType = GetType(CALTEVEX.COM.dati.cliente)
-        Me.CustomersView.Properties.AddRange(New DevExpress.Xpo.ViewProperty() {New DevExpress.Xpo.ViewProperty("gid", DevExpress.Xpo.SortDirection.None, "gid", False, True), New DevExpress.Xpo.ViewProperty("codice", DevExpress.Xpo.SortDirection.None, "codice", False, True), New DevExpress.Xpo.ViewProperty("indirizzo", DevExpress.Xpo.SortDirection.None, "indirizzo", False, True), New DevExpress.Xpo.ViewProperty("descrizione2", DevExpress.Xpo.SortDirection.None, "descrizione2", False, True), New DevExpress.Xpo.ViewProperty("CF", DevExpress.Xpo.SortDirection.None, "CF", False, True), New DevExpress.Xpo.ViewProperty("PIVA", DevExpress.Xpo.SortDirection.None, "PIVA", False, True), New DevExpress.Xpo.ViewProperty("idTipoCliente", DevExpress.Xpo.SortDirection.None, "idTipoCliente", False, True), New DevExpress.Xpo.ViewProperty("descrizione", DevExpress.Xpo.SortDirection.None, "descrizione", False, True)})
+        Me.CustomersView.Properties.AddRange(New DevExpress.Xpo.ViewProperty() {New DevExpress.Xpo.ViewProperty("gid", DevExpress.Xpo.SortDirection.None, "gid", False, True), New DevExpress.Xpo.ViewProperty("idCliente", DevExpress.Xpo.SortDirection.None, "idCliente", False, True), New DevExpress.Xpo.ViewProperty("indirizzo", DevExpress.Xpo.SortDirection.None, "indirizzo", False, True), New DevExpress.Xpo.ViewProperty("descrizione2", DevExpress.Xpo.SortDirection.None, "descrizione2", False, True), New DevExpress.Xpo.ViewProperty("CF", DevExpress.Xpo.SortDirection.None, "CF", False, True), New DevExpress.Xpo.ViewProperty("PIVA", DevExpress.Xpo.SortDirection.None, "PIVA", False, True), New DevExpress.Xpo.ViewProperty("idTipoCliente", DevExpress.Xpo.SortDirection.None, "idTipoCliente", False, True), New DevExpress.Xpo.ViewProperty("descrizione", DevExpress.Xpo.SortDirection.None, "descrizione", False, True)})
         Me.CustomersView.Session = Me.Session
         '
         'Session
@@ -241,7 +241,7 @@ Partial NotInheritable Class DocumentEditDialog
         '
         'FirstColumn
         '
-        Me.FirstColumn.FieldName = "codice"
+        Me.FirstColumn.FieldName = "idCliente"
         Me.FirstColumn.Name = "FirstColumn"
         Me.FirstColumn.Visible = True
         Me.FirstColumn.VisibleIndex = 0

@@ -9,7 +9,6 @@ Namespace Global.CALTEVEX.COM.dati
         End Sub
 
         Public Property idCliente As Integer
-        Public Property codice As String
         Public Property idTipoCliente As tipoCliente
         <Association("nazione-clienti")>
         Public Property idNazione As nazione
