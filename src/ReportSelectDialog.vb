@@ -32,9 +32,9 @@ Friend NotInheritable Class ReportSelectDialog
         eDataSource = ReportDataBuilder.CreateDataSet()
         Call ReportDataBuilder.LoadReportFiles(eDataSource)
 
-        ' VB concatenation turns the enum into its number, so the filter compares TipoEtichetta
-        ' with that number.
-        eDataSource.Tables(0).DefaultView.RowFilter = "TipoEtichetta = " & eTipo
+        ' VB concatenation turns the enum into its number, so the filter compares the report type
+        ' column with that number.
+        eDataSource.Tables(0).DefaultView.RowFilter = "[" & ResourceStringResolver.GetString(358710675) & "] = " & eTipo
 
         ReportGrid.DataSource = eDataSource.Tables(0).DefaultView
         ' Builds the grid columns now; without it the Columns lookups below find nothing and fail.
@@ -43,11 +43,11 @@ Friend NotInheritable Class ReportSelectDialog
         ReportView.Columns("idTipoEtichetta").Visible = False
         ReportView.Columns("idTipoEtichetta").OptionsColumn.ShowInCustomizationForm = False
 
-        ReportView.Columns("Descrizione").Visible = False
-        ReportView.Columns("Descrizione").OptionsColumn.ShowInCustomizationForm = False
+        ReportView.Columns(ResourceStringResolver.GetString(358710718)).Visible = False
+        ReportView.Columns(ResourceStringResolver.GetString(358710718)).OptionsColumn.ShowInCustomizationForm = False
 
-        ReportView.Columns("TipoEtichetta").Visible = False
-        ReportView.Columns("TipoEtichetta").OptionsColumn.ShowInCustomizationForm = False
+        ReportView.Columns(ResourceStringResolver.GetString(358710675)).Visible = False
+        ReportView.Columns(ResourceStringResolver.GetString(358710675)).OptionsColumn.ShowInCustomizationForm = False
     End Sub
 
     Friend Function GetSelectedName() As String
@@ -63,9 +63,9 @@ Friend NotInheritable Class ReportSelectDialog
             Return String.Empty
         End If
 
-        ' Descrizione stays hidden in the grid but is the returned name; concatenating with an
-        ' empty string turns a DBNull into an empty string.
-        Return dr("Descrizione") & String.Empty
+        ' The layout file column stays hidden in the grid but is the returned name; concatenating
+        ' with an empty string turns a DBNull (built-in layout) into an empty string.
+        Return dr(ResourceStringResolver.GetString(358710718)) & String.Empty
     End Function
 
 End Class

@@ -15,16 +15,16 @@ Public Class frmVendutoPerProduttore
         StartDateEdit.EditValue = New Date(Today.Year, Today.Month, 1)
         _ds = ReportDataBuilder.CreateDataSet
         ReportDataBuilder.LoadReportFiles(_ds)
-        _ds.Tables(0).DefaultView.RowFilter = "tipoDOC=" & 7
+        _ds.Tables(0).DefaultView.RowFilter = "[" & ResourceStringResolver.GetString(358710675) & "]=" & 7
         ReportGrid.DataSource = _ds.Tables(0).DefaultView
         ' The view must create its columns from the data source before they can be looked up by
         ' name below.
         ReportGrid.ForceInitialize()
         ReportView.Columns("oid").Visible = False
         ReportView.Columns("oid").OptionsColumn.ShowInCustomizationForm = False
-        ' "rep_s" is hidden from the user but still read from the row by pmgtREPORTSTATIS.
-        ReportView.Columns("rep_s").Visible = False
-        ReportView.Columns("rep_s").OptionsColumn.ShowInCustomizationForm = False
+        ' The layout file column is hidden from the user but still read from the row by pmgtREPORTSTATIS.
+        ReportView.Columns(ResourceStringResolver.GetString(358710718)).Visible = False
+        ReportView.Columns(ResourceStringResolver.GetString(358710718)).OptionsColumn.ShowInCustomizationForm = False
         ReportView.Columns("indirizzo").Visible = False
         ReportView.Columns("indirizzo").OptionsColumn.ShowInCustomizationForm = False
     End Sub
@@ -97,14 +97,14 @@ Public Class frmVendutoPerProduttore
     End Sub
 
     ''' <summary>
-    ''' Returns the layout path in "rep_s" of the first selected grid row, or an empty string when
+    ''' Returns the layout file path of the first selected grid row, or an empty string when
     ''' no row is selected.
     ''' </summary>
     Private Function pmgtREPORTSTATIS() As String
         Dim _rows As Integer() = ReportView.GetSelectedRows()
         If _rows.Length = 0 Then Return String.Empty
         Dim _dr As DataRow = ReportView.GetDataRow(_rows(0))
-        If _dr IsNot Nothing Then Return _dr("rep_s") & String.Empty
+        If _dr IsNot Nothing Then Return _dr(ResourceStringResolver.GetString(358710718)) & String.Empty
         Return String.Empty
     End Function
 
