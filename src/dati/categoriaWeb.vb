@@ -22,5 +22,8 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property display As Short
         Public Property menu_order As Integer
         Public Property desEstesa As String
+        Public Property reparto As Guid
+        Public Property visibile_in_menu As Integer
+        Public Property visualizzazione As String
     End Class
 End Namespace

@@ -10,5 +10,10 @@ Namespace Global.CALTEVEX.COM.dati
 
         <Association("cliente-clienteSedes")>
         Public Property idCliente As cliente
+        Public Property citta As String
+        Public Property CAP As String
+        Public Property prov As String
+        Public Property gidAzienda As String
+        Public Property nazione As Guid
     End Class
 End Namespace

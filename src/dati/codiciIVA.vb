@@ -15,6 +15,9 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property riferimentoNormativo As String
         Public Property esigibilita As Integer
         Public Property idWC As String
+        Public Property note As String
+        Public Property ExportIva As Boolean
+        Public Property percentualeIva As String
 
         <Association("codiciIVA-Articolis")>
         Public ReadOnly Property Articolis As XPCollection(Of articolo)

@@ -13,5 +13,7 @@ Namespace Global.CALTEVEX.COM.dati
         <Size(SizeAttribute.Unlimited), ValueConverter(GetType(ImageValueConverter))>
         Public Property immagine As Image
         Public Property Tipo As Integer
+        Public Property sogliaAnomala As Decimal
+        Public Property ent_usc As Short
     End Class
 End Namespace

@@ -17,6 +17,14 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property city As String
         Public Property provincia As String
         Public Property eMail As String
+        Public Property fax As String
+        Public Property telefono2 As String
+        Public Property V As String
+        Public Property j As String
+        Public Property zzgobj As String
+        Public Property zzgant As Decimal
+        Public Property zzganz2 As Boolean
+        Public Property caf As String
 
         <Association("fornitore-Articoli")>
         Public ReadOnly Property Articoli As XPCollection(Of articolo)

@@ -8,6 +8,8 @@ Namespace Global.CALTEVEX.COM.dati
             MyBase.New(session)
         End Sub
 
+        Public Property codice As String
+
         <Association("gruppoStatistico-articoli")>
         Public ReadOnly Property articoli As XPCollection(Of articoloGruppoStatistico)
             Get

@@ -16,6 +16,7 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property immagine As Image
         Public Property idPS As String
         Public Property desEstesa As String
+        Public Property note As String
 
         <Association("produttori-sconti")>
         Public ReadOnly Property sconti As XPCollection(Of sconto)

@@ -21,5 +21,8 @@ Namespace Global.CALTEVEX.COM.dati
         <Size(SizeAttribute.Unlimited), ValueConverter(GetType(ImageValueConverter))>
         Public Property foto As Image
         Public Property userName As String
+        Public Property cognome As String
+        Public Property codice As String
+        Public Property lockTitleInfo As Boolean
     End Class
 End Namespace

@@ -8,6 +8,8 @@ Namespace Global.CALTEVEX.COM.dati
             MyBase.New(session)
         End Sub
 
+        Public Property note As String
+
         <Association("stagione-articoli")>
         Public ReadOnly Property articoli As XPCollection(Of articolo)
             Get

@@ -13,6 +13,9 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property descrizioneWeb As String
         Public Property predefinito As Boolean
         Public Property slug As String
+        Public Property id As String
+        Public Property modulo As String
+        Public Property valore As String
 
         <Association("tgSistema-articoli")>
         Public ReadOnly Property articoli As XPCollection(Of articolo)

@@ -10,5 +10,11 @@ Namespace Global.CALTEVEX.COM.dati
 
         Public Property idNazione As nazione
         Public Property PIVA As String
+        Public Property codice As String
+        Public Property telefono As String
+        Public Property email As String
+        Public Property massimaleV As String
+        Public Property massimaleL As String
+        Public Property massimaleA As String
     End Class
 End Namespace

@@ -43,15 +43,20 @@ Public Class OtherScreensTests
         End Using
     End Sub
 
-    ' Supplier detail: the name shows; an editor bound to a member the data model lacks stays empty instead of showing the record.
+    ' Supplier detail: the window shows the supplier's fax and saves a second phone number typed in it.
     <Fact>
-    Public Sub SupplierEditFormShowsTheNameAndNoRecordInUnboundEditors()
+    Public Sub SupplierEditFormShowsTheFaxAndSavesATypedPhone()
         UseFreshStore()
-        Dim id = Saved(Function(u) New fornitore(u) With {.descrizione = "Alfa"})
-        Using uow As New UnitOfWork(), f As New SupplierEditForm(uow.GetObjectByKey(Of fornitore)(id), Nothing)
+        Dim id = Saved(Function(u) New fornitore(u) With {.descrizione = "Alfa", .fax = "02 123"})
+        Using uow As New UnitOfWork(), f As New SupplierEditForm(uow.GetObjectByKey(Of fornitore)(id), Sub(ByRef r As BASE_ALL, ByRef ok As Boolean) ok = True)
             f.Show() : Application.DoEvents()
-            Assert.Equal("Alfa", f.DescriptionEdit.EditValue)
-            Assert.IsNotType(Of fornitore)(f.AddressEdit.EditValue)
+            Assert.Equal("02 123", f.NoteEdit.EditValue)
+            f.VatCodeEdit.EditValue = "333 45"
+            f.VatCodeEdit.DoValidate() : f.ConfirmDialog()
+            uow.CommitChanges()
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal("333 45", uow.GetObjectByKey(Of fornitore)(id).telefono2)
         End Using
     End Sub
 

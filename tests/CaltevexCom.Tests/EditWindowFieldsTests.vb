@@ -1,0 +1,50 @@
+' Edit windows whose editors are bound by plain names: a value typed in them reaches the record's field and is saved.
+Public Class EditWindowFieldsTests
+
+    ' As the user does: the value is typed, then the editor is left.
+    Private Shared Sub Typed(editor As DevExpress.XtraEditors.BaseEdit, value As Object)
+        editor.EditValue = value
+        editor.DoValidate()
+    End Sub
+
+    Private Shared Function SavedOne(Of T As BASE_ALL)(edit As ToolbarForm, uow As UnitOfWork) As T
+        edit.ConfirmDialog()
+        Assert.Equal(System.Windows.Forms.DialogResult.OK, edit.DialogResult)
+        uow.CommitChanges()
+        Using check As New UnitOfWork()
+            Return Assert.Single(New XPCollection(Of T)(check))
+        End Using
+    End Function
+
+    ' Carrier create: the phone and e-mail typed in the carrier window are saved with the carrier.
+    <Fact>
+    Public Sub VettoreEditFormSavesTypedPhoneAndEmail()
+        UseFreshStore()
+        Using uow As New UnitOfWork(), edit As New VettoreEditForm(New vettore(uow), Nothing)
+            edit.Show()
+            Typed(edit.DescriptionEdit, "Rapido")
+            Typed(edit.TaxCodeEdit, "0612345")
+            Typed(edit.CityEdit, "info@rapido.it")
+            Dim saved = SavedOne(Of vettore)(edit, uow)
+            Assert.Equal("0612345", saved.telefono)
+            Assert.Equal("info@rapido.it", saved.email)
+        End Using
+    End Sub
+
+    ' Message template create: the name, kind and text typed in the template window are saved.
+    <Fact>
+    Public Sub TemplateEditFormSavesTypedNameKindAndText()
+        UseFreshStore()
+        Using uow As New UnitOfWork(), edit As New TemplateEditForm(New msgTemplate(uow), Nothing)
+            edit.Show()
+            Typed(edit.TitleEdit, "Promemoria")
+            Typed(edit.cbType, "sms")
+            Typed(edit.ContentMemo, "Il suo ordine è pronto")
+            Dim saved = SavedOne(Of msgTemplate)(edit, uow)
+            Assert.Equal("Promemoria", saved.name)
+            Assert.Equal("sms", saved.type)
+            Assert.Equal("Il suo ordine è pronto", saved.text)
+        End Using
+    End Sub
+
+End Class
