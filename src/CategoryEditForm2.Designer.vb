@@ -128,7 +128,7 @@ Partial Class CategoryEditForm2
         '
         'NotesEdit
         '
-        Me.NotesEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Categories, "description", True))
+        Me.NotesEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Categories, "desEstesa", True))
         Me.NotesEdit.Location = New System.Drawing.Point(24, 118)
         Me.NotesEdit.MenuManager = Me.GetBarManager()
         Me.NotesEdit.Name = "MemoEdit_description"
@@ -138,7 +138,7 @@ Partial Class CategoryEditForm2
         '
         'TitleEdit
         '
-        Me.TitleEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Categories, "nome", True))
+        Me.TitleEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Categories, "descrizione", True))
         Me.TitleEdit.Location = New System.Drawing.Point(119, 12)
         Me.TitleEdit.MenuManager = Me.GetBarManager()
         Me.TitleEdit.Name = "TextEdit_name"
@@ -151,7 +151,7 @@ Partial Class CategoryEditForm2
         '
         'OrderSpin
         '
-        Me.OrderSpin.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Categories, "ordine", True))
+        Me.OrderSpin.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Categories, "menu_order", True))
         Me.OrderSpin.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.OrderSpin.Location = New System.Drawing.Point(131, 305)
         Me.OrderSpin.MenuManager = Me.GetBarManager()
@@ -210,7 +210,7 @@ Partial Class CategoryEditForm2
         '
         'StockSpin
         '
-        Me.StockSpin.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Categories, "categoria_parent", True))
+        Me.StockSpin.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Categories, "parent", True))
         Me.StockSpin.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.StockSpin.Location = New System.Drawing.Point(119, 60)
         Me.StockSpin.MenuManager = Me.GetBarManager()

@@ -68,7 +68,7 @@ Partial Public NotInheritable Class CustomerEditForm
         '
         'PriceListEdit
         '
-        Me.PriceListEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.TypeCollection, "parent", True))
+        Me.PriceListEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.TypeCollection, "listino", True))
         Me.PriceListEdit.Location = New System.Drawing.Point(68, 36)
         Me.PriceListEdit.MenuManager = Me.GetBarManager()
         Me.PriceListEdit.Name = "LookUpEdit1"

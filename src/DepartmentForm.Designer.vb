@@ -65,7 +65,7 @@ Partial Class DepartmentForm
         '
         'ActiveCheck
         '
-        Me.ActiveCheck.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Departments, "ccfg0", True))
+        Me.ActiveCheck.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Departments, "isDefault", True))
         Me.ActiveCheck.Location = New System.Drawing.Point(125, 72)
         Me.ActiveCheck.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.ActiveCheck.Name = "CheckEdit2"
@@ -84,7 +84,7 @@ Partial Class DepartmentForm
         '
         'NameEdit
         '
-        Me.NameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Departments, "codice", True))
+        Me.NameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.Departments, "idDipartimento", True))
         Me.NameEdit.Location = New System.Drawing.Point(125, 12)
         Me.NameEdit.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.NameEdit.MaximumSize = New System.Drawing.Size(117, 0)

@@ -78,7 +78,7 @@ Partial NotInheritable Class EntityEditForm
         '
         'NameEdit
         '
-        Me.NameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.DataCollection, "nome", True))
+        Me.NameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.DataCollection, "descrizione", True))
         Me.NameEdit.Location = New System.Drawing.Point(68, 12)
         Me.NameEdit.MenuManager = Me.GetBarManager
         Me.NameEdit.Name = "name"

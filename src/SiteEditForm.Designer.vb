@@ -94,7 +94,7 @@ Partial Public Class SiteEditForm
         '
         'NameEdit
         '
-        Me.NameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.SiteCollection, "italia", True))
+        Me.NameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.SiteCollection, "descrizione", True))
         Me.NameEdit.Location = New System.Drawing.Point(69, 12)
         Me.NameEdit.MenuManager = Me.BarManager
         Me.NameEdit.Name = "guid"

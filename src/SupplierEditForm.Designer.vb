@@ -193,7 +193,7 @@ Partial NotInheritable Class SupplierEditForm
         '
         'WebsiteEdit
         '
-        Me.WebsiteEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.SupplierCollection, "zipCode", True))
+        Me.WebsiteEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.SupplierCollection, "cap", True))
         Me.WebsiteEdit.Location = New System.Drawing.Point(486, 386)
         Me.WebsiteEdit.MenuManager = Me.GetBarManager()
         Me.WebsiteEdit.Name = "TextEdit2"
@@ -214,7 +214,7 @@ Partial NotInheritable Class SupplierEditForm
         '
         'StreetEdit
         '
-        Me.StreetEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.SupplierCollection, "citta", True))
+        Me.StreetEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.SupplierCollection, "city", True))
         Me.StreetEdit.Location = New System.Drawing.Point(81, 211)
         Me.StreetEdit.MenuManager = Me.GetBarManager()
         Me.StreetEdit.Name = "spinQta"
@@ -303,7 +303,7 @@ Partial NotInheritable Class SupplierEditForm
         '
         'AddressEdit
         '
-        Me.AddressEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.SupplierCollection, "indirizzo", True))
+        Me.AddressEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.SupplierCollection, "via", True))
         Me.AddressEdit.Location = New System.Drawing.Point(83, 68)
         Me.AddressEdit.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.AddressEdit.Name = "TextEdit3"

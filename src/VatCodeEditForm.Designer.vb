@@ -106,7 +106,7 @@ Partial Class VatCodeEditForm
         '
         'GroupLookUp
         '
-        Me.GroupLookUp.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.VatCodes, "CodiceIva", True))
+        Me.GroupLookUp.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.VatCodes, "natura", True))
         Me.GroupLookUp.Location = New System.Drawing.Point(96, 142)
         Me.GroupLookUp.MenuManager = Me.GetBarManager()
         Me.GroupLookUp.Name = "GroupLookUp"
@@ -120,7 +120,7 @@ Partial Class VatCodeEditForm
         '
         'RateLookUp
         '
-        Me.RateLookUp.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.VatCodes, "NaturaEsenzioneIVA", True))
+        Me.RateLookUp.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.VatCodes, "esigibilita", True))
         Me.RateLookUp.Location = New System.Drawing.Point(301, 96)
         Me.RateLookUp.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.RateLookUp.MenuManager = Me.GetBarManager()

@@ -16,6 +16,20 @@ Public Class EditWindowFieldsTests
         End Using
     End Function
 
+    ' Department create: the code and the default tick typed in the window are the department number and flag the list shows.
+    <Fact>
+    Public Sub DepartmentFormSavesTypedCodeAndDefaultFlag()
+        UseFreshStore()
+        Using uow As New UnitOfWork(), edit As New DepartmentForm(New Dipartimenti(uow), Nothing)
+            edit.Show()
+            Typed(edit.NameEdit, "7")
+            Typed(edit.ActiveCheck, True)
+            Dim saved = SavedOne(Of Dipartimenti)(edit, uow)
+            Assert.Equal(7, saved.idDipartimento)
+            Assert.True(saved.isDefault)
+        End Using
+    End Sub
+
     ' Carrier create: the phone and e-mail typed in the carrier window are saved with the carrier.
     <Fact>
     Public Sub VettoreEditFormSavesTypedPhoneAndEmail()
