@@ -17,11 +17,11 @@ Public NotInheritable Class VatCodeEditForm
 
         CType(Me.RateLookUp.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).DataSource = ElectronicInvoiceExporter.LoadVatChargeabilities()
         CType(Me.RateLookUp.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).DisplayMember = "descrizione"
-        CType(Me.RateLookUp.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).ValueMember = "gid"
+        CType(Me.RateLookUp.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).ValueMember = "id"
 
         CType(Me.GroupLookUp.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).DataSource = ElectronicInvoiceExporter.LoadVatNatures()
         CType(Me.GroupLookUp.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).DisplayMember = "descrizione"
-        CType(Me.GroupLookUp.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).ValueMember = "gid"
+        CType(Me.GroupLookUp.Properties, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).ValueMember = "id"
 
 
         If codiceIva.gid = Nothing Then

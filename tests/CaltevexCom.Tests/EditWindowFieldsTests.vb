@@ -61,4 +61,18 @@ Public Class EditWindowFieldsTests
         End Using
     End Sub
 
+    ' VAT code create: the nature picked from the window's list is the nature the electronic invoice writes for the code.
+    <Fact>
+    Public Sub VatCodeEditFormSavesThePickedNature()
+        UseFreshStore()
+        Using uow As New UnitOfWork(), edit As New VatCodeEditForm(New codiciIVA(uow), Nothing)
+            edit.Show()
+            Typed(edit.CaptionEdit, "Esente")
+            edit.GroupLookUp.ItemIndex = 2
+            edit.GroupLookUp.DoValidate()
+            Dim saved = SavedOne(Of codiciIVA)(edit, uow)
+            Assert.Equal(2, saved.natura)
+        End Using
+    End Sub
+
 End Class
