@@ -612,7 +612,7 @@ Namespace DevExpress.XtraEditors
         End Property
     End Class
 
-    ''' <summary>Lookup: the user picks a row of Properties.DataSource; EditValue is its ValueMember, the text its DisplayMember.</summary>
+    ''' <summary>Lookup: the user picks a row of Properties.DataSource; EditValue is its ValueMember (the row itself for a reference), the text its DisplayMember.</summary>
     Public Class LookUpEditBase
         Inherits PopupBaseEdit
         Public Event ProcessNewValue As ProcessNewValueEventHandler
@@ -642,20 +642,28 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As Integer)
                 Dim rows = Properties.GetRows()
-                EditValue = If(value >= 0 AndAlso value < rows.Count, Properties.GetKeyValue(rows(value)), Nothing)
+                EditValue = If(value >= 0 AndAlso value < rows.Count, RowValue(rows(value)), Nothing)
             End Set
         End Property
+        ''' <summary>The value for a picked row: the row itself when the value is a reference (the editor holds a persistent object, or its
+        ''' EditValue is bound to a property of a persistent class), else the row's ValueMember.</summary>
+        Protected Function RowValue(row As Object) As Object
+            If TypeOf EditValue Is Global.DevExpress.Xpo.PersistentBase Then Return row
+            Dim b = DataBindings("EditValue")
+            Dim p = If(b?.BindingManagerBase Is Nothing, Nothing, b.BindingManagerBase.GetItemProperties().Find(b.BindingMemberInfo.BindingField, True))
+            Return If(p IsNot Nothing AndAlso GetType(Global.DevExpress.Xpo.PersistentBase).IsAssignableFrom(p.PropertyType), row, Properties.GetKeyValue(row))
+        End Function
         ''' <summary>Typed text: the row shown with it, else ProcessNewValue decides.</summary>
         Protected Overrides Function ConvertText(text As String) As Object
             If text.Trim() = "" Then Return Nothing
             Dim row = Properties.GetRowByDisplayText(text)
-            If row IsNot Nothing Then Return Properties.GetKeyValue(row)
+            If row IsNot Nothing Then Return RowValue(row)
             Dim e As New ProcessNewValueEventArgs(text)
             RaiseEvent ProcessNewValue(Me, e)
             Properties.RaiseProcessNewValue(Me, e)
             If Not e.Handled Then Return EditValue
             row = Properties.GetRowByDisplayText(Convert.ToString(e.DisplayValue))
-            Return If(row IsNot Nothing, Properties.GetKeyValue(row), e.DisplayValue)
+            Return If(row IsNot Nothing, RowValue(row), e.DisplayValue)
         End Function
         ''' <summary>Columns of the drop-down: (field, caption).</summary>
         Protected Overridable Function PopupColumns() As List(Of KeyValuePair(Of String, String))
@@ -668,7 +676,7 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
         Protected Overrides Function CreatePopupControl() As Control
-            Dim rows = Properties.GetRows()
+            Dim rows = Properties.GetRows(), current = Properties.GetDataSourceRowByKeyValue(EditValue)
             Dim cols = PopupColumns()
             Dim panel As New Panel With {.Height = 200}
             Dim list As New ListView With {.View = View.Details, .FullRowSelect = True, .HideSelection = False, .MultiSelect = False, .Dock = DockStyle.Fill, .HeaderStyle = If(cols.Count > 1, ColumnHeaderStyle.Nonclickable, ColumnHeaderStyle.None)}
@@ -679,12 +687,12 @@ Namespace DevExpress.XtraEditors
                                Dim texts = cols.Select(Function(c) Convert.ToString(DataAccess.Value(r, c.Key))).ToArray()
                                If filter <> "" AndAlso Not texts.Any(Function(t) t.IndexOf(filter, StringComparison.CurrentCultureIgnoreCase) >= 0) Then Continue For
                                Dim it = list.Items.Add(New ListViewItem(texts) With {.Tag = r})
-                               If DataAccess.SameValue(Properties.GetKeyValue(r), EditValue) Then it.Selected = True
+                               If current IsNot Nothing AndAlso DataAccess.SameValue(Properties.GetKeyValue(r), Properties.GetKeyValue(current)) Then it.Selected = True
                            Next
                            list.EndUpdate()
                        End Sub
             Dim choose = Sub()
-                             If list.SelectedItems.Count > 0 Then EditValue = Properties.GetKeyValue(list.SelectedItems(0).Tag)
+                             If list.SelectedItems.Count > 0 Then EditValue = RowValue(list.SelectedItems(0).Tag)
                              ClosePopup()
                          End Sub
             AddHandler list.Click, Sub(s, e) choose()

@@ -293,6 +293,7 @@ Namespace DevExpress.XtraEditors.Repository
             If b Is DBNull.Value Then b = Nothing
             If a Is Nothing OrElse b Is Nothing Then Return a Is b
             If Equals(a, b) Then Return True
+            If TypeOf a Is Global.DevExpress.Xpo.PersistentBase OrElse TypeOf b Is Global.DevExpress.Xpo.PersistentBase Then Return False
             If IsNumeric(a) AndAlso IsNumeric(b) AndAlso Not TypeOf a Is String AndAlso Not TypeOf b Is String Then Return CDec(a) = CDec(b)
             Return Object.Equals(a.ToString(), b.ToString()) AndAlso (a.GetType() Is b.GetType() OrElse TypeOf a Is String OrElse TypeOf b Is String)
         End Function
@@ -342,9 +343,16 @@ Namespace DevExpress.XtraEditors.Repository
         Public Function GetRowDisplayText(row As Object) As String
             Return Convert.ToString(DataAccess.Value(row, If(DisplayMember = "", ValueMember, DisplayMember)))
         End Function
+        ''' <summary>The row whose key is keyValue; for a persistent object (a bound reference), the row that is it or has its key.</summary>
         Public Function GetDataSourceRowByKeyValue(keyValue As Object) As Object
             If keyValue Is Nothing OrElse keyValue Is DBNull.Value Then Return Nothing
-            Return GetRows().FirstOrDefault(Function(r) DataAccess.SameValue(GetKeyValue(r), keyValue))
+            Dim rows = GetRows()
+            If TypeOf keyValue Is Global.DevExpress.Xpo.PersistentBase Then
+                If rows.Contains(keyValue) Then Return keyValue
+                keyValue = GetKeyValue(keyValue)
+                If keyValue Is Nothing Then Return Nothing
+            End If
+            Return rows.FirstOrDefault(Function(r) DataAccess.SameValue(GetKeyValue(r), keyValue))
         End Function
         Public Function GetDataSourceRowIndex(fieldName As String, value As Object) As Integer
             Return GetRows().FindIndex(Function(r) DataAccess.SameValue(DataAccess.Value(r, fieldName), value))
