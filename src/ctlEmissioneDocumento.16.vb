@@ -53,7 +53,7 @@ Partial Public Class ctlEmissioneDocumento
 
         _layoutControl = New DevExpress.XtraLayout.LayoutControl() With {.Dock = DockStyle.Fill}
         codeBox = New DevExpress.XtraEditors.TextEdit()
-        lookupButtonEdit = New DevExpress.XtraEditors.ButtonEdit() With {.Name = "TextEdit2"}
+        lookupButtonEdit = New DevExpress.XtraEditors.ButtonEdit() With {.Name = "znoni"}
         _searchBox = New DevExpress.XtraEditors.TextEdit()
         _websiteLink = New DevExpress.XtraEditors.HyperLinkEdit()
         _notesMemo = New DevExpress.XtraEditors.MemoEdit()
