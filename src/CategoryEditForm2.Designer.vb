@@ -227,9 +227,9 @@ Partial Class CategoryEditForm2
         Me.ParentLookup.MenuManager = Me.GetBarManager()
         Me.ParentLookup.Name = "LookUpEdit_reparto"
         Me.ParentLookup.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ParentLookup.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("nome", "nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("etichetta", "etichetta", 62, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("categoria_parent", "categoria madre", 68, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far)})
+        Me.ParentLookup.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("etichetta", "etichetta", 62, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("categoria_parent", "categoria madre", 68, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far)})
         Me.ParentLookup.Properties.DataSource = Me.ParentCategories
-        Me.ParentLookup.Properties.DisplayMember = "nome"
+        Me.ParentLookup.Properties.DisplayMember = "descrizione"
         Me.ParentLookup.Properties.NullText = "tutti i reparti"
         Me.ParentLookup.Properties.ValueMember = "gid"
         Me.ParentLookup.Size = New System.Drawing.Size(596, 20)

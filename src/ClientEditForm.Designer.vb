@@ -79,9 +79,9 @@ Partial Class ClientEditForm
         Me.ClientTypeEdit.MenuManager = Me.BarManager
         Me.ClientTypeEdit.Name = "lue_idTipoCliente"
         Me.ClientTypeEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ClientTypeEdit.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("denominazione", "denominazione", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.ClientTypeEdit.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "denominazione", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.ClientTypeEdit.Properties.DataSource = Me.ClientTypes
-        Me.ClientTypeEdit.Properties.DisplayMember = "denominazione"
+        Me.ClientTypeEdit.Properties.DisplayMember = "descrizione"
         Me.ClientTypeEdit.Properties.ValueMember = "gid"
         Me.ClientTypeEdit.Size = New System.Drawing.Size(644, 20)
         Me.ClientTypeEdit.StyleController = Me.LayoutControl

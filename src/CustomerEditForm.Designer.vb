@@ -74,9 +74,9 @@ Partial Public NotInheritable Class CustomerEditForm
         Me.PriceListEdit.Name = "LookUpEdit1"
         Me.PriceListEdit.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
         Me.PriceListEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.ClearText)})
-        Me.PriceListEdit.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("oid", "oid", 24, DevExpress.Utils.FormatType.None, "", False, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("nome", "nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.PriceListEdit.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("oid", "oid", 24, DevExpress.Utils.FormatType.None, "", False, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.PriceListEdit.Properties.DataSource = Me.PriceListView
-        Me.PriceListEdit.Properties.DisplayMember = "nome"
+        Me.PriceListEdit.Properties.DisplayMember = "descrizione"
         Me.PriceListEdit.Properties.NullText = "<NULL>"
         Me.PriceListEdit.Properties.ValueMember = "oid"
         Me.PriceListEdit.Size = New System.Drawing.Size(647, 20)

@@ -114,7 +114,7 @@ Partial Class DiscountForm2
         'ProducerColumn
         '
         Me.ProducerColumn.ColumnEdit = Me.ProducerLookup
-        Me.ProducerColumn.FieldName = "ProduttoreForeignKey"
+        Me.ProducerColumn.FieldName = "produttore"
         Me.ProducerColumn.Name = "gridColumnDescrizione"
         Me.ProducerColumn.OptionsColumn.AllowEdit = False
         Me.ProducerColumn.Visible = True

@@ -129,9 +129,9 @@ Partial Class ExpenseDueForm
         Me.PaymentTypeEdit.MenuManager = Me.GetBarManager()
         Me.PaymentTypeEdit.Name = "TipoPagamento"
         Me.PaymentTypeEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
-        Me.PaymentTypeEdit.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("nome", "Modalità di pagamento", 63, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.PaymentTypeEdit.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Modalità di pagamento", 63, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near)})
         Me.PaymentTypeEdit.Properties.DataSource = Me.PaymentTypes
-        Me.PaymentTypeEdit.Properties.DisplayMember = "nome"
+        Me.PaymentTypeEdit.Properties.DisplayMember = "descrizione"
         Me.PaymentTypeEdit.Properties.NullText = String.Empty
         Me.PaymentTypeEdit.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
         Me.PaymentTypeEdit.Properties.ValueMember = "gid"

@@ -159,9 +159,9 @@ Partial Class LottoEditForm
         Me.LU_idArticolo.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 12.0!)
         Me.LU_idArticolo.Properties.Appearance.Options.UseFont = True
         Me.LU_idArticolo.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.LU_idArticolo.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("barcode", "Codice giro", 83, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("nome", "nome", 88, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.LU_idArticolo.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("barcode", "Codice giro", 83, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "nome", 88, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.LU_idArticolo.Properties.DataSource = Me.XpCollection1
-        Me.LU_idArticolo.Properties.DisplayMember = "nome"
+        Me.LU_idArticolo.Properties.DisplayMember = "descrizione"
         Me.LU_idArticolo.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
         Me.LU_idArticolo.Properties.ValueMember = "codiceGiro"
         Me.LU_idArticolo.Size = New System.Drawing.Size(673, 26)

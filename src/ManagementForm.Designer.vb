@@ -151,9 +151,9 @@ Partial Class ManagementForm
         '
         Me.TypeLookUp.AutoHeight = False
         Me.TypeLookUp.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.TypeLookUp.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("nome", "nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.TypeLookUp.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.TypeLookUp.DataSource = Me.CustomerTypesSource
-        Me.TypeLookUp.DisplayMember = "nome"
+        Me.TypeLookUp.DisplayMember = "descrizione"
         Me.TypeLookUp.Name = "RepositoryItemLookUpEdit1"
         Me.TypeLookUp.ValueMember = "gid"
         '

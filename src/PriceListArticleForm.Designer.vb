@@ -211,9 +211,9 @@ Partial Class PriceListArticleForm
         Me.PriceListLookUp.MenuManager = Me.GetBarManager()
         Me.PriceListLookUp.Name = "PriceListLookUp"
         Me.PriceListLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.PriceListLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("nome", "nome", 150, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.PriceListLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "nome", 150, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.PriceListLookUp.Properties.DataSource = Me.PriceListCollection
-        Me.PriceListLookUp.Properties.DisplayMember = "nome"
+        Me.PriceListLookUp.Properties.DisplayMember = "descrizione"
         Me.PriceListLookUp.Properties.ValueMember = "gid"
         Me.PriceListLookUp.Size = New System.Drawing.Size(629, 20)
         Me.PriceListLookUp.StyleController = Me.DataLayout
@@ -235,9 +235,9 @@ Partial Class PriceListArticleForm
         Me.ArticleLookUp.MenuManager = Me.GetBarManager()
         Me.ArticleLookUp.Name = "ArticleLookUp"
         Me.ArticleLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ArticleLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("codice", "codice", 57, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("nome", "nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.ArticleLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("codice", "codice", 57, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.ArticleLookUp.Properties.DataSource = Me.ArticleCollection
-        Me.ArticleLookUp.Properties.DisplayMember = "nome"
+        Me.ArticleLookUp.Properties.DisplayMember = "descrizione"
         Me.ArticleLookUp.Properties.ValueMember = "gid"
         Me.ArticleLookUp.Size = New System.Drawing.Size(629, 20)
         Me.ArticleLookUp.StyleController = Me.DataLayout
@@ -297,9 +297,9 @@ Partial Class PriceListArticleForm
         Me.VatCodeLookUp.MenuManager = Me.GetBarManager()
         Me.VatCodeLookUp.Name = "VatCodeLookUp"
         Me.VatCodeLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.VatCodeLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358725077), "Lingua", 39, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("nome", "nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Percentuale", "Percentuale", 67, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far)})
+        Me.VatCodeLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358725077), "Lingua", 39, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Percentuale", "Percentuale", 67, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far)})
         Me.VatCodeLookUp.Properties.DataSource = Me.VatCodeCollection
-        Me.VatCodeLookUp.Properties.DisplayMember = "nome"
+        Me.VatCodeLookUp.Properties.DisplayMember = "descrizione"
         Me.VatCodeLookUp.Properties.ValueMember = "gid"
         Me.VatCodeLookUp.Size = New System.Drawing.Size(275, 20)
         Me.VatCodeLookUp.StyleController = Me.DataLayout
@@ -321,9 +321,9 @@ Partial Class PriceListArticleForm
         Me.DepartmentLookUp.MenuManager = Me.GetBarManager()
         Me.DepartmentLookUp.Name = "DepartmentLookUp"
         Me.DepartmentLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.DepartmentLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("categoria", "categoria", 82, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("nome", "nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.DepartmentLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("categoria", "categoria", 82, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.DepartmentLookUp.Properties.DataSource = Me.DepartmentCollection
-        Me.DepartmentLookUp.Properties.DisplayMember = "nome"
+        Me.DepartmentLookUp.Properties.DisplayMember = "descrizione"
         Me.DepartmentLookUp.Properties.ValueMember = "gid"
         Me.DepartmentLookUp.Size = New System.Drawing.Size(276, 20)
         Me.DepartmentLookUp.StyleController = Me.DataLayout

@@ -92,9 +92,9 @@ Partial Class RepairStatusDialog
         Me.StatusLookUp.Location = New System.Drawing.Point(106, 36)
         Me.StatusLookUp.Name = "LookUpEdit1"
         Me.StatusLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.StatusLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("nome", "Nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.StatusLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Nome", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.StatusLookUp.Properties.DataSource = Me.Statuses
-        Me.StatusLookUp.Properties.DisplayMember = "nome"
+        Me.StatusLookUp.Properties.DisplayMember = "descrizione"
         Me.StatusLookUp.Properties.ValueMember = "gid"
         Me.StatusLookUp.Size = New System.Drawing.Size(485, 20)
         Me.StatusLookUp.StyleController = Me.LayoutControl

@@ -112,9 +112,9 @@ Partial Public Class SiteEditForm
         Me.CustomerLookUp.MenuManager = Me.BarManager
         Me.CustomerLookUp.Name = "idCliente"
         Me.CustomerLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.CustomerLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("nome", "cliente", 85, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.CustomerLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "cliente", 85, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.CustomerLookUp.Properties.DataSource = Me.CustomerCollection
-        Me.CustomerLookUp.Properties.DisplayMember = "nome"
+        Me.CustomerLookUp.Properties.DisplayMember = "descrizione"
         Me.CustomerLookUp.Properties.ValueMember = "gid"
         Me.CustomerLookUp.Size = New System.Drawing.Size(646, 20)
         Me.CustomerLookUp.StyleController = Me.DataLayout
