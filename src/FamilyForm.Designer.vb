@@ -150,9 +150,9 @@ Partial Class FamilyForm
         '
         Me.SizeLookup.AutoHeight = False
         Me.SizeLookup.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.SizeLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Caption", "Caption", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358723674), ResourceStringResolver.GetString(358806506), 61, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.SizeLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Caption", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358723674), ResourceStringResolver.GetString(358806506), 61, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.SizeLookup.DataSource = Me.Sizes
-        Me.SizeLookup.DisplayMember = "Caption"
+        Me.SizeLookup.DisplayMember = "descrizione"
         Me.SizeLookup.Name = "RiLkpTaglie"
         Me.SizeLookup.NullText = "(non definito)"
         Me.SizeLookup.ValueMember = "gid"
@@ -175,9 +175,9 @@ Partial Class FamilyForm
         '
         Me.ColorLookup.AutoHeight = False
         Me.ColorLookup.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ColorLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Caption", "Caption", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.ColorLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Caption", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.ColorLookup.DataSource = Me.Colors
-        Me.ColorLookup.DisplayMember = "Caption"
+        Me.ColorLookup.DisplayMember = "descrizione"
         Me.ColorLookup.Name = "RiLkpTaglie2"
         Me.ColorLookup.NullText = ResourceStringResolver.GetString(358725025)
         Me.ColorLookup.ValueMember = "gid"
@@ -258,7 +258,7 @@ Partial Class FamilyForm
         '
         'NameColumn
         '
-        Me.NameColumn.FieldName = "Caption"
+        Me.NameColumn.FieldName = "descrizione"
         Me.NameColumn.Name = "Descrizione"
         Me.NameColumn.Visible = True
         Me.NameColumn.VisibleIndex = 0
@@ -266,7 +266,7 @@ Partial Class FamilyForm
         'ManufacturerColumn
         '
         Me.ManufacturerColumn.ColumnEdit = Me.ManufacturerLookup
-        Me.ManufacturerColumn.FieldName = "produttore"
+        Me.ManufacturerColumn.FieldName = "idProduttore"
         Me.ManufacturerColumn.Name = "colSIdProduttore"
         Me.ManufacturerColumn.Visible = True
         Me.ManufacturerColumn.VisibleIndex = 2
@@ -275,9 +275,9 @@ Partial Class FamilyForm
         '
         Me.ManufacturerLookup.AutoHeight = False
         Me.ManufacturerLookup.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ManufacturerLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632942), ResourceStringResolver.GetString(358725242), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Caption", "Caption", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358725206), ResourceStringResolver.GetString(358725191), 50, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.ManufacturerLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632942), ResourceStringResolver.GetString(358725242), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Caption", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358725206), ResourceStringResolver.GetString(358725191), 50, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.ManufacturerLookup.DataSource = Me.Manufacturers
-        Me.ManufacturerLookup.DisplayMember = "Caption"
+        Me.ManufacturerLookup.DisplayMember = "descrizione"
         Me.ManufacturerLookup.Name = ResourceStringResolver.GetString(358999969)
         Me.ManufacturerLookup.ValueMember = "gid"
         '
@@ -289,7 +289,7 @@ Partial Class FamilyForm
         'VatColumn
         '
         Me.VatColumn.ColumnEdit = Me.VatLookup
-        Me.VatColumn.FieldName = "codiceIvaObj"
+        Me.VatColumn.FieldName = "idCodiceIVA"
         Me.VatColumn.Name = "GridColumn23"
         Me.VatColumn.Visible = True
         Me.VatColumn.VisibleIndex = 4
@@ -298,9 +298,9 @@ Partial Class FamilyForm
         '
         Me.VatLookup.AutoHeight = False
         Me.VatLookup.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.VatLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358725077), ResourceStringResolver.GetString(358725081), 39, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Caption", "Caption", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Aliquota", "Aliquota", 67, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far)})
+        Me.VatLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358725077), ResourceStringResolver.GetString(358725081), 39, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Caption", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Aliquota", "Aliquota", 67, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far)})
         Me.VatLookup.DataSource = Me.VatCodes
-        Me.VatLookup.DisplayMember = "Caption"
+        Me.VatLookup.DisplayMember = "descrizione"
         Me.VatLookup.Name = "rilkpLuCodiceIva"
         Me.VatLookup.ValueMember = "gid"
         '
@@ -320,9 +320,9 @@ Partial Class FamilyForm
         '
         Me.DepartmentLookup.AutoHeight = False
         Me.DepartmentLookup.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.DepartmentLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618881), ResourceStringResolver.GetString(358724979), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Caption", "Caption", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.DepartmentLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618881), ResourceStringResolver.GetString(358724979), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Caption", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.DepartmentLookup.DataSource = Me.Departments
-        Me.DepartmentLookup.DisplayMember = "Caption"
+        Me.DepartmentLookup.DisplayMember = "descrizione"
         Me.DepartmentLookup.Name = "rilkpDepartiment"
         Me.DepartmentLookup.ValueMember = "gid"
         '
@@ -335,7 +335,7 @@ Partial Class FamilyForm
         '
         Me.CommodityColumn.Caption = "Categoria prodotti"
         Me.CommodityColumn.ColumnEdit = Me.CommodityLookup
-        Me.CommodityColumn.FieldName = "idFamigliaCategoria"
+        Me.CommodityColumn.FieldName = "idMerceologica"
         Me.CommodityColumn.Name = "colIVA"
         Me.CommodityColumn.Visible = True
         Me.CommodityColumn.VisibleIndex = 3
@@ -344,9 +344,9 @@ Partial Class FamilyForm
         '
         Me.CommodityLookup.AutoHeight = False
         Me.CommodityLookup.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.CommodityLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632907), ResourceStringResolver.GetString(358692637), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Caption", "Caption", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.CommodityLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632907), ResourceStringResolver.GetString(358692637), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Caption", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.CommodityLookup.DataSource = Me.CommodityCategories
-        Me.CommodityLookup.DisplayMember = "Caption"
+        Me.CommodityLookup.DisplayMember = "descrizione"
         Me.CommodityLookup.Name = "rilkpMerceologicaReparto"
         Me.CommodityLookup.ValueMember = "gid"
         '
@@ -415,9 +415,9 @@ Partial Class FamilyForm
         '
         Me.SupplierLookup.AutoHeight = False
         Me.SupplierLookup.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.SupplierLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632925), ResourceStringResolver.GetString(358724301), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Caption", "Caption", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.SupplierLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632925), ResourceStringResolver.GetString(358724301), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Caption", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.SupplierLookup.DataSource = Me.Suppliers
-        Me.SupplierLookup.DisplayMember = "Caption"
+        Me.SupplierLookup.DisplayMember = "descrizione"
         Me.SupplierLookup.Name = "riLkpFornitori"
         Me.SupplierLookup.ValueMember = "gid"
         '
@@ -449,9 +449,9 @@ Partial Class FamilyForm
         '
         Me.SizeSystemLookup.AutoHeight = False
         Me.SizeSystemLookup.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.SizeSystemLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Caption", "Caption", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358684836), ResourceStringResolver.GetString(358684836), 50, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.SizeSystemLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Caption", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358684836), ResourceStringResolver.GetString(358684836), 50, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.SizeSystemLookup.DataSource = Me.SizeSystems
-        Me.SizeSystemLookup.DisplayMember = "Caption"
+        Me.SizeSystemLookup.DisplayMember = "descrizione"
         Me.SizeSystemLookup.Name = "riLuColore"
         Me.SizeSystemLookup.ValueMember = "gid"
         '
@@ -464,16 +464,16 @@ Partial Class FamilyForm
         '
         Me.SeasonColumn.Caption = "Stagione"
         Me.SeasonColumn.ColumnEdit = Me.SeasonLookup
-        Me.SeasonColumn.FieldName = "idStagione"
+        Me.SeasonColumn.FieldName = "stagione"
         Me.SeasonColumn.Name = "GridColumn2"
         '
         'SeasonLookup
         '
         Me.SeasonLookup.AutoHeight = False
         Me.SeasonLookup.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.SeasonLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Caption", "Caption", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358727541), ResourceStringResolver.GetString(358727541), 34, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far)})
+        Me.SeasonLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Caption", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358727541), ResourceStringResolver.GetString(358727541), 34, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far)})
         Me.SeasonLookup.DataSource = Me.Seasons
-        Me.SeasonLookup.DisplayMember = "Caption"
+        Me.SeasonLookup.DisplayMember = "descrizione"
         Me.SeasonLookup.Name = ResourceStringResolver.GetString(358806448)
         Me.SeasonLookup.ValueMember = "gid"
         '
@@ -492,9 +492,9 @@ Partial Class FamilyForm
         '
         Me.GenderLookup.AutoHeight = False
         Me.GenderLookup.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GenderLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Caption", ResourceStringResolver.GetString(358614614), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GenderLookup.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", ResourceStringResolver.GetString(358614614), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.GenderLookup.DataSource = Me.Genders
-        Me.GenderLookup.DisplayMember = "Caption"
+        Me.GenderLookup.DisplayMember = "descrizione"
         Me.GenderLookup.Name = "rilkoCodiceDesc"
         Me.GenderLookup.ValueMember = "gid"
         '
