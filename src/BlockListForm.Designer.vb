@@ -126,7 +126,7 @@ Partial Class BlockListForm
         '
         Me.ArticoloColumn.Caption = "Codice"
         Me.ArticoloColumn.ColumnEdit = Me.ArticoloLookUp
-        Me.ArticoloColumn.FieldName = "id_articolo"
+        Me.ArticoloColumn.FieldName = "gidArticolo"
         Me.ArticoloColumn.Name = "gridColumn_id"
         Me.ArticoloColumn.Visible = True
         Me.ArticoloColumn.VisibleIndex = 0
@@ -136,11 +136,11 @@ Partial Class BlockListForm
         '
         Me.ArticoloLookUp.AutoHeight = False
         Me.ArticoloLookUp.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ArticoloLookUp.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("id", "Codice", 57, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "descrizione", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.ArticoloLookUp.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("idArticolo", "Codice", 57, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "descrizione", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.ArticoloLookUp.DataSource = Me.ArticoliCollection
-        Me.ArticoloLookUp.DisplayMember = "id"
+        Me.ArticoloLookUp.DisplayMember = "idArticolo"
         Me.ArticoloLookUp.Name = "repositoryItemLookUpEdit1"
-        Me.ArticoloLookUp.ValueMember = "oid"
+        Me.ArticoloLookUp.ValueMember = "gid"
         '
         'ArticoliCollection
         '
@@ -151,7 +151,7 @@ Partial Class BlockListForm
         '
         Me.DescriptionColumn.Caption = "Id articolo"
         Me.DescriptionColumn.ColumnEdit = Me.DescriptionLookUp
-        Me.DescriptionColumn.FieldName = "id_articolo"
+        Me.DescriptionColumn.FieldName = "gidArticolo"
         Me.DescriptionColumn.Name = "gridColumn_idArticolo"
         Me.DescriptionColumn.Visible = True
         Me.DescriptionColumn.VisibleIndex = 1
@@ -161,17 +161,17 @@ Partial Class BlockListForm
         '
         Me.DescriptionLookUp.AutoHeight = False
         Me.DescriptionLookUp.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.DescriptionLookUp.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "descrizione", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("id", "Codice", 57, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.DescriptionLookUp.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "descrizione", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("idArticolo", "Codice", 57, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.DescriptionLookUp.DataSource = Me.ArticoliCollection
         Me.DescriptionLookUp.DisplayMember = "descrizione"
         Me.DescriptionLookUp.Name = "repositoryItemLookUpEdit2"
-        Me.DescriptionLookUp.ValueMember = "oid"
+        Me.DescriptionLookUp.ValueMember = "gid"
         '
         'PostazioneColumn
         '
         Me.PostazioneColumn.Caption = "Descrizione"
         Me.PostazioneColumn.ColumnEdit = Me.PostazioneLookUp
-        Me.PostazioneColumn.FieldName = "id_Postazione"
+        Me.PostazioneColumn.FieldName = "gidPostazione"
         Me.PostazioneColumn.Name = "gridColumn_descrizione"
         '
         'PostazioneLookUp
@@ -182,7 +182,7 @@ Partial Class BlockListForm
         Me.PostazioneLookUp.DataSource = Me.PostazioniCollection
         Me.PostazioneLookUp.DisplayMember = "descrizione"
         Me.PostazioneLookUp.Name = "repositoryItemLookUpEdit_descrizione"
-        Me.PostazioneLookUp.ValueMember = "oid"
+        Me.PostazioneLookUp.ValueMember = "gid"
         '
         'PostazioniCollection
         '

@@ -520,9 +520,9 @@ Partial Class DataEntryForm2
         Me.rlunazione.Location = New System.Drawing.Point(567, 146)
         Me.rlunazione.Name = "rlunazione"
         Me.rlunazione.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.rlunazione.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("des", "des", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.rlunazione.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "des", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.rlunazione.Properties.DataSource = Me.xpc2x
-        Me.rlunazione.Properties.DisplayMember = "des"
+        Me.rlunazione.Properties.DisplayMember = "descrizione"
         Me.rlunazione.Properties.ValueMember = "idDoc"
         Me.rlunazione.Size = New System.Drawing.Size(373, 20)
         Me.rlunazione.StyleController = Me.LayoutControl1
@@ -604,9 +604,9 @@ Partial Class DataEntryForm2
         Me.rlutipocatDoc.Location = New System.Drawing.Point(116, 146)
         Me.rlutipocatDoc.Name = "rlutipocatDoc"
         Me.rlutipocatDoc.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.rlutipocatDoc.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("des", "des", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.rlutipocatDoc.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "des", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.rlutipocatDoc.Properties.DataSource = Me.xpc2x
-        Me.rlutipocatDoc.Properties.DisplayMember = "des"
+        Me.rlutipocatDoc.Properties.DisplayMember = "descrizione"
         Me.rlutipocatDoc.Properties.NullText = ""
         Me.rlutipocatDoc.Properties.ValueMember = "idDoc"
         Me.rlutipocatDoc.Size = New System.Drawing.Size(343, 20)

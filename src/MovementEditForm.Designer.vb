@@ -164,9 +164,9 @@ Partial Class MovementEditForm
         Me.PaymentTypeLookUp.Location = New System.Drawing.Point(98, 38)
         Me.PaymentTypeLookUp.Name = "tipo"
         Me.PaymentTypeLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.PaymentTypeLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Value", "Value", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.[Near]), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Gid", "Gid", 31, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.[Near])})
+        Me.PaymentTypeLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Value", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.[Near]), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Gid", "Gid", 31, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.[Near])})
         Me.PaymentTypeLookUp.Properties.DataSource = Me.PaymentTypes
-        Me.PaymentTypeLookUp.Properties.DisplayMember = "Value"
+        Me.PaymentTypeLookUp.Properties.DisplayMember = "descrizione"
         Me.PaymentTypeLookUp.Properties.ValueMember = "gid"
         Me.PaymentTypeLookUp.Size = New System.Drawing.Size(417, 20)
         Me.PaymentTypeLookUp.StyleController = Me.LayoutControl
@@ -181,9 +181,9 @@ Partial Class MovementEditForm
         Me.CustomerLookUp.Location = New System.Drawing.Point(98, 12)
         Me.CustomerLookUp.Name = "clienteSelector"
         Me.CustomerLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.CustomerLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("gid_numeric", "Codice", 15, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.[Far]), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("cognome_e_nome", 54, "Cognome e Nome")})
+        Me.CustomerLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("idCliente", "Codice", 15, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.[Far]), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", 54, "Cognome e Nome")})
         Me.CustomerLookUp.Properties.DataSource = Me.Customers
-        Me.CustomerLookUp.Properties.DisplayMember = "cognome_e_nome"
+        Me.CustomerLookUp.Properties.DisplayMember = "descrizione"
         Me.CustomerLookUp.Properties.ValueMember = "gid"
         Me.CustomerLookUp.Size = New System.Drawing.Size(366, 20)
         Me.CustomerLookUp.StyleController = Me.LayoutControl

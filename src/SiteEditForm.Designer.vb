@@ -178,9 +178,9 @@ Partial Public Class SiteEditForm
         Me.CountryLookUp.MenuManager = Me.BarManager
         Me.CountryLookUp.Name = "nazione"
         Me.CountryLookUp.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.CountryLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("italia", "italia", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.CountryLookUp.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "italia", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.CountryLookUp.Properties.DataSource = Me.CountryCollection
-        Me.CountryLookUp.Properties.DisplayMember = "italia"
+        Me.CountryLookUp.Properties.DisplayMember = "descrizione"
         Me.CountryLookUp.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
         Me.CountryLookUp.Properties.ValueMember = "gid"
         Me.CountryLookUp.Size = New System.Drawing.Size(646, 20)

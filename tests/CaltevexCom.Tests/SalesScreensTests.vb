@@ -77,8 +77,8 @@ Public Class SalesScreensTests
         Dim ids = AddCustomerWithDocuments()
         Using f As New MovementEditForm(ids(0), Guid.NewGuid)
             f.Show() : Application.DoEvents()
-            Assert.Equal("Cognome e Nome", f.CustomerLookUp.Properties.Columns("cognome_e_nome").Caption)
-            Assert.Equal(54, f.CustomerLookUp.Properties.Columns("cognome_e_nome").Width)
+            Assert.Equal("Cognome e Nome", f.CustomerLookUp.Properties.Columns("descrizione").Caption)
+            Assert.Equal(54, f.CustomerLookUp.Properties.Columns("descrizione").Width)
         End Using
     End Sub
 
