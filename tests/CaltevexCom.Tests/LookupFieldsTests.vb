@@ -53,4 +53,24 @@ Public Class LookupFieldsTests
         End Using
     End Sub
 
+    ' Rentals, contracts page (MainForm2 opens New RentalContractsControl and activates it): the page is built and
+    ' lists the saved contracts with their customer.
+    <Fact>
+    Public Sub RentalContractsPageListsTheContracts()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim client As New cliente(uow) With {.gid = Guid.NewGuid(), .descrizione = "Rossi"}
+            Dim contract As New contratto(uow) With {.gid = Guid.NewGuid(), .idCliente = client, .num = 7}
+            uow.CommitChanges()
+        End Using
+        Using host As New Form(), page As New RentalContractsControl With {.Dock = DockStyle.Fill}
+            host.Controls.Add(page)
+            host.Show()
+            Application.DoEvents()
+            page.onActivate()
+            Assert.Equal(1, page.ItemsDetailView.RowCount)
+            Assert.Equal(7, page.ItemsDetailView.GetRowCellValue(0, page.ItemCodeColumn))
+        End Using
+    End Sub
+
 End Class
