@@ -115,7 +115,7 @@ Partial Public NotInheritable Class CustomerTypesForm
         'ListinoColumn
         '
         Me.ListinoColumn.ColumnEdit = Me.PriceListLookup
-        Me.ListinoColumn.FieldName = "gidListino"
+        Me.ListinoColumn.FieldName = "listino"
         Me.ListinoColumn.Name = "ListinoColumn"
         Me.ListinoColumn.Visible = True
         Me.ListinoColumn.VisibleIndex = 1
@@ -160,7 +160,7 @@ Partial Public NotInheritable Class CustomerTypesForm
         Me.PriceListLookup.DisplayMember = "descrizione"
         Me.PriceListLookup.Name = "PriceListLookup"
         Me.PriceListLookup.NullText = "Selezionare Listino"
-        Me.PriceListLookup.ValueMember = "internal_row_id"
+        Me.PriceListLookup.ValueMember = "gid"
         '
         'CustomerTypesForm
         '

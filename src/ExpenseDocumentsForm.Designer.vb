@@ -246,7 +246,7 @@ Partial Class ExpenseDocumentsForm
         'SupplierColumn
         '
         Me.SupplierColumn.ColumnEdit = Me.SupplierLookup
-        Me.SupplierColumn.FieldName = "FK_fornitore"
+        Me.SupplierColumn.FieldName = "idFornitore"
         Me.SupplierColumn.Name = "grcFK_tipoConto"
         Me.SupplierColumn.Visible = True
         Me.SupplierColumn.VisibleIndex = 1
