@@ -197,8 +197,8 @@ Partial Public NotInheritable Class CustomerForm
         Dim wReport As New AffiliationsReport
         Try
             wReport.DataSource = GetAffiliationsCollection()
-            wReport.Parameters("").Value = GetEndDateEdit().EditValue
-            wReport.Parameters("").Value = GetStartDateEdit().EditValue
+            wReport.Parameters("pA").Value = GetEndDateEdit().EditValue
+            wReport.Parameters("pDa").Value = GetStartDateEdit().EditValue
             Dim wTool As New ReportPrintTool(wReport)
             Try
                 ' The wait form is shown before the preview is built and closed from the preview's
@@ -222,8 +222,8 @@ Partial Public NotInheritable Class CustomerForm
         Dim wReport As New AffiliationResultsReport
         Try
             wReport.DataSource = GetAffiliationsCollection()
-            wReport.Parameters("").Value = GetEndDateEdit().EditValue
-            wReport.Parameters("").Value = GetStartDateEdit().EditValue
+            wReport.Parameters("parameter2").Value = GetEndDateEdit().EditValue
+            wReport.Parameters("parameter1").Value = GetStartDateEdit().EditValue
             Dim wTool As New ReportPrintTool(wReport)
             Try
                 Startup.GetMainForm().ShowWaitForm()
