@@ -88,7 +88,7 @@ Partial Class VatCodeForm
         '
         'colName
         '
-        Me.colName.FieldName = "key"
+        Me.colName.FieldName = "IdIva"
         Me.colName.Name = "colName"
         Me.colName.Visible = True
         Me.colName.VisibleIndex = 0
@@ -106,7 +106,7 @@ Partial Class VatCodeForm
         '
         Me.GridColumn3.DisplayFormat.FormatString = "n2"
         Me.GridColumn3.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.GridColumn3.FieldName = "aliquota"
+        Me.GridColumn3.FieldName = "Percentuale"
         Me.GridColumn3.Name = "GridColumn3"
         Me.GridColumn3.Visible = True
         Me.GridColumn3.VisibleIndex = 2
@@ -152,7 +152,7 @@ Partial Class VatCodeForm
         'GridColumn9
         '
         Me.GridColumn9.ColumnEdit = Me.RepositoryItemLookUpEdit2
-        Me.GridColumn9.FieldName = "paese"
+        Me.GridColumn9.FieldName = "esigibilita"
         Me.GridColumn9.Name = "GridColumn9"
         Me.GridColumn9.Visible = True
         Me.GridColumn9.VisibleIndex = 4

@@ -25,9 +25,9 @@ Public NotInheritable Class VatCodeForm
 
         ' Add any initialization after the InitializeComponent() call.
         CType(RepositoryItemLookUpEdit2, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).DataSource = ElectronicInvoiceExporter.LoadVatChargeabilities()
-        ' The country column shows the chargeability description but stores its gid in paese.
+        ' The chargeability column shows the chargeability description and stores its id in esigibilita.
         CType(RepositoryItemLookUpEdit2, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).DisplayMember = "descrizione"
-        CType(RepositoryItemLookUpEdit2, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).ValueMember = "gid"
+        CType(RepositoryItemLookUpEdit2, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase).ValueMember = "id"
 
         _layoutKey = "iva"
         Me.TopPanel.BindGridClient(Me.GridControl1)
