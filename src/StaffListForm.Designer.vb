@@ -169,7 +169,7 @@ Partial Class StaffListForm
         'ColorColumn
         '
         Me.ColorColumn.ColumnEdit = Me.ColorEditor
-        Me.ColorColumn.FieldName = "multiDominio"
+        Me.ColorColumn.FieldName = "colore"
         Me.ColorColumn.Name = "GridColumn19"
         Me.ColorColumn.Visible = True
         Me.ColorColumn.VisibleIndex = 6
