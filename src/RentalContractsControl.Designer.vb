@@ -244,7 +244,7 @@ Partial Class RentalContractsControl
         '
         'NoteColumn
         '
-        Me.NoteColumn.FieldName = "dataRientro"
+        Me.NoteColumn.FieldName = "dataRientroEffettiva"
         Me.NoteColumn.Name = "GridColumn16"
         Me.NoteColumn.Visible = True
         Me.NoteColumn.VisibleIndex = 7
