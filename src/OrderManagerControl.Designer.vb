@@ -427,7 +427,7 @@ Partial Class OrderManagerControl
         '
         'GC_data_pagamento
         '
-        Me.GC_data_pagamento.FieldName = "_data_pagamento"
+        Me.GC_data_pagamento.FieldName = "dataPagamento"
         Me.GC_data_pagamento.Name = "GC_data_pagamento"
         '
         'GC_data_dislocamento
