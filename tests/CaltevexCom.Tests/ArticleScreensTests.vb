@@ -37,22 +37,8 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
-    ' Promotions CRUD+ (new promotion): the edit window opens for a new promotion with the designer's sub-type choice checked.
-    <Fact>
-    Public Sub NewPromotionEditWindowOpens()
-        UseFreshStore()
-        Using uow As New UnitOfWork()
-            Dim promotion As New promozione(uow) With {.gid = Guid.Empty}
-            Using f As New PromotionEditForm(promotion, Sub(ByRef r As BASE_ALL, ByRef ok As Boolean) ok = True)
-                f.Show()
-                Application.DoEvents()
-                Assert.True(f.GetArchivedCheck().Checked)
-                Assert.True(f.GetArchivedCheck().Visible)
-            End Using
-        End Using
-    End Sub
-
-    ' Promotions CRUD+ (sub-type): picking the first sub-type radio sets sub-type 0 and hides the article grid, as a saved promotion of sub-type 0 is shown.
+    ' Promotions CRUD+ (new promotion, sub-type): the edit window opens for a new promotion with the designer's sub-type choice
+    ' checked; picking the first sub-type radio sets sub-type 0 and hides the article grid, as a saved promotion of sub-type 0 is shown.
     <Fact>
     Public Sub FirstSubTypeRadioSetsSubTypeZero()
         UseFreshStore()
@@ -61,6 +47,7 @@ Public Class ArticleScreensTests
             Using f As New PromotionEditForm(promotion, Sub(ByRef r As BASE_ALL, ByRef ok As Boolean) ok = True)
                 f.Show()
                 Application.DoEvents()
+                Assert.True(f.GetArchivedCheck().Checked AndAlso f.GetArchivedCheck().Visible)
                 f.GetPercentOption().Checked = False
                 Assert.Equal(2, CInt(promotion.subTipo))
                 f.GetPercentOption().Checked = True

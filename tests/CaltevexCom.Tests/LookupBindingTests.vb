@@ -3,15 +3,15 @@ Imports System.Windows.Forms
 
 Public Class LookupBindingTests
 
-    ' Price lists, edit an article's price (PriceListArticleForm2.EditItem): the window shows the link's article and
-    ' price list, and an article picked in its lookup fills that article's prices and is saved as the link's article.
+    ' Price lists, edit an article's price (PriceListArticleForm2.EditItem): the window shows the link's article,
+    ' price list, VAT code and department by their description, and an article picked in its lookup fills that article's prices and is saved as the link's article.
     <Fact>
     Public Sub PriceListArticleWindowShowsTheLinksArticleAndSavesAnotherPickedOne()
         UseFreshStore()
         Dim linkGid, otherGid As Guid
         Using uow As New UnitOfWork()
-            Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D}
-            Dim dept As New Dipartimenti(uow) With {.gid = Guid.NewGuid()}
+            Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D, .descrizione = "Ordinaria"}
+            Dim dept As New Dipartimenti(uow) With {.gid = Guid.NewGuid(), .descrizione = "Abiti"}
             Dim list As New listino(uow) With {.gid = Guid.NewGuid(), .descrizione = "Ingrosso"}
             Dim art As New articolo(uow) With {.gid = Guid.NewGuid(), .descrizione = "Camicia", .idCodiceIVA = vat, .listinoVendita = 20D, .prezzoAcquisto = 8D}
             Dim other As New articolo(uow) With {.gid = Guid.NewGuid(), .descrizione = "Gonna", .idCodiceIVA = vat, .listinoVendita = 50D, .prezzoAcquisto = 25D}
@@ -27,6 +27,7 @@ Public Class LookupBindingTests
                 Application.DoEvents()
                 Assert.Equal(theObj.idArticolo.gid, CType(af.ArticleLookUp.GetSelectedDataRow(), articolo).gid)
                 Assert.Equal(theObj.idListino.gid, CType(af.PriceListLookUp.GetSelectedDataRow(), listino).gid)
+                Assert.Equal({"Camicia", "Ingrosso", "Ordinaria", "Abiti"}, {af.ArticleLookUp.Text, af.PriceListLookUp.Text, af.VatCodeLookUp.Text, af.DepartmentLookUp.Text})
                 Assert.Equal(20D, CDec(af.SalePriceEdit.EditValue))
 
                 af.ArticleLookUp.ItemIndex = af.ArticleLookUp.Properties.GetRows().FindIndex(Function(r) CType(r, articolo).gid = otherGid)
