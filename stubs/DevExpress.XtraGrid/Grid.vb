@@ -349,7 +349,7 @@ Namespace DevExpress.XtraGrid.Columns
             _view = view
         End Sub
 
-        ''' <summary>The column of the field; for a field that no column shows (a hidden-string placeholder), a column of no view.</summary>
+        ''' <summary>The column of the field; for a field that no column shows (a hidden-string placeholder, or a name the data lacks), a column of no view.</summary>
         Default Public Overloads ReadOnly Property Item(fieldName As String) As GridColumn
             Get
                 Return If(ColumnByFieldName(fieldName), New GridColumn() With {.FieldName = fieldName})
