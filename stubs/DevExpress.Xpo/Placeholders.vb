@@ -32,8 +32,9 @@ Namespace DevExpress.Xpo
             MyBase.New(name, {New BrowsableAttribute(False)})
         End Sub
 
-        ''' <summary>Whether a name is a hidden-string placeholder (the number of a hidden string).</summary>
+        ''' <summary>Whether a name is a hidden-string placeholder (the number of a hidden string, or the XML name the resolver makes of it: the number behind an underscore).</summary>
         Friend Shared Function IsPlaceholder(name As String) As Boolean
+            If name IsNot Nothing AndAlso name.StartsWith("_") Then name = name.Substring(1)
             Return name <> "" AndAlso name.All(AddressOf Char.IsDigit)
         End Function
 
