@@ -30,7 +30,7 @@ Friend NotInheritable Class AppPaths
 
     Friend Shared Function LoadStoredAppId() As String
         Dim dns As DNSettings = SettingsProvider.GetSettings()
-        Dim result As String = dns.getValue("HANDLER", String.Empty, String.Empty)
+        Dim result As String = dns.getValue(ResourceStringResolver.GetString(358682159), String.Empty, ResourceStringResolver.GetString(358670069))
         dns = Nothing
         Return result
 

@@ -302,7 +302,7 @@ fnd:
                     Return False
                 End If
 
-                VS.setValue(ResourceStringResolver.GetString(358681615), frm.GetTextValue, ResourceStringResolver.GetString(358640926))
+                AppPaths.SetStoredFolder(frm.GetTextValue)
 
                 TagliaService.SetAltFlag(frm.GetAltFlag())
                 TagliaService.SetOptionChecked(frm.IsOptionChecked())

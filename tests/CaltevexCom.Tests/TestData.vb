@@ -9,4 +9,30 @@ Friend Module TestData
         XpoDefault.Session = Nothing
     End Sub
 
+    ' The program keeps its settings in one file under the user's application data folder, read once; this
+    ' points that folder at dir, a folder of the test's own, and drops what was read, until the result is
+    ' disposed (which deletes dir).
+    Friend Function UseOwnSettings(dir As String) As IDisposable
+        Dim before = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+        Dim read = GetType(DNSettings).GetField("_doc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", dir)
+        read.SetValue(Nothing, Nothing)
+        Return New Restore(Sub()
+                               Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", before)
+                               read.SetValue(Nothing, Nothing)
+                               If IO.Directory.Exists(dir) Then IO.Directory.Delete(dir, True)
+                           End Sub)
+    End Function
+
+    Private Class Restore
+        Implements IDisposable
+        Private ReadOnly undo As Action
+        Friend Sub New(undo As Action)
+            Me.undo = undo
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            undo()
+        End Sub
+    End Class
+
 End Module
