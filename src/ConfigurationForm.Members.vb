@@ -11,7 +11,6 @@ Partial Public NotInheritable Class ConfigurationForm
         _printModeComboBox = New DevExpress.XtraEditors.ImageComboBoxEdit With {.Name = "PrintModeComboBox"}
         _summaryCodeTextEdit = New DevExpress.XtraEditors.TextEdit With {.Name = "SummaryCodeTextEdit"}
         _accessTokenEdit = New DevExpress.XtraEditors.TextEdit With {.Name = "AccessTokenEdit"}
-        _activationRadioGroup = New DevExpress.XtraEditors.RadioGroup With {.Name = "ActivationRadioGroup"}
         _appIdEdit = New DevExpress.XtraEditors.TextEdit With {.Name = "AppIdEdit"}
         _authMethodCombo = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "AuthMethodCombo"}
         _autoPrintCheck = New DevExpress.XtraEditors.CheckEdit With {.Name = "AutoPrintCheck"}
@@ -43,9 +42,6 @@ Partial Public NotInheritable Class ConfigurationForm
         _discountSwitch = New DevExpress.XtraEditors.ToggleSwitch With {.Name = "DiscountSwitch"}
         _emailSubjectEdit = New DevExpress.XtraEditors.TextEdit With {.Name = "EmailSubjectEdit"}
         _endpointAddressTextEdit = New DevExpress.XtraEditors.TextEdit With {.Name = "EndpointAddressTextEdit"}
-        _endpointEdit1 = New DevExpress.XtraEditors.TextEdit With {.Name = "EndpointEdit1"}
-        _endpointEdit2 = New DevExpress.XtraEditors.TextEdit With {.Name = "EndpointEdit2"}
-        _endpointEdit3 = New DevExpress.XtraEditors.TextEdit With {.Name = "EndpointEdit3"}
         _endpointPathTextEdit = New DevExpress.XtraEditors.TextEdit With {.Name = "EndpointPathTextEdit"}
         _endpointUserTextEdit = New DevExpress.XtraEditors.TextEdit With {.Name = "EndpointUserTextEdit"}
         _flagACheck = New DevExpress.XtraEditors.CheckEdit With {.Name = "FlagACheck"}
@@ -73,7 +69,6 @@ Partial Public NotInheritable Class ConfigurationForm
         _outputFileTextEdit = New DevExpress.XtraEditors.TextEdit With {.Name = "OutputFileTextEdit"}
         _passwordEdit = New DevExpress.XtraEditors.TextEdit With {.Name = "PasswordEdit"}
         _paymentRadioGroup = New DevExpress.XtraEditors.RadioGroup With {.Name = "PaymentRadioGroup"}
-        _pdfFolderEdit = New DevExpress.XtraEditors.ButtonEdit With {.Name = "PdfFolderEdit"}
         _portCombo = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "PortCombo"}
         _primaryButtonEdit = New DevExpress.XtraEditors.ButtonEdit With {.Name = "PrimaryButtonEdit"}
         _printBarcodesSwitch = New DevExpress.XtraEditors.ToggleSwitch With {.Name = "PrintBarcodesSwitch"}
@@ -82,7 +77,6 @@ Partial Public NotInheritable Class ConfigurationForm
         _printerStatusEdit = New DevExpress.XtraEditors.TextEdit With {.Name = "PrinterStatusEdit"}
         _programToggle = New DevExpress.XtraEditors.ToggleSwitch With {.Name = "ProgramToggle"}
         _progressiveNumberEdit = New DevExpress.XtraEditors.SpinEdit With {.Name = "ProgressiveNumberEdit"}
-        _progressiveSpinEdit = New DevExpress.XtraEditors.SpinEdit With {.Name = "ProgressiveSpinEdit"}
         _radioBox59 = New DevExpress.XtraEditors.RadioGroup With {.Name = "RadioBox59"}
         _receiptBarcodeSwitch = New DevExpress.XtraEditors.ToggleSwitch With {.Name = "ReceiptBarcodeSwitch"}
         _receiptTextEdit = New DevExpress.XtraEditors.TextEdit With {.Name = "ReceiptTextEdit"}
@@ -124,7 +118,6 @@ Partial Public NotInheritable Class ConfigurationForm
         _toggleSwitch2 = New DevExpress.XtraEditors.ToggleSwitch With {.Name = "ToggleSwitch2"}
         _toggleSwitch3 = New DevExpress.XtraEditors.ToggleSwitch With {.Name = "ToggleSwitch3"}
         _trackBar1 = New DevExpress.XtraEditors.TrackBarControl With {.Name = "TrackBar1"}
-        _valueTextEdit = New DevExpress.XtraEditors.TextEdit With {.Name = "ValueTextEdit"}
         _weekDaysEdit = New DevExpress.XtraScheduler.UI.WeekDaysCheckEdit With {.Name = "WeekDaysEdit"}
         _dayEndTimeEdit = New DevExpress.XtraEditors.TimeEdit With {.Name = "DayEndTimeEdit"}
         _dayStartTimeEdit = New DevExpress.XtraEditors.TimeEdit With {.Name = "DayStartTimeEdit"}
@@ -144,7 +137,8 @@ Partial Public NotInheritable Class ConfigurationForm
         AddHandler _folderButtonEdit.ButtonClick, AddressOf FolderButtonPressed
         AddHandler _buttonBox18.ButtonClick, AddressOf OnFolderButtonPressed
         AddHandler _buttonEdit1.ButtonClick, AddressOf EditTextValueDialog
-        AddHandler _pdfFolderEdit.ButtonClick, AddressOf BrowseFolder
+        AddHandler _invoiceFolderButtonEdit.ButtonClick, AddressOf BrowseFolder
+        AddHandler _passwordEdit.EditValueChanged, AddressOf CopyTextToTag
         AddHandler _primaryButtonEdit.ButtonClick, AddressOf PrinterButtonPressed
         AddHandler _secondaryButtonEdit.ButtonClick, AddressOf PrinterButtonPressed
         AddHandler _storedPrinterEdit.ButtonClick, AddressOf PrinterButtonPressed
@@ -170,7 +164,6 @@ Partial Public NotInheritable Class ConfigurationForm
             _printModeComboBox.Properties.Items.Add(New DevExpress.XtraEditors.Controls.ImageComboBoxItem(i.ToString(), CShort(i)))
             _imageComboBox2.Properties.Items.Add(New DevExpress.XtraEditors.Controls.ImageComboBoxItem(i.ToString(), i))
             _imageComboBox3.Properties.Items.Add(New DevExpress.XtraEditors.Controls.ImageComboBoxItem(i.ToString(), i))
-            _activationRadioGroup.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(CShort(i), i.ToString()))
             _paymentRadioGroup.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(CShort(i), i.ToString()))
             _radioBox59.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(CShort(i), i.ToString()))
         Next
@@ -178,7 +171,7 @@ Partial Public NotInheritable Class ConfigurationForm
         _lookUpEdit1.Properties.DataSource = priceLists : _lookUpEdit1.Properties.ValueMember = "gid" : _lookUpEdit1.Properties.DisplayMember = "descrizione"
         _lookUpEdit2.Properties.DataSource = priceLists : _lookUpEdit2.Properties.ValueMember = "gid" : _lookUpEdit2.Properties.DisplayMember = "descrizione"
         Dim y As Integer = 0
-        For Each c As Control In New Control() {_printModeComboBox, _summaryCodeTextEdit, _accessTokenEdit, _activationRadioGroup, _appIdEdit, _authMethodCombo, _autoPrintCheck, _autoSendSwitch, _boolFlagSwitch, _button09, _buttonBox18, _buttonBox55, _buttonEdit1, _categoryLookUpEdit, _checkBox08, _checkBox14, _checkBox22, _checkBox25, _checkBox49, _checkBox51, _checkBox52, _checkBox64, _checkEdit1, _checkEdit2, _checkEdit3, _clientCodeEdit, _codeSeparatorTextEdit, _comboBox03, _comboBox35, _comboBoxEdit1, _copyCountSpin, _customVisibleTimeCheck, _discountSwitch, _emailSubjectEdit, _endpointAddressTextEdit, _endpointEdit1, _endpointEdit2, _endpointEdit3, _endpointPathTextEdit, _endpointUserTextEdit, _flagACheck, _focusTargetCombo, _folderButtonEdit, _imageComboBox2, _imageComboBox3, _invoiceFolderButtonEdit, _labelCountEdit, _codeTextEdit, _loginEdit, _lookUpBox37, _lookUpBox39, _lookUpEdit1, _lookUpEdit2, _customWorkTimeCheck, _lunchEndEdit, _lunchStartEdit, _memoBox31, _modeComboBox, _nextNumberSpin, _optionsControl1, _optionsControl2, _orderSettingSwitch, _outputFileTextEdit, _passwordEdit, _paymentRadioGroup, _pdfFolderEdit, _portCombo, _primaryButtonEdit, _printBarcodesSwitch, _printCfReceiptEdit, _printFormatCombo, _printerStatusEdit, _programToggle, _progressiveNumberEdit, _progressiveSpinEdit, _radioBox59, _receiptBarcodeSwitch, _receiptTextEdit, _roundingCheck, _rowHeightEdit, _secondaryButtonEdit, _securityModeCombo, _simpleButton1, _singlePaymentButtonEdit, _smtpHostEdit, _smtpPasswordEdit, _smtpPortEdit, _smtpUserEdit, _spinBox05, _spinBox20, _spinBox26, _spinBox73, _spinBox74, _spinBox77, _spinEdit1, _spinEdit2, _spinEdit3, _spinEdit4, _spinEdit5, _spinEdit6, _spinEdit7, _spinEdit8, _spinEdit9, _spokenReceiptComboBox, _startOffsetCombo, _storedCodeEdit, _storedPrinterEdit, _storedVersionEdit, _switch44, _switch69, _switch71, _textBox58, _toggleSwitch1, _toggleSwitch2, _toggleSwitch3, _trackBar1, _valueTextEdit, _weekDaysEdit, _dayEndTimeEdit, _dayStartTimeEdit, seriesGrid}.Concat(buttons)
+        For Each c As Control In New Control() {_printModeComboBox, _summaryCodeTextEdit, _accessTokenEdit, _appIdEdit, _authMethodCombo, _autoPrintCheck, _autoSendSwitch, _boolFlagSwitch, _button09, _buttonBox18, _buttonBox55, _buttonEdit1, _categoryLookUpEdit, _checkBox08, _checkBox14, _checkBox22, _checkBox25, _checkBox49, _checkBox51, _checkBox52, _checkBox64, _checkEdit1, _checkEdit2, _checkEdit3, _clientCodeEdit, _codeSeparatorTextEdit, _comboBox03, _comboBox35, _comboBoxEdit1, _copyCountSpin, _customVisibleTimeCheck, _discountSwitch, _emailSubjectEdit, _endpointAddressTextEdit, _endpointPathTextEdit, _endpointUserTextEdit, _flagACheck, _focusTargetCombo, _folderButtonEdit, _imageComboBox2, _imageComboBox3, _invoiceFolderButtonEdit, _labelCountEdit, _codeTextEdit, _loginEdit, _lookUpBox37, _lookUpBox39, _lookUpEdit1, _lookUpEdit2, _customWorkTimeCheck, _lunchEndEdit, _lunchStartEdit, _memoBox31, _modeComboBox, _nextNumberSpin, _optionsControl1, _optionsControl2, _orderSettingSwitch, _outputFileTextEdit, _passwordEdit, _paymentRadioGroup, _portCombo, _primaryButtonEdit, _printBarcodesSwitch, _printCfReceiptEdit, _printFormatCombo, _printerStatusEdit, _programToggle, _progressiveNumberEdit, _radioBox59, _receiptBarcodeSwitch, _receiptTextEdit, _roundingCheck, _rowHeightEdit, _secondaryButtonEdit, _securityModeCombo, _simpleButton1, _singlePaymentButtonEdit, _smtpHostEdit, _smtpPasswordEdit, _smtpPortEdit, _smtpUserEdit, _spinBox05, _spinBox20, _spinBox26, _spinBox73, _spinBox74, _spinBox77, _spinEdit1, _spinEdit2, _spinEdit3, _spinEdit4, _spinEdit5, _spinEdit6, _spinEdit7, _spinEdit8, _spinEdit9, _spokenReceiptComboBox, _startOffsetCombo, _storedCodeEdit, _storedPrinterEdit, _storedVersionEdit, _switch44, _switch69, _switch71, _textBox58, _toggleSwitch1, _toggleSwitch2, _toggleSwitch3, _trackBar1, _weekDaysEdit, _dayEndTimeEdit, _dayStartTimeEdit, seriesGrid}.Concat(buttons)
             _layoutControl.Controls.Add(c)
             Dim item = _layoutControl.Root.AddItem()
             item.Control = c
@@ -213,9 +206,8 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetAccessTokenTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _accessTokenEdit
     End Function
-    Private _activationRadioGroup As DevExpress.XtraEditors.RadioGroup
-    Friend Function GetActivationRadioGroup() As DevExpress.XtraEditors.RadioGroup
-        Return _activationRadioGroup
+    Friend Function GetActivationRadioGroup() As DevExpress.XtraEditors.ImageComboBoxEdit
+        Return _printModeComboBox
     End Function
     Private _appIdEdit As DevExpress.XtraEditors.TextEdit
     Friend Function GetAppIdEdit() As DevExpress.XtraEditors.TextEdit
@@ -367,17 +359,14 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetEndpointAddressTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _endpointAddressTextEdit
     End Function
-    Private _endpointEdit1 As DevExpress.XtraEditors.TextEdit
     Friend Function GetEndpointEdit1() As DevExpress.XtraEditors.TextEdit
-        Return _endpointEdit1
+        Return _endpointUserTextEdit
     End Function
-    Private _endpointEdit2 As DevExpress.XtraEditors.TextEdit
     Friend Function GetEndpointEdit2() As DevExpress.XtraEditors.TextEdit
-        Return _endpointEdit2
+        Return _endpointAddressTextEdit
     End Function
-    Private _endpointEdit3 As DevExpress.XtraEditors.TextEdit
     Friend Function GetEndpointEdit3() As DevExpress.XtraEditors.TextEdit
-        Return _endpointEdit3
+        Return _endpointPathTextEdit
     End Function
     Private _endpointPathTextEdit As DevExpress.XtraEditors.TextEdit
     Friend Function GetEndpointPathTextEdit() As DevExpress.XtraEditors.TextEdit
@@ -579,9 +568,8 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetPaymentRadioGroup() As DevExpress.XtraEditors.RadioGroup
         Return _paymentRadioGroup
     End Function
-    Private _pdfFolderEdit As DevExpress.XtraEditors.ButtonEdit
     Friend Function GetPdfFolderEdit() As DevExpress.XtraEditors.ButtonEdit
-        Return _pdfFolderEdit
+        Return _invoiceFolderButtonEdit
     End Function
     Private _portCombo As DevExpress.XtraEditors.ComboBoxEdit
     Friend Function GetPortCombo() As DevExpress.XtraEditors.ComboBoxEdit
@@ -626,9 +614,8 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetProgressiveNumberEdit() As DevExpress.XtraEditors.SpinEdit
         Return _progressiveNumberEdit
     End Function
-    Private _progressiveSpinEdit As DevExpress.XtraEditors.SpinEdit
     Friend Function GetProgressiveSpinEdit() As DevExpress.XtraEditors.SpinEdit
-        Return _progressiveSpinEdit
+        Return _progressiveNumberEdit
     End Function
     Private _radioBox59 As DevExpress.XtraEditors.RadioGroup
     Friend Function GetRadioBox59() As DevExpress.XtraEditors.RadioGroup
@@ -840,9 +827,8 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetTrackBar1() As DevExpress.XtraEditors.TrackBarControl
         Return _trackBar1
     End Function
-    Private _valueTextEdit As DevExpress.XtraEditors.TextEdit
     Friend Function GetValueTextEdit() As DevExpress.XtraEditors.TextEdit
-        Return _valueTextEdit
+        Return _summaryCodeTextEdit
     End Function
     Private _weekDaysEdit As DevExpress.XtraScheduler.UI.WeekDaysCheckEdit
     Friend Function GetWeekDaysEdit() As DevExpress.XtraScheduler.UI.WeekDaysCheckEdit

@@ -3,18 +3,6 @@ Imports System.Windows.Forms
 
 Public Class ArticleCatalogueTests
 
-    ' Answers the modal window of type T that the next call opens, as the user would.
-    Private Shared Sub OnDialog(Of T As Form)(answer As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                 If f Is Nothing Then Return
-                                 tmr.Dispose()
-                                 answer(f)
-                             End Sub
-        tmr.Start()
-    End Sub
-
     ' Seasons CRUD+: the season window refuses a blank name, then saves the new season on confirm.
     <Fact>
     Public Sub NewSeasonNeedsANameAndIsSavedOnConfirm()

@@ -96,6 +96,51 @@ Public Class MainWindowScreensTests
         End Using
     End Sub
 
+    ' Job: the configuration window (the main window's settings tile) saves what is typed there on OK, from the first step (mail)
+    ' to the last (calendar), and closes with no error window; opened again, it shows those values.
+    <Fact>
+    Public Sub ConfigurationWindowSavesWhatIsTypedOnOk()
+        StartBehindTheLicence()
+        Dim errors As New List(Of String)
+        Dim closeErrors As EventHandler = Sub()
+                                              For Each e In Application.OpenForms.OfType(Of ErrorForm)().Where(Function(x) x.Visible AndAlso x.DialogResult = DialogResult.None).ToList()
+                                                  errors.Add(e.Message)
+                                                  e.DialogResult = DialogResult.Cancel
+                                              Next
+                                          End Sub
+        Using UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-config-" & Guid.NewGuid().ToString("N")))
+            Dim main As New MainForm2()
+            AddHandler Application.Idle, closeErrors
+            Try
+                main.Show()
+                Application.DoEvents()
+                Dim result As DialogResult
+                OnDialog(Of ConfigurationForm)(Sub(f)
+                                                   f.GetSmtpHostEdit().EditValue = "mail.negozio.test"
+                                                   f.GetEndpointUserTextEdit().EditValue = "negozio7"
+                                                   f.GetAccessTokenEdit().EditValue = "tok-42"
+                                                   f.GetWorkDayStartEdit().EditValue = New TimeSpan(8, 30, 0)
+                                                   DirectCast(AllControls(f).Single(Function(c) c.Name = "OkButton"), IButtonControl).PerformClick()
+                                                   result = f.DialogResult
+                                                   If result <> DialogResult.OK Then f.Close()
+                                               End Sub)
+                ClickTile(main, main.Tile69)
+                Assert.Equal(DialogResult.OK, result)
+                Dim shown As Object() = Nothing
+                OnDialog(Of ConfigurationForm)(Sub(f)
+                                                   shown = {f.GetSmtpHostEdit().EditValue, f.GetEndpointUserTextEdit().EditValue, f.GetAccessTokenEdit().EditValue, f.GetWorkDayStartEdit().EditValue}
+                                                   f.Close()
+                                               End Sub)
+                ClickTile(main, main.Tile69)
+                Assert.Equal(New Object() {"mail.negozio.test", "negozio7", "tok-42", New TimeSpan(8, 30, 0)}, shown)
+                Assert.Empty(errors)
+            Finally
+                RemoveHandler Application.Idle, closeErrors
+                main.Hide()
+            End Try
+        End Using
+    End Sub
+
     ' Job: the scheduler opens an appointment in its edit window, which shows the appointment's values.
     <Fact>
     Public Sub AppointmentWindowShowsTheAppointment()

@@ -9,6 +9,18 @@ Friend Module TestData
         XpoDefault.Session = Nothing
     End Sub
 
+    ' Answers the modal window of type T that the next call opens, as the user would.
+    Friend Sub OnDialog(Of T As Windows.Forms.Form)(answer As Action(Of T))
+        Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 Dim f = Windows.Forms.Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                 If f Is Nothing Then Return
+                                 tmr.Dispose()
+                                 answer(f)
+                             End Sub
+        tmr.Start()
+    End Sub
+
     ' The program keeps its settings in one file under the user's application data folder, read once; this
     ' points that folder at dir, a folder of the test's own, and drops what was read, until the result is
     ' disposed (which deletes dir).
