@@ -1,4 +1,6 @@
 ' Stand-in for DevExpress.Data.Filtering: criteria operators, a parser for their text form, and their evaluation against objects.
+' A criterion or expression that is only a hidden-string placeholder (the number of a hidden string) is unknown here and
+' is not decoded: as a filter it selects nothing, as an expression it gives 0 (nothing counted or summed).
 Imports System.Globalization
 Imports System.Reflection
 Imports System.Text
@@ -39,6 +41,7 @@ Namespace DevExpress.Data.Filtering
     Public MustInherit Class CriteriaOperator
         Public Shared Function Parse(criteria As String, ParamArray parameters As Object()) As CriteriaOperator
             If String.IsNullOrWhiteSpace(criteria) Then Return Nothing
+            If Xpo.PlaceholderProperty.IsPlaceholder(criteria.Trim()) Then Return New UnknownOperator(criteria.Trim())
             Return New CriteriaParser(criteria, parameters).ParseAll()
         End Function
 
@@ -204,6 +207,22 @@ Namespace DevExpress.Data.Filtering
         End Function
         Public Overrides Function ToString() As String
             Return Text(Value)
+        End Function
+    End Class
+
+    ' A criterion or expression that is only a hidden-string placeholder: unknown, it gives 0, which as a filter fits no object.
+    Friend Class UnknownOperator
+        Inherits CriteriaOperator
+        Private ReadOnly _text As String
+
+        Public Sub New(text As String)
+            _text = text
+        End Sub
+        Friend Overrides Function Eval(obj As Object) As Object
+            Return 0
+        End Function
+        Public Overrides Function ToString() As String
+            Return _text
         End Function
     End Class
 

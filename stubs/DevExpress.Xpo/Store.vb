@@ -1,4 +1,6 @@
 ' Stand-in for XPO (DevExpress.Xpo.DB): the store, SQLite through Mono.Data.Sqlite, in a file or in memory.
+' A statement that is only a hidden-string placeholder (the number of a hidden string) is unknown here and is not
+' decoded: it changes nothing and returns no rows.
 Imports System.IO
 Imports System.Data
 Imports Mono.Data.Sqlite
@@ -206,7 +208,12 @@ Namespace DevExpress.Xpo.DB
             Return cmd
         End Function
 
+        Private Shared Function IsUnknown(sql As String) As Boolean
+            Return PlaceholderProperty.IsPlaceholder(sql?.Trim())
+        End Function
+
         Friend Function Execute(sql As String, Optional names As IEnumerable(Of String) = Nothing, Optional values As IEnumerable(Of Object) = Nothing) As Integer
+            If IsUnknown(sql) Then Return 0
             Using cmd = Command(sql, names, values)
                 Try
                     Return cmd.ExecuteNonQuery()
@@ -217,6 +224,7 @@ Namespace DevExpress.Xpo.DB
         End Function
 
         Friend Function Scalar(sql As String, Optional names As IEnumerable(Of String) = Nothing, Optional values As IEnumerable(Of Object) = Nothing) As Object
+            If IsUnknown(sql) Then Return Nothing
             Using cmd = Command(sql, names, values)
                 Dim r = cmd.ExecuteScalar()
                 Return If(TypeOf r Is DBNull, Nothing, r)
@@ -225,6 +233,7 @@ Namespace DevExpress.Xpo.DB
 
         ' Runs a query; with metadata, a first result set describes the columns (name, type name of the store, DBColumnType name).
         Friend Function Query(sql As String, names As IEnumerable(Of String), values As IEnumerable(Of Object), withMetadata As Boolean) As SelectedData
+            If IsUnknown(sql) Then Return New SelectedData(Enumerable.Repeat(New SelectStatementResult({}), If(withMetadata, 2, 1)).ToArray())
             Using cmd = Command(sql, names, values), rd = cmd.ExecuteReader()
                 Dim sets As New List(Of SelectStatementResult)
                 Do

@@ -83,6 +83,17 @@ Public Class MainWindowScreensTests
         End Using
     End Sub
 
+    ' Jobs: the customer balances page, whose query is a hidden statement, and the promotions page of the demo edition,
+    ' whose count is a hidden expression, open as the main window opens them; the unknown query returns no rows.
+    <Fact>
+    Public Sub PagesWithAHiddenQueryOrCountOpen()
+        StartBehindTheLicence()
+        Using balances As New PaymentListControl(), promotions As New PromotionsForm()
+            Assert.Equal(0, balances.PaymentsGridView.RowCount)
+            Assert.Equal(1, promotions.Promotions.TopReturnedObjects)
+        End Using
+    End Sub
+
     ' Job: the configuration window opens with its calendar editors and buttons in its layout.
     <Fact>
     Public Sub ConfigurationWindowHoldsItsCalendarEditors()
