@@ -11,6 +11,14 @@ Partial Public Class ctlEmissioneDocumento
         _insertPosition = LoadReceiptStyle()
         _scontrinoMode = scontrinoParlante
         _documentContext = LoadPrintFormat()
+        CurrentQuantity = 1
+        _vouchers = New List(Of CALTEVEX.COM.dati.buoni)
+        _cache = New Dictionary(Of Guid, DocumentBatch)
+        _documentLines = New List(Of DocumentEntry)
+        _couponLines = New List(Of CouponLine)
+        _linkedArticles = New List(Of CALTEVEX.COM.dati.articolo)
+        _pendingArticles = New List(Of CALTEVEX.COM.dati.articolo)
+        _pendingIds = New List(Of Integer)
         If String.IsNullOrEmpty(tmpFile) Then
             _dataLayer = New DevExpress.Xpo.SimpleDataLayer(New DevExpress.Xpo.DB.InMemoryDataStore())
         Else
