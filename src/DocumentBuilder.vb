@@ -21,8 +21,9 @@ Public NotInheritable Class DocumentBuilder
         eASSEGNO
         eADEBITO
         eFATTURATO
-        eNON_FISCALE
         eBONIFICO
+        ' The till's non-fiscal saves pass this value as a number, CType(8, PaymentType).
+        eNON_FISCALE
         eGIFT_CARD
         ePAGAMENTO_MISTO
         eBUONO
@@ -232,8 +233,9 @@ Public NotInheritable Class DocumentBuilder
 
     ''' <summary>
     ''' Issues a document of the given type from the scratch rows: the header with the customer,
-    ''' the next number of its type in the year, totals and payment text, a row for each scratch
-    ''' row, and a payment record for each payment.
+    ''' the next number (of the cash desk's daily receipt counter when a cash desk is given, else of
+    ''' its type in the year), totals and payment text, a row for each scratch row, and a payment
+    ''' record for each payment.
     ''' </summary>
     Friend Function IssueDocument(ByVal rows As IEnumerable(Of tmpDoc), ByVal paymentType As PaymentType, ByVal payments As List(Of clsPagamentoScontrino), ByVal tipoDoc As String, ByVal customer As cliente, ByVal linkedGid As Guid, ByVal cashDesk As Guid, ByVal fiscalCode As String, ByVal extra As Object, ByVal isNew As Boolean, ByVal inProgress As Boolean, ByVal previousDoc As Object) As docTes
         Dim now As Date = Date.Now
@@ -241,7 +243,14 @@ Public NotInheritable Class DocumentBuilder
         doc.tipoDoc = tipoDoc
         doc.data = now
         doc.dataDoc = now
-        doc.numDoc = NextNumber(Of docTes)(tipoDoc, now.Year)
+        If cashDesk = Guid.Empty Then
+            doc.numDoc = NextNumber(Of docTes)(tipoDoc, now.Year)
+        Else
+            Using counter As New SequenceCounter(_session.DataLayer, StringLookup.FetchTextFive(), StringLookup.FetchTextSix(), cashDesk)
+                doc.numDoc = counter.Increment(True)
+                counter.Save()
+            End Using
+        End If
         If customer IsNot Nothing Then doc.idCliente = _session.GetObjectByKey(Of cliente)(customer.gid)
         doc.datiCliente = fiscalCode
         doc.dtOrigine = linkedGid
@@ -288,7 +297,13 @@ Public NotInheritable Class DocumentBuilder
         Return IssueDocument(rows, paymentType, payments, tipoDoc, customer, linkedGid, cashDesk, fiscalCode, extra, isNew, inProgress, previousDoc)
     End Function
 
-    Friend Function Save(ByVal rows As IEnumerable(Of tmpDoc), ByVal paymentType As PaymentType, ByVal payments As List(Of clsPagamentoScontrino), ByVal tipoDoc As String, ByVal customer As cliente, ByVal linkedGid As Guid, ByVal cashDesk As Guid, ByVal fiscalCode As String, ByVal extra As Object, ByVal isNew As Boolean, ByVal inProgress As Boolean, ByVal previousDoc As Object) As docTes
+    ''' <summary>
+    ''' The till's sale: a receipt, or a non-fiscal document when paid as eNON_FISCALE, of the
+    ''' type texts the other issuers (QuoteWorkflow, WebOrderDocumentService) write for them. The
+    ''' till's text for it (the open balance it books itself, RecordSuspendedDebit) is not the type.
+    ''' </summary>
+    Friend Function Save(ByVal rows As IEnumerable(Of tmpDoc), ByVal paymentType As PaymentType, ByVal payments As List(Of clsPagamentoScontrino), ByVal saleText As String, ByVal customer As cliente, ByVal linkedGid As Guid, ByVal cashDesk As Guid, ByVal fiscalCode As String, ByVal extra As Object, ByVal isNew As Boolean, ByVal inProgress As Boolean, ByVal previousDoc As Object) As docTes
+        Dim tipoDoc As String = ResourceStringResolver.GetString(If(paymentType = PaymentType.eNON_FISCALE, 358668079, 358640473))
         Return IssueDocument(rows, paymentType, payments, tipoDoc, customer, linkedGid, cashDesk, fiscalCode, extra, isNew, inProgress, previousDoc)
     End Function
 
