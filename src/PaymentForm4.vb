@@ -151,7 +151,7 @@ Public NotInheritable Class PaymentForm4
                     ' A single group takes the whole deposit on one line.
                     If Groupped.Count = 1 Then
 
-                        prevDip = Me.DesignSession.FindObject(Of CALTEVEX.COM.dati.Dipartimenti)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Gid = ?", Groupped(0).idDip))
+                        prevDip = Me.DesignSession.FindObject(Of CALTEVEX.COM.dati.Dipartimenti)(DevExpress.Data.Filtering.CriteriaOperator.Parse("idDipartimento = ?", Groupped(0).idDip))
                         prevIVA = Me.DesignSession.GetObjectByKey(Of CALTEVEX.COM.dati.codiciIVA)(Groupped(0).idIVA)
                         qb = New BatchParameters
                         qb.SetValueText("ACCONTO")
@@ -167,7 +167,7 @@ Public NotInheritable Class PaymentForm4
                         ' 50.
                         For Each rx In Groupped
                             prevIVA = Me.DesignSession.GetObjectByKey(Of CALTEVEX.COM.dati.codiciIVA)(rx.idIVA)
-                            prevDip = Me.DesignSession.FindObject(Of CALTEVEX.COM.dati.Dipartimenti)(DevExpress.Data.Filtering.CriteriaOperator.Parse("Gid = ?", rx.idDip))
+                            prevDip = Me.DesignSession.FindObject(Of CALTEVEX.COM.dati.Dipartimenti)(DevExpress.Data.Filtering.CriteriaOperator.Parse("idDipartimento = ?", rx.idDip))
 
                             Dim tot As Decimal = New Decimal()
 
