@@ -730,53 +730,6 @@ Namespace DevExpress.XtraEditors
         End Function
     End Class
 
-    Public Class GridLookUpEdit
-        Inherits LookUpEditBase
-        Public Sub New(Optional item As RepositoryItem = Nothing)
-            MyBase.New(item)
-        End Sub
-        Protected Overrides Function CreateRepositoryItem() As RepositoryItem
-            Return New RepositoryItemGridLookUpEdit()
-        End Function
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)> Public Shadows ReadOnly Property Properties As RepositoryItemGridLookUpEdit
-            Get
-                Return CType(MyBase.Properties, RepositoryItemGridLookUpEdit)
-            End Get
-        End Property
-        ''' <summary>The visible columns of the pop-up view, when it has them.</summary>
-        Protected Overrides Function PopupColumns() As List(Of KeyValuePair(Of String, String))
-            Dim cols As New List(Of KeyValuePair(Of String, String))
-            Try
-                If Properties.View IsNot Nothing Then
-                    For Each c In CType(Properties.View.Columns, IEnumerable)
-                        If c.Visible AndAlso Not String.IsNullOrEmpty(c.FieldName) Then cols.Add(New KeyValuePair(Of String, String)(c.FieldName, If(c.Caption, c.FieldName)))
-                    Next
-                End If
-            Catch ex As MissingMemberException
-            End Try
-            Return If(cols.Count > 0, cols, MyBase.PopupColumns())
-        End Function
-    End Class
-    Public Class SearchLookUpEdit
-        Inherits GridLookUpEdit
-        Public Sub New(Optional item As RepositoryItem = Nothing)
-            MyBase.New(item)
-        End Sub
-        Protected Overrides Function CreateRepositoryItem() As RepositoryItem
-            Return New RepositoryItemSearchLookUpEdit()
-        End Function
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)> Public Shadows ReadOnly Property Properties As RepositoryItemSearchLookUpEdit
-            Get
-                Return CType(MyBase.Properties, RepositoryItemSearchLookUpEdit)
-            End Get
-        End Property
-        Protected Overrides ReadOnly Property ShowSearchBox As Boolean
-            Get
-                Return True
-            End Get
-        End Property
-    End Class
-
     ''' <summary>Date editor: the value is a Date (or Nothing), picked on a MonthCalendar or typed.</summary>
     Public Class DateEdit
         Inherits PopupBaseEdit

@@ -383,21 +383,6 @@ Namespace DevExpress.XtraEditors.Repository
         End Function
     End Class
 
-    Public Class RepositoryItemGridLookUpEdit
-        Inherits RepositoryItemLookUpEditBase
-        ''' <summary>The grid view shown in the pop-up (a GridView of the grid library).</summary>
-        Public Property View As Object
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New GridLookUpEdit(Me)
-        End Function
-    End Class
-    Public Class RepositoryItemSearchLookUpEdit
-        Inherits RepositoryItemGridLookUpEdit
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New SearchLookUpEdit(Me)
-        End Function
-    End Class
-
     Public Enum CalendarView
         [Default]
         Classic

@@ -183,4 +183,33 @@ Public Class SalesScreensTests
         End Using
     End Sub
 
+    ' Till, delivery-note button: the window opens (past the licence's notice on numbering) on the customer's payment term,
+    ' which it reads as the focused row of the payment lookup's view.
+    <Fact>
+    Public Sub DeliveryNoteWindowOpensOnTheCustomersPaymentTerm()
+        UseFreshStore()
+        Dim customerId = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim c As New cliente(uow) With {.gid = customerId, .idCliente = 150, .descrizione = "Rossi",
+                .idPagamento = New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Bonifico"}}
+            uow.CommitChanges()
+        End Using
+        Dim ok As EventHandler = Sub()
+                                     Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(fm) fm.GetType().Name = "MessageBoxForm")
+                                     If box IsNot Nothing Then box.DialogResult = DialogResult.OK
+                                 End Sub
+        AddHandler Application.Idle, ok
+        Try
+            Using s As New Session(), t As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+                Dim customer = s.GetObjectByKey(Of cliente)(customerId)
+                Using f As New DataEntryForm3(customer, t, New List(Of DocumentEntry), 0, Guid.Empty, DocumentBuilder.eTipoDocumento.DeliveryNote, Guid.Empty)
+                    Assert.Equal("Bonifico", f.GetGridLookUpEdit2().Text)
+                    Assert.Same(customer.idPagamento, f.GetGridLookUpEdit2().Properties.View.GetFocusedRow())
+                End Using
+            End Using
+        Finally
+            RemoveHandler Application.Idle, ok
+        End Try
+    End Sub
+
 End Class
