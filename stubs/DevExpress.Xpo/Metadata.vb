@@ -219,17 +219,17 @@ Namespace DevExpress.Xpo.Metadata
             Return Convert.ChangeType(v, u, Globalization.CultureInfo.InvariantCulture)
         End Function
 
-        ' An Object property's column holds its value with its type, e.g. "System.Int16:5" (a byte array in base64).
+        ' An Object property's column holds its value with its type, e.g. "System.Int16:5"; a byte array is kept as its bytes.
         Friend Shared Function ToTagged(v As Object) As Object
-            If v Is Nothing Then Return Nothing
-            Return v.GetType().FullName & ":" & If(TypeOf v Is Byte(), Convert.ToBase64String(DirectCast(v, Byte())), Convert.ToString(v, Globalization.CultureInfo.InvariantCulture))
+            If v Is Nothing OrElse TypeOf v Is Byte() Then Return v
+            Return v.GetType().FullName & ":" & Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)
         End Function
 
         Friend Shared Function FromTagged(v As Object) As Object
             Dim s = TryCast(v, String), i = If(s Is Nothing, -1, s.IndexOf(":"c))
             Dim t = If(i > 0, Type.GetType(s.Substring(0, i)), Nothing)
             If t Is Nothing Then Return v
-            Return If(t Is GetType(Byte()), Convert.FromBase64String(s.Substring(i + 1)), ConvertTo(s.Substring(i + 1), t))
+            Return ConvertTo(s.Substring(i + 1), t)
         End Function
 
         Public Overrides Function ToString() As String

@@ -179,7 +179,8 @@ Namespace DevExpress.Xpo.DB
                 Dim k = XPDictionary.Default.GetClassInfo(t).KeyProperty
                 Return If(k Is Nothing, "TEXT", SqlType(k.MemberType))
             End If
-            If t Is GetType(String) OrElse t Is GetType(Guid) OrElse t Is GetType(Char) OrElse t Is GetType(Object) Then Return "TEXT"
+            If t Is GetType(Object) Then Return "" ' no declared type: each value keeps its own (a tagged text, or bytes)
+            If t Is GetType(String) OrElse t Is GetType(Guid) OrElse t Is GetType(Char) Then Return "TEXT"
             If t Is GetType(Date) Then Return "DATETIME"
             If t Is GetType(Byte()) Then Return "BLOB"
             If t Is GetType(Decimal) OrElse t Is GetType(Double) OrElse t Is GetType(Single) Then Return "REAL"

@@ -1,4 +1,5 @@
-' Web-shop connection settings: host, key and secret saved from the settings form are shown again when it reopens.
+' Web-shop connection settings: host, key and secret saved from the settings form are shown again when it reopens; its
+' enabled flag is stored as the bytes the settings read back.
 Public Class WebTests
 
     <Fact>
@@ -10,7 +11,11 @@ Public Class WebTests
             form.HostEdit.Text = host
             form.KeyEdit.Text = "ck_test"
             form.SecretEdit.Text = "cs_test"
+            form.EnabledCheck.Checked = True
             form.SaveButton.PerformClick()
+        End Using
+        Using s As New Session()
+            Assert.Equal(BitConverter.GetBytes(True), s.ExecuteScalar("SELECT valore FROM tINI"))
         End Using
 
         Using form As New SettingsForm()
