@@ -116,4 +116,25 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
+    ' Article list (main window page): text typed in the search box becomes, after the box's delay, the find filter of the
+    ' grid the page joins it to.
+    <Fact>
+    Public Sub ArticleListSearchBoxSetsTheGridsFindFilter()
+        UseFreshStore()
+        Using host As New Form(), page As New ArticleListForm With {.Dock = DockStyle.Fill}
+            host.Controls.Add(page)
+            host.Show()
+            Application.DoEvents()
+            Dim box = page.GetTopPanel().GetSearchCombo()
+            box.MaskBox.Focus()
+            box.MaskBox.Text = "maglia"
+            Dim until = Date.Now.AddMilliseconds(box.Properties.FindDelay + 500)
+            While Date.Now < until AndAlso page.GetMainGridView().FindFilterText = ""
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+            Assert.Equal("maglia", page.GetMainGridView().FindFilterText)
+        End Using
+    End Sub
+
 End Class
