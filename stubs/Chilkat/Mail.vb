@@ -94,6 +94,12 @@ Namespace Chilkat
             Dim plain = If(_plain, Body)
             If _html Is Nothing Then
                 msg.Body = plain
+            ElseIf _attachments.Count > 0 Then
+                ' Beside attachments, Mono's SmtpClient writes the alternative views without their multipart header, so a mail
+                ' reader takes them for the preamble and shows no text: with attachments the HTML goes as the body itself.
+                msg.Body = _html
+                msg.IsBodyHtml = True
+                msg.BodyEncoding = New Text.UTF8Encoding(False)
             Else
                 If plain IsNot Nothing Then msg.AlternateViews.Add(AlternateView.CreateAlternateViewFromString(plain, Text.Encoding.UTF8, "text/plain"))
                 Dim view = AlternateView.CreateAlternateViewFromString(_html, Text.Encoding.UTF8, "text/html")

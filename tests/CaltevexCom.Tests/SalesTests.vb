@@ -1,5 +1,97 @@
-' Saved documents (delivery notes etc.): deleting one from the saved documents screen.
+' Saved documents (delivery notes etc.): deleting one from the saved documents screen; sending one by mail.
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Windows.Forms
+
 Public Class SalesTests
+
+    ' A small SMTP server on 127.0.0.1 that takes one mail and keeps what the client sent after DATA.
+    Private Shared Function StartSmtpServer(ByRef port As Integer) As Threading.Tasks.Task(Of String)
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        port = CType(listener.LocalEndpoint, IPEndPoint).Port
+        Return Threading.Tasks.Task.Run(Function()
+                                            Using client = listener.AcceptTcpClient(), stream = client.GetStream(),
+                                                  reader As New IO.StreamReader(stream), writer As New IO.StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
+                                                Dim data As New Text.StringBuilder
+                                                writer.WriteLine("220 localhost")
+                                                Do
+                                                    Dim line = reader.ReadLine()
+                                                    If line Is Nothing OrElse line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase) Then writer.WriteLine("221 bye") : Exit Do
+                                                    If line.StartsWith("DATA", StringComparison.OrdinalIgnoreCase) Then
+                                                        writer.WriteLine("354 go on")
+                                                        Do
+                                                            line = reader.ReadLine()
+                                                            If line = "." Then Exit Do
+                                                            data.AppendLine(line)
+                                                        Loop
+                                                    End If
+                                                    writer.WriteLine("250 ok")
+                                                Loop
+                                                listener.Stop()
+                                                Return data.ToString()
+                                            End Using
+                                        End Function)
+    End Function
+
+    ' The parts of a multipart mail as a mail reader finds them (what precedes the first boundary is no part): headers and
+    ' decoded content.
+    Private Shared Function MailParts(mail As String) As List(Of KeyValuePair(Of String, String))
+        Dim boundary = Text.RegularExpressions.Regex.Match(mail, "boundary=""?([^""\r\n;]+)").Groups(1).Value
+        Return mail.Split({"--" & boundary}, StringSplitOptions.None).Skip(1).Select(
+            Function(part)
+                Dim m = Text.RegularExpressions.Regex.Match(part, "^\r?\n(.*?)\r?\n\r?\n(.*)$", Text.RegularExpressions.RegexOptions.Singleline)
+                Dim head = m.Groups(1).Value.ToLowerInvariant(), body = m.Groups(2).Value
+                If head.Contains("base64") Then body = Text.Encoding.UTF8.GetString(Convert.FromBase64String(Text.RegularExpressions.Regex.Replace(body, "\s", "")))
+                If head.Contains("quoted-printable") Then body = Text.RegularExpressions.Regex.Replace(body, "=\r?\n", "").Replace("=3D", "=")
+                Return New KeyValuePair(Of String, String)(head, body)
+            End Function).ToList()
+    End Function
+
+    ' Saved documents, send by mail: the text typed in the mail window reaches the mail the SMTP server gets, with the PDF.
+    <Fact>
+    Public Sub MailOfASavedDocumentCarriesTheTypedText()
+        UseFreshStore()
+        Dim docId = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim company As New Company(uow) With {.gid = Guid.NewGuid(), .descrizione = "Negozio", .email = "negozio@example.com", .dataCreazione = Now, .dataUltimaModifica = Now}
+            Dim customer As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Rossi", .email = "rossi@example.com"}
+            Dim d As New savedDocTes(uow) With {.gid = docId, .numDoc = 4, .idCliente = customer, .idAzienda = company, .dataCreazione = Now}
+            uow.CommitChanges()
+            Startup.SetCurrentCompany(company)
+        End Using
+        Dim port As Integer
+        Dim received = StartSmtpServer(port)
+        MailSettings.SetSmtpHost("127.0.0.1")
+        MailSettings.SetSmtpPort(port)
+        Dim main As New MainForm2()
+        Startup.SetMainForm(main)
+        Dim answer As EventHandler = Sub()
+                                         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                             If TypeOf f Is EmailComposeForm AndAlso f.Visible Then
+                                                 Dim dlg = DirectCast(f, EmailComposeForm)
+                                                 dlg.GetBodyEditor().Focus()
+                                                 dlg.GetBodyEditor().SelectedText = "Buongiorno, ecco il documento."
+                                                 dlg.AcceptButton.PerformClick()
+                                             ElseIf f.GetType().Name = "MessageBoxForm" Then
+                                                 f.DialogResult = DialogResult.OK
+                                             End If
+                                         Next
+                                     End Sub
+        AddHandler Application.Idle, answer
+        Try
+            Using s As New Session()
+                SavedDocumentService.SendDocumentByEmail(s.GetObjectByKey(Of savedDocTes)(docId), Nothing)
+            End Using
+        Finally
+            RemoveHandler Application.Idle, answer
+            main.Dispose()
+        End Try
+        Assert.True(received.Wait(10000))
+        Dim parts = MailParts(received.Result)
+        Assert.Contains(parts, Function(p) p.Value.Contains("Buongiorno, ecco il documento."))
+        Assert.Contains(parts, Function(p) p.Key.Contains("attachment") AndAlso p.Value.StartsWith("%PDF"))
+    End Sub
 
     ' Job 88: deleting a saved document removes it with its rows and transport data, and leaves the others.
     <Fact>
