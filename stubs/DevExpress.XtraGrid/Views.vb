@@ -957,29 +957,12 @@ Namespace DevExpress.XtraGrid.Views.Base
 
     ''' <summary>Prints or exports a view's table of texts.</summary>
     Friend NotInheritable Class TablePrinter
+        ''' <summary>Shows the table in the report stand-in's preview: a line a row, each column as wide as its widest text.</summary>
         Friend Shared Sub Preview(title As String, table As List(Of Object()))
-            Dim index = 1
-            Using doc As New Global.System.Drawing.Printing.PrintDocument() With {.DocumentName = title}
-                AddHandler doc.BeginPrint, Sub() index = 1
-                AddHandler doc.PrintPage,
-                    Sub(s, e)
-                        Dim font = SystemFonts.DefaultFont, h = font.Height + 4
-                        Dim w = e.MarginBounds.Width / Math.Max(table(0).Length, 1)
-                        Dim y As Single = e.MarginBounds.Top
-                        For Each r In {table(0)}.Concat(table.Skip(index))
-                            If y + h > e.MarginBounds.Bottom Then Exit For
-                            For i = 0 To r.Length - 1
-                                e.Graphics.DrawString(Convert.ToString(r(i)), font, Brushes.Black, New RectangleF(e.MarginBounds.Left + i * w, y, w, h))
-                            Next
-                            If r IsNot table(0) Then index += 1
-                            y += h
-                        Next
-                        e.HasMorePages = index < table.Count
-                    End Sub
-                Using dlg As New PrintPreviewDialog() With {.Document = doc, .Text = title}
-                    dlg.ShowDialog()
-                End Using
-            End Using
+            Dim texts = table.Select(Function(r) r.Select(Function(v) Convert.ToString(v)).ToArray()).ToList()
+            Dim widths = Enumerable.Range(0, texts(0).Length).Select(Function(i) texts.Max(Function(r) r(i).Length)).ToArray()
+            Dim ps As New XtraPrinting.PrintingSystem With {.Source = Function() texts.Select(Function(r) String.Join("  ", r.Select(Function(t, i) t.PadRight(widths(i)))).TrimEnd()).ToList()}
+            XtraPrinting.TextOutput.Show(title, ps, False)
         End Sub
 
         Friend Shared Sub ExportToXlsx(fileName As String, table As List(Of Object()))

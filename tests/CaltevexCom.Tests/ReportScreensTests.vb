@@ -61,4 +61,26 @@ Public Class ReportScreensTests
         End Using
     End Sub
 
+    ' Departments page, print (the toolbar flyout's print button): the grid's preview opens in the report preview, a line a row
+    ' under the columns' captions.
+    <Fact>
+    Public Sub DepartmentsPagePrintShowsItsRowsInThePreview()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim d As New Dipartimenti(uow) With {.gid = Guid.NewGuid(), .idDipartimento = 3, .descrizione = "Abbigliamento"}
+            uow.CommitChanges()
+        End Using
+        Using host As New Form(), page As New DepartmentsForm With {.Dock = DockStyle.Fill}
+            host.Controls.Add(page)
+            host.Show()
+            Application.DoEvents()
+            page.GetTopPanel().FlyoutContent.btn_Info.PerformClick()
+            Using preview = Application.OpenForms.OfType(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)().Single()
+                Dim lines = preview.Controls.OfType(Of TextBox)().Single().Lines
+                Assert.Equal(2, lines.Length)
+                Assert.Contains("Abbigliamento", lines(1))
+            End Using
+        End Using
+    End Sub
+
 End Class
