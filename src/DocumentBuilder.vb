@@ -235,7 +235,8 @@ Public NotInheritable Class DocumentBuilder
     ''' Issues a document of the given type from the scratch rows: the header with the customer,
     ''' the next number (of the cash desk's daily receipt counter when a cash desk is given, else of
     ''' its type in the year), totals and payment text, a row for each scratch row, and a payment
-    ''' record for each payment.
+    ''' record for each payment. A document that copies no other (linkedGid empty) takes its rows
+    ''' out of stock, as deleting it (DocumentsUserControl) puts them back.
     ''' </summary>
     Friend Function IssueDocument(ByVal rows As IEnumerable(Of tmpDoc), ByVal paymentType As PaymentType, ByVal payments As List(Of clsPagamentoScontrino), ByVal tipoDoc As String, ByVal customer As cliente, ByVal linkedGid As Guid, ByVal cashDesk As Guid, ByVal fiscalCode As String, ByVal extra As Object, ByVal isNew As Boolean, ByVal inProgress As Boolean, ByVal previousDoc As Object) As docTes
         Dim now As Date = Date.Now
@@ -274,6 +275,13 @@ Public NotInheritable Class DocumentBuilder
             row.idDipartimento = _session.FindObject(Of Dipartimenti)(CriteriaOperator.Parse("idDipartimento = ?", CInt(t.idDipartimento)))
             If Not String.IsNullOrEmpty(t.idLotto) AndAlso row.idArticolo IsNot Nothing Then row.idLotto = _session.FindObject(Of lotto)(CriteriaOperator.Parse("idLotto = ? And idArticolo = ?", t.idLotto, row.idArticolo))
             row.Save()
+            If linkedGid = Guid.Empty AndAlso row.idArticolo IsNot Nothing Then
+                If row.idLotto IsNot Nothing Then
+                    LotStockService.RemoveStock(row.idLotto, row.Qta, doc.tipoDoc & " " & doc.numDoc)
+                ElseIf Not row.idArticolo.scade Then
+                    ArticleStock.RemoveStockMovement(row.idArticolo, row.Qta, doc.tipoDoc & " " & doc.numDoc)
+                End If
+            End If
         Next
         If payments IsNot Nothing Then
             For Each p As clsPagamentoScontrino In payments
