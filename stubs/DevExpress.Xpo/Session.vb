@@ -414,7 +414,7 @@ Namespace DevExpress.Xpo
             For Each o In toWrite.Where(Function(x) x.IsNew)
                 Dim k = o.ClassInfo.KeyProperty
                 Dim kv = k.GetValue(o)
-                If k.MemberType Is GetType(Guid) AndAlso CType(kv, Guid) = Guid.Empty Then
+                If k.MemberType Is GetType(Guid) AndAlso k.IsAutoGenerate AndAlso CType(kv, Guid) = Guid.Empty Then
                     k.SetValue(o, Guid.NewGuid())
                 ElseIf k.IsAutoGenerate AndAlso CriteriaOperator.IsNumber(kv) AndAlso Convert.ToInt64(kv) <= 0 Then
                     k.SetValue(o, Store.NextKey(o.ClassInfo))

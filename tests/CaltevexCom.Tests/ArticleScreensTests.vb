@@ -63,7 +63,7 @@ Public Class ArticleScreensTests
         UseFreshStore()
         Dim id As Guid
         Using uow As New UnitOfWork()
-            Dim saved As New promozione(uow) With {.descrizione = "Saldi", .tipo = 1, .subTipo = 2}
+            Dim saved As New promozione(uow) With {.gid = Guid.NewGuid(), .descrizione = "Saldi", .tipo = 1, .subTipo = 2}
             saved.Save()
             uow.CommitChanges()
             id = saved.gid
