@@ -34,6 +34,16 @@ Namespace DevExpress.Xpo
         End Sub
     End Class
 
+    ''' <summary>A member whose value is that of an expression over the object's other members (read by criteria, sorting and binding).</summary>
+    <AttributeUsage(AttributeTargets.Property Or AttributeTargets.Field)>
+    Public NotInheritable Class PersistentAliasAttribute
+        Inherits Attribute
+        Public ReadOnly Property AliasExpression As String
+        Public Sub New(aliasExpression As String)
+            Me.AliasExpression = aliasExpression
+        End Sub
+    End Class
+
     <AttributeUsage(AttributeTargets.Property Or AttributeTargets.Field)>
     Public NotInheritable Class AggregatedAttribute
         Inherits Attribute

@@ -511,6 +511,7 @@ Namespace DevExpress.Data.Filtering
                 Case "getday", "day" : Return CDate(a(0)).Day
                 Case "adddays" : Return CDate(a(0)).AddDays(Convert.ToDouble(a(1)))
                 Case "datediffday" : Return CInt((CDate(a(1)).Date - CDate(a(0)).Date).TotalDays)
+                Case "convert" : Return Xpo.Metadata.XPMemberInfo.ConvertTo(a(0), Type.GetType(s(1)))
                 Case Else : Throw New InvalidOperationException("Unknown function " & Name)
             End Select
         End Function

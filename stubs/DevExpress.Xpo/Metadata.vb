@@ -146,6 +146,7 @@ Namespace DevExpress.Xpo.Metadata
         Public ReadOnly Property CollectionElementType As Type
         Friend ReadOnly Indexed As IndexedAttribute
         Friend ReadOnly IsAggregated As Boolean
+        Private ReadOnly _alias As Global.DevExpress.Data.Filtering.CriteriaOperator
 
         Friend Sub New()
         End Sub
@@ -163,6 +164,8 @@ Namespace DevExpress.Xpo.Metadata
             AssociationName = a?.Name
             Indexed = pi.GetCustomAttribute(Of IndexedAttribute)(True)
             IsAggregated = pi.GetCustomAttribute(Of AggregatedAttribute)(True) IsNot Nothing
+            Dim pa = pi.GetCustomAttribute(Of PersistentAliasAttribute)(True)
+            If pa IsNot Nothing Then _alias = Global.DevExpress.Data.Filtering.CriteriaOperator.Parse(pa.AliasExpression)
             Dim vc = pi.GetCustomAttribute(Of ValueConverterAttribute)(True)
             If vc IsNot Nothing Then Converter = DirectCast(Activator.CreateInstance(vc.ConverterType), ValueConverter)
             If GetType(XPBaseCollection).IsAssignableFrom(pi.PropertyType) Then
@@ -194,17 +197,29 @@ Namespace DevExpress.Xpo.Metadata
 
         Public ReadOnly Property IsReadOnly As Boolean
             Get
+                If _alias IsNot Nothing Then Return AliasTarget Is Nothing
                 Return Not _pi.CanWrite
             End Get
         End Property
 
+        ' An alias member gives its expression's value; set, it sets the member its expression names.
         Public Function GetValue(theObject As Object) As Object
+            If _alias IsNot Nothing Then Return ConvertTo(_alias.Eval(theObject), _pi.PropertyType)
             Return _pi.GetValue(theObject)
         End Function
 
         Public Sub SetValue(theObject As Object, theValue As Object)
+            If AliasTarget IsNot Nothing Then Owner.GetMember(AliasTarget).SetValue(theObject, theValue) : Return
             _pi.SetValue(theObject, ConvertTo(theValue, _pi.PropertyType))
         End Sub
+
+        ' The one member an alias names, if it names one.
+        Private ReadOnly Property AliasTarget As String
+            Get
+                Dim p = TryCast(_alias, Global.DevExpress.Data.Filtering.OperandProperty)
+                Return If(p Is Nothing OrElse p.PropertyName.Contains("."), Nothing, p.PropertyName)
+            End Get
+        End Property
 
         Friend Shared Function ConvertTo(v As Object, t As Type) As Object
             If v Is Nothing OrElse TypeOf v Is DBNull Then Return If(t.IsValueType, Activator.CreateInstance(t), Nothing)

@@ -2,6 +2,7 @@
 ' binding may name a member (a hidden-string placeholder) that neither the record nor the control
 ' holds. Such a name is found as a property that keeps its value beside the object: the binding
 ' connects, the window opens, and what is bound under that name is kept but reaches no field. A criterion that names it reads it there.
+' A member marked PersistentAlias is bound through its expression (AliasProperty).
 Imports System.ComponentModel
 Imports System.Runtime.CompilerServices
 
@@ -12,7 +13,7 @@ Namespace DevExpress.Xpo
         Private ReadOnly onlyPlaceholders As Boolean
 
         Public Sub New(properties As PropertyDescriptorCollection, Optional onlyPlaceholders As Boolean = False)
-            MyBase.New(properties.Cast(Of PropertyDescriptor)().ToArray())
+            MyBase.New(properties.Cast(Of PropertyDescriptor)().Select(Function(p) If(p.Attributes(GetType(PersistentAliasAttribute)) Is Nothing, p, New AliasProperty(p))).ToArray())
             Me.onlyPlaceholders = onlyPlaceholders
         End Sub
 
@@ -21,6 +22,55 @@ Namespace DevExpress.Xpo
             Dim found = MyBase.Find(name, ignoreCase)
             If found Is Nothing AndAlso (Not onlyPlaceholders OrElse PlaceholderProperty.IsPlaceholder(name)) Then found = New PlaceholderProperty(name)
             Return found
+        End Function
+    End Class
+
+    ''' <summary>A persistent alias member, read (and, naming one member, written) through its expression.</summary>
+    Friend Class AliasProperty
+        Inherits PropertyDescriptor
+        Private ReadOnly inner As PropertyDescriptor
+
+        Public Sub New(inner As PropertyDescriptor)
+            MyBase.New(inner)
+            Me.inner = inner
+        End Sub
+
+        Public Overrides ReadOnly Property ComponentType As Type
+            Get
+                Return inner.ComponentType
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property IsReadOnly As Boolean
+            Get
+                Return Metadata.XPDictionary.Default.GetClassInfo(ComponentType).GetMember(Name).IsReadOnly
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property PropertyType As Type
+            Get
+                Return inner.PropertyType
+            End Get
+        End Property
+
+        Public Overrides Function CanResetValue(component As Object) As Boolean
+            Return False
+        End Function
+
+        Public Overrides Function GetValue(component As Object) As Object
+            Return If(component Is Nothing, Nothing, Metadata.XPDictionary.Default.GetClassInfo(component).GetMember(Name).GetValue(component))
+        End Function
+
+        Public Overrides Sub ResetValue(component As Object)
+        End Sub
+
+        Public Overrides Sub SetValue(component As Object, value As Object)
+            Metadata.XPDictionary.Default.GetClassInfo(component).GetMember(Name).SetValue(component, value)
+            OnValueChanged(component, EventArgs.Empty)
+        End Sub
+
+        Public Overrides Function ShouldSerializeValue(component As Object) As Boolean
+            Return False
         End Function
     End Class
 
