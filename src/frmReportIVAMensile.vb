@@ -38,7 +38,7 @@ Public Class frmReportIVAMensile
                         ' The EditValue is True when "Mensile" is picked and False for
                         ' "Trimestrale".
                         rpt.SetPrintingCancelled(CBool(Me.RadioGroup1.EditValue))
-                        rpt.Parameters("ragSoc").Value = String.Format("Stampato con periodo dal {0} al {1}", CDate(Me.editDataDa.EditValue).ToShortDateString, CDate(Me.editDataA.EditValue).ToShortDateString)
+                        rpt.Parameters("Titolo").Value = String.Format("Stampato con periodo dal {0} al {1}", CDate(Me.editDataDa.EditValue).ToShortDateString, CDate(Me.editDataA.EditValue).ToShortDateString)
                         Using pt As New DevExpress.XtraReports.UI.ReportPrintTool(rpt)
                             AddHandler pt.PreviewRibbonForm.Shown, AddressOf pt_shw
                             pt.ShowRibbonPreviewDialog()
