@@ -14,5 +14,7 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property rid As Guid
         Public Property dataCreazione As Date
         Public Property dataUltimaModifica As Date
+
+        <PersistentAlias("gid")> Public ReadOnly Property oid As Guid
     End Class
 End Namespace

@@ -30,5 +30,27 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property aziLogo As Image
         Public Property idCliMin As Integer
         Public Property idCliMax As Integer
+
+        <PersistentAlias("city")> Public ReadOnly Property citta As String
+        <PersistentAlias("via")> Public ReadOnly Property indirizzo As String
+        <PersistentAlias("piva")> Public ReadOnly Property iva As String
+        <PersistentAlias("aziLogo")> Public ReadOnly Property logo As Image
+        Public Property predefinita As Boolean
+        Public Property stampaStampaRigaCosto As Boolean
+        Public Property cURL As String
+        Public Property label As String
+        Public Property regimeIvaCoeff As Decimal
+        Public Property civico As String
+        Public Property fax As String
+        Public Property ESER As String
+        Public Property web As String
+        Public Property paeseesteso As String
+        <PersistentAlias("aziLogo")> Public ReadOnly Property LogoAziendale As Image
+        <PersistentAlias("aziLogo")> Public ReadOnly Property logConf As Image
+        <PersistentAlias("via")> Public ReadOnly Property indir As String
+        Public Property rowError As String
+        <PersistentAlias("aziLogo")> Public ReadOnly Property immagini As Image
+        <PersistentAlias("descrizione")> Public ReadOnly Property ragione As String
+        <PersistentAlias("aziLogo")> Public ReadOnly Property image As Image
     End Class
 End Namespace

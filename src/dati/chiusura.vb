@@ -9,5 +9,9 @@ Namespace Global.CALTEVEX.COM.dati
         End Sub
 
         Public Property dataRif As Date
+
+        Public Property giorniAperturaUtente As Integer
+        Public Property giorniAperturaCC_AXONE As Integer
+        Public Property orePersonale As Integer
     End Class
 End Namespace

@@ -26,5 +26,37 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property nRiga As Integer
         <Association("docTes-docRigs")>
         Public Property idDocTes As docTes
+
+        <PersistentAlias("idDocTes")> Public ReadOnly Property docTes As docTes
+        <PersistentAlias("idArticolo.idProduttore")> Public ReadOnly Property oidproduttore As produttori
+        <PersistentAlias("idDocTes.dataDoc")> Public ReadOnly Property datarif As Date
+        <PersistentAlias("idDocTes.modalitaPagamento")> Public ReadOnly Property tipoDOC As String
+        Public Property ImportoLire As Decimal
+        Public Property prezzoListino As Decimal
+        Public Property prezzoRiduzione As Decimal
+        Public Property SconFinPerc As Decimal
+
+        <PersistentAlias("nRiga")> Public ReadOnly Property ordinamento As Integer
+        <PersistentAlias("idIVA.Percentuale")> Public ReadOnly Property aliquotaIVA As Decimal
+        <PersistentAlias("listinoIvato")> Public ReadOnly Property prezzoUnitario As Decimal
+        Public Property totImpostaRigo As Decimal
+        Public Property totRigoNetto As Decimal
+        Public Property totRigoIva As Decimal
+        <PersistentAlias("descrizione")> Public ReadOnly Property desArticolo As String
+        <PersistentAlias("idDocTes")> Public ReadOnly Property idDocumento As docTes
+        <PersistentAlias("dataCreazione")> Public ReadOnly Property dataOraInserimento As Date
+        <PersistentAlias("idDocTes.numDoc")> Public ReadOnly Property numeroDocumento As Integer
+        Public Property ivaTesto_line As String
+        Public Property totRigoIvato As Decimal
+        Public Property acconto As Decimal
+        Public Property percSconto As Decimal
+        Public Property prezzoUnitarioScontato As Decimal
+        Public Property dataConsegna As Date
+        Public Property desRESO As String
+        Public Property prezzoSingolo As Decimal
+        Public Property codicebarre As String
+        Public Property imprimibile As Boolean
+        Public Property tipo As String
+        <PersistentAlias("idArt")> Public ReadOnly Property Codice As String
     End Class
 End Namespace

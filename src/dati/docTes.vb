@@ -97,5 +97,32 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of fidelityPunto)("fidelityPuntoes")
             End Get
         End Property
+
+        <PersistentAlias("modalitaPagamento")> Public ReadOnly Property tipo As String
+        <PersistentAlias("modalitaPagamento")> Public ReadOnly Property csdTipoDoc As String
+        <PersistentAlias("modalitaPagamento")> Public ReadOnly Property idTipoDoc As String
+        <PersistentAlias("modalitaPagamento")> Public ReadOnly Property Tipo_Doc As String
+        <PersistentAlias("dataDoc")> Public ReadOnly Property regDatDoc As Date
+        <PersistentAlias("dataDoc")> Public ReadOnly Property dataDocumento As Date
+        <PersistentAlias("eTipoDoc")> Public ReadOnly Property documentoTipo As fatturaTipi
+
+        <PersistentAlias("numDoc")> Public ReadOnly Property idDoc As Integer
+        <PersistentAlias("idCliente.RagioneSociale")> Public ReadOnly Property ragSoc As String
+        <PersistentAlias("totDocIvato")> Public ReadOnly Property totFinValuta As Decimal
+        <PersistentAlias("numDoc")> Public ReadOnly Property numeroRiferimento As Integer
+        <PersistentAlias("idCliente.RagioneSociale")> Public ReadOnly Property clfName As String
+        <PersistentAlias("totDocIvato")> Public ReadOnly Property totaleFinale As Decimal
+        <PersistentAlias("idCliente")> Public ReadOnly Property cliente As cliente
+        Public Property merce As String
+        Public Property colore As String
+        Public Property taglia As String
+        <PersistentAlias("docRigs")> Public ReadOnly Property docRig As XPCollection(Of docRig)
+        <PersistentAlias("docRigs")> Public ReadOnly Property documentiRig As XPCollection(Of docRig)
+        <PersistentAlias("idCliente.RagioneSociale")> Public ReadOnly Property nominativo As String
+        Public Property articolo As String
+        Public Property descrizione1 As String
+        Public Property Qta As Decimal
+        Public Property prezzoCalcolato As Decimal
+        <PersistentAlias("totDocIvato")> Public ReadOnly Property totale As Decimal
     End Class
 End Namespace

@@ -18,5 +18,9 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property dataPagamento As Date?
         Public Property pagato As Boolean
         Public Property tipoPagamento As Integer
+
+        <PersistentAlias("docTes")> Public ReadOnly Property IdTes As docTes
+
+        <PersistentAlias("idTipoPagamento.descrizione")> Public ReadOnly Property testo As String
     End Class
 End Namespace

@@ -9,5 +9,7 @@ Namespace Global.CALTEVEX.COM.dati
         End Sub
 
         Public Property sigla As String
+
+        <PersistentAlias("sigla")> Public ReadOnly Property documentoTipoNumero As String
     End Class
 End Namespace

@@ -50,5 +50,21 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of docTes)("docTesCollection")
             End Get
         End Property
+
+        <PersistentAlias("savedDocRigs")> Public ReadOnly Property savedDocRig As XPCollection(Of savedDocRig)
+        <PersistentAlias("idCliente.CF")> Public ReadOnly Property codFiscale As String
+        <PersistentAlias("idCliente.PIVA")> Public ReadOnly Property piva As String
+        Public Property indirizzoDest As String
+        Public Property localitaDest As String
+        Public Property tipoAziendaCliente As String
+        Public Property articolo As String
+        Public Property codice1 As String
+        Public Property oggetto As String
+        Public Property descrizione1 As String
+        Public Property prezzoCalcolato As Decimal
+        <PersistentAlias("totDocIvato")> Public ReadOnly Property totale As Decimal
+        Public Property importoMetriQuadri As Decimal
+        Public Property tipoProvvigione As String
+        Public Property descrizione6 As String
     End Class
 End Namespace

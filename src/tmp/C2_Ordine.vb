@@ -422,5 +422,9 @@ Public Class ordineArticoliLotti
     Public Overrides Sub AfterConstruction()
         MyBase.AfterConstruction()
     End Sub
+
+    <PersistentAlias("totRigoAcquisto")> Public ReadOnly Property totNetto As Decimal
+    <PersistentAlias("totale")> Public ReadOnly Property totNettoListino As Decimal
+    <PersistentAlias("totaleIvato")> Public ReadOnly Property totNettoListinoIvato As Decimal
 End Class
 End Namespace

@@ -545,5 +545,10 @@ Public Class tmpDoc
         isTrigger = False
     End Sub
 
+    <PersistentAlias("Oid")> Public ReadOnly Property rowOrder As Integer
+    Public Property payCash As Decimal
+    <PersistentAlias("descrizione")> Public ReadOnly Property desArticolo As String
+    <PersistentAlias("descrizione")> Public ReadOnly Property DESC As String
+    Public Property Provvig1 As Decimal
 End Class
 End Namespace

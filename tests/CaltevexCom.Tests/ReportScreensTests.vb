@@ -16,6 +16,102 @@ Public Class ReportScreensTests
         Return fault
     End Function
 
+    ' Behind the licence, with the company and the main window whose wait form and long-operation cursor the report screens use.
+    Private Shared Sub StartWithMainWindow()
+        UseFreshStore()
+        Using s As New Session()
+            Dim c As New Company(s) With {.gid = Guid.NewGuid()}
+            c.Save()
+            Startup.SetCurrentCompany(c)
+        End Using
+        Startup.SetMainForm(New MainForm2())
+    End Sub
+
+    Private Shared ReadOnly Invoiced As String = ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO)
+
+    ' A sale of one row of a new article of a new producer, paid as the payment text says, saved as the till saves it.
+    Private Shared Function SaveSale(code As String, paymentText As String, day As Date) As produttori
+        Using uow As New UnitOfWork()
+            Dim p As New produttori(uow) With {.gid = Guid.NewGuid(), .descrizione = code}
+            Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = code, .descrizione = code, .idProduttore = p}
+            Dim d As New docTes(uow) With {.gid = Guid.NewGuid(), .dataDoc = day, .data = day, .modalitaPagamento = paymentText}
+            Dim r As New docRig(uow) With {.gid = Guid.NewGuid(), .idDocTes = d, .idArticolo = a, .idArt = code, .Qta = 1}
+            uow.CommitChanges()
+            Return p
+        End Using
+    End Function
+
+    ' Daily invoices print (frmReportGiornaliero): documents invoiced within the period are printed; without any, a message says so.
+    <Fact>
+    Public Sub DailyInvoicesPrintTakesTheInvoicedDocumentsOfThePeriod()
+        StartWithMainWindow()
+        SaveSale("A1", ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eBANCOMAT), Today)
+        SaveSale("A2", Invoiced, Today.AddDays(-3))
+        Assert.Contains("Non ci sono fatture", Assert.Single(DialogsDuring(Sub() frmReportGiornaliero.PrintReport(Today, Today))))
+        SaveSale("A3", Invoiced, Today)
+        Assert.StartsWith("PrintPreviewRibbonFormEx", Assert.Single(DialogsDuring(Sub() frmReportGiornaliero.PrintReport(Today, Today))))
+    End Sub
+
+    ' Monthly VAT report (frmReportIVAMensile): the rows of the month's invoiced documents are printed; without any, a message says so.
+    <Fact>
+    Public Sub MonthlyVatReportPrintsTheInvoicedRowsOfTheMonth()
+        StartWithMainWindow()
+        SaveSale("A1", ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eBANCOMAT), Today)
+        Using f As New frmReportIVAMensile()
+            f.Show()
+            Assert.Contains("Non ci sono dati", Assert.Single(DialogsDuring(Sub() f.btnVenEff.PerformClick())))
+            SaveSale("A2", Invoiced, Today)
+            Dim preview = Assert.Single(DialogsDuring(Sub() f.btnVenEff.PerformClick()))
+            Assert.StartsWith("PrintPreviewRibbonFormEx", preview)
+            Assert.Contains("Stampato con periodo dal", preview)
+        End Using
+    End Sub
+
+    ' Revenue report (frmRicavi): documents not invoiced, or invoiced outside the period, leave the filter empty.
+    <Fact>
+    Public Sub RevenueReportFindsNoInvoicedDocumentOutsideThePeriod()
+        StartWithMainWindow()
+        SaveSale("A1", ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eBANCOMAT), Today)
+        SaveSale("A2", Invoiced, Today.AddDays(-30))
+        Using f As New frmRicavi()
+            f.Show()
+            f.EndDateEdit.EditValue = Today.AddDays(-1)
+            Assert.Contains("Filtro vuoto!", Assert.Single(DialogsDuring(Sub() f.PrintButton.PerformClick())))
+        End Using
+    End Sub
+
+    ' Sales per producer print: the picked producer's rows invoiced within the period are printed, no other producer's.
+    <Fact>
+    Public Sub SalesPerProducerPrintsThePickedProducersInvoicedRows()
+        StartWithMainWindow()
+        Dim picked = SaveSale("A1", Invoiced, Today)
+        SaveSale("B2", Invoiced, Today)
+        Using f As New frmVendutoPerProduttore()
+            f.Show()
+            f.SupplierLookUp.EditValue = picked.gid
+            Dim preview = Assert.Single(DialogsDuring(Sub() f.PrintButton.PerformClick()))
+            Assert.Contains("A1", preview)
+            Assert.DoesNotContain("B2", preview)
+        End Using
+    End Sub
+
+    ' Purchased articles dashboard (frmDashMovimentatoArticoli): it opens on the period's purchase documents and supplier orders.
+    <Fact>
+    Public Sub PurchasedArticlesDashboardOpensOnThePeriodsOrders()
+        StartWithMainWindow()
+        SaveSale("A1", Invoiced, Today)
+        Using uow As New UnitOfWork()
+            Dim o As New ordineTes(uow) With {.gid = Guid.NewGuid(), .dataCreazione = Today}
+            Dim r As New ordineRig(uow) With {.gid = Guid.NewGuid(), .ordine = o, .articolo = uow.FindObject(Of articolo)(Nothing), .qtaConsegnata = 2}
+            uow.CommitChanges()
+        End Using
+        Using f As New frmDashMovimentatoArticoli()
+            Assert.Null(FaultWhile(Sub()
+                                       f.Show() : Application.DoEvents()
+                                   End Sub))
+        End Using
+    End Sub
+
     ' Sales per producer: the main window creates the statistics window by its type; the layout list shows the producer-statistics layouts only, their file column hidden.
     <Fact>
     Public Sub SalesPerProducerListsItsStatisticsLayout()

@@ -120,4 +120,46 @@ Public Class SalesTests
         End Using
     End Sub
 
+    ' Till, recall a parked receipt: the picker lists the receipts the till parked as saved receipts, and hands back the one confirmed.
+    <Fact>
+    Public Sub ReceiptPickerListsTheParkedReceipts()
+        UseFreshStore()
+        Dim parked As Guid
+        Using uow As New UnitOfWork()
+            Dim a As New tmpObj(uow) With {.gid = Guid.NewGuid(), .descrizione = "parked", .myType = CStr(PrinterSettings.ReceiptKind.SCONTRINO_SALVATO)}
+            Dim b As New tmpObj(uow) With {.gid = Guid.NewGuid(), .descrizione = "other", .myType = "7"}
+            parked = a.gid
+            uow.CommitChanges()
+        End Using
+        Using f As New ReceiptPickerForm()
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal(1, f.GridView.RowCount)
+            f.ConfirmButton.PerformClick()
+            Assert.Equal(parked, f.GetSelectedReceipt().gid)
+        End Using
+    End Sub
+
+    ' Till, printing a sale: the summary window lists the money taken for the document, not the change.
+    <Fact>
+    Public Sub PaymentSummaryListsTheMoneyTakenForTheDocument()
+        UseFreshStore()
+        Dim main As New MainForm2()
+        Startup.SetMainForm(main)
+        main.SetExpiryTracker(New DocumentIssueForm())
+        Using uow As New UnitOfWork()
+            Dim d As New docTes(uow) With {.gid = Guid.NewGuid(), .totDocIvato = 40D}
+            Dim cash As New docTesPagamento(uow) With {.gid = Guid.NewGuid(), .docTes = d, .importo = 50D, .tipoPagamento = DocumentBuilder.PaymentType.eCASH}
+            Dim change As New docTesPagamento(uow) With {.gid = Guid.NewGuid(), .docTes = d, .importo = -10D, .tipoPagamento = DocumentBuilder.PaymentType.eRESTO}
+            Dim other As New docTesPagamento(uow) With {.gid = Guid.NewGuid(), .docTes = New docTes(uow) With {.gid = Guid.NewGuid()}, .importo = 5D}
+            uow.CommitChanges()
+            Using f As New PaymentForm3(d)
+                f.Show()
+                Application.DoEvents()
+                Assert.Equal(1, f.GridView.RowCount)
+                Assert.Equal(50D, CType(f.GridView.GetRow(0), docTesPagamento).importo)
+            End Using
+        End Using
+    End Sub
+
 End Class

@@ -47,4 +47,26 @@ Friend Module TestData
         End Sub
     End Class
 
+    ' Runs a job that opens modal windows (messages, print previews), closing each as it shows; returns their type names and texts
+    ' (a message box draws its text from a field of its own).
+    Friend Function DialogsDuring(job As Action) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim texts As Func(Of Windows.Forms.Control, IEnumerable(Of String)) = Function(c) {c.Text}.Concat(c.Controls.Cast(Of Windows.Forms.Control)().SelectMany(texts))
+        Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(x) x.Modal).ToList()
+                                     Dim own = f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))
+                                     seen.Add(f.GetType().Name & vbLf & String.Join(vbLf, texts(f).Concat(own)))
+                                     f.Close()
+                                 Next
+                             End Sub
+        tmr.Start()
+        Try
+            job()
+        Finally
+            tmr.Dispose()
+        End Try
+        Return seen
+    End Function
+
 End Module
