@@ -134,5 +134,31 @@ Namespace Global.CALTEVEX.COM.dati
                 Return documenti.Max(Function(d) d.dataDoc)
             End Get
         End Property
+
+        <PersistentAlias("descrizione2")> Public ReadOnly Property nome As String
+        <PersistentAlias("descrizione")> Public ReadOnly Property cognome As String
+        <PersistentAlias("idCliente")> Public ReadOnly Property codice As Integer
+        <PersistentAlias("idTipoCliente")> Public ReadOnly Property categoria As tipoCliente
+        <PersistentAlias("city")> Public ReadOnly Property comune As String
+        <PersistentAlias("telefono")> Public ReadOnly Property telFisso As String
+        <PersistentAlias("mobile")> Public ReadOnly Property telCellulare As String
+        <PersistentAlias("indirizzo")> Public ReadOnly Property mare As String
+        Public Property Deleted As Boolean
+        Public Property tipo As Integer
+
+        Public Property Data As Date
+        Public Property DescrizioneReparto As String
+        <PersistentAlias("nominativoDiRiferimento")> Public ReadOnly Property Riferimento As String
+        <PersistentAlias("note")> Public ReadOnly Property DescrizioneRiferimento As String
+        <PersistentAlias("gid")> Public ReadOnly Property ID As Guid
+        <PersistentAlias("nominativoDiRiferimento")> Public ReadOnly Property Contatto As String
+        Public Property Affidabilita As String
+        <PersistentAlias("tessera")> Public ReadOnly Property Barcode As String
+        <PersistentAlias("RagioneSociale")> Public ReadOnly Property RagSoc As String
+
+        <PersistentAlias("descrizione")> Public ReadOnly Property Descriptio As String
+        <PersistentAlias("idCliente")> Public ReadOnly Property rid_art As Integer
+        <PersistentAlias("RagioneSociale")> Public ReadOnly Property programma As String
+        Public Property strutturapaziente As String
     End Class
 End Namespace

@@ -23,5 +23,12 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of tipoCliente)("tipoClientes")
             End Get
         End Property
+
+        <PersistentAlias("descrizione")> Public ReadOnly Property nome As String
+        <PersistentAlias("gid")> Public ReadOnly Property Key As Guid
+        Public Property codice As String
+        Public Property descrizioneAlt As String
+        Public Property servizioRist As Boolean
+        Public Property usaPrezziIvati As Boolean
     End Class
 End Namespace

@@ -20,5 +20,8 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property residuo As Boolean
         Public Property nScadenza As Short
         Public Property pagato As Decimal
+
+        <PersistentAlias("docTes.idCliente")> Public ReadOnly Property idCliente As cliente
+        <PersistentAlias("docTes.idCliente")> Public ReadOnly Property cliente As cliente
     End Class
 End Namespace

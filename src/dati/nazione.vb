@@ -25,5 +25,10 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of agente)("agenti")
             End Get
         End Property
+
+        Public Property invioPosta As Boolean
+        Public Property percentuale As Decimal
+        <PersistentAlias("descrizione")> Public ReadOnly Property des As String
+        <PersistentAlias("gid")> Public ReadOnly Property idDoc As Guid
     End Class
 End Namespace

@@ -10,5 +10,7 @@ Namespace Global.CALTEVEX.COM.dati
 
         <Association("listino-tipoClientes")>
         Public Property listino As listino
+
+        <PersistentAlias("descrizione")> Public ReadOnly Property denominazione As String
     End Class
 End Namespace

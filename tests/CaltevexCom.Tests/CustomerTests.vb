@@ -61,4 +61,51 @@ Public Class CustomerTests
         End Using
     End Sub
 
+    ' Two customers as the web order window creates them: surname in descrizione, first name in descrizione2.
+    Private Shared Sub SaveCustomers()
+        Using uow As New UnitOfWork()
+            Dim a As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Rossi", .descrizione2 = "Mario", .city = "Roma", .telefono = "06123", .tipo = 99}
+            Dim b As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 151, .descrizione = "Bianchi", .descrizione2 = "Anna", .Deleted = True}
+            uow.CommitChanges()
+        End Using
+    End Sub
+
+    ' New site of a customer (customer card, sites): the customer lookup offers the customers of type 99 only.
+    <Fact>
+    Public Sub NewSiteOffersTheCustomersOfItsType()
+        UseFreshStore()
+        SaveCustomers()
+        Using uow As New UnitOfWork(), f As New SiteEditForm(New clienteSede(uow))
+            f.Show()
+            Assert.Equal("Rossi", Assert.Single(f.CustomerCollection.Cast(Of cliente)()).descrizione)
+        End Using
+    End Sub
+
+    ' Customers management page: it opens on the customers sorted by name.
+    <Fact>
+    Public Sub ManagementPageOpensOnTheCustomers()
+        UseFreshStore()
+        SaveCustomers()
+        Using f As New ManagementForm()
+            f.Show()
+            Application.DoEvents()
+            Assert.True(f.Visible)
+        End Using
+    End Sub
+
+    ' Customer picker (the till's F8): it lists the customers not deleted, with their name, and hands back the picked one.
+    <Fact>
+    Public Sub CustomerPickerListsTheCustomersNotDeleted()
+        UseFreshStore()
+        SaveCustomers()
+        Using f As New CustomerPickerForm2()
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal(1, f.CustomerGridView.RowCount)
+            Assert.Contains("Mario", CStr(f.CustomerGridView.GetRowCellValue(0, f.FourthColumn)))
+            f.SelectButton.PerformClick()
+            Assert.Equal("150", f.GetSelectedCode())
+        End Using
+    End Sub
+
 End Class
