@@ -25,4 +25,13 @@ Public Class VendutoPerFornitoreEMarca
     Public Property id_subdivisione As Integer
     Public Property progressivo As Integer
     Public Property obsoleto As Boolean
+
+    <PersistentAlias("per_sconto")> Public ReadOnly Property TotalSconto_percentuale As Decimal
+    <PersistentAlias("txt_sconto")> Public ReadOnly Property TotalSconto_valore As Decimal
+    <PersistentAlias("quantita")> Public ReadOnly Property qta_subdivisione As Decimal
+    <PersistentAlias("euro")> Public ReadOnly Property eur_subdivisione As Decimal
+    <PersistentAlias("euro_post_subdivisione")> Public ReadOnly Property eur_post_subdiv As Decimal
+    Public Property id_anagraficheFornitori As Integer
+    Public Property nome As String
+    Public Property bar_code As String
 End Class

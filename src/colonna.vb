@@ -30,4 +30,14 @@ Friend Class colonna
         End Set
     End Property
 
+    Public ReadOnly Property nome As String
+        Get
+            Return descrizione
+        End Get
+    End Property
+    Public ReadOnly Property riga As Integer
+        Get
+            Return indice
+        End Get
+    End Property
 End Class

@@ -27,6 +27,8 @@ Class testClass
             SetPropertyValue("barcode", m_barcode, value)
         End Set
     End Property
+    <PersistentAlias("barcode")> Public ReadOnly Property idArticolo As String
+    <PersistentAlias("barcode")> Public ReadOnly Property codiceABarre As String
     Public Sub New(ByVal s As Session)
         MyBase.New(s)
     End Sub

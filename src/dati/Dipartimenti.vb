@@ -24,5 +24,15 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of famiglia)("famiglie")
             End Get
         End Property
+
+        <PersistentAlias("isDefault")> Public ReadOnly Property def As Boolean
+        Public Property AD_DITTA As String
+        Public Property AD_ESERCIZIO As Date
+        Public Property data_emissione As Date
+        Public Property Note As String
+        Public Property Livello As Integer
+        Public Property nazione As nazione
+        Public Property categoria As String
+        <PersistentAlias("idDipartimento")> Public ReadOnly Property Id As Integer
     End Class
 End Namespace

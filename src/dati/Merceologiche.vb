@@ -25,5 +25,12 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of famiglia)("famiglie")
             End Get
         End Property
+
+        Public Property Mnemonico As String
+        Public Property idAzienda As Integer
+        <PersistentAlias("idMerceologica")> Public ReadOnly Property Codice As Integer
+        Public Property SysRowId As Integer
+        Public Property Icona As String
+        <PersistentAlias("idMerceologica")> Public ReadOnly Property mid As Integer
     End Class
 End Namespace

@@ -243,5 +243,54 @@ Namespace Global.CALTEVEX.COM.dati
                 Return 0
             End Get
         End Property
+
+        <PersistentAlias("idProduttore")> Public ReadOnly Property gidProduttore As produttori
+
+        <PersistentAlias("listinoVendita")> Public ReadOnly Property prezzo As Decimal
+        <PersistentAlias("listinoVenditaIvato")> Public ReadOnly Property prezzol As Decimal
+        <PersistentAlias("idArticolo")> Public ReadOnly Property codart As String
+        <PersistentAlias("idArticolo")> Public ReadOnly Property fkArticolo As String
+        Public Property Chiave As String
+        Public Property ChiaveLocale As String
+        Public Property CodiceProduttore As String
+        <PersistentAlias("idProduttore")> Public ReadOnly Property Produttore As produttori
+        <PersistentAlias("idCodiceIVA")> Public ReadOnly Property CategoriaPrivata As codiciIVA
+        <PersistentAlias("listinoVendita")> Public ReadOnly Property PercMerceologica As Decimal
+        Public Property PercIva As Decimal
+        Public Property Sconto1 As Decimal
+        Public Property Sconto2 As Decimal
+        Public Property Sconto3 As Decimal
+        <PersistentAlias("scortaMinima")> Public ReadOnly Property PercFornitore As Decimal
+        Public Property ChiaveUtente As String
+        <PersistentAlias("fornitore")> Public ReadOnly Property RagioneSociale As fornitore
+        <PersistentAlias("tgSistema")> Public ReadOnly Property CodiceSetup As tgSistema
+        <PersistentAlias("taglia")> Public ReadOnly Property TagliaChiave As taglia
+        <PersistentAlias("famiglia")> Public ReadOnly Property FamigliaChiave As famiglia
+        <PersistentAlias("stagione")> Public ReadOnly Property StagioneDescrizione As stagione
+        <PersistentAlias("coppa")> Public ReadOnly Property CoppaChiave As coppa
+        <PersistentAlias("unitaDiMisura")> Public ReadOnly Property UnitaDiMisuraChiave As unitaDiMisura
+        Public Property UM_Acquisto As String
+        Public Property arcaSuPoss As Boolean
+        <PersistentAlias("idArticolo")> Public ReadOnly Property codiceArticolo As String
+        Public Property IVA_value As Decimal
+        Public Property codiceSecondarioARC As String
+        Public Property importoRoyalitiesPREZZOBASE As Decimal
+        Public Property percentualeroyalitiesPREZZOBASE As Decimal
+        Public Property totaleRcPREZZOBASE As Decimal
+        <PersistentAlias("descrizione")> Public ReadOnly Property Caption As String
+        <PersistentAlias("colore")> Public ReadOnly Property taglia2 As colore
+        Public Property titolo As String
+        <PersistentAlias("descrizione")> Public ReadOnly Property denominazione As String
+        Public Property barcode As String
+        Public Property codiceGiro As String
+        <PersistentAlias("idArticolo")> Public ReadOnly Property codice As String
+        <PersistentAlias("colore")> Public ReadOnly Property IdColore As colore
+        <PersistentAlias("taglia")> Public ReadOnly Property IdTaglia As taglia
+        <PersistentAlias("tgSistema")> Public ReadOnly Property IdTipoTaglia As tgSistema
+        <PersistentAlias("fornitore.descrizione")> Public ReadOnly Property NomeFornitore As String
+        <PersistentAlias("famiglia")> Public ReadOnly Property idfamiglia As famiglia
+        Public Property T1 As Decimal
+        Public Property T2 As Decimal
+        Public Property T3 As Decimal
     End Class
 End Namespace

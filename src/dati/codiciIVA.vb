@@ -32,5 +32,15 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of famiglia)("famiglie")
             End Get
         End Property
+
+        <PersistentAlias("isDefault")> Public ReadOnly Property def As Boolean
+        Public Property AD_DITTA As String
+        Public Property AD_ESERCIZIO As Date
+        Public Property data_emissione As Date
+        Public Property Categoria As String
+        Public Property Figurativa As Boolean
+        <PersistentAlias("Percentuale")> Public ReadOnly Property Aliquota As Decimal
+        Public Property Abilitato As Boolean
+        Public Property paese As String
     End Class
 End Namespace

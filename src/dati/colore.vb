@@ -16,5 +16,10 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of articolo)("articoli")
             End Get
         End Property
+
+        Public Property codeCloud As String
+        Public Property quantita As Decimal
+        Public Property peso As Decimal
+        Public Property umPeso As String
     End Class
 End Namespace

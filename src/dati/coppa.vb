@@ -16,5 +16,9 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of articolo)("articoli")
             End Get
         End Property
+
+        Public Property codice As String
+        Public Property numero As Integer
+        Public Property inUso As Boolean
     End Class
 End Namespace

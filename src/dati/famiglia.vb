@@ -80,5 +80,7 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of articolo)("articoli")
             End Get
         End Property
+
+        <PersistentAlias("articoli")> Public ReadOnly Property Level1 As XPCollection(Of articolo)
     End Class
 End Namespace

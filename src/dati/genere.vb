@@ -16,5 +16,10 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of articolo)("articoli")
             End Get
         End Property
+
+        Public Property sorgente As String
+        Public Property pos As Integer
+        Public Property ts As Date
+        Public Property tipoAttributo As String
     End Class
 End Namespace

@@ -17,5 +17,13 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property dataScadenza As Date
         Public Property idArticolo As String
         Public Property idLotto As String
+
+        <PersistentAlias("idProduttore")> Public ReadOnly Property produttore As produttori
+        Public Property codici_agg As String
+        Public Property articolo_alias As String
+        <PersistentAlias("gidArticolo.idDipartimento")> Public ReadOnly Property reparto As Dipartimenti
+        <PersistentAlias("correzione")> Public ReadOnly Property Quantita As Decimal
+        <PersistentAlias("gidArticolo.unitaDiMisura")> Public ReadOnly Property unita_di_misura As unitaDiMisura
+        Public Property Barcode As String
     End Class
 End Namespace

@@ -16,5 +16,13 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property idRepartoCassa As Dipartimenti
         <Association("listino-listinoArticoli")>
         Public Property idListino As listino
+
+        <PersistentAlias("idArticolo")> Public ReadOnly Property articolo As articolo
+        <PersistentAlias("ivato")> Public ReadOnly Property prezzolistino As Decimal
+        Public Property scontoLordo As Decimal
+        <PersistentAlias("idArticolo.idProduttore")> Public ReadOnly Property idproduttore As produttori
+        <PersistentAlias("idRepartoCassa")> Public ReadOnly Property iddipartimento As Dipartimenti
+        Public Property articoloPreferito As Boolean
+        <PersistentAlias("idArticolo.idMerceologica")> Public ReadOnly Property IdDipartimenti As Merceologiche
     End Class
 End Namespace

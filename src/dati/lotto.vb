@@ -28,5 +28,12 @@ Namespace Global.CALTEVEX.COM.dati
                 Return esistenza
             End Get
         End Property
+
+        <PersistentAlias("idLotto")> Public ReadOnly Property lotto As String
+        Public Property stampato As Boolean
+        Public Property stampaUltima As Date
+        Public Property eventi As String
+
+        Public Property idDeposito As String
     End Class
 End Namespace

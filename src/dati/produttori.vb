@@ -38,5 +38,15 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of famiglia)("famiglie")
             End Get
         End Property
+
+        <PersistentAlias("descrizione")> Public ReadOnly Property Denominazione As String
+        Public Property Indirizzo As String
+        <PersistentAlias("idProduttore")> Public ReadOnly Property Codice As Integer
+        <PersistentAlias("idProduttore")> Public ReadOnly Property id_produttore As Integer
+        <PersistentAlias("descrizione")> Public ReadOnly Property produttore As String
+        Public Property eme As String
+        <PersistentAlias("idProduttore")> Public ReadOnly Property indiceProduttore As Integer
+        <PersistentAlias("descrizione")> Public ReadOnly Property nome As String
+        <PersistentAlias("idProduttore")> Public ReadOnly Property id_anagraficheFornitori As Integer
     End Class
 End Namespace

@@ -16,5 +16,9 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of articolo)("articoli")
             End Get
         End Property
+
+        Public Property Codice As String
+        Public Property anno As Integer
+        Public Property [default] As Boolean
     End Class
 End Namespace

@@ -37,5 +37,12 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of famiglia)("famiglie")
             End Get
         End Property
+
+        Public Property prezzo As Decimal
+        <PersistentAlias("sigla")> Public ReadOnly Property codice As String
+        Public Property ip As String
+        Public Property marginale As Decimal
+        Public Property numero As Integer
+        Public Property valorePadre As tgSistema
     End Class
 End Namespace

@@ -17,5 +17,9 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of articolo)("articoli")
             End Get
         End Property
+
+        Public Property decimali As Integer
+        Public Property decimaliVisualizzati As Integer
+        Public Property ordine As Integer
     End Class
 End Namespace

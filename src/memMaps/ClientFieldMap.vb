@@ -57,5 +57,9 @@ Namespace memMaps
         Public Overrides Sub AfterConstruction()
             MyBase.AfterConstruction()
         End Sub
+
+        <PersistentAlias("importaIn")> Public ReadOnly Property api As String
+        Public Property trasforma As Boolean
+        <PersistentAlias("Source")> Public ReadOnly Property da As campiDaImportare
     End Class
 End Namespace

@@ -210,5 +210,7 @@ Namespace memMaps
         Public Overrides Sub AfterConstruction()
             MyBase.AfterConstruction()
         End Sub
+
+        Public Property elabora As Boolean
     End Class
 End Namespace

@@ -29,5 +29,8 @@ Namespace memMaps
         Public Overrides Sub AfterConstruction()
             MyBase.AfterConstruction()
         End Sub
+
+        <DevExpress.Xpo.PersistentAlias("gid")> Public ReadOnly Property id As Guid
+        Public Property codice As String
     End Class
 End Namespace

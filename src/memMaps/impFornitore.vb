@@ -38,5 +38,9 @@ Namespace memMaps
         Public Overrides Sub AfterConstruction()
             MyBase.AfterConstruction()
         End Sub
+
+        <DevExpress.Xpo.PersistentAlias("idFornitore")> Public ReadOnly Property batchCode As Integer
+        Public Property rowhandle As Integer
+        Public Property idmaster As String
     End Class
 End Namespace

@@ -55,5 +55,7 @@ Namespace memMaps
         Public Overrides Sub AfterConstruction()
             MyBase.AfterConstruction()
         End Sub
+
+        Public Property ctrlUnique As Boolean
     End Class
 End Namespace

@@ -93,5 +93,10 @@ Namespace memMaps
         Public Overrides Sub AfterConstruction()
             MyBase.AfterConstruction()
         End Sub
+
+        <DevExpress.Xpo.PersistentAlias("[origine] = 'excel'")> Public ReadOnly Property modificato As Boolean
+        <DevExpress.Xpo.PersistentAlias("descrizione")> Public ReadOnly Property cxDescrizione As String
+        Public Property bidId As String
+        Public Property gridId As String
     End Class
 End Namespace

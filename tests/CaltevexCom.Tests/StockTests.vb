@@ -1,4 +1,4 @@
-' Stock: the lock list deletes the chosen lock only; the inventory tile makes the first inventory through its wizard.
+' Stock: article locks, stock movements, extra loads and lots; the inventory tile makes the first inventory through its wizard, one producer's inventory takes its articles.
 Imports System.Windows.Forms
 
 Public Class StockTests
@@ -42,6 +42,61 @@ Public Class StockTests
     Private Shared Function AllButtons(c As Control) As IEnumerable(Of Button)
         Return c.Controls.OfType(Of Button)().Concat(c.Controls.Cast(Of Control)().SelectMany(AddressOf AllButtons))
     End Function
+
+    ' An article of a new producer, with a barcode and an unprinted and a printed lot.
+    Private Shared Function SaveArticle(code As String, barcode As String) As articolo
+        Using uow As New UnitOfWork()
+            Dim p As New produttori(uow) With {.gid = Guid.NewGuid(), .descrizione = code}
+            Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = code, .descrizione = code, .idProduttore = p, .movimentaMagazzino = True, .carico = 5D}
+            Dim b As New CodiciABarre(uow) With {.idArticolo = a, .codiceABarre = barcode}
+            Dim l1 As New lotto(uow) With {.gid = Guid.NewGuid(), .idArticolo = a, .idLotto = code & "-L1"}
+            Dim l2 As New lotto(uow) With {.gid = Guid.NewGuid(), .idArticolo = a, .idLotto = code & "-L2", .stampato = True}
+            uow.CommitChanges()
+            Return a
+        End Using
+    End Function
+
+    ' Stock movement: a barcode typed in the article box picks the article it belongs to.
+    <Fact>
+    Public Sub StockMovementPicksTheArticleOfATypedBarcode()
+        UseFreshStore()
+        GetType(Startup).GetMethod("LoadConfigFiles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+        SaveArticle("B1", "8000000000017")
+        Dim art = SaveArticle("A1", "8000000000024")
+        Using f As New StockMovementForm()
+            DialogsDuring(Sub()
+                              f.Show()
+                              f.ArticleLookUp.Text = "8000000000024"
+                              f.ArticleLookUp.DoValidate()
+                          End Sub)
+            Assert.Equal(art.gid, f.ArticleLookUp.EditValue)
+        End Using
+    End Sub
+
+    ' Lots page: it lists the lots already printed, with their lot code.
+    <Fact>
+    Public Sub LotsPageListsThePrintedLots()
+        UseFreshStore()
+        SaveArticle("A1", "8000000000024")
+        Using page As New LotListControl()
+            page.onActivate()
+            Assert.Equal(1, page.GridView.RowCount)
+            Assert.Equal("A1-L2", page.GridView.GetRowCellValue(0, page.LinkColumn))
+        End Using
+    End Sub
+
+    ' Inventory for one producer: the inventory rows are made for that producer's articles only.
+    <Fact>
+    Public Sub InventoryForAProducerTakesItsArticlesOnly()
+        UseFreshStore()
+        Startup.SetMainForm(New MainForm2())
+        SaveArticle("B1", "8000000000017")
+        Dim art = SaveArticle("A1", "8000000000024")
+        InventoryOperations.GenerateInventory(InventoryOperations.InventoryScope.PER_FORNITORI, art.idProduttore.gid)
+        Using uow As New UnitOfWork()
+            Assert.Equal("A1", Assert.Single(New XPCollection(Of inventario)(uow)).idArticolo)
+        End Using
+    End Sub
 
     <Fact>
     Public Sub DeletesTheFocusedLockOnly()
