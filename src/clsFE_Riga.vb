@@ -134,4 +134,24 @@ Public Class clsFE_Riga
         End Set
     End Property
 
+    Public ReadOnly Property Riga As Integer
+        Get
+            Return NumeroLinea
+        End Get
+    End Property
+    Public ReadOnly Property CODICE As String
+        Get
+            Return idArticolo
+        End Get
+    End Property
+    Public ReadOnly Property Tot_Imponibile As Decimal
+        Get
+            Return prezzoTotale
+        End Get
+    End Property
+    Public ReadOnly Property Prezzo_Singolo As Decimal
+        Get
+            Return PrezzoUnitario
+        End Get
+    End Property
 End Class

@@ -79,4 +79,10 @@ Public Class clsFE_Scadenza
         End Set
     End Property
 
+    Public ReadOnly Property Scadenza As Date
+        Get
+            Return dataPagamento
+        End Get
+    End Property
+    Public Property Id As Integer
 End Class

@@ -11,5 +11,7 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property Valore As Integer
         Public Property idCostante As String
         Public Property postazione As postazioni
+
+        <PersistentAlias("idCostante")> Public ReadOnly Property codice As String
     End Class
 End Namespace

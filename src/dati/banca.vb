@@ -10,5 +10,10 @@ Namespace Global.CALTEVEX.COM.dati
 
         Public Property ABI As String
         Public Property localita As String
+
+        <PersistentAlias("ABI")> Public ReadOnly Property codice As String
+        Public Property cab As String
+        Public Property note As String
+        Public Property gidConto As Guid
     End Class
 End Namespace

@@ -15,5 +15,13 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property Tipo As Integer
         Public Property sogliaAnomala As Decimal
         Public Property ent_usc As Short
+
+        Public Property codice As String
+        Public Property cAZIONARIO As Boolean
+        Public Property cASSAPRINCIPALE As Boolean
+        Public Property cHIUSO As Boolean
+        Public Property cONSENTITECONTANTI As Boolean
+        Public Property mODALITARELATIVA As String
+        Public Property defaultContoPadre As String
     End Class
 End Namespace

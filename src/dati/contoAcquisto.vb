@@ -14,5 +14,8 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of documentoDiSpesa_Rig)("documentoDiSpesa_Rigs")
             End Get
         End Property
+
+        <PersistentAlias("gid")> Public ReadOnly Property id As Guid
+        <PersistentAlias("descrizione")> Public ReadOnly Property nome_tabella As String
     End Class
 End Namespace

@@ -22,5 +22,12 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property qta As Decimal
         Public Property caricato As Boolean
         Public Property nRiga As Integer
+
+        <PersistentAlias("idDocumentoDiSpesa")> Public ReadOnly Property idDocumentoDiSpesa_Testata As documentoDiSpesa_Tes
+        <PersistentAlias("gid")> Public ReadOnly Property id As Guid
+        <PersistentAlias("contoAcquisto")> Public ReadOnly Property idcontoAcquisto As contoAcquisto
+        <PersistentAlias("idDocumentoDiSpesa.idFornitore")> Public ReadOnly Property FK_fornitore As fornitore
+        <PersistentAlias("idDocumentoDiSpesa.dataDocumento")> Public ReadOnly Property emissione As Date
+        <PersistentAlias("importoIvato")> Public ReadOnly Property totale As Decimal
     End Class
 End Namespace

@@ -41,5 +41,11 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of documentoDiSpesa_Scadenza)("scadenze")
             End Get
         End Property
+
+        Public Property categoria As Integer
+        Public Property documentoFE As String
+        <PersistentAlias("importoIvato")> Public ReadOnly Property totBrutto As Decimal
+        <PersistentAlias("numDocumento")> Public ReadOnly Property numero As String
+        <PersistentAlias("importoIvato")> Public ReadOnly Property totale As Decimal
     End Class
 End Namespace

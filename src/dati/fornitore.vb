@@ -39,5 +39,15 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of famiglia)("famiglie")
             End Get
         End Property
+
+        <PersistentAlias("descrizione")> Public ReadOnly Property ragioneSociale As String
+        <PersistentAlias("descrizione")> Public ReadOnly Property nome As String
+        <PersistentAlias("city")> Public ReadOnly Property citta As String
+        <PersistentAlias("descrizione")> Public ReadOnly Property denominazione As String
+        <PersistentAlias("gid")> Public ReadOnly Property id As Guid
+        Public Property tipologia As String
+        Public Property idArticoloFornitore As String
+        Public Property eliminato As Boolean
+        <PersistentAlias("idFornitore")> Public ReadOnly Property id_anagraficheFornitori As Integer
     End Class
 End Namespace

@@ -32,5 +32,15 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of cliente)("clienti")
             End Get
         End Property
+
+        <PersistentAlias("gid")> Public ReadOnly Property id As Guid
+        Public Property descrizione_piv As String
+        <PersistentAlias("FM1")> Public ReadOnly Property riporto1 As Boolean
+        <PersistentAlias("FM2")> Public ReadOnly Property riporto2 As Boolean
+        <PersistentAlias("FM3")> Public ReadOnly Property riporto3 As Boolean
+        <PersistentAlias("FM4")> Public ReadOnly Property riporto4 As Boolean
+        <PersistentAlias("FM5")> Public ReadOnly Property riporto5 As Boolean
+        <PersistentAlias("FM6")> Public ReadOnly Property riporto6 As Boolean
+        Public Property percentuale As Decimal
     End Class
 End Namespace

@@ -9,5 +9,8 @@ Namespace Global.CALTEVEX.COM.dati
         End Sub
 
         Public Property sigla As String
+
+        <PersistentAlias("sigla")> Public ReadOnly Property regime As String
+        Public Property versione As String
     End Class
 End Namespace

@@ -30,5 +30,11 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of documentoDiSpesa_Scadenza)("FattureFornitori")
             End Get
         End Property
+
+        <PersistentAlias("gid")> Public ReadOnly Property id As Guid
+        <PersistentAlias("descrizione")> Public ReadOnly Property nome_tabella As String
+        <PersistentAlias("sigla")> Public ReadOnly Property codice As String
+        Public Property descrizione_breve As String
+        Public Property non_sistema As Boolean
     End Class
 End Namespace
