@@ -102,4 +102,17 @@ Public Class clsArticoloOpzioniNoleggio
             _quantità = value
         End Set
     End Property
+
+    <Newtonsoft.Json.JsonIgnore>
+    Public ReadOnly Property Nome As RentalInterval
+        Get
+            Return intervallo
+        End Get
+    End Property
+    <Newtonsoft.Json.JsonIgnore>
+    Public ReadOnly Property prezzoAddNoIVAMutliplo As Decimal
+        Get
+            Return importoNetto
+        End Get
+    End Property
 End Class

@@ -181,4 +181,30 @@ Public Class clsContrattoEsito
         End Get
     End Property
 #End Region
+
+    Public ReadOnly Property contratto As Integer
+        Get
+            Return numeroContratto
+        End Get
+    End Property
+    Public ReadOnly Property data_inizio As Date
+        Get
+            Return daData
+        End Get
+    End Property
+    Public ReadOnly Property data_scadenza_contratto As Date
+        Get
+            Return aData
+        End Get
+    End Property
+    Public Property dataInserimento As Date
+    Public Property data_inizio_fatturazione As Date
+    Public Property giorni_preavviso_rinnovo As Integer
+    Public Property giorni_pagamento As Integer
+    Public Property report As String
+    Public Property stampa As Boolean
+    Public Property daElaborare As Boolean
+    Public Property speseMedio_Mese As Decimal
+    Public Property data_ultima_elaborazione As Date
+    Public Property dati_pagamento As String
 End Class

@@ -13,4 +13,20 @@ Public Class clsTipoDocCollegati
         idDocCollegato = id
         descrizione = des
     End Sub
+
+    Public ReadOnly Property CtlDescrizione As String
+        Get
+            Return descrizione
+        End Get
+    End Property
+    Public ReadOnly Property Prg As Integer
+        Get
+            Return idDocCollegato
+        End Get
+    End Property
+    Public ReadOnly Property descVoce As String
+        Get
+            Return descrizione
+        End Get
+    End Property
 End Class

@@ -21,5 +21,12 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property valore As Decimal
         Public Property valoreIvato As Decimal
         Public Property telefono As String
+
+        <PersistentAlias("idArticolo.idArticolo")> Public ReadOnly Property idApp As String
+        <PersistentAlias("note")> Public ReadOnly Property articolo_In_noleggio_note As String
+        <PersistentAlias("seriale")> Public ReadOnly Property numero As String
+        Public Property prezzoMin As Decimal
+        Public Property prezzoAcquistoEuro As Decimal
+        Public Property Fineart_gid As Guid
     End Class
 End Namespace

@@ -7,5 +7,7 @@ Namespace Global.CALTEVEX.COM.dati
         Public Sub New(session As Session)
             MyBase.New(session)
         End Sub
+
+        Public Property database As String
     End Class
 End Namespace

@@ -25,5 +25,12 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of articoloInNoleggio)("articoloInNoleggios")
             End Get
         End Property
+
+        <PersistentAlias("importo")> Public ReadOnly Property canone As Decimal
+        <PersistentAlias("dataStipula")> Public ReadOnly Property dataInstallazione As Date
+        Public Property gid_doc As Guid
+        Public Property cauzione As Decimal
+        <PersistentAlias("cadenza")> Public ReadOnly Property nrMesi As Integer
+        Public Property idArticolo As articoloInNoleggio
     End Class
 End Namespace

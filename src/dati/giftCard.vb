@@ -30,5 +30,12 @@ Namespace Global.CALTEVEX.COM.dati
                 Return giftCardsMovimenti.Sum(Function(m) m.valore)
             End Get
         End Property
+
+        Public Property cardType As String
+        Public Property _activeText As String
+        Public Property attiva As Boolean
+        Public Property tipoDiTask As String
+        <PersistentAlias("intestatario")> Public ReadOnly Property nome As String
+        <PersistentAlias("bCode")> Public ReadOnly Property codice As String
     End Class
 End Namespace

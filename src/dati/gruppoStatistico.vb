@@ -16,5 +16,8 @@ Namespace Global.CALTEVEX.COM.dati
                 Return GetCollection(Of articoloGruppoStatistico)("articoli")
             End Get
         End Property
+
+        Public Property percEsercenteBE As Decimal
+        Public Property percEsercenteBspipe As Decimal
     End Class
 End Namespace

@@ -24,5 +24,10 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property cognome As String
         Public Property codice As String
         Public Property lockTitleInfo As Boolean
+
+        <PersistentAlias("deleted")> Public ReadOnly Property flagEliminato As Boolean
+        <PersistentAlias("codice")> Public ReadOnly Property matricola As String
+        Public Property stato As Integer
+        Public Property stato_tessera As String
     End Class
 End Namespace

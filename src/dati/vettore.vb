@@ -16,5 +16,11 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property massimaleV As String
         Public Property massimaleL As String
         Public Property massimaleA As String
+
+        <PersistentAlias("descrizione")> Public ReadOnly Property ragioneSociale As String
+        <PersistentAlias("idNazione")> Public ReadOnly Property nazione As nazione
+        Public Property comune As String
+        Public Property fax As String
+        Public Property indirizzo As String
     End Class
 End Namespace

@@ -19,5 +19,12 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property listinoIvato As Decimal
         Public Property listinoNetto As Decimal
         Public Property listinoNettoIvato As Decimal
+
+        <PersistentAlias("sku")> Public ReadOnly Property codice_oppure_barcode As String
+        <PersistentAlias("idIva.Percentuale")> Public ReadOnly Property iva_perc As Decimal
+        <PersistentAlias("listinoIvato")> Public ReadOnly Property prezzo_base As Decimal
+        <PersistentAlias("listinoNetto")> Public ReadOnly Property prezzo_applicato As Decimal
+        Public Property sconto_perc As Decimal
+        Public Property _prodianid As String
     End Class
 End Namespace

@@ -65,5 +65,11 @@ Public Class tmpAA
 
     End Sub
 
+    <DevExpress.Xpo.PersistentAlias("descrizione")> Public ReadOnly Property Descriptio As String
+    <DevExpress.Xpo.PersistentAlias("idArticolo")> Public ReadOnly Property ID As String
+    Public Property subject As String
+    Public Property startDate As Date
+    Public Property Locations As String
+    Public Property codline As String
 End Class
 End Namespace

@@ -75,4 +75,18 @@ Public Class EditWindowFieldsTests
         End Using
     End Sub
 
+    ' Repair lab create (labs list, or a new lab typed in the repair card): the contact typed in the lab window is saved with the lab.
+    <Fact>
+    Public Sub RepairLabFormSavesTypedContact()
+        UseFreshStore()
+        Using uow As New UnitOfWork(), edit As New RepairLabForm(New riparazioneLaboratorio(uow), Nothing)
+            edit.Show()
+            Typed(edit.TextNominativo, "Mario Rossi")
+            Typed(edit.TextEmail, "lab@example.it")
+            Typed(edit.TextTelefono, "06123")
+            Dim saved = SavedOne(Of riparazioneLaboratorio)(edit, uow)
+            Assert.Equal({"Mario Rossi", "lab@example.it", "06123"}, {saved.nominativo, saved.email, saved.telefono})
+        End Using
+    End Sub
+
 End Class
