@@ -1,4 +1,4 @@
-' Stand-in for DevExpress.XtraBars.Docking2010 (+ .Views, .Views.WindowsUI): the tile view shows the active container's tiles as buttons; a tile opens its document, whose control the form supplies through QueryControl; a back button returns.
+' Stand-in for DevExpress.XtraBars.Docking2010 (+ .Views, .Views.WindowsUI): the tile view shows the active container's tiles on a tile control (a right click checks a tile); a tile opens its document, whose control the form supplies through QueryControl; a back button returns.
 Imports System.ComponentModel
 Imports System.Collections.ObjectModel
 Imports DevExpress.Utils
@@ -269,6 +269,16 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
 
     Public Delegate Sub TileClickEventHandler(sender As Object, e As TileClickEventArgs)
 
+    Public Class TileEventArgs
+        Inherits EventArgs
+        Public Sub New(tile As BaseTile)
+            Me.Tile = tile
+        End Sub
+        Public ReadOnly Property Tile As BaseTile
+    End Class
+
+    Public Delegate Sub TileEventHandler(sender As Object, e As TileEventArgs)
+
     Public Class BaseTile
         Inherits Component
         Private _visible As Boolean = True
@@ -492,6 +502,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Public Event ControlReleasing As EventHandler(Of ControlReleasingEventArgs)
         Public Event NavigatedTo As EventHandler(Of NavigationEventArgs)
         Public Event TileClick As TileClickEventHandler
+        Public Event TileCheckedChanged As TileEventHandler
         Public Event ContentContainerActivated As EventHandler(Of ContentContainerEventArgs)
 
         Friend Overrides Sub Attach(container As Control)
@@ -610,28 +621,34 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
                     Dim x = b
                     _header.Controls.Add(Make(x, Sub() cc.RaiseButtonClick(x)))
                 Next
-                Dim flow As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True}
-                _tilePanel = flow
-                If TypeOf cc Is TileContainer Then
-                    For Each t In DirectCast(cc, TileContainer).Items.Where(Function(x) x.Visible)
-                        Dim tl = t
-                        flow.Controls.Add(TileButton(tl))
-                    Next
-                End If
-                _body.Controls.Add(flow)
+                _tilePanel = If(TypeOf cc Is TileContainer, TileView(DirectCast(cc, TileContainer)), New FlowLayoutPanel With {.Dock = DockStyle.Fill})
+                _body.Controls.Add(_tilePanel)
             End If
             _body.ResumeLayout()
         End Sub
 
-        Private Function TileButton(t As BaseTile) As Button
-            Dim texts = t.Elements.Where(Function(e) Not String.IsNullOrEmpty(e.Text)).Select(Function(e) Text.RegularExpressions.Regex.Replace(e.Text.Replace("<br>", vbLf), "<[^>]+>", ""))
-            Dim b As New Button With {.Text = If(texts.Any(), String.Join(vbLf, texts), t.Caption), .Tag = t, .FlatStyle = FlatStyle.Flat,
-                .Size = If(t.Properties.IsLarge = DefaultBoolean.True, New Size(250, 120), New Size(120, 120)),
-                .Image = t.Elements.Select(Function(e) e.Image).FirstOrDefault(Function(i) i IsNot Nothing), .TextImageRelation = TextImageRelation.ImageAboveText}
-            If t.Appearances.Normal.BackColor <> Color.Empty Then b.BackColor = t.Appearances.Normal.BackColor
-            If t.Appearances.Normal.ForeColor <> Color.Empty Then b.ForeColor = t.Appearances.Normal.ForeColor
-            AddHandler b.Click, Sub() OnTileClick(t)
-            Return b
+        ''' <summary>The container's tiles on a tile control, each button tagged with its tile: a click opens the tile, a right
+        ''' click checks it (TileCheckedChanged, sent by the tile control); a size set on an item stays with its tile.</summary>
+        Private Function TileView(c As TileContainer) As XtraEditors.TileControl
+            Dim tc As New XtraEditors.TileControl With {.Dock = DockStyle.Fill}
+            Dim g As New XtraEditors.TileGroup With {.Name = c.Name}
+            For Each t In c.Items.Where(Function(x) x.Visible)
+                Dim texts = t.Elements.Where(Function(e) Not String.IsNullOrEmpty(e.Text)).Select(Function(e) Text.RegularExpressions.Regex.Replace(e.Text.Replace("<br>", vbLf), "<[^>]+>", ""))
+                Dim it As New XtraEditors.TileItem With {.Name = t.Name, .Tag = t, .Text = If(texts.Any(), String.Join(vbLf, texts), t.Caption), .Checked = t.Checked,
+                    .ItemSize = If(t.Properties.IsLarge = DefaultBoolean.True, XtraEditors.TileItemSize.Wide, XtraEditors.TileItemSize.Default)}
+                it.Elements.Add(New XtraEditors.TileItemElement With {.Image = t.Elements.Select(Function(e) e.Image).FirstOrDefault(Function(i) i IsNot Nothing)})
+                it.AppearanceItem.Normal.BackColor = t.Appearances.Normal.BackColor
+                it.AppearanceItem.Normal.ForeColor = t.Appearances.Normal.ForeColor
+                g.Items.Add(it)
+            Next
+            tc.Groups.Add(g)
+            AddHandler tc.ItemClick, Sub(s, e) OnTileClick(DirectCast(e.Item.Tag, BaseTile))
+            AddHandler tc.ItemCheckedChanged, Sub(s, e)
+                                                  DirectCast(e.Item.Tag, BaseTile).Checked = e.Item.Checked
+                                                  RaiseEvent TileCheckedChanged(tc, New TileEventArgs(DirectCast(e.Item.Tag, BaseTile)))
+                                              End Sub
+            AddHandler tc.Disposed, Sub() g.Items.ToList().ForEach(Sub(it) DirectCast(it.Tag, BaseTile).Properties.IsLarge = If(it.ItemSize = XtraEditors.TileItemSize.Wide, DefaultBoolean.True, DefaultBoolean.Default))
+            Return tc
         End Function
 
         ''' <summary>Saves the order of each container's tiles by name, one line per container.</summary>

@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress tile control: tiles shown as buttons that raise ItemClick (DevExpress.XtraEditors).
+' Stand-in for the DevExpress tile control: tiles shown as buttons (tagged with their item's Tag) that raise ItemClick; a right click checks a tile (DevExpress.XtraEditors).
 Imports System.Collections.ObjectModel
 Imports DevExpress.Utils
 
@@ -107,6 +107,7 @@ Namespace DevExpress.XtraEditors
                 If _checked = value Then Return
                 _checked = value : Refresh()
                 RaiseEvent CheckedChanged(Me, New TileItemEventArgs(Me))
+                Group?.Control?.RaiseItemCheckedChanged(New TileItemEventArgs(Me))
             End Set
         End Property
         Public Property Visible As Boolean
@@ -139,6 +140,8 @@ Namespace DevExpress.XtraEditors
             Shown.TextImageRelation = TextImageRelation.ImageAboveText
             Shown.Size = New Size(If(ItemSize = TileItemSize.Wide OrElse ItemSize = TileItemSize.Large, 250, 120), If(ItemSize = TileItemSize.Large, 250, 120))
             Shown.FlatAppearance.BorderSize = If(Checked, 3, 1)
+            If AppearanceItem.Normal.BackColor <> Color.Empty Then Shown.BackColor = AppearanceItem.Normal.BackColor
+            If AppearanceItem.Normal.ForeColor <> Color.Empty Then Shown.ForeColor = AppearanceItem.Normal.ForeColor
             Shown.Visible = Visible : Shown.Enabled = Enabled
         End Sub
     End Class
@@ -202,6 +205,7 @@ Namespace DevExpress.XtraEditors
         Inherits FlowLayoutPanel
         Implements ComponentModel.ISupportInitialize
         Public Event ItemClick As TileItemClickEventHandler
+        Public Event ItemCheckedChanged As TileItemClickEventHandler
         Public Sub New()
             Groups = New TileGroupCollection(Me)
             AutoScroll = True
@@ -221,14 +225,18 @@ Namespace DevExpress.XtraEditors
         Friend Sub RaiseItemClick(e As TileItemEventArgs)
             RaiseEvent ItemClick(Me, e)
         End Sub
+        Friend Sub RaiseItemCheckedChanged(e As TileItemEventArgs)
+            RaiseEvent ItemCheckedChanged(Me, e)
+        End Sub
         Friend Sub Rebuild()
             SuspendLayout()
             For Each c In Controls.OfType(Of Button)().ToList() : Controls.Remove(c) : c.Dispose() : Next
             For Each g In Groups.Where(Function(x) x.Visible)
                 For Each it In g.Items
                     Dim item = it
-                    Dim b As New Button With {.FlatStyle = FlatStyle.Flat, .Margin = New Padding(Math.Max(2, IndentBetweenItems \ 2))}
+                    Dim b As New Button With {.FlatStyle = FlatStyle.Flat, .Margin = New Padding(Math.Max(2, IndentBetweenItems \ 2)), .Tag = item.Tag}
                     AddHandler b.Click, Sub(s, e) item.PerformItemClick()
+                    AddHandler b.MouseUp, Sub(s, e) If e.Button = MouseButtons.Right Then item.Checked = Not item.Checked
                     item.Shown = b : item.Refresh()
                     Controls.Add(b)
                 Next

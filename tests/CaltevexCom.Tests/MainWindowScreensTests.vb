@@ -43,6 +43,26 @@ Public Class MainWindowScreensTests
         End Try
     End Sub
 
+    ' Job: tiles checked on the home page (a right click) show the layout panel, whose first button flips the checked tiles' size.
+    <Fact>
+    Public Sub CheckedTilesAreResizedFromTheLayoutPanel()
+        StartBehindTheLicence()
+        Dim main As New MainForm2()
+        Try
+            main.Show()
+            Application.DoEvents()
+            Dim items = AllControls(main).OfType(Of DevExpress.XtraEditors.TileControl)().Single().Groups(0).Items
+            Dim sizes = items.Select(Function(i) i.ItemSize).ToList()
+            items(1).Checked = True
+            Assert.True(main.GetNavigationPanel().Visible)
+            AllControls(main.GetNavigationPanel()).OfType(Of Button)().First().PerformClick()
+            Assert.NotEqual(sizes(1), items(1).ItemSize)
+            Assert.Equal(sizes(2), items(2).ItemSize)
+        Finally
+            main.Hide()
+        End Try
+    End Sub
+
     ' Job: the order manager tile opens the order manager with its status images under the designer's names.
     <Fact>
     Public Sub OrderManagerTileOpensWithItsStatusImages()
