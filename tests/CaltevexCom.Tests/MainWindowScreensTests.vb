@@ -43,24 +43,35 @@ Public Class MainWindowScreensTests
         End Try
     End Sub
 
-    ' Job: tiles checked on the home page (a right click) show the layout panel, whose first button flips the checked tiles' size.
+    ' Job: tiles checked on the home page (a right click) show the layout panel: its first button flips the checked tiles' size,
+    ' its second saves the tile layout, with the new size, as this workstation's value and hides the panel.
     <Fact>
-    Public Sub CheckedTilesAreResizedFromTheLayoutPanel()
+    Public Sub CheckedTilesAreResizedAndTheLayoutSaved()
         StartBehindTheLicence()
         Dim main As New MainForm2()
-        Try
-            main.Show()
-            Application.DoEvents()
-            Dim items = AllControls(main).OfType(Of DevExpress.XtraEditors.TileControl)().Single().Groups(0).Items
-            Dim sizes = items.Select(Function(i) i.ItemSize).ToList()
-            items(1).Checked = True
-            Assert.True(main.GetNavigationPanel().Visible)
-            AllControls(main.GetNavigationPanel()).OfType(Of Button)().First().PerformClick()
-            Assert.NotEqual(sizes(1), items(1).ItemSize)
-            Assert.Equal(sizes(2), items(2).ItemSize)
-        Finally
-            main.Hide()
-        End Try
+        Using UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-layout-" & Guid.NewGuid().ToString("N")))
+            Try
+                SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), Guid.NewGuid().ToString(), ResourceStringResolver.GetString(358670069))
+                main.Show()
+                Application.DoEvents()
+                Dim items = AllControls(main).OfType(Of DevExpress.XtraEditors.TileControl)().Single().Groups(0).Items
+                Dim sizes = items.Select(Function(i) i.ItemSize).ToList()
+                items(1).Checked = True
+                Assert.True(main.GetNavigationPanel().Visible)
+                Dim buttons = AllControls(main.GetNavigationPanel()).OfType(Of Button)().ToList()
+                buttons(0).PerformClick()
+                Assert.NotEqual(sizes(1), items(1).ItemSize)
+                Assert.Equal(sizes(2), items(2).ItemSize)
+                buttons(1).PerformClick()
+                Assert.False(main.GetNavigationPanel().Visible)
+                Using uow As New UnitOfWork()
+                    Dim saved = Assert.Single(New XPCollection(Of tINI)(uow))
+                    Assert.Contains($"Name=""{items(1).Name}"" Size=""{items(1).ItemSize}""", Text.Encoding.UTF8.GetString(CType(saved.valore, Byte())))
+                End Using
+            Finally
+                main.Hide()
+            End Try
+        End Using
     End Sub
 
     ' Job: the order manager tile opens the order manager with its status images under the designer's names.
