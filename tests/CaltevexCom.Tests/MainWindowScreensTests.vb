@@ -24,7 +24,8 @@ Public Class MainWindowScreensTests
         Application.DoEvents()
     End Sub
 
-    ' Job: the main window opens (with its schedule window, hidden) and a tile opens its screen.
+    ' Job: the main window opens (with its schedule window, hidden), its home page's subtitle tells the licence's state (here
+    ' none), a tile opens its group of tiles and a tile there its screen.
     <Fact>
     Public Sub MainWindowOpensAndATileOpensItsScreen()
         StartBehindTheLicence()
@@ -34,6 +35,7 @@ Public Class MainWindowScreensTests
             Application.DoEvents()
             Assert.NotNull(main.GetNavigationHost())
             Assert.False(main.GetNavigationHost().Visible)
+            Assert.Equal(ResourceStringResolver.GetString(358634610), main.Page02().Subtitle)
             ClickTile(main, main.Tile78)
             Assert.Same(main.GetTileContainer01(), main.GetWindowsUIView().ActiveContentContainer)
             ClickTile(main, main.Tile1)
@@ -74,6 +76,147 @@ Public Class MainWindowScreensTests
         End Using
     End Sub
 
+    ' Job: the operator login (as Startup opens it when operators are on) makes the operator picked current once the password
+    ' is typed; with the password left empty it does not.
+    <Fact>
+    Public Sub LoginMakesThePickedOperatorCurrent()
+        StartBehindTheLicence()
+        Dim ids As New List(Of Guid)
+        Using uow As New UnitOfWork()
+            For Each name In {"mario", "luigi"}
+                ids.Add(New staff(uow) With {.gid = Guid.NewGuid(), .nome = name, .attivo = True, .passWord = CryptoHelper.ComputeTextHash("pw" & name)}.gid)
+            Next
+            uow.CommitChanges()
+        End Using
+        Startup.SetCurrentDocument(Nothing)
+        Using login As New LoginForm()
+            login.Show()
+            login.UserLookUp.EditValue = ids(1)
+            login.OkButton.PerformClick()
+            Assert.Null(Startup.GetCurrentDocument())
+            login.PasswordEdit.EditValue = "pwluigi"
+            login.OkButton.PerformClick()
+            Assert.Equal(ids(1), Startup.GetCurrentDocument().GetOwnerId())
+            Assert.Equal(DialogResult.OK, login.DialogResult)
+        End Using
+        Startup.SetCurrentDocument(Nothing)
+    End Sub
+
+    ' Job: exit is refused, with a message, while the day's report is being mailed in the background (to a mail server on
+    ' 127.0.0.1 that answers only when the test lets it); the main window stays open.
+    <Fact>
+    Public Sub ExitIsRefusedWhileTheReportIsMailed()
+        StartBehindTheLicence()
+        Startup.GetCurrentCompany().email = "negozio@example.com"
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim answer As New Threading.ManualResetEventSlim()
+        Dim server = Threading.Tasks.Task.Run(
+            Sub()
+                Using client = listener.AcceptTcpClient(), stream = client.GetStream(), reader As New IO.StreamReader(stream), writer As New IO.StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
+                    answer.Wait()
+                    writer.WriteLine("220 localhost")
+                    Do
+                        Dim line = reader.ReadLine()
+                        If line Is Nothing OrElse line.StartsWith("QUIT") Then Exit Do
+                        If line.StartsWith("DATA") Then
+                            writer.WriteLine("354 go on")
+                            Do : Loop Until reader.ReadLine() = "."
+                        End If
+                        writer.WriteLine("250 ok")
+                    Loop
+                    writer.WriteLine("221 bye")
+                End Using
+                listener.Stop()
+            End Sub)
+        Dim messages As New List(Of String)
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                     messages.Add(f.Text)
+                                     f.Close()
+                                 Next
+                             End Sub
+        Dim main As New MainForm2()
+        Using UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-exit-" & Guid.NewGuid().ToString("N")))
+            Try
+                SettingsProvider.GetSettings().setValue("ReportRecipient", "titolare@example.com", "AdvancedOptions")
+                MailSettings.SetSmtpHost("127.0.0.1")
+                MailSettings.SetSmtpPort(CType(listener.LocalEndpoint, Net.IPEndPoint).Port)
+                main.Show()
+                Application.DoEvents()
+                main.RunReport(Nothing, Nothing, Nothing)
+                Assert.True(main.GetBackgroundWorker().IsBusy)
+                tmr.Start()
+                main.Close()
+                Assert.True(main.Visible)
+                Assert.Equal({ResourceStringResolver.GetString(358637191)}, messages)
+            Finally
+                tmr.Dispose()
+                answer.Set()
+                While main.GetBackgroundWorker().IsBusy
+                    Application.DoEvents()
+                End While
+                main.Hide()
+            End Try
+        End Using
+        Assert.True(server.Wait(10000))
+    End Sub
+
+    ' Job: at start the birthdays alert tells that more than one customer (two of three) is born today; its button opens the
+    ' tile page it names.
+    <Fact>
+    Public Sub BirthdayAlertAtStartOpensItsPage()
+        StartBehindTheLicence()
+        Using uow As New UnitOfWork()
+            For Each born In {Today.AddYears(-30), Today.AddYears(-41), Today.AddDays(-3).AddYears(-20)}
+                Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .dataDiNascita = born}
+            Next
+            uow.CommitChanges()
+        End Using
+        Dim main As New MainForm2()
+        Try
+            main.Show()
+            While main.Worker46().IsBusy
+                Application.DoEvents()
+            End While
+            Application.DoEvents()
+            Dim alert = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text = ResourceStringResolver.GetString(358636424))
+            Assert.Contains(ResourceStringResolver.GetString(358636451), AllControls(alert).Select(Function(c) c.Text))
+            AllControls(alert).OfType(Of Button)().Single().PerformClick()
+            Assert.Same(main.GetTileContainer01(), main.GetWindowsUIView().ActiveContentContainer)
+            alert.Close()
+        Finally
+            main.Hide()
+        End Try
+    End Sub
+
+    ' Job: the help and licence tiles open the program's information and the licence window, which shows the licence's state.
+    <Fact>
+    Public Sub HelpAndLicenceTilesOpenTheirWindows()
+        StartBehindTheLicence()
+        Dim main As New MainForm2()
+        Try
+            main.Show()
+            Application.DoEvents()
+            Dim info As String = Nothing, licence As List(Of String) = Nothing
+            OnDialog(Of InfoForm)(Sub(f)
+                                      info = AllControls(f).OfType(Of Label)().Last().Text
+                                      f.Close()
+                                  End Sub)
+            ClickTile(main, main.Tile91)
+            Assert.Equal(AppPaths.GetDatabaseFile(), info)
+            OnDialog(Of LicenseForm)(Sub(f)
+                                         licence = AllControls(f).Select(Function(c) c.Text).ToList()
+                                         f.Close()
+                                     End Sub)
+            ClickTile(main, main.Tile93)
+            Assert.Contains(LicenseService.getCurrentLicenseStatus().ToString(), licence)
+        Finally
+            main.Hide()
+        End Try
+    End Sub
+
     ' Job: the order manager tile opens the order manager with its status images under the designer's names.
     <Fact>
     Public Sub OrderManagerTileOpensWithItsStatusImages()
@@ -92,16 +235,20 @@ Public Class MainWindowScreensTests
         End Try
     End Sub
 
-    ' Job: the log window opens with its four bullet images.
+    ' Job: a long operation's results go to the log window, which the first opens (with its four bullet images); the newest
+    ' is listed first, and closing the window lets the next operation open a new one.
     <Fact>
-    Public Sub LogWindowOpensWithItsBulletImages()
+    Public Sub LogWindowListsALongOperationsResults()
         StartBehindTheLicence()
-        Using log As New LogForm()
-            log.Show()
-            Application.DoEvents()
-            Assert.Equal({"bullet-red.png", "bullet-orange.png", "bullet-blue.png", "bullet-green.png"}, log.Images.Images.Keys.Cast(Of String)())
-            log.Hide()
-        End Using
+        Startup.WriteLogWithResult("primo", clsWLog.LogLevel.Info)
+        Startup.WriteLogWithResult("secondo", clsWLog.LogLevel.Warning)
+        Dim log = Startup.GetLogWindow()
+        Application.DoEvents()
+        Assert.True(log.Visible)
+        Assert.Equal({"bullet-red.png", "bullet-orange.png", "bullet-blue.png", "bullet-green.png"}, log.Images.Images.Keys.Cast(Of String)())
+        Assert.Equal({"secondo", "primo"}, Enumerable.Range(0, log.LogView.RowCount).Select(Function(i) CType(log.LogView.GetRow(i), clsWLog).logEntry))
+        log.CloseButton.PerformClick()
+        Assert.Null(Startup.GetLogWindow())
     End Sub
 
     ' Job: the first-run setup wizard opens on its pages with the default mode chosen.
