@@ -107,10 +107,28 @@ Public NotInheritable Class DocumentBuilder
 
 #Region "document types"
 
+    ''' <summary>
+    ''' The type text that the issuers write for a document type: the receipt's and non-fiscal
+    ''' document's of the till, QuoteWorkflow and WebOrderDocumentService, the invoice's of
+    ''' DocumentIssuer, the delivery note's and delivery voucher's of DataEntryForm3, the credit
+    ''' note's that the archive reads, the quote's of SaveNewDocument.
+    ''' </summary>
+    Friend Shared Function TypeText(ByVal tipo As eTipoDocumento) As String
+        Select Case tipo
+            Case eTipoDocumento.FATTURA : Return ResourceStringResolver.GetString(358647565)
+            Case eTipoDocumento.SCONTRINO : Return ResourceStringResolver.GetString(358640473)
+            Case eTipoDocumento.DeliveryNote : Return ResourceStringResolver.GetString(358639838)
+            Case eTipoDocumento.BUONO_DI_CONSEGNA : Return ResourceStringResolver.GetString(358647581)
+            Case eTipoDocumento.NON_FISCALE : Return ResourceStringResolver.GetString(358668079)
+            Case eTipoDocumento.NOTA_DI_CREDITO : Return ResourceStringResolver.GetString(358647629)
+        End Select
+        Return tipo.ToString()
+    End Function
+
     ''' <summary>The document types whose documents can be reopened and issued again.</summary>
     Friend Shared ReadOnly Property UpdatableDocumentTypes As List(Of String)
         Get
-            Return New List(Of String) From {eTipoDocumento.PREVENTIVO.ToString(), eTipoDocumento.BUONO_DI_CONSEGNA.ToString(), eTipoDocumento.DeliveryNote.ToString(), eTipoDocumento.NON_FISCALE.ToString()}
+            Return New List(Of String) From {TypeText(eTipoDocumento.PREVENTIVO), TypeText(eTipoDocumento.BUONO_DI_CONSEGNA), TypeText(eTipoDocumento.DeliveryNote), TypeText(eTipoDocumento.NON_FISCALE)}
         End Get
     End Property
 
@@ -123,6 +141,9 @@ Public NotInheritable Class DocumentBuilder
     ''' <summary>The document type of a type text; a text that names no type is an invoice.</summary>
     Friend Shared Function yjm(ByVal tipoDoc As String) As eTipoDocumento
         Dim result As eTipoDocumento
+        For Each result In [Enum].GetValues(GetType(eTipoDocumento))
+            If TypeText(result) = tipoDoc Then Return result
+        Next
         If [Enum].TryParse(If(tipoDoc, String.Empty).Trim().Replace(" "c, "_"c), True, result) Then Return result
         Return eTipoDocumento.FATTURA
     End Function

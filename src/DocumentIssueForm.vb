@@ -23,6 +23,7 @@ Public NotInheritable Class DocumentIssueForm
         InitializeComponent()
 
 
+        If Not Directory.Exists(AppPaths.GetCompanyDataPath()) Then Directory.CreateDirectory(AppPaths.GetCompanyDataPath())
         Dim myGuid As String = idDocOrig.ToString
         Dim tmpFourTestfile As String = IO.Path.Combine(AppPaths.GetCompanyDataPath(), myGuid)
         'Se esiste già il file di CACHE, cerco un alternativo xch devo copiarlo nuovamente (==risulta bloccato)

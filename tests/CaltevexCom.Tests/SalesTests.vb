@@ -1,4 +1,4 @@
-' Saved documents (delivery notes etc.): deleting one from the saved documents screen; sending one by mail.
+' Sales documents: the sales archive (reopening a document in the till, reprinting an invoice) and the saved documents screen (deleting one, sending one by mail).
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Windows.Forms
@@ -159,6 +159,86 @@ Public Class SalesTests
                 Assert.Equal(1, f.GridView.RowCount)
                 Assert.Equal(50D, CType(f.GridView.GetRow(0), docTesPagamento).importo)
             End Using
+        End Using
+    End Sub
+
+    ' A document issued as the till issues it (DocumentBuilder.Save, with the till's payment), of one article in the quantity.
+    Private Shared Function IssueTillDocument(payment As DocumentBuilder.PaymentType, quantity As Decimal) As Guid
+        Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi"}
+            Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D}
+            DocumentBuilder.ToTmpDoc(a, scratch, quantity)
+            Dim doc = (New DocumentBuilder(uow)).Save(New XPCollection(Of tmp.tmpDoc)(scratch), payment, Nothing, "", c, Guid.Empty, Guid.Empty, "", Nothing, True, False, Nothing)
+            uow.CommitChanges()
+            Return doc.gid
+        End Using
+    End Function
+
+    ' The sales archive as the main window opens it, listing every document: its own filter names hidden fields, so the test
+    ' lifts it, as its own step.
+    Private Shared Function OpenArchive(host As Windows.Forms.Form) As DocumentsUserControl
+        Dim archive As New DocumentsUserControl()
+        host.Controls.Add(archive)
+        host.Show()
+        archive.GetRecords().Criteria = Nothing
+        archive.GetRecords().Reload()
+        Return archive
+    End Function
+
+    ' Job: a non-fiscal document that the till saved opens again in the till from the sales archive, with its rows; the till
+    ' keeps its copy in the company data folder, which no start creates.
+    <Fact>
+    Public Sub ArchiveOpensATillDocumentInTheTill()
+        UseFreshStore()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-edit-" & Guid.NewGuid().ToString("N"))
+        Using settings = UseOwnSettings(dir), answers = AnswerMessages(), host As New Windows.Forms.Form()
+            ' The workstation that the first start records and whose id it stores, which the till reads.
+            Using uow As New UnitOfWork()
+                Dim station As New postazioni(uow) With {.gid = Guid.NewGuid()}
+                uow.CommitChanges()
+                SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), station.gid.ToString(), ResourceStringResolver.GetString(358670069))
+            End Using
+            IssueTillDocument(DocumentBuilder.PaymentType.eNON_FISCALE, 2D)
+            Dim main As New MainForm2()
+            Dim archive = OpenArchive(host)
+            archive.GetRecordView().FocusedRowHandle = 0
+            Dim rows As List(Of String) = Nothing
+            OnDialog(Of DocumentIssueForm)(Sub(f)
+                                               rows = New XPCollection(Of tmp.tmpDoc)(New Session(f.GetDataLayer())).Select(Function(t) t.idArticolo & " x" & t.qta.ToString("0")).ToList()
+                                               f.Close()
+                                           End Sub)
+            archive.SummaryButton1.PerformClick()
+            Assert.Equal({"ART1 x2"}, rows)
+            Assert.True(IO.Directory.Exists(AppPaths.GetCompanyDataPath()))
+        End Using
+    End Sub
+
+    ' Job: reprinting an invoice from the sales archive (its first tab chosen again) previews the invoice with its rows and
+    ' total, on the invoice report's own layout (no layout file is stored).
+    <Fact>
+    Public Sub ArchiveReprintsAnInvoice()
+        UseFreshStore()
+        Using answers = AnswerMessages(), host As New Windows.Forms.Form()
+            Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+                Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi"}
+                Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D}
+                DocumentBuilder.ToTmpDoc(a, scratch, 3D)
+                Dim builder As New DocumentBuilder(uow)
+                builder.IssueDocument(New XPCollection(Of tmp.tmpDoc)(scratch), DocumentBuilder.PaymentType.eFATTURATO, Nothing, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA), c, Guid.Empty, Guid.Empty, "", Nothing, True, False, Nothing)
+                uow.CommitChanges()
+            End Using
+            Dim archive = OpenArchive(host)
+            archive.GetPageTabs().SelectedTabPageIndex = 2
+            archive.GetRecordView().FocusedRowHandle = 0
+            Dim preview As String() = Nothing
+            OnDialog(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)(Sub(f)
+                                                                                    preview = f.Controls.OfType(Of Windows.Forms.TextBox)().Single().Lines
+                                                                                    f.Close()
+                                                                                End Sub)
+            archive.GetPageTabs().SelectedTabPageIndex = 0
+            Assert.Contains("Rossi", preview)
+            Assert.Contains(preview, Function(l) l.StartsWith("Vaso  3"))
+            Assert.Contains((36.6D).ToString("c"), preview)
         End Using
     End Sub
 

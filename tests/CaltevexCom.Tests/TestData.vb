@@ -21,6 +21,18 @@ Friend Module TestData
         tmr.Start()
     End Sub
 
+    ' Answers every message box the program shows until disposed, as the user would: Yes where it asks, else OK.
+    Friend Function AnswerMessages() As IDisposable
+        Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each box In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                                     box.DialogResult = If(box.Controls.OfType(Of Windows.Forms.Button)().Count() > 1, Windows.Forms.DialogResult.Yes, Windows.Forms.DialogResult.OK)
+                                 Next
+                             End Sub
+        tmr.Start()
+        Return New Restore(AddressOf tmr.Dispose)
+    End Function
+
     ' The program keeps its settings in one file under the user's application data folder, read once; this
     ' points that folder at dir, a folder of the test's own, and drops what was read, until the result is
     ' disposed (which deletes dir).
