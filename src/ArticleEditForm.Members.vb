@@ -64,6 +64,7 @@ Partial Class ArticleEditForm
     Friend WithEvents _quantityItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents _linkedItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents VatCodeLookup As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents DepartmentLookup As DevExpress.XtraEditors.LookUpEdit
 
     Friend Function GetOrders() As DevExpress.Xpo.XPCollection
         Return _orders
@@ -303,7 +304,7 @@ Partial Class ArticleEditForm
         Return PurchasePriceVatEdit
     End Function
     Friend Function GetStateLookUp() As DevExpress.XtraEditors.LookUpEdit
-        Return StateLookup
+        Return DepartmentLookup
     End Function
     Friend Function GetValidator() As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider
         Return _validationProvider
@@ -389,6 +390,7 @@ Partial Class ArticleEditForm
         _cityLookUp = NewLookup("CityLookUp", _tags, AddressOf HandleNewMerceologica)
         _ownerLookUp = NewLookup("OwnerLookUp", _orders, AddressOf HandleNewSupplier)
         VatCodeLookup = NewLookup("VatCodeLookup", _addresses, Nothing)
+        DepartmentLookup = NewLookup("DepartmentLookup", _phones, Nothing)
         StateLookup = NewLookup("StateLookup", States, AddressOf HandleNewStagione)
         TypeLookup = NewLookup("TypeLookup", Types, AddressOf CreateGenere)
         UnitLookup = NewLookup("UnitLookup", UnitsOfMeasure, AddressOf CreateUnitOfMeasure)
@@ -457,11 +459,13 @@ Partial Class ArticleEditForm
         SubmitButton = NewButton("SubmitButton", AddressOf EditLot)
         CancelButton = NewButton("CancelButton", AddressOf OnLoadStockClick)
 
-        ' The article's simple properties are bound; the lookups keep the record's gid.
+        ' The article's properties are bound, the lookups to its references.
         Bind(_nameEdit, "idArticolo", _emailEdit, "descrizione", _phoneEdit, "descrizioneCassa", _typeEdit, "tipo",
              _zipEdit, "listinoVendita", _amountEdit, "listinoVenditaIvato", _totalEdit, "prezzoAcquisto", PurchasePriceVatEdit, "prezzoAcquistoIvato",
              _textEdit40, "listinoWeb", _textEdit39, "listinoWebIvato", _textEdit45, "guadagno", _textEdit46, "ricarico", _textEdit48, "margine",
-             _memoEdit11, "desEstesa", _publishSwitch, "scade", _shippingSwitch, "ivaSuListino")
+             _memoEdit11, "desEstesa", _publishSwitch, "scade", _shippingSwitch, "ivaSuListino", VatCodeLookup, "idCodiceIVA", DepartmentLookup, "idDipartimento",
+             PostalCodeLookup, "famiglia", _titleLookUp, "idProduttore", _cityLookUp, "idMerceologica", _ownerLookUp, "fornitore", StateLookup, "stagione",
+             TypeLookup, "genere", UnitLookup, "unitaDiMisura", CategoryLookup, "tgSistema", RegionLookup, "taglia", CountryLookup, "colore", ClassLookup, "coppa")
         AddHandler _typeEdit.EditValueChanged, AddressOf OnTypeChanged
         AddHandler PostalCodeLookup.EditValueChanged, AddressOf OnFamilyChanged
         AddHandler _cityLookUp.EditValueChanged, AddressOf OnCategoryChanged
@@ -482,7 +486,7 @@ Partial Class ArticleEditForm
         Stack(DetailGroup, Item(BrowseButtonEdit), Item(_unitEdit), Item(_notesEdit), Item(SortOrderSpin))
         Stack(_rightGroup, Item(VisibleToggle), Item(_publishSwitch), Item(_shippingSwitch))
         Stack(_contentGroup, Item(_nameEdit, _nameItem), Item(NameTextEdit, NameTextEditItem), Item(_codeEdit), Item(_articleCodeEdit), Item(_emailEdit), Item(_phoneEdit), Item(_detailsEdit), Item(_typeEdit),
-              Item(PostalCodeLookup), Item(_titleLookUp), Item(_cityLookUp), Item(_ownerLookUp), Item(VatCodeLookup), Item(StateLookup), Item(TypeLookup), Item(UnitLookup), Item(categoriesCheckedCombo),
+              Item(PostalCodeLookup), Item(_titleLookUp), Item(_cityLookUp), Item(_ownerLookUp), Item(VatCodeLookup), Item(DepartmentLookup), Item(StateLookup), Item(TypeLookup), Item(UnitLookup), Item(categoriesCheckedCombo),
               MainGroup, leftGroup, DetailGroup, _rightGroup)
         Stack(_featuresGroup, Item(_zipEdit), Item(_amountEdit), Item(_totalEdit), Item(PurchasePriceVatEdit), Item(_textEdit40), Item(_textEdit39), Item(_textEdit45), Item(_textEdit46), Item(_textEdit48), Item(ItemsGrid),
               NewButtonItem("AddPriceListItem", AddressOf AddPriceListItem), NewButtonItem("EditPriceListItem", AddressOf EditPriceListItem), NewButtonItem("DeletePriceListRow", AddressOf DeletePriceListRow))

@@ -97,6 +97,48 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
+    ' Articles CRUD+ (new article from the list's toolbar): the code, descriptions and barcode typed, the VAT code picked and the
+    ' prices typed on the prices tab are saved with the article, and the list shows it.
+    <Fact>
+    Public Sub NewArticleKeepsWhatWasTypedAndShowsInTheList()
+        UseFreshStore()
+        ' As Startup does before the main window: the price tag layouts a new barcode is checked against.
+        GetType(Startup).GetMethod("LoadConfigFiles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+        Using uow As New UnitOfWork()
+            Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid, .IdIva = "22", .Percentuale = 22D}
+            uow.CommitChanges()
+        End Using
+        Using host As New Form(), page As New ArticleListForm With {.Dock = DockStyle.Fill}
+            host.Controls.Add(page)
+            host.Show()
+            Application.DoEvents()
+            OnDialog(Of ArticleEditForm)(Sub(f)
+                                                                   EditWindowFieldsTests.Typed(f.GetNameEdit(), "ART-001")
+                                                                   EditWindowFieldsTests.Typed(f.GetEmailEdit(), "Maglia blu")
+                                                                   EditWindowFieldsTests.Typed(f.GetPhoneEdit(), "MAGLIA")
+                                                                   EditWindowFieldsTests.Typed(f.NameTextEdit, "8001234567897")
+                                                                   f.GetVatCodeLookUp().ItemIndex = 0
+                                                                   f.GetVatCodeLookUp().DoValidate()
+                                                                   f.GetMainTabs().SelectedTabPage = f.GetFeaturesGroup()
+                                                                   Application.DoEvents()
+                                                                   EditWindowFieldsTests.Typed(f.GetZipEdit(), 12.5D)
+                                                                   EditWindowFieldsTests.Typed(f.GetTotalEdit(), 6D)
+                                                                   f.ConfirmDialog()
+                                                               End Sub)
+            page.GetTopPanel().navigatoreDbAggiungi.PerformClick()
+            Dim view = CType(page.MainGridControl.MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+            Assert.Equal(1, view.RowCount)
+            Assert.Equal("ART-001", CType(view.GetRow(0), articolo).idArticolo)
+        End Using
+        Using uow As New UnitOfWork()
+            Dim a = Assert.Single(New XPCollection(Of articolo)(uow))
+            Assert.Equal({"ART-001", "Maglia blu", "MAGLIA"}, {a.idArticolo, a.descrizione, a.descrizioneCassa})
+            Assert.Equal({12.5D, 6D}, {a.listinoVendita, a.prezzoAcquisto})
+            Assert.Equal("22", a.idCodiceIVA.IdIva)
+            Assert.Equal("8001234567897", Assert.Single(New XPCollection(Of CodiciABarre)(uow)).codiceABarre)
+        End Using
+    End Sub
+
     ' Articles with variants (article list): the window opens on the chosen saved article and shows its code and description.
     <Fact>
     Public Sub ArticleVariantWindowShowsTheChosenArticle()

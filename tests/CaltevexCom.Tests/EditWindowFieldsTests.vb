@@ -2,7 +2,7 @@
 Public Class EditWindowFieldsTests
 
     ' As the user does: the value is typed, then the editor is left.
-    Private Shared Sub Typed(editor As DevExpress.XtraEditors.BaseEdit, value As Object)
+    Friend Shared Sub Typed(editor As DevExpress.XtraEditors.BaseEdit, value As Object)
         editor.EditValue = value
         editor.DoValidate()
     End Sub
