@@ -459,17 +459,19 @@ Partial Class ArticleEditForm
         SubmitButton = NewButton("SubmitButton", AddressOf EditLot)
         CancelButton = NewButton("CancelButton", AddressOf OnLoadStockClick)
 
-        ' The article's properties are bound, the lookups to its references.
+        ' The article's properties are bound (the quantity shows the stock), the lookups to its references; the family and size
+        ' system lookups, whose handlers read their value as the record's gid, keep it.
         Bind(_nameEdit, "idArticolo", _emailEdit, "descrizione", _phoneEdit, "descrizioneCassa", _typeEdit, "tipo",
              _zipEdit, "listinoVendita", _amountEdit, "listinoVenditaIvato", _totalEdit, "prezzoAcquisto", PurchasePriceVatEdit, "prezzoAcquistoIvato",
              _textEdit40, "listinoWeb", _textEdit39, "listinoWebIvato", _textEdit45, "guadagno", _textEdit46, "ricarico", _textEdit48, "margine",
-             _memoEdit11, "desEstesa", _publishSwitch, "scade", _shippingSwitch, "ivaSuListino", VatCodeLookup, "idCodiceIVA", DepartmentLookup, "idDipartimento",
-             PostalCodeLookup, "famiglia", _titleLookUp, "idProduttore", _cityLookUp, "idMerceologica", _ownerLookUp, "fornitore", StateLookup, "stagione",
-             TypeLookup, "genere", UnitLookup, "unitaDiMisura", CategoryLookup, "tgSistema", RegionLookup, "taglia", CountryLookup, "colore", ClassLookup, "coppa")
+             _memoEdit11, "desEstesa", _publishSwitch, "scade", _shippingSwitch, "ivaSuListino", _codeEdit, "esistenza", VatCodeLookup, "idCodiceIVA",
+             DepartmentLookup, "idDipartimento", _titleLookUp, "idProduttore", _cityLookUp, "idMerceologica", _ownerLookUp, "fornitore", StateLookup, "stagione",
+             TypeLookup, "genere", UnitLookup, "unitaDiMisura", RegionLookup, "taglia", CountryLookup, "colore", ClassLookup, "coppa")
         AddHandler _typeEdit.EditValueChanged, AddressOf OnTypeChanged
         AddHandler PostalCodeLookup.EditValueChanged, AddressOf OnFamilyChanged
         AddHandler _cityLookUp.EditValueChanged, AddressOf OnCategoryChanged
-        AddHandler VatCodeLookup.EditValueChanged, AddressOf OnVatCodeChanged
+        ' A VAT code the user picks asks how to recompute the prices, not the one the window opens with.
+        AddHandler Load, Sub() AddHandler VatCodeLookup.EditValueChanged, AddressOf OnVatCodeChanged
         AddHandler _detailTabs.SelectedPageChanged, AddressOf OnTabPageChanged
         AddHandler ItemsGridView.CellValueChanged, AddressOf OnPriceGridCellChanged
         AddHandler BrowseButtonEdit.ButtonPressed, AddressOf OnSingleArticleButtonPressed

@@ -105,7 +105,7 @@ Public Class ArticleScreensTests
         ' As Startup does before the main window: the price tag layouts a new barcode is checked against.
         GetType(Startup).GetMethod("LoadConfigFiles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
         Using uow As New UnitOfWork()
-            Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid, .IdIva = "22", .Percentuale = 22D}
+            Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid, .IdIva = 22, .Percentuale = 22D}
             uow.CommitChanges()
         End Using
         Using host As New Form(), page As New ArticleListForm With {.Dock = DockStyle.Fill}
@@ -134,8 +134,112 @@ Public Class ArticleScreensTests
             Dim a = Assert.Single(New XPCollection(Of articolo)(uow))
             Assert.Equal({"ART-001", "Maglia blu", "MAGLIA"}, {a.idArticolo, a.descrizione, a.descrizioneCassa})
             Assert.Equal({12.5D, 6D}, {a.listinoVendita, a.prezzoAcquisto})
-            Assert.Equal("22", a.idCodiceIVA.IdIva)
+            Assert.Equal(22D, a.idCodiceIVA.Percentuale)
             Assert.Equal("8001234567897", Assert.Single(New XPCollection(Of CodiciABarre)(uow)).codiceABarre)
+        End Using
+    End Sub
+
+    ' The article list as the main window shows it, with the first article focused; the message boxes its jobs show are
+    ' answered Yes (or OK) and their captions kept in asked.
+    Private Shared Sub OnArticleList(job As Action(Of ArticleListForm, DevExpress.XtraGrid.Views.Grid.GridView), asked As List(Of String))
+        Dim answer As EventHandler = Sub()
+                                         Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(fm) fm.GetType().Name = "MessageBoxForm")
+                                         If box Is Nothing OrElse box.DialogResult <> DialogResult.None Then Return
+                                         asked.Add(box.Text)
+                                         box.DialogResult = If(box.Controls.OfType(Of Button)().Count() > 1, DialogResult.Yes, DialogResult.OK)
+                                     End Sub
+        AddHandler Application.Idle, answer
+        Try
+            Using host As New Form(), page As New ArticleListForm With {.Dock = DockStyle.Fill}
+                host.Controls.Add(page)
+                host.Show()
+                Application.DoEvents()
+                job(page, CType(page.MainGridControl.MainView, DevExpress.XtraGrid.Views.Grid.GridView))
+            End Using
+        Finally
+            RemoveHandler Application.Idle, answer
+        End Try
+    End Sub
+
+    Private Shared Function StoredArticle(uow As UnitOfWork, code As String, stock As Decimal) As articolo
+        Dim vat = If(New XPCollection(Of codiciIVA)(uow).FirstOrDefault(), New codiciIVA(uow) With {.gid = Guid.NewGuid, .IdIva = 22, .Percentuale = 22D})
+        Dim a As New articolo(uow) With {.gid = Guid.NewGuid, .idArticolo = code, .descrizione = "Maglia", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D, .idCodiceIVA = vat, .giacenza = stock,
+            .idProduttore = New produttori(uow) With {.gid = Guid.NewGuid, .codiceAlfa = "AB"}, .idMerceologica = New Merceologiche(uow) With {.gid = Guid.NewGuid, .idMerceologica = 7}}
+        a.Save()
+        Return a
+    End Function
+
+    ' Articles CRUD+ (edit from the list): the window opens on the article with its stock in the quantity box and no question
+    ' about its VAT code, and the description typed is saved, the stock left as it was.
+    <Fact>
+    Public Sub EditedArticleSavesTheTypedDescriptionAndKeepsItsStock()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            StoredArticle(uow, "MAG01", 5D)
+            uow.CommitChanges()
+        End Using
+        Dim asked As New List(Of String), shownStock As String = Nothing
+        OnArticleList(Sub(page, view)
+                          OnDialog(Of ArticleEditForm)(Sub(f)
+                                                                                 shownStock = f.GetCodeEdit().Text
+                                                                                 EditWindowFieldsTests.Typed(f.GetEmailEdit(), "Maglia rossa")
+                                                                                 f.ConfirmDialog()
+                                                                             End Sub)
+                          page.GetTopPanel().ThirdButton.PerformClick()
+                      End Sub, asked)
+        Assert.Equal("5", shownStock)
+        Assert.Empty(asked)
+        Using uow As New UnitOfWork()
+            Dim a = Assert.Single(New XPCollection(Of articolo)(uow))
+            Assert.Equal("Maglia rossa", a.descrizione)
+            Assert.Equal(5D, a.esistenza)
+        End Using
+    End Sub
+
+    ' Articles CRUD+ (duplicate from the list): the copy opens with the article's description, price and VAT code, and is saved
+    ' under the code typed for it.
+    <Fact>
+    Public Sub DuplicatedArticleIsSavedUnderItsOwnCode()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            StoredArticle(uow, "MAG01", 0D)
+            uow.CommitChanges()
+        End Using
+        OnArticleList(Sub(page, view)
+                          OnDialog(Of ArticleEditForm)(Sub(f)
+                                                                                 EditWindowFieldsTests.Typed(f.GetNameEdit(), "MAG02")
+                                                                                 f.ConfirmDialog()
+                                                                             End Sub)
+                          page.GetTopPanel().SecondButton.PerformClick()
+                          Assert.Equal(2, view.RowCount)
+                      End Sub, New List(Of String))
+        Using uow As New UnitOfWork()
+            Dim copy = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = "MAG02")
+            Assert.Equal("Maglia", copy.descrizione)
+            Assert.Equal({10D, 22D}, {copy.listinoVendita, copy.idCodiceIVA.Percentuale})
+        End Using
+    End Sub
+
+    ' Articles CRUD+ (delete from the list): an article a document row uses is refused; an unused one is deleted on Yes.
+    <Fact>
+    Public Sub ArticleUsedByADocumentIsNotDeleted()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim used = StoredArticle(uow, "MAG01", 0D)
+            StoredArticle(uow, "MAG02", 0D)
+            Dim row As New docRig(uow) With {.gid = Guid.NewGuid, .idArticolo = used}
+            uow.CommitChanges()
+        End Using
+        Dim asked As New List(Of String)
+        OnArticleList(Sub(page, view)
+                          For Each code In {"MAG01", "MAG02"}
+                              view.FocusedRowHandle = Enumerable.Range(0, view.RowCount).First(Function(i) CType(view.GetRow(i), articolo).idArticolo = code)
+                              page.GetTopPanel().FourthButton.PerformClick()
+                          Next
+                      End Sub, asked)
+        Assert.Equal({ResourceStringResolver.GetString(358733451), ResourceStringResolver.GetString(358732821)}, asked)
+        Using uow As New UnitOfWork()
+            Assert.Equal("MAG01", Assert.Single(New XPCollection(Of articolo)(uow)).idArticolo)
         End Using
     End Sub
 
