@@ -1,4 +1,5 @@
-' Catalogue tables: a season typed in its edit window, confirmed as the user does.
+' Catalogue tables: a season typed in its edit window, confirmed as the user does; the VAT codes, sizes, categories and
+' departments pages, each as the main window shows it, with the jobs of their toolbars.
 Imports System.Windows.Forms
 
 Public Class ArticleCatalogueTests
@@ -25,6 +26,98 @@ Public Class ArticleCatalogueTests
             Dim s = Assert.Single(New XPCollection(Of stagione)(uow))
             Assert.Equal("Estate 2026", s.descrizione)
             Assert.NotEqual(Guid.Empty, s.gid)
+        End Using
+    End Sub
+
+    ' The page as the main window shows it for its tile, in a window of its own.
+    Private Shared Sub OnPage(page As PageHostControl, job As Action(Of SearchToolbarControl))
+        Using host As New Form(), shown = page
+            page.Dock = DockStyle.Fill
+            host.Controls.Add(page)
+            host.Show()
+            Application.DoEvents()
+            job(page.GetTopPanel())
+        End Using
+    End Sub
+
+    ' VAT codes page (Edit): the focused code opens in its window; the description typed is saved on OK, and an edit cancelled
+    ' afterwards changes nothing.
+    <Fact>
+    Public Sub VatCodeEditedFromThePageIsSavedAndACancelledEditIsNot()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid, .IdIva = 22, .Percentuale = 22D, .descrizione = "Ordinaria"}
+            uow.CommitChanges()
+        End Using
+        OnPage(New VatCodeForm(), Sub(bar)
+                                      OnDialog(Of VatCodeEditForm)(Sub(f)
+                                                                       EditWindowFieldsTests.Typed(f.CaptionEdit, "Aliquota ordinaria")
+                                                                       f.ConfirmDialog()
+                                                                   End Sub)
+                                      bar.ThirdButton.PerformClick()
+                                      OnDialog(Of VatCodeEditForm)(Sub(f)
+                                                                       EditWindowFieldsTests.Typed(f.CaptionEdit, "Altra")
+                                                                       f.CancelDialog()
+                                                                   End Sub)
+                                      bar.ThirdButton.PerformClick()
+                                  End Sub)
+        Using uow As New UnitOfWork()
+            Assert.Equal("Aliquota ordinaria", Assert.Single(New XPCollection(Of codiciIVA)(uow)).descrizione)
+        End Using
+    End Sub
+
+    ' Sizes page (New): the size typed under the size system picked is saved; without the licence's sizes feature a second size
+    ' is refused with a message.
+    <Fact>
+    Public Sub NewSizeIsSavedAndASecondIsRefusedUnlicensed()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim sizes As New tgSistema(uow) With {.gid = Guid.NewGuid, .descrizione = "EU"}
+            uow.CommitChanges()
+        End Using
+        Dim refused As List(Of String) = Nothing
+        OnPage(New SizeForm(), Sub(bar)
+                                   OnDialog(Of SizeEditForm)(Sub(f)
+                                                                 EditWindowFieldsTests.Typed(f.CodeEdit, "M")
+                                                                 f.ParentLookUp.ItemIndex = 0
+                                                                 f.ParentLookUp.DoValidate()
+                                                                 f.ConfirmDialog()
+                                                             End Sub)
+                                   bar.FirstButton.PerformClick()
+                                   refused = DialogsDuring(Sub() bar.FirstButton.PerformClick())
+                               End Sub)
+        Assert.Contains(ResourceStringResolver.GetString(359035290), Assert.Single(refused))
+        Using uow As New UnitOfWork()
+            Dim size = Assert.Single(New XPCollection(Of taglia)(uow))
+            Assert.Equal({"M", "EU"}, {size.descrizione, size.sistema.descrizione})
+        End Using
+    End Sub
+
+    ' Merchandise categories and departments pages (New): the code and description typed in their windows are saved.
+    <Fact>
+    Public Sub NewCategoryAndDepartmentKeepTheTypedCodeAndDescription()
+        UseFreshStore()
+        OnPage(New MerceologicheListForm(), Sub(bar)
+                                                OnDialog(Of CategoryEditForm)(Sub(f)
+                                                                                  EditWindowFieldsTests.Typed(f.CodeEdit, "7")
+                                                                                  EditWindowFieldsTests.Typed(f.DescriptionEdit, "Maglieria")
+                                                                                  f.ConfirmDialog()
+                                                                              End Sub)
+                                                bar.FirstButton.PerformClick()
+                                            End Sub)
+        OnPage(New DepartmentsForm(), Sub(bar)
+                                          OnDialog(Of DepartmentForm)(Sub(f)
+                                                                          EditWindowFieldsTests.Typed(f.NameEdit, "2")
+                                                                          EditWindowFieldsTests.Typed(f.DescriptionEdit, "Reparto due")
+                                                                          f.ConfirmDialog()
+                                                                      End Sub)
+                                          bar.FirstButton.PerformClick()
+                                      End Sub)
+        Using uow As New UnitOfWork()
+            Dim category = Assert.Single(New XPCollection(Of Merceologiche)(uow))
+            Assert.Equal((7, "Maglieria"), (category.idMerceologica, category.descrizione))
+            Dim department = Assert.Single(New XPCollection(Of Dipartimenti)(uow))
+            Assert.Equal((2, "Reparto due"), (department.idDipartimento, department.descrizione))
         End Using
     End Sub
 
