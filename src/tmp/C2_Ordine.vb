@@ -280,6 +280,10 @@ Public Class ordine
     Public Overrides Sub AfterConstruction()
         MyBase.AfterConstruction()
     End Sub
+
+    <PersistentAlias("totRigoAcquisto")> Public ReadOnly Property totNetto As Decimal
+    <PersistentAlias("totale")> Public ReadOnly Property totNettoListino As Decimal
+    <PersistentAlias("totaleIvato")> Public ReadOnly Property totNettoListinoIvato As Decimal
 End Class
 
 Public Class ordineArticoliLotti
@@ -423,8 +427,5 @@ Public Class ordineArticoliLotti
         MyBase.AfterConstruction()
     End Sub
 
-    <PersistentAlias("totRigoAcquisto")> Public ReadOnly Property totNetto As Decimal
-    <PersistentAlias("totale")> Public ReadOnly Property totNettoListino As Decimal
-    <PersistentAlias("totaleIvato")> Public ReadOnly Property totNettoListinoIvato As Decimal
 End Class
 End Namespace

@@ -1,4 +1,4 @@
-' Closing a customer order: the supplier reorder lines built from its rows, rounded up to the article's minimum reorder lot.
+' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order.
 Public Class PurchaseTests
 
     <Fact>
@@ -35,6 +35,38 @@ Public Class PurchaseTests
         Assert.Equal({15D, 35D}, lines.Select(Function(o) o.qtaInserita))
         Assert.Equal(40.4D, lines(1).totRigoAcquisto)
         Assert.Equal(100D, lines(0).totale)
+    End Sub
+
+    ' Job: the supplier reorder page orders the articles under their minimum stock, each rounded up to its reorder lot, and
+    ' saves the order with the cart's totals. Its article list filters on hidden fields, so the test lifts that filter.
+    <Fact>
+    Public Sub ReorderPageSavesTheOrderWithItsTotals()
+        UseFreshStore()
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-reorder-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Windows.Forms.Form()
+            Using uow As New UnitOfWork()
+                Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D}
+                For Each code In {"A1", "A2"}
+                    Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = code, .idCodiceIVA = vat, .scortaMinima = 10D, .riordinoMinimo = 6D, .prezzoAcquisto = 5D, .listinoVenditaIvato = 12.2D}
+                Next
+                uow.CommitChanges()
+            End Using
+            Dim main As New MainForm2()
+            Dim page As New ArticleManagementForm()
+            host.Controls.Add(page)
+            host.Show()
+            page.GetRecords().Criteria = Nothing
+            page.GetRecords().Reload()
+            page.GetMainView().SelectAll()
+            page.GetApplyButton().PerformClick()
+            page._button01.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Dim order = Assert.Single(New XPCollection(Of ordineTes)(uow))
+            Assert.Equal({12D, 12D}, order.ordineRigs.Select(Function(r) r.qtaOrdinata))
+            Assert.Equal(120D, order.totaleNetto)
+            Assert.Equal(292.8D, order.totaleListinoIvato)
+            Assert.Equal(240D, order.totaleListinoNetto)
+        End Using
     End Sub
 
 End Class

@@ -21,12 +21,16 @@ Friend Module TestData
         tmr.Start()
     End Sub
 
-    ' Answers every message box the program shows until disposed, as the user would: Yes where it asks, else OK.
+    ' Answers every message box the program shows until disposed, as the user would: Yes where it asks, else OK; error
+    ' windows are closed.
     Friend Function AnswerMessages() As IDisposable
         Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler tmr.Tick, Sub()
                                  For Each box In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
                                      box.DialogResult = If(box.Controls.OfType(Of Windows.Forms.Button)().Count() > 1, Windows.Forms.DialogResult.Yes, Windows.Forms.DialogResult.OK)
+                                 Next
+                                 For Each e In Windows.Forms.Application.OpenForms.OfType(Of ErrorForm)().Where(Function(f) f.Visible AndAlso f.Modal).ToList()
+                                     e.DialogResult = Windows.Forms.DialogResult.Cancel
                                  Next
                              End Sub
         tmr.Start()
