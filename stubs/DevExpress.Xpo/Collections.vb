@@ -595,6 +595,7 @@ Namespace DevExpress.Xpo
 
         Friend Function GetValue(name As String) As Object Implements IRecord.GetValue
             Dim i = Array.FindIndex(Names, Function(n) String.Equals(n, name, StringComparison.OrdinalIgnoreCase))
+            If i < 0 AndAlso PlaceholderProperty.IsPlaceholder(name) Then Return New PlaceholderProperty(name).GetValue(Me) ' a hidden name, as on a persistent record
             If i < 0 Then Throw New InvalidPropertyPathException("No property " & name & " in the view")
             Return Values(i)
         End Function

@@ -200,7 +200,8 @@ Namespace DevExpress.Xpo.DB
                 Dim i = 0
                 For Each v In values
                     Dim p = cmd.CreateParameter()
-                    If i < n.Length AndAlso Not String.IsNullOrEmpty(n(i)) Then p.ParameterName = If("@:$".Contains(n(i)(0)), n(i), "@" & n(i))
+                    ' A value whose name the statement doesn't use binds by position, to its "?", as the program's Access provider binds.
+                    If i < n.Length AndAlso Not String.IsNullOrEmpty(n(i)) AndAlso sql.IndexOf(n(i).TrimStart("@"c, ":"c, "$"c), StringComparison.OrdinalIgnoreCase) >= 0 Then p.ParameterName = If("@:$".Contains(n(i)(0)), n(i), "@" & n(i))
                     p.Value = ToDb(v)
                     cmd.Parameters.Add(p)
                     i += 1

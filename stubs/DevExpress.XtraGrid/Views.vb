@@ -674,6 +674,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return sel
         End Function
 
+        ' The column's values in the selected rows, or in all the view's rows (the sales-by-supplier screen reads them by reflection).
+        Private Function GetSelectedDataRows(column As GridColumn, selectedOnly As Boolean, unused As Object) As Object()
+            Return If(selectedOnly, GetSelectedRows(), Enumerable.Range(0, RowCount).ToArray()).Select(Function(h) GetRowCellValue(h, column)).ToArray()
+        End Function
+
         Public ReadOnly Property SelectedRowsCount As Integer
             Get
                 Return GetSelectedRows().Length

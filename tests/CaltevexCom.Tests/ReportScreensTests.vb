@@ -112,6 +112,59 @@ Public Class ReportScreensTests
         End Using
     End Sub
 
+    ' What MainForm2.OpenForm does once it has the screen's type: create it, give it its slot number, show it.
+    Private Shared Function OpenAsTheMainWindowDoes(Of T As Form)(ByRef fault As Exception) As T
+        Dim f = DirectCast(Activator.CreateInstance(GetType(T)), T)
+        DirectCast(CObj(f), MainForm).SetStateCode(0)
+        fault = FaultWhile(Sub()
+                               f.Show() : Application.DoEvents()
+                           End Sub)
+        Return f
+    End Function
+
+    Private Shared Function OwnSettings() As IDisposable
+        Return UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-config-" & Guid.NewGuid().ToString("N")))
+    End Function
+
+    ' Sales by supplier and brand: on opening (this year up to today) the grid holds the invoiced article rows summed by supplier
+    ' and brand (the receipts left out); with "more detail" a row per article, under its code.
+    <Fact>
+    Public Sub SalesBySupplierAndBrandSumsTheInvoicedRows()
+        Using OwnSettings()
+            UseFreshStore()
+            IssueFourDocuments()
+            Dim fault As Exception = Nothing
+            Using f = OpenAsTheMainWindowDoes(Of frmVendutoPerFornitoreEMarca)(fault)
+                Dim rows = Function() DirectCast(f.Grid.DataSource, XPDataView).Cast(Of ViewRecord)().Select(
+                               Function(r) String.Format(Globalization.CultureInfo.InvariantCulture, "{0} {1} {2} {3:0.00} {4}", r("codice"), r("marca"), r("quantita"), r("euro"), If(r.Item(0), ""))).OrderBy(Function(x) x).ToList()
+                Assert.Equal({"7 Marca A 2 24.40 7", "7 Marca B 1 24.40 7", "8 Marca A 3 18.30 8"}, rows())
+                f.BarcodeCheckBox.Checked = True
+                f.RefreshButton.PerformClick()
+                Assert.Equal({"7 Marca A 2 24.40 ART1", "7 Marca B 1 24.40 ART2", "8 Marca A 3 18.30 ART3"}, rows())
+            End Using
+        End Using
+    End Sub
+
+    ' Closings dashboard: its layout, shipped in the program, is loaded with its three items, the closings grids on the closings of the
+    ' period (today's, on opening) and the third on the query view (whose statement, a resource, is hidden).
+    <Fact>
+    Public Sub ClosingsDashboardLoadsItsLayoutOnThePeriodsClosings()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim c As New chiusura(uow) With {.gid = Guid.NewGuid(), .dataRif = Today.AddHours(20)}
+            Dim old As New chiusura(uow) With {.gid = Guid.NewGuid(), .dataRif = Today.AddDays(-3)}
+            uow.CommitChanges()
+        End Using
+        Dim fault As Exception = Nothing
+        Using f = OpenAsTheMainWindowDoes(Of frmDashChiusure)(fault)
+            Dim items = f.DashboardViewer.Dashboard.Items.Cast(Of DevExpress.DashboardCommon.DataDashboardItem)()
+            Assert.Equal({"chiusure0 chiusure", "incassi chiusure", "chiusure2 chiusure2"}, items.Select(Function(i) i.Name & " " & i.DataSource.Name))
+            Dim closings = f.DashboardViewer.Controls.OfType(Of TabControl)().Single().TabPages(0)
+            Assert.Equal("chiusure", closings.Text)
+            Assert.Equal(1, closings.Controls.OfType(Of DataGridView)().Single().Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+        End Using
+    End Sub
+
     ' Sales per producer: the main window creates the statistics window by its type; the layout list shows the producer-statistics layouts only, their file column hidden.
     <Fact>
     Public Sub SalesPerProducerListsItsStatisticsLayout()

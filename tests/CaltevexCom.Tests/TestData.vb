@@ -9,6 +9,42 @@ Friend Module TestData
         XpoDefault.Session = Nothing
     End Sub
 
+    ' Four sales documents issued through DocumentBuilder, as the invoice entry and the till issue them, on three articles
+    ' (22% VAT; 10.00 + VAT of brand "Marca A" and 20.00 + VAT of "Marca B" from supplier 7, 5.00 + VAT of "Marca A" from
+    ' supplier 8): invoice 1 = 2 x ART1 + 1 x ART2 (48.80), invoice 2 = 3 x ART3 (18.30), receipt 1 = 1 x ART1 (12.20),
+    ' receipt 2 = 2 x ART2 (48.80), to customer 150 (the invoices) and in cash (the receipts). Returns their gids in that order.
+    ' The stock log names the station, whose id the first run stores in the settings: call it inside UseOwnSettings.
+    Friend Function IssueFourDocuments() As Guid()
+        SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), Guid.NewGuid().ToString(), ResourceStringResolver.GetString(358670069))
+        Using uow As New UnitOfWork()
+            Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D, .descrizione = "IVA 22"}
+            Dim dept As New Dipartimenti(uow) With {.gid = Guid.NewGuid(), .idDipartimento = 1, .descrizione = "Reparto 1"}
+            Dim brandA As New produttori(uow) With {.gid = Guid.NewGuid(), .idProduttore = 3, .descrizione = "Marca A"}
+            Dim brandB As New produttori(uow) With {.gid = Guid.NewGuid(), .idProduttore = 4, .descrizione = "Marca B"}
+            Dim supplier7 As New fornitore(uow) With {.gid = Guid.NewGuid(), .idFornitore = 7, .descrizione = "Fornitore Sette"}
+            Dim supplier8 As New fornitore(uow) With {.gid = Guid.NewGuid(), .idFornitore = 8, .descrizione = "Fornitore Otto"}
+            Dim article = Function(code As String, name As String, price As Decimal, brand As produttori, supplier As fornitore) New articolo(uow) With {
+                .gid = Guid.NewGuid(), .idArticolo = code, .descrizione = name, .listinoVendita = price, .listinoVenditaIvato = price * 1.22D,
+                .idCodiceIVA = vat, .idDipartimento = dept, .idProduttore = brand, .fornitore = supplier, .movimentaMagazzino = True, .giacenza = 10D}
+            Dim art1 = article("ART1", "Maglia", 10D, brandA, supplier7), art2 = article("ART2", "Pantalone", 20D, brandB, supplier7), art3 = article("ART3", "Cappello", 5D, brandA, supplier8)
+            Dim customer As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Rossi", .PIVA = "01234567890"}
+            uow.CommitChanges()
+            Dim builder As New DocumentBuilder(uow)
+            Dim issue = Function(lines As Object()(), receipt As Boolean)
+                            Using rowsLayer As New SimpleDataLayer(New InMemoryDataStore(AutoCreateOption.DatabaseAndSchema)), rowsSession As New Session(rowsLayer)
+                                Dim rows = lines.Select(Function(l) DocumentBuilder.AddArticle(l(0), rowsSession, l(1))).ToList()
+                                Dim doc = If(receipt,
+                                    builder.Save(rows, DocumentBuilder.PaymentType.eCASH, New List(Of clsPagamentoScontrino) From {New clsPagamentoScontrino(DocumentBuilder.PaymentType.eCASH, DocumentBuilder.GetTotalWithVat(rows))}, "", Nothing, Guid.Empty, Guid.Empty, String.Empty, Nothing, True, False, Guid.Empty),
+                                    builder.IssueDocument(rows, DocumentBuilder.PaymentType.eFATTURATO, Nothing, DocumentBuilder.eTipoDocumento.FATTURA.ToString(), customer, Guid.Empty, Guid.Empty, String.Empty, Nothing, True, False, Nothing))
+                                uow.CommitChanges()
+                                Return doc.gid
+                            End Using
+                        End Function
+            Return {issue({New Object() {art1, 2D}, New Object() {art2, 1D}}, False), issue({New Object() {art3, 3D}}, False),
+                    issue({New Object() {art1, 1D}}, True), issue({New Object() {art2, 2D}}, True)}
+        End Using
+    End Function
+
     ' Answers the modal window of type T that the next call opens, as the user would.
     Friend Sub OnDialog(Of T As Windows.Forms.Form)(answer As Action(Of T))
         Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
