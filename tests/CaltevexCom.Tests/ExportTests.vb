@@ -1,5 +1,115 @@
-' Supplier order export: the order sent to the supplier is written as XML, one ordRig per row with the article's gid, code and ordered quantity.
+' Exports: the supplier order as XML; the e-invoice XML of an invoice, the ZIP of a period's invoices and the receipt export file,
+' on documents issued through DocumentBuilder.
+Imports System.Windows.Forms
+
 Public Class ExportTests
+
+    Private Shared Function OwnSettings(dir As String) As IDisposable
+        Return UseOwnSettings(dir)
+    End Function
+
+    ' Answers the windows an export opens as the user does: yes to a question, OK to a warning, cancel to the mail window; keeps
+    ' what the error windows say.
+    Private Shared Function AnswerWindows(errors As List(Of String)) As EventHandler
+        Return Sub()
+                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Modal AndAlso x.DialogResult = DialogResult.None).ToList()
+                       If TypeOf f Is ErrorForm Then errors.Add(String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                       f.DialogResult = If(TypeOf f Is EmailComposeForm, DialogResult.Cancel, If(f.GetType().Name = "MessageBoxForm", DialogResult.Yes, DialogResult.OK))
+                   Next
+               End Sub
+    End Function
+
+    ' E-invoice of an invoice in an electronic series: the XML file is written in the e-invoice folder, with the seller, the customer's
+    ' VAT number and a line per row (the article's code and description), and the invoice is stamped with the file's name. Element
+    ' names, number and date formats are hidden strings (their placeholders).
+    <Fact>
+    Public Sub ElectronicInvoiceXmlIsWrittenForAnInvoice()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-einvoice-" & Guid.NewGuid().ToString("N"))
+        Using OwnSettings(dir)
+            UseFreshStore()
+            Dim invoice = IssueFourDocuments()(0)
+            Using uow As New UnitOfWork()
+                Dim company As New Company(uow) With {.gid = Guid.NewGuid(), .descrizione = "Negozio", .siglaNazione = "IT", .cf = "RSSMRA80A01H501U", .piva = "09876543210", .dataCreazione = Now}
+                Dim doc = uow.GetObjectByKey(Of docTes)(invoice)
+                doc.eTipoDoc = New fatturaTipi(uow) With {.gid = Guid.NewGuid(), .sigla = "TD01"}
+                doc.serie = New fattureSerie(uow) With {.gid = Guid.NewGuid(), .serie = "E", .fatturaElettronica = True}
+                uow.CommitChanges()
+                Startup.SetCurrentCompany(company)
+            End Using
+            ElectronicInvoiceExporter.SetInvoiceOutputFolder(IO.Path.Combine(dir, "fe"))
+            Dim errors As New List(Of String), answer = AnswerWindows(errors)
+            AddHandler Application.Idle, answer
+            Dim file As String
+            Try
+                Using s As New Session()
+                    file = ElectronicInvoiceExporter.ExportInvoiceXml(s.GetObjectByKey(Of docTes)(invoice))
+                End Using
+            Finally
+                RemoveHandler Application.Idle, answer
+            End Try
+            Assert.Empty(errors)
+            Assert.Equal(IO.Path.Combine(dir, "fe"), IO.Path.GetDirectoryName(file))
+            Dim xml = System.Xml.Linq.XDocument.Load(file)
+            Dim texts = xml.Descendants().Where(Function(e) Not e.HasElements).Select(Function(e) e.Value).ToList()
+            Assert.Contains("09876543210", texts)
+            Assert.Contains("01234567890", texts)
+            Assert.Contains("TD01", texts)
+            Assert.Equal({"ART1", "Maglia", "ART2", "Pantalone"}, texts.Where(Function(t) t.StartsWith("ART") OrElse t = "Maglia" OrElse t = "Pantalone"))
+            Using s As New Session()
+                Assert.Equal(IO.Path.GetFileName(file), s.GetObjectByKey(Of docTes)(invoice).FE_FName)
+            End Using
+        End Using
+    End Sub
+
+    ' ZIP of a period's invoices (the documents archive hands over the period's invoices): the archive is written in the program's
+    ' log folder. Each invoice's PDF is exported on the invoice found again by the hidden criterion 358661595, which selects
+    ' nothing, so the archive holds no PDF and the user is told how many were exported.
+    <Fact>
+    Public Sub InvoicesZipIsWrittenForThePeriod()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-zip-" & Guid.NewGuid().ToString("N"))
+        Using OwnSettings(dir)
+            UseFreshStore()
+            IssueFourDocuments()
+            Dim zip = IO.Path.Combine(AppPaths.GetLogFilePath(), ResourceStringResolver.GetString(358678251))
+            Dim errors As New List(Of String), answer = AnswerWindows(errors)
+            Dim main As New MainForm2()
+            Startup.SetMainForm(main)
+            AddHandler Application.Idle, answer
+            Try
+                Using s As New Session(), period As New XPCollection(Of docTes)(s, DevExpress.Data.Filtering.CriteriaOperator.Parse("dataDoc >= ? And modalitaPagamento = ?", Today, "FATTURATO"))
+                    Assert.Equal(2, period.Count)
+                    InvoiceController.ExportInvoicesZip(period, String.Empty)
+                End Using
+                Using archive = IO.Compression.ZipFile.OpenRead(zip)
+                    Assert.Empty(archive.Entries)
+                End Using
+            Finally
+                RemoveHandler Application.Idle, answer
+                main.Dispose()
+                IO.File.Delete(zip)
+            End Try
+            Assert.Empty(errors)
+        End Using
+    End Sub
+
+    ' Receipt export (the receipt output set to Export): printing a receipt again writes the export file, a first line, a line
+    ' per sold row and the cash line, then opens it in the configured viewer. The lines' texts are hidden strings.
+    <Fact>
+    Public Sub ReceiptExportFileIsWritten()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-receipt-" & Guid.NewGuid().ToString("N"))
+        Using OwnSettings(dir)
+            UseFreshStore()
+            Dim receipt = IssueFourDocuments()(2)
+            Dim file = IO.Path.Combine(dir, "scontrino.txt")
+            ctlEmissioneDocumento.SavePrintFormat(ctlEmissioneDocumento.DocumentAction.Export)
+            ExportPaths.SetOutputPath(file)
+            ExportPaths.SetViewerPath("true")
+            Using s As New Session()
+                DocumentBuilder.ProcessReceipt(s.GetObjectByKey(Of docTes)(receipt))
+            End Using
+            Assert.Equal({ResourceStringResolver.GetString(358716076), ResourceStringResolver.GetString(358716127), ResourceStringResolver.GetString(358715905)}, IO.File.ReadAllLines(file))
+        End Using
+    End Sub
 
     <Fact>
     Public Sub SupplierOrderIsWrittenAsXmlRows()

@@ -27,7 +27,8 @@ Friend Module TestData
                 .gid = Guid.NewGuid(), .idArticolo = code, .descrizione = name, .listinoVendita = price, .listinoVenditaIvato = price * 1.22D,
                 .idCodiceIVA = vat, .idDipartimento = dept, .idProduttore = brand, .fornitore = supplier, .movimentaMagazzino = True, .giacenza = 10D}
             Dim art1 = article("ART1", "Maglia", 10D, brandA, supplier7), art2 = article("ART2", "Pantalone", 20D, brandB, supplier7), art3 = article("ART3", "Cappello", 5D, brandA, supplier8)
-            Dim customer As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Rossi", .PIVA = "01234567890"}
+            Dim customer As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Rossi", .PIVA = "01234567890",
+                .idNazione = New nazione(uow) With {.gid = Guid.NewGuid(), .sigla = "IT", .descrizione = "Italia"}}
             uow.CommitChanges()
             Dim builder As New DocumentBuilder(uow)
             Dim issue = Function(lines As Object()(), receipt As Boolean)
