@@ -262,6 +262,7 @@ Public NotInheritable Class DocumentBuilder
     Friend Function IssueDocument(ByVal rows As IEnumerable(Of tmpDoc), ByVal paymentType As PaymentType, ByVal payments As List(Of clsPagamentoScontrino), ByVal tipoDoc As String, ByVal customer As cliente, ByVal linkedGid As Guid, ByVal cashDesk As Guid, ByVal fiscalCode As String, ByVal extra As Object, ByVal isNew As Boolean, ByVal inProgress As Boolean, ByVal previousDoc As Object) As docTes
         Dim now As Date = Date.Now
         Dim doc As New docTes(_session)
+        doc.gid = Guid.NewGuid()
         doc.tipoDoc = tipoDoc
         doc.data = now
         doc.dataDoc = now
@@ -285,6 +286,7 @@ Public NotInheritable Class DocumentBuilder
         For Each t As tmpDoc In rows
             index += 1
             Dim row As New docRig(_session)
+            row.gid = Guid.NewGuid()
             CopyValues(t, row)
             row.idDocTes = doc
             row.nRiga = index
@@ -307,6 +309,7 @@ Public NotInheritable Class DocumentBuilder
         If payments IsNot Nothing Then
             For Each p As clsPagamentoScontrino In payments
                 Dim payment As New docTesPagamento(_session)
+                payment.gid = Guid.NewGuid()
                 payment.docTes = doc
                 payment.importo = p.importo
                 payment.tipoPagamento = CInt(p.eTipoPagamento)
