@@ -127,7 +127,7 @@ Public Class ReportScreensTests
     End Function
 
     ' Sales by supplier and brand: on opening (this year up to today) the grid holds the invoiced article rows summed by supplier
-    ' and brand (the receipts left out); with "more detail" a row per article, under its code.
+    ' and brand (the receipts left out); with "more detail" a row per article, under its code; a supplier picked keeps its rows.
     <Fact>
     Public Sub SalesBySupplierAndBrandSumsTheInvoicedRows()
         Using OwnSettings()
@@ -137,10 +137,13 @@ Public Class ReportScreensTests
             Using f = OpenAsTheMainWindowDoes(Of frmVendutoPerFornitoreEMarca)(fault)
                 Dim rows = Function() DirectCast(f.Grid.DataSource, XPDataView).Cast(Of ViewRecord)().Select(
                                Function(r) String.Format(Globalization.CultureInfo.InvariantCulture, "{0} {1} {2} {3:0.00} {4}", r("codice"), r("marca"), r("quantita"), r("euro"), If(r.Item(0), ""))).OrderBy(Function(x) x).ToList()
+                Assert.Null(fault)
                 Assert.Equal({"7 Marca A 2 24.40 7", "7 Marca B 1 24.40 7", "8 Marca A 3 18.30 8"}, rows())
                 f.BarcodeCheckBox.Checked = True
                 f.RefreshButton.PerformClick()
                 Assert.Equal({"7 Marca A 2 24.40 ART1", "7 Marca B 1 24.40 ART2", "8 Marca A 3 18.30 ART3"}, rows())
+                Assert.Null(FaultWhile(Sub() f.SupplierLookUp.EditValue = 8))
+                Assert.Equal({"8 Marca A 3 18.30 ART3"}, rows())
             End Using
         End Using
     End Sub
