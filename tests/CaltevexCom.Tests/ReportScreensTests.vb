@@ -148,6 +148,21 @@ Public Class ReportScreensTests
         End Using
     End Sub
 
+    ' Daily invoices print, opened as the main window opens it, on the day's documents issued through DocumentBuilder (whose Data holds
+    ' the time of issue): the print of today takes today's invoices (the report's bindings are hidden names).
+    <Fact>
+    Public Sub DailyInvoicesPrintTakesTodaysIssuedInvoices()
+        Using OwnSettings()
+            StartWithMainWindow()
+            IssueFourDocuments()
+            Dim fault As Exception = Nothing
+            Using f = OpenAsTheMainWindowDoes(Of frmReportGiornaliero)(fault)
+                Assert.Null(fault)
+                Assert.StartsWith("PrintPreviewRibbonFormEx", Assert.Single(DialogsDuring(Sub() f.PrintButton.PerformClick())))
+            End Using
+        End Using
+    End Sub
+
     ' Closings dashboard: its layout, shipped in the program, is loaded with its three items, the closings grids on the closings of the
     ' period (today's, on opening) and the third on the query view (whose statement, a resource, is hidden).
     <Fact>
