@@ -324,8 +324,11 @@ Namespace DevExpress.Spreadsheet
             Xl.AddWorksheet("Sheet1")
         End Sub
 
+        ' Read and written as an OpenXml workbook whatever the file's extension (the price update keeps its unmatched rows under a random name).
         Public Function LoadDocument(fileName As String, Optional format As DocumentFormat = DocumentFormat.Undefined) As Boolean
-            Return Load(New XLWorkbook(fileName))
+            Using file = IO.File.OpenRead(fileName)
+                Return Load(New XLWorkbook(file))
+            End Using
         End Function
 
         Public Function LoadDocument(stream As IO.Stream, Optional format As DocumentFormat = DocumentFormat.Undefined) As Boolean
@@ -340,7 +343,9 @@ Namespace DevExpress.Spreadsheet
         End Function
 
         Public Sub SaveDocument(fileName As String, Optional format As DocumentFormat = DocumentFormat.Undefined)
-            Xl.SaveAs(fileName)
+            Using file = IO.File.Create(fileName)
+                Xl.SaveAs(file)
+            End Using
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose

@@ -1,5 +1,5 @@
-' Exports: the supplier order as XML; the e-invoice XML of an invoice, the ZIP of a period's invoices and the receipt export file,
-' on documents issued through DocumentBuilder.
+' Imports and exports: the price update from a spreadsheet; the supplier order as XML; the e-invoice XML of an invoice, the ZIP
+' of a period's invoices and the receipt export file, on documents issued through DocumentBuilder.
 Imports System.Windows.Forms
 
 Public Class ExportTests
@@ -18,6 +18,52 @@ Public Class ExportTests
                    Next
                End Sub
     End Function
+
+    ' Price update (the main window shows it as a page): on a small .xlsx, with the code column as key and a selling price column,
+    ' the run goes through the review to the rows it did not match, shown in a spreadsheet window (kept under a random file name),
+    ' and the summary. Each article is matched by the hidden criterion 358650635, which selects nothing, so both rows are unmatched.
+    <Fact>
+    Public Sub PriceUpdateShowsTheRowsItDidNotMatch()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-prices-" & Guid.NewGuid().ToString("N"))
+        Using OwnSettings(dir)
+            UseFreshStore()
+            IssueFourDocuments()
+            Startup.SetMainForm(New MainForm2())
+            Dim file = IO.Path.Combine(dir, "listino.xlsx")
+            Using wb As New DevExpress.Spreadsheet.Workbook()
+                Dim ws = wb.Worksheets(0)
+                ws(0, 0).Value = "codice" : ws(0, 1).Value = "prezzo"
+                ws(1, 0).Value = "ART1" : ws(1, 1).Value = 15
+                ws(2, 0).Value = "ART9" : ws(2, 1).Value = 8
+                wb.SaveDocument(file)
+            End Using
+            Dim unmatched As New List(Of String), errors As New List(Of String), answer = AnswerWindows(errors)
+            Dim readUnmatched As EventHandler = Sub()
+                                                    For Each d In Application.OpenForms.OfType(Of SpreadsheetDialog)().Where(Function(x) x.Visible AndAlso unmatched.Count = 0)
+                                                        unmatched.AddRange({1, 2}.Select(Function(r) d.Spreadsheet.ActiveWorksheet(r, 0).Value.ToString()))
+                                                    Next
+                                                End Sub
+            AddHandler Application.Idle, readUnmatched
+            AddHandler Application.Idle, answer
+            Try
+                Using host As New Form(), page As New PriceUpdateView With {.Dock = DockStyle.Fill}
+                    host.Controls.Add(page)
+                    host.Show() : Application.DoEvents()
+                    ' What the file button does once a file is picked.
+                    page.FilePathEdit.EditValue = file
+                    GetType(PriceUpdateView).GetMethod("LoadSpreadsheet", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(page, Nothing)
+                    page.PrimaryLookup.EditValue = 0
+                    page.SellingPriceLookup.EditValue = 1
+                    page.RunButton.PerformClick()
+                End Using
+            Finally
+                RemoveHandler Application.Idle, answer
+                RemoveHandler Application.Idle, readUnmatched
+            End Try
+            Assert.Empty(errors)
+            Assert.Equal({"ART1", "ART9"}, unmatched)
+        End Using
+    End Sub
 
     ' E-invoice of an invoice in an electronic series: the XML file is written in the e-invoice folder, with the seller, the customer's
     ' VAT number and a line per row (the article's code and description), and the invoice is stamped with the file's name. Element
