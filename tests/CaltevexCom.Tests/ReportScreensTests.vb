@@ -163,6 +163,26 @@ Public Class ReportScreensTests
         End Using
     End Sub
 
+    ' Sold-articles dashboard: its layout, shipped in the program, is loaded and its two sources, each on its page, show the month's
+    ' invoices and their rows, issued through DocumentBuilder (the receipts left out).
+    <Fact>
+    Public Sub SoldArticlesDashboardShowsTheMonthsInvoicesAndRows()
+        Using OwnSettings()
+            UseFreshStore()
+            IssueFourDocuments()
+            Dim fault As Exception = Nothing
+            Using f = OpenAsTheMainWindowDoes(Of frmDashboardVenduto)(fault)
+                Assert.Null(fault)
+                Dim tabs = f.DashboardViewer1.Controls.OfType(Of TabControl)().Single()
+                Assert.Equal({"Prenotazioni Totali Fornitore 2", "DatiFatture 3"}, tabs.TabPages.Cast(Of TabPage)().Select(
+                             Function(p)
+                                 tabs.SelectedTab = p : Application.DoEvents()
+                                 Return p.Text & " " & p.Controls.OfType(Of DataGridView)().Single().Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow)
+                             End Function).ToList())
+            End Using
+        End Using
+    End Sub
+
     ' Closings dashboard: its layout, shipped in the program, is loaded with its three items, the closings grids on the closings of the
     ' period (today's, on opening) and the third on the query view (whose statement, a resource, is hidden).
     <Fact>
