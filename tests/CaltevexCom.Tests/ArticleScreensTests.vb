@@ -243,6 +243,50 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
+    ' Barcodes page: a barcode typed for the article picked is saved and listed, one left empty is refused (its window stays
+    ' open), the list prints its rows, and the focused barcode is deleted on Yes.
+    <Fact>
+    Public Sub BarcodesAreAddedForThePickedArticlePrintedAndDeleted()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            StoredArticle(uow, "MAG01", 0D)
+            uow.CommitChanges()
+        End Using
+        Dim blankRefused As Boolean, printed As String() = Nothing
+        Using host As New Form(), page As New BarcodeForm With {.Dock = DockStyle.Fill}
+            host.Controls.Add(page)
+            host.Show()
+            Application.DoEvents()
+            For Each code In {"8001234567897", ""}
+                OnDialog(Of BarcodeEditForm)(Sub(f)
+                                                 f.ArticleLookUp.ItemIndex = 0
+                                                 f.ArticleLookUp.DoValidate()
+                                                 EditWindowFieldsTests.Typed(f.CodeEdit, code)
+                                                 f.ConfirmDialog()
+                                                 If f.DialogResult = DialogResult.None Then
+                                                     blankRefused = True
+                                                     f.CancelDialog()
+                                                 End If
+                                             End Sub)
+                page.GetTopPanel().FirstButton.PerformClick()
+            Next
+            Assert.Equal(1, page.BarcodeView.RowCount)
+            page.GetTopPanel().FlyoutContent.btn_Info.PerformClick()
+            Using preview = Application.OpenForms.OfType(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)().Single()
+                printed = preview.Controls.OfType(Of TextBox)().Single().Lines
+            End Using
+            page.BarcodeView.FocusedRowHandle = 0
+            Using AnswerMessages()
+                page.GetTopPanel().FourthButton.PerformClick()
+            End Using
+        End Using
+        Assert.True(blankRefused)
+        Assert.Contains("MAG01", printed.Last())
+        Using uow As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of CodiciABarre)(uow))
+        End Using
+    End Sub
+
     ' Articles with variants (article list): the window opens on the chosen saved article and shows its code and description.
     <Fact>
     Public Sub ArticleVariantWindowShowsTheChosenArticle()
