@@ -118,7 +118,10 @@ Partial Class ArticleWebEditor
         For Each b In {Tuple.Create(CType(nameEdit, Control), "descrizione"), Tuple.Create(CType(txtPrezzoListinoNonIvato, Control), "listinoVendita"),
                        Tuple.Create(CType(txtPrezzoListinoIvato, Control), "listinoVenditaIvato"), Tuple.Create(CType(txtPrezzoAcquisto, Control), "prezzoAcquisto"),
                        Tuple.Create(CType(txtPrezzoAcquistoIvato, Control), "prezzoAcquistoIvato"), Tuple.Create(CType(_webPriceEdit, Control), "listinoWeb"),
-                       Tuple.Create(CType(_webPriceVatEdit, Control), "listinoWebIvato")}
+                       Tuple.Create(CType(_webPriceVatEdit, Control), "listinoWebIvato"), Tuple.Create(CType(supplierLookup, Control), "fornitore"),
+                       Tuple.Create(CType(lkp_IdProduttore, Control), "idProduttore"), Tuple.Create(CType(lkp_IdMerceologica, Control), "idMerceologica"),
+                       Tuple.Create(CType(_seasonLookup, Control), "stagione"), Tuple.Create(CType(lkEditUnitaMisura, Control), "tgSistema"),
+                       Tuple.Create(CType(LkpCodiceIvaVendita, Control), "idCodiceIVA"), Tuple.Create(CType(txt_newDipartimento, Control), "idDipartimento")}
             b.Item1.DataBindings.Add("EditValue", _familyCollection, b.Item2, True)
         Next
 

@@ -121,4 +121,42 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
+    ' Families page (New, Edit): the name and prices typed and the VAT code, producer, category and department picked in the family
+    ' window are saved with the family; an edit saves the name typed.
+    <Fact>
+    Public Sub FamilyKeepsWhatIsTypedAndPickedInItsWindow()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid, .IdIva = 22, .Percentuale = 22D}
+            Dim producer As New produttori(uow) With {.gid = Guid.NewGuid, .codiceAlfa = "AB", .descrizione = "Tessiture"}
+            Dim category As New Merceologiche(uow) With {.gid = Guid.NewGuid, .idMerceologica = 7, .descrizione = "Maglieria"}
+            Dim department As New Dipartimenti(uow) With {.gid = Guid.NewGuid, .idDipartimento = 1, .descrizione = "Reparto"}
+            uow.CommitChanges()
+        End Using
+        Dim page As New FamilyForm()
+        OnPage(page, Sub(bar)
+                         OnDialog(Of ArticleWebEditor)(Sub(f)
+                                                           EditWindowFieldsTests.Typed(CType(f.firstPanelItem.Control, DevExpress.XtraEditors.TextEdit), "Maglie")
+                                                           For Each lookup In {f.LkpCodiceIvaVendita, f.lkp_IdProduttore, f.lkp_IdMerceologica, f.txt_newDipartimento}
+                                                               lookup.ItemIndex = 0
+                                                               lookup.DoValidate()
+                                                           Next
+                                                           EditWindowFieldsTests.Typed(f.txtPrezzoListinoNonIvato, 30D)
+                                                           f.ConfirmDialog()
+                                                       End Sub)
+                         bar.FirstButton.PerformClick()
+                         page.FamilyView.FocusedRowHandle = 0
+                         OnDialog(Of ArticleWebEditor)(Sub(f)
+                                                           EditWindowFieldsTests.Typed(CType(f.firstPanelItem.Control, DevExpress.XtraEditors.TextEdit), "Maglie uomo")
+                                                           f.ConfirmDialog()
+                                                       End Sub)
+                         bar.ThirdButton.PerformClick()
+                     End Sub)
+        Using uow As New UnitOfWork()
+            Dim family = Assert.Single(New XPCollection(Of famiglia)(uow))
+            Assert.Equal(("Maglie uomo", 30D), (family.descrizione, family.listinoVendita))
+            Assert.Equal((22D, "AB", 7, 1), (family.idCodiceIVA.Percentuale, family.idProduttore.codiceAlfa, family.idMerceologica.idMerceologica, family.idDipartimento.idDipartimento))
+        End Using
+    End Sub
+
 End Class
