@@ -75,6 +75,13 @@ Friend NotInheritable Class ResourceStringResolver
     ''' </summary>
     Private Const XmlPrefixId As Integer = 358685932
 
+    ''' <summary>
+    ''' Read by a file dialog as its filter, pairs of "description|pattern": the id as the description of the pattern *.*
+    ''' (every file). The e-invoice file of ExpenseDocumentsForm, the XML export of DocumentsControl, the files of
+    ''' PriceUpdateView, SupplierImportWizard, SpreadsheetImportForm2 and TaxCodeValidator.
+    ''' </summary>
+    Private Shared ReadOnly FileFilterIds As Integer() = {359005288, 359000608, 358824271, 358754776}
+
     Public Shared Function GetString(id As Integer) As String
         Dim number As String = id.ToString(Globalization.CultureInfo.InvariantCulture)
         If GuidIds.Contains(id) Then Return "00000000-0000-0000-0000-" & number.PadLeft(12, "0"c)
@@ -84,6 +91,7 @@ Friend NotInheritable Class ResourceStringResolver
         If id = EncryptedLayoutId Then Return "{0:00}{1}|{2}"
         If XmlNameIds.Contains(id) Then Return "_" & number
         If id = XmlPrefixId Then Return "xml"
+        If FileFilterIds.Contains(id) Then Return number & "|*.*"
         Return number
     End Function
 

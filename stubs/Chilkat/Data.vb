@@ -58,10 +58,15 @@ Namespace Chilkat
         End Sub
     End Class
 
-    ''' <summary>An XML document read from its root element. Tags may be paths "a|b"; "[n]" picks the n-th, "[i]" the one at I.</summary>
+    ''' <summary>
+    ''' An XML document read from its root element. Tags may be paths "a|b"; "[n]" picks the n-th, "[i]" the one at I.
+    ''' The callers count the root's children having a tag, then set I to read the children of the I-th of them: a
+    ''' read looks there first, then among the root's children.
+    ''' </summary>
     Public Class Xml
 
         Private _root As XmlElement
+        Private _counted As String
         Public Property I As Integer
 
         Public Function LoadXmlFile(path As String) As Boolean
@@ -81,7 +86,11 @@ Namespace Chilkat
         End Function
 
         Private Function FindChild(path As String) As XmlElement
-            Dim node = _root
+            Dim row = If(_root Is Nothing OrElse _counted Is Nothing, Nothing, Children(_root, _counted).ElementAtOrDefault(I))
+            Return If(If(row Is Nothing, Nothing, FindChild(row, path)), FindChild(_root, path))
+        End Function
+
+        Private Function FindChild(node As XmlElement, path As String) As XmlElement
             For Each part In path.Split("|"c)
                 If node Is Nothing Then Return Nothing
                 Dim m = Regex.Match(part, "^(.*)\[(\d+|i)\]$")
@@ -107,6 +116,7 @@ Namespace Chilkat
         End Function
 
         Public Function NumChildrenHavingTag(tag As String) As Integer
+            _counted = tag
             Return If(_root Is Nothing, 0, Children(_root, tag).Count())
         End Function
     End Class

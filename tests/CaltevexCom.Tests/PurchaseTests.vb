@@ -1,4 +1,4 @@
-' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order.
+' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML.
 Public Class PurchaseTests
 
     <Fact>
@@ -66,6 +66,48 @@ Public Class PurchaseTests
             Assert.Equal(120D, order.totaleNetto)
             Assert.Equal(292.8D, order.totaleListinoIvato)
             Assert.Equal(240D, order.totaleListinoNetto)
+        End Using
+    End Sub
+
+    ' Job: a supplier's e-invoice loaded from its XML file on the expense documents page is saved as an expense document
+    ' with each line's description and amounts and each due date's date and amount, for the supplier of its VAT number.
+    <Fact>
+    Public Sub LoadsASupplierEInvoiceWithItsLinesAndDueDates()
+        UseFreshStore()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-einvoice-" & Guid.NewGuid().ToString("N"))
+        Using settings = UseOwnSettings(dir), answers = AnswerMessages(), host As New Windows.Forms.Form()
+            IO.Directory.CreateDirectory(dir)
+            DataFolder.SetDataFolderPath(dir)
+            Using uow As New UnitOfWork()
+                Dim s As New fornitore(uow) With {.gid = Guid.NewGuid(), .descrizione = "Forniture Srl", .piva = "09876543210"}
+                uow.CommitChanges()
+            End Using
+            Dim file = IO.Path.Combine(dir, "invoice.xml")
+            IO.File.WriteAllText(file, "<FatturaFornitore><RiferimentoFattura>1</RiferimentoFattura><Tipo>TD01</Tipo><Data>2026-11-20</Data>" &
+                "<Numero>FT-77</Numero><ImportoTotale>183.00</ImportoTotale><IdCodice>09876543210</IdCodice><Denominazione>Forniture Srl</Denominazione>" &
+                "<DettagliLinee><NumeroLinea>1</NumeroLinea><Descrizione>Carta</Descrizione><Quantita>10.00</Quantita><PrezzoTotale>50.00</PrezzoTotale><AliquotaIVA>22.00</AliquotaIVA></DettagliLinee>" &
+                "<DettagliLinee><NumeroLinea>2</NumeroLinea><Descrizione>Toner</Descrizione><Quantita>1.00</Quantita><PrezzoTotale>100.00</PrezzoTotale><AliquotaIVA>10.00</AliquotaIVA></DettagliLinee>" &
+                "<DatiRiepilogo><AliquotaIVA>22.00</AliquotaIVA><ImponibileImporto>50.00</ImponibileImporto></DatiRiepilogo>" &
+                "<DettaglioPagamento><DataScadenzaPagamento>2026-12-20</DataScadenzaPagamento><ImportoPagamento>91.50</ImportoPagamento></DettaglioPagamento>" &
+                "<DettaglioPagamento><DataScadenzaPagamento>2027-01-20</DataScadenzaPagamento><ImportoPagamento>91.50</ImportoPagamento></DettaglioPagamento></FatturaFornitore>")
+            Dim page As New ExpenseDocumentsForm()
+            host.Controls.Add(page)
+            host.Show()
+            ChooseFile(file)
+            OnDialog(Of ElectronicInvoiceForm)(Sub(f) f.ConfirmButton.PerformClick())
+            DirectCast(page.Controls.Find("cousCarica", True).Single(), DevExpress.XtraEditors.SimpleButton).PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Dim doc = Assert.Single(New XPCollection(Of documentoDiSpesa_Tes)(uow))
+            Assert.Equal({"FT-77", "Forniture Srl"}, {doc.numDocumento, doc.idFornitore.descrizione})
+            Dim rows = New XPCollection(Of documentoDiSpesa_Rig)(uow).OrderBy(Function(r) r.nRiga).ToList()
+            Assert.Equal({"Carta", "Toner"}, rows.Select(Function(r) r.desFull))
+            Assert.Equal({10D, 1D}, rows.Select(Function(r) r.qta))
+            Assert.Equal({50D, 100D}, rows.Select(Function(r) r.importoNetto))
+            Assert.Equal({10D, 22D}, rows.Select(Function(r) r.idIva.Percentuale).OrderBy(Function(p) p))
+            Dim due = New XPCollection(Of documentoDiSpesa_Scadenza)(uow).OrderBy(Function(d) d.nScadenza).ToList()
+            Assert.Equal({New Date(2026, 12, 20), New Date(2027, 1, 20)}, due.Select(Function(d) d.dataScadenza))
+            Assert.Equal({91.5D, 91.5D}, due.Select(Function(d) d.importoIvato))
         End Using
     End Sub
 

@@ -37,6 +37,24 @@ Friend Module TestData
         Return New Restore(AddressOf tmr.Dispose)
     End Function
 
+    ' Answers the next file dialog (to open or to save) with the path, as the user types it in and confirms.
+    Friend Sub ChooseFile(path As String)
+        Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 Dim f = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                                 If f Is Nothing Then Return
+                                 tmr.Dispose()
+                                 Dim all = Controls(f).ToList()
+                                 all.Where(Function(c) c.GetType() Is GetType(Windows.Forms.ComboBox)).ElementAt(1).Text = path
+                                 all.OfType(Of Windows.Forms.Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    Private Function Controls(c As Windows.Forms.Control) As IEnumerable(Of Windows.Forms.Control)
+        Return c.Controls.Cast(Of Windows.Forms.Control)().SelectMany(Function(k) {k}.Concat(Controls(k)))
+    End Function
+
     ' The program keeps its settings in one file under the user's application data folder, read once; this
     ' points that folder at dir, a folder of the test's own, and drops what was read, until the result is
     ' disposed (which deletes dir).
