@@ -316,8 +316,10 @@ Namespace DevExpress.Xpo
 
         Private Sub SyncItems()
             If _items Is Nothing Then Return
+            Dim before = _items.Count
             Sync(_items)
             _view = Nothing
+            If _items.Count <> before Then OnListChanged(ListChangedType.Reset, -1)
         End Sub
 
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
@@ -489,7 +491,9 @@ Namespace DevExpress.Xpo
         End Function
 
         ' The objects in memory whose reference now points at the owner join the association; those moved elsewhere leave it.
+        ' Any collection drops the objects deleted since it loaded them, unless it selects deleted ones.
         Friend Overrides Sub Sync(items As List(Of Object))
+            If Not SelectDeleted Then items.RemoveAll(Function(o) TypeOf o Is PersistentBase AndAlso DirectCast(o, PersistentBase).DeletedFlag)
             If _owner Is Nothing OrElse _reference Is Nothing Then Return
             items.RemoveAll(Function(o) TypeOf o Is PersistentBase AndAlso (DirectCast(o, PersistentBase).DeletedFlag OrElse _reference.GetValue(o) IsNot _owner))
             Dim present As New HashSet(Of Object)(items)
