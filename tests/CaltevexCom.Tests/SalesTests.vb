@@ -1,4 +1,5 @@
-' Sales documents: the sales archive (reopening a document in the till, reprinting an invoice) and the saved documents screen (deleting one, sending one by mail).
+' Sales documents: the sales archive (reopening a document in the till, reprinting an invoice), the saved documents screen
+' (deleting one, sending one by mail) and the till (sales and the documents it issues).
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Windows.Forms
@@ -91,6 +92,89 @@ Public Class SalesTests
         Dim parts = MailParts(received.Result)
         Assert.Contains(parts, Function(p) p.Value.Contains("Buongiorno, ecco il documento."))
         Assert.Contains(parts, Function(p) p.Key.Contains("attachment") AndAlso p.Value.StartsWith("%PDF"))
+    End Sub
+
+    ' The till as the main window's alert tile opens it, behind the licence check as Startup does after it: settings and a
+    ' database of the test's own, built and seeded by the first start under the workstation id PrepareDatabase stores, with
+    ' three articles (2.50, 4.00 and 25.00 with VAT, the seeded VAT code and department, stock 10) and a customer.
+    Private Shared Function OpenTill(dir As String) As ctlEmissioneDocumento
+        Dim dbFile = DevExpress.Xpo.DB.AccessConnectionProvider.GetConnectionString(IO.Path.Combine(dir, "DatiCalex.mdb"), String.Empty, String.Empty)
+        SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), Guid.NewGuid.ToString(), ResourceStringResolver.GetString(358670069))
+        Startup.InitializeNewDatabase(dbFile)
+        XpoDefault.DataLayer = XpoDefault.GetDataLayer(dbFile, AutoCreateOption.None)
+        XpoDefault.Session = Nothing
+        Using uow As New UnitOfWork()
+            Dim iva = New XPCollection(Of codiciIVA)(uow).First()
+            Dim dep = New XPCollection(Of Dipartimenti)(uow).First()
+            Dim prices = {2.5D, 4D, 25D}
+            For i = 0 To 2
+                Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "A" & (i + 1), .descrizione = "Articolo " & (i + 1), .listinoVenditaIvato = prices(i), .listinoVendita = Math.Round(prices(i) / 1.22D, 2), .idCodiceIVA = iva, .idDipartimento = dep, .movimentaMagazzino = True, .giacenza = 10D}
+            Next
+            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .descrizione = "Rossi", .idCliente = 105, .idTipoCliente = New XPCollection(Of tipoCliente)(uow).First()}
+            Dim company As New Company(uow) With {.gid = Guid.NewGuid(), .dataCreazione = Now, .dataUltimaModifica = Now}
+            uow.CommitChanges()
+        End Using
+        Using s As New Session()
+            Startup.SetCurrentCompany(New XPCollection(Of Company)(s).First())
+        End Using
+        GetType(Startup).GetMethod("LoadConfigFiles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+        Dim main As New MainForm2()
+        main.Show()
+        Application.DoEvents()
+        AllControls(main).OfType(Of Button)().Single(Function(b) b.Tag Is main.Tile87).PerformClick()
+        Application.DoEvents()
+        Return main.GetDashboard().Controls.OfType(Of ctlEmissioneDocumento)().Single()
+    End Function
+
+    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
+    End Function
+
+    ' Adds the article with the code as the till's code lookup does once it has found it (the lookup's criteria are hidden).
+    Private Shared Sub AddLine(till As ctlEmissioneDocumento, code As String)
+        Dim art = New XPCollection(Of articolo)(till.GetSession()).Single(Function(a) a.idArticolo = code)
+        GetType(ctlEmissioneDocumento).GetMethod("ResolveLot", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(till, New Object() {art, New PriceTagCodeParser(code)})
+    End Sub
+
+    Private Shared Sub CloseTill(till As ctlEmissioneDocumento)
+        Dim main = Startup.GetMainForm()
+        till.ParentForm.Hide()
+        till.ParentForm.Dispose()
+        main.Hide()
+        main.Dispose()
+        Startup.SetMainForm(Nothing)
+        UseFreshStore()
+    End Sub
+
+    ' Job: a sale of two articles paid in cash at the till saves a receipt, numbered by the cash desk's counter, with its
+    ' rows, total and payment, and takes the rows out of stock (a movement for each; the stock figures themselves are
+    ' changed by hidden SQL).
+    <Fact>
+    Public Sub CashSaleSavesTheReceiptWithRowsTotalPaymentAndStockMovements()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                AddLine(till, "A1")
+                AddLine(till, "A2")
+                till.sendButton.PerformClick()
+                Using uow As New UnitOfWork()
+                    Dim doc = Assert.Single(New XPCollection(Of docTes)(uow))
+                    Assert.Equal(ResourceStringResolver.GetString(358640473), doc.tipoDoc)
+                    Assert.Equal(1, doc.numDoc)
+                    Assert.Equal(6.5D, doc.totDocIvato)
+                    Assert.Equal(ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eCASH), doc.modalitaPagamento)
+                    Assert.Equal({"A1", "A2"}, doc.docRigs.OrderBy(Function(r) r.nRiga).Select(Function(r) r.idArticolo.idArticolo))
+                    Assert.All(doc.docRigs, Sub(r) Assert.Equal(1D, r.Qta))
+                    Assert.Equal(CInt(DocumentBuilder.PaymentType.eCASH), Assert.Single(doc.pagamenti).tipoPagamento)
+                    Dim moved = New XPCollection(Of logMov)(uow).Select(Function(m) uow.GetObjectByKey(Of articolo)(m.articolo).idArticolo)
+                    Assert.Equal({"A1", "A2"}, moved.OrderBy(Function(x) x))
+                End Using
+                Assert.Equal(0, till.GetTempDocuments().Count)
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
     End Sub
 
     ' Job 88: deleting a saved document removes it with its rows and transport data, and leaves the others.
