@@ -490,7 +490,10 @@ Namespace DevExpress.XtraLayout
             _wrappers(itemType) = wrapperType
         End Sub
 
-        ''' <summary>Shows a list of the items to show or hide; the selected item's properties through the wrapper registered for its type.</summary>
+        ''' <summary>
+        ''' Shows a list of the items to show or hide, beside the layout (callers then wait for HideCustomization); the
+        ''' selected item's properties through the wrapper registered for its type.
+        ''' </summary>
         Public Sub ShowCustomizationForm()
             Dim items As New List(Of BaseLayoutItem)
             Dim walk As Action(Of LayoutControlGroup) = Sub(g)
@@ -499,32 +502,33 @@ Namespace DevExpress.XtraLayout
                                                             Next
                                                         End Sub
             walk(_root)
-            Using f As New Form() With {.FormBorderStyle = FormBorderStyle.SizableToolWindow, .StartPosition = FormStartPosition.CenterParent, .Size = New Size(260, 360)}
-                Dim list As New CheckedListBox() With {.Dock = DockStyle.Fill, .CheckOnClick = True}
-                For Each i In items
-                    list.Items.Add(If(String.IsNullOrEmpty(i.Text), i.Name, i.Text), i.Visibility = LayoutVisibility.Always)
-                Next
-                f.Controls.Add(list)
-                If _wrappers.Count > 0 Then
-                    Dim props As New PropertyGrid() With {.Dock = DockStyle.Right, .Width = 260}
-                    f.Width += props.Width
-                    f.Controls.Add(props)
-                    AddHandler list.SelectedIndexChanged,
-                        Sub()
-                            Dim wrapperType As Type = Nothing
-                            Dim item = If(list.SelectedIndex >= 0, items(list.SelectedIndex), Nothing)
-                            If item Is Nothing OrElse Not _wrappers.TryGetValue(item.GetType(), wrapperType) Then props.SelectedObject = Nothing : Return
-                            Dim w = CType(Activator.CreateInstance(wrapperType), BasePropertyGridObjectWrapper)
-                            w.WrappedObject = item
-                            props.SelectedObject = w
-                        End Sub
-                End If
-                f.ShowDialog()
-                For n = 0 To items.Count - 1
-                    items(n).Visibility = If(list.GetItemChecked(n), LayoutVisibility.Always, LayoutVisibility.OnlyInCustomization)
-                Next
-            End Using
-            RaiseEvent HideCustomization(Me, EventArgs.Empty)
+            Dim f As New Form() With {.FormBorderStyle = FormBorderStyle.SizableToolWindow, .StartPosition = FormStartPosition.CenterParent, .Size = New Size(260, 360)}
+            Dim list As New CheckedListBox() With {.Dock = DockStyle.Fill, .CheckOnClick = True}
+            For Each i In items
+                list.Items.Add(If(String.IsNullOrEmpty(i.Text), If(i.Name, ""), i.Text), i.Visibility = LayoutVisibility.Always)
+            Next
+            f.Controls.Add(list)
+            If _wrappers.Count > 0 Then
+                Dim props As New PropertyGrid() With {.Dock = DockStyle.Right, .Width = 260}
+                f.Width += props.Width
+                f.Controls.Add(props)
+                AddHandler list.SelectedIndexChanged,
+                    Sub()
+                        Dim wrapperType As Type = Nothing
+                        Dim item = If(list.SelectedIndex >= 0, items(list.SelectedIndex), Nothing)
+                        If item Is Nothing OrElse Not _wrappers.TryGetValue(item.GetType(), wrapperType) Then props.SelectedObject = Nothing : Return
+                        Dim w = CType(Activator.CreateInstance(wrapperType), BasePropertyGridObjectWrapper)
+                        w.WrappedObject = item
+                        props.SelectedObject = w
+                    End Sub
+            End If
+            AddHandler f.FormClosed, Sub()
+                                         For n = 0 To items.Count - 1
+                                             items(n).Visibility = If(list.GetItemChecked(n), LayoutVisibility.Always, LayoutVisibility.OnlyInCustomization)
+                                         Next
+                                         RaiseEvent HideCustomization(Me, EventArgs.Empty)
+                                     End Sub
+            f.Show()
         End Sub
 
         Protected Overrides Sub OnLayout(e As LayoutEventArgs)

@@ -877,24 +877,25 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return New GridViewInfo(Table.DisplayedRowCount(False))
         End Function
 
-        ''' <summary>Shows a list of the columns to show or hide.</summary>
+        ''' <summary>Shows a list of the columns to show or hide, beside the grid (callers then wait for HideCustomizationForm).</summary>
         Public Sub ShowCustomization()
-            Using f As New Form() With {.Text = If(ViewCaption, Name), .FormBorderStyle = FormBorderStyle.SizableToolWindow, .StartPosition = FormStartPosition.CenterParent, .Size = New Size(260, 360)}
-                If Not CustomizationFormBounds.IsEmpty Then f.StartPosition = FormStartPosition.Manual : f.Bounds = CustomizationFormBounds
-                Dim list As New CheckedListBox() With {.Dock = DockStyle.Fill, .CheckOnClick = True}
-                Dim cols = Columns.Where(Function(c) c.OptionsColumn.ShowInCustomizationForm).ToList()
-                For Each c In cols
-                    list.Items.Add(c.Caption, c.Visible)
-                Next
-                f.Controls.Add(list)
-                f.ShowDialog()
-                BeginUpdate()
-                For i = 0 To cols.Count - 1
-                    cols(i).Visible = list.GetItemChecked(i)
-                Next
-                EndUpdate()
-            End Using
-            RaiseEvent HideCustomizationForm(Me, EventArgs.Empty)
+            Dim f As New Form() With {.Text = If(ViewCaption, Name), .FormBorderStyle = FormBorderStyle.SizableToolWindow, .StartPosition = FormStartPosition.CenterParent, .Size = New Size(260, 360)}
+            If Not CustomizationFormBounds.IsEmpty Then f.StartPosition = FormStartPosition.Manual : f.Bounds = CustomizationFormBounds
+            Dim list As New CheckedListBox() With {.Dock = DockStyle.Fill, .CheckOnClick = True}
+            Dim cols = Columns.Where(Function(c) c.OptionsColumn.ShowInCustomizationForm).ToList()
+            For Each c In cols
+                list.Items.Add(c.Caption, c.Visible)
+            Next
+            f.Controls.Add(list)
+            AddHandler f.FormClosed, Sub()
+                                         BeginUpdate()
+                                         For i = 0 To cols.Count - 1
+                                             cols(i).Visible = list.GetItemChecked(i)
+                                         Next
+                                         EndUpdate()
+                                         RaiseEvent HideCustomizationForm(Me, EventArgs.Empty)
+                                     End Sub
+            f.Show()
         End Sub
 
         Public Sub SaveLayoutToXml(fileName As String)
