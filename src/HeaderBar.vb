@@ -64,7 +64,26 @@ Public Class DocumentSource
     Inherits DevExpress.XtraEditors.XtraUserControl
 End Class
 
-''' <summary>The content of the document control's second flyout.</summary>
+''' <summary>
+''' The content of the document control's second flyout: its actions, the layout and the grid columns to
+''' customise and a cash movement to record, each a button that raises its event.
+''' </summary>
 Public Class ActionFlyoutContent
     Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Public Event CustomizeLayout()
+    Public Event CustomizeGrid()
+    Public Event CashMovement()
+
+    Public Sub New()
+        Dim buttons As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .FlowDirection = FlowDirection.TopDown}
+        Dim layoutButton As New DevExpress.XtraEditors.SimpleButton With {.Text = "Layout", .Width = 160}
+        Dim gridButton As New DevExpress.XtraEditors.SimpleButton With {.Text = "Colonne", .Width = 160}
+        Dim cashButton As New DevExpress.XtraEditors.SimpleButton With {.Text = "Movimento di cassa", .Width = 160}
+        AddHandler layoutButton.Click, Sub() RaiseEvent CustomizeLayout()
+        AddHandler gridButton.Click, Sub() RaiseEvent CustomizeGrid()
+        AddHandler cashButton.Click, Sub() RaiseEvent CashMovement()
+        buttons.Controls.AddRange({layoutButton, gridButton, cashButton})
+        Controls.Add(buttons)
+    End Sub
 End Class

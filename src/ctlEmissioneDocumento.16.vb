@@ -162,6 +162,9 @@ Partial Public Class ctlEmissioneDocumento
         AddHandler syncWorker.DoWork, AddressOf BuildFeRequest
         AddHandler syncWorker.RunWorkerCompleted, AddressOf OnFeRequestCompleted
         AddHandler saveBarButton.ItemClick, AddressOf OnHelpItemClick
+        AddHandler secondFlyoutContent.CustomizeLayout, AddressOf ShowLayoutCustomization
+        AddHandler secondFlyoutContent.CustomizeGrid, AddressOf ShowCustomizationPanel
+        AddHandler secondFlyoutContent.CashMovement, AddressOf ShowSettingsDialog
     End Sub
 
     Private Function MakeColumn(ByVal field As String) As DevExpress.XtraGrid.Columns.GridColumn

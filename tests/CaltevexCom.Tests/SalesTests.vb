@@ -178,6 +178,65 @@ Public Class SalesTests
     End Sub
 
     ' Job 88: deleting a saved document removes it with its rows and transport data, and leaves the others.
+    ' Job: a cash movement from the till's actions (its "?" item's flyout) is recorded for this workstation, in or out.
+    <Fact>
+    Public Sub CashMovementFromTheTillActionsIsRecordedForTheWorkstation()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                till.saveBarButton.PerformClick()
+                OnDialog(Of CashMovementForm)(Sub(f)
+                                                  f.OutflowCheck.Checked = True
+                                                  f.AmountSpin.EditValue = 20D
+                                                  f.NoteMemo.Text = "versamento"
+                                                  f.OkButton.PerformClick()
+                                              End Sub)
+                AllControls(till.secondFlyoutContent).OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Text = "Movimento di cassa").PerformClick()
+                Using uow As New UnitOfWork()
+                    Dim m = Assert.Single(New XPCollection(Of movimentiDiCassa)(uow))
+                    Assert.Equal(-20D, m.importo)
+                    Assert.Equal("versamento", m.note)
+                    Assert.Equal(New Guid(AppPaths.LoadStoredAppId()), m.postazione.gid)
+                End Using
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
+    ' Job: customising the till from its actions: the columns list shows the rows grid's columns beside the till, a column
+    ' unchecked there is hidden when the list closes, and keeping the layout is refused without a licence.
+    <Fact>
+    Public Sub TillColumnsAreCustomisedFromItsActionsAndKeepingThemNeedsALicence()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                Dim refused As Boolean
+                till.saveBarButton.PerformClick()
+                AllControls(till.secondFlyoutContent).OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Text = "Colonne").PerformClick()
+                Dim list = Application.OpenForms.OfType(Of Form)().SelectMany(Function(f) AllControls(f)).OfType(Of CheckedListBox)().Single()
+                list.SetItemChecked(list.Items.IndexOf("sconto"), False)
+                Dim tmr As New Timer With {.Interval = 50}
+                AddHandler tmr.Tick, Sub()
+                                         Dim box = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                                         If box Is Nothing Then Return
+                                         tmr.Dispose()
+                                         refused = True
+                                         box.Close()
+                                     End Sub
+                tmr.Start()
+                list.FindForm().Close()
+                Assert.False(till._columnDiscount.Visible)
+                Assert.True(till._columnQuantity.Visible)
+                Assert.True(refused)
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
     <Fact>
     Public Sub DeletesASavedDocumentWithItsRowsAndData()
         UseFreshStore()
