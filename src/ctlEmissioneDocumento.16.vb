@@ -11,6 +11,7 @@ Partial Public Class ctlEmissioneDocumento
         _insertPosition = LoadReceiptStyle()
         _scontrinoMode = scontrinoParlante
         _documentContext = LoadPrintFormat()
+        _captionMode = SalesDiscounts.LoadDisplayMode()
         CurrentQuantity = 1
         _vouchers = New List(Of CALTEVEX.COM.dati.buoni)
         _cache = New Dictionary(Of Guid, DocumentBatch)
