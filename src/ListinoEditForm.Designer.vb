@@ -66,7 +66,7 @@ Partial Public NotInheritable Class ListinoEditForm
         '
         'NameEdit
         '
-        Me.NameEdit.DataBindings.Add(New System.Windows.Forms.Binding("Tag", Me.ListinoCollection, "descrizione", True))
+        Me.NameEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.ListinoCollection, "descrizione", True))
         Me.NameEdit.Location = New System.Drawing.Point(68, 12)
         Me.NameEdit.MenuManager = Me.GetBarManager()
         Me.NameEdit.Name = "TextEdit1"

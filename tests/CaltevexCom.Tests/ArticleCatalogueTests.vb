@@ -159,4 +159,46 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
+    ' Price lists page (New, Duplicate, Delete), with the licence's price-list feature the toolbar's buttons stand for: the name
+    ' typed is the list's name, a duplicate copies the list's prices, and a deleted list takes its prices with it.
+    <Fact>
+    Public Sub PriceListIsNamedAsTypedDuplicatedWithItsPricesAndDeleted()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid, .IdIva = 22, .Percentuale = 22D}
+            Dim a As New articolo(uow) With {.gid = Guid.NewGuid, .idArticolo = "MAG01", .idCodiceIVA = vat}
+            uow.CommitChanges()
+        End Using
+        Startup.SetMainForm(New MainForm2())
+        Using AnswerMessages()
+            Dim page As New PriceListForm()
+            OnPage(page, Sub(bar)
+                             bar.SetFirstButtonEnabled(True)
+                             bar.SetSeventhButtonEnabled(True)
+                             OnDialog(Of ListinoEditForm)(Sub(f)
+                                                              EditWindowFieldsTests.Typed(f.NameEdit, "Ingrosso")
+                                                              f.ConfirmDialog()
+                                                          End Sub)
+                             bar.FirstButton.PerformClick()
+                             Using uow As New UnitOfWork()
+                                 PriceListArticleFactory.AddPriceListArticle(Assert.Single(New XPCollection(Of listino)(uow)), New XPCollection(Of articolo)(uow).Single(), 12.2D, Nothing, Nothing)
+                                 uow.CommitChanges()
+                             End Using
+                             page.GridView.FocusedRowHandle = 0
+                             OnDialog(Of ListinoEditForm)(Sub(f)
+                                                              EditWindowFieldsTests.Typed(f.NameEdit, "Grossisti")
+                                                              f.ConfirmDialog()
+                                                          End Sub)
+                             bar.SecondButton.PerformClick()
+                             page.GridView.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(i) CType(page.GridView.GetRow(i), listino).descrizione = "Ingrosso")
+                             bar.FourthButton.PerformClick()
+                         End Sub)
+        End Using
+        Using uow As New UnitOfWork()
+            Dim list = Assert.Single(New XPCollection(Of listino)(uow))
+            Assert.Equal("Grossisti", list.descrizione)
+            Assert.Equal(12.2D, Assert.Single(New XPCollection(Of listinoArticolo)(uow)).ivato)
+        End Using
+    End Sub
+
 End Class
