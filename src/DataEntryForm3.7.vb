@@ -73,6 +73,14 @@ Partial NotInheritable Class DataEntryForm3
         _textEdit10 = AddEdit(_layoutControlGroup7, New DevExpress.XtraEditors.TextEdit(), 2, 0)
         _textEdit16 = AddEdit(_layoutControlGroup7, New DevExpress.XtraEditors.TextEdit(), 3, 0)
         _textEdit15 = AddEdit(_layoutControlGroup7, New DevExpress.XtraEditors.TextEdit(), 4, 0)
+        ' The six instalments' date and amount boxes (in SaveInvoice's order) under the names, prefix and number, that
+        ' UpdateDueDates and BuildPaymentDetails find them by.
+        Dim dueDates() As Control = {_dateEdit6, _dateEdit5, _dateEdit4, _dateEdit3, _dateEdit2, _dateEdit7}
+        Dim amounts() As Control = {_textEdit12, _textEdit11, _textEdit10, _textEdit14, _textEdit16, _textEdit15}
+        For i = 1 To 6
+            dueDates(i - 1).Name = ResourceStringResolver.GetString(358863040) & i
+            amounts(i - 1).Name = ResourceStringResolver.GetString(358862910) & i
+        Next
         gridControl2 = New DevExpress.XtraGrid.GridControl()
         gridView4 = NewView(gridControl2)
         layoutControlItem42 = AddItem(layoutControlGroup16, gridControl2, 12, 0)
@@ -405,7 +413,7 @@ Partial NotInheritable Class DataEntryForm3
         _gridLookUpEdit2.Focus()
     End Sub
     Private Function SaveInvoiceHeader() As CALTEVEX.COM.dati.docTes
-        Dim doc As CALTEVEX.COM.dati.docTes = New DocumentBuilder(GetDataSession()).IssueDocument(_docItems, DocumentBuilder.PaymentType.eFATTURATO, Nothing, DocumentBuilder.eTipoDocumento.FATTURA.ToString(), _customer, _documentGuid, Guid.Empty, String.Empty, Nothing, True, False, Nothing)
+        Dim doc As CALTEVEX.COM.dati.docTes = New DocumentBuilder(GetDataSession()).IssueDocument(_docItems, DocumentBuilder.PaymentType.eFATTURATO, Nothing, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA), _customer, _documentGuid, Guid.Empty, String.Empty, Nothing, True, False, Nothing)
         doc.dataDoc = CDate(GetDateEdit1().EditValue)
         doc.numDoc = CInt(GetTextEdit1().Text)
         doc.idPagamento = _payment

@@ -385,4 +385,53 @@ Public Class SalesTests
         End Using
     End Sub
 
+    ' Job: two delivery notes of a customer, chosen on the saved documents page, are merged into one deferred invoice: the
+    ' invoice window opens on the customer with its default payment, the user picks the invoice type and saves, and the
+    ' invoice holds both notes' rows while the notes are gone. The page lists its documents by a hidden criterion, which
+    ' the test lifts.
+    <Fact>
+    Public Sub MergesDeliveryNotesIntoAnInvoice()
+        UseFreshStore()
+        Dim customer As Guid
+        Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+            ElectronicInvoiceExporter.SeedInvoiceTypes(uow)
+            Dim pay As New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Bonifico", .nRate = 1, .s1 = 30}
+            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi", .PIVA = "01234567890", .idPagamento = pay}
+            Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D}
+            customer = c.gid
+            Dim builder As New DocumentBuilder(uow)
+            For Each q In {2D, 3D}
+                Dim data As New SavedDocumentService()
+                data.SetTimestamp(Today)
+                DocumentBuilder.ToTmpDoc(a, scratch, q)
+                builder.SaveHeader(New XPCollection(Of tmp.tmpDoc)(scratch), c, Guid.Empty, True, data, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote))
+                scratch.Delete(New XPCollection(Of tmp.tmpDoc)(scratch))
+            Next
+            uow.CommitChanges()
+        End Using
+        Using answers = AnswerMessages(), host As New Windows.Forms.Form()
+            Dim main As New MainForm2()
+            Dim page As New DocumentsControl()
+            host.Controls.Add(page)
+            host.Show()
+            page.lc_pag.EditValue = customer
+            page.xpcDocumenti.Criteria = Nothing
+            page.xpcDocumenti.Reload()
+            page.grid_row.SelectAll()
+            OnDialog(Of DataEntryForm3)(Sub(f)
+                                            f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
+                                            f.GetInvoiceButton().PerformClick()
+                                        End Sub)
+            page.btn_aggrega.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
+            Assert.Equal(DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA), invoice.tipoDoc)
+            Assert.Equal({2D, 3D}, invoice.docRigs.Where(Function(r) r.idArticolo IsNot Nothing).Select(Function(r) r.Qta).OrderBy(Function(q) q))
+            Assert.Equal(61D, invoice.totDocIvato)
+            Assert.Equal("Bonifico", invoice.idPagamento.descrizione)
+            Assert.Empty(New XPCollection(Of savedDocTes)(uow))
+        End Using
+    End Sub
+
 End Class
