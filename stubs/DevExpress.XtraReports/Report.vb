@@ -22,11 +22,18 @@ Namespace DevExpress.XtraReports.Parameters
         Public Property ValueInfo As String
     End Class
 
+    ''' <summary>A report's parameters; a name none of them has (a hidden-string placeholder) finds one of its own, which keeps its value and prints nowhere.</summary>
     Public Class ParameterCollection
         Inherits UI.XRCollection(Of Parameter)
+        Private ReadOnly _unknown As New Dictionary(Of String, Parameter)
         Default Public Overloads ReadOnly Property Item(name As String) As Parameter
             Get
-                Return Me.FirstOrDefault(Function(p) p.Name = name)
+                Dim p = Me.FirstOrDefault(Function(x) x.Name = name)
+                If p Is Nothing AndAlso Not _unknown.TryGetValue(name, p) Then
+                    p = New Parameter With {.Name = name}
+                    _unknown(name) = p
+                End If
+                Return p
             End Get
         End Property
     End Class

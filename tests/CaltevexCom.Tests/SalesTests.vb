@@ -309,7 +309,8 @@ Public Class SalesTests
     Private Shared Function IssueTillDocument(payment As DocumentBuilder.PaymentType, quantity As Decimal) As Guid
         Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
             Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi"}
-            Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D}
+            Dim dep As New Dipartimenti(uow) With {.gid = Guid.NewGuid(), .idDipartimento = 1}
+            Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D, .idDipartimento = dep}
             DocumentBuilder.ToTmpDoc(a, scratch, quantity)
             Dim doc = (New DocumentBuilder(uow)).Save(New XPCollection(Of tmp.tmpDoc)(scratch), payment, Nothing, "", c, Guid.Empty, Guid.Empty, "", Nothing, True, False, Nothing)
             uow.CommitChanges()
@@ -431,6 +432,92 @@ Public Class SalesTests
             Assert.Equal(61D, invoice.totDocIvato)
             Assert.Equal("Bonifico", invoice.idPagamento.descrizione)
             Assert.Empty(New XPCollection(Of savedDocTes)(uow))
+        End Using
+    End Sub
+
+    ' Job: a receipt of the till is turned into an invoice from the sales archive: the customer picker confirms the customer,
+    ' the invoice window saves the invoice with the receipt's rows, linked to the receipt, which is marked as invoiced.
+    <Fact>
+    Public Sub ArchiveTurnsAReceiptIntoAnInvoice()
+        UseFreshStore()
+        Dim receipt As Guid
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-toinvoice-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Windows.Forms.Form()
+            receipt = IssueTillDocument(DocumentBuilder.PaymentType.eCASH, 2D)
+            Using uow As New UnitOfWork()
+                ElectronicInvoiceExporter.SeedInvoiceTypes(uow)
+                Dim c = uow.GetObjectByKey(Of docTes)(receipt).idCliente
+                c.idPagamento = New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Contanti"}
+                uow.CommitChanges()
+            End Using
+            Dim main As New MainForm2()
+            Dim archive = OpenArchive(host)
+            archive.GetRecordView().FocusedRowHandle = 0
+            OnDialog(Of CustomerPickerForm)(Sub(f) f.OkButton.PerformClick())
+            OnDialog(Of DataEntryForm3)(Sub(f)
+                                            f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
+                                            f.GetInvoiceButton().PerformClick()
+                                        End Sub)
+            archive.ConfirmButton.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow, DevExpress.Data.Filtering.CriteriaOperator.Parse("tipoDoc = ?", DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA))))
+            Assert.Equal(receipt, invoice.dtOrigine)
+            Assert.Equal({2D}, invoice.docRigs.Where(Function(r) r.idArticolo IsNot Nothing).Select(Function(r) r.Qta))
+            Assert.Equal(24.4D, invoice.totDocIvato)
+            Assert.Equal(1, uow.GetObjectByKey(Of docTes)(receipt).fatturato)
+        End Using
+    End Sub
+
+    ' Job: deleting a document from the sales archive (confirmed) removes it with its rows and payments.
+    <Fact>
+    Public Sub ArchiveDeletesADocument()
+        UseFreshStore()
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-delete-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Windows.Forms.Form()
+            IssueTillDocument(DocumentBuilder.PaymentType.eNON_FISCALE, 1D)
+            Dim archive = OpenArchive(host)
+            archive.GetRecordView().FocusedRowHandle = 0
+            archive.SummaryButton2.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of docTes)(uow))
+            Assert.Empty(New XPCollection(Of docRig)(uow))
+        End Using
+    End Sub
+
+    ' Job: reprinting a receipt from the sales archive sends it again through the receipt output the settings choose, here the
+    ' receipt file in the documents folder, with its rows.
+    <Fact>
+    Public Sub ArchiveReprintsAReceipt()
+        UseFreshStore()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-reprint-" & Guid.NewGuid().ToString("N"))
+        Using settings = UseOwnSettings(dir), answers = AnswerMessages(), host As New Windows.Forms.Form()
+            IO.Directory.CreateDirectory(dir)
+            AppPaths.SetStoredFolder(dir)
+            ctlEmissioneDocumento.SavePrintFormat(ctlEmissioneDocumento.DocumentAction.Xml)
+            IssueTillDocument(DocumentBuilder.PaymentType.eCASH, 3D)
+            Dim archive = OpenArchive(host)
+            archive.GetPageTabs().SelectedTabPageIndex = 2
+            archive.GetRecordView().FocusedRowHandle = 0
+            archive.GetPageTabs().SelectedTabPageIndex = 0
+            Dim printed = XDocument.Load(AppPaths.GetExportsPath())
+            Assert.Contains(printed.Root.Descendants(), Function(e) e.Value = "Vaso")
+        End Using
+    End Sub
+
+    ' Job: the sales archive's column chooser shows beside the grid; closing it applies the columns left unticked.
+    <Fact>
+    Public Sub ArchiveColumnChooserHidesTheUntickedColumns()
+        UseFreshStore()
+        Using answers = AnswerMessages(), host As New Windows.Forms.Form()
+            Dim archive = OpenArchive(host)
+            archive.ChartButton3.PerformClick()
+            Dim chooser = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Single(Function(f) f.Controls.OfType(Of Windows.Forms.CheckedListBox)().Any())
+            Dim list = chooser.Controls.OfType(Of Windows.Forms.CheckedListBox)().Single()
+            Dim first = archive.GetRecordView().Columns.First(Function(c) c.OptionsColumn.ShowInCustomizationForm)
+            Assert.True(first.Visible)
+            list.SetItemChecked(0, False)
+            chooser.Close()
+            Assert.False(first.Visible)
         End Using
     End Sub
 
