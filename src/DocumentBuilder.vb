@@ -263,6 +263,8 @@ Public NotInheritable Class DocumentBuilder
         Dim now As Date = Date.Now
         Dim doc As New docTes(_session)
         doc.gid = Guid.NewGuid()
+        doc.dataCreazione = now
+        If Startup.GetCurrentCompany() IsNot Nothing Then doc.idAzienda = _session.GetObjectByKey(Of Company)(Startup.GetCurrentCompany().gid)
         doc.tipoDoc = tipoDoc
         doc.data = now
         doc.dataDoc = now
@@ -390,7 +392,9 @@ Public NotInheritable Class DocumentBuilder
         Dim doc As New savedDocTes(_session)
         doc.gid = Guid.NewGuid()
         doc.tipoDoc = tipoDoc
-        doc.data = Date.Now
+        doc.dataCreazione = Date.Now
+        If Startup.GetCurrentCompany() IsNot Nothing Then doc.idAzienda = _session.GetObjectByKey(Of Company)(Startup.GetCurrentCompany().gid)
+        doc.data = day
         doc.dataDoc = day
         doc.numDoc = NextNumber(Of savedDocTes)(tipoDoc, day.Year)
         If customer IsNot Nothing Then doc.idCliente = _session.GetObjectByKey(Of cliente)(customer.gid)

@@ -1,5 +1,7 @@
-' Sales documents: the sales archive (reopening a document in the till, reprinting an invoice), the saved documents screen
-' (deleting one, sending one by mail) and the till (sales and the documents it issues).
+' Sales documents: the sales archive (reopening a document in the till, reprinting an invoice or a receipt, turning a receipt
+' into an invoice, deleting a document, choosing columns), the saved documents screen (deleting, printing, saving to XML,
+' sending by mail, merging delivery notes into an invoice), the quotes page (print, mail, open in the till, status, convert,
+' delete) and the till (sales and the documents it issues).
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Windows.Forms
@@ -519,6 +521,219 @@ Public Class SalesTests
             chooser.Close()
             Assert.False(first.Visible)
         End Using
+    End Sub
+
+    ' Quotes made as the quote window makes them (DocumentBuilder.SaveNewDocument), of today, for one customer.
+    Private Shared Function SaveQuotes(count As Integer) As Guid()
+        Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+            ElectronicInvoiceExporter.SeedInvoiceTypes(uow)
+            Dim pay As New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Contanti"}
+            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi", .PIVA = "01234567890", .email = "rossi@example.com", .idPagamento = pay}
+            Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D}
+            DocumentBuilder.ToTmpDoc(a, scratch, 2D)
+            Dim workflow As New QuoteWorkflow()
+            workflow.SetLastSendDate(Today)
+            Dim builder As New DocumentBuilder(uow)
+            Dim quotes = Enumerable.Range(1, count).Select(Function(i) builder.SaveNewDocument(New XPCollection(Of tmp.tmpDoc)(scratch), c, workflow).gid).ToArray()
+            uow.CommitChanges()
+            Return quotes
+        End Using
+    End Function
+
+    ' The quotes page as the main window opens it, on this month's quotes.
+    Private Shared Function OpenQuotes(host As Form) As QuoteListForm
+        Dim page As New QuoteListForm()
+        host.Controls.Add(page)
+        host.Show()
+        Return page
+    End Function
+
+    ' Job: the quotes page previews the chosen quote with its rows.
+    <Fact>
+    Public Sub QuotesPagePrintsAQuote()
+        UseFreshStore()
+        Using answers = AnswerMessages(), host As New Form()
+            SaveQuotes(1)
+            Dim page = OpenQuotes(host)
+            Dim preview As String() = Nothing
+            OnDialog(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)(Sub(f)
+                                                                                    preview = f.Controls.OfType(Of TextBox)().Single().Lines
+                                                                                    f.Close()
+                                                                                End Sub)
+            page.ActionsButton.PerformClick()
+            Assert.Contains(preview, Function(l) l.StartsWith("Vaso") AndAlso l.Contains((24.4D).ToString("c")))
+        End Using
+    End Sub
+
+    ' Job: the quotes page mails the chosen quote as a PDF to its customer, through the SMTP server of the settings.
+    <Fact>
+    Public Sub QuotesPageMailsAQuote()
+        UseFreshStore()
+        Dim port As Integer
+        Dim received = StartSmtpServer(port)
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-quotemail-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Form()
+            MailSettings.SetSmtpHost("127.0.0.1")
+            MailSettings.SetSmtpPort(port)
+            Using uow As New UnitOfWork()
+                Dim company As New Company(uow) With {.gid = Guid.NewGuid(), .descrizione = "Negozio", .email = "negozio@example.com", .dataCreazione = Now, .dataUltimaModifica = Now}
+                uow.CommitChanges()
+                Startup.SetCurrentCompany(company)
+            End Using
+            SaveQuotes(1)
+            Dim main As New MainForm2()
+            Dim page = OpenQuotes(host)
+            OnDialog(Of EmailComposeForm)(Sub(f) f.AcceptButton.PerformClick())
+            page.PreviewButton.PerformClick()
+        End Using
+        Assert.True(received.Wait(10000))
+        Assert.Contains("rossi@example.com", received.Result)
+        Assert.Contains(MailParts(received.Result), Function(p) p.Key.Contains("attachment") AndAlso p.Value.StartsWith("%PDF"))
+    End Sub
+
+    ' Job: the chosen quote opens in the till with its rows.
+    <Fact>
+    Public Sub QuoteOpensInTheTill()
+        UseFreshStore()
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-quotetill-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Form()
+            Using uow As New UnitOfWork()
+                Dim station As New postazioni(uow) With {.gid = Guid.NewGuid()}
+                uow.CommitChanges()
+                SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), station.gid.ToString(), ResourceStringResolver.GetString(358670069))
+            End Using
+            SaveQuotes(1)
+            Dim main As New MainForm2()
+            Dim page = OpenQuotes(host)
+            Dim rows As List(Of String) = Nothing
+            OnDialog(Of DocumentIssueForm)(Sub(f)
+                                               rows = New XPCollection(Of tmp.tmpDoc)(New Session(f.GetDataLayer())).Select(Function(t) t.idArticolo & " x" & t.qta.ToString("0")).ToList()
+                                               f.Close()
+                                           End Sub)
+            page.PrintButton.PerformClick()
+            Assert.Equal({"ART1 x2"}, rows)
+        End Using
+    End Sub
+
+    ' Job: the chosen quote is confirmed through the status window.
+    <Fact>
+    Public Sub QuoteStatusIsConfirmed()
+        UseFreshStore()
+        Dim quote As Guid
+        Using answers = AnswerMessages(), host As New Form()
+            quote = SaveQuotes(1)(0)
+            Dim page = OpenQuotes(host)
+            OnDialog(Of DocumentEditDialog)(Sub(f)
+                                                f.StatusCombo.SelectedIndex = QuoteWorkflow.QuoteStatus.CONFERMATO
+                                                f.ConfirmButton.PerformClick()
+                                            End Sub)
+            page.StatusButton.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal(CInt(QuoteWorkflow.QuoteStatus.CONFERMATO), uow.GetObjectByKey(Of savedDocTes)(quote).statoPreventivo)
+        End Using
+    End Sub
+
+    ' Job: the chosen quote converts into an invoice with its rows, and is marked invoiced.
+    <Fact>
+    Public Sub QuoteConvertsIntoAnInvoice()
+        UseFreshStore()
+        Dim quote As Guid
+        Using answers = AnswerMessages(), host As New Form()
+            quote = SaveQuotes(1)(0)
+            Dim main As New MainForm2()
+            Dim page = OpenQuotes(host)
+            OnDialog(Of DocumentEditDialog)(Sub(f)
+                                                OnDialog(Of DataEntryForm3)(Sub(g)
+                                                                                g.GetCurrencyLookUp().EditValue = CType(g.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
+                                                                                g.GetInvoiceButton().PerformClick()
+                                                                            End Sub)
+                                                f.ConfirmButton.PerformClick()
+                                            End Sub)
+            page.ConvertButton.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
+            Assert.Equal(DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA), invoice.tipoDoc)
+            Assert.Equal(24.4D, invoice.totDocIvato)
+            Assert.Equal(CInt(QuoteWorkflow.QuoteStatus.FATTURATO), uow.GetObjectByKey(Of savedDocTes)(quote).statoPreventivo)
+        End Using
+    End Sub
+
+    ' Job: the quotes page deletes the chosen quote (confirmed) and keeps the others.
+    <Fact>
+    Public Sub QuotesPageDeletesTheChosenQuote()
+        UseFreshStore()
+        Dim quotes As Guid()
+        Using answers = AnswerMessages(), host As New Form()
+            quotes = SaveQuotes(2)
+            Dim page = OpenQuotes(host)
+            page.BandedView.FocusedRowHandle = Enumerable.Range(0, page.BandedView.RowCount).Single(Function(i) CType(page.BandedView.GetRow(i), savedDocTes).gid = quotes(1))
+            page.DeleteButton.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal(quotes(0), Assert.Single(New XPCollection(Of savedDocTes)(uow)).gid)
+        End Using
+    End Sub
+
+    ' A delivery note saved as the invoice window saves one (DocumentBuilder.SaveHeader), of the article in the quantity.
+    Private Shared Function SaveDeliveryNote(quantity As Decimal) As Guid
+        Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi"}
+            Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D}
+            DocumentBuilder.ToTmpDoc(a, scratch, quantity)
+            Dim data As New SavedDocumentService()
+            data.SetTimestamp(Today)
+            Dim note = (New DocumentBuilder(uow)).SaveHeader(New XPCollection(Of tmp.tmpDoc)(scratch), c, Guid.Empty, True, data, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote))
+            uow.CommitChanges()
+            Return note.gid
+        End Using
+    End Function
+
+    ' The saved documents page as the main window opens it, listing every document (its own filter is a hidden criterion,
+    ' which the test lifts), with the first focused.
+    Private Shared Function OpenSavedDocuments(host As Form) As DocumentsControl
+        Dim page As New DocumentsControl()
+        host.Controls.Add(page)
+        host.Show()
+        page.xpcDocumenti.Criteria = Nothing
+        page.xpcDocumenti.Reload()
+        page.grid_row.FocusedRowHandle = 0
+        Return page
+    End Function
+
+    ' Job: the saved documents page previews the chosen delivery note with its rows.
+    <Fact>
+    Public Sub SavedDocumentsPagePrintsADeliveryNote()
+        UseFreshStore()
+        Using answers = AnswerMessages(), host As New Form()
+            SaveDeliveryNote(4D)
+            Dim page = OpenSavedDocuments(host)
+            Dim preview As String() = Nothing
+            OnDialog(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)(Sub(f)
+                                                                                    preview = f.Controls.OfType(Of TextBox)().Single().Lines
+                                                                                    f.Close()
+                                                                                End Sub)
+            page.btn_print.PerformClick()
+            Assert.Contains(preview, Function(l) l.StartsWith("ART1  Vaso  4"))
+        End Using
+    End Sub
+
+    ' Job: the saved documents page saves the chosen delivery note as an XML file of its rows, named in the save dialog.
+    <Fact>
+    Public Sub SavedDocumentsPageSavesADeliveryNoteToXml()
+        UseFreshStore()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-note-" & Guid.NewGuid().ToString("N") & ".xml")
+        Try
+            Using answers = AnswerMessages(), host As New Form()
+                SaveDeliveryNote(4D)
+                Dim page = OpenSavedDocuments(host)
+                ChooseFile(file)
+                page.btn_disable.PerformClick()
+            End Using
+            Dim row = XDocument.Load(file).Root.Elements().Single()
+            Assert.Equal({"ART1", "4"}, {row.Element("idArticolo").Value, row.Element("Qta").Value})
+        Finally
+            IO.File.Delete(file)
+        End Try
     End Sub
 
 End Class
