@@ -1,5 +1,365 @@
-' Settings lists: records typed into their edit forms are saved to the store.
+' Settings: the configuration window's settings and the settings lists, records typed into their edit forms saved to the store.
+Imports System.Windows.Forms
+Imports DevExpress.XtraEditors
+
 Public Class SettingsTests
+
+    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
+    End Function
+
+    Private Shared Sub Press(owner As Control, name As String)
+        DirectCast(AllControls(owner).Single(Function(c) c.Name = name), SimpleButton).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ' Answers the message boxes shown until disposed with answer, keeping their captions.
+    Private Shared Function AnswerMessages(answer As DialogResult, texts As List(Of String)) As IDisposable
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                     texts.Add(f.Text)
+                                     f.DialogResult = answer
+                                     f.Close()
+                                 Next
+                             End Sub
+        tmr.Start()
+        Return tmr
+    End Function
+
+    ' The configuration window as the main window's tile opens it, on settings and a database of the test's own.
+    Private Shared Sub WithConfiguration(act As Action(Of ConfigurationForm))
+        UseFreshStore()
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-settings-" & Guid.NewGuid().ToString("N"))), cfg As New ConfigurationForm()
+            cfg.Show()
+            Application.DoEvents()
+            act(cfg)
+        End Using
+    End Sub
+
+    ' Fiscal and receipt printer settings: each printer type's settings window (its Open button, by the type chosen) saves what
+    ' is typed; the one whose report folder is required stays open without it.
+    <Fact>
+    Public Sub PrinterSettingsAreSavedByPrinterType()
+        WithConfiguration(
+            Sub(cfg)
+                Dim open = Sub(mode As Integer)
+                               cfg.GetModeComboBox().SelectedIndex = mode
+                               Press(cfg, "OpenDialog")
+                           End Sub
+                OnDialog(Of ContactDetailsForm)(Sub(d)
+                                                    d.CodeEdit.EditValue = "5551234"
+                                                    d.DescriptionEdit.EditValue = "Negozio Rossi"
+                                                    d.OkButton.PerformClick()
+                                                End Sub)
+                open(2)
+                Assert.Equal("Negozio Rossi", ReceiptPrinter3.Intestazione)
+                OnDialog(Of SettingsForm2)(Sub(d)
+                                               d.MaskedTextEdit.EditValue = "127.0.0.1"
+                                               d.IntegerSpinEdit.EditValue = 9101D
+                                               d.OkButton.PerformClick()
+                                           End Sub)
+                open(10)
+                Assert.Equal({"127.0.0.1", "9101"}, {ReceiptPrinter2.GetHost(), CStr(ReceiptPrinter2.GetPort())})
+                OnDialog(Of SettingsForm3)(Sub(d)
+                                               d.BaudRateCombo.EditValue = 19200
+                                               d.OkButton.PerformClick()
+                                           End Sub)
+                open(3)
+                Assert.Equal(19200, FiscalPrinter.LoadBaudRate())
+                Dim openWithoutFolder As Boolean
+                OnDialog(Of SettingsForm4)(Sub(d)
+                                               d.NameTextEdit.EditValue = ""
+                                               d.OkButton.PerformClick()
+                                               openWithoutFolder = d.DialogResult = DialogResult.None
+                                               d.NameTextEdit.EditValue = "/tmp/report"
+                                               d.OkButton.PerformClick()
+                                           End Sub)
+                open(9)
+                Assert.True(openWithoutFolder)
+                Assert.Equal("/tmp/report", ReceiptPrinter5.GetReportPath())
+            End Sub)
+    End Sub
+
+    ' Document printers: the printer typed in the print settings window (from the configuration window) is saved.
+    <Fact>
+    Public Sub DocumentPrinterIsSaved()
+        WithConfiguration(
+            Sub(cfg)
+                OnDialog(Of PrintSettingsDialog)(Sub(d)
+                                                     d.PrinterNameEdit.EditValue = "Ufficio"
+                                                     d.CheckEdit.Checked = True
+                                                     d.OkButton.PerformClick()
+                                                 End Sub)
+                Press(cfg, "ShowDetailsDialog")
+                Assert.Equal("Ufficio", PrinterSettings.GetPrinterName())
+                Assert.True(PrinterSettings.GetPrintEnabled())
+            End Sub)
+    End Sub
+
+    ' Invoice series: two new series (the first an e-invoice one and the default), each with a counter of its own starting at
+    ' 0; a series with no name is refused; the second is then made the default.
+    <Fact>
+    Public Sub InvoiceSeriesAreCreatedAndOneMadeDefault()
+        WithConfiguration(
+            Sub(cfg)
+                Dim create = Sub(name As String, eInvoice As Boolean, isDefault As Boolean)
+                                 OnDialog(Of NameDialog)(Sub(d)
+                                                             d.SetText(name)
+                                                             d.SetStateSwitchOn(eInvoice)
+                                                             d.SetCheckBoxChecked(isDefault)
+                                                             d.OkButton.PerformClick()
+                                                             If d.DialogResult = DialogResult.None Then d.Close()
+                                                         End Sub)
+                                 Press(cfg, "CreateInvoiceSeries")
+                             End Sub
+                Dim messages As New List(Of String)
+                Using AnswerMessages(DialogResult.OK, messages)
+                    create("A", True, True)
+                    create("B", False, False)
+                    create("", False, False)
+                End Using
+                Assert.Single(messages)
+                Assert.Equal(2, cfg.GetSeriesGridView().RowCount)
+                cfg.GetSeriesGridView().FocusedRowHandle = 1
+                Press(cfg, "SetSeriesAsDefault")
+                Using uow As New UnitOfWork()
+                    Dim series = New XPCollection(Of fattureSerie)(uow).ToDictionary(Function(s) s.serie)
+                    Assert.Equal({"A", "B"}, series.Keys.OrderBy(Function(k) k))
+                    Assert.True(series("A").fatturaElettronica)
+                    Assert.False(series("B").fatturaElettronica)
+                    Assert.True(series("B").predefinito)
+                    Assert.NotEqual(series("A").costante.gid, series("B").costante.gid)
+                    Assert.Equal(0, series("B").costante.valore)
+                End Using
+            End Sub)
+    End Sub
+
+
+    ' Database maintenance: after their questions, deleting the old database files removes them and rebuilding producer
+    ' discounts gives each of two producers one, then says so.
+    <Fact>
+    Public Sub DatabaseMaintenanceDeletesOldFilesAndRebuildsProducerDiscounts()
+        WithConfiguration(
+            Sub(cfg)
+                Dim old = {AppPaths.GetDefaultDatabasePath(), AppPaths.GetSecondaryDatabasePath(), AppPaths.GetTertiaryDatabasePath()}
+                For Each f In old
+                    IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(f))
+                    IO.File.WriteAllText(f, "x")
+                Next
+                Using uow As New UnitOfWork()
+                    For Each name In {"Rossi", "Bianchi"}
+                        Dim p As New produttori(uow) With {.gid = Guid.NewGuid(), .descrizione = name}
+                    Next
+                    uow.CommitChanges()
+                End Using
+                Dim messages As New List(Of String)
+                Using AnswerMessages(DialogResult.Yes, messages)
+                    Press(cfg, "DeleteFiles")
+                    Press(cfg, "ResetData")
+                End Using
+                Assert.All(old, Sub(f) Assert.False(IO.File.Exists(f)))
+                Assert.Equal(ResourceStringResolver.GetString(358954987), messages.Last())
+                Using uow As New UnitOfWork()
+                    Assert.Equal({"Bianchi", "Rossi"}, New XPCollection(Of sconto)(uow).Select(Function(s) s.produttore.descrizione).OrderBy(Function(n) n))
+                End Using
+            End Sub)
+    End Sub
+
+    ' A settings page as the main window shows it (in its window, activated), on a database of the test's own.
+    Private Shared Sub WithPage(Of T As Control)(page As T, act As Action(Of T))
+        Using host As New Form()
+            page.Dock = DockStyle.Fill
+            host.Controls.Add(page)
+            host.Show()
+            Application.DoEvents()
+            TryCast(page, IActivatable)?.onActivate()
+            act(page)
+        End Using
+    End Sub
+
+    Private Shared Function RowOf(Of T)(view As DevExpress.XtraGrid.Views.Grid.GridView, match As Func(Of T, Boolean)) As Integer
+        Return Enumerable.Range(0, view.RowCount).First(Function(i) match(CType(view.GetRow(i), T)))
+    End Function
+
+    ' Answers the edit window the toolbar button opens: types into it, leaves each field (which hands its value to the record)
+    ' and confirms it as the save button does; a window that refuses is cancelled.
+    Private Shared Sub Confirm(Of T As ToolbarForm)(button As SimpleButton, type As Action(Of T))
+        OnDialog(Of T)(Sub(d)
+                           type(d)
+                           For Each edit In AllControls(d).OfType(Of BaseEdit)()
+                               edit.DoValidate()
+                           Next
+                           d.ConfirmDialog()
+                           If d.DialogResult = DialogResult.None Then d.CancelDialog()
+                       End Sub)
+        button.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ' Banks: two banks added from the list's new button, the first then renamed from its edit button.
+    <Fact>
+    Public Sub BanksAreAddedAndEdited()
+        UseFreshStore()
+        WithPage(New BankListForm(),
+            Sub(page)
+                For Each b In {"Banca Uno", "Banca Due"}
+                    Confirm(Of BankEditForm2)(page.GetTopPanel().FirstButton, Sub(d) d.DescriptionEdit.EditValue = b)
+                Next
+                Assert.Equal(2, page.GridView.RowCount)
+                page.GridView.FocusedRowHandle = RowOf(Of banca)(page.GridView, Function(b) b.descrizione = "Banca Uno")
+                Confirm(Of BankEditForm2)(page.GetTopPanel().ThirdButton, Sub(d) d.CodeEdit.EditValue = "Roma")
+            End Sub)
+        Using uow As New UnitOfWork()
+            Assert.Equal({"Banca Due ", "Banca Uno Roma"}, New XPCollection(Of banca)(uow).Select(Function(b) b.descrizione & " " & b.localita).OrderBy(Function(s) s))
+        End Using
+    End Sub
+
+    ' Operators: with the licence in force no operator is added (the new button is off); an operator edited from the list gets
+    ' a password (its window, from the operator's window), a colour and its allowed functions (the functions window,
+    ' confirmed after the question that all functions are allowed); another left with no name is refused.
+    <Fact>
+    Public Sub OperatorsAreEditedWithPasswordColourAndFunctions()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            For Each name In {"mario", "luigi"}
+                Dim st As New staff(uow) With {.gid = Guid.NewGuid(), .nome = name, .dataCreazione = Now}
+            Next
+            uow.CommitChanges()
+        End Using
+        WithPage(New StaffListForm(),
+            Sub(page)
+                Assert.False(page.GetTopPanel().FirstButton.Enabled)
+                page.GridView.FocusedRowHandle = RowOf(Of staff)(page.GridView, Function(st) st.nome = "mario")
+                Confirm(Of StaffEditForm)(page.GetTopPanel().ThirdButton,
+                    Sub(d)
+                        OnDialog(Of PasswordDialog)(Sub(p)
+                                                        p.PasswordEdit.EditValue = "segreta"
+                                                        p.txtConferma.EditValue = "segreta"
+                                                        p.btnOK.PerformClick()
+                                                    End Sub)
+                        d.PasswordButton.PerformClick()
+                        d.ColorPicker.EditValue = Drawing.Color.Red
+                        OnDialog(Of ExclusionDialog)(Sub(x) x.ConfirmButton.PerformClick())
+                        Using AnswerMessages(DialogResult.Yes, New List(Of String))
+                            d.PermissionsButton.PerformClick()
+                        End Using
+                    End Sub)
+                page.GridView.FocusedRowHandle = RowOf(Of staff)(page.GridView, Function(st) st.nome = "luigi")
+                Confirm(Of StaffEditForm)(page.GetTopPanel().ThirdButton, Sub(d) d.MandatoryEdit.EditValue = "")
+            End Sub)
+        Using uow As New UnitOfWork()
+            Dim staff = New XPCollection(Of staff)(uow).ToDictionary(Function(s) s.nome)
+            Assert.Equal({"luigi", "mario"}, staff.Keys.OrderBy(Function(k) k))
+            Assert.Equal(CryptoHelper.ComputeTextHash("segreta"), staff("mario").passWord)
+            Assert.Equal(Drawing.Color.Red.ToArgb(), staff("mario").colore.ToArgb())
+            Assert.Same(staff("mario"), Assert.Single(New XPCollection(Of permesso)(uow)).utente)
+        End Using
+    End Sub
+
+    ' Countries: two added; one with a description already in the list is refused.
+    <Fact>
+    Public Sub CountriesAreAddedAndADuplicateRefused()
+        UseFreshStore()
+        Dim messages As New List(Of String)
+        WithPage(New CountryListForm(),
+            Sub(page)
+                Using AnswerMessages(DialogResult.OK, messages)
+                    For Each c In {"FR Francia", "CH Svizzera", "FX Francia"}
+                        Confirm(Of NationEditForm)(page.GetTopPanel().FirstButton,
+                            Sub(d)
+                                d.sigla_istatTextEdit.EditValue = c.Split(" "c)(0)
+                                d.DescriptionEdit.EditValue = c.Split(" "c)(1)
+                            End Sub)
+                    Next
+                End Using
+            End Sub)
+        Assert.Single(messages)
+        Using uow As New UnitOfWork()
+            Assert.Equal({"CH", "FR"}, New XPCollection(Of nazione)(uow).Select(Function(n) n.sigla).OrderBy(Function(s) s))
+        End Using
+    End Sub
+
+    ' Payment terms: two added (description, deposit, instalments), the first then edited.
+    <Fact>
+    Public Sub PaymentTermsAreAddedAndEdited()
+        UseFreshStore()
+        Dim type = Function(values As Object()) New Action(Of PaymentEditForm)(
+            Sub(d)
+                Dim edits = AllControls(d).OfType(Of BaseEdit)().ToList()
+                For i = 0 To values.Length - 1
+                    If values(i) IsNot Nothing Then edits(i).EditValue = values(i)
+                Next
+            End Sub)
+        WithPage(New PaymentForm(),
+            Sub(page)
+                Confirm(Of PaymentEditForm)(page.GetTopPanel().FirstButton, type({"30 giorni", 10D, 1D}))
+                Confirm(Of PaymentEditForm)(page.GetTopPanel().FirstButton, type({"60/90", Nothing, 2D}))
+                page.GridView.FocusedRowHandle = RowOf(Of pagamento)(page.GridView, Function(p) p.descrizione = "30 giorni")
+                Confirm(Of PaymentEditForm)(page.GetTopPanel().ThirdButton, type({"30 gg fm"}))
+            End Sub)
+        Using uow As New UnitOfWork()
+            Assert.Equal({"30 gg fm 10 1", "60/90 0 2"}, New XPCollection(Of pagamento)(uow).Select(Function(p) $"{p.descrizione} {p.acconto:0} {p.nRate}").OrderBy(Function(s) s))
+        End Using
+    End Sub
+
+    ' Cash denominations: two added (name, value, in or out); one whose direction is neither is refused.
+    <Fact>
+    Public Sub CashDenominationsAreAddedAndABadOneRefused()
+        UseFreshStore()
+        WithPage(New CurrencyListForm(),
+            Sub(page)
+                For Each c In {New Object() {"Banconota 50", 50D, 1}, New Object() {"Moneta 2", 2D, 2}, New Object() {"Gettone", 1D, 0}}
+                    Confirm(Of EntityEditForm)(page.GetTopPanel().FirstButton,
+                        Sub(d)
+                            d.NameEdit.EditValue = c(0)
+                            d.AmountEdit.EditValue = c(1)
+                            d.StatusEdit.EditValue = c(2)
+                        End Sub)
+                Next
+            End Sub)
+        Using uow As New UnitOfWork()
+            Assert.Equal({"Banconota 50", "Moneta 2"}, New XPCollection(Of contante)(uow).Select(Function(c) c.descrizione).OrderBy(Function(s) s))
+        End Using
+    End Sub
+
+    ' The licence page shows that no licence is activated; activating is refused (the licence stays in force) and the
+    ' activation window stays open with the state the licensing component gives.
+    <Fact>
+    Public Sub LicencePageShowsTheStateAndActivationIsRefused()
+        UseFreshStore()
+        Dim messages As New List(Of String)
+        Dim state As String = Nothing
+        WithPage(New LicenseControl(),
+            Sub(page)
+                Assert.Equal(ResourceStringResolver.GetString(359006392), page.StatusLabel.Text)
+                OnDialog(Of ActivationForm)(Sub(d)
+                                                Using AnswerMessages(DialogResult.OK, messages)
+                                                    AllControls(d).OfType(Of TextEdit)().First().EditValue = "ABCD-1234"
+                                                    AllControls(d).OfType(Of SimpleButton)().Single(Function(b) b.Text = "Attiva").PerformClick()
+                                                    Application.DoEvents()
+                                                End Using
+                                                If d.DialogResult = DialogResult.None Then state = AllControls(d).OfType(Of Label)().Last().Text
+                                                d.Close()
+                                            End Sub)
+                page.ActivateButton.PerformClick()
+            End Sub)
+        Assert.Equal(LicenseService.getCurrentLicenseStatus().ToString(), state)
+        Assert.Single(messages)
+    End Sub
+
+    ' The utilities page's daily reading (X) writes the reading's command for the receipt printer into the documents folder.
+    <Fact>
+    Public Sub UtilitiesPageWritesTheDailyReading()
+        UseFreshStore()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-utility-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            IO.Directory.CreateDirectory(IO.Path.Combine(dir, "documenti"))
+            AppPaths.SetStoredFolder(IO.Path.Combine(dir, "documenti"))
+            WithPage(New UtilityControl(), Sub(page) AllControls(page).OfType(Of SimpleButton)().First().PerformClick())
+            Assert.Equal({ResourceStringResolver.GetString(358668507), ResourceStringResolver.GetString(358668337)}, IO.File.ReadAllLines(IO.Path.Combine(dir, "documenti", ReceiptPrinter6.ReadReceiptPath())))
+        End Using
+    End Sub
 
     ' Transport reasons: a new reason typed in is saved, and an existing one is not re-saved without the list's check.
     <Fact>
