@@ -404,6 +404,7 @@ Partial Public NotInheritable Class MainForm2
         If Startup.GetIsLicenseValid Then
             Try
                 Using strmOut As New MemoryStream
+                    GetWindowsUIView().SaveLayoutToStream(strmOut)
                     strmOut.Seek(0, SeekOrigin.Begin)
                     ValueStore.SaveValueForStation(ResourceStringResolver.GetString(358631079), strmOut.GetBuffer(), New Guid(AppPaths.LoadStoredAppId))
                 End Using

@@ -268,6 +268,7 @@ Partial Public NotInheritable Class MainForm2
         AddHandler _windowsUIView.NavigatedTo, AddressOf OnDocumentNavigated
         AddHandler _windowsUIView.ControlReleasing, AddressOf OnControlReleasing
         AddHandler _windowsUIView.TileCheckedChanged, Sub(s, e) RefreshCheckedTiles(DirectCast(s, DevExpress.XtraEditors.TileControl))
+        AddHandler _windowsUIView.ContentContainerActionCustomization, AddressOf OnContainerCustomizing
         AddHandler _navigationPanel.ButtonClick, AddressOf OnButtonClick
         AddHandler _alertControl2.ButtonClick, AddressOf OnAlertButtonClick2
         AddHandler _backgroundWorker1.DoWork, AddressOf BuildReportWork

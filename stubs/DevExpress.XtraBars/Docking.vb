@@ -503,6 +503,8 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         Public Event NavigatedTo As EventHandler(Of NavigationEventArgs)
         Public Event TileClick As TileClickEventHandler
         Public Event TileCheckedChanged As TileEventHandler
+        ''' <summary>The container's actions change: raised when a tile is checked or unchecked.</summary>
+        Public Event ContentContainerActionCustomization As EventHandler(Of ContentContainerActionCustomizationEventArgs)
         Public Event ContentContainerActivated As EventHandler(Of ContentContainerEventArgs)
 
         Friend Overrides Sub Attach(container As Control)
@@ -628,7 +630,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
         End Sub
 
         ''' <summary>The container's tiles on a tile control, each button tagged with its tile: a click opens the tile, a right
-        ''' click checks it (TileCheckedChanged, sent by the tile control); a size set on an item stays with its tile.</summary>
+        ''' click checks it (TileCheckedChanged, sent by the tile control, and ContentContainerActionCustomization); a size set on an item stays with its tile.</summary>
         Private Function TileView(c As TileContainer) As XtraEditors.TileControl
             Dim tc As New XtraEditors.TileControl With {.Dock = DockStyle.Fill}
             Dim g As New XtraEditors.TileGroup With {.Name = c.Name}
@@ -646,16 +648,17 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             AddHandler tc.ItemCheckedChanged, Sub(s, e)
                                                   DirectCast(e.Item.Tag, BaseTile).Checked = e.Item.Checked
                                                   RaiseEvent TileCheckedChanged(tc, New TileEventArgs(DirectCast(e.Item.Tag, BaseTile)))
+                                                  RaiseEvent ContentContainerActionCustomization(Me, New ContentContainerActionCustomizationEventArgs(c))
                                               End Sub
             AddHandler tc.Disposed, Sub() g.Items.ToList().ForEach(Sub(it) DirectCast(it.Tag, BaseTile).Properties.IsLarge = If(it.ItemSize = XtraEditors.TileItemSize.Wide, DefaultBoolean.True, DefaultBoolean.Default))
             Return tc
         End Function
 
-        ''' <summary>Saves the order of each container's tiles by name, one line per container.</summary>
+        ''' <summary>Saves the order of each container's tiles by name (a large tile's name followed by +), one line per container.</summary>
         Public Sub SaveLayoutToStream(stream As IO.Stream)
             Dim w As New IO.StreamWriter(stream)
             For Each c In ContentContainers.OfType(Of TileContainer)()
-                w.WriteLine(c.Name & vbTab & String.Join(vbTab, c.Items.Select(Function(t) t.Name)))
+                w.WriteLine(c.Name & vbTab & String.Join(vbTab, c.Items.Select(Function(t) t.Name & If(t.Properties.IsLarge = DefaultBoolean.True, "+", ""))))
             Next
             w.Flush()
         End Sub
@@ -668,7 +671,11 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
                 Dim parts = line.Split(vbTab(0))
                 Dim c = ContentContainers.OfType(Of TileContainer)().FirstOrDefault(Function(x) x.Name = parts(0))
                 If c Is Nothing Then Continue Do
-                Dim ordered = c.Items.OrderBy(Function(t) If(Array.IndexOf(parts, t.Name) < 0, Integer.MaxValue, Array.IndexOf(parts, t.Name))).ToList()
+                Dim names = parts.Select(Function(x) x.TrimEnd("+"c)).ToArray()
+                For Each t In c.Items.Where(Function(x) Array.IndexOf(names, x.Name) > 0)
+                    t.Properties.IsLarge = If(parts(Array.IndexOf(names, t.Name)).EndsWith("+"), DefaultBoolean.True, DefaultBoolean.Default)
+                Next
+                Dim ordered = c.Items.OrderBy(Function(t) If(Array.IndexOf(names, t.Name) < 0, Integer.MaxValue, Array.IndexOf(names, t.Name))).ToList()
                 c.BeginUpdate()
                 c.Items.Clear()
                 c.Items.AddRange(ordered)

@@ -46,7 +46,9 @@ Public Class MainWindowScreensTests
     End Sub
 
     ' Job: tiles checked on the home page (a right click) show the layout panel: its first button flips the checked tiles' size,
-    ' its second saves the tile layout, with the new size, as this workstation's value and hides the panel.
+    ' its second saves the tile layout, with the new size, as this workstation's value and hides the panel; opening a screen
+    ' then saves the view's layout, with the new size, as the value the next start restores (reading it back rests on the
+    ' hidden criterion of ValueStore's lookup).
     <Fact>
     Public Sub CheckedTilesAreResizedAndTheLayoutSaved()
         StartBehindTheLicence()
@@ -66,9 +68,13 @@ Public Class MainWindowScreensTests
                 Assert.Equal(sizes(2), items(2).ItemSize)
                 buttons(1).PerformClick()
                 Assert.False(main.GetNavigationPanel().Visible)
+                ClickTile(main, main.Tile78)
+                ClickTile(main, main.Tile1)
                 Using uow As New UnitOfWork()
-                    Dim saved = Assert.Single(New XPCollection(Of tINI)(uow))
-                    Assert.Contains($"Name=""{items(1).Name}"" Size=""{items(1).ItemSize}""", Text.Encoding.UTF8.GetString(CType(saved.valore, Byte())))
+                    Dim saved = New XPCollection(Of tINI)(uow).ToDictionary(Function(t) t.nome, Function(t) Text.Encoding.UTF8.GetString(CType(t.valore, Byte())))
+                    Assert.Contains($"Name=""{items(1).Name}"" Size=""{items(1).ItemSize}""", saved(ResourceStringResolver.GetString(358631246)))
+                    Dim large = If(items(1).ItemSize = DevExpress.XtraEditors.TileItemSize.Wide, "+", "")
+                    Assert.Contains($"{vbTab}{items(1).Name}{large}{vbTab}", saved(ResourceStringResolver.GetString(358631079)))
                 End Using
             Finally
                 main.Hide()
