@@ -151,7 +151,7 @@ Namespace DevExpress.XtraReports.UI
         ''' Applies the bindings and summary for the current row of the report, raises BeforePrint and returns the printed lines.
         Friend Function Output(report As XtraReportBase) As List(Of String)
             For Each b In DataBindings
-                Dim v = If(b.Parameter IsNot Nothing, b.Parameter.Value, report.GetFieldValue(b.DataMember))
+                Dim v = BoundValue(report, b)
                 If Summary IsNot Nothing AndAlso Summary.Running <> SummaryRunning.None Then v = Summarize(report, b)
                 If b.PropertyName = "Text" Then Text = DataAccess.Format(v, If(Summary IsNot Nothing AndAlso Summary.Running <> SummaryRunning.None, Summary.FormatString, b.FormatString))
             Next
@@ -182,13 +182,20 @@ Namespace DevExpress.XtraReports.UI
             Return Text.Replace(vbCrLf, vbLf).Split(ChrW(10)).ToList()
         End Function
 
+        ''' A binding's value: its parameter's, else its field on the report's current row, or on the first row of a source of its own.
+        Private Shared Function BoundValue(report As XtraReportBase, b As XRBinding) As Object
+            If b.Parameter IsNot Nothing Then Return b.Parameter.Value
+            If b.DataSource Is Nothing OrElse b.DataSource Is report.DataSource Then Return report.GetFieldValue(b.DataMember)
+            Return DataAccess.ListValue(DataAccess.Items(b.DataSource).FirstOrDefault(), b.DataSource, "", b.DataMember)
+        End Function
+
         Private Function Summarize(report As XtraReportBase, b As XRBinding) As Object
             Dim values As New List(Of Object)
             RaiseEvent SummaryReset(Me, EventArgs.Empty)
             Dim saved = report.CurrentRow
             For Each row In report.SummaryRows(Summary.Running)
                 report.CurrentRow = row
-                If b IsNot Nothing Then values.Add(If(b.Parameter IsNot Nothing, b.Parameter.Value, report.GetFieldValue(b.DataMember)))
+                If b IsNot Nothing Then values.Add(BoundValue(report, b))
                 RaiseEvent SummaryRowChanged(Me, EventArgs.Empty)
             Next
             report.CurrentRow = saved

@@ -52,6 +52,15 @@ Namespace DevExpress.XtraReports.UI
             Return New List(Of Object) From {source}
         End Function
 
+        ''' The value at a dotted path of a row of a source, read past a leading list name: the source's data member, else the
+        ''' source's own list name ("docRig.Qta" on an XPCollection of docRig); or NotFound.
+        Function ListValue(row As Object, source As Object, member As String, path As String) As Object
+            For Each list In {member, TryCast(source, ITypedList)?.GetListName(Nothing)}
+                If list <> "" AndAlso path.StartsWith(list & ".", StringComparison.OrdinalIgnoreCase) Then path = path.Substring(list.Length + 1) : Exit For
+            Next
+            Return If(row Is Nothing, NotFound, GetValue(row, path))
+        End Function
+
         ''' The value at a dotted path of a row, or NotFound.
         Function GetValue(row As Object, path As String) As Object
             Dim v = row

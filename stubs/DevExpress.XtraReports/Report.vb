@@ -238,9 +238,7 @@ Namespace DevExpress.XtraReports.UI
             If name.StartsWith("Parameters.", StringComparison.OrdinalIgnoreCase) AndAlso Root IsNot Nothing Then Return Root.Parameters(name.Substring(11))?.Value
             Dim field = CalculatedFields.FirstOrDefault(Function(f) Not f.Computing AndAlso (String.Equals(f.Name, name, StringComparison.OrdinalIgnoreCase) OrElse String.Equals(f.DataMember & "." & f.Name, name, StringComparison.OrdinalIgnoreCase)))
             If field IsNot Nothing Then Return field.Compute(Me)
-            Dim path = name
-            If DataMember <> "" AndAlso path.StartsWith(DataMember & ".", StringComparison.OrdinalIgnoreCase) Then path = path.Substring(DataMember.Length + 1)
-            Dim v = If(CurrentRow Is Nothing, DataAccess.NotFound, DataAccess.GetValue(CurrentRow, path))
+            Dim v = DataAccess.ListValue(CurrentRow, DataSource, DataMember, name)
             Dim parent As Object = Nothing
             Dim row = CurrentRow
             While v Is DataAccess.NotFound AndAlso row IsNot Nothing AndAlso _parents.TryGetValue(row, parent)

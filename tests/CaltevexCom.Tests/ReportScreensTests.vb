@@ -163,6 +163,29 @@ Public Class ReportScreensTests
         End Using
     End Sub
 
+    ' The lines of a preview that print a row of the fixture's articles.
+    Private Shared Function ArticleLines(preview As String) As String()
+        Return preview.Split(ChrW(10)).Where(Function(l) l.StartsWith("ART")).ToArray()
+    End Function
+
+    ' Monthly VAT report, opened as the main window opens it, quarterly layout (rows shown), on the four documents: a line for each
+    ' row of the month's two invoices, with its code and description read through the report's list name ("docRig.Codice"); the
+    ' receipts' rows are left out. Its amounts bind docRig members the program never writes (ImportoLire, prezzoListino, ...).
+    <Fact>
+    Public Sub MonthlyVatReportListsTheRowsOfTheMonthsInvoices()
+        Using OwnSettings()
+            StartWithMainWindow()
+            IssueFourDocuments()
+            Dim fault As Exception = Nothing
+            Using f = OpenAsTheMainWindowDoes(Of frmReportIVAMensile)(fault)
+                Assert.Null(fault)
+                f.RadioGroup1.EditValue = False
+                Dim rows = ArticleLines(Assert.Single(DialogsDuring(Sub() f.btnVenEff.PerformClick())))
+                Assert.Equal({"ART1  Maglia", "ART2  Pantalone", "ART3  Cappello"}, rows.Select(Function(l) l.Substring(0, l.IndexOf("  ", 6))))
+            End Using
+        End Using
+    End Sub
+
     ' Sold-articles dashboard: its layout, shipped in the program, is loaded and its two sources, each on its page, show the month's
     ' invoices and their rows, issued through DocumentBuilder (the receipts left out).
     <Fact>
