@@ -37,12 +37,13 @@ Public Class frmVendutoPerProduttore
         End If
         Dim _img As Image = ReportCompanyData.GetLogo
         Dim strRepLayoutDocLayoutDocument As String = pmgtREPORTSTATIS()
+        ' The end date counts to the end of its day, as a document's date holds the time it was issued.
         Dim _data As New XPCollection(Of docRig)(Session, CriteriaOperator.Parse("oidproduttore=? AND " &
                                                                                  "CONVERT(datarif, 'System.DateTime')>=? AND CONVERT(datarif, 'System.DateTime')<=? AND " &
                                                                                  "tipoDOC=?",
                                                                                  SupplierLookUp.EditValue,
                                                                                  StartDateEdit.EditValue,
-                                                                                 EndDateEdit.EditValue,
+                                                                                 DateFormatter.getDataTimeEsteso(CDate(EndDateEdit.EditValue)),
                                                                                  ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO)))
         Try
             Using _report As New rptStatisVendutoPerProduttore

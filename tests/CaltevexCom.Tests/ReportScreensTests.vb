@@ -80,21 +80,6 @@ Public Class ReportScreensTests
         End Using
     End Sub
 
-    ' Sales per producer print: the picked producer's rows invoiced within the period are printed, no other producer's.
-    <Fact>
-    Public Sub SalesPerProducerPrintsThePickedProducersInvoicedRows()
-        StartWithMainWindow()
-        Dim picked = SaveSale("A1", Invoiced, Today)
-        SaveSale("B2", Invoiced, Today)
-        Using f As New frmVendutoPerProduttore()
-            f.Show()
-            f.SupplierLookUp.EditValue = picked.gid
-            Dim preview = Assert.Single(DialogsDuring(Sub() f.PrintButton.PerformClick()))
-            Assert.Contains("A1", preview)
-            Assert.DoesNotContain("B2", preview)
-        End Using
-    End Sub
-
     ' Purchased articles dashboard (frmDashMovimentatoArticoli): it opens on the period's purchase documents and supplier orders.
     <Fact>
     Public Sub PurchasedArticlesDashboardOpensOnThePeriodsOrders()
@@ -167,6 +152,23 @@ Public Class ReportScreensTests
     Private Shared Function ArticleLines(preview As String) As String()
         Return preview.Split(ChrW(10)).Where(Function(l) l.StartsWith("ART")).ToArray()
     End Function
+
+    ' Sales per producer, opened as the main window opens it, on the documents issued today through DocumentBuilder (whose date holds
+    ' the time of issue): the preview of the month up to today lists the picked producer's invoiced rows with code, description,
+    ' quantity and unit price with VAT; its receipt row and the other producer's rows are left out.
+    <Fact>
+    Public Sub SalesPerProducerPrintsTodaysInvoicedRowsOfThePickedProducer()
+        Using OwnSettings()
+            StartWithMainWindow()
+            IssueFourDocuments()
+            Dim fault As Exception = Nothing
+            Using f = OpenAsTheMainWindowDoes(Of frmVendutoPerProduttore)(fault), s As New Session()
+                Assert.Null(fault)
+                f.SupplierLookUp.EditValue = s.FindObject(Of produttori)(DevExpress.Data.Filtering.CriteriaOperator.Parse("idProduttore = 3")).gid
+                Assert.Equal({"ART1  Maglia  2  12.2", "ART3  Cappello  3  6.1"}, ArticleLines(Assert.Single(DialogsDuring(Sub() f.PrintButton.PerformClick()))))
+            End Using
+        End Using
+    End Sub
 
     ' Monthly VAT report, opened as the main window opens it, quarterly layout (rows shown), on the four documents: a line for each
     ' row of the month's two invoices, with its code and description read through the report's list name ("docRig.Codice"); the
