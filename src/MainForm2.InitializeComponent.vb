@@ -17,6 +17,7 @@ Partial Public NotInheritable Class MainForm2
         _alertControl2 = New DevExpress.XtraBars.Alerter.AlertControl(_components)
         _alertControl3 = New DevExpress.XtraBars.Alerter.AlertControl(_components)
         _alertControl2.Buttons.Add(New DevExpress.XtraBars.Alerter.AlertButton With {.Name = "Open"})
+        _alertControl3.Buttons.Add(New DevExpress.XtraBars.Alerter.AlertButton With {.Name = "Open"})
         _navigationPanel = New WindowsUIButtonPanel With {.Dock = DockStyle.Bottom, .Visible = False}
         For Each t In {358635169, 358635060, 358635223, 358630970}
             _navigationPanel.Buttons.Add(New WindowsUIButton With {.Caption = ResourceStringResolver.GetString(t), .Tag = ResourceStringResolver.GetString(t)})
