@@ -245,7 +245,7 @@ Public NotInheritable Class PaymentTypesForm
     ''' The raw JSON goes into the error details and stays empty if the sync call itself failed.
     ''' </summary>
     Private Sub tstS() Handles TopPanel.SixthButtonClicked
-        Dim objForUow As nazione = ViewHelpers.GetFocusedRow(Of nazione)(GridView1)
+        Dim objForUow As tipoPagamento = ViewHelpers.GetFocusedRow(Of tipoPagamento)(GridView1)
         Dim goodJson As String = String.Empty
         If objForUow Is Nothing Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358732121), ResourceStringResolver.GetString(358731920), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
@@ -257,7 +257,7 @@ Public NotInheritable Class PaymentTypesForm
             Dim risultato As CaltevexCom.clsRisultatoOperazione
             Try
                 Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358652164))
-                goodJson = NazioneSyncHelper.SyncNazioneWithServer(objForUow)
+                goodJson = PaymentTypeSync.SyncPaymentType(objForUow)
                 risultato = Newtonsoft.Json.JsonConvert.DeserializeObject(Of CaltevexCom.clsRisultatoOperazione)(goodJson)
 
             Catch ex As Exception

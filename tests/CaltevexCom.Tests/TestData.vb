@@ -47,10 +47,10 @@ Friend Module TestData
     End Function
 
     ' Answers the modal window of type T that the next call opens, as the user would.
-    Friend Sub OnDialog(Of T As Windows.Forms.Form)(answer As Action(Of T))
+    Friend Sub OnDialog(Of T As Windows.Forms.Form)(answer As Action(Of T), Optional which As Func(Of T, Boolean) = Nothing)
         Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler tmr.Tick, Sub()
-                                 Dim f = Windows.Forms.Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                 Dim f = Windows.Forms.Application.OpenForms.OfType(Of T)().FirstOrDefault(If(which, Function(x) True))
                                  If f Is Nothing Then Return
                                  tmr.Dispose()
                                  answer(f)
@@ -91,6 +91,11 @@ Friend Module TestData
     Private Function Controls(c As Windows.Forms.Control) As IEnumerable(Of Windows.Forms.Control)
         Return c.Controls.Cast(Of Windows.Forms.Control)().SelectMany(Function(k) {k}.Concat(Controls(k)))
     End Function
+
+    ' Answers the next message box that the next call shows with the given button, as the user would.
+    Friend Sub OnMessageBox(answer As Windows.Forms.DialogResult)
+        OnDialog(Of Windows.Forms.Form)(Sub(f) f.DialogResult = answer, Function(f) f.GetType().Name = "MessageBoxForm")
+    End Sub
 
     ' The program keeps its settings in one file under the user's application data folder, read once; this
     ' points that folder at dir, a folder of the test's own, and drops what was read, until the result is
@@ -139,5 +144,96 @@ Friend Module TestData
         End Try
         Return seen
     End Function
+
+    ' A web server on 127.0.0.1 for a test's own use: it answers every request with the given text and keeps
+    ' each request's method and address.
+    Friend Class LocalWebServer
+        Implements IDisposable
+        Private ReadOnly listener As New Net.HttpListener()
+        Friend ReadOnly Url As String
+        Friend ReadOnly Requests As New List(Of String)
+
+        Friend Sub New(reply As String)
+            Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            probe.Start()
+            Url = "http://127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port & "/"
+            probe.Stop()
+            listener.Prefixes.Add(Url)
+            listener.Start()
+            Dim serve As New Threading.Thread(Sub()
+                                                  Try
+                                                      Do
+                                                          Dim c = listener.GetContext()
+                                                          SyncLock Requests
+                                                              Requests.Add(c.Request.HttpMethod & " " & c.Request.RawUrl)
+                                                          End SyncLock
+                                                          Dim b = Text.Encoding.UTF8.GetBytes(reply)
+                                                          c.Response.OutputStream.Write(b, 0, b.Length)
+                                                          c.Response.Close()
+                                                      Loop
+                                                  Catch ex As Exception
+                                                  End Try
+                                              End Sub) With {.IsBackground = True}
+            serve.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            listener.Close()
+        End Sub
+    End Class
+
+    ' A mail server on 127.0.0.1 for a test's own use: it accepts every message and keeps its text.
+    Friend Class LocalMailServer
+        Implements IDisposable
+        Private ReadOnly listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Friend ReadOnly Messages As New List(Of String)
+        Friend ReadOnly Port As Integer
+
+        Friend Sub New()
+            listener.Start()
+            Port = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
+            Dim serve As New Threading.Thread(Sub()
+                                                  Try
+                                                      Do
+                                                          Using client = listener.AcceptTcpClient(), stream = client.GetStream(), reader As New IO.StreamReader(stream), writer As New IO.StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
+                                                              Talk(reader, writer)
+                                                          End Using
+                                                      Loop
+                                                  Catch ex As Exception
+                                                  End Try
+                                              End Sub) With {.IsBackground = True}
+            serve.Start()
+        End Sub
+
+        Private Sub Talk(reader As IO.StreamReader, writer As IO.StreamWriter)
+            writer.WriteLine("220 ready")
+            Dim data As Text.StringBuilder = Nothing
+            Dim line = reader.ReadLine()
+            While line IsNot Nothing
+                If data IsNot Nothing AndAlso line <> "." Then
+                    data.AppendLine(line)
+                ElseIf data IsNot Nothing Then
+                    SyncLock Messages
+                        Messages.Add(data.ToString())
+                    End SyncLock
+                    data = Nothing
+                    writer.WriteLine("250 ok")
+                ElseIf line.StartsWith("DATA", StringComparison.OrdinalIgnoreCase) Then
+                    data = New Text.StringBuilder()
+                    writer.WriteLine("354 go on")
+                ElseIf line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase) Then
+                    writer.WriteLine("221 bye")
+                    Return
+                Else
+                    writer.WriteLine("250 ok")
+                End If
+                line = reader.ReadLine()
+            End While
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            listener.Stop()
+        End Sub
+    End Class
 
 End Module
