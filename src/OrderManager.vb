@@ -138,7 +138,7 @@ Partial Friend NotInheritable Class OrderManager
         End If
 
         ' The same order number and creation date always produce the same file name.
-        Return System.IO.Path.Combine(pathOrd, String.Format("Odine {0} - Creato il {1}.xml", ord.numOrdine, ord.dataCreazione))
+        Return System.IO.Path.Combine(pathOrd, String.Format("Odine {0} - Creato il {1:dd-MM-yyyy HH.mm.ss}.pdf", ord.numOrdine, ord.dataCreazione))
 
     End Function
 

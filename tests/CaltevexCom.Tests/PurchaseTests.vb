@@ -1,4 +1,6 @@
-' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML.
+' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier.
+Imports System.Windows.Forms
+
 Public Class PurchaseTests
 
     <Fact>
@@ -108,6 +110,39 @@ Public Class PurchaseTests
             Dim due = New XPCollection(Of documentoDiSpesa_Scadenza)(uow).OrderBy(Function(d) d.nScadenza).ToList()
             Assert.Equal({New Date(2026, 12, 20), New Date(2027, 1, 20)}, due.Select(Function(d) d.dataScadenza))
             Assert.Equal({91.5D, 91.5D}, due.Select(Function(d) d.importoIvato))
+        End Using
+    End Sub
+
+    ' Order list, send by mail: the order's print goes to the supplier from the company's address, as one PDF named
+    ' after the order and its date (to a mail server the test starts on 127.0.0.1).
+    <Fact>
+    Public Sub MailsTheOrderToItsSupplierAsOnePdf()
+        UseFreshStore()
+        Dim pdf As String
+        Using uow As New UnitOfWork()
+            Dim shop As New Company(uow) With {.gid = Guid.NewGuid(), .descrizione = "Negozio", .email = "negozio@test.example"}
+            Dim supplier As New fornitore(uow) With {.gid = Guid.NewGuid(), .descrizione = "Grossista", .eMail = "ordini@test.example"}
+            Dim order As New ordineTes(uow) With {.gid = Guid.NewGuid(), .fornitore = supplier, .azienda = shop, .numOrdine = 5, .dataCreazione = New Date(2025, 3, 4, 10, 5, 0)}
+            uow.CommitChanges()
+            pdf = OrderManager.BuildExportPath(order)
+            IO.File.Delete(pdf)
+        End Using
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), mail As New LocalMailServer(), main As New MainForm2(), host As New Form(), page As New OrderListControl()
+            MailSettings.SetSmtpHost("127.0.0.1")
+            MailSettings.SetSmtpPort(mail.Port)
+            host.Controls.Add(page)
+            host.Show()
+            page.onActivate()
+            page.OrderGridView.FocusedRowHandle = 0
+            OnDialog(Of EmailComposeForm)(Sub(f) f.DialogResult = DialogResult.OK)
+            OnMessageBox(DialogResult.OK)
+            page.SendEmailButton.PerformClick()
+            Dim sent = Assert.Single(mail.Messages)
+            Assert.Contains("From: ""Negozio"" <negozio@test.example>", sent)
+            Assert.Contains("To: ordini@test.example", sent)
+            Dim attached = sent.Split({vbCr(0), vbLf(0)}, StringSplitOptions.RemoveEmptyEntries).Where(Function(l) l.StartsWith("content-disposition: attachment")).ToList()
+            Assert.Equal({"content-disposition: attachment; filename=""Odine 5 - Creato il 04-03-2025 10.05.00.pdf"""}, attached)
+            IO.File.Delete(pdf)
         End Using
     End Sub
 
