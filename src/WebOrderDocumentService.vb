@@ -70,8 +70,8 @@ Public NotInheritable Class WebOrderDocumentService
     End Sub
 
     ''' <summary>
-    ''' Builds an invoice through the dialog, or saves a receipt for any other type. Paths that
-    ''' reach End Function return False, the default for Boolean.
+    ''' Builds an invoice through the dialog, or saves a receipt for any other type. True when the
+    ''' document was saved; a cancelled invoice dialog or an error gives False.
     ''' </summary>
     Friend Function GenerateDocument(ByVal documentType As DocumentBuilder.eTipoDocumento, ByVal paymentMode As DocumentBuilder.PaymentType) As Boolean
         Dim rowId As Guid
@@ -140,7 +140,7 @@ Public NotInheritable Class WebOrderDocumentService
                 End If
             Else
                 SaveFiscalDocument(documentType, paymentMode, Nothing)
-
+                Return True
             End If
         Catch ex As Exception
             Dim err As New ErrorReporter(ResourceStringResolver.GetString(358697133), ex, ResourceStringResolver.GetString(358697215))

@@ -1,6 +1,8 @@
 ' The web shop: its connection settings (host, key and secret saved from the settings form are shown again when it
-' reopens; its enabled flag is stored as the bytes the settings read back), and what the program sends to it (against
-' a server the test starts on 127.0.0.1).
+' reopens; its enabled flag is stored as the bytes the settings read back), what the program sends to it (against a
+' server the test starts on 127.0.0.1), and the web orders turned into the shop's documents.
+Imports System.Windows.Forms
+
 Public Class WebTests
 
     <Fact>
@@ -46,6 +48,101 @@ Public Class WebTests
         End Using
         Using s As New Session()
             Assert.Equal(rid, s.GetObjectByKey(Of tipoPagamento)(gid).rid)
+        End Using
+    End Sub
+
+    ' What Startup does after the licence check: the company record; its key.
+    Private Shared Function StartBehindTheLicence() As Guid
+        UseFreshStore()
+        Using X As New Session()
+            Dim c As New Company(X) With {.gid = Guid.NewGuid(), .descrizione = "Negozio", .dataCreazione = Now, .dataUltimaModifica = Now}
+            c.Save()
+            Startup.SetCurrentCompany(c)
+            Return c.gid
+        End Using
+    End Function
+
+    ' A web order of two shirts from a web customer, linked to the given customer or to none; its key.
+    Private Shared Function AddWebOrder(Optional linkedTo As Func(Of UnitOfWork, cliente) = Nothing) As Guid
+        Using uow As New UnitOfWork()
+            Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D}
+            Dim shirt As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "M1", .descrizione = "Maglia", .idCodiceIVA = vat, .listinoVenditaIvato = 12.2D}
+            Dim buyer As New webCliente(uow) With {.gid = Guid.NewGuid(), .descrizione = "Bianchi", .nome = "Anna", .nazione = "IT", .city = "Roma", .idCliente = linkedTo?.Invoke(uow)}
+            Dim order As New webOrdine(uow) With {.gid = Guid.NewGuid(), .id = 1000, .clienteWeb = buyer, .dataCreazione = Now, .dataUltimaModifica = Now}
+            order.righe.Add(New webOrdineRig(uow) With {.gid = Guid.NewGuid(), .idArticolo = shirt, .descrizione = "Maglia", .qta = 2, .listinoIvato = 12.2D, .idIva = vat})
+            uow.CommitChanges()
+            Return order.gid
+        End Using
+    End Function
+
+    ' Opens the web orders page on today's orders, and issues a document for the first one, answering its window.
+    Private Shared Sub IssueDocumentForFirstWebOrder(answer As Action(Of WebOrderClientDialog))
+        Using main As New MainForm2(), host As New Form(), page As New OrderManagerControl()
+            host.Controls.Add(page)
+            host.Show()
+            page.start.EditValue = Today
+            page.btExport.PerformClick()
+            page.webOrdineView.FocusedRowHandle = 0
+            OnDialog(answer)
+            page.btnApriDocumentoFiscale.PerformClick()
+        End Using
+    End Sub
+
+    ' Web orders page, issue a receipt: the web customer becomes a new customer from the order's window (its country
+    ' chosen), stays linked to it, and the order becomes the company's receipt for that customer.
+    <Fact>
+    Public Sub TurnsAWebOrderIntoAReceiptForTheCustomerMadeFromIt()
+        Dim shop = StartBehindTheLicence()
+        Dim orderGid = AddWebOrder()
+        Dim italy As New nazione(New Session()) With {.gid = Guid.NewGuid(), .sigla = "IT", .descrizione = "Italia"}
+        italy.Save()
+        IssueDocumentForFirstWebOrder(Sub(d)
+                                          OnDialog(Of CustomerForm)(Sub(c)
+                                                                        c.OwnerLookUp.EditValue = italy.gid
+                                                                        c._pnl_corpo.GetActionButton().PerformClick()
+                                                                    End Sub)
+                                          d.CreateClientButton.PerformClick()
+                                          d.ConfirmButton.PerformClick()
+                                      End Sub)
+        Using s As New Session()
+            Dim order = s.GetObjectByKey(Of webOrdine)(orderGid)
+            Dim receipt = s.GetObjectByKey(Of docTes)(order.gidDocGenerato)
+            Assert.Equal("Bianchi", order.clienteWeb.idCliente?.descrizione)
+            Assert.Same(order.clienteWeb.idCliente, receipt.idCliente)
+            Assert.Equal(shop, receipt.idAzienda?.gid)
+            Assert.Equal(24.4D, receipt.totDocIvato)
+        End Using
+    End Sub
+
+    ' Web orders page, delivery note: for a web customer already linked, the order becomes the company's delivery note
+    ' (past the licence's notice on numbering, which locks the window's action menu; its invoice button saves).
+    <Fact>
+    Public Sub TurnsAWebOrderIntoADeliveryNote()
+        Dim shop = StartBehindTheLicence()
+        Dim orderGid = AddWebOrder(Function(uow) New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Bianchi", .PIVA = "01234567890"})
+        OnMessageBox(DialogResult.OK)
+        OnDialog(Of DataEntryForm3)(Sub(f) f.GetInvoiceButton().PerformClick())
+        IssueDocumentForFirstWebOrder(Sub(d)
+                                          d.DeliveryNoteButton.Checked = True
+                                          d.ConfirmButton.PerformClick()
+                                      End Sub)
+        Using s As New Session()
+            Dim note = s.GetObjectByKey(Of savedDocTes)(s.GetObjectByKey(Of webOrdine)(orderGid).gidDocGenerato)
+            Assert.Equal("Bianchi", note.idCliente.descrizione)
+            Assert.Equal(shop, note.idAzienda?.gid)
+            Assert.Equal(1, note.savedDocRigs.Count)
+        End Using
+    End Sub
+
+    ' A web order issued as a receipt or non-fiscal document is reported done, as the web orders page expects of it.
+    <Fact>
+    Public Sub IssuingANonFiscalDocumentFromAWebOrderIsReportedDone()
+        StartBehindTheLicence()
+        Dim orderGid = AddWebOrder(Function(uow) New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Bianchi"})
+        Using s As New Session()
+            Dim order = s.GetObjectByKey(Of webOrdine)(orderGid)
+            order.cliente = order.clienteWeb.idCliente
+            Assert.True(New WebOrderDocumentService(order).GenerateDocument(DocumentBuilder.eTipoDocumento.NON_FISCALE, DocumentBuilder.PaymentType.eNON_FISCALE))
         End Using
     End Sub
 
