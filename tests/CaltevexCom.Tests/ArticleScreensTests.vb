@@ -141,7 +141,7 @@ Public Class ArticleScreensTests
 
     ' The article list as the main window shows it, with the first article focused; the message boxes its jobs show are
     ' answered Yes (or OK) and their captions kept in asked.
-    Private Shared Sub OnArticleList(job As Action(Of ArticleListForm, DevExpress.XtraGrid.Views.Grid.GridView), asked As List(Of String))
+    Friend Shared Sub OnArticleList(job As Action(Of ArticleListForm, DevExpress.XtraGrid.Views.Grid.GridView), asked As List(Of String))
         Dim answer As EventHandler = Sub()
                                          Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(fm) fm.GetType().Name = "MessageBoxForm")
                                          If box Is Nothing OrElse box.DialogResult <> DialogResult.None Then Return
@@ -161,7 +161,7 @@ Public Class ArticleScreensTests
         End Try
     End Sub
 
-    Private Shared Function StoredArticle(uow As UnitOfWork, code As String, stock As Decimal) As articolo
+    Friend Shared Function StoredArticle(uow As UnitOfWork, code As String, stock As Decimal) As articolo
         Dim vat = If(New XPCollection(Of codiciIVA)(uow).FirstOrDefault(), New codiciIVA(uow) With {.gid = Guid.NewGuid, .IdIva = 22, .Percentuale = 22D})
         Dim a As New articolo(uow) With {.gid = Guid.NewGuid, .idArticolo = code, .descrizione = "Maglia", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D, .idCodiceIVA = vat, .giacenza = stock,
             .idProduttore = New produttori(uow) With {.gid = Guid.NewGuid, .codiceAlfa = "AB"}, .idMerceologica = New Merceologiche(uow) With {.gid = Guid.NewGuid, .idMerceologica = 7}}
@@ -240,6 +240,46 @@ Public Class ArticleScreensTests
         Assert.Equal({ResourceStringResolver.GetString(358733451), ResourceStringResolver.GetString(358732821)}, asked)
         Using uow As New UnitOfWork()
             Assert.Equal("MAG01", Assert.Single(New XPCollection(Of articolo)(uow)).idArticolo)
+        End Using
+    End Sub
+
+    ' Articles mass edit (the list's bar button, on the filtered rows): a new list price puts the article without a VAT code in
+    ' the error list and the others in the preview, and is saved, with a log of the run, once confirmed.
+    <Fact>
+    Public Sub MassEditSavesTheNewPriceOfTheFilteredArticles()
+        UseFreshStore()
+        Startup.SetMainForm(New MainForm2())
+        Using uow As New UnitOfWork()
+            StoredArticle(uow, "MAG01", 0D)
+            StoredArticle(uow, "PAN01", 0D).idCodiceIVA = Nothing
+            uow.CommitChanges()
+        End Using
+        Dim errors, previewed As Integer
+        OnArticleList(Sub(page, view)
+                          OnDialog(Of ColumnSetupForm)(Sub(f)
+                                                           OnDialog(Of MassEditErrorForm)(Sub(e)
+                                                                                              errors = e.GridView1.RowCount
+                                                                                              e.Close()
+                                                                                          End Sub)
+                                                           OnDialog(Of MassEditPreviewForm)(Sub(preview)
+                                                                                                previewed = preview.GridView.RowCount
+                                                                                                OnDialog(Of InputDialog)(Sub(d)
+                                                                                                                             d.InputTextEdit.EditValue = "Listino 2026"
+                                                                                                                             d.OkButton.PerformClick()
+                                                                                                                         End Sub)
+                                                                                                preview.ApplyButton.PerformClick()
+                                                                                            End Sub)
+                                                           f.ImageCombo1.EditValue = 1
+                                                           f.Spin2.EditValue = 25D
+                                                           f._buttonFirst.PerformClick()
+                                                       End Sub)
+                          page.PrintButton.PerformClick()
+                      End Sub, New List(Of String))
+        Assert.Equal((1, 1), (errors, previewed))
+        Using uow As New UnitOfWork()
+            Assert.Equal(30.5D, New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = "MAG01").listinoVenditaIvato)
+            Assert.Equal("Listino 2026", Assert.Single(New XPCollection(Of bulkEditOp)(uow)).descrizione)
+            Assert.Single(New XPCollection(Of bulkEditLog)(uow))
         End Using
     End Sub
 
