@@ -280,7 +280,8 @@ Namespace DevExpress.Xpo
             Return o
         End Function
 
-        ' The objects of a class (its table and those of the classes deriving from it, plus those the session holds) that fit the criterion.
+        ' The objects of a class (its table and those of the classes deriving from it, plus those the session holds; a new
+        ' object only once saved, unless the session is a unit of work) that fit the criterion.
         Friend Function GetObjects(ci As XPClassInfo, criteria As CriteriaOperator, Optional selectDeleted As Boolean = False) As List(Of PersistentBase)
             Dim result As New List(Of PersistentBase)
             For Each sc In ci.StoredClasses()
@@ -289,7 +290,7 @@ Namespace DevExpress.Xpo
                 Next
             Next
             Dim seen As New HashSet(Of PersistentBase)(result)
-            result.AddRange(InMemoryObjects(ci).Where(Function(n) Not seen.Contains(n)))
+            result.AddRange(InMemoryObjects(ci).Where(Function(n) Not seen.Contains(n) AndAlso (InTransaction OrElse Not n.IsNew)))
             Return result.Where(Function(o) (selectDeleted OrElse Not o.DeletedFlag) AndAlso CriteriaOperator.Fit(criteria, o)).ToList()
         End Function
 
