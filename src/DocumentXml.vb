@@ -109,10 +109,11 @@ Friend Module DocumentXml
     End Function
 
     ''' <summary>
-    ''' The root element must be "gid" and hold Guid text.
+    ''' The first "gid" element of the document, the customer's that WriteCustomerXml writes before the vouchers and
+    ''' rows; it must hold Guid text.
     ''' </summary>
     Public Function ReadGuid(ByVal xmlDoc As XmlDocument) As Guid
-        Dim gid As New Guid(xmlDoc.SelectSingleNode("gid").InnerText)
+        Dim gid As New Guid(xmlDoc.SelectSingleNode("//gid").InnerText)
         Return gid
     End Function
 
