@@ -388,6 +388,7 @@ Public NotInheritable Class DocumentBuilder
 
     Private Function NewSavedDocument(ByVal rows As IEnumerable(Of tmpDoc), ByVal customer As cliente, ByVal tipoDoc As String, ByVal day As Date) As savedDocTes
         Dim doc As New savedDocTes(_session)
+        doc.gid = Guid.NewGuid()
         doc.tipoDoc = tipoDoc
         doc.data = Date.Now
         doc.dataDoc = day
@@ -402,6 +403,7 @@ Public NotInheritable Class DocumentBuilder
     Friend Sub SaveRows(ByVal doc As savedDocTes, ByVal rows As IEnumerable(Of tmpDoc), ByVal isDirty As Boolean, ByVal withArticles As Boolean)
         For Each t As tmpDoc In rows
             Dim row As New savedDocRig(doc.Session)
+            row.gid = Guid.NewGuid()
             CopyValues(t, row)
             row.idSavedDocTes = doc
             row.Qta = t.qta
