@@ -20,7 +20,7 @@ Partial Public NotInheritable Class InventoryOperations
             Dim al As inventario
             Dim contaAggiornamentiIndexDb As Integer
             Dim op As CriteriaOperator = Nothing
-            If r_contesto = InventoryScope.PER_FORNITORI Then
+            If r_contesto = InventoryScope.SingleProducer Then
                 ' Only the per-producer scope filters; any other scope leaves op empty and loads
                 ' every article.
                 op = CriteriaOperator.Parse("gidProduttore = ?", uw.GetObjectByKey(Of produttori)(r_gidProduttore))
@@ -232,7 +232,6 @@ Partial Public NotInheritable Class InventoryOperations
     Public Enum InventoryScope
         SingleProducer
         AllProducers
-        PER_FORNITORI
     End Enum
 
     Public Enum ImportMode

@@ -85,14 +85,18 @@ Public Class StockTests
         End Using
     End Sub
 
-    ' Inventory for one producer: the inventory rows are made for that producer's articles only.
+    ' Inventory for one producer: with the wizard's one-producer choice, as the inventory tile hands it on, the inventory rows are made for that producer's articles only.
     <Fact>
     Public Sub InventoryForAProducerTakesItsArticlesOnly()
         UseFreshStore()
         Startup.SetMainForm(New MainForm2())
         SaveArticle("B1", "8000000000017")
         Dim art = SaveArticle("A1", "8000000000024")
-        InventoryOperations.GenerateInventory(InventoryOperations.InventoryScope.PER_FORNITORI, art.idProduttore.gid)
+        Using wizard As New ProducerWizardForm()
+            wizard.ChoiceGroup.SelectedIndex = 1
+            wizard.ProducerLookUp.EditValue = art.idProduttore.gid
+            InventoryOperations.GenerateInventory(wizard.GetChoiceValue(), wizard.GetSelectedProducerId())
+        End Using
         Using uow As New UnitOfWork()
             Assert.Equal("A1", Assert.Single(New XPCollection(Of inventario)(uow)).idArticolo)
         End Using
