@@ -178,9 +178,9 @@ Partial Public NotInheritable Class AppointmentForm
     Private Function currUOW() As DevExpress.Xpo.Session
         Return _dataSession
     End Function
-    ' The articles get a unit of work of their own on the given session's data layer (none for Nothing).
+    ' The articles are kept in the given session, the one the scheduler reads them back from when it saves.
     Private Sub ResetArticlesSession(s As DevExpress.Xpo.Session)
-        Session1 = If(s Is Nothing, Nothing, New DevExpress.Xpo.UnitOfWork(s.DataLayer))
+        Session1 = s
     End Sub
 
     ' Autocomplete keys: the customer code with the customer's key, and the card number.

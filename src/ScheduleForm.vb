@@ -162,6 +162,7 @@ Public NotInheritable Class ScheduleForm
                 'se articolo esiste ancora
                 If articoloBind IsNot Nothing Then
                     appArtUow = New CALTEVEX.COM.dati.appuntamentoArticoli(app.Session)
+                    appArtUow.gid = Guid.NewGuid
                     appArtUow.articolo = articoloBind
                     appArtUow.appuntamento = app
                     appArtUow.qta = tmpAA.qta
