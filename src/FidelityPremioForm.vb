@@ -89,8 +89,8 @@ Public NotInheritable Class FidelityPremioForm
         ' use nested uow in modo da salvare o non salvare in seguito
         If nestedUow Is Nothing Then
             ' Reuses the UnitOfWork that goUpdate opened. Otherwise it nests in the grid's
-            ' session, which must be a UnitOfWork or the cast throws.
-            nestedUow = DirectCast(PremiItems.Session, DevExpress.Xpo.UnitOfWork).BeginNestedUnitOfWork
+            ' session.
+            nestedUow = PremiItems.Session.BeginNestedUnitOfWork
         End If
         Dim tagliaGuidRandom As Boolean
 

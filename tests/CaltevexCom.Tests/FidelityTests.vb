@@ -1,4 +1,4 @@
-' Loyalty: the prize catalogue and referral commissions.
+' Loyalty: the prize catalogue (its page and edit window) and referral commissions.
 Public Class FidelityTests
 
     ' Loyalty prize catalogue: a new prize is saved only once it has a VAT code and a till department, and an article prize needs its article.
@@ -32,6 +32,40 @@ Public Class FidelityTests
             Dim saved = Assert.Single(New XPCollection(Of fidelityPremio)(uow))
             Assert.Equal("Mug", saved.descrizione)
             Assert.Equal(1, saved.tipo)
+        End Using
+    End Sub
+
+    ' Prizes page (New): the prize typed in its window, with the VAT code and department picked, is saved through the page's own save.
+    <Fact>
+    Public Sub NewPrizeFromThePrizesPageIsSaved()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim iva As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .descrizione = "22%", .Percentuale = 22D}
+            Dim rep As New Dipartimenti(uow) With {.gid = Guid.NewGuid(), .descrizione = "Reparto 1"}
+            uow.CommitChanges()
+        End Using
+        Dim result As System.Windows.Forms.DialogResult
+        Using host As New System.Windows.Forms.Form(), page As New FidelityPremioForm()
+            host.Controls.Add(page)
+            host.Show()
+            OnDialog(Of FidelityPremioForm2)(Sub(f)
+                                                 EditWindowFieldsTests.Typed(f.DescriptionEdit, "Mug")
+                                                 EditWindowFieldsTests.Typed(f.CassaDescriptionEdit, "MUG")
+                                                 EditWindowFieldsTests.Typed(f.AmountEdit, 100D)
+                                                 f.TypeComboBox.SelectedIndex = 0
+                                                 f.TaxCodeLookUp.ItemIndex = 0
+                                                 f.DepartmentLookUp.ItemIndex = 0
+                                                 f.ValidateChildren()
+                                                 f._pnl_corpo.GetActionButton().PerformClick()
+                                                 result = f.DialogResult
+                                                 If result <> System.Windows.Forms.DialogResult.OK Then f.Close()
+                                             End Sub)
+            page.GetTopPanel().FirstButton.PerformClick()
+        End Using
+        Assert.Equal(System.Windows.Forms.DialogResult.OK, result)
+        Using uow As New UnitOfWork()
+            Dim saved = Assert.Single(New XPCollection(Of fidelityPremio)(uow))
+            Assert.Equal(("Mug", "22%", "Reparto 1"), (saved.descrizione, saved.codiceIVA.descrizione, saved.repCassa.descrizione))
         End Using
     End Sub
 
