@@ -32,6 +32,7 @@ Public NotInheritable Class RepairStateForm2
     End Sub
 
     Protected Friend Overrides Sub ConfirmDialog()
+        If Not Me.ValidationProvider.Validate() Then Exit Sub
         If Me.Validator IsNot Nothing Then
             Dim aa As Boolean = False
             ' The caller's check sets aa to True to accept; False leaves the dialog open.
