@@ -1,4 +1,4 @@
-' Gift cards: saving a new card from its edit form, and finding a card by code at the till to show its balance.
+' Gift cards: saving a new card from its page and its edit form, and finding a card by code at the till to show its balance.
 Public Class GiftCardTests
 
     ' Gift card create: the edit form saves a new card and refuses to re-save an existing one without the list's check.
@@ -23,6 +23,29 @@ Public Class GiftCardTests
             Dim saved = Assert.Single(New XPCollection(Of giftCard)(uow))
             Assert.Equal(card.gid, saved.gid)
             Assert.Equal("GC1", saved.bCode)
+        End Using
+    End Sub
+
+    ' Gift cards page (New): the card keeps the amount and description typed, and opens with a movement of that amount.
+    <Fact>
+    Public Sub NewCardFromThePageKeepsItsAmountAndDescription()
+        UseFreshStore()
+        Using host As New System.Windows.Forms.Form(), page As New GiftCardForm2()
+            host.Controls.Add(page)
+            host.Show()
+            OnDialog(Of GiftCardForm)(Sub(f)
+                                          EditWindowFieldsTests.Typed(f.txtBarcoh, "GC1")
+                                          EditWindowFieldsTests.Typed(f.TextEdit5, 50D)
+                                          EditWindowFieldsTests.Typed(f.txtDescco, "Compleanno")
+                                          f.ConfirmDialog()
+                                          If f.DialogResult <> System.Windows.Forms.DialogResult.OK Then f.Close()
+                                      End Sub)
+            page.GetTopPanel().FirstButton.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Dim card = Assert.Single(New XPCollection(Of giftCard)(uow))
+            Assert.Equal((50D, "Compleanno"), (card.importoIniziale, card.descrizione))
+            Assert.Equal(50D, Assert.Single(card.giftCardsMovimenti).valore)
         End Using
     End Sub
 
