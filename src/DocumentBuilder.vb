@@ -277,7 +277,7 @@ Public NotInheritable Class DocumentBuilder
             End Using
         End If
         If customer IsNot Nothing Then doc.idCliente = _session.GetObjectByKey(Of cliente)(customer.gid)
-        doc.idAzienda = _session.GetObjectByKey(Of Company)(Startup.GetCurrentCompany().gid)
+        If Startup.GetCurrentCompany() IsNot Nothing Then doc.idAzienda = _session.GetObjectByKey(Of Company)(Startup.GetCurrentCompany().gid)
         doc.datiCliente = fiscalCode
         doc.dtOrigine = linkedGid
         doc.modalitaPagamento = ViewHelpers.PaymentTypeToText(paymentType)
@@ -399,7 +399,7 @@ Public NotInheritable Class DocumentBuilder
         doc.dataDoc = day
         doc.numDoc = NextNumber(Of savedDocTes)(tipoDoc, day.Year)
         If customer IsNot Nothing Then doc.idCliente = _session.GetObjectByKey(Of cliente)(customer.gid)
-        doc.idAzienda = _session.GetObjectByKey(Of Company)(Startup.GetCurrentCompany().gid)
+        If Startup.GetCurrentCompany() IsNot Nothing Then doc.idAzienda = _session.GetObjectByKey(Of Company)(Startup.GetCurrentCompany().gid)
         doc.totDoc = GetTotal(rows)
         doc.totDocIvato = GetTotalWithVat(rows)
         Return doc
