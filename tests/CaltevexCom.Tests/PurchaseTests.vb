@@ -127,7 +127,7 @@ Public Class PurchaseTests
             pdf = OrderManager.BuildExportPath(order)
             IO.File.Delete(pdf)
         End Using
-        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), mail As New LocalMailServer(), main As New MainForm2(), host As New Form(), page As New OrderListControl()
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), mail As New LocalMailServer(), answers = AnswerMessages(), main As New MainForm2(), host As New Form(), page As New OrderListControl()
             MailSettings.SetSmtpHost("127.0.0.1")
             MailSettings.SetSmtpPort(mail.Port)
             host.Controls.Add(page)
@@ -135,7 +135,6 @@ Public Class PurchaseTests
             page.onActivate()
             page.OrderGridView.FocusedRowHandle = 0
             OnDialog(Of EmailComposeForm)(Sub(f) f.DialogResult = DialogResult.OK)
-            OnMessageBox(DialogResult.OK)
             page.SendEmailButton.PerformClick()
             Dim sent = Assert.Single(mail.Messages)
             Assert.Contains("From: ""Negozio"" <negozio@test.example>", sent)

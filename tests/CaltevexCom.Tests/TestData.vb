@@ -47,10 +47,10 @@ Friend Module TestData
     End Function
 
     ' Answers the modal window of type T that the next call opens, as the user would.
-    Friend Sub OnDialog(Of T As Windows.Forms.Form)(answer As Action(Of T), Optional which As Func(Of T, Boolean) = Nothing)
+    Friend Sub OnDialog(Of T As Windows.Forms.Form)(answer As Action(Of T))
         Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler tmr.Tick, Sub()
-                                 Dim f = Windows.Forms.Application.OpenForms.OfType(Of T)().FirstOrDefault(If(which, Function(x) True))
+                                 Dim f = Windows.Forms.Application.OpenForms.OfType(Of T)().FirstOrDefault()
                                  If f Is Nothing Then Return
                                  tmr.Dispose()
                                  answer(f)
@@ -91,11 +91,6 @@ Friend Module TestData
     Private Function Controls(c As Windows.Forms.Control) As IEnumerable(Of Windows.Forms.Control)
         Return c.Controls.Cast(Of Windows.Forms.Control)().SelectMany(Function(k) {k}.Concat(Controls(k)))
     End Function
-
-    ' Answers the next message box that the next call shows with the given button, as the user would.
-    Friend Sub OnMessageBox(answer As Windows.Forms.DialogResult)
-        OnDialog(Of Windows.Forms.Form)(Sub(f) f.DialogResult = answer, Function(f) f.GetType().Name = "MessageBoxForm")
-    End Sub
 
     ' The program keeps its settings in one file under the user's application data folder, read once; this
     ' points that folder at dir, a folder of the test's own, and drops what was read, until the result is

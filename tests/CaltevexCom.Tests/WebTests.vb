@@ -120,12 +120,13 @@ Public Class WebTests
     Public Sub TurnsAWebOrderIntoADeliveryNote()
         Dim shop = StartBehindTheLicence()
         Dim orderGid = AddWebOrder(Function(uow) New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Bianchi", .PIVA = "01234567890"})
-        OnMessageBox(DialogResult.OK)
         OnDialog(Of DataEntryForm3)(Sub(f) f.GetInvoiceButton().PerformClick())
-        IssueDocumentForFirstWebOrder(Sub(d)
-                                          d.DeliveryNoteButton.Checked = True
-                                          d.ConfirmButton.PerformClick()
-                                      End Sub)
+        Using answers = AnswerMessages()
+            IssueDocumentForFirstWebOrder(Sub(d)
+                                              d.DeliveryNoteButton.Checked = True
+                                              d.ConfirmButton.PerformClick()
+                                          End Sub)
+        End Using
         Using s As New Session()
             Dim note = s.GetObjectByKey(Of savedDocTes)(s.GetObjectByKey(Of webOrdine)(orderGid).gidDocGenerato)
             Assert.Equal("Bianchi", note.idCliente.descrizione)
