@@ -135,6 +135,35 @@ Public Class WebTests
         End Using
     End Sub
 
+    ' Web orders page, invoice: for a web customer linked to a customer with a payment term, the order becomes the
+    ' company's invoice once the user picks the invoice type in the invoice window.
+    <Fact>
+    Public Sub TurnsAWebOrderIntoAnInvoice()
+        Dim shop = StartBehindTheLicence()
+        Using uow As New UnitOfWork()
+            ElectronicInvoiceExporter.SeedInvoiceTypes(uow)
+            uow.CommitChanges()
+        End Using
+        Dim orderGid = AddWebOrder(Function(uow) New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Bianchi", .PIVA = "01234567890",
+                                       .idPagamento = New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Contanti"}})
+        OnDialog(Of DataEntryForm3)(Sub(f)
+                                        f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
+                                        f.GetInvoiceButton().PerformClick()
+                                    End Sub)
+        Using answers = AnswerMessages()
+            IssueDocumentForFirstWebOrder(Sub(d)
+                                              d.InvoiceButton.Checked = True
+                                              d.ConfirmButton.PerformClick()
+                                          End Sub)
+        End Using
+        Using s As New Session()
+            Dim invoice = s.GetObjectByKey(Of docTes)(s.GetObjectByKey(Of webOrdine)(orderGid).gidDocGenerato)
+            Assert.Equal("Bianchi", invoice.idCliente.descrizione)
+            Assert.Equal(shop, invoice.idAzienda?.gid)
+            Assert.Equal(24.4D, invoice.totDocIvato)
+        End Using
+    End Sub
+
     ' A web order issued as a receipt or non-fiscal document is reported done, as the web orders page expects of it.
     <Fact>
     Public Sub IssuingANonFiscalDocumentFromAWebOrderIsReportedDone()
