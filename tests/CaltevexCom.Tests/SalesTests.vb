@@ -141,10 +141,16 @@ Public Class SalesTests
     Private Shared Sub CloseTill(till As ctlEmissioneDocumento)
         Dim main = Startup.GetMainForm()
         till.ParentForm.Hide()
-        till.ParentForm.Dispose()
         main.Hide()
+        main.GetNavigationHost()?.Dispose()
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
         main.Dispose()
         Startup.SetMainForm(Nothing)
+        ' What the till's windows leave is finalized now, while the display is there (Mono's finalizers fail without it).
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         UseFreshStore()
     End Sub
 
@@ -180,6 +186,119 @@ Public Class SalesTests
     End Sub
 
     ' Job 88: deleting a saved document removes it with its rows and transport data, and leaves the others.
+    ' Job: parking a receipt at the till keeps its rows and customer aside and empties the till; recalling it (the import
+    ' button, the parked receipt picked) brings them back.
+    <Fact>
+    Public Sub ParkedReceiptIsRecalledWithItsRowsAndCustomer()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                Using s As New Session()
+                    till.LoadClient(New XPCollection(Of cliente)(s).Single(Function(c) c.idCliente = 105).gid)
+                End Using
+                AddLine(till, "A1")
+                AddLine(till, "A2")
+                till._addButton.PerformClick()
+                Assert.Equal(0, till.GetTempDocuments().Count)
+                Assert.NotEqual("105", CStr(till.GetSearchEdit().EditValue))
+                OnDialog(Of ReceiptPickerForm)(Sub(f) f.ConfirmButton.PerformClick())
+                till.openButton.PerformClick()
+                Assert.Equal({"A1", "A2"}, till.GetTempDocuments().Select(Function(t) t.idArticolo).OrderBy(Function(x) x))
+                Assert.All(till.GetTempDocuments(), Sub(t) Assert.Equal(1D, t.qta))
+                Assert.Equal("105", CStr(till.GetSearchEdit().EditValue))
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
+    ' Jobs: a discount typed on a line (the discount cell's dialog) prices that line, and one given as a percentage on the
+    ' whole document prices every line from its list price.
+    <Fact>
+    Public Sub LineAndDocumentDiscountsPriceTheLines()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                AddLine(till, "A1")
+                AddLine(till, "A2")
+                Dim grid = AllControls(till._gridControl).OfType(Of DataGridView)().Single()
+                Dim discountCell = grid.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Tag Is till._columnDiscount).Index
+                Dim discount = Sub(row As Integer, value As Decimal, wholeDocument As Boolean)
+                                   OnDialog(Of DiscountDialog2)(Sub(f)
+                                                                    AllControls(f).OfType(Of DevExpress.XtraEditors.SpinEdit)().Single().EditValue = value
+                                                                    AllControls(f).OfType(Of DevExpress.XtraEditors.CheckEdit)().First().Checked = wholeDocument
+                                                                    f.AcceptButton.PerformClick()
+                                                                End Sub)
+                                   grid.CurrentCell = grid.Rows(row).Cells(discountCell)
+                                   grid.BeginEdit(True)
+                               End Sub
+                Dim price = Function(code As String) till.GetTempDocuments().Single(Function(t) t.idArticolo = code).totRigoIvato
+                discount(0, 10D, False)
+                Assert.Equal(2.25D, price("A1"))
+                Assert.Equal(4D, price("A2"))
+                discount(1, 20D, True)
+                Assert.Equal(2D, price("A1"))
+                Assert.Equal(3.2D, price("A2"))
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
+    ' Job: with the tax code box ticked, the code typed when paying is printed on the receipt (saved with it).
+    <Fact>
+    Public Sub TaxCodeTypedWhenPayingIsSavedOnTheReceipt()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                AddLine(till, "A3")
+                till.GetIncludeCheck().Checked = True
+                OnDialog(Of FiscalCodeDialog)(Sub(f)
+                                                  f.SetFiscalCode("RSSMRA80A01H501U ")
+                                                  f.AcceptButton.PerformClick()
+                                              End Sub)
+                till.sendButton.PerformClick()
+                Using uow As New UnitOfWork()
+                    Assert.Equal("RSSMRA80A01H501U", Assert.Single(New XPCollection(Of docTes)(uow)).datiCliente)
+                End Using
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
+    ' Job: breaking packs into units at the till (the stock button) takes the packs out of stock and puts their units in.
+    <Fact>
+    Public Sub BreakingPacksMovesThePacksOutAndTheirUnitsIn()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                Dim pack As Guid
+                Using uow As New UnitOfWork()
+                    Dim unit = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = "A1")
+                    pack = New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "PK6", .descrizione = "Confezione da 6", .confezione = True, .articoloSingolo = unit, .pzPerConfezione = 6D, .movimentaMagazzino = True, .giacenza = 5D, .idCodiceIVA = unit.idCodiceIVA, .idDipartimento = unit.idDipartimento}.gid
+                    uow.CommitChanges()
+                End Using
+                OnDialog(Of ArticleQuantityDialog)(Sub(f)
+                                                       f.BarcodeEdit.EditValue = pack
+                                                       f.QuantityEdit.EditValue = 2D
+                                                       f.OkButton.PerformClick()
+                                                   End Sub)
+                till._removeButton.PerformClick()
+                Using uow As New UnitOfWork()
+                    Dim moves = New XPCollection(Of logMov)(uow).Select(Function(m) uow.GetObjectByKey(Of articolo)(m.articolo).idArticolo & " " & m.qta.ToString("0")).OrderBy(Function(x) x)
+                    Assert.Equal({"A1 12", "PK6 2"}, moves)
+                End Using
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
     ' Job: a cash movement from the till's actions (its "?" item's flyout) is recorded for this workstation, in or out.
     <Fact>
     Public Sub CashMovementFromTheTillActionsIsRecordedForTheWorkstation()
