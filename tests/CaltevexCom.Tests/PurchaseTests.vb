@@ -2,6 +2,14 @@
 Imports System.Windows.Forms
 
 Public Class PurchaseTests
+    Implements IDisposable
+
+    ' The controls a screen leaves undisposed are finalized after each test, while the display is still there (Mono's
+    ' finalizer of a control fails once the display is gone, at the end of the run).
+    Public Sub Dispose() Implements IDisposable.Dispose
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+    End Sub
 
     <Fact>
     Public Sub ReordersWhatIsStillToDeliverRoundedUpToTheMinimumLot()
@@ -53,6 +61,7 @@ Public Class PurchaseTests
                 uow.CommitChanges()
             End Using
             Dim main As New MainForm2()
+            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page As New ArticleManagementForm()
             host.Controls.Add(page)
             host.Show()

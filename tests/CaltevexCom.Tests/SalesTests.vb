@@ -7,6 +7,14 @@ Imports System.Net.Sockets
 Imports System.Windows.Forms
 
 Public Class SalesTests
+    Implements IDisposable
+
+    ' The controls a screen leaves undisposed are finalized after each test, while the display is still there (Mono's
+    ' finalizer of a control fails once the display is gone, at the end of the run).
+    Public Sub Dispose() Implements IDisposable.Dispose
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+    End Sub
 
     ' A small SMTP server on 127.0.0.1 that takes one mail and keeps what the client sent after DATA.
     Private Shared Function StartSmtpServer(ByRef port As Integer) As Threading.Tasks.Task(Of String)
@@ -346,6 +354,7 @@ Public Class SalesTests
             End Using
             IssueTillDocument(DocumentBuilder.PaymentType.eNON_FISCALE, 2D)
             Dim main As New MainForm2()
+            AddHandler host.Disposed, Sub() main.Dispose()
             Dim archive = OpenArchive(host)
             archive.GetRecordView().FocusedRowHandle = 0
             Dim rows As List(Of String) = Nothing
@@ -414,6 +423,7 @@ Public Class SalesTests
         End Using
         Using answers = AnswerMessages(), host As New Windows.Forms.Form()
             Dim main As New MainForm2()
+            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page As New DocumentsControl()
             host.Controls.Add(page)
             host.Show()
@@ -452,6 +462,7 @@ Public Class SalesTests
                 uow.CommitChanges()
             End Using
             Dim main As New MainForm2()
+            AddHandler host.Disposed, Sub() main.Dispose()
             Dim archive = OpenArchive(host)
             archive.GetRecordView().FocusedRowHandle = 0
             OnDialog(Of CustomerPickerForm)(Sub(f) f.OkButton.PerformClick())
@@ -561,6 +572,7 @@ Public Class SalesTests
                                                                                     f.Close()
                                                                                 End Sub)
             page.ActionsButton.PerformClick()
+            page.ActionsButton.HideDropDown()
             Assert.Contains(preview, Function(l) l.StartsWith("Vaso") AndAlso l.Contains((24.4D).ToString("c")))
         End Using
     End Sub
@@ -581,6 +593,7 @@ Public Class SalesTests
             End Using
             SaveQuotes(1)
             Dim main As New MainForm2()
+            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page = OpenQuotes(host)
             OnDialog(Of EmailComposeForm)(Sub(f) f.AcceptButton.PerformClick())
             page.PreviewButton.PerformClick()
@@ -602,6 +615,7 @@ Public Class SalesTests
             End Using
             SaveQuotes(1)
             Dim main As New MainForm2()
+            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page = OpenQuotes(host)
             Dim rows As List(Of String) = Nothing
             OnDialog(Of DocumentIssueForm)(Sub(f)
@@ -640,6 +654,7 @@ Public Class SalesTests
         Using answers = AnswerMessages(), host As New Form()
             quote = SaveQuotes(1)(0)
             Dim main As New MainForm2()
+            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page = OpenQuotes(host)
             OnDialog(Of DocumentEditDialog)(Sub(f)
                                                 OnDialog(Of DataEntryForm3)(Sub(g)
@@ -713,6 +728,7 @@ Public Class SalesTests
                                                                                     f.Close()
                                                                                 End Sub)
             page.btn_print.PerformClick()
+            page.btn_print.HideDropDown()
             Assert.Contains(preview, Function(l) l.StartsWith("ART1  Vaso  4"))
         End Using
     End Sub
