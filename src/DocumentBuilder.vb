@@ -264,7 +264,6 @@ Public NotInheritable Class DocumentBuilder
         Dim doc As New docTes(_session)
         doc.gid = Guid.NewGuid()
         doc.dataCreazione = now
-        If Startup.GetCurrentCompany() IsNot Nothing Then doc.idAzienda = _session.GetObjectByKey(Of Company)(Startup.GetCurrentCompany().gid)
         doc.tipoDoc = tipoDoc
         doc.data = now
         doc.dataDoc = now
@@ -394,7 +393,6 @@ Public NotInheritable Class DocumentBuilder
         doc.gid = Guid.NewGuid()
         doc.tipoDoc = tipoDoc
         doc.dataCreazione = Date.Now
-        If Startup.GetCurrentCompany() IsNot Nothing Then doc.idAzienda = _session.GetObjectByKey(Of Company)(Startup.GetCurrentCompany().gid)
         doc.data = day
         doc.dataDoc = day
         doc.numDoc = NextNumber(Of savedDocTes)(tipoDoc, day.Year)
