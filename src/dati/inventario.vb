@@ -23,7 +23,7 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property articolo_alias As String
         <PersistentAlias("gidArticolo.idDipartimento")> Public ReadOnly Property reparto As Dipartimenti
         <PersistentAlias("correzione")> Public ReadOnly Property Quantita As Decimal
-        <PersistentAlias("gidArticolo.unitaDiMisura")> Public ReadOnly Property unita_di_misura As unitaDiMisura
+        <PersistentAlias("correzione")> Public ReadOnly Property unita_di_misura As Decimal
         Public Property Barcode As String
     End Class
 End Namespace

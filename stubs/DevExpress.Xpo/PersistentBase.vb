@@ -146,10 +146,23 @@ Namespace DevExpress.Xpo
     <TypeDescriptionProvider(GetType(PlaceholderRecordPropertiesProvider))>
     Public Class XPBaseObject
         Inherits PersistentBase
+        Implements IEditableObject
+
         Public Sub New()
         End Sub
         Public Sub New(session As Session)
             MyBase.New(session)
+        End Sub
+
+        Private Sub BeginEdit() Implements IEditableObject.BeginEdit
+        End Sub
+
+        Private Sub CancelEdit() Implements IEditableObject.CancelEdit
+        End Sub
+
+        ' A row that a grid posts is saved: at once in a plain session, with the commit in a unit of work.
+        Private Sub EndEdit() Implements IEditableObject.EndEdit
+            Save()
         End Sub
     End Class
 

@@ -572,12 +572,14 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
         End Sub
 
-        ''' <summary>Raises RowUpdated for the row whose cells were changed.</summary>
+        ''' <summary>Ends the edit of the row whose cells were changed (an editable record takes it, a persistent one is saved) and raises RowUpdated.</summary>
         Private Sub PostRow()
             If _dirtyRow = NoRow Then Return
             Dim h = _dirtyRow
             _dirtyRow = NoRow
-            If IsValidRowHandle(h) Then RaiseEvent RowUpdated(Me, New RowObjectEventArgs(h, _rows(h)))
+            If Not IsValidRowHandle(h) Then Return
+            TryCast(_rows(h), IEditableObject)?.EndEdit()
+            RaiseEvent RowUpdated(Me, New RowObjectEventArgs(h, _rows(h)))
         End Sub
 
         Public Sub DeleteRow(rowHandle As Integer)

@@ -102,6 +102,50 @@ Public Class StockTests
         End Using
     End Sub
 
+    ' Inventory page: a count typed in the grid's count column is kept when the user moves to the next row, and applying the
+    ' counts books the difference (a load of 2 for the article of 5 counted 7) as a stock movement.
+    <Fact>
+    Public Sub CountTypedInTheInventoryGridIsApplied()
+        UseFreshStore()
+        Dim main As New MainForm2()
+        Startup.SetMainForm(main)
+        SaveArticle("A1", "8000000000024")
+        SaveArticle("B1", "8000000000017")
+        InventoryOperations.GenerateInventory(InventoryOperations.InventoryScope.AllProducers, Nothing)
+        GetType(MainForm2).GetField("ServiceRestricted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(main, False)
+        Using UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-inventory-" & Guid.NewGuid().ToString("N")))
+            ' As the first start stores it: this workstation's id, which every movement records.
+            SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), Guid.NewGuid().ToString(), ResourceStringResolver.GetString(358670069))
+            Try
+                main.Show()
+                Application.DoEvents()
+                AllButtons(main).Single(Function(b) b.Tag Is main.Tile88).PerformClick()
+                Dim view = CType(main.GetWindowsUIView().ActiveDocument.Control, InventoryView)
+                Dim table = Controls(view.GridControl).OfType(Of DataGridView)().Single()
+                Dim count = table.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Tag Is view.ButtonColumn).Index
+                Dim row = Enumerable.Range(0, view.GridView.RowCount).Single(Function(r) CStr(view.GridView.GetRowCellValue(r, "idArticolo")) = "A1")
+                table.CurrentCell = table(count, row)
+                table.BeginEdit(True)
+                view.GridView.ActiveEditor.EditValue = 7D
+                view.GridView.CloseEditor()
+                table.CurrentCell = table(count, 1 - row)
+                Using AnswerMessages()
+                    view.DetailButton.PerformClick()
+                End Using
+            Finally
+                main.Hide()
+            End Try
+        End Using
+        Using uow As New UnitOfWork()
+            Dim moved = Assert.Single(New XPCollection(Of logMov)(uow))
+            Assert.Equal((2D, "CORREZIONE DELLE ESISTENZE"), (moved.qta, moved.chiamante))
+        End Using
+    End Sub
+
+    Private Shared Function Controls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(Controls(k)))
+    End Function
+
     <Fact>
     Public Sub DeletesTheFocusedLockOnly()
         UseFreshStore()
