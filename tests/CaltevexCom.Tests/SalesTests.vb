@@ -106,7 +106,8 @@ Public Class SalesTests
 
     ' The till as the main window's alert tile opens it, behind the licence check as Startup does after it: settings and a
     ' database of the test's own, built and seeded by the first start under the workstation id PrepareDatabase stores, with
-    ' three articles (2.50, 4.00 and 25.00 with VAT, the seeded VAT code and department, stock 10) and a customer.
+    ' three articles (2.50, 4.00 and 25.00 with VAT, the seeded VAT code and department, stock 10) and a customer (105, with
+    ' payment terms).
     Private Shared Function OpenTill(dir As String) As ctlEmissioneDocumento
         Dim dbFile = DevExpress.Xpo.DB.AccessConnectionProvider.GetConnectionString(IO.Path.Combine(dir, "DatiCalex.mdb"), String.Empty, String.Empty)
         SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), Guid.NewGuid.ToString(), ResourceStringResolver.GetString(358670069))
@@ -120,7 +121,8 @@ Public Class SalesTests
             For i = 0 To 2
                 Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "A" & (i + 1), .descrizione = "Articolo " & (i + 1), .listinoVenditaIvato = prices(i), .listinoVendita = Math.Round(prices(i) / 1.22D, 2), .idCodiceIVA = iva, .idDipartimento = dep, .movimentaMagazzino = True, .giacenza = 10D}
             Next
-            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .descrizione = "Rossi", .idCliente = 105, .idTipoCliente = New XPCollection(Of tipoCliente)(uow).First()}
+            Dim terms As New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Rimessa diretta", .idTipoPagamento = New XPCollection(Of tipoPagamento)(uow).First()}
+            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .descrizione = "Rossi", .idCliente = 105, .idTipoCliente = New XPCollection(Of tipoCliente)(uow).First(), .idPagamento = terms}
             Dim company As New Company(uow) With {.gid = Guid.NewGuid(), .dataCreazione = Now, .dataUltimaModifica = Now}
             uow.CommitChanges()
         End Using
@@ -300,6 +302,66 @@ Public Class SalesTests
                 Using uow As New UnitOfWork()
                     Dim moves = New XPCollection(Of logMov)(uow).Select(Function(m) uow.GetObjectByKey(Of articolo)(m.articolo).idArticolo & " " & m.qta.ToString("0")).OrderBy(Function(x) x)
                     Assert.Equal({"A1 12", "PK6 2"}, moves)
+                End Using
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
+    ' Job: an invoice from the till, to the sale's customer with an invoice type picked in the invoice window, is issued with
+    ' the sale's rows (demo mode allows the first three invoices).
+    <Fact>
+    Public Sub InvoiceFromTheTillIsIssuedWithTheSaleRows()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                Using s As New Session()
+                    till.LoadClient(New XPCollection(Of cliente)(s).Single(Function(c) c.idCliente = 105).gid)
+                End Using
+                AddLine(till, "A1")
+                AddLine(till, "A2")
+                OnDialog(Of DataEntryForm3)(Sub(f)
+                                                f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
+                                                f.GetInvoiceButton().PerformClick()
+                                            End Sub)
+                Using AnswerMessages()
+                    till._printButton.PerformClick()
+                End Using
+                Using uow As New UnitOfWork()
+                    Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
+                    Assert.Equal("Rossi", invoice.idCliente.descrizione)
+                    Assert.Equal(6.5D, invoice.totDocIvato)
+                    Assert.Equal({"A1", "A2"}, invoice.docRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
+                End Using
+                Assert.Equal(0, till.GetTempDocuments().Count)
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
+    ' Job: a quote from the till, behind its licence gate (the window the order button opens when the licence allows it, on
+    ' the sale's rows and customer): saving it keeps the rows as a quote for the customer.
+    <Fact>
+    Public Sub QuoteFromTheTillBehindItsGateKeepsTheSaleRows()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
+                till.LoadClient(customer.gid)
+                AddLine(till, "A1")
+                AddLine(till, "A2")
+                Using answers = AnswerMessages(), quote As New DataEntryForm2(customer, till.GetSecondarySession(), Guid.Empty)
+                    OnDialog(Of DataEntryForm2)(Sub(f) f.btnsalva.PerformClick())
+                    Assert.Equal(DialogResult.OK, quote.ShowDialog(till.ParentForm))
+                End Using
+                Using uow As New UnitOfWork()
+                    Dim saved = Assert.Single(New XPCollection(Of savedDocTes)(uow))
+                    Assert.Equal("Rossi", saved.idCliente.descrizione)
+                    Assert.Equal({"A1", "A2"}, saved.savedDocRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
                 End Using
             Finally
                 CloseTill(till)
