@@ -128,9 +128,8 @@ Friend Module DocumentXml
     End Sub
 
     Public Function ReadGuidList(ByVal xmlDoc As XmlDocument) As List(Of Guid)
-        ' Only a root element named "riblo" matches, so the list holds at most one Guid and is
-        ' empty when the root has another name.
-        Dim nodes As XmlNodeList = xmlDoc.SelectNodes("riblo")
+        ' The vouchers' keys, as WriteVouchersXml writes them.
+        Dim nodes As XmlNodeList = xmlDoc.SelectNodes("//buoni/buono/gid")
         Dim guids As New List(Of Guid)
         For Each node As XmlNode In nodes
             guids.Add(New Guid(node.InnerText))

@@ -195,7 +195,6 @@ Public Class SalesTests
         End Using
     End Sub
 
-    ' Job 88: deleting a saved document removes it with its rows and transport data, and leaves the others.
     ' Job: parking a receipt at the till keeps its rows and customer aside and empties the till; recalling it (the import
     ' button, the parked receipt picked) brings them back.
     <Fact>
@@ -221,6 +220,25 @@ Public Class SalesTests
                 CloseTill(till)
             End Try
         End Using
+    End Sub
+
+    ' A parked receipt's vouchers are read back under the names they are written with, so recalling it applies them again.
+    <Fact>
+    Public Sub ParkedVouchersAreReadBackAsWritten()
+        UseFreshStore()
+        Dim keys As New List(Of Guid)
+        Dim xml As New Xml.XmlDocument()
+        Using uow As New UnitOfWork(), ms As New IO.MemoryStream(), writer As New Xml.XmlTextWriter(ms, Text.Encoding.UTF8)
+            Dim vouchers = Enumerable.Range(1, 2).Select(Function(i) New buoni(uow) With {.gid = Guid.NewGuid(), .importo = i}).ToList()
+            keys.AddRange(vouchers.Select(Function(v) v.gid))
+            writer.WriteStartElement("receipt")
+            DocumentXml.WriteVouchersXml(vouchers, writer)
+            writer.WriteEndElement()
+            writer.Flush()
+            ms.Position = 0
+            xml.Load(ms)
+        End Using
+        Assert.Equal(keys, DocumentXml.ReadGuidList(xml))
     End Sub
 
     ' Jobs: a discount typed on a line (the discount cell's dialog) prices that line, and one given as a percentage on the
@@ -428,6 +446,7 @@ Public Class SalesTests
         End Using
     End Sub
 
+    ' Job 88: deleting a saved document removes it with its rows and transport data, and leaves the others.
     <Fact>
     Public Sub DeletesASavedDocumentWithItsRowsAndData()
         UseFreshStore()
