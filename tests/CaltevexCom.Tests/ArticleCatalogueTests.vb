@@ -201,4 +201,37 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
+    ' Web categories page (New, Edit): a category gets the name typed and a slug made from it, a second one the first as the parent
+    ' picked, and an edit saves the name typed.
+    <Fact>
+    Public Sub WebCategoriesAreNamedAsTypedUnderTheParentPicked()
+        UseFreshStore()
+        Dim page As New CategoryManagerForm()
+        OnPage(page, Sub(bar)
+                         For Each name In {"Uomo", "Maglie"}
+                             OnDialog(Of CategoryEditForm2)(Sub(f)
+                                                                EditWindowFieldsTests.Typed(f.TitleEdit, name)
+                                                                If name = "Maglie" Then
+                                                                    f.ParentLookup.ItemIndex = 0
+                                                                    f.ParentLookup.DoValidate()
+                                                                End If
+                                                                f.ConfirmDialog()
+                                                            End Sub)
+                             bar.FirstButton.PerformClick()
+                         Next
+                         page.MainView.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(i) CType(page.MainView.GetRow(i), categoriaWeb).descrizione = "Uomo")
+                         OnDialog(Of CategoryEditForm2)(Sub(f)
+                                                            EditWindowFieldsTests.Typed(f.TitleEdit, "Uomo e ragazzo")
+                                                            f.ConfirmDialog()
+                                                        End Sub)
+                         bar.ThirdButton.PerformClick()
+                     End Sub)
+        Using uow As New UnitOfWork()
+            Dim categories = New XPCollection(Of categoriaWeb)(uow).ToDictionary(Function(c) c.slug)
+            Assert.Equal({"maglie", "uomo"}, categories.Keys.OrderBy(Function(k) k))
+            Assert.Equal("Uomo e ragazzo", categories("uomo").descrizione)
+            Assert.Equal(categories("uomo").gid, categories("maglie").reparto)
+        End Using
+    End Sub
+
 End Class

@@ -147,6 +147,7 @@ Friend Module TestData
         Private ReadOnly listener As New Net.HttpListener()
         Friend ReadOnly Url As String
         Friend ReadOnly Requests As New List(Of String)
+        Friend ReadOnly Bodies As New List(Of String)
 
         Friend Sub New(reply As String)
             Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
@@ -161,6 +162,7 @@ Friend Module TestData
                                                           Dim c = listener.GetContext()
                                                           SyncLock Requests
                                                               Requests.Add(c.Request.HttpMethod & " " & c.Request.RawUrl)
+                                                              Bodies.Add(New IO.StreamReader(c.Request.InputStream).ReadToEnd())
                                                           End SyncLock
                                                           Dim b = Text.Encoding.UTF8.GetBytes(reply)
                                                           c.Response.OutputStream.Write(b, 0, b.Length)

@@ -176,4 +176,38 @@ Public Class WebTests
         End Using
     End Sub
 
+    ' Publishing an article to the web shop (the article list's web button), here a shop server on this machine named in the shop
+    ' settings: the article leaves in a request, and the ids the shop answers with are stored with the article.
+    <Fact>
+    Public Sub PublishedArticleReachesTheShopAndKeepsItsReply()
+        UseFreshStore()
+        Startup.SetMainForm(New MainForm2())
+        Dim shopId = Guid.NewGuid()
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), shop As New LocalWebServer("{""rid"":""" & shopId.ToString() & """,""idWC"":41,""idPS"":7}")
+            Using form As New SettingsForm()
+                form.Show()
+                form.HostEdit.Text = shop.Url
+                form.KeyEdit.Text = "ck_test"
+                form.SecretEdit.Text = "cs_test"
+                form.SaveButton.PerformClick()
+            End Using
+            Using uow As New UnitOfWork()
+                Dim a = ArticleScreensTests.StoredArticle(uow, "MAG01", 0D)
+                Dim link As New articoloCategorieWeb(uow) With {.gid = Guid.NewGuid, .articolo = a, .categoriaWeb = New categoriaWeb(uow) With {.gid = Guid.NewGuid, .descrizione = "Uomo", .slug = "uomo"}}
+                uow.CommitChanges()
+            End Using
+            ArticleScreensTests.OnArticleList(Sub(page, view)
+                                                  view.FocusedRowHandle = 0
+                                                  page.GetTopPanel().SixthButton.PerformClick()
+                                              End Sub, New List(Of String))
+            ' The requests go encrypted with the key and IV of ServiceClientBase.
+            Dim aes As New Caltevex.com.Sicurezza.dnCrypt(Convert.FromBase64String("PLACEHOLDERIVBASE64000=="), Convert.FromBase64String("PLACEHOLDERKEYBASE6400000000000000000000000="), Caltevex.com.Sicurezza.eALGORITMO.Rijndael)
+            Assert.Contains(shop.Bodies, Function(b) b <> "" AndAlso aes.Decodifica(b).Contains("""MAG01"""))
+        End Using
+        Using uow As New UnitOfWork()
+            Dim published = New XPCollection(Of articolo)(uow).Single()
+            Assert.Equal((shopId, 41, 7), (published.rid, published.idWC, published.idPS))
+        End Using
+    End Sub
+
 End Class
