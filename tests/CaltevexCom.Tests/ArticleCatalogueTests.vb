@@ -169,31 +169,36 @@ Public Class ArticleCatalogueTests
             Dim a As New articolo(uow) With {.gid = Guid.NewGuid, .idArticolo = "MAG01", .idCodiceIVA = vat}
             uow.CommitChanges()
         End Using
+        Dim main = Startup.GetMainForm()
         Startup.SetMainForm(New MainForm2())
-        Using AnswerMessages()
-            Dim page As New PriceListForm()
-            OnPage(page, Sub(bar)
-                             bar.SetFirstButtonEnabled(True)
-                             bar.SetSeventhButtonEnabled(True)
-                             OnDialog(Of ListinoEditForm)(Sub(f)
-                                                              EditWindowFieldsTests.Typed(f.NameEdit, "Ingrosso")
-                                                              f.ConfirmDialog()
-                                                          End Sub)
-                             bar.FirstButton.PerformClick()
-                             Using uow As New UnitOfWork()
-                                 PriceListArticleFactory.AddPriceListArticle(Assert.Single(New XPCollection(Of listino)(uow)), New XPCollection(Of articolo)(uow).Single(), 12.2D, Nothing, Nothing)
-                                 uow.CommitChanges()
-                             End Using
-                             page.GridView.FocusedRowHandle = 0
-                             OnDialog(Of ListinoEditForm)(Sub(f)
-                                                              EditWindowFieldsTests.Typed(f.NameEdit, "Grossisti")
-                                                              f.ConfirmDialog()
-                                                          End Sub)
-                             bar.SecondButton.PerformClick()
-                             page.GridView.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(i) CType(page.GridView.GetRow(i), listino).descrizione = "Ingrosso")
-                             bar.FourthButton.PerformClick()
-                         End Sub)
-        End Using
+        Try
+            Using AnswerMessages()
+                Dim page As New PriceListForm()
+                OnPage(page, Sub(bar)
+                                 bar.SetFirstButtonEnabled(True)
+                                 bar.SetSeventhButtonEnabled(True)
+                                 OnDialog(Of ListinoEditForm)(Sub(f)
+                                                                  EditWindowFieldsTests.Typed(f.NameEdit, "Ingrosso")
+                                                                  f.ConfirmDialog()
+                                                              End Sub)
+                                 bar.FirstButton.PerformClick()
+                                 Using uow As New UnitOfWork()
+                                     PriceListArticleFactory.AddPriceListArticle(Assert.Single(New XPCollection(Of listino)(uow)), New XPCollection(Of articolo)(uow).Single(), 12.2D, Nothing, Nothing)
+                                     uow.CommitChanges()
+                                 End Using
+                                 page.GridView.FocusedRowHandle = 0
+                                 OnDialog(Of ListinoEditForm)(Sub(f)
+                                                                  EditWindowFieldsTests.Typed(f.NameEdit, "Grossisti")
+                                                                  f.ConfirmDialog()
+                                                              End Sub)
+                                 bar.SecondButton.PerformClick()
+                                 page.GridView.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(i) CType(page.GridView.GetRow(i), listino).descrizione = "Ingrosso")
+                                 bar.FourthButton.PerformClick()
+                             End Sub)
+            End Using
+        Finally
+            Startup.SetMainForm(main)
+        End Try
         Using uow As New UnitOfWork()
             Dim list = Assert.Single(New XPCollection(Of listino)(uow))
             Assert.Equal("Grossisti", list.descrizione)

@@ -139,8 +139,8 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
-    ' The article list as the main window shows it, with the first article focused; the message boxes its jobs show are
-    ' answered Yes (or OK) and their captions kept in asked.
+    ' The article list as the main window shows it (a main window set as the program's own, the one before and its log window back afterwards);
+    ' the message boxes its jobs show are answered Yes (or OK) and their captions kept in asked.
     Friend Shared Sub OnArticleList(job As Action(Of ArticleListForm, DevExpress.XtraGrid.Views.Grid.GridView), asked As List(Of String))
         Dim answer As EventHandler = Sub()
                                          Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(fm) fm.GetType().Name = "MessageBoxForm")
@@ -149,6 +149,8 @@ Public Class ArticleScreensTests
                                          box.DialogResult = If(box.Controls.OfType(Of Button)().Count() > 1, DialogResult.Yes, DialogResult.OK)
                                      End Sub
         AddHandler Application.Idle, answer
+        Dim main = Startup.GetMainForm(), log = Startup.GetLogWindow()
+        Startup.SetMainForm(New MainForm2())
         Try
             Using host As New Form(), page As New ArticleListForm With {.Dock = DockStyle.Fill}
                 host.Controls.Add(page)
@@ -158,6 +160,8 @@ Public Class ArticleScreensTests
             End Using
         Finally
             RemoveHandler Application.Idle, answer
+            Startup.SetMainForm(main)
+            Startup.SetLogWindow(log)
         End Try
     End Sub
 
@@ -248,7 +252,6 @@ Public Class ArticleScreensTests
     <Fact>
     Public Sub MassEditSavesTheNewPriceOfTheFilteredArticles()
         UseFreshStore()
-        Startup.SetMainForm(New MainForm2())
         Using uow As New UnitOfWork()
             StoredArticle(uow, "MAG01", 0D)
             StoredArticle(uow, "PAN01", 0D).idCodiceIVA = Nothing

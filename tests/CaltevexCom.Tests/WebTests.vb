@@ -181,7 +181,6 @@ Public Class WebTests
     <Fact>
     Public Sub PublishedArticleReachesTheShopAndKeepsItsReply()
         UseFreshStore()
-        Startup.SetMainForm(New MainForm2())
         Dim shopId = Guid.NewGuid()
         Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), shop As New LocalWebServer("{""rid"":""" & shopId.ToString() & """,""idWC"":41,""idPS"":7}")
             Using form As New SettingsForm()
