@@ -121,8 +121,8 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
-    ' Families page (New, Edit): the name and prices typed and the VAT code, producer, category and department picked in the family
-    ' window are saved with the family; an edit saves the name typed.
+    ' Families page (New, Edit): the name and prices typed, the VAT code, producer, category and department picked and a web
+    ' attribute added in the family window are saved with the family; an edit saves the name typed.
     <Fact>
     Public Sub FamilyKeepsWhatIsTypedAndPickedInItsWindow()
         UseFreshStore()
@@ -142,6 +142,12 @@ Public Class ArticleCatalogueTests
                                                                lookup.DoValidate()
                                                            Next
                                                            EditWindowFieldsTests.Typed(f.txtPrezzoListinoNonIvato, 30D)
+                                                           OnDialog(Of FaxEntryDialog)(Sub(d)
+                                                                                           d.FirstTextEdit.EditValue = "Materiale"
+                                                                                           d.SecondTextEdit.EditValue = "Cotone"
+                                                                                           d.OkButton.PerformClick()
+                                                                                       End Sub)
+                                                           AllControls(f).OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Name = "AddAttribute").PerformClick()
                                                            f.ConfirmDialog()
                                                        End Sub)
                          bar.FirstButton.PerformClick()
@@ -156,6 +162,7 @@ Public Class ArticleCatalogueTests
             Dim family = Assert.Single(New XPCollection(Of famiglia)(uow))
             Assert.Equal(("Maglie uomo", 30D), (family.descrizione, family.listinoVendita))
             Assert.Equal((22D, "AB", 7, 1), (family.idCodiceIVA.Percentuale, family.idProduttore.codiceAlfa, family.idMerceologica.idMerceologica, family.idDipartimento.idDipartimento))
+            Assert.Contains("""Cotone""", family.attributiNonVariabili)
         End Using
     End Sub
 
@@ -238,5 +245,9 @@ Public Class ArticleCatalogueTests
             Assert.Equal(categories("uomo").gid, categories("maglie").reparto)
         End Using
     End Sub
+
+    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
+    End Function
 
 End Class
