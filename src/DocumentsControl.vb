@@ -734,8 +734,10 @@ Public NotInheritable Class DocumentsControl
             Dim TmpFile As String = String.Format(ResourceStringResolver.GetString(359000377), curr_doc.numDoc, curr_doc.dataDoc)
             Dim TmpFolder As String = Path.Combine(AppPaths.GetLogFilePath(), TmpFile + ResourceStringResolver.GetString(359000326))
 
-            ' A stale PDF with the same name is removed before export.
+            ' A stale PDF with the same name is removed before export; the folder is made when missing, as the
+            ' other exports to it do.
             If File.Exists(TmpFolder) Then File.Delete(TmpFolder)
+            Directory.CreateDirectory(AppPaths.GetLogFilePath())
             '
             ' Faccio l'export
             SavedDocumentService.ExportDocumentToPdf(curr_doc, TmpFolder, String.Empty)

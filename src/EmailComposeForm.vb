@@ -86,13 +86,14 @@ Public Class EmailComposeForm
         SetSubject(subject)
     End Sub
 
-    Friend Sub addMessage(ByVal text As String)
-        RichEditControl2.Document.AppendText(text)
-        RichEditControl2.Document.AppendParagraph()
+    ''' <summary>The mail helper hands its files here (MailDialogHelper2.ShowComposeAndSend's third list).</summary>
+    Friend Sub addMessage(ByVal path As String)
+        AddAttachment(path)
     End Sub
 
-    Friend Sub addHtml(ByVal html As String)
-        RichEditControl2.Document.InsertHtmlText(RichEditControl2.Document.Range.End, html)
+    ''' <summary>The mail helper hands its recipients here (ShowComposeAndSend's first list).</summary>
+    Friend Sub addHtml(ByVal address As String)
+        AddRecipient(address)
     End Sub
 
     Friend Function GetBodyEditor() As DevExpress.XtraRichEdit.RichEditControl

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The web service settings: host, key and secret, the texts shown for the shop, and the user,
-''' address and path of the endpoint. All are stored in the settings file, in their own section.
+''' The web service settings: host, key and secret, and the texts shown for the shop, stored in the settings file in
+''' their own section; and the configuration's three advanced values, which AdvancedOptions keeps.
 ''' </summary>
 Friend NotInheritable Class EndpointProvider
     Private Const Section As String = "EndpointProvider"
@@ -50,24 +50,26 @@ Friend NotInheritable Class EndpointProvider
         Store("Secret", value)
     End Sub
 
-    ''' <summary>The endpoint's user, address and path, as the configuration window shows and saves them.</summary>
+    ''' <summary>The three values of the configuration's advanced page, as it shows and saves them, are the advanced options
+    ''' that the program reads: the daily report's recipients, the address documents are mailed to, and the value that
+    ''' offers the period report's mail.</summary>
     Friend Shared Function GetFirstEndpoint() As String
-        Return Read("UserName")
+        Return AdvancedOptions.GetReportRecipient()
     End Function
     Friend Shared Sub SetUserName(ByVal value As String)
-        Store("UserName", value)
+        AdvancedOptions.SetReportRecipient(value)
     End Sub
     Friend Shared Function GetSecondEndpoint() As String
-        Return Read("Address")
+        Return AdvancedOptions.uzl()
     End Function
     Friend Shared Sub SetAddress(ByVal value As String)
-        Store("Address", value)
+        AdvancedOptions.SetMailRecipient(value)
     End Sub
     Friend Shared Function GetThirdEndpoint() As String
-        Return Read("Path")
+        Return AdvancedOptions.CalendarioAnno()
     End Function
     Friend Shared Sub SetPath(ByVal value As String)
-        Store("Path", value)
+        AdvancedOptions.SetCalendarioAnno(value)
     End Sub
 
     ''' <summary>The key and secret that sign the service requests.</summary>

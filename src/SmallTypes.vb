@@ -249,6 +249,10 @@ Friend NotInheritable Class AdvancedOptions
         Return CStr(Read("ReportRecipient", String.Empty))
     End Function
 
+    Friend Shared Sub SetReportRecipient(ByVal value As String)
+        Write("ReportRecipient", value)
+    End Sub
+
     Friend Shared Function uzj() As String
         Return GetReportRecipient()
     End Function
@@ -258,7 +262,15 @@ Friend NotInheritable Class AdvancedOptions
         Return CStr(Read("MailRecipient", String.Empty))
     End Function
 
+    Friend Shared Sub SetMailRecipient(ByVal value As String)
+        Write("MailRecipient", value)
+    End Sub
+
     Friend Shared Function CalendarioAnno() As String
         Return CStr(Read("CalendarioAnno", String.Empty))
     End Function
+
+    Friend Shared Sub SetCalendarioAnno(ByVal value As String)
+        Write("CalendarioAnno", value)
+    End Sub
 End Class

@@ -37,6 +37,70 @@ Public Class SettingsTests
         End Using
     End Sub
 
+    ' Types the mail server and the report and mail recipients (the advanced page's first two values, with its third, which
+    ' offers the period report's mail) into the configuration window and saves them with OK; the company is the current one.
+    Private Shared Sub ConfigureRecipients(cfg As ConfigurationForm, mail As LocalMailServer)
+        Startup.SetCurrentCompany(New Company(New Session()) With {.gid = Guid.NewGuid(), .descrizione = "Negozio", .email = "negozio@test.example"})
+        Startup.GetCurrentCompany().Save()
+        cfg.GetSmtpHostEdit().EditValue = "127.0.0.1"
+        cfg.GetSmtpPortEdit().EditValue = mail.Port
+        cfg.GetEndpointEdit1().EditValue = "titolare@test.example"
+        cfg.GetEndpointEdit2().EditValue = "commercialista@test.example"
+        cfg.GetEndpointEdit3().EditValue = "2025"
+        Press(cfg, "OkButton")
+    End Sub
+
+    ' Report recipient: the period report's mail (its export button) goes to the report recipient the configuration saved.
+    <Fact>
+    Public Sub PeriodReportIsMailedToTheConfiguredRecipient()
+        WithConfiguration(
+            Sub(cfg)
+                Dim main As New MainForm2()
+                Using mail As New LocalMailServer(), report As New frmReportGiornaliero()
+                    ConfigureRecipients(cfg, mail)
+                    report.Show()
+                    report.ExportButton.PerformClick()
+                    Dim until = Now.AddSeconds(20)
+                    While mail.Messages.Count = 0 AndAlso Now < until
+                        Application.DoEvents()
+                    End While
+                    Dim sent = Assert.Single(mail.Messages)
+                    Assert.Contains("To: titolare@test.example", sent)
+                    Assert.Contains("From: negozio@test.example", sent)
+                End Using
+            End Sub)
+    End Sub
+
+    ' Mail recipient: the saved documents page mails the chosen document's PDF to the mail recipient the configuration saved.
+    <Fact>
+    Public Sub SavedDocumentIsMailedToTheConfiguredRecipient()
+        WithConfiguration(
+            Sub(cfg)
+                Dim main As New MainForm2()
+                Using mail As New LocalMailServer(), host As New Form(), answers = AnswerMessages(DialogResult.OK, New List(Of String))
+                    ConfigureRecipients(cfg, mail)
+                    Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+                        DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVenditaIvato = 12.2D}, scratch, 1D)
+                        Dim data As New SavedDocumentService()
+                        data.SetTimestamp(Today)
+                        Dim note = New DocumentBuilder(uow).SaveHeader(New XPCollection(Of tmp.tmpDoc)(scratch), New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi"}, Guid.Empty, True, data, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote))
+                        uow.CommitChanges()
+                    End Using
+                    Dim page As New DocumentsControl()
+                    host.Controls.Add(page)
+                    host.Show()
+                    page.xpcDocumenti.Criteria = Nothing
+                    page.xpcDocumenti.Reload()
+                    page.grid_row.SelectRow(0)
+                    OnDialog(Of EmailComposeForm)(Sub(f) f.DialogResult = DialogResult.OK)
+                    page.btnMail.PerformClick()
+                    Dim sent = Assert.Single(mail.Messages)
+                    Assert.Contains("To: commercialista@test.example", sent)
+                    Assert.Contains("content-disposition: attachment", sent)
+                End Using
+            End Sub)
+    End Sub
+
     ' Fiscal and receipt printer settings: each printer type's settings window (its Open button, by the type chosen) saves what
     ' is typed; the one whose report folder is required stays open without it.
     <Fact>
