@@ -250,6 +250,7 @@ Namespace Global.CALTEVEX.COM.dati
         <PersistentAlias("listinoVenditaIvato")> Public ReadOnly Property prezzol As Decimal
         <PersistentAlias("idArticolo")> Public ReadOnly Property codart As String
         <PersistentAlias("idArticolo")> Public ReadOnly Property fkArticolo As String
+        <PersistentAlias("codiceFornitore")> Public ReadOnly Property idArticoloFornitore As String
         Public Property Chiave As String
         Public Property ChiaveLocale As String
         Public Property CodiceProduttore As String

@@ -1,4 +1,4 @@
-' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier.
+' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML.
 Imports System.Windows.Forms
 
 Public Class PurchaseTests
@@ -152,6 +152,147 @@ Public Class PurchaseTests
             Assert.Equal({"content-disposition: attachment; filename=""Odine 5 - Creato il 04-03-2025 10.05.00.pdf"""}, attached)
             IO.File.Delete(pdf)
         End Using
+    End Sub
+
+    ' A supplier with two articles (supplier codes F-1 and F-2) and an open order of six of each, as the reorder page saves it.
+    Private Shared Function SaveOrder() As Guid
+        Using uow As New UnitOfWork()
+            Dim s As New fornitore(uow) With {.gid = Guid.NewGuid(), .descrizione = "Forniture Srl"}
+            Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D}
+            Dim order As New ordineTes(uow) With {.gid = Guid.NewGuid(), .numOrdine = 1, .fornitore = s}
+            For Each i In {1, 2}
+                Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "A" & i, .codiceFornitore = "F-" & i, .fornitore = s, .movimentaMagazzino = True, .prezzoAcquisto = 5D * i, .ordinato = 6D, .idCodiceIVA = vat}
+                Dim r As New ordineRig(uow) With {.gid = Guid.NewGuid(), .ordine = order, .articolo = a, .qtaOrdinata = 6D, .nRiga = i}
+            Next
+            uow.CommitChanges()
+            Return order.gid
+        End Using
+    End Function
+
+    ' Job: deleting an open supplier order from the orders page removes it with its rows and gives back the ordered stock.
+    <Fact>
+    Public Sub OrdersPageDeletesAnOpenOrder()
+        UseFreshStore()
+        Using answers = AnswerMessages(), host As New Form()
+            SaveOrder()
+            Dim page As New OrderListControl()
+            host.Controls.Add(page)
+            host.Show()
+            page.OrderGridView.FocusedRowHandle = 0
+            page.DeleteButton.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of ordineTes)(uow))
+            Assert.Empty(New XPCollection(Of ordineRig)(uow))
+            Assert.All(New XPCollection(Of articolo)(uow), Sub(a) Assert.Equal(0D, a.ordinato))
+        End Using
+    End Sub
+
+    ' Job: receiving a supplier order on the delivery page (all delivered, confirmed) closes it, takes its rows off the ordered
+    ' stock and records a stock load for each.
+    <Fact>
+    Public Sub DeliveryPageReceivesAnOrder()
+        UseFreshStore()
+        Dim order As Guid
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-deliverypage-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Form()
+            UseWorkstation()
+            order = SaveOrder()
+            Dim main As New MainForm2()
+            AddHandler host.Disposed, Sub() main.Dispose()
+            Dim page As New OrderDeliveryControl()
+            host.Controls.Add(page)
+            host.Show()
+            page.LookUpEdit.EditValue = order
+            page.DeliverAllButton.PerformClick()
+            page.ProcessButton.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.True(uow.GetObjectByKey(Of ordineTes)(order).chiuso)
+            Assert.All(New XPCollection(Of articolo)(uow), Sub(a) Assert.Equal(0D, a.ordinato))
+            Assert.Equal({6D, 6D}, New XPCollection(Of logMov)(uow).Select(Function(m) m.qta))
+        End Using
+    End Sub
+
+    ' The purchase import page as the main window opens it.
+    Private Shared Function OpenPurchaseImport(host As Form) As PurchaseImportForm
+        Dim page As New PurchaseImportForm()
+        host.Controls.Add(page)
+        host.Show()
+        Return page
+    End Function
+
+    ' Job: a spreadsheet of supplier codes and quantities imported on the purchase import page loads the articles found into
+    ' stock and makes the supplier's order of them.
+    <Fact>
+    Public Sub ImportsPurchasesFromASpreadsheetByTheSupplierCode()
+        UseFreshStore()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-purchase-" & Guid.NewGuid().ToString("N") & ".xlsx")
+        Try
+            Using book As New DevExpress.Spreadsheet.Workbook()
+                Dim sheet = book.Worksheets(0)
+                sheet(0, 0).Value = "codice" : sheet(0, 1).Value = "qta"
+                sheet(1, 0).Value = "F-1" : sheet(1, 1).Value = 5
+                sheet(2, 0).Value = "F-2" : sheet(2, 1).Value = 7
+                book.SaveDocument(file)
+            End Using
+            Dim supplier As Guid
+            Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-importspurch-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Form()
+                UseWorkstation()
+                Dim order = SaveOrder()
+                Using uow As New UnitOfWork()
+                    supplier = uow.GetObjectByKey(Of ordineTes)(order).fornitore.gid
+                    uow.Delete(uow.GetObjectByKey(Of ordineTes)(order))
+                    uow.CommitChanges()
+                End Using
+                Dim main As New MainForm2()
+                AddHandler host.Disposed, Sub() main.Dispose()
+                Dim page = OpenPurchaseImport(host)
+                ChooseFile(file)
+                page.FileButtonEdit.PerformClick(page.FileButtonEdit.Properties.Buttons(0))
+                page.CodeColumnLookUp.EditValue = 0
+                page.QuantityColumnLookUp.EditValue = 1
+                page.PriceModeGroup.EditValue = "Codice Fornitore "
+                page.SupplierLookUp.EditValue = supplier
+                page.CreateOrdersSwitch.IsOn = True
+                page.ImportButton.PerformClick()
+            End Using
+            Using uow As New UnitOfWork()
+                Assert.Equal({5D, 7D}, New XPCollection(Of logMov)(uow).Select(Function(m) m.qta).OrderBy(Function(q) q))
+                Dim order = Assert.Single(New XPCollection(Of ordineTes)(uow))
+                Assert.Equal(supplier, order.fornitore.gid)
+                Assert.Equal(95D, order.totaleNetto)
+            End Using
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    ' Job: an order XML (its articles by key, with their quantities) imported on the purchase import page loads them into stock.
+    <Fact>
+    Public Sub ImportsPurchasesFromAnOrderXml()
+        UseFreshStore()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-purchase-" & Guid.NewGuid().ToString("N") & ".xml")
+        Try
+            Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-importspurch-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Form()
+                UseWorkstation()
+                SaveOrder()
+                Using uow As New UnitOfWork()
+                    Dim quantity = ResourceStringResolver.GetString(358661380)
+                    Dim xml As New XDocument(New XElement("ordine", New XPCollection(Of articolo)(uow).Select(Function(a) New XElement("ar", New XElement("gid", a.gid), New XElement(quantity, 4)))))
+                    xml.Save(file)
+                End Using
+                Dim main As New MainForm2()
+                AddHandler host.Disposed, Sub() main.Dispose()
+                Dim page = OpenPurchaseImport(host)
+                ChooseFile(file)
+                page.ImportXmlButton.PerformClick()
+            End Using
+            Using uow As New UnitOfWork()
+                Assert.Equal({4D, 4D}, New XPCollection(Of logMov)(uow).Select(Function(m) m.qta))
+            End Using
+        Finally
+            IO.File.Delete(file)
+        End Try
     End Sub
 
 End Class

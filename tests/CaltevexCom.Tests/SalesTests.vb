@@ -346,12 +346,7 @@ Public Class SalesTests
         UseFreshStore()
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-edit-" & Guid.NewGuid().ToString("N"))
         Using settings = UseOwnSettings(dir), answers = AnswerMessages(), host As New Windows.Forms.Form()
-            ' The workstation that the first start records and whose id it stores, which the till reads.
-            Using uow As New UnitOfWork()
-                Dim station As New postazioni(uow) With {.gid = Guid.NewGuid()}
-                uow.CommitChanges()
-                SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), station.gid.ToString(), ResourceStringResolver.GetString(358670069))
-            End Using
+            UseWorkstation()
             IssueTillDocument(DocumentBuilder.PaymentType.eNON_FISCALE, 2D)
             Dim main As New MainForm2()
             AddHandler host.Disposed, Sub() main.Dispose()
@@ -608,11 +603,7 @@ Public Class SalesTests
     Public Sub QuoteOpensInTheTill()
         UseFreshStore()
         Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-quotetill-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Form()
-            Using uow As New UnitOfWork()
-                Dim station As New postazioni(uow) With {.gid = Guid.NewGuid()}
-                uow.CommitChanges()
-                SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), station.gid.ToString(), ResourceStringResolver.GetString(358670069))
-            End Using
+            UseWorkstation()
             SaveQuotes(1)
             Dim main As New MainForm2()
             AddHandler host.Disposed, Sub() main.Dispose()

@@ -92,6 +92,16 @@ Friend Module TestData
         Return c.Controls.Cast(Of Windows.Forms.Control)().SelectMany(Function(k) {k}.Concat(Controls(k)))
     End Function
 
+    ' The workstation that the first start records and whose id it stores in the settings, which the till and the stock
+    ' movements read.
+    Friend Sub UseWorkstation()
+        Using uow As New UnitOfWork()
+            Dim station As New postazioni(uow) With {.gid = Guid.NewGuid()}
+            uow.CommitChanges()
+            SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), station.gid.ToString(), ResourceStringResolver.GetString(358670069))
+        End Using
+    End Sub
+
     ' The program keeps its settings in one file under the user's application data folder, read once; this
     ' points that folder at dir, a folder of the test's own, and drops what was read, until the result is
     ' disposed (which deletes dir).
