@@ -34,7 +34,7 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property corrispettivi As String
         Public Property idExt As String
         Public Property note As String
-        <PersistentAlias("slug")> Public ReadOnly Property chiave As String
+        <PersistentAlias("gid")> Public ReadOnly Property chiave As Guid
         <PersistentAlias("parent_gid.slug")> Public ReadOnly Property chiave_genitore As String
         <PersistentAlias("parent")> Public ReadOnly Property id_padre As Integer
         <PersistentAlias("descrizione")> Public ReadOnly Property titolo As String

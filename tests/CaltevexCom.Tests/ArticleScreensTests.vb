@@ -200,6 +200,37 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
+    ' Articles CRUD+ (edit from the list, web categories): the category picked in the picker the article window opens is linked
+    ' to the article.
+    <Fact>
+    Public Sub WebCategoryPickedInTheArticleWindowIsLinkedToTheArticle()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            StoredArticle(uow, "MAG01", 0D)
+            For Each name In {"Uomo", "Donna"}
+                Dim category As New categoriaWeb(uow) With {.gid = Guid.NewGuid, .descrizione = name, .slug = name.ToLower()}
+            Next
+            uow.CommitChanges()
+        End Using
+        OnArticleList(Sub(page, view)
+                          OnDialog(Of ArticleEditForm)(Sub(f)
+                                                           For Each name In {"Uomo"}
+                                                               OnDialog(Of WebCategoryPickerForm)(Sub(d)
+                                                                                                      d.CategoryTree.FocusedNode = d.CategoryTree.Nodes.Cast(Of DevExpress.XtraTreeList.Nodes.TreeListNode)().First(Function(n) CStr(n("titolo")) = name)
+                                                                                                      d.OkButton.PerformClick()
+                                                                                                  End Sub)
+                                                               CType(f.Controls.Find("AddWebCategory", True).Single(), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                                                           Next
+                                                           f.ConfirmDialog()
+                                                       End Sub)
+                          page.GetTopPanel().ThirdButton.PerformClick()
+                      End Sub, New List(Of String))
+        Using uow As New UnitOfWork()
+            Dim a = Assert.Single(New XPCollection(Of articolo)(uow))
+            Assert.Equal({"uomo"}, a.categorieWeb.Select(Function(l) l.categoriaWeb.slug).OrderByDescending(Function(s) s))
+        End Using
+    End Sub
+
     ' Articles CRUD+ (duplicate from the list): the copy opens with the article's description, price and VAT code, and is saved
     ' under the code typed for it.
     <Fact>
