@@ -136,8 +136,7 @@ Public Class PurchaseTests
             pdf = OrderManager.BuildExportPath(order)
             IO.File.Delete(pdf)
         End Using
-        Dim main As New MainForm2()
-        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), mail As New LocalMailServer(), answers = AnswerMessages(), host As New Form(), page As New OrderListControl()
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), mail As New LocalMailServer(), answers = AnswerMessages(), main = UseMainWindow(), host As New Form(), page As New OrderListControl()
             MailSettings.SetSmtpHost("127.0.0.1")
             MailSettings.SetSmtpPort(mail.Port)
             host.Controls.Add(page)

@@ -55,13 +55,12 @@ Public Class SettingsTests
     Public Sub PeriodReportIsMailedToTheConfiguredRecipient()
         WithConfiguration(
             Sub(cfg)
-                Dim main As New MainForm2()
-                Using mail As New LocalMailServer(), report As New frmReportGiornaliero()
+                Using mail As New LocalMailServer(), main = UseMainWindow(), answers = TestData.AnswerMessages(), report As New frmReportGiornaliero()
                     ConfigureRecipients(cfg, mail)
                     report.Show()
                     report.ExportButton.PerformClick()
                     Dim until = Now.AddSeconds(20)
-                    While mail.Messages.Count = 0 AndAlso Now < until
+                    While (mail.Messages.Count = 0 OrElse Startup.GetMainForm().GetBackgroundWorker().IsBusy) AndAlso Now < until
                         Application.DoEvents()
                     End While
                     Dim sent = Assert.Single(mail.Messages)
@@ -76,8 +75,7 @@ Public Class SettingsTests
     Public Sub SavedDocumentIsMailedToTheConfiguredRecipient()
         WithConfiguration(
             Sub(cfg)
-                Dim main As New MainForm2()
-                Using mail As New LocalMailServer(), host As New Form(), answers = AnswerMessages(DialogResult.OK, New List(Of String))
+                Using mail As New LocalMailServer(), main = UseMainWindow(), host As New Form(), answers = AnswerMessages(DialogResult.OK, New List(Of String))
                     ConfigureRecipients(cfg, mail)
                     Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
                         DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVenditaIvato = 12.2D}, scratch, 1D)

@@ -117,6 +117,17 @@ Friend Module TestData
                            End Sub)
     End Function
 
+    ' The main window that Startup keeps, made for a test's own use until disposed: then it is disposed and the one set
+    ' before is put back.
+    Friend Function UseMainWindow() As IDisposable
+        Dim before = Startup.GetMainForm()
+        Dim main As New MainForm2()
+        Return New Restore(Sub()
+                               main.Dispose()
+                               Startup.SetMainForm(before)
+                           End Sub)
+    End Function
+
     Private Class Restore
         Implements IDisposable
         Private ReadOnly undo As Action

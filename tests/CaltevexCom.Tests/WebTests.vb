@@ -39,8 +39,7 @@ Public Class WebTests
             Dim tp As New tipoPagamento(uow) With {.gid = gid, .sigla = "MP05", .descrizione = "Bonifico"}
             uow.CommitChanges()
         End Using
-        Dim main As New MainForm2()
-        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), shop As New LocalWebServer("{""rid"":""" & rid.ToString() & """}"), page As New PaymentTypesForm()
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), shop As New LocalWebServer("{""rid"":""" & rid.ToString() & """}"), main = UseMainWindow(), page As New PaymentTypesForm()
             EndpointProvider.SetHost(shop.Url)
             page.Show()
             page.GridView1.FocusedRowHandle = 0
@@ -78,8 +77,7 @@ Public Class WebTests
 
     ' Opens the web orders page on today's orders, and issues a document for the first one, answering its window.
     Private Shared Sub IssueDocumentForFirstWebOrder(answer As Action(Of WebOrderClientDialog))
-        Dim main As New MainForm2()
-        Using host As New Form(), page As New OrderManagerControl()
+        Using main = UseMainWindow(), host As New Form(), page As New OrderManagerControl()
             host.Controls.Add(page)
             host.Show()
             page.start.EditValue = Today
