@@ -61,7 +61,6 @@ Public Class PurchaseTests
                 uow.CommitChanges()
             End Using
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page As New ArticleManagementForm()
             host.Controls.Add(page)
             host.Show()
@@ -198,7 +197,6 @@ Public Class PurchaseTests
             UseWorkstation()
             order = SaveOrder()
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page As New OrderDeliveryControl()
             host.Controls.Add(page)
             host.Show()
@@ -245,7 +243,6 @@ Public Class PurchaseTests
                     uow.CommitChanges()
                 End Using
                 Dim main As New MainForm2()
-                AddHandler host.Disposed, Sub() main.Dispose()
                 Dim page = OpenPurchaseImport(host)
                 ChooseFile(file)
                 page.FileButtonEdit.PerformClick(page.FileButtonEdit.Properties.Buttons(0))
@@ -282,7 +279,6 @@ Public Class PurchaseTests
                     xml.Save(file)
                 End Using
                 Dim main As New MainForm2()
-                AddHandler host.Disposed, Sub() main.Dispose()
                 Dim page = OpenPurchaseImport(host)
                 ChooseFile(file)
                 page.ImportXmlButton.PerformClick()

@@ -349,7 +349,6 @@ Public Class SalesTests
             UseWorkstation()
             IssueTillDocument(DocumentBuilder.PaymentType.eNON_FISCALE, 2D)
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim archive = OpenArchive(host)
             archive.GetRecordView().FocusedRowHandle = 0
             Dim rows As List(Of String) = Nothing
@@ -418,7 +417,6 @@ Public Class SalesTests
         End Using
         Using answers = AnswerMessages(), host As New Windows.Forms.Form()
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page As New DocumentsControl()
             host.Controls.Add(page)
             host.Show()
@@ -457,7 +455,6 @@ Public Class SalesTests
                 uow.CommitChanges()
             End Using
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim archive = OpenArchive(host)
             archive.GetRecordView().FocusedRowHandle = 0
             OnDialog(Of CustomerPickerForm)(Sub(f) f.OkButton.PerformClick())
@@ -588,7 +585,6 @@ Public Class SalesTests
             End Using
             SaveQuotes(1)
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page = OpenQuotes(host)
             OnDialog(Of EmailComposeForm)(Sub(f) f.AcceptButton.PerformClick())
             page.PreviewButton.PerformClick()
@@ -606,7 +602,6 @@ Public Class SalesTests
             UseWorkstation()
             SaveQuotes(1)
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page = OpenQuotes(host)
             Dim rows As List(Of String) = Nothing
             OnDialog(Of DocumentIssueForm)(Sub(f)
@@ -645,7 +640,6 @@ Public Class SalesTests
         Using answers = AnswerMessages(), host As New Form()
             quote = SaveQuotes(1)(0)
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page = OpenQuotes(host)
             OnDialog(Of DocumentEditDialog)(Sub(f)
                                                 OnDialog(Of DataEntryForm3)(Sub(g)
