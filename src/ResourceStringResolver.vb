@@ -77,10 +77,17 @@ Friend NotInheritable Class ResourceStringResolver
 
     ''' <summary>
     ''' Read by a file dialog as its filter, pairs of "description|pattern": the id as the description of the pattern *.*
-    ''' (every file). The e-invoice file of ExpenseDocumentsForm, the XML export of DocumentsControl, the files of
-    ''' PriceUpdateView, SupplierImportWizard, SpreadsheetImportForm2 and TaxCodeValidator.
+    ''' (every file). The e-invoice file of ExpenseDocumentsForm, the attachment of ExpenseDocumentForm (formatted first),
+    ''' the XML export of DocumentsControl, the files of PriceUpdateView, SupplierImportWizard, SpreadsheetImportForm2 and
+    ''' TaxCodeValidator.
     ''' </summary>
-    Private Shared ReadOnly FileFilterIds As Integer() = {359005288, 359000608, 358824271, 358754776}
+    Private Shared ReadOnly FileFilterIds As Integer() = {359005288, 358835188, 359000608, 358824271, 358754776}
+
+    ''' <summary>
+    ''' Read as the address ConfigClient posts its portal requests to (the supplier invoices' download): an http address
+    ''' named by the id under the reserved domain .invalid, which no name server resolves.
+    ''' </summary>
+    Private Const ServiceUrlId As Integer = 358718984
 
     Public Shared Function GetString(id As Integer) As String
         Dim number As String = id.ToString(Globalization.CultureInfo.InvariantCulture)
@@ -92,6 +99,7 @@ Friend NotInheritable Class ResourceStringResolver
         If XmlNameIds.Contains(id) Then Return "_" & number
         If id = XmlPrefixId Then Return "xml"
         If FileFilterIds.Contains(id) Then Return number & "|*.*"
+        If id = ServiceUrlId Then Return "http://" & number & ".invalid/"
         Return number
     End Function
 

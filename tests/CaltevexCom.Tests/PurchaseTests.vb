@@ -1,4 +1,4 @@
-' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML.
+' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML; downloading the suppliers' invoices from the portal.
 Imports System.Windows.Forms
 
 Public Class PurchaseTests
@@ -288,6 +288,51 @@ Public Class PurchaseTests
             End Using
         Finally
             IO.File.Delete(file)
+        End Try
+    End Sub
+
+    ' Job: the supplier invoices' download asks the portal for the invoices waiting and lists them with their supplier and
+    ' number. The portal's address is hidden, so the request reaches a small server on 127.0.0.1 through the proxy setting;
+    ' the window sits behind a licence feature, so the test opens it as the expense documents page would past that check.
+    <Fact>
+    Public Sub PortalDownloadListsTheSuppliersInvoices()
+        UseFreshStore()
+        Dim field = Function(id As Integer) Newtonsoft.Json.JsonConvert.ToString(ResourceStringResolver.GetString(id))
+        Dim answer = "{""returnCode"":""0"",""message"":[{""metadata"":[{" & field(358718046) & ":""Forniture Srl""," & field(358718012) & ":""FT-77""," &
+            field(358718181) & ":""SDI-1""," & field(358715741) & ":""fattura.xml""}],""file"":""PEZhdHR1cmEvPg==""}]}"
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim server = Threading.Tasks.Task.Run(Function()
+                                                  Using client = listener.AcceptTcpClient(), stream = client.GetStream(), reader As New IO.StreamReader(stream)
+                                                      Dim request = reader.ReadLine()
+                                                      Dim length = 0
+                                                      Do
+                                                          Dim line = reader.ReadLine()
+                                                          If String.IsNullOrEmpty(line) Then Exit Do
+                                                          If line.StartsWith("Content-Length:", StringComparison.OrdinalIgnoreCase) Then length = CInt(line.Substring(15).Trim())
+                                                      Loop
+                                                      Dim body(length - 1) As Char
+                                                      reader.ReadBlock(body, 0, length)
+                                                      Dim bytes = Text.Encoding.UTF8.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Type: application/json" & vbCrLf & "Content-Length: " & Text.Encoding.UTF8.GetByteCount(answer) & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & answer)
+                                                      stream.Write(bytes, 0, bytes.Length)
+                                                      listener.Stop()
+                                                      Return request
+                                                  End Using
+                                              End Function)
+        Dim proxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & CType(listener.LocalEndpoint, Net.IPEndPoint).Port)
+        Try
+            Using answers = AnswerMessages(), download As New frmTTScaricaFattureFornitori()
+                Dim main As New MainForm2()
+                download.Show()
+                download.SimpleButton1.PerformClick()
+                Assert.Equal(1, download.GridView1.RowCount)
+                Dim invoice = CType(download.GridView1.GetRow(0), clsFE_Da_Importare)
+                Assert.Equal({"Forniture Srl", "FT-77", "SDI-1"}, {invoice.fornitore, invoice.numFat, invoice.SDI_ID})
+            End Using
+            Assert.StartsWith("POST http://", server.Result)
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
         End Try
     End Sub
 
