@@ -549,7 +549,6 @@ Public Class SalesTests
             UseWorkstation()
             IssueTillDocument(DocumentBuilder.PaymentType.eNON_FISCALE, 2D)
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim archive = OpenArchive(host)
             archive.GetRecordView().FocusedRowHandle = 0
             Dim rows As List(Of String) = Nothing
@@ -618,7 +617,6 @@ Public Class SalesTests
         End Using
         Using answers = AnswerMessages(), host As New Windows.Forms.Form()
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page As New DocumentsControl()
             host.Controls.Add(page)
             host.Show()
@@ -657,7 +655,6 @@ Public Class SalesTests
                 uow.CommitChanges()
             End Using
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim archive = OpenArchive(host)
             archive.GetRecordView().FocusedRowHandle = 0
             OnDialog(Of CustomerPickerForm)(Sub(f) f.OkButton.PerformClick())
@@ -788,7 +785,6 @@ Public Class SalesTests
             End Using
             SaveQuotes(1)
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page = OpenQuotes(host)
             OnDialog(Of EmailComposeForm)(Sub(f) f.AcceptButton.PerformClick())
             page.PreviewButton.PerformClick()
@@ -806,7 +802,6 @@ Public Class SalesTests
             UseWorkstation()
             SaveQuotes(1)
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page = OpenQuotes(host)
             Dim rows As List(Of String) = Nothing
             OnDialog(Of DocumentIssueForm)(Sub(f)
@@ -845,7 +840,6 @@ Public Class SalesTests
         Using answers = AnswerMessages(), host As New Form()
             quote = SaveQuotes(1)(0)
             Dim main As New MainForm2()
-            AddHandler host.Disposed, Sub() main.Dispose()
             Dim page = OpenQuotes(host)
             OnDialog(Of DocumentEditDialog)(Sub(f)
                                                 OnDialog(Of DataEntryForm3)(Sub(g)
