@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Writes and sends an SMS to a customer (for a repair, or from the customer's card): the
-''' recipient comes from the message set with gsu, OK sends the text through PostRequest.
+''' recipient comes from the message set with gsu, OK sends the text through PostRequest, from the
+''' sender the configuration holds.
 ''' </summary>
 Public Class NotificationForm
     Inherits SimpleDialog
@@ -38,7 +39,7 @@ Public Class NotificationForm
         If _message Is Nothing OrElse String.IsNullOrWhiteSpace(MessageEdit.Text) Then Return
         _message.usm = MessageEdit.Text
         Dim request As New PostRequest()
-        request.SetFilterKey(MessageEdit.Text)
+        request.SetFilterKey(PostRequest.LoadStoredCode())
         request.AddItem(_message)
         Dim reply = request.SendRequest()
         DevExpress.XtraEditors.XtraMessageBox.Show(String.Join(Environment.NewLine, reply.Select(Function(p) p.Key & ": " & p.Value)), Text)

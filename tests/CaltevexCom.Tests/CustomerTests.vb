@@ -108,4 +108,48 @@ Public Class CustomerTests
         End Using
     End Sub
 
+    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
+    End Function
+
+    ' Sends what the program posts to the SMS service's fixed address to the test's own web server instead.
+    Private Class ToLocalServer
+        Implements Net.IWebRequestCreate
+        Friend Shared Url As String
+        Public Function Create(uri As Uri) As Net.WebRequest Implements Net.IWebRequestCreate.Create
+            Return Net.WebRequest.CreateDefault(New Uri(Url.TrimEnd("/"c) & uri.PathAndQuery))
+        End Function
+    End Class
+
+    ' SMS from the customer's card: the text typed in the SMS window goes out as the message, from the sender the
+    ' configuration holds, to the SMS service (a web server the test starts on 127.0.0.1).
+    <Fact>
+    Public Sub SendsAnSmsWithItsTextFromTheConfiguredSender()
+        UseFreshStore()
+        Dim gid = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim c As New cliente(uow) With {.gid = gid, .idCliente = 150, .descrizione = "Rossi", .mobile = "333 123 4567"}
+            uow.CommitChanges()
+        End Using
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), sms As New LocalWebServer("RESULT=OK&ID=12"), answers = AnswerMessages()
+            ToLocalServer.Url = sms.Url
+            Net.WebRequest.RegisterPrefix("https://go.example/", New ToLocalServer())
+            PostRequest.SaveClientCode("negozio7")
+            PostRequest.SaveAccessToken("segreto")
+            PostRequest.SaveStoredCode("NEGOZIOFACILE")
+            Using uow As New UnitOfWork(), f As New CustomerForm(uow.GetObjectByKey(Of cliente)(gid), Sub(ByRef b As BASE_ALL, ByRef ok As Boolean) AppHelpers.SaveEntity(b, ok, uow))
+                f.Show()
+                OnDialog(Of NotificationForm)(Sub(n)
+                                                  AllControls(n).OfType(Of DevExpress.XtraEditors.MemoEdit)().Single().Text = "Riparazione pronta"
+                                                  n.AcceptButton.PerformClick()
+                                              End Sub)
+                f.SearchButton.PerformClick()
+            End Using
+            Dim body = Assert.Single(sms.Bodies)
+            Assert.Contains("SENDER=NEGOZIOFACILE&", body)
+            Assert.Contains("MESSAGE[0]=Riparazione pronta&", body)
+            Assert.Contains("RECIPIENTS[0]=333+123+4567&", body)
+        End Using
+    End Sub
+
 End Class
