@@ -99,6 +99,45 @@ Public Class SettingsTests
             End Sub)
     End Sub
 
+    ' Company details: the name and e-mail typed on the company page are saved and shown when the page opens again on the
+    ' stored record (as after a restart; the mails' sender is read there); a bank account added to the company from its
+    ' dialog is listed, and deleted again.
+    <Fact>
+    Public Sub CompanyDetailsAreSavedAndABankAccountAddedAndDeleted()
+        UseFreshStore()
+        Dim bank As New banca(New Session()) With {.gid = Guid.NewGuid(), .descrizione = "Banca Test"}
+        bank.Save()
+        Startup.SetCurrentCompany(New Company(New Session()) With {.gid = Guid.NewGuid()})
+        Startup.GetCurrentCompany().Save()
+        Using main = UseMainWindow(), answers = AnswerMessages(DialogResult.Yes, New List(Of String))
+            Using host As New Form(), page As New CompanyDetailsControl()
+                host.Controls.Add(page)
+                host.Show()
+                EditWindowFieldsTests.Typed(page.CompanyNameEdit, "Negozio Bianchi")
+                EditWindowFieldsTests.Typed(page.PhoneEdit, "negozio@bianchi.example")
+                OnDialog(Of BankEditForm)(Sub(f)
+                                              f.SetName("Conto principale")
+                                              f.SetNoteText("IT60X0542811101000000123456")
+                                              f.SetBankId(bank.gid)
+                                              f.ButtonConferma.PerformClick()
+                                          End Sub)
+                page.AddAccountButton.PerformClick()
+                page.HeaderPanel.GetActionButton().PerformClick()
+            End Using
+            Using host As New Form(), page As New CompanyDetailsControl()
+                host.Controls.Add(page)
+                host.Show()
+                Assert.Equal({"Negozio Bianchi", "negozio@bianchi.example"}, {page.CompanyNameEdit.Text, page.PhoneEdit.Text})
+                Assert.Equal("Conto principale", CType(page.ResourceView.GetRow(0), aziRisorse).descrizione)
+                page.ResourceView.FocusedRowHandle = 0
+                page.DeleteResourceButton.PerformClick()
+            End Using
+        End Using
+        Using s As New Session()
+            Assert.Empty(New XPCollection(Of aziRisorse)(s))
+        End Using
+    End Sub
+
     ' Fiscal and receipt printer settings: each printer type's settings window (its Open button, by the type chosen) saves what
     ' is typed; the one whose report folder is required stays open without it.
     <Fact>
