@@ -108,6 +108,44 @@ Public Class CustomerTests
         End Using
     End Sub
 
+    ' Customer card, account tab: a debit of 100 and a credit of 30 typed in the amount dialog are stored with the
+    ' customer's open balance of 70, which the tab shows; deleting the debit leaves the credit and a balance of -30. (The
+    ' tab shows only with the sync-at-start setting, which the settings store finds by a hidden criterion, and lists the
+    ' stored entries by another, so the test presses its buttons and reads the store.)
+    <Fact>
+    Public Sub AccountTabStoresEntriesAndTheOpenBalance()
+        UseFreshStore()
+        Dim gid = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim c As New cliente(uow) With {.gid = gid, .idCliente = 150, .descrizione = "Rossi"}
+            uow.CommitChanges()
+        End Using
+        Dim amounts = Sub(debit As Decimal, credit As Decimal) OnDialog(Of AmountEditDialog)(Sub(d)
+                                                                                                 d.FirstAmountSpin.EditValue = debit
+                                                                                                 d.SecondAmountSpin.EditValue = credit
+                                                                                                 d.ConfirmDialog()
+                                                                                             End Sub)
+        Using uow As New UnitOfWork(), f As New CustomerForm(uow.GetObjectByKey(Of cliente)(gid), Sub(ByRef b As BASE_ALL, ByRef ok As Boolean) AppHelpers.SaveEntity(b, ok, uow)), answers = AnswerMessages()
+            f.Show()
+            amounts(100D, 0D)
+            f.SaveButton2.PerformClick()
+            amounts(0D, 30D)
+            f.SaveButton2.PerformClick()
+            Assert.Equal(70D, CDec(f.InternalCodeEdit.EditValue))
+            Using s As New Session()
+                Assert.Equal(70D, s.GetObjectByKey(Of cliente)(gid).sospesoQuick)
+                Assert.Equal(2, New XPCollection(Of clienteConto)(s).Count)
+            End Using
+            f.LogView.FocusedRowHandle = 0
+            f.LogView.SelectRow(0)
+            f.CancelButton2.PerformClick()
+        End Using
+        Using s As New Session()
+            Assert.Equal(-30D, s.GetObjectByKey(Of cliente)(gid).sospesoQuick)
+            Assert.Equal({30D}, New XPCollection(Of clienteConto)(s).Select(Function(e) e.credito))
+        End Using
+    End Sub
+
     Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
     End Function
