@@ -1,4 +1,4 @@
-' Customers: the customer card.
+' Customers: the customer card (its account tab and SMS) and the customer balances page.
 Imports System.Windows.Forms
 
 Public Class CustomerTests
@@ -143,6 +143,74 @@ Public Class CustomerTests
         Using s As New Session()
             Assert.Equal(-30D, s.GetObjectByKey(Of cliente)(gid).sospesoQuick)
             Assert.Equal({30D}, New XPCollection(Of clienteConto)(s).Select(Function(e) e.credito))
+        End Using
+    End Sub
+
+    ' Customer balances page as the main window opens it, behind the licence check (the company, this workstation's id in
+    ' settings of the test's own), with a customer Rossi and a payment type; runs the job and returns the customer's key.
+    Private Shared Function OnBalancesPage(job As Action(Of PaymentListControl, Guid, Guid)) As Guid
+        UseFreshStore()
+        Dim customer = Guid.NewGuid(), type = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim c As New cliente(uow) With {.gid = customer, .idCliente = 150, .descrizione = "Rossi"}
+            Dim t As New tipoPagamento(uow) With {.gid = type, .sigla = "MP01", .descrizione = "Contanti"}
+            Dim shop As New Company(uow) With {.gid = Guid.NewGuid(), .descrizione = "Negozio"}
+            uow.CommitChanges()
+            Startup.SetCurrentCompany(shop)
+        End Using
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), main = UseMainWindow(), answers = AnswerMessages(), host As New Form(), page As New PaymentListControl()
+            SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), Guid.NewGuid().ToString(), ResourceStringResolver.GetString(358670069))
+            host.Controls.Add(page)
+            host.Show()
+            job(page, customer, type)
+        End Using
+        Return customer
+    End Function
+
+    ' Customer balances page, register a payment received: 100 from the customer, with no open item to allocate it to (the
+    ' allocation window lists them by hidden SQL), is kept as a residual movement on a payment document of the company.
+    <Fact>
+    Public Sub BalancesPageRegistersAPaymentReceived()
+        Dim customer = OnBalancesPage(Sub(page, c, t)
+                                          OnDialog(Of MovementEditForm)(Sub(f)
+                                                                            f.CustomerLookUp.EditValue = c
+                                                                            f.PaymentTypeLookUp.EditValue = t
+                                                                            f.AmountEdit.EditValue = 100D
+                                                                            f.OkButton.PerformClick()
+                                                                        End Sub)
+                                          OnDialog(Of AllocationForm)(Sub(f) f.btnApplicaRipartizione.PerformClick())
+                                          page.RegisterButton.PerformClick()
+                                      End Sub)
+        Using s As New Session()
+            Dim m = Assert.Single(New XPCollection(Of movimento)(s))
+            Assert.Equal({100D, 1D}, {m.importoRicevuto, If(m.residuo, 1D, 0D)})
+            Assert.Equal(customer, m.docTes.idCliente.gid)
+            Assert.NotNull(m.docTes.idAzienda)
+        End Using
+    End Sub
+
+    ' Customer balances page, new instalment plan: 1000 on a payment scheme with a 10% down payment and no instalments gives
+    ' a document of the customer with the down payment and the rest as its paid rows.
+    <Fact>
+    Public Sub BalancesPageRecordsADownPaymentPlan()
+        Dim customer = OnBalancesPage(Sub(page, c, t)
+                                          Dim scheme As New pagamento(New Session()) With {.gid = Guid.NewGuid(), .descrizione = "Acconto 10%", .acconto = 10D}
+                                          scheme.Save()
+                                          OnDialog(Of PaymentForm5)(Sub(f)
+                                                                        f.CustomerEdit.EditValue = c
+                                                                        f.AmountEdit.EditValue = 1000D
+                                                                        f.DueDateEdit.EditValue = New Date(2025, 3, 31)
+                                                                        f.NoteEdit.EditValue = "rif. 7"
+                                                                        f.SchemeEdit.EditValue = scheme.gid
+                                                                        f.SaveButton.PerformClick()
+                                                                    End Sub)
+                                          page.NewButton.PerformClick()
+                                      End Sub)
+        Using s As New Session()
+            Dim d = Assert.Single(New XPCollection(Of docTes)(s))
+            Assert.Equal({customer.ToString(), "rif. 7"}, {d.idCliente.gid.ToString(), d.sNumDoc})
+            Assert.Equal({100D, 900D}, d.movimenti.OrderBy(Function(m) m.nScadenza).Select(Function(m) m.importoDovuto))
+            Assert.Equal(1000D, d.importoRicevuto)
         End Using
     End Sub
 
