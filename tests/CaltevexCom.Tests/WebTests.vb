@@ -77,7 +77,7 @@ Public Class WebTests
 
     ' Opens the web orders page on today's orders, and issues a document for the first one, answering its window.
     Private Shared Sub IssueDocumentForFirstWebOrder(answer As Action(Of WebOrderClientDialog))
-        Using main = UseMainWindow(), host As New Form(), page As New OrderManagerControl()
+        Using main = UseMainWindow(), answers = AnswerMessages(), host As New Form(), page As New OrderManagerControl()
             host.Controls.Add(page)
             host.Show()
             page.start.EditValue = Today
@@ -86,6 +86,14 @@ Public Class WebTests
             OnDialog(answer)
             page.btnApriDocumentoFiscale.PerformClick()
         End Using
+    End Sub
+
+    ' Issues the document for the first web order as the type whose button the window's choice picks.
+    Private Shared Sub IssueFirstWebOrderAs(type As Func(Of WebOrderClientDialog, DevExpress.XtraEditors.CheckButton))
+        IssueDocumentForFirstWebOrder(Sub(d)
+                                          type(d).Checked = True
+                                          d.ConfirmButton.PerformClick()
+                                      End Sub)
     End Sub
 
     ' Web orders page, issue a receipt: the web customer becomes a new customer from the order's window (its country
@@ -121,12 +129,7 @@ Public Class WebTests
         Dim shop = StartBehindTheLicence()
         Dim orderGid = AddWebOrder(Function(uow) New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Bianchi", .PIVA = "01234567890"})
         OnDialog(Of DataEntryForm3)(Sub(f) f.GetInvoiceButton().PerformClick())
-        Using answers = AnswerMessages()
-            IssueDocumentForFirstWebOrder(Sub(d)
-                                              d.DeliveryNoteButton.Checked = True
-                                              d.ConfirmButton.PerformClick()
-                                          End Sub)
-        End Using
+        IssueFirstWebOrderAs(Function(d) d.DeliveryNoteButton)
         Using s As New Session()
             Dim note = s.GetObjectByKey(Of savedDocTes)(s.GetObjectByKey(Of webOrdine)(orderGid).gidDocGenerato)
             Assert.Equal("Bianchi", note.idCliente.descrizione)
@@ -150,12 +153,7 @@ Public Class WebTests
                                         f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
                                         f.GetInvoiceButton().PerformClick()
                                     End Sub)
-        Using answers = AnswerMessages()
-            IssueDocumentForFirstWebOrder(Sub(d)
-                                              d.InvoiceButton.Checked = True
-                                              d.ConfirmButton.PerformClick()
-                                          End Sub)
-        End Using
+        IssueFirstWebOrderAs(Function(d) d.InvoiceButton)
         Using s As New Session()
             Dim invoice = s.GetObjectByKey(Of docTes)(s.GetObjectByKey(Of webOrdine)(orderGid).gidDocGenerato)
             Assert.Equal("Bianchi", invoice.idCliente.descrizione)
