@@ -1,4 +1,4 @@
-' Customers: the customer card.
+' Customers: the customer card (its account tab and SMS) and the customer balances page.
 Imports System.Windows.Forms
 
 Public Class CustomerTests
@@ -105,6 +105,156 @@ Public Class CustomerTests
             Assert.Contains("Mario", CStr(f.CustomerGridView.GetRowCellValue(0, f.FourthColumn)))
             f.SelectButton.PerformClick()
             Assert.Equal("150", f.GetSelectedCode())
+        End Using
+    End Sub
+
+    ' Customer card, account tab: a debit of 100 and a credit of 30 typed in the amount dialog are stored with the
+    ' customer's open balance of 70, which the tab shows; deleting the debit leaves the credit and a balance of -30. (The
+    ' tab shows only with the sync-at-start setting, which the settings store finds by a hidden criterion, and lists the
+    ' stored entries by another, so the test presses its buttons and reads the store.)
+    <Fact>
+    Public Sub AccountTabStoresEntriesAndTheOpenBalance()
+        UseFreshStore()
+        Dim gid = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim c As New cliente(uow) With {.gid = gid, .idCliente = 150, .descrizione = "Rossi"}
+            uow.CommitChanges()
+        End Using
+        Dim amounts = Sub(debit As Decimal, credit As Decimal) OnDialog(Of AmountEditDialog)(Sub(d)
+                                                                                                 d.FirstAmountSpin.EditValue = debit
+                                                                                                 d.SecondAmountSpin.EditValue = credit
+                                                                                                 d.ConfirmDialog()
+                                                                                             End Sub)
+        Using uow As New UnitOfWork(), f As New CustomerForm(uow.GetObjectByKey(Of cliente)(gid), Sub(ByRef b As BASE_ALL, ByRef ok As Boolean) AppHelpers.SaveEntity(b, ok, uow)), answers = AnswerMessages()
+            f.Show()
+            amounts(100D, 0D)
+            f.SaveButton2.PerformClick()
+            amounts(0D, 30D)
+            f.SaveButton2.PerformClick()
+            Assert.Equal(70D, CDec(f.InternalCodeEdit.EditValue))
+            Using s As New Session()
+                Assert.Equal(70D, s.GetObjectByKey(Of cliente)(gid).sospesoQuick)
+                Assert.Equal(2, New XPCollection(Of clienteConto)(s).Count)
+            End Using
+            f.LogView.FocusedRowHandle = 0
+            f.LogView.SelectRow(0)
+            f.CancelButton2.PerformClick()
+        End Using
+        Using s As New Session()
+            Assert.Equal(-30D, s.GetObjectByKey(Of cliente)(gid).sospesoQuick)
+            Assert.Equal({30D}, New XPCollection(Of clienteConto)(s).Select(Function(e) e.credito))
+        End Using
+    End Sub
+
+    ' Customer balances page as the main window opens it, behind the licence check (the company, this workstation's id in
+    ' settings of the test's own), with a customer Rossi and a payment type; runs the job and returns the customer's key.
+    Private Shared Function OnBalancesPage(job As Action(Of PaymentListControl, Guid, Guid)) As Guid
+        UseFreshStore()
+        Dim customer = Guid.NewGuid(), type = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim c As New cliente(uow) With {.gid = customer, .idCliente = 150, .descrizione = "Rossi"}
+            Dim t As New tipoPagamento(uow) With {.gid = type, .sigla = "MP01", .descrizione = "Contanti"}
+            Dim shop As New Company(uow) With {.gid = Guid.NewGuid(), .descrizione = "Negozio"}
+            uow.CommitChanges()
+            Startup.SetCurrentCompany(shop)
+        End Using
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), main = UseMainWindow(), answers = AnswerMessages(), host As New Form(), page As New PaymentListControl()
+            SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), Guid.NewGuid().ToString(), ResourceStringResolver.GetString(358670069))
+            host.Controls.Add(page)
+            host.Show()
+            job(page, customer, type)
+        End Using
+        Return customer
+    End Function
+
+    ' Customer balances page, register a payment received: 100 from the customer, with no open item to allocate it to (the
+    ' allocation window lists them by hidden SQL), is kept as a residual movement on a payment document of the company.
+    <Fact>
+    Public Sub BalancesPageRegistersAPaymentReceived()
+        Dim customer = OnBalancesPage(Sub(page, c, t)
+                                          OnDialog(Of MovementEditForm)(Sub(f)
+                                                                            f.CustomerLookUp.EditValue = c
+                                                                            f.PaymentTypeLookUp.EditValue = t
+                                                                            f.AmountEdit.EditValue = 100D
+                                                                            f.OkButton.PerformClick()
+                                                                        End Sub)
+                                          OnDialog(Of AllocationForm)(Sub(f) f.btnApplicaRipartizione.PerformClick())
+                                          page.RegisterButton.PerformClick()
+                                      End Sub)
+        Using s As New Session()
+            Dim m = Assert.Single(New XPCollection(Of movimento)(s))
+            Assert.Equal({100D, 1D}, {m.importoRicevuto, If(m.residuo, 1D, 0D)})
+            Assert.Equal(customer, m.docTes.idCliente.gid)
+            Assert.NotNull(m.docTes.idAzienda)
+        End Using
+    End Sub
+
+    ' Customer balances page, new instalment plan: 1000 on a payment scheme with a 10% down payment and no instalments gives
+    ' a document of the customer with the down payment and the rest as its paid rows.
+    <Fact>
+    Public Sub BalancesPageRecordsADownPaymentPlan()
+        Dim customer = OnBalancesPage(Sub(page, c, t)
+                                          Dim scheme As New pagamento(New Session()) With {.gid = Guid.NewGuid(), .descrizione = "Acconto 10%", .acconto = 10D}
+                                          scheme.Save()
+                                          OnDialog(Of PaymentForm5)(Sub(f)
+                                                                        f.CustomerEdit.EditValue = c
+                                                                        f.AmountEdit.EditValue = 1000D
+                                                                        f.DueDateEdit.EditValue = New Date(2025, 3, 31)
+                                                                        f.NoteEdit.EditValue = "rif. 7"
+                                                                        f.SchemeEdit.EditValue = scheme.gid
+                                                                        f.SaveButton.PerformClick()
+                                                                    End Sub)
+                                          page.NewButton.PerformClick()
+                                      End Sub)
+        Using s As New Session()
+            Dim d = Assert.Single(New XPCollection(Of docTes)(s))
+            Assert.Equal({customer.ToString(), "rif. 7"}, {d.idCliente.gid.ToString(), d.sNumDoc})
+            Assert.Equal({100D, 900D}, d.movimenti.OrderBy(Function(m) m.nScadenza).Select(Function(m) m.importoDovuto))
+            Assert.Equal(1000D, d.importoRicevuto)
+        End Using
+    End Sub
+
+    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
+    End Function
+
+    ' Sends what the program posts to the SMS service's fixed address to the test's own web server instead.
+    Private Class ToLocalServer
+        Implements Net.IWebRequestCreate
+        Friend Shared Url As String
+        Public Function Create(uri As Uri) As Net.WebRequest Implements Net.IWebRequestCreate.Create
+            Return Net.WebRequest.CreateDefault(New Uri(Url.TrimEnd("/"c) & uri.PathAndQuery))
+        End Function
+    End Class
+
+    ' SMS from the customer's card: the text typed in the SMS window goes out as the message, from the sender the
+    ' configuration holds, to the SMS service (a web server the test starts on 127.0.0.1).
+    <Fact>
+    Public Sub SendsAnSmsWithItsTextFromTheConfiguredSender()
+        UseFreshStore()
+        Dim gid = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim c As New cliente(uow) With {.gid = gid, .idCliente = 150, .descrizione = "Rossi", .mobile = "333 123 4567"}
+            uow.CommitChanges()
+        End Using
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), sms As New LocalWebServer("RESULT=OK&ID=12"), answers = AnswerMessages()
+            ToLocalServer.Url = sms.Url
+            Net.WebRequest.RegisterPrefix("https://go.example/", New ToLocalServer())
+            PostRequest.SaveClientCode("negozio7")
+            PostRequest.SaveAccessToken("segreto")
+            PostRequest.SaveStoredCode("NEGOZIOFACILE")
+            Using uow As New UnitOfWork(), f As New CustomerForm(uow.GetObjectByKey(Of cliente)(gid), Sub(ByRef b As BASE_ALL, ByRef ok As Boolean) AppHelpers.SaveEntity(b, ok, uow))
+                f.Show()
+                OnDialog(Of NotificationForm)(Sub(n)
+                                                  AllControls(n).OfType(Of DevExpress.XtraEditors.MemoEdit)().Single().Text = "Riparazione pronta"
+                                                  n.AcceptButton.PerformClick()
+                                              End Sub)
+                f.SearchButton.PerformClick()
+            End Using
+            Dim body = Assert.Single(sms.Bodies)
+            Assert.Contains("SENDER=NEGOZIOFACILE&", body)
+            Assert.Contains("MESSAGE[0]=Riparazione pronta&", body)
+            Assert.Contains("RECIPIENTS[0]=333+123+4567&", body)
         End Using
     End Sub
 
