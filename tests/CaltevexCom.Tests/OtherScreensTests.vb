@@ -1,4 +1,5 @@
-' Edit, import and choice windows (issue 14): each opens as the program opens it, with the controls its job needs.
+' Edit, import and choice windows (issue 14): each opens as the program opens it, with the controls its job needs; the
+' utilities page's daily closing for the fiscal printer.
 Imports System.Windows.Forms
 
 Public Class OtherScreensTests
@@ -160,6 +161,25 @@ Public Class OtherScreensTests
             f.Show() : Application.DoEvents()
             Assert.Equal(12.5D, CDec(f.AmountEdit.EditValue))
             Assert.Equal(1, f.TrialPanel.GetItemCount())
+        End Using
+    End Sub
+
+    ' Job: the utilities page's daily closing (Z) hands the fiscal printer's driver its command file, in the driver's working
+    ' folder of the settings: the workstation's id and pass key, then the closing's two keys.
+    <Fact>
+    Public Sub UtilitiesPageSendsTheDailyClosingToTheFiscalDriver()
+        UseFreshStore()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-fiscal-" & Guid.NewGuid().ToString("N"))
+        Using settings = UseOwnSettings(dir), answers = AnswerMessages(), host As New Form()
+            IO.Directory.CreateDirectory(dir)
+            ReceiptPrinter3.SetWorkingFolder(dir)
+            Dim page As New UtilityControl()
+            host.Controls.Add(page)
+            host.Show()
+            page.Controls(0).Controls.OfType(Of DevExpress.XtraEditors.SimpleButton)().ElementAt(1).PerformClick()
+            Dim command = IO.File.ReadAllLines(ReceiptPrinter3.GetCommandFilePath(ReceiptPrinter3.GetEventsFileName()))
+            Assert.Equal({CStr(ReceiptPrinter3.GetPid()), ReceiptPrinter3.GetPassKey(), "2"}, command.Take(3))
+            Assert.Equal(5, command.Length)
         End Using
     End Sub
 
