@@ -269,7 +269,7 @@ Public Class SettingsTests
 
     ' A settings page as the main window shows it (in its window, activated), on a database of the test's own.
     Private Shared Sub WithPage(Of T As Control)(page As T, act As Action(Of T))
-        Using host As New Form()
+        Using main = UseMainWindow(), host As New Form()
             page.Dock = DockStyle.Fill
             host.Controls.Add(page)
             host.Show()
