@@ -8,6 +8,10 @@ Namespace Global.CALTEVEX.COM.dati
             MyBase.New(session)
         End Sub
 
+        Public Overrides Sub AfterConstruction()
+            MyBase.AfterConstruction() : gid = Guid.NewGuid()
+        End Sub
+
         Public Property cliente As cliente
         Public Property documento As docTes
         Public Property importo As Decimal

@@ -8,6 +8,10 @@ Namespace Global.CALTEVEX.COM.dati
             MyBase.New(session)
         End Sub
 
+        Public Overrides Sub AfterConstruction()
+            MyBase.AfterConstruction() : gid = Guid.NewGuid()
+        End Sub
+
         Public Property gidPostazione As Guid
         Public Property gidArticolo As Guid
     End Class

@@ -8,6 +8,10 @@ Namespace Global.CALTEVEX.COM.dati
             MyBase.New(session)
         End Sub
 
+        Public Overrides Sub AfterConstruction()
+            MyBase.AfterConstruction() : gid = Guid.NewGuid()
+        End Sub
+
         Public Property categoriaWeb As categoriaWeb
         <Association("famiglia-categorieWeb")>
         Public Property famiglia As famiglia

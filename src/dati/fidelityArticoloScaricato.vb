@@ -8,6 +8,10 @@ Namespace Global.CALTEVEX.COM.dati
             MyBase.New(session)
         End Sub
 
+        Public Overrides Sub AfterConstruction()
+            MyBase.AfterConstruction() : gid = Guid.NewGuid()
+        End Sub
+
         <Association("articolo-fidelityArticoloScaricatoes")>
         Public Property articolo As articolo
         Public Property lotto As lotto

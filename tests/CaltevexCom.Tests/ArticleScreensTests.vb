@@ -200,8 +200,8 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
-    ' Articles CRUD+ (edit from the list, web categories): the category picked in the picker the article window opens is linked
-    ' to the article.
+    ' Articles CRUD+ (edit from the list, web categories): each category picked in the picker the article window opens is linked
+    ' to the article, two links side by side.
     <Fact>
     Public Sub WebCategoryPickedInTheArticleWindowIsLinkedToTheArticle()
         UseFreshStore()
@@ -214,7 +214,7 @@ Public Class ArticleScreensTests
         End Using
         OnArticleList(Sub(page, view)
                           OnDialog(Of ArticleEditForm)(Sub(f)
-                                                           For Each name In {"Uomo"}
+                                                           For Each name In {"Uomo", "Donna"}
                                                                OnDialog(Of WebCategoryPickerForm)(Sub(d)
                                                                                                       d.CategoryTree.FocusedNode = d.CategoryTree.Nodes.Cast(Of DevExpress.XtraTreeList.Nodes.TreeListNode)().First(Function(n) CStr(n("titolo")) = name)
                                                                                                       d.OkButton.PerformClick()
@@ -222,12 +222,13 @@ Public Class ArticleScreensTests
                                                                CType(f.Controls.Find("AddWebCategory", True).Single(), DevExpress.XtraEditors.SimpleButton).PerformClick()
                                                            Next
                                                            f.ConfirmDialog()
+                                                           Assert.Equal(DialogResult.OK, f.DialogResult)
                                                        End Sub)
                           page.GetTopPanel().ThirdButton.PerformClick()
                       End Sub, New List(Of String))
         Using uow As New UnitOfWork()
             Dim a = Assert.Single(New XPCollection(Of articolo)(uow))
-            Assert.Equal({"uomo"}, a.categorieWeb.Select(Function(l) l.categoriaWeb.slug).OrderByDescending(Function(s) s))
+            Assert.Equal({"uomo", "donna"}, a.categorieWeb.Select(Function(l) l.categoriaWeb.slug).OrderByDescending(Function(s) s))
         End Using
     End Sub
 
