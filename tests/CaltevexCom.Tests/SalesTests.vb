@@ -446,6 +446,103 @@ Public Class SalesTests
         End Using
     End Sub
 
+    ' Job: a split payment at the till (the split button's window, a deposit paid in cash for the customer) keeps the sale's
+    ' rows as a saved document holding the deposit. (The deposit lines that follow, one for each department and VAT code, are
+    ' priced on the generic article, which is found by the hidden criterion 358650635: the job stops there.)
+    <Fact>
+    Public Sub SplitPaymentKeepsTheSaleWithItsDeposit()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                Using s As New Session()
+                    till.LoadClient(New XPCollection(Of cliente)(s).Single(Function(c) c.idCliente = 105).gid)
+                End Using
+                AddLine(till, "A1")
+                AddLine(till, "A3")
+                OnDialog(Of PaymentForm4)(Sub(f)
+                                              f.AmountEdit.EditValue = 10D
+                                              f.CashButton.PerformClick()
+                                          End Sub)
+                Using AnswerMessages()
+                    till.pasteButton.PerformClick()
+                End Using
+                Using uow As New UnitOfWork()
+                    Dim saved = Assert.Single(New XPCollection(Of savedDocTes)(uow))
+                    Assert.Equal((10D, "Rossi"), (saved.acconto, saved.idCliente.descrizione))
+                    Assert.Equal({"A1", "A3"}, saved.savedDocRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
+                End Using
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
+    ' Job: paying at the till with a gift card (the gift card button's window, the card's code typed, paid in cash): the
+    ' receipt is saved and the card's balance is used for the sale's total.
+    <Fact>
+    Public Sub GiftCardPaymentAtTheTillUsesTheCardBalance()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                Using uow As New UnitOfWork()
+                    Dim card As New giftCard(uow) With {.gid = Guid.NewGuid(), .bCode = "GC9", .intestatario = "Rossi"}
+                    Dim load As New giftCardsMovimento(uow) With {.gid = Guid.NewGuid(), .giftCard = card, .valore = 50D}
+                    uow.CommitChanges()
+                End Using
+                AddLine(till, "A1")
+                AddLine(till, "A2")
+                ' The sale's total, as the till's on-screen total (the hidden expression 358667916) would give it.
+                GetType(ctlEmissioneDocumento).GetField("_discountTotal", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(till, 6.5D)
+                OnDialog(Of GiftCardPaymentForm)(Sub(f)
+                                                     f.CodeEdit.Text = "GC9"
+                                                     f.ValidateChildren()
+                                                     f.CashButton.PerformClick()
+                                                 End Sub)
+                Using AnswerMessages()
+                    till.undoButton.PerformClick()
+                End Using
+                Using uow As New UnitOfWork()
+                    Dim receipt = Assert.Single(New XPCollection(Of docTes)(uow))
+                    Assert.Equal((6.5D, ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eCASH)), (receipt.totDocIvato, receipt.modalitaPagamento))
+                    Assert.Equal(43.5D, New XPCollection(Of giftCard)(uow).Single().bilancio)
+                End Using
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
+    ' Job: a return at the till: the rows window (its button) finds today's last receipt with its today button, and the rows
+    ' picked there come back into the till with their quantity negated. The window lists the receipt's rows by the hidden
+    ' criterion 358860201, which the test lifts, as its own step.
+    <Fact>
+    Public Sub ReturnBringsTheReceiptRowsBackNegated()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                AddLine(till, "A1")
+                AddLine(till, "A2")
+                till.sendButton.PerformClick()
+                OnDialog(Of DocumentRowsForm)(Sub(f)
+                                                  f.TodayButton.PerformClick()
+                                                  f.Rows.Criteria = Nothing
+                                                  f.Rows.Reload()
+                                                  f.RowsView.SelectAll()
+                                                  f.SelectRowsButton.PerformClick()
+                                              End Sub)
+                Using AnswerMessages()
+                    till.copyButton.PerformClick()
+                End Using
+                Assert.Equal({"A1 -1", "A2 -1"}, till.GetTempDocuments().Select(Function(t) t.idArticolo & " " & t.qta.ToString("0")).OrderBy(Function(x) x))
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
     ' Job 88: deleting a saved document removes it with its rows and transport data, and leaves the others.
     <Fact>
     Public Sub DeletesASavedDocumentWithItsRowsAndData()
