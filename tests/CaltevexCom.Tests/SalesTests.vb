@@ -543,6 +543,64 @@ Public Class SalesTests
         End Using
     End Sub
 
+    ' Job: lines loaded into the till from a file (the import button, a file picked in its browse dialog), as the saved
+    ' documents page exports one: each article comes in with its quantity.
+    <Fact>
+    Public Sub LinesAreLoadedFromAnExportedFile()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                Dim file = IO.Path.Combine(dir, "righe.nf")
+                Using uow As New UnitOfWork()
+                    Dim d As New savedDocTes(uow) With {.gid = Guid.NewGuid()}
+                    For Each line In {("A1", 2D), ("A3", 1D)}
+                        Dim r As New savedDocRig(uow) With {.gid = Guid.NewGuid(), .idSavedDocTes = d, .idArticolo = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = line.Item1), .Qta = line.Item2}
+                    Next
+                    uow.CommitChanges()
+                    SavedDocumentService.ExportDocumentToXml(d, file)
+                End Using
+                OnDialog(Of ReceiptPickerForm)(Sub(f)
+                                                   ChooseFile(file)
+                                                   f.BrowseButton.PerformClick()
+                                               End Sub)
+                Using AnswerMessages()
+                    till.openButton.PerformClick()
+                End Using
+                Assert.Equal({"A1 2", "A3 1"}, till.GetTempDocuments().Select(Function(t) t.idArticolo & " " & t.qta.ToString("0")).OrderBy(Function(x) x))
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
+    ' Job: the pro-forma bill (the pre-bill button's window, print) prints the sale's rows on the bill's report (shown in the
+    ' preview here, where no printer is installed), keeps the bill as a pre-bill and empties the till.
+    <Fact>
+    Public Sub ProFormaBillIsPrintedAndKept()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                AddLine(till, "A1")
+                AddLine(till, "A3")
+                OnDialog(Of PreContoDialog)(Sub(f) f.PrintButton.PerformClick())
+                Using AnswerMessages()
+                    till.selectButton.PerformClick()
+                End Using
+                Dim printed = Application.OpenForms.OfType(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)().Single().Controls.OfType(Of TextBox)().Single().Lines
+                Assert.Contains(printed, Function(l) l.Contains("Articolo 1"))
+                Assert.Contains(printed, Function(l) l.Contains("Articolo 3"))
+                Using uow As New UnitOfWork()
+                    Assert.Equal(CStr(PrinterSettings.ReceiptKind.PRE_CONTO), Assert.Single(New XPCollection(Of tmpObj)(uow)).myType)
+                End Using
+                Assert.Equal(0, till.GetTempDocuments().Count)
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
     ' Job 88: deleting a saved document removes it with its rows and transport data, and leaves the others.
     <Fact>
     Public Sub DeletesASavedDocumentWithItsRowsAndData()
