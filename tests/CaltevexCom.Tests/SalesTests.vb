@@ -387,6 +387,35 @@ Public Class SalesTests
         End Using
     End Sub
 
+    ' Job: a delivery note from the till, behind its licence gate (the window the delivery note button opens when the licence
+    ' allows it, on the sale's rows and customer): saving it keeps the rows as a delivery note for the customer, with its
+    ' transport data.
+    <Fact>
+    Public Sub DeliveryNoteFromTheTillBehindItsGateKeepsTheSaleRows()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
+                till.LoadClient(customer.gid)
+                AddLine(till, "A1")
+                AddLine(till, "A3")
+                Using answers = AnswerMessages(), note As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), DocumentBuilder.eTipoDocumento.DeliveryNote, Guid.Empty)
+                    OnDialog(Of DataEntryForm3)(Sub(f) f.GetInvoiceButton().PerformClick())
+                    Assert.Equal(DialogResult.OK, note.ShowDialog(till.ParentForm))
+                End Using
+                Using uow As New UnitOfWork()
+                    Dim saved = Assert.Single(New XPCollection(Of savedDocTes)(uow))
+                    Assert.Equal(("Rossi", DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote)), (saved.idCliente.descrizione, saved.tipoDoc))
+                    Assert.Equal({"A1", "A3"}, saved.savedDocRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
+                    Assert.Equal(saved.gid, Assert.Single(New XPCollection(Of savedDocDati)(uow)).idDocTes.gid)
+                End Using
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
     ' Job: a cash movement from the till's actions (its "?" item's flyout) is recorded for this workstation, in or out.
     <Fact>
     Public Sub CashMovementFromTheTillActionsIsRecordedForTheWorkstation()
