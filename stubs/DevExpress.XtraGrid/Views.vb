@@ -30,8 +30,27 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property RowAutoHeight As Boolean
         Public Property ColumnAutoWidth As Boolean = True
         Public Property HeaderFilterButtonShowMode As FilterButtonShowMode
+        Private _readOnly As Boolean, _editable As Boolean = True
+        ''' <summary>Raised when ReadOnly or Editable change, so a view shown already takes them at once.</summary>
+        Friend Event EditingChanged As EventHandler
         Public Property [ReadOnly] As Boolean
-        Public Property Editable As Boolean = True
+            Get
+                Return _readOnly
+            End Get
+            Set(value As Boolean)
+                _readOnly = value
+                RaiseEvent EditingChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+        Public Property Editable As Boolean
+            Get
+                Return _editable
+            End Get
+            Set(value As Boolean)
+                _editable = value
+                RaiseEvent EditingChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
         Public Property AllowDeleteRows As DefaultBoolean
         Public Property AllowAddRows As DefaultBoolean
         Public Property EnableMasterViewMode As Boolean = True
@@ -241,6 +260,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Sub New()
             Columns = New GridColumnCollection(Me)
+            AddHandler OptionsBehavior.EditingChanged, Sub(s, e) LayoutChanged()
             With Table
                 .VirtualMode = True
                 .AutoGenerateColumns = False

@@ -1,5 +1,210 @@
-' Repairs: a new repair from the repairs page; the repair statuses page.
+' Repairs: a new repair from the repairs page, its status, delivery, deposit and settlement, card and labels; the labs and
+' repair statuses pages.
 Public Class RepairTests
+
+    ' A repair of customer Rossi (with a VAT number and a payment term, as an invoice needs) in status "Da ritirare", as the
+    ' repairs page saves it (its edit window's customer binding is a hidden text); its key.
+    Private Shared Function StoredRepair() As Guid
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            RepairInvoicing.SeedRepairStatuses(uow)
+            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Rossi", .PIVA = "01234567890",
+                .idPagamento = New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Contanti"}}
+            Dim r As New riparazione(uow) With {.gid = Guid.NewGuid(), .codice = "RIP_0001", .cliente = c, .dataCreazione = Now, .dataIngresso = Today}
+            r.stato = New riparazioneStatoHistory(uow) With {.gid = Guid.NewGuid(), .riparazione = r, .stato = uow.GetObjectByKey(Of riparazioneStato)(RepairInvoicing.RepairStatusKeys()(1))}
+            uow.CommitChanges()
+            Return r.gid
+        End Using
+    End Function
+
+    ' The repairs page in the main window, its filter button off and the repair focused, for the job.
+    Private Shared Sub OnRepairsPage(job As Action(Of RepairsControl))
+        Using main As New MainForm2(), host As New System.Windows.Forms.Form(), page As New RepairsControl()
+            Startup.SetMainForm(main)
+            host.Controls.Add(page)
+            host.Show()
+            page.FilterToggle.Checked = False
+            page.RepairView.FocusedRowHandle = 0
+            job(page)
+        End Using
+    End Sub
+
+    ' Repairs page, status cell (read-only button off): the status picked in the status window becomes the repair's status,
+    ' with the first one kept in the history.
+    <Fact>
+    Public Sub StatusPickedFromTheListIsAddedToTheHistory()
+        Dim repair = StoredRepair()
+        Dim working = RepairInvoicing.RepairStatusKeys()(2)
+        OnRepairsPage(Sub(page)
+                          page.ReadOnlyToggle.Checked = False
+                          Dim table = Controls(page.RepairGrid).OfType(Of System.Windows.Forms.DataGridView)().Single()
+                          OnDialog(Of RepairStatusDialog)(Sub(f)
+                                                              f.StatusLookUp.EditValue = working
+                                                              f.OkButton.PerformClick()
+                                                          End Sub)
+                          table.CurrentCell = table(table.Columns.Cast(Of System.Windows.Forms.DataGridViewColumn)().Single(Function(c) c.Tag Is page.ColumnStatus).Index, 0)
+                          table.BeginEdit(True)
+                      End Sub)
+        Using uow As New UnitOfWork()
+            Assert.Equal(working, uow.GetObjectByKey(Of riparazione)(repair).stato.stato.gid)
+            Assert.Equal(2, New XPCollection(Of riparazioneStatoHistory)(uow).Count)
+        End Using
+    End Sub
+
+    ' Repairs page, actions menu, delivered (Yes): the repair is stamped as handed back today.
+    <Fact>
+    Public Sub DeliveredStampsTheReturnDate()
+        Dim repair = StoredRepair()
+        OnRepairsPage(Sub(page)
+                          Using AnswerMessages()
+                              page.MenuPanel.ConfirmButton.PerformClick()
+                          End Using
+                      End Sub)
+        Using uow As New UnitOfWork()
+            Assert.Equal(Today, uow.GetObjectByKey(Of riparazione)(repair).dataRiconsegna.Date)
+        End Using
+    End Sub
+
+    ' Repairs page, totals: a deposit of 20 taken by invoice (through the invoice window, TD01) makes an invoice of 20 linked to
+    ' the repair and books the deposit; settling it by invoice then makes the closing invoice and marks the repair settled.
+    <Fact>
+    Public Sub DepositAndSettlementAreInvoicedForTheRepair()
+        Dim repair = StoredRepair()
+        Dim vat = Guid.NewGuid(), department = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            ElectronicInvoiceExporter.SeedInvoiceTypes(uow)
+            Dim carrier As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "RACCONTO", .descrizione = "Acconto",
+                .idCodiceIVA = New codiciIVA(uow) With {.gid = vat, .Percentuale = 22D, .descrizione = "IVA 22"},
+                .idDipartimento = New Dipartimenti(uow) With {.gid = department, .idDipartimento = 1, .descrizione = "Reparto 1"}}
+            uow.CommitChanges()
+        End Using
+        Dim invoice = Sub(d As DataEntryForm3)
+                          d.GetCurrencyLookUp().EditValue = CType(d.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
+                          d.GetInvoiceButton().PerformClick()
+                      End Sub
+        OnRepairsPage(Sub(page)
+                          Using AnswerMessages()
+                              OnDialog(Of TotalsDialog)(Sub(f)
+                                                            OnDialog(Of DataEntryForm3)(invoice)
+                                                            Controls(f).OfType(Of DevExpress.XtraEditors.SpinEdit)().Single().EditValue = 20D
+                                                            Dim lookUps = Controls(f).OfType(Of DevExpress.XtraEditors.LookUpEdit)().ToList()
+                                                            lookUps(0).EditValue = vat
+                                                            lookUps(1).EditValue = department
+                                                            TotalsChoices(f, 0, DocumentBuilder.eTipoDocumento.FATTURA)
+                                                        End Sub)
+                              page.TotalsButton.PerformClick()
+                              OnDialog(Of TotalsDialog)(Sub(f)
+                                                            OnDialog(Of DataEntryForm3)(invoice)
+                                                            TotalsChoices(f, 1, DocumentBuilder.eTipoDocumento.FATTURA)
+                                                        End Sub)
+                              page.TotalsButton.PerformClick()
+                          End Using
+                      End Sub)
+        Using uow As New UnitOfWork()
+            Dim saved = uow.GetObjectByKey(Of riparazione)(repair)
+            Assert.True(saved.Saldata)
+            Assert.Equal(2, saved.docTesCollection.Count)
+            Assert.Equal(20D, saved.docTesCollection.Max(Function(d) d.totDocIvato))
+        End Using
+    End Sub
+
+    ' Repairs page, actions menu: the repair card and the labels (label window OK) print the repair's code and customer.
+    <Fact>
+    Public Sub CardAndLabelsPrintTheRepair()
+        StoredRepair()
+        Dim shown As New List(Of String)
+        OnRepairsPage(Sub(page)
+                          shown.AddRange(DialogsDuring(Sub() page.MenuPanel.ActionButton.PerformClick()))
+                          OnDialog(Of ReportSelectDialog)(Sub(f) f.DialogResult = System.Windows.Forms.DialogResult.OK)
+                          shown.AddRange(DialogsDuring(Sub() page.MenuPanel.RefreshButton.PerformClick()))
+                      End Sub)
+        Dim previews = shown.Where(Function(t) t.StartsWith("PrintPreviewRibbonFormEx")).ToList()
+        Assert.Equal(2, previews.Count)
+        Assert.All(previews, Sub(t) Assert.Contains("RIP_0001  Rossi", t))
+    End Sub
+
+    ' Labs page: Edit saves the phone typed in the lab window; Delete (Yes) removes the lab.
+    <Fact>
+    Public Sub LabIsEditedAndDeletedFromItsPage()
+        UseFreshStore()
+        Dim lab = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim l As New riparazioneLaboratorio(uow) With {.gid = lab, .nominativo = "Mario", .telefono = "06123"}
+            uow.CommitChanges()
+        End Using
+        Dim phoneAfterEdit As String
+        Using host As New System.Windows.Forms.Form(), page As New RepairListForm()
+            host.Controls.Add(page)
+            host.Show()
+            page._gv.FocusedRowHandle = 0
+            OnDialog(Of RepairLabForm)(Sub(f)
+                                           EditWindowFieldsTests.Typed(f.TextTelefono, "06999")
+                                           f.ConfirmDialog()
+                                       End Sub)
+            page.GetTopPanel().ThirdButton.PerformClick()
+            Using uow As New UnitOfWork()
+                phoneAfterEdit = uow.GetObjectByKey(Of riparazioneLaboratorio)(lab).telefono
+            End Using
+            Using AnswerMessages()
+                page.GetTopPanel().FourthButton.PerformClick()
+            End Using
+        End Using
+        Assert.Equal("06999", phoneAfterEdit)
+        Using uow As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of riparazioneLaboratorio)(uow))
+        End Using
+    End Sub
+
+    ' Repair statuses page: a status of the shop's own is edited and deleted (Yes); the statuses the invoicing rests on are
+    ' refused for deletion.
+    <Fact>
+    Public Sub OwnStatusIsEditedAndDeletedReservedOnesAreKept()
+        UseFreshStore()
+        Dim own = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            RepairInvoicing.SeedRepairStatuses(uow)
+            Dim status As New riparazioneStato(uow) With {.gid = own, .descrizione = "Attesa"}
+            uow.CommitChanges()
+        End Using
+        Dim descriptionAfterEdit As String
+        Using host As New System.Windows.Forms.Form(), page As New RepairStateForm()
+            host.Controls.Add(page)
+            host.Show()
+            Dim focus = Sub(status As Guid) page.GridView.FocusedRowHandle = Enumerable.Range(0, page.GridView.RowCount).Single(Function(r) CType(page.GridView.GetRow(r), riparazioneStato).gid = status)
+            focus(own)
+            OnDialog(Of RepairStateForm2)(Sub(f)
+                                              f.DescriptionEdit.EditValue = "Attesa cliente"
+                                              f._pnl_corpo.GetActionButton().PerformClick()
+                                              If f.DialogResult <> System.Windows.Forms.DialogResult.OK Then f.Close()
+                                          End Sub)
+            page.GetTopPanel().ThirdButton.PerformClick()
+            Using uow As New UnitOfWork()
+                descriptionAfterEdit = uow.GetObjectByKey(Of riparazioneStato)(own).descrizione
+            End Using
+            Using AnswerMessages()
+                focus(own)
+                page.GetTopPanel().FourthButton.PerformClick()
+                focus(RepairInvoicing.RepairStatusKeys()(1))
+                page.GetTopPanel().FourthButton.PerformClick()
+            End Using
+        End Using
+        Assert.Equal("Attesa cliente", descriptionAfterEdit)
+        Using uow As New UnitOfWork()
+            Assert.Equal(RepairInvoicing.RepairStatusKeys().OrderBy(Function(k) k), New XPCollection(Of riparazioneStato)(uow).Select(Function(x) x.gid).OrderBy(Function(k) k))
+        End Using
+    End Sub
+
+    ' Picks the totals window's operation (0 the deposit, 1 the settlement) and document, and confirms it.
+    Private Shared Sub TotalsChoices(f As TotalsDialog, operation As Integer, document As DocumentBuilder.eTipoDocumento)
+        Dim combos = Controls(f).OfType(Of System.Windows.Forms.ComboBox)().ToList()
+        combos(0).SelectedIndex = operation
+        combos(1).SelectedItem = document
+        f.DialogResult = System.Windows.Forms.DialogResult.OK
+    End Sub
+
+    Private Shared Function Controls(c As System.Windows.Forms.Control) As IEnumerable(Of System.Windows.Forms.Control)
+        Return c.Controls.Cast(Of System.Windows.Forms.Control)().SelectMany(Function(k) {k}.Concat(Controls(k)))
+    End Function
 
     ' Repairs page (Add): the repair is saved with its code and its first status in the history, and shows in the list once
     ' the page's filter button (its criterion is a hidden text) is off.
