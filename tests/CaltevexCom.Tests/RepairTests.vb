@@ -19,8 +19,7 @@ Public Class RepairTests
 
     ' The repairs page in the main window, its filter button off and the repair focused, for the job.
     Private Shared Sub OnRepairsPage(job As Action(Of RepairsControl))
-        Using main As New MainForm2(), host As New System.Windows.Forms.Form(), page As New RepairsControl()
-            Startup.SetMainForm(main)
+        Using main = UseMainWindow(), host As New System.Windows.Forms.Form(), page As New RepairsControl()
             host.Controls.Add(page)
             host.Show()
             page.FilterToggle.Checked = False
@@ -48,6 +47,38 @@ Public Class RepairTests
         Using uow As New UnitOfWork()
             Assert.Equal(working, uow.GetObjectByKey(Of riparazione)(repair).stato.stato.gid)
             Assert.Equal(2, New XPCollection(Of riparazioneStatoHistory)(uow).Count)
+        End Using
+    End Sub
+
+    ' Repairs page, Edit: the status picked in the edit window (its required fields typed again, as their bindings are hidden
+    ' texts) is added to the repair's history; Delete (Yes) then removes the repair.
+    <Fact>
+    Public Sub EditAddsTheStatusPickedAndDeleteRemovesTheRepair()
+        Dim repair = StoredRepair()
+        Dim working = RepairInvoicing.RepairStatusKeys()(2)
+        Dim statusAfterEdit As Guid, historyAfterEdit As Integer
+        OnRepairsPage(Sub(page)
+                          OnDialog(Of RepairEditForm)(Sub(f)
+                                                          f.GetStateLookup().EditValue = CType(page.RepairView.GetRow(0), riparazione).cliente.gid
+                                                          f.GetCityLookup().EditValue = working
+                                                          EditWindowFieldsTests.Typed(f.GetReviewDateEdit(), Today.AddDays(7))
+                                                          EditWindowFieldsTests.Typed(f.GetNameEdit(), "Schermo rotto")
+                                                          f.ConfirmDialog()
+                                                          If f.DialogResult <> System.Windows.Forms.DialogResult.OK Then f.Close()
+                                                      End Sub)
+                          page.EditButton.PerformClick()
+                          Using uow As New UnitOfWork()
+                              statusAfterEdit = uow.GetObjectByKey(Of riparazione)(repair).stato.stato.gid
+                              historyAfterEdit = New XPCollection(Of riparazioneStatoHistory)(uow).Count
+                          End Using
+                          Using AnswerMessages()
+                              page.DeleteButton.PerformClick()
+                          End Using
+                      End Sub)
+        Assert.Equal(working, statusAfterEdit)
+        Assert.Equal(2, historyAfterEdit)
+        Using uow As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of riparazione)(uow))
         End Using
     End Sub
 
