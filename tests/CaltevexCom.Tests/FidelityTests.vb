@@ -1,4 +1,4 @@
-' Loyalty: the prize catalogue (its page and edit window) and referral commissions.
+' Loyalty: the prize catalogue (its page and edit window), the cards page and referral commissions.
 Public Class FidelityTests
 
     ' Loyalty prize catalogue: a new prize is saved only once it has a VAT code and a till department, and an article prize needs its article.
@@ -93,6 +93,24 @@ Public Class FidelityTests
             Assert.Equal(3.82D, ris.importo)
             Assert.Equal(1, ris.cliente.idCliente)
             Assert.Equal(2, ris.affiliato.idCliente)
+        End Using
+    End Sub
+
+    ' Loyalty cards page: the customers holding a card are listed with its number, those without one are not.
+    <Fact>
+    Public Sub CardsPageListsTheCustomersWithACard()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim holder As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 1, .descrizione = "Rossi", .tessera = "0001"}
+            Dim other As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 2, .descrizione = "Bianchi"}
+            uow.CommitChanges()
+        End Using
+        Using host As New System.Windows.Forms.Form(), page As New FidelityCardForm()
+            host.Controls.Add(page)
+            host.Show()
+            Dim view = CType(page.Controls.OfType(Of DevExpress.XtraGrid.GridControl)().Single().MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+            Assert.Equal(1, view.RowCount)
+            Assert.Equal("0001", CType(view.GetRow(0), cliente).tessera)
         End Using
     End Sub
 
