@@ -1,4 +1,4 @@
-' Gift cards: saving a new card from its page and its edit form, and finding a card by code at the till to show its balance.
+' Gift cards: saving a new card from its page and its edit form, topping one up and printing it, and finding a card by code at the till to show its balance.
 Public Class GiftCardTests
 
     ' Gift card create: the edit form saves a new card and refuses to re-save an existing one without the list's check.
@@ -67,6 +67,36 @@ Public Class GiftCardTests
             Assert.Equal(30D, CDec(pay.BalanceEdit.EditValue))
             Assert.Equal(20D, CDec(pay.RemainingBalanceEdit.EditValue))
         End Using
+    End Sub
+
+    ' Gift cards page: Conteggi adds a movement of the amount typed to the focused card; the print button (label window OK)
+    ' opens the card's print preview. What the card prints is selected by a hidden criterion.
+    <Fact>
+    Public Sub TopUpAddsAMovementAndTheCardIsPrinted()
+        UseFreshStore()
+        Dim key = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim card As New giftCard(uow) With {.gid = key, .bCode = "GC1", .importoIniziale = 50D}
+            Dim load As New giftCardsMovimento(uow) With {.gid = Guid.NewGuid(), .giftCard = card, .valore = 50D}
+            uow.CommitChanges()
+        End Using
+        Dim shown As List(Of String)
+        Using host As New System.Windows.Forms.Form(), page As New GiftCardForm2()
+            host.Controls.Add(page)
+            host.Show()
+            page.MainView.FocusedRowHandle = 0
+            OnDialog(Of ValueEditForm)(Sub(f)
+                                           f.SetDecimalValue(20D)
+                                           f.DialogResult = System.Windows.Forms.DialogResult.OK
+                                       End Sub)
+            page.GetTopPanel().FifthButton.PerformClick()
+            OnDialog(Of ReportSelectDialog)(Sub(f) f.DialogResult = System.Windows.Forms.DialogResult.OK)
+            shown = DialogsDuring(Sub() page.GetTopPanel().SecondButton.PerformClick())
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal({20D, 50D}, uow.GetObjectByKey(Of giftCard)(key).giftCardsMovimenti.Select(Function(m) m.valore).OrderBy(Function(v) v))
+        End Using
+        Assert.Contains(shown, Function(t) t.StartsWith("PrintPreviewRibbonFormEx"))
     End Sub
 
 End Class
