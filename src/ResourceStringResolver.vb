@@ -88,6 +88,11 @@ Friend NotInheritable Class ResourceStringResolver
     ''' named by the id under the reserved domain .invalid, which no name server resolves.
     ''' </summary>
     Private Const ServiceUrlId As Integer = 358718984
+    ''' <summary>
+    ''' Read by a DataView as its RowFilter expression: the id's digits compared with the empty text, which no row passes
+    ''' (a hidden filter selects nothing). The label layouts listed by ArticlePrintForm.
+    ''' </summary>
+    Private Const RowFilterId As Integer = 358956197
 
     Public Shared Function GetString(id As Integer) As String
         Dim number As String = id.ToString(Globalization.CultureInfo.InvariantCulture)
@@ -100,6 +105,7 @@ Friend NotInheritable Class ResourceStringResolver
         If id = XmlPrefixId Then Return "xml"
         If FileFilterIds.Contains(id) Then Return number & "|*.*"
         If id = ServiceUrlId Then Return "http://" & number & ".invalid/"
+        If id = RowFilterId Then Return "'" & number & "' = ''"
         Return number
     End Function
 

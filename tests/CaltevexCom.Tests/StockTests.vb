@@ -73,6 +73,35 @@ Public Class StockTests
         End Using
     End Sub
 
+    ' Extra load page: the article scanned is loaded with the quantity typed (the movement logged; the stock itself moves by
+    ' hidden SQL) and listed; the print button opens the label window for the loads; Delete (Yes) clears the list.
+    <Fact>
+    Public Sub ExtraLoadIsLoggedListedPrintedAndCleared()
+        UseFreshStore()
+        Dim art = SaveArticle("A1", "8000000000024")
+        Using UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-extraload-" & Guid.NewGuid().ToString("N")))
+            SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), Guid.NewGuid().ToString(), ResourceStringResolver.GetString(358670069))
+            Using host As New Form(), page As New ExtraLoadControl()
+                host.Controls.Add(page)
+                host.Show()
+                page.ArticleLookUp.Text = "8000000000024"
+                page.ArticleLookUp.DoValidate()
+                page.QuantityEditor.Text = "3"
+                page.AddButton.PerformClick()
+                Assert.Equal(1, page.ExtraLoads.Count)
+                Assert.Contains(DialogsDuring(Sub() page.PrintButton.PerformClick()), Function(t) t.StartsWith("ArticlePrintForm"))
+                Using AnswerMessages()
+                    page.DeleteButton.PerformClick()
+                End Using
+                Assert.Equal(0, page.ExtraLoads.Count)
+            End Using
+        End Using
+        Using uow As New UnitOfWork()
+            Dim moved = Assert.Single(New XPCollection(Of logMov)(uow))
+            Assert.Equal((3D, art.gid), (moved.qta, moved.articolo))
+        End Using
+    End Sub
+
     ' Lots page: it lists the lots already printed, with their lot code.
     <Fact>
     Public Sub LotsPageListsThePrintedLots()
