@@ -233,10 +233,6 @@ Public Class RepairTests
         f.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
-    Private Shared Function Controls(c As System.Windows.Forms.Control) As IEnumerable(Of System.Windows.Forms.Control)
-        Return c.Controls.Cast(Of System.Windows.Forms.Control)().SelectMany(Function(k) {k}.Concat(Controls(k)))
-    End Function
-
     ' Repairs page (Add): the repair is saved with its code and its first status in the history, and shows in the list once
     ' the page's filter button (its criterion is a hidden text) is off.
     <Fact>

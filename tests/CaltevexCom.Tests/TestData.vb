@@ -88,7 +88,7 @@ Friend Module TestData
         tmr.Start()
     End Sub
 
-    Private Function Controls(c As Windows.Forms.Control) As IEnumerable(Of Windows.Forms.Control)
+    Friend Function Controls(c As Windows.Forms.Control) As IEnumerable(Of Windows.Forms.Control)
         Return c.Controls.Cast(Of Windows.Forms.Control)().SelectMany(Function(k) {k}.Concat(Controls(k)))
     End Function
 
