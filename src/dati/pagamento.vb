@@ -41,6 +41,12 @@ Namespace Global.CALTEVEX.COM.dati
         <PersistentAlias("FM4")> Public ReadOnly Property riporto4 As Boolean
         <PersistentAlias("FM5")> Public ReadOnly Property riporto5 As Boolean
         <PersistentAlias("FM6")> Public ReadOnly Property riporto6 As Boolean
+        <PersistentAlias("s1")> Public ReadOnly Property moraRata1 As Short
+        <PersistentAlias("s2")> Public ReadOnly Property moraRata2 As Short
+        <PersistentAlias("s3")> Public ReadOnly Property moraRata3 As Short
+        <PersistentAlias("s4")> Public ReadOnly Property moraRata4 As Short
+        <PersistentAlias("s5")> Public ReadOnly Property moraRata5 As Short
+        <PersistentAlias("s6")> Public ReadOnly Property moraRata6 As Short
         Public Property percentuale As Decimal
     End Class
 End Namespace

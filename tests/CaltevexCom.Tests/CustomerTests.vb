@@ -214,6 +214,62 @@ Public Class CustomerTests
         End Using
     End Sub
 
+    ' Customer balances page, new instalment plan on a scheme of two instalments at 30 and 60 days (the second at the end of
+    ' its month) with a 10% down payment: the down payment is paid, the rest falls due in two halves on those days.
+    <Fact>
+    Public Sub BalancesPageRecordsAnInstalmentPlan()
+        OnBalancesPage(Sub(page, c, t)
+                           Dim scheme As New pagamento(New Session()) With {.gid = Guid.NewGuid(), .descrizione = "30/60 fm", .acconto = 10D, .nRate = 2, .s1 = 30, .s2 = 60, .FM2 = True}
+                           scheme.Save()
+                           OnDialog(Of PaymentForm5)(Sub(f)
+                                                         f.CustomerEdit.EditValue = c
+                                                         f.AmountEdit.EditValue = 1000D
+                                                         f.DueDateEdit.EditValue = New Date(2025, 1, 15)
+                                                         f.NoteEdit.EditValue = "rif. 8"
+                                                         f.SchemeEdit.EditValue = scheme.gid
+                                                         f.SaveButton.PerformClick()
+                                                     End Sub)
+                           page.NewButton.PerformClick()
+                       End Sub)
+        Using s As New Session()
+            Dim rows = Assert.Single(New XPCollection(Of docTes)(s)).movimenti.OrderBy(Function(m) m.nScadenza).ToList()
+            Assert.Equal({"100 100", "450 0 2025-02-15", "450 0 2025-03-31"}, rows.Select(Function(m) $"{m.importoDovuto:0} {m.importoRicevuto:0}" & If(m.nScadenza > 1, $" {m.dataMovimento:yyyy-MM-dd}", "")))
+        End Using
+    End Sub
+
+    ' Customer balances page, a customer's movements (the window the page opens for the customer of the focused row, which
+    ' the page lists by hidden SQL): paying an open instalment of 450 records a payment document of the customer whose
+    ' movement pays that instalment, and the plan's document counts it as received.
+    <Fact>
+    Public Sub MovementsWindowRecordsThePaymentOfAnInstalment()
+        Dim instalment = Guid.NewGuid()
+        OnBalancesPage(Sub(page, c, t)
+                           Using s As New UnitOfWork()
+                               Dim plan As New docTes(s) With {.gid = Guid.NewGuid(), .idCliente = s.GetObjectByKey(Of cliente)(c), .tipoDoc = ResourceStringResolver.GetString(358639838), .totDocIvato = 900D, .mostraInScheda = True}
+                               Dim m As New movimento(s) With {.gid = instalment, .docTes = plan, .nScadenza = 1, .importoDovuto = 450D, .dataMovimento = New Date(2025, 2, 15)}
+                               s.CommitChanges()
+                           End Using
+                           Using w As New CustomerMovementsForm(c)
+                               OnDialog(Of CustomerMovementsForm)(Sub(f)
+                                                                      OnDialog(Of MovementEditForm)(Sub(e)
+                                                                                                        e.PaymentTypeLookUp.EditValue = t
+                                                                                                        e.OkButton.PerformClick()
+                                                                                                    End Sub)
+                                                                      f.MovementsView.FocusedRowHandle = 0
+                                                                      f.AddPaymentButton.PerformClick()
+                                                                      f.CloseButton.PerformClick()
+                                                                  End Sub)
+                               w.ShowDialog(page.ParentForm)
+                               Assert.True(w.IsChanged())
+                           End Using
+                       End Sub)
+        Using s As New Session()
+            Dim paid = New XPCollection(Of movimento)(s).Single(Function(m) m.idParent IsNot Nothing)
+            Assert.Equal({instalment.ToString(), "450", ResourceStringResolver.GetString(358647485)}, {paid.idParent.gid.ToString(), $"{paid.importoRicevuto:0}", paid.docTes.tipoDoc})
+            Assert.Equal(450D, paid.idParent.docTes.importoRicevuto)
+        End Using
+    End Sub
+
     Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
     End Function
