@@ -207,4 +207,32 @@ Public Class WebTests
         End Using
     End Sub
 
+    ' Shop settings, fetch web ids: the shop on this machine named in the settings answers each article's id with its web id,
+    ' which is stored with the article (one the shop does not name keeps its own).
+    <Fact>
+    Public Sub FetchedWebIdsAreStoredWithTheArticles()
+        UseFreshStore()
+        Dim known, other As Guid
+        Using uow As New UnitOfWork()
+            known = ArticleScreensTests.StoredArticle(uow, "MAG01", 0D).gid
+            Dim a = ArticleScreensTests.StoredArticle(uow, "MAG02", 0D)
+            a.idWC = 5
+            other = a.gid
+            uow.CommitChanges()
+        End Using
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), main = UseMainWindow(),
+              shop As New LocalWebServer("{""" & known.ToString() & """:41,""" & Guid.NewGuid().ToString() & """:42}"), form As New SettingsForm()
+            form.Show()
+            form.HostEdit.Text = shop.Url
+            form.KeyEdit.Text = "ck_test"
+            form.SecretEdit.Text = "cs_test"
+            form.SaveButton.PerformClick()
+            form.SyncButton.PerformClick()
+            Assert.NotEmpty(shop.Requests)
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal((41, 5), (uow.GetObjectByKey(Of articolo)(known).idWC, uow.GetObjectByKey(Of articolo)(other).idWC))
+        End Using
+    End Sub
+
 End Class
