@@ -213,6 +213,48 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
+    ' Price lists page (Edit, the prices button) under the main window: the name typed in the edit window is saved, and the prices
+    ' button opens the main window's prices page on the focused list, listing that list's prices only, where the focused price is
+    ' deleted on Yes.
+    <Fact>
+    Public Sub PriceListIsEditedAndItsPricesOpenedWhereOneIsDeleted()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid, .IdIva = 22, .Percentuale = 22D}
+            For Each name In {"Ingrosso", "Dettaglio"}
+                Dim list As New listino(uow) With {.gid = Guid.NewGuid, .descrizione = name}
+                For Each code In If(name = "Ingrosso", {"MAG01", "MAG02"}, {"MAG03"})
+                    PriceListArticleFactory.AddPriceListArticle(list, New articolo(uow) With {.gid = Guid.NewGuid, .idArticolo = code, .idCodiceIVA = vat}, 12.2D, Nothing, Nothing)
+                Next
+            Next
+            uow.CommitChanges()
+        End Using
+        Dim listed As String() = Nothing
+        Using main = UseMainWindow(), answers = AnswerMessages()
+            Dim page As New PriceListForm()
+            OnPage(page, Sub(bar)
+                             bar.SetThirdButtonEnabled(True)
+                             page.GridView.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(i) CType(page.GridView.GetRow(i), listino).descrizione = "Ingrosso")
+                             OnDialog(Of ListinoEditForm)(Sub(f)
+                                                              EditWindowFieldsTests.Typed(f.NameEdit, "Ingrosso 2026")
+                                                              f.ConfirmDialog()
+                                                          End Sub)
+                             bar.ThirdButton.PerformClick()
+                             bar.FifthButton.PerformClick()
+                         End Sub)
+            Dim prices = CType(Startup.GetMainForm().GetWindowsUIView().ActiveDocument.Control, PriceListArticleForm2)
+            listed = Enumerable.Range(0, prices.ArticleView.RowCount).Select(Function(i) CType(prices.ArticleView.GetRow(i), listinoArticolo).idArticolo.idArticolo).OrderBy(Function(c) c).ToArray()
+            prices.ArticleView.FocusedRowHandle = 0
+            prices.GetTopPanel().SetSeventhButtonEnabled(True)
+            prices.GetTopPanel().FourthButton.PerformClick()
+        End Using
+        Assert.Equal({"MAG01", "MAG02"}, listed)
+        Using uow As New UnitOfWork()
+            Assert.Equal({"Dettaglio", "Ingrosso 2026"}, New XPCollection(Of listino)(uow).Select(Function(l) l.descrizione).OrderBy(Function(d) d))
+            Assert.Equal(2, New XPCollection(Of listinoArticolo)(uow).Count)
+        End Using
+    End Sub
+
     ' Web categories page (New, Edit): a category gets the name typed and a slug made from it, a second one the first as the parent
     ' picked, and an edit saves the name typed.
     <Fact>
