@@ -255,6 +255,32 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
+    ' Discount rules page (Delete), with the licence's price-list feature the toolbar's buttons stand for: the focused producer's
+    ' discount on a category is deleted on Yes, the other rule kept. (A new or edited rule takes its producer, category and
+    ' percentages through its window's bindings, whose names are hidden texts.)
+    <Fact>
+    Public Sub DiscountRuleIsDeletedFromItsPage()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            For Each code In {"AB", "CD"}
+                Dim rule As New sconto(uow) With {.gid = Guid.NewGuid, .sconto1 = 10, .produttore = New produttori(uow) With {.gid = Guid.NewGuid, .codiceAlfa = code, .descrizione = code},
+                    .merceologica = New Merceologiche(uow) With {.gid = Guid.NewGuid, .idMerceologica = 7, .descrizione = "Maglieria"}}
+            Next
+            uow.CommitChanges()
+        End Using
+        Using answers = AnswerMessages()
+            Dim page As New DiscountForm2()
+            OnPage(page, Sub(bar)
+                             bar.SetSeventhButtonEnabled(True)
+                             page.GridView.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(i) CType(page.GridView.GetRow(i), sconto).produttore.codiceAlfa = "AB")
+                             bar.FourthButton.PerformClick()
+                         End Sub)
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal("CD", Assert.Single(New XPCollection(Of sconto)(uow)).produttore.codiceAlfa)
+        End Using
+    End Sub
+
     ' Web categories page (New, Edit): a category gets the name typed and a slug made from it, a second one the first as the parent
     ' picked, and an edit saves the name typed.
     <Fact>
