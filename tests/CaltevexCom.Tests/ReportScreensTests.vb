@@ -80,7 +80,8 @@ Public Class ReportScreensTests
         End Using
     End Sub
 
-    ' Purchased articles dashboard (frmDashMovimentatoArticoli): it opens on the period's purchase documents and supplier orders.
+    ' Purchased articles dashboard (frmDashMovimentatoArticoli): it opens on the period's purchase documents and supplier orders,
+    ' a row for the article of the month's order with the quantity delivered.
     <Fact>
     Public Sub PurchasedArticlesDashboardOpensOnThePeriodsOrders()
         StartWithMainWindow()
@@ -94,6 +95,8 @@ Public Class ReportScreensTests
             Assert.Null(FaultWhile(Sub()
                                        f.Show() : Application.DoEvents()
                                    End Sub))
+            Dim rows = f.DashboardViewer2.Controls.OfType(Of TabControl)().Single().TabPages(0).Controls.OfType(Of DataGridView)().Single().Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow)
+            Assert.Equal("A1 2", String.Join(" ", Assert.Single(rows).Cells.Cast(Of DataGridViewCell)().Where(Function(c) {"idArticolo", "ordinato"}.Contains(c.OwningColumn.DataPropertyName)).Select(Function(c) c.Value)))
         End Using
     End Sub
 
