@@ -1,4 +1,4 @@
-' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML; downloading the suppliers' invoices from the portal.
+' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML; downloading the suppliers' invoices from the portal; an expense document's attachment.
 Imports System.Windows.Forms
 
 Public Class PurchaseTests
@@ -334,6 +334,40 @@ Public Class PurchaseTests
         Finally
             Net.WebRequest.DefaultWebProxy = proxy
         End Try
+    End Sub
+
+    ' Job: an attachment picked in an expense document, opened from the expense documents page's edit button, is filed
+    ' under the data folder in the document's year, named after the supplier, internal id, type and number, and kept on the
+    ' document when it is confirmed.
+    <Fact>
+    Public Sub ExpenseDocumentKeepsTheAttachmentPicked()
+        UseFreshStore()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-attachment-" & Guid.NewGuid().ToString("N"))
+        Using settings = UseOwnSettings(dir), answers = AnswerMessages(), host As New Form()
+            IO.Directory.CreateDirectory(dir)
+            DataFolder.SetDataFolderPath(dir)
+            Using uow As New UnitOfWork()
+                Dim t As New documentoDiSpesa_Tes(uow) With {.gid = Guid.NewGuid(), .numDocumento = "45", .idInterno = 12, .dataDocumento = Today,
+                    .idFornitore = New fornitore(uow) With {.gid = Guid.NewGuid(), .descrizione = "Rossi"}}
+                uow.CommitChanges()
+            End Using
+            Dim file = IO.Path.Combine(dir, "scan.pdf")
+            IO.File.WriteAllText(file, "%PDF-1.4")
+            Dim page As New ExpenseDocumentsForm()
+            host.Controls.Add(page)
+            host.Show()
+            page.onActivate()
+            OnDialog(Of ExpenseDocumentForm)(Sub(f)
+                                                 ChooseFile(file)
+                                                 f.SearchEditor.PerformClick(f.SearchEditor.Properties.Buttons(0))
+                                                 f.ConfirmDialog()
+                                             End Sub)
+            page.GetTopPanel().ThirdButton.PerformClick()
+            Using uow As New UnitOfWork()
+                Assert.Equal(CStr(Today.Year) & "/Rossi_12_FI45.pdf", New XPCollection(Of documentoDiSpesa_Tes)(uow).Single().allegato)
+            End Using
+            Assert.Equal("%PDF-1.4", IO.File.ReadAllText(IO.Path.Combine(DataFolder.GetDatabaseFilePath(), CStr(Today.Year), "Rossi_12_FI45.pdf")))
+        End Using
     End Sub
 
 End Class
