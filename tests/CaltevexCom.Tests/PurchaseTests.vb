@@ -1,4 +1,4 @@
-' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML; downloading the suppliers' invoices from the portal; an expense document's attachment.
+' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML; downloading the suppliers' invoices from the portal; an expense document's attachment; the lines of its attached e-invoice viewed and saved to Excel.
 Imports System.Windows.Forms
 
 Public Class PurchaseTests
@@ -367,6 +367,45 @@ Public Class PurchaseTests
                 Assert.Equal(CStr(Today.Year) & "/Rossi_12_FI45.pdf", New XPCollection(Of documentoDiSpesa_Tes)(uow).Single().allegato)
             End Using
             Assert.Equal("%PDF-1.4", IO.File.ReadAllText(IO.Path.Combine(DataFolder.GetDatabaseFilePath(), CStr(Today.Year), "Rossi_12_FI45.pdf")))
+        End Using
+    End Sub
+
+    ' Job: the e-invoice attached to an expense document, viewed from the expense documents page, lists its lines, and
+    ' saving them to Excel from that window writes a workbook of those lines.
+    <Fact>
+    Public Sub AttachedEInvoiceLinesAreViewedAndSavedToExcel()
+        UseFreshStore()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-view-" & Guid.NewGuid().ToString("N"))
+        Using settings = UseOwnSettings(dir), host As New Form()
+            IO.Directory.CreateDirectory(dir)
+            DataFolder.SetDataFolderPath(dir)
+            IO.Directory.CreateDirectory(IO.Path.Combine(DataFolder.GetDatabaseFilePath(), "2026"))
+            IO.File.WriteAllText(IO.Path.Combine(DataFolder.GetDatabaseFilePath(), "2026", "fattura.xml"), "<FatturaFornitore><RiferimentoFattura>1</RiferimentoFattura><Tipo>TD01</Tipo><Data>2026-11-20</Data>" &
+                "<Numero>FT-77</Numero><ImportoTotale>183.00</ImportoTotale><IdCodice>09876543210</IdCodice><Denominazione>Forniture Srl</Denominazione>" &
+                "<DettagliLinee><NumeroLinea>1</NumeroLinea><Descrizione>Carta</Descrizione><Quantita>10.00</Quantita><PrezzoTotale>50.00</PrezzoTotale><AliquotaIVA>22.00</AliquotaIVA></DettagliLinee>" &
+                "<DettagliLinee><NumeroLinea>2</NumeroLinea><Descrizione>Toner</Descrizione><Quantita>1.00</Quantita><PrezzoTotale>100.00</PrezzoTotale><AliquotaIVA>10.00</AliquotaIVA></DettagliLinee>" &
+                "<DatiRiepilogo><AliquotaIVA>22.00</AliquotaIVA><ImponibileImporto>50.00</ImponibileImporto></DatiRiepilogo>" &
+                "<DettaglioPagamento><DataScadenzaPagamento>2026-12-20</DataScadenzaPagamento><ImportoPagamento>91.50</ImportoPagamento></DettaglioPagamento></FatturaFornitore>")
+            Using uow As New UnitOfWork()
+                Dim t As New documentoDiSpesa_Tes(uow) With {.gid = Guid.NewGuid(), .numDocumento = "FT-77", .allegato = IO.Path.Combine("2026", "fattura.xml")}
+                uow.CommitChanges()
+            End Using
+            Dim page As New ExpenseDocumentsForm()
+            host.Controls.Add(page)
+            host.Show()
+            page.onActivate()
+            page.DocumentsView.FocusedRowHandle = 0
+            Dim book = IO.Path.Combine(dir, "righe.xlsx")
+            OnDialog(Of GridExportForm)(Sub(f)
+                                            ChooseFile(book)
+                                            f.ExportButton.PerformClick()
+                                        End Sub)
+            page.PreviewButtonEdit.RaiseButtonClick(page.PreviewButtonEdit, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(page.PreviewButtonEdit.Buttons(0)))
+            Using wb As New DevExpress.Spreadsheet.Workbook()
+                wb.LoadDocument(book)
+                Dim ws = wb.Worksheets(0)
+                Assert.Equal({"1 Carta", "2 Toner", " "}, {1, 2, 3}.Select(Function(r) ws(r, 0).Value.ToString() & " " & ws(r, 1).Value.ToString()))
+            End Using
         End Using
     End Sub
 
