@@ -1,4 +1,4 @@
-' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML; downloading the suppliers' invoices from the portal; an expense document's attachment; the lines of its attached e-invoice viewed and saved to Excel.
+' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML; downloading the suppliers' invoices from the portal; an expense document's attachment; the lines of its attached e-invoice viewed and saved to Excel; an instalment edited from the payables schedule.
 Imports System.Windows.Forms
 
 Public Class PurchaseTests
@@ -406,6 +406,34 @@ Public Class PurchaseTests
                 Dim ws = wb.Worksheets(0)
                 Assert.Equal({"1 Carta", "2 Toner", " "}, {1, 2, 3}.Select(Function(r) ws(r, 0).Value.ToString() & " " & ws(r, 1).Value.ToString()))
             End Using
+        End Using
+    End Sub
+
+    ' Job: an instalment edited from the payables schedule (its row's button) is saved with the payment date and amount
+    ' typed. The schedule lists the period's instalments by a hidden criterion, which the test lifts.
+    <Fact>
+    Public Sub PayablesScheduleSavesAnEditedInstalment()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim d As New documentoDiSpesa_Scadenza(uow) With {.gid = Guid.NewGuid(), .nScadenza = 1S, .importoIvato = 91.5D, .dataScadenza = Today}
+            uow.CommitChanges()
+        End Using
+        Using answers = AnswerMessages(), host As New Form(), page As New ExpenseDeadlineControl()
+            host.Controls.Add(page)
+            host.Show()
+            page.Documents.Criteria = Nothing
+            page.Documents.Reload()
+            page.GridView.FocusedRowHandle = 0
+            OnDialog(Of ExpenseDueForm)(Sub(f)
+                                            EditWindowFieldsTests.Typed(f.SecondDateEdit, Today.AddDays(1))
+                                            EditWindowFieldsTests.Typed(f.AmountEdit, 90D)
+                                            f.ConfirmDialog()
+                                        End Sub)
+            page.ActionButtonEdit.RaiseButtonClick(page.ActionButtonEdit, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(page.ActionButtonEdit.Buttons(0)))
+        End Using
+        Using uow As New UnitOfWork()
+            Dim d = New XPCollection(Of documentoDiSpesa_Scadenza)(uow).Single()
+            Assert.Equal((Today.AddDays(1), 90D), (d.dataPagamento, d.importoIvato))
         End Using
     End Sub
 
