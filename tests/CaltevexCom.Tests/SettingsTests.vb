@@ -179,6 +179,16 @@ Public Class SettingsTests
                 open(9)
                 Assert.True(openWithoutFolder)
                 Assert.Equal("/tmp/report", ReceiptPrinter5.GetReportPath())
+                Dim access = IO.Path.GetTempFileName()
+                OnDialog(Of ExportDialog)(Sub(d)
+                                              d.cmbCartella.EditValue = IO.Path.GetTempPath()
+                                              d.TxtNomeFile.EditValue = "scontrini"
+                                              d.cmbFolderName.EditValue = access
+                                              d.ButtonOK.PerformClick()
+                                          End Sub)
+                open(7)
+                IO.File.Delete(access)
+                Assert.Equal({IO.Path.Combine(IO.Path.GetTempPath(), "scontrini"), access}, {ExportPaths.GetOutputPath(), ExportPaths.GetViewerPath()})
             End Sub)
     End Sub
 
