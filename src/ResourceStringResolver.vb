@@ -84,10 +84,11 @@ Friend NotInheritable Class ResourceStringResolver
     Private Shared ReadOnly FileFilterIds As Integer() = {359005288, 358835188, 359000608, 358824271, 358754776}
 
     ''' <summary>
-    ''' Read as the address ConfigClient posts its portal requests to (the supplier invoices' download): an http address
-    ''' named by the id under the reserved domain .invalid, which no name server resolves.
+    ''' Read as the address ConfigClient posts its portal requests to (the supplier invoices' download) and RemoteVerifier
+    ''' its service status check to: an http address named by the id under the reserved domain .invalid, which no name
+    ''' server resolves.
     ''' </summary>
-    Private Const ServiceUrlId As Integer = 358718984
+    Private Shared ReadOnly ServiceUrlIds As Integer() = {358718984, 358704880}
     ''' <summary>
     ''' Read by a DataView as its RowFilter expression: the id's digits compared with the empty text, which no row passes
     ''' (a hidden filter selects nothing). The label layouts listed by ArticlePrintForm.
@@ -104,7 +105,7 @@ Friend NotInheritable Class ResourceStringResolver
         If XmlNameIds.Contains(id) Then Return "_" & number
         If id = XmlPrefixId Then Return "xml"
         If FileFilterIds.Contains(id) Then Return number & "|*.*"
-        If id = ServiceUrlId Then Return "http://" & number & ".invalid/"
+        If ServiceUrlIds.Contains(id) Then Return "http://" & number & ".invalid/"
         If id = RowFilterId Then Return "'" & number & "' = ''"
         Return number
     End Function
