@@ -363,6 +363,29 @@ Public Class SettingsTests
         End Using
     End Sub
 
+    ' Workstations: a workstation renamed from the list's edit button keeps the name typed; the other is left as it was. The
+    ' list shows the workstations by a hidden criterion, which the test lifts.
+    <Fact>
+    Public Sub WorkstationIsRenamed()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            For Each name In {"Cassa 1", "Cassa 2"}
+                Dim p As New postazioni(uow) With {.gid = Guid.NewGuid(), .descrizione = name}
+            Next
+            uow.CommitChanges()
+        End Using
+        WithPage(New PostazioniListForm(),
+            Sub(page)
+                page.Stations.Criteria = Nothing
+                page.Stations.Reload()
+                page.GridView.FocusedRowHandle = RowOf(Of postazioni)(page.GridView, Function(p) p.descrizione = "Cassa 1")
+                Confirm(Of WorkstationEditForm)(page.GetTopPanel().ThirdButton, Sub(d) d.NameEdit.EditValue = "Banco")
+            End Sub)
+        Using uow As New UnitOfWork()
+            Assert.Equal({"Banco", "Cassa 2"}, New XPCollection(Of postazioni)(uow).Select(Function(p) p.descrizione).OrderBy(Function(n) n))
+        End Using
+    End Sub
+
     ' Operators: with the licence in force no operator is added (the new button is off); an operator edited from the list gets
     ' a password (its window, from the operator's window), a colour and its allowed functions (the functions window,
     ' confirmed after the question that all functions are allowed); another left with no name is refused.
