@@ -363,6 +363,30 @@ Public Class SettingsTests
         End Using
     End Sub
 
+    ' Banks, send: the focused bank is sent to the invoicing service's host (a web server on 127.0.0.1) and keeps the id
+    ' it answers with.
+    <Fact>
+    Public Sub BankIsSentAndKeepsTheServicesId()
+        UseFreshStore()
+        Dim gid = Guid.NewGuid(), rid = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim b As New banca(uow) With {.gid = gid, .descrizione = "Banca Uno"}
+            uow.CommitChanges()
+        End Using
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), service As New LocalWebServer("{""rid"":""" & rid.ToString() & """}")
+            EndpointProvider.SetHost(service.Url)
+            WithPage(New BankListForm(),
+                Sub(page)
+                    page.GridView.FocusedRowHandle = 0
+                    page.GetTopPanel().SixthButton.PerformClick()
+                End Sub)
+            Assert.Single(service.Requests)
+        End Using
+        Using s As New Session()
+            Assert.Equal(rid, s.GetObjectByKey(Of banca)(gid).rid)
+        End Using
+    End Sub
+
     ' Workstations: a workstation renamed from the list's edit button keeps the name typed; the other is left as it was. The
     ' list shows the workstations by a hidden criterion, which the test lifts.
     <Fact>
