@@ -277,6 +277,34 @@ Public Class SettingsTests
             End Sub)
     End Sub
 
+    ' Database maintenance, upgrade: after its question, the upgrade of the database file recomputes each article's ordered
+    ' quantity from the open supplier orders, then says it is done (both messages' texts are hidden, under one caption).
+    <Fact>
+    Public Sub DatabaseUpgradeRecomputesTheOrderedQuantities()
+        Dim f = Function(id As Integer) ResourceStringResolver.GetString(id)
+        WithConfiguration(
+            Sub(cfg)
+                IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(AppPaths.GetDatabaseFile()))
+                XpoDefault.DataLayer = XpoDefault.GetDataLayer(AppPaths.GetDatabaseConnectionString(), AutoCreateOption.DatabaseAndSchema)
+                Using uow As New UnitOfWork()
+                    Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "A1"}
+                    Dim order As New ordineTes(uow) With {.gid = Guid.NewGuid(), .numOrdine = 1}
+                    Dim r As New ordineRig(uow) With {.gid = Guid.NewGuid(), .ordine = order, .articolo = a, .qtaOrdinata = 6D}
+                    uow.CommitChanges()
+                End Using
+                Dim messages As New List(Of String)
+                Using AnswerMessages(DialogResult.Yes, messages)
+                    Press(cfg, "Maintenance")
+                End Using
+                Assert.Equal({f(358943463), f(358943463)}, messages)
+                Using uow As New UnitOfWork()
+                    Assert.Equal(6D, New XPCollection(Of articolo)(uow).Single().ordinato)
+                End Using
+                UseFreshStore()
+                IO.File.Delete(AppPaths.GetDatabaseFile())
+            End Sub)
+    End Sub
+
     ' A settings page as the main window shows it (in its window, activated), on a database of the test's own.
     Private Shared Sub WithPage(Of T As Control)(page As T, act As Action(Of T))
         Using main = UseMainWindow(), host As New Form()
