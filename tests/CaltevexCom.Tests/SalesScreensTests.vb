@@ -18,6 +18,7 @@ Public Class SalesScreensTests
     <Fact>
     Public Sub TillOpensWithRowsGridAndPaymentButtons()
         UseFreshStore()
+        UseWorkstation()
         Using f As New DocumentIssueForm()
             f.Show() : Application.DoEvents()
             Dim till = f.Controls.OfType(Of ctlEmissioneDocumento)().Single()
