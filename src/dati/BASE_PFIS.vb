@@ -1,5 +1,3 @@
-Imports DevExpress.Xpo
-
 Namespace Global.CALTEVEX.COM.dati
     <NonPersistent>
     Public Class BASE_PFIS

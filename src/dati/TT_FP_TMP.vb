@@ -1,5 +1,3 @@
-Imports DevExpress.Xpo
-
 Namespace Global.CALTEVEX.COM.dati
     Public Class TT_FP_TMP
         Inherits BASE_ALL

@@ -1,5 +1,3 @@
-Imports DevExpress.Xpo
-
 Namespace Global.CALTEVEX.COM.dati
     Public Class blocchi_AC
         Inherits BASE_ALL

@@ -1,5 +1,3 @@
-Imports DevExpress.Xpo
-
 Namespace Global.CALTEVEX.COM.dati
     Public Class bulkEditOp
         Inherits BASE_ALL_DESC

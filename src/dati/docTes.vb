@@ -1,5 +1,3 @@
-Imports DevExpress.Xpo
-
 Namespace Global.CALTEVEX.COM.dati
     Public Class docTes
         Inherits BASE_ALL

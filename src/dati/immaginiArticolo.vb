@@ -1,6 +1,3 @@
-Imports DevExpress.Xpo
-Imports DevExpress.Xpo.Metadata
-
 Namespace Global.CALTEVEX.COM.dati
     Public Class immaginiArticolo
         Inherits BASE_ALL_DESC
