@@ -1,5 +1,4 @@
 ' The fields that AppointmentForm's designer code uses, and the members its other pieces call.
-Imports CALTEVEX.COM.dati
 
 Partial Public NotInheritable Class AppointmentForm
 

@@ -1,5 +1,3 @@
-Imports DevExpress.Xpo
-
 ''' <summary>
 ''' Shows the articles staged by the spreadsheet import and on OK creates them, copying each field
 ''' that the staged row and the article share by name and type; uae gives the count imported.

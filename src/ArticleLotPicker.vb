@@ -1,5 +1,3 @@
-Imports DevExpress.Data.Filtering
-
 ''' <summary>
 ''' Picks one lot of an article from the list of its lots (code, expiry, stock); the focused row
 ''' is the chosen lot. With a date it lists only the lots expiring that day.

@@ -1,7 +1,4 @@
 ' The bulk article edit dialog's designer part: the articles grid, the pages of bulk actions, and the accessors the other parts use.
-Imports CALTEVEX.COM.dati
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraLayout
 
 Partial Public NotInheritable Class ColumnSetupForm
     Inherits MainForm

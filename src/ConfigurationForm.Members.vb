@@ -1,6 +1,4 @@
 ' InitializeComponent of ConfigurationForm: its settings editors in one layout, each under its name, with the buttons its handlers need; and the accessors the code uses.
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraLayout
 
 Partial Public NotInheritable Class ConfigurationForm
     Inherits MainForm

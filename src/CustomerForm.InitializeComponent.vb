@@ -1,6 +1,4 @@
 ' The customer window's designer part: its layout, editors bound to the customer, lists and grids, and the accessors the other parts use.
-Imports CALTEVEX.COM.dati
-Imports DevExpress.XtraLayout
 
 Partial Public NotInheritable Class CustomerForm
     Inherits ToolbarForm

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Xml.Linq
-
 ''' <summary>
 ''' The program's settings store: values by key and section under a path (percorso), kept in one
 ''' XML file in the program's data folder. A value is written as text and read back converted to

@@ -1,7 +1,3 @@
-Imports System.Globalization
-Imports System.IO
-Imports System.Text
-
 ''' <summary>
 ''' Shared helpers for text, dates, prices and images: texts cut to a length or made plain for the
 ''' receipt printers, day and month limits, prices with and without VAT, images to bytes and back.

@@ -1,8 +1,3 @@
-Imports DevExpress.Data.Filtering
-Imports DevExpress.Xpo
-Imports CALTEVEX.COM.dati
-Imports CaltevexCom.tmp
-
 ''' <summary>
 ''' Builds the sale documents. The document being written is a set of tmpDoc rows in a scratch
 ''' session: the shared Add/Create functions put rows there (a text row, an article, or a copy of a

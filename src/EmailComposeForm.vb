@@ -1,5 +1,3 @@
-Imports DevExpress.XtraEditors
-
 ''' <summary>
 ''' Writes an e-mail: recipients (to, cc, bcc), subject, body, attachments, return receipt and
 ''' delivery notification. The callers read the editors back after OK and send the message.

@@ -1,7 +1,4 @@
 ' The main window's designer part: the tile view, its containers, tiles and documents, and the events the other parts handle.
-Imports DevExpress.XtraBars.Docking2010
-Imports DevExpress.XtraBars.Docking2010.Views
-Imports DevExpress.XtraBars.Docking2010.Views.WindowsUI
 
 Partial Public NotInheritable Class MainForm2
     Inherits DevExpress.XtraEditors.XtraForm

@@ -1,5 +1,3 @@
-Imports DevExpress.Xpo
-
 ''' <summary>
 ''' Shows the producers staged by the spreadsheet import, numbers them from the given start code,
 ''' and on OK creates them; uhn gives the names not imported, uho the count imported.

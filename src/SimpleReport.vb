@@ -1,5 +1,3 @@
-Imports DevExpress.XtraReports.UI
-
 ''' <summary>
 ''' The plain report that the program's own small reports build on: a header with the logo, the
 ''' title and the parameters' values, one line per row of the data source with its fields side by

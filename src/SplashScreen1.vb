@@ -1,5 +1,3 @@
-Imports DevExpress.XtraSplashScreen
-
 ''' <summary>
 ''' The splash shown while the program starts: the program's name and a status line that
 ''' Startup updates with SplashScreenCommand.updateStatus.

@@ -1,5 +1,3 @@
-Imports DevExpress.XtraReports.UI
-
 ''' <summary>The revenue by account holder: the sold rows ordered by customer, under the title given in par1.</summary>
 Public Class TotalsRevenueReport
     Inherits SimpleReport

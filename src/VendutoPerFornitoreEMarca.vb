@@ -1,5 +1,3 @@
-Imports DevExpress.Xpo
-
 ''' <summary>
 ''' Row of the sales-by-supplier-and-brand view: NonPersistent, its rows come from the view's query.
 ''' </summary>

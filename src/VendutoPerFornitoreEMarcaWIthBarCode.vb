@@ -1,5 +1,3 @@
-Imports DevExpress.Xpo
-
 ''' <summary>
 ''' The same view row with the article's bar code, for the detailed view.
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports DevExpress.XtraSplashScreen
-
 ''' <summary>The wait form that MainForm2 shows during long work, with a caption and a description.</summary>
 Public Class WaitForm1
     Inherits WaitForm

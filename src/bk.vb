@@ -1,5 +1,3 @@
-Imports DevExpress.XtraReports.UI
-
 ''' <summary>
 ''' The base of the sales report: grouped totals in a group footer (XrLabel18: XrLabel17 and
 ''' XrLabel30) and the report's closing totals in the report footer (XrLabel3: XrLabel4, XrLabel7,

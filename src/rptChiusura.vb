@@ -1,5 +1,3 @@
-Imports DevExpress.XtraReports.UI
-
 ''' <summary>
 ''' The daily closing: the closing's date, the takings by payment type (xrTipoPagamento) and the
 ''' cash movements of the day (XrSubreport1).

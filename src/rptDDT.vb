@@ -1,5 +1,3 @@
-Imports DevExpress.XtraReports.UI
-
 ''' <summary>The transport document: number, date, customer, its rows and a free text at the end.</summary>
 Public Class rptDDT
     Inherits SimpleReport

@@ -1,5 +1,3 @@
-Imports DevExpress.XtraReports.Parameters
-
 ''' <summary>
 ''' The repair sheet: the company's heading (name, address, town, contacts) and the code,
 ''' description, customer, date, amount and deposit of the repair.
