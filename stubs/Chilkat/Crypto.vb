@@ -1,9 +1,4 @@
 ' Stand-in for Chilkat's PublicKey, Rsa and Crypt2: PEM public keys, RSA and .p7m extraction through System.Security.Cryptography.
-Imports System.IO
-Imports System.Numerics
-Imports System.Security.Cryptography
-Imports System.Security.Cryptography.Pkcs
-Imports System.Text
 
 Namespace Chilkat
 

@@ -1,9 +1,4 @@
 ' Stand-in for Chilkat's JsonObject (Newtonsoft.Json), Xml (System.Xml), BinData, HtmlToText and Global.
-Imports System.IO
-Imports System.Text.RegularExpressions
-Imports System.Xml
-Imports Newtonsoft.Json
-Imports Newtonsoft.Json.Linq
 
 Namespace Chilkat
 

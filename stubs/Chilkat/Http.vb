@@ -1,7 +1,4 @@
 ' Stand-in for Chilkat's Http, HttpRequest and HttpResponse: real requests through System.Net.HttpWebRequest.
-Imports System.IO
-Imports System.Net
-Imports System.Text
 
 Namespace Chilkat
 

@@ -1,7 +1,4 @@
 ' Stand-in for Chilkat's Email and MailMan: builds the message and sends it through System.Net.Mail.
-Imports System.IO
-Imports System.Net
-Imports System.Net.Mail
 
 Namespace Chilkat
 

@@ -1,5 +1,4 @@
 ' Stand-in for XPO (DevExpress.Xpo): the mapping attributes of persistent classes.
-Imports System.ComponentModel
 
 Namespace DevExpress.Xpo
     <AttributeUsage(AttributeTargets.Property Or AttributeTargets.Field)>

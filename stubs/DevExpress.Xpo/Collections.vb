@@ -1,8 +1,4 @@
 ' Stand-in for XPO (DevExpress.Xpo): collections, views and queries of persistent objects, bindable to grids.
-Imports System.ComponentModel
-Imports DevExpress.Data.Filtering
-Imports DevExpress.Xpo.DB
-Imports DevExpress.Xpo.Metadata
 
 Namespace DevExpress.Xpo
     Public Enum SortDirection

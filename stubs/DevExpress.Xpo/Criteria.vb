@@ -1,10 +1,6 @@
 ' Stand-in for DevExpress.Data.Filtering: criteria operators, a parser for their text form, and their evaluation against objects.
 ' A criterion or expression that is only a hidden-string placeholder (the number of a hidden string) is unknown here and
 ' is not decoded: as a filter it selects nothing, as an expression it gives 0 (nothing counted or summed).
-Imports System.Globalization
-Imports System.Reflection
-Imports System.Text
-Imports System.Text.RegularExpressions
 
 Namespace DevExpress.Data.Filtering
     Public Enum BinaryOperatorType

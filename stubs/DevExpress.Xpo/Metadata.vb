@@ -1,6 +1,4 @@
 ' Stand-in for XPO (DevExpress.Xpo.Metadata): class and member information read by reflection.
-Imports System.Reflection
-Imports System.IO
 
 Namespace DevExpress.Xpo.Metadata
     Public Class XPDictionary

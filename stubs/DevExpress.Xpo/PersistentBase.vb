@@ -1,6 +1,4 @@
 ' Stand-in for XPO (DevExpress.Xpo): the persistent object base classes.
-Imports System.ComponentModel
-Imports DevExpress.Xpo.Metadata
 
 Namespace DevExpress.Xpo
     Public Class PersistentBase

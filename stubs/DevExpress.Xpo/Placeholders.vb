@@ -3,8 +3,6 @@
 ' holds. Such a name is found as a property that keeps its value beside the object: the binding
 ' connects, the window opens, and what is bound under that name is kept but reaches no field. A criterion that names it reads it there.
 ' A member marked PersistentAlias is bound through its expression (AliasProperty).
-Imports System.ComponentModel
-Imports System.Runtime.CompilerServices
 
 Namespace DevExpress.Xpo
     ''' <summary>Properties for binding: a name that none of them holds is found as a placeholder property.</summary>

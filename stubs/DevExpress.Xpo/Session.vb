@@ -1,8 +1,4 @@
 ' Stand-in for XPO (DevExpress.Xpo): sessions and units of work (identity map, change tracking) over the SQLite store.
-Imports System.ComponentModel
-Imports DevExpress.Data.Filtering
-Imports DevExpress.Xpo.DB
-Imports DevExpress.Xpo.Metadata
 
 Namespace DevExpress.Xpo
     Public Class Session

@@ -1,10 +1,6 @@
 ' Stand-in for XPO (DevExpress.Xpo.DB): the store, SQLite through Mono.Data.Sqlite, in a file or in memory.
 ' A statement that is only a hidden-string placeholder (the number of a hidden string) is unknown here and is not
 ' decoded: it changes nothing and returns no rows.
-Imports System.IO
-Imports System.Data
-Imports Mono.Data.Sqlite
-Imports DevExpress.Xpo.Metadata
 
 Namespace DevExpress.Xpo.DB
     Public Enum AutoCreateOption

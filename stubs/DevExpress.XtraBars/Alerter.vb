@@ -1,5 +1,4 @@
 ' Stand-in for DevExpress.XtraBars.Alerter: an alert is a small window with its caption, text, image and buttons.
-Imports System.ComponentModel
 
 Namespace DevExpress.XtraBars.Alerter
 

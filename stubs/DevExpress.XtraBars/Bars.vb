@@ -1,5 +1,4 @@
 ' Stand-in for DevExpress.XtraBars: bars are ToolStrips in their dock controls; items are toolbar buttons and labels whose clicks raise ItemClick.
-Imports System.ComponentModel
 
 Namespace DevExpress.XtraBars
 

@@ -1,9 +1,4 @@
 ' Stand-in for DevExpress.XtraBars.Docking2010 (+ .Views, .Views.WindowsUI): the tile view shows the active container's tiles on a tile control (a right click checks a tile); a tile opens its document, whose control the form supplies through QueryControl; a back button returns.
-Imports System.ComponentModel
-Imports System.Collections.ObjectModel
-Imports DevExpress.Utils
-Imports DevExpress.XtraBars.Docking2010.Views
-Imports DevExpress.XtraBars.Docking2010.Views.WindowsUI
 
 Namespace DevExpress.XtraBars.Docking2010
 

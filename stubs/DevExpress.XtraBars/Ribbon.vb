@@ -1,5 +1,4 @@
 ' Stand-in for DevExpress.XtraBars.Ribbon: a ribbon is a tab per page, each with a toolbar of its groups' items; a gallery is a list of image items.
-Imports System.ComponentModel
 
 Namespace DevExpress.XtraBars.Ribbon
 

@@ -1,8 +1,4 @@
 ' Stand-in for DevExpress.XtraRichEdit (+ .API.Native, .Export, .Export.Html): a RichTextBox whose Document keeps the HTML that code inserts (text and tables) and exports the whole as HTML.
-Imports System.Net
-Imports System.Text.RegularExpressions
-Imports DevExpress.XtraRichEdit.API.Native
-Imports DevExpress.XtraRichEdit.Export
 
 Namespace DevExpress.XtraRichEdit
 
@@ -19,9 +15,9 @@ Namespace DevExpress.XtraRichEdit
     Public Class RichEditControl
         Inherits RichTextBox
         Public Sub New()
-            Document = New Document(Me)
+            Document = New API.Native.Document(Me)
         End Sub
-        Public ReadOnly Property Document As Document
+        Public ReadOnly Property Document As API.Native.Document
         Public Event BeforeExport As BeforeExportEventHandler
         Public Property HtmlText As String
             Get

@@ -1,5 +1,4 @@
 ' Stand-in for DevExpress.XtraScheduler (+ .Printing): appointments read from the bound data source through the field mappings, listed in order for the shown days; edits go through the storage's events.
-Imports System.ComponentModel
 
 Namespace DevExpress.XtraScheduler
 

@@ -1,7 +1,4 @@
 ' Stand-in for DevExpress.XtraScheduler.UI: the appointment form controller, the label/status/resource editors, and the scheduler's designer-made ribbon items (plain BarItems and ribbon pages).
-Imports System.ComponentModel
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraBars.Ribbon
 
 Namespace DevExpress.XtraScheduler.UI
 

@@ -1,7 +1,4 @@
 ' Stand-in for DevExpress.Spreadsheet and DevExpress.XtraSpreadsheet: workbooks, sheets, rows and cells hand on to ClosedXML; SpreadsheetControl shows the active sheet in a grid.
-Imports System.ComponentModel
-Imports ClosedXML.Excel
-Imports DevExpress.Spreadsheet
 
 Namespace DevExpress.Spreadsheet
 

@@ -1,6 +1,4 @@
 ' Stand-in for DevExpress.XtraSpreadsheet.UI and .Design: the spreadsheet ribbon's designer-declared items, pages and groups, as plain BarItems and ribbon parts.
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraBars.Ribbon
 
 Namespace DevExpress.XtraSpreadsheet.UI
     Public Class SpreadsheetBarController : Inherits System.ComponentModel.Component : End Class

@@ -1,8 +1,4 @@
 ' Stand-in for the DevExpress editors: forms, buttons, labels, panels, lists, message box and tile control (DevExpress.XtraEditors).
-Imports System.Collections.ObjectModel
-Imports System.ComponentModel
-Imports DevExpress.Utils
-Imports DevExpress.XtraEditors.Controls
 
 Namespace DevExpress.XtraEditors
     Public Enum ImageLocation

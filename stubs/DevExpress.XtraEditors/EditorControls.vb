@@ -1,7 +1,4 @@
 ' Stand-in for the DevExpress editors: editor buttons, items, event arguments and enums (DevExpress.XtraEditors.Controls, .Mask).
-Imports System.Collections.ObjectModel
-Imports System.ComponentModel
-Imports DevExpress.Utils
 
 Namespace DevExpress.XtraEditors.Controls
     Public Enum ButtonPredefines

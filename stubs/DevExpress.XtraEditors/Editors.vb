@@ -1,8 +1,4 @@
 ' Stand-in for the DevExpress editors: the value editors on WinForms controls (DevExpress.XtraEditors).
-Imports System.ComponentModel
-Imports DevExpress.Utils
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.Repository
 
 Namespace DevExpress.XtraEditors
     Public Enum PopupFilterMode

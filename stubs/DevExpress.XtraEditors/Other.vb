@@ -1,6 +1,4 @@
 ' Stand-in for the DevExpress splash screen, tab, wizard, nav bar, image, office and zip helpers.
-Imports System.Collections.ObjectModel
-Imports System.ComponentModel
 
 Namespace DevExpress.XtraSplashScreen
     ''' <summary>Splash form: the program's splash derives from it and handles commands sent to it.</summary>

@@ -1,7 +1,4 @@
 ' Stand-in for the DevExpress editors: repository items, the editor settings shared by editors and grid columns (DevExpress.XtraEditors.Repository).
-Imports System.ComponentModel
-Imports DevExpress.Utils
-Imports DevExpress.XtraEditors.Controls
 
 Namespace DevExpress.XtraEditors.Repository
     ''' <summary>Settings and events of an editor; an editor raises its events here too.</summary>

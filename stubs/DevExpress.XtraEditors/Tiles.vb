@@ -1,6 +1,4 @@
 ' Stand-in for the DevExpress tile control: tiles shown as buttons (tagged with their item's Tag) that raise ItemClick; a right click checks a tile (DevExpress.XtraEditors).
-Imports System.Collections.ObjectModel
-Imports DevExpress.Utils
 
 Namespace DevExpress.XtraEditors
     Public Enum TileControlScrollMode

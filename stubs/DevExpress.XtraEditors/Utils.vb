@@ -1,5 +1,4 @@
 ' Stand-in for the DevExpress utilities (DevExpress.Utils and sub-namespaces): formats, appearance and tool-tip settings.
-Imports System.ComponentModel
 
 Namespace DevExpress.Utils
     Public Enum DefaultBoolean

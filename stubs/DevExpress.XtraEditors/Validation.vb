@@ -1,5 +1,4 @@
 ' Stand-in for the DevExpress validation provider: rules set on controls, checked by Validate() (DevExpress.XtraEditors.DXErrorProvider).
-Imports System.ComponentModel
 
 Namespace DevExpress.XtraEditors.DXErrorProvider
     Public Enum ErrorType

@@ -1,12 +1,4 @@
 ' Stand-in for the DevExpress grid: the grid control (a host of its views' DataGridViews), columns, summaries and levels.
-Imports System.Collections.ObjectModel
-Imports System.ComponentModel
-Imports DevExpress.Data
-Imports DevExpress.Data.Filtering
-Imports DevExpress.Utils
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Views.Base
 
 Namespace DevExpress.XtraGrid
     Public Enum ColumnSortMode

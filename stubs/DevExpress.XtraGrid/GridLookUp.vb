@@ -1,9 +1,6 @@
 ' Stand-in for the DevExpress grid lookup editors (GridLookUpEdit, SearchLookUpEdit and their repository items): lookups
 ' whose pop-up is a grid view, kept here beside the grid views. The view shows the editor's rows, with the row of its
 ' value focused.
-Imports System.ComponentModel
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraGrid.Views.Grid
 
 Namespace DevExpress.XtraEditors
     Public Class GridLookUpEdit

@@ -1,8 +1,4 @@
 ' Stand-in for the DevExpress layout control: the items' controls shown with their captions at the items' places, groups and tabs.
-Imports System.Collections.ObjectModel
-Imports System.ComponentModel
-Imports DevExpress.Utils
-Imports DevExpress.XtraLayout.Utils
 
 Namespace DevExpress.XtraLayout.Utils
     Public Enum LayoutVisibility
@@ -95,7 +91,7 @@ Namespace DevExpress.XtraLayout
         Public Property MinSize As Size
         Public Property MaxSize As Size
         Public Property SizeConstraintsType As SizeConstraintsType
-        Public Property Padding As Padding
+        Public Property Padding As Utils.Padding
         Public Property BestFitWeight As Integer
         Public Property Image As Image
         Private _enabled As Boolean = True

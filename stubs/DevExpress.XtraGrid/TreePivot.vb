@@ -1,11 +1,5 @@
 ' Stand-in for the DevExpress tree list (a TreeView of the rows linked by key/parent fields) and pivot grid
 ' (row, column and data fields summed from the data source, shown in a DataGridView).
-Imports System.ComponentModel
-Imports DevExpress.Data
-Imports DevExpress.Utils
-Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraTreeList.Columns
-Imports DevExpress.XtraTreeList.Nodes
 
 Namespace DevExpress.XtraTreeList.Columns
     Public Class TreeListColumn

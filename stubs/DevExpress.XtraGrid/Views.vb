@@ -1,15 +1,5 @@
 ' Stand-in for the DevExpress grid views: a view shows its rows in a DataGridView (virtual mode) and does the
 ' filtering, sorting, focus, selection, editing with the repository items' editors, and the events.
-Imports System.ComponentModel
-Imports DevExpress.Data
-Imports DevExpress.Data.Filtering
-Imports DevExpress.Utils
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraGrid.Views.Grid.ViewInfo
 
 Namespace DevExpress.XtraGrid.Views.Base
     Public Enum ScrollVisibility

@@ -1,7 +1,4 @@
 ' Stand-in for DevExpress.XtraReports.UI report controls: each control yields the text lines it prints for the current row.
-Imports System.ComponentModel
-Imports System.Drawing.Printing
-Imports DevExpress.XtraPrinting
 
 Namespace DevExpress.Utils
     Public Structure PointFloat

@@ -1,7 +1,4 @@
 ' Stand-in for DevExpress.DashboardCommon, DashboardWin and DataAccess: a viewer showing each data source's rows in a grid.
-Imports System.ComponentModel
-Imports System.IO
-Imports System.Xml.Linq
 
 Namespace DevExpress.DataAccess
     Public Class DataLoadingEventArgs

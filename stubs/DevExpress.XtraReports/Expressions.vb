@@ -1,7 +1,4 @@
 ' Stand-in helper of the report stand-in: reads data rows (by TypeDescriptor) and evaluates the report expression language.
-Imports System.ComponentModel
-Imports System.Globalization
-Imports System.Text.RegularExpressions
 
 Namespace DevExpress.XtraReports.UI
 

@@ -1,8 +1,4 @@
 ' Stand-in for DevExpress.XtraReports.UI reports and bands: CreateDocument computes the report's text from its data source.
-Imports System.ComponentModel
-Imports System.Drawing.Printing
-Imports System.Xml.Linq
-Imports DevExpress.XtraPrinting
 
 Namespace DevExpress.XtraReports
     Public Enum ScriptLanguage

@@ -1,10 +1,4 @@
 ' Stand-in helper of the report and printing stand-ins: shows, prints and writes a document's plain text (PDF through PDFsharp).
-Imports System.Drawing.Printing
-Imports System.IO
-Imports DevExpress.XtraPrinting.Preview
-Imports PdfSharp.Drawing
-Imports PdfSharp.Fonts
-Imports PdfSharp.Pdf
 
 Namespace DevExpress.XtraPrinting
 

@@ -1,7 +1,4 @@
 ' Stand-in for the dn_crypt library (Caltevex.com.Sicurezza): symmetric encryption of strings through System.Security.Cryptography.
-Imports System.IO
-Imports System.Security.Cryptography
-Imports System.Text
 
 Namespace Caltevex.com.Sicurezza
 
