@@ -1,6 +1,5 @@
 ' Catalogue tables: a season typed in its edit window, confirmed as the user does; the VAT codes, sizes, categories and
 ' departments pages, each as the main window shows it, with the jobs of their toolbars.
-Imports System.Windows.Forms
 
 Public Class ArticleCatalogueTests
 

@@ -1,5 +1,4 @@
 ' Screens of articles, promotions and repairs: each opens as the program opens it, with its controls in place.
-Imports System.Windows.Forms
 
 Public Class ArticleScreensTests
 

@@ -1,5 +1,4 @@
 ' Article list filter: the size lookup is narrowed to the size system already chosen in the filter.
-Imports DevExpress.Data.Filtering
 
 Public Class CriteriaValueExtractorTests
 

@@ -1,5 +1,4 @@
 ' Customers: the customer card (its account tab and SMS) and the customer balances page.
-Imports System.Windows.Forms
 
 Public Class CustomerTests
 

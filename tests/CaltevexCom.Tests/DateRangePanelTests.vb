@@ -1,5 +1,4 @@
 ' Revenue report: the period buttons of its flyout.
-Imports System.Globalization
 
 Public Class DateRangePanelTests
 

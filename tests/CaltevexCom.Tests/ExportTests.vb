@@ -1,6 +1,5 @@
 ' Imports and exports: the price update from a spreadsheet; the supplier order as XML; the e-invoice XML of an invoice, the ZIP
 ' of a period's invoices and the receipt export file, on documents issued through DocumentBuilder.
-Imports System.Windows.Forms
 
 Public Class ExportTests
 

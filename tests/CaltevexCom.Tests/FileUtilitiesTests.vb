@@ -1,5 +1,4 @@
 ' Article images and expense attachments copied into the data folder; the writable check of the PDF folder.
-Imports System.IO
 
 Public Class FileUtilitiesTests
 

@@ -1,5 +1,4 @@
 ' List pages' columns name members their record classes hold, so they show the stored values.
-Imports System.Windows.Forms
 
 Public Class ListPageColumnsTests
 

@@ -1,5 +1,4 @@
 ' Edit windows whose lookups are bound to a record's reference (a persistent object) while their value member is its key.
-Imports System.Windows.Forms
 
 Public Class LookupBindingTests
 

@@ -1,5 +1,4 @@
 ' Lookups and grid columns name fields the record classes hold, so they show the picked record's text.
-Imports System.Windows.Forms
 
 Public Class LookupFieldsTests
 

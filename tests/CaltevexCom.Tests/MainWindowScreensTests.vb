@@ -1,6 +1,4 @@
 ' The main window and the screens it opens (documents, order manager, log, setup, configuration, appointments), opened behind the licence check as the program opens them.
-Imports System.Windows.Forms
-Imports DevExpress.XtraBars.Docking2010.Views.WindowsUI
 
 Public Class MainWindowScreensTests
 

@@ -1,6 +1,5 @@
 ' Edit, import and choice windows (issue 14): each opens as the program opens it, with the controls its job needs; the
 ' utilities page's daily closing for the fiscal printer.
-Imports System.Windows.Forms
 
 Public Class OtherScreensTests
 

@@ -1,5 +1,4 @@
 ' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML; downloading the suppliers' invoices from the portal; an expense document's attachment; the lines of its attached e-invoice viewed and saved to Excel; an instalment edited from the payables schedule.
-Imports System.Windows.Forms
 
 Public Class PurchaseTests
     Implements IDisposable

@@ -1,5 +1,4 @@
 ' Screens of sales, purchases, the till and data entry open as the program opens them, with their controls in place.
-Imports System.Windows.Forms
 
 Public Class SalesScreensTests
 

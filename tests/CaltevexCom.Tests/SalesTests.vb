@@ -2,9 +2,6 @@
 ' into an invoice, deleting a document, choosing columns), the saved documents screen (deleting, printing, saving to XML,
 ' sending by mail, merging delivery notes into an invoice), the quotes page (print, mail, open in the till, status, convert,
 ' delete) and the till (sales and the documents it issues).
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Windows.Forms
 
 Public Class SalesTests
     Implements IDisposable

@@ -1,6 +1,4 @@
 ' Settings: the configuration window's settings and the settings lists, records typed into their edit forms saved to the store.
-Imports System.Windows.Forms
-Imports DevExpress.XtraEditors
 
 Public Class SettingsTests
 

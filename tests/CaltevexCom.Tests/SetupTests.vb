@@ -1,7 +1,5 @@
 ' Database creation and upgrade: the first start and every later start, and the repair statuses, seeded once under the keys the
 ' repairs look them up by.
-Imports System.Windows.Forms
-Imports System.Reflection
 Public Class SetupTests
 
     <Fact>

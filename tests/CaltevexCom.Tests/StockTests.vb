@@ -1,5 +1,4 @@
 ' Stock: article locks, stock movements, extra loads and lots; the inventory tile makes the first inventory through its wizard, one producer's inventory takes its articles.
-Imports System.Windows.Forms
 
 Public Class StockTests
 

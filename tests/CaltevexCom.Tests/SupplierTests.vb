@@ -1,5 +1,4 @@
 ' Carriers: the edit dialog as the delivery-note screen opens it for a typed new name.
-Imports System.Windows.Forms
 
 Public Class SupplierTests
 

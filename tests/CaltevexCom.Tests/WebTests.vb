@@ -1,7 +1,6 @@
 ' The web shop: its connection settings (host, key and secret saved from the settings form are shown again when it
 ' reopens; its enabled flag is stored as the bytes the settings read back), what the program sends to it (against a
 ' server the test starts on 127.0.0.1), and the web orders turned into the shop's documents.
-Imports System.Windows.Forms
 
 Public Class WebTests
 
