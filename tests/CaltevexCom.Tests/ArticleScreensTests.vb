@@ -322,6 +322,8 @@ Public Class ArticleScreensTests
     <Fact>
     Public Sub BarcodesAreAddedForThePickedArticlePrintedAndDeleted()
         UseFreshStore()
+        ' As Startup does before the main window: the price tag layouts a new barcode is checked against.
+        GetType(Startup).GetMethod("LoadConfigFiles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
         Using uow As New UnitOfWork()
             StoredArticle(uow, "MAG01", 0D)
             uow.CommitChanges()
