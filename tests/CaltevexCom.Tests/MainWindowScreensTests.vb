@@ -185,7 +185,7 @@ Public Class MainWindowScreensTests
                 Application.DoEvents()
             End While
             Application.DoEvents()
-            Dim alert = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text = ResourceStringResolver.GetString(358636424))
+            Dim alert = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text = ResourceStringResolver.GetString(358636424) AndAlso f.Owner Is main)
             Assert.Contains(ResourceStringResolver.GetString(358636451), AllControls(alert).Select(Function(c) c.Text))
             AllControls(alert).OfType(Of Button)().Single().PerformClick()
             Assert.Same(main.GetTileContainer01(), main.GetWindowsUIView().ActiveContentContainer)
