@@ -117,8 +117,7 @@ Public Class ExportTests
             IssueFourDocuments()
             Dim zip = IO.Path.Combine(AppPaths.GetLogFilePath(), ResourceStringResolver.GetString(358678251))
             Dim errors As New List(Of String), answer = AnswerWindows(errors)
-            Dim main As New MainForm2()
-            Startup.SetMainForm(main)
+            Dim main = UseMainWindow()
             AddHandler Application.Idle, answer
             Try
                 Using s As New Session(), period As New XPCollection(Of docTes)(s, DevExpress.Data.Filtering.CriteriaOperator.Parse("dataDoc >= ? And modalitaPagamento = ?", Today, "FATTURATO"))

@@ -72,8 +72,7 @@ Public Class SalesTests
         Dim received = StartSmtpServer(port)
         MailSettings.SetSmtpHost("127.0.0.1")
         MailSettings.SetSmtpPort(port)
-        Dim main As New MainForm2()
-        Startup.SetMainForm(main)
+        Dim main = UseMainWindow()
         Dim answer As EventHandler = Sub()
                                          For Each f In Application.OpenForms.Cast(Of Form)().ToList()
                                              If TypeOf f Is EmailComposeForm AndAlso f.Visible Then
@@ -150,6 +149,8 @@ Public Class SalesTests
         till.ParentForm.Hide()
         main.Hide()
         main.GetNavigationHost()?.Dispose()
+        ' The actions flyout, once shown, sits in its drop-down, out of the till's window.
+        till.GetFlyoutPanel2().Dispose()
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
@@ -946,6 +947,8 @@ Public Class SalesTests
                                                                                 End Sub)
             page.ActionsButton.PerformClick()
             page.ActionsButton.HideDropDown()
+            ' Its actions panel now sits in the drop-down, out of the page: disposed here, not by Mono's finalizers at the run's end.
+            page.ActionsButton.DropDownControl.Dispose()
             Assert.Contains(preview, Function(l) l.StartsWith("Vaso") AndAlso l.Contains((24.4D).ToString("c")))
         End Using
     End Sub
@@ -1095,6 +1098,8 @@ Public Class SalesTests
                                                                                 End Sub)
             page.btn_print.PerformClick()
             page.btn_print.HideDropDown()
+            ' Its print panel now sits in the drop-down, out of the page: disposed here, not by Mono's finalizers at the run's end.
+            page.btn_print.DropDownControl.Dispose()
             Assert.Contains(preview, Function(l) l.StartsWith("ART1  Vaso  4"))
         End Using
     End Sub
