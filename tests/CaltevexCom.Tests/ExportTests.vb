@@ -1,6 +1,5 @@
 ' Imports and exports: the price update from a spreadsheet; the supplier order as XML; the e-invoice XML of an invoice, the ZIP
 ' of a period's invoices and the receipt export file, on documents issued through DocumentBuilder.
-Imports System.Windows.Forms
 
 Public Class ExportTests
 
@@ -118,8 +117,7 @@ Public Class ExportTests
             IssueFourDocuments()
             Dim zip = IO.Path.Combine(AppPaths.GetLogFilePath(), ResourceStringResolver.GetString(358678251))
             Dim errors As New List(Of String), answer = AnswerWindows(errors)
-            Dim main As New MainForm2()
-            Startup.SetMainForm(main)
+            Dim main = UseMainWindow()
             AddHandler Application.Idle, answer
             Try
                 Using s As New Session(), period As New XPCollection(Of docTes)(s, DevExpress.Data.Filtering.CriteriaOperator.Parse("dataDoc >= ? And modalitaPagamento = ?", Today, "FATTURATO"))

@@ -1,6 +1,4 @@
 ' The main window and the screens it opens (documents, order manager, log, setup, configuration, appointments), opened behind the licence check as the program opens them.
-Imports System.Windows.Forms
-Imports DevExpress.XtraBars.Docking2010.Views.WindowsUI
 
 Public Class MainWindowScreensTests
 
@@ -187,7 +185,7 @@ Public Class MainWindowScreensTests
                 Application.DoEvents()
             End While
             Application.DoEvents()
-            Dim alert = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text = ResourceStringResolver.GetString(358636424))
+            Dim alert = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text = ResourceStringResolver.GetString(358636424) AndAlso f.Owner Is main)
             Assert.Contains(ResourceStringResolver.GetString(358636451), AllControls(alert).Select(Function(c) c.Text))
             AllControls(alert).OfType(Of Button)().Single().PerformClick()
             Assert.Same(main.GetTileContainer01(), main.GetWindowsUIView().ActiveContentContainer)
