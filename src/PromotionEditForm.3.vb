@@ -26,11 +26,11 @@ Partial Public NotInheritable Class PromotionEditForm
                         ' Ids that no longer resolve to an article are skipped without being
                         ' reported.
                         If objArticolo IsNot Nothing Then
-                            ' Only articles with MatchLevel.None are added. Every other level is
+                            ' Only articles with MatchLevel.Libero are added. Every other level is
                             ' collected with its reason text and shown in one dialog after the
                             ' commit.
                             Dim codiceErroreInserimentoElemento As PromotionPrinter.MatchLevel = PromotionPrinter.GetMatchLevel(objArticolo, Me.CurrentPromotion)
-                            If (codiceErroreInserimentoElemento = PromotionPrinter.MatchLevel.None) Then
+                            If (codiceErroreInserimentoElemento = PromotionPrinter.MatchLevel.Libero) Then
                                 Dim promoArticolo As New CALTEVEX.COM.dati.promozioneArticolo(Me.DataSession)
                                 promoArticolo.gid = Guid.NewGuid
                                 promoArticolo.dataCreazione = DateTime.Now

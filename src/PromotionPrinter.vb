@@ -217,11 +217,9 @@ Partial Public NotInheritable Class PromotionPrinter
 
 
     Public Enum MatchLevel
-        None
         Libero
         Promozione
         TipoCliente
         sovrapposta
-        nota
     End Enum
 End Class

@@ -678,8 +678,9 @@ Public NotInheritable Class PromotionsForm
 
                 'preparo una nuova promo temporanea per fare i controlli
                 Dim pTemp As dati.promozione = New dati.promozione(Me.DataSession)
-                ' Articles are checked against a temporary promotion built from the dialog values
-                ' before any of them is copied.
+                ' The new promotion, built from the dialog values: articles are checked against it
+                ' before any of them is copied, and the copies are saved with it under its own key.
+                pTemp.gid = Guid.NewGuid
                 pTemp.tipo = b.tipo
                 pTemp.descrizione = rif.GetDescription()
                 pTemp.dataInizio = rif.GetStartDate()
@@ -695,11 +696,11 @@ Public NotInheritable Class PromotionsForm
 
                 For Each oArt As dati.promozioneArticolo In b.articoli
 
-                    ' Only articles at MatchLevel.nota are copied. The others are collected with
+                    ' Only articles at MatchLevel.Libero are copied. The others are collected with
                     ' their reason and shown in ConflictForm.
                     oTipo = PromotionPrinter.GetMatchLevel(oArt.idArticolo, pTemp)
 
-                    If oTipo = PromotionPrinter.MatchLevel.nota Then
+                    If oTipo = PromotionPrinter.MatchLevel.Libero Then
 
                         bPrm = New dati.promozioneArticolo(b.Session)
 

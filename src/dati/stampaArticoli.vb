@@ -9,6 +9,12 @@ Namespace Global.CALTEVEX.COM.dati
             MyBase.New(session)
         End Sub
 
+        ' The label prints make one record per article and never set its key: each gets a new one.
+        Public Overrides Sub AfterConstruction()
+            MyBase.AfterConstruction()
+            gid = Guid.NewGuid()
+        End Sub
+
         Public Property qtaRelativa As Decimal
         Public Property idArticolo As String
         Public Property listinoIvato As Decimal
