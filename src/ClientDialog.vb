@@ -1,13 +1,13 @@
 ''' <summary>
 ''' Makes a rental contract for a customer: dates, amount, instalment period and notes; the rows of
-''' the document being issued (if any) become the contract's rented articles. OK saves it, and
-''' GetSelectedDocument (tdoc) returns the new contract.
+''' the document being issued (if any) marked for rental become the contract's rented articles. OK saves it through
+''' ContractService.CreateContract, and GetSelectedDocument (tdoc) returns the new contract.
 ''' </summary>
 Public Class ClientDialog
     Inherits SimpleDialog
 
     Friend tdoc As CALTEVEX.COM.dati.contratto
-    Private ReadOnly _rows As IEnumerable(Of CaltevexCom.tmp.tmpDoc)
+    Private _rows As DevExpress.Xpo.XPCollection(Of CaltevexCom.tmp.tmpDoc)
     Private ReadOnly _customer As CALTEVEX.COM.dati.cliente
     Private ReadOnly StartDateEdit As New DevExpress.XtraEditors.DateEdit
     Private ReadOnly EndDateEdit As New DevExpress.XtraEditors.DateEdit
@@ -15,7 +15,7 @@ Public Class ClientDialog
     Private ReadOnly PeriodEdit As New DevExpress.XtraEditors.SpinEdit
     Private ReadOnly NoteEdit As New DevExpress.XtraEditors.MemoEdit With {.Height = 60}
 
-    Public Sub New(ByVal rows As IEnumerable(Of CaltevexCom.tmp.tmpDoc), ByVal customer As CALTEVEX.COM.dati.cliente)
+    Public Sub New(ByVal rows As DevExpress.Xpo.XPCollection(Of CaltevexCom.tmp.tmpDoc), ByVal customer As CALTEVEX.COM.dati.cliente)
         _rows = rows
         _customer = customer
         Text = "Contratto di noleggio"
@@ -43,31 +43,9 @@ Public Class ClientDialog
 
     Private Sub SaveContract(ByVal sender As Object, ByVal e As EventArgs)
         Using uow As New DevExpress.Xpo.UnitOfWork()
-            Dim contract As New CALTEVEX.COM.dati.contratto(uow)
-            contract.gid = Guid.NewGuid()
-            contract.dataCreazione = Date.Now
-            contract.dataUltimaModifica = Date.Now
-            If _customer IsNot Nothing Then contract.idCliente = uow.GetObjectByKey(Of CALTEVEX.COM.dati.cliente)(_customer.gid)
-            contract.dataStipula = CDate(StartDateEdit.EditValue)
-            contract.dataFine = CDate(EndDateEdit.EditValue)
-            contract.importo = CDec(If(AmountEdit.EditValue, 0D))
-            contract.cadenza = CInt(If(PeriodEdit.EditValue, 0))
-            contract.note = NoteEdit.Text
-            contract.num = New DevExpress.Xpo.XPCollection(Of CALTEVEX.COM.dati.contratto)(uow).Select(Function(c) c.num).DefaultIfEmpty(0).Max() + 1
-            If _rows IsNot Nothing Then
-                For Each row In _rows.Where(Function(r) r.gidArticolo <> Guid.Empty)
-                    Dim item As New CALTEVEX.COM.dati.articoloInNoleggio(uow)
-                    item.gid = Guid.NewGuid()
-                    item.dataCreazione = Date.Now
-                    item.dataUltimaModifica = Date.Now
-                    item.idContratto = contract
-                    item.idArticolo = uow.GetObjectByKey(Of CALTEVEX.COM.dati.articolo)(row.gidArticolo)
-                    item.valore = row.listino
-                    item.valoreIvato = row.listinoIvato
-                Next
-            End If
+            tdoc = ContractService.CreateContract(uow, _rows, _customer, CDec(If(AmountEdit.EditValue, 0D)), CDate(StartDateEdit.EditValue), CDate(EndDateEdit.EditValue), NoteEdit.Text, CInt(If(PeriodEdit.EditValue, 0)))
+            If tdoc Is Nothing Then Return
             uow.CommitChanges()
-            tdoc = contract
         End Using
         DialogResult = DialogResult.OK
     End Sub
