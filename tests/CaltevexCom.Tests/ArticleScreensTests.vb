@@ -81,6 +81,127 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
+    ' The promotions page as the main window shows it.
+    Private Shared Function PromotionsPage(host As Form) As PromotionsForm
+        Dim page As New PromotionsForm With {.Dock = DockStyle.Fill}
+        host.Controls.Add(page)
+        host.Show()
+        Application.DoEvents()
+        Return page
+    End Function
+
+    ' A stored percentage promotion of 10% on two articles of 12.20, at 10.98 each.
+    Private Shared Function StoredPromotion() As Guid
+        Using uow As New UnitOfWork()
+            Dim promotion As New promozione(uow) With {.gid = Guid.NewGuid(), .descrizione = "Saldi", .tipo = 1, .sconto = 10D, .dataInizio = Today, .dataFine = Today.AddDays(10)}
+            For Each code In {"MAG01", "MAG02"}
+                Dim a As New promozioneArticolo(uow) With {.gid = Guid.NewGuid(), .idPromozione = promotion, .idArticolo = StoredArticle(uow, code, 1D), .prezzoIvato = 10.98D, .sconto = 10D}
+            Next
+            uow.CommitChanges()
+            Return promotion.gid
+        End Using
+    End Function
+
+    ' Promotions CRUD+ (new, from the promotions page): the promotion is saved on OK with its period, type and discount (set on
+    ' the record, as the editors' hidden bindings would), and the two articles picked (the pick list's filter is hidden: the
+    ' test clears it) are added with their list price less the discount.
+    <Fact>
+    Public Sub NewPromotionIsSavedWithTwoArticlesAndTheirPrices()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            StoredArticle(uow, "MAG01", 0D)
+            StoredArticle(uow, "MAG02", 0D)
+            uow.CommitChanges()
+        End Using
+        Using main = UseMainWindow(), host As New Form()
+            Dim page = PromotionsPage(host)
+            OnDialog(Of PromotionEditForm)(Sub(f)
+                                               Dim promotion = CType(f.GetRecords()(0), promozione)
+                                               promotion.descrizione = "Saldi" : promotion.tipo = 1 : promotion.sconto = 10D
+                                               promotion.dataInizio = Today : promotion.dataFine = Today.AddDays(10)
+                                               EditWindowFieldsTests.Typed(f.GetTitleEdit(), "Saldi")
+                                               EditWindowFieldsTests.Typed(f.GetStartDateEdit(), Today)
+                                               EditWindowFieldsTests.Typed(f.GetEndDateEdit(), Today.AddDays(10))
+                                               EditWindowFieldsTests.Typed(f.GetSearchEdit(), "P1")
+                                               EditWindowFieldsTests.Typed(f.GetAmountSpinEdit(), 10D)
+                                               Using AnswerMessages()
+                                                   f.ConfirmDialog()
+                                               End Using
+                                               OnDialog(Of ArticleSelectionForm2)(Sub(pick)
+                                                                                      CType(pick.GridControl.DataSource, XPCollection).Criteria = Nothing
+                                                                                      pick.GridView.SelectRow(0)
+                                                                                      pick.GridView.SelectRow(1)
+                                                                                      pick.OkButton.PerformClick()
+                                                                                  End Sub)
+                                               f.GetSaveButton2().PerformClick()
+                                               f.ConfirmDialog()
+                                           End Sub)
+            page.TopPanel.FirstButton.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Dim promotion = Assert.Single(New XPCollection(Of promozione)(uow))
+            Assert.Equal({"Saldi", "1", "10"}, {promotion.descrizione, CStr(promotion.tipo), CStr(CInt(promotion.sconto))})
+            Assert.Equal({10.98D, 10.98D}, promotion.articoli.Select(Function(a) a.prezzoIvato).ToArray())
+        End Using
+    End Sub
+
+    ' Promotions CRUD+ (quick-create from the focused promotion): the new promotion gets the dates and name typed, a key of its
+    ' own, and copies of the source's articles priced at its discount.
+    <Fact>
+    Public Sub QuickCreatedPromotionCopiesTheArticlesUnderItsOwnKey()
+        UseFreshStore()
+        Dim source = StoredPromotion()
+        Using main = UseMainWindow(), host As New Form()
+            Dim page = PromotionsPage(host)
+            OnDialog(Of PromotionEntryForm)(Sub(f)
+                                                Dim edits = f.Controls.OfType(Of TableLayoutPanel)().Single().Controls.OfType(Of DevExpress.XtraEditors.BaseEdit)().ToList()
+                                                edits(0).EditValue = "Copia"
+                                                edits(1).EditValue = Today.AddDays(30)
+                                                edits(2).EditValue = Today.AddDays(40)
+                                                f.DialogResult = DialogResult.OK
+                                            End Sub)
+            page.TopPanel.SecondButton.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Dim copy = New XPCollection(Of promozione)(uow).Single(Function(p) p.gid <> source)
+            Assert.NotEqual(Guid.Empty, copy.gid)
+            Assert.Equal({"Copia", CStr(Today.AddDays(30))}, {copy.descrizione, CStr(copy.dataInizio)})
+            Assert.Equal({10.98D, 10.98D}, copy.articoli.Select(Function(a) a.prezzoIvato).ToArray())
+        End Using
+    End Sub
+
+    ' Promotions CRUD+ (delete): the focused promotion goes, with its articles, on Yes.
+    <Fact>
+    Public Sub DeletedPromotionTakesItsArticles()
+        UseFreshStore()
+        StoredPromotion()
+        Using main = UseMainWindow(), host As New Form(), answers = AnswerMessages()
+            PromotionsPage(host).TopPanel.FourthButton.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of promozione)(uow))
+            Assert.Empty(New XPCollection(Of promozioneArticolo)(uow))
+        End Using
+    End Sub
+
+    ' Print promotion shelf labels (the page's print button): the print window opens on a label of each promoted article with its
+    ' promotion price.
+    <Fact>
+    Public Sub ShelfLabelsOfAPromotionCarryThePromotionPrices()
+        UseFreshStore()
+        StoredPromotion()
+        Dim labels As Decimal() = Nothing
+        Using main = UseMainWindow(), host As New Form()
+            Dim page = PromotionsPage(host)
+            OnDialog(Of ArticlePrintForm)(Sub(f)
+                                              labels = CType(f.ArticleGridControl.DataSource, IEnumerable(Of stampaArticoli)).Select(Function(l) l.prezzoPromozione).ToArray()
+                                              f.Close()
+                                          End Sub)
+            page.TopPanel.GetLayoutControl().Controls.OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Text = ResourceStringResolver.GetString(358806319)).PerformClick()
+        End Using
+        Assert.Equal({10.98D, 10.98D}, labels)
+    End Sub
+
     ' Articles list (main window page): the list opens on the stored articles and shows them.
     <Fact>
     Public Sub ArticleListShowsTheStoredArticle()
