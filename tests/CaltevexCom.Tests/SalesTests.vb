@@ -144,6 +144,19 @@ Public Class SalesTests
         GetType(ctlEmissioneDocumento).GetMethod("ResolveLot", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(till, New Object() {art, New PriceTagCodeParser(code)})
     End Sub
 
+    ' Runs a till job on a till opened on a database of its own in dir (the settings folder too), then closes it.
+    Private Shared Sub WithTill(job As Action(Of ctlEmissioneDocumento, String))
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim till = OpenTill(dir)
+            Try
+                job(till, dir)
+            Finally
+                CloseTill(till)
+            End Try
+        End Using
+    End Sub
+
     Private Shared Sub CloseTill(till As ctlEmissioneDocumento)
         Dim main = Startup.GetMainForm()
         till.ParentForm.Hide()
@@ -167,57 +180,45 @@ Public Class SalesTests
     ' changed by hidden SQL).
     <Fact>
     Public Sub CashSaleSavesTheReceiptWithRowsTotalPaymentAndStockMovements()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                AddLine(till, "A1")
-                AddLine(till, "A2")
-                till.sendButton.PerformClick()
-                Using uow As New UnitOfWork()
-                    Dim doc = Assert.Single(New XPCollection(Of docTes)(uow))
-                    Assert.Equal(ResourceStringResolver.GetString(358640473), doc.tipoDoc)
-                    Assert.Equal(1, doc.numDoc)
-                    Assert.Equal(6.5D, doc.totDocIvato)
-                    Assert.Equal(ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eCASH), doc.modalitaPagamento)
-                    Assert.Equal({"A1", "A2"}, doc.docRigs.OrderBy(Function(r) r.nRiga).Select(Function(r) r.idArticolo.idArticolo))
-                    Assert.All(doc.docRigs, Sub(r) Assert.Equal(1D, r.Qta))
-                    Assert.Equal(CInt(DocumentBuilder.PaymentType.eCASH), Assert.Single(doc.pagamenti).tipoPagamento)
-                    Dim moved = New XPCollection(Of logMov)(uow).Select(Function(m) uow.GetObjectByKey(Of articolo)(m.articolo).idArticolo)
-                    Assert.Equal({"A1", "A2"}, moved.OrderBy(Function(x) x))
-                End Using
-                Assert.Equal(0, till.GetTempDocuments().Count)
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            AddLine(till, "A1")
+            AddLine(till, "A2")
+            till.sendButton.PerformClick()
+            Using uow As New UnitOfWork()
+                Dim doc = Assert.Single(New XPCollection(Of docTes)(uow))
+                Assert.Equal(ResourceStringResolver.GetString(358640473), doc.tipoDoc)
+                Assert.Equal(1, doc.numDoc)
+                Assert.Equal(6.5D, doc.totDocIvato)
+                Assert.Equal(ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eCASH), doc.modalitaPagamento)
+                Assert.Equal({"A1", "A2"}, doc.docRigs.OrderBy(Function(r) r.nRiga).Select(Function(r) r.idArticolo.idArticolo))
+                Assert.All(doc.docRigs, Sub(r) Assert.Equal(1D, r.Qta))
+                Assert.Equal(CInt(DocumentBuilder.PaymentType.eCASH), Assert.Single(doc.pagamenti).tipoPagamento)
+                Dim moved = New XPCollection(Of logMov)(uow).Select(Function(m) uow.GetObjectByKey(Of articolo)(m.articolo).idArticolo)
+                Assert.Equal({"A1", "A2"}, moved.OrderBy(Function(x) x))
+            End Using
+            Assert.Equal(0, till.GetTempDocuments().Count)
+        End Sub)
     End Sub
 
     ' Job: parking a receipt at the till keeps its rows and customer aside and empties the till; recalling it (the import
     ' button, the parked receipt picked) brings them back.
     <Fact>
     Public Sub ParkedReceiptIsRecalledWithItsRowsAndCustomer()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                Using s As New Session()
-                    till.LoadClient(New XPCollection(Of cliente)(s).Single(Function(c) c.idCliente = 105).gid)
-                End Using
-                AddLine(till, "A1")
-                AddLine(till, "A2")
-                till._addButton.PerformClick()
-                Assert.Equal(0, till.GetTempDocuments().Count)
-                Assert.NotEqual("105", CStr(till.GetSearchEdit().EditValue))
-                OnDialog(Of ReceiptPickerForm)(Sub(f) f.ConfirmButton.PerformClick())
-                till.openButton.PerformClick()
-                Assert.Equal({"A1", "A2"}, till.GetTempDocuments().Select(Function(t) t.idArticolo).OrderBy(Function(x) x))
-                Assert.All(till.GetTempDocuments(), Sub(t) Assert.Equal(1D, t.qta))
-                Assert.Equal("105", CStr(till.GetSearchEdit().EditValue))
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            Using s As New Session()
+                till.LoadClient(New XPCollection(Of cliente)(s).Single(Function(c) c.idCliente = 105).gid)
+            End Using
+            AddLine(till, "A1")
+            AddLine(till, "A2")
+            till._addButton.PerformClick()
+            Assert.Equal(0, till.GetTempDocuments().Count)
+            Assert.NotEqual("105", CStr(till.GetSearchEdit().EditValue))
+            OnDialog(Of ReceiptPickerForm)(Sub(f) f.ConfirmButton.PerformClick())
+            till.openButton.PerformClick()
+            Assert.Equal({"A1", "A2"}, till.GetTempDocuments().Select(Function(t) t.idArticolo).OrderBy(Function(x) x))
+            Assert.All(till.GetTempDocuments(), Sub(t) Assert.Equal(1D, t.qta))
+            Assert.Equal("105", CStr(till.GetSearchEdit().EditValue))
+        End Sub)
     End Sub
 
     ' A parked receipt's vouchers are read back under the names they are written with, so recalling it applies them again.
@@ -243,146 +244,116 @@ Public Class SalesTests
     ' whole document prices every line from its list price.
     <Fact>
     Public Sub LineAndDocumentDiscountsPriceTheLines()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                AddLine(till, "A1")
-                AddLine(till, "A2")
-                Dim grid = AllControls(till._gridControl).OfType(Of DataGridView)().Single()
-                Dim discountCell = grid.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Tag Is till._columnDiscount).Index
-                Dim discount = Sub(row As Integer, value As Decimal, wholeDocument As Boolean)
-                                   OnDialog(Of DiscountDialog2)(Sub(f)
-                                                                    AllControls(f).OfType(Of DevExpress.XtraEditors.SpinEdit)().Single().EditValue = value
-                                                                    AllControls(f).OfType(Of DevExpress.XtraEditors.CheckEdit)().First().Checked = wholeDocument
-                                                                    f.AcceptButton.PerformClick()
-                                                                End Sub)
-                                   grid.CurrentCell = grid.Rows(row).Cells(discountCell)
-                                   grid.BeginEdit(True)
-                               End Sub
-                Dim price = Function(code As String) till.GetTempDocuments().Single(Function(t) t.idArticolo = code).totRigoIvato
-                discount(0, 10D, False)
-                Assert.Equal(2.25D, price("A1"))
-                Assert.Equal(4D, price("A2"))
-                discount(1, 20D, True)
-                Assert.Equal(2D, price("A1"))
-                Assert.Equal(3.2D, price("A2"))
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            AddLine(till, "A1")
+            AddLine(till, "A2")
+            Dim grid = AllControls(till._gridControl).OfType(Of DataGridView)().Single()
+            Dim discountCell = grid.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Tag Is till._columnDiscount).Index
+            Dim discount = Sub(row As Integer, value As Decimal, wholeDocument As Boolean)
+                               OnDialog(Of DiscountDialog2)(Sub(f)
+                                                                AllControls(f).OfType(Of DevExpress.XtraEditors.SpinEdit)().Single().EditValue = value
+                                                                AllControls(f).OfType(Of DevExpress.XtraEditors.CheckEdit)().First().Checked = wholeDocument
+                                                                f.AcceptButton.PerformClick()
+                                                            End Sub)
+                               grid.CurrentCell = grid.Rows(row).Cells(discountCell)
+                               grid.BeginEdit(True)
+                           End Sub
+            Dim price = Function(code As String) till.GetTempDocuments().Single(Function(t) t.idArticolo = code).totRigoIvato
+            discount(0, 10D, False)
+            Assert.Equal(2.25D, price("A1"))
+            Assert.Equal(4D, price("A2"))
+            discount(1, 20D, True)
+            Assert.Equal(2D, price("A1"))
+            Assert.Equal(3.2D, price("A2"))
+        End Sub)
     End Sub
 
     ' Job: with the tax code box ticked, the code typed when paying is printed on the receipt (saved with it).
     <Fact>
     Public Sub TaxCodeTypedWhenPayingIsSavedOnTheReceipt()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                AddLine(till, "A3")
-                till.GetIncludeCheck().Checked = True
-                OnDialog(Of FiscalCodeDialog)(Sub(f)
-                                                  f.SetFiscalCode("RSSMRA80A01H501U ")
-                                                  f.AcceptButton.PerformClick()
-                                              End Sub)
-                till.sendButton.PerformClick()
-                Using uow As New UnitOfWork()
-                    Assert.Equal("RSSMRA80A01H501U", Assert.Single(New XPCollection(Of docTes)(uow)).datiCliente)
-                End Using
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            AddLine(till, "A3")
+            till.GetIncludeCheck().Checked = True
+            OnDialog(Of FiscalCodeDialog)(Sub(f)
+                                              f.SetFiscalCode("RSSMRA80A01H501U ")
+                                              f.AcceptButton.PerformClick()
+                                          End Sub)
+            till.sendButton.PerformClick()
+            Using uow As New UnitOfWork()
+                Assert.Equal("RSSMRA80A01H501U", Assert.Single(New XPCollection(Of docTes)(uow)).datiCliente)
+            End Using
+        End Sub)
     End Sub
 
     ' Job: breaking packs into units at the till (the stock button) takes the packs out of stock and puts their units in.
     <Fact>
     Public Sub BreakingPacksMovesThePacksOutAndTheirUnitsIn()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                Dim pack As Guid
-                Using uow As New UnitOfWork()
-                    Dim unit = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = "A1")
-                    pack = New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "PK6", .descrizione = "Confezione da 6", .confezione = True, .articoloSingolo = unit, .pzPerConfezione = 6D, .movimentaMagazzino = True, .giacenza = 5D, .idCodiceIVA = unit.idCodiceIVA, .idDipartimento = unit.idDipartimento}.gid
-                    uow.CommitChanges()
-                End Using
-                OnDialog(Of ArticleQuantityDialog)(Sub(f)
-                                                       f.BarcodeEdit.EditValue = pack
-                                                       f.QuantityEdit.EditValue = 2D
-                                                       f.OkButton.PerformClick()
-                                                   End Sub)
-                till._removeButton.PerformClick()
-                Using uow As New UnitOfWork()
-                    Dim moves = New XPCollection(Of logMov)(uow).Select(Function(m) uow.GetObjectByKey(Of articolo)(m.articolo).idArticolo & " " & m.qta.ToString("0")).OrderBy(Function(x) x)
-                    Assert.Equal({"A1 12", "PK6 2"}, moves)
-                End Using
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            Dim pack As Guid
+            Using uow As New UnitOfWork()
+                Dim unit = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = "A1")
+                pack = New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "PK6", .descrizione = "Confezione da 6", .confezione = True, .articoloSingolo = unit, .pzPerConfezione = 6D, .movimentaMagazzino = True, .giacenza = 5D, .idCodiceIVA = unit.idCodiceIVA, .idDipartimento = unit.idDipartimento}.gid
+                uow.CommitChanges()
+            End Using
+            OnDialog(Of ArticleQuantityDialog)(Sub(f)
+                                                   f.BarcodeEdit.EditValue = pack
+                                                   f.QuantityEdit.EditValue = 2D
+                                                   f.OkButton.PerformClick()
+                                               End Sub)
+            till._removeButton.PerformClick()
+            Using uow As New UnitOfWork()
+                Dim moves = New XPCollection(Of logMov)(uow).Select(Function(m) uow.GetObjectByKey(Of articolo)(m.articolo).idArticolo & " " & m.qta.ToString("0")).OrderBy(Function(x) x)
+                Assert.Equal({"A1 12", "PK6 2"}, moves)
+            End Using
+        End Sub)
     End Sub
 
     ' Job: an invoice from the till, to the sale's customer with an invoice type picked in the invoice window, is issued with
     ' the sale's rows (demo mode allows the first three invoices).
     <Fact>
     Public Sub InvoiceFromTheTillIsIssuedWithTheSaleRows()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                Using s As New Session()
-                    till.LoadClient(New XPCollection(Of cliente)(s).Single(Function(c) c.idCliente = 105).gid)
-                End Using
-                AddLine(till, "A1")
-                AddLine(till, "A2")
-                OnDialog(Of DataEntryForm3)(Sub(f)
-                                                f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
-                                                f.GetInvoiceButton().PerformClick()
-                                            End Sub)
-                Using AnswerMessages()
-                    till._printButton.PerformClick()
-                End Using
-                Using uow As New UnitOfWork()
-                    Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
-                    Assert.Equal("Rossi", invoice.idCliente.descrizione)
-                    Assert.Equal(6.5D, invoice.totDocIvato)
-                    Assert.Equal({"A1", "A2"}, invoice.docRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
-                End Using
-                Assert.Equal(0, till.GetTempDocuments().Count)
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            Using s As New Session()
+                till.LoadClient(New XPCollection(Of cliente)(s).Single(Function(c) c.idCliente = 105).gid)
+            End Using
+            AddLine(till, "A1")
+            AddLine(till, "A2")
+            OnDialog(Of DataEntryForm3)(Sub(f)
+                                            f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
+                                            f.GetInvoiceButton().PerformClick()
+                                        End Sub)
+            Using AnswerMessages()
+                till._printButton.PerformClick()
+            End Using
+            Using uow As New UnitOfWork()
+                Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
+                Assert.Equal("Rossi", invoice.idCliente.descrizione)
+                Assert.Equal(6.5D, invoice.totDocIvato)
+                Assert.Equal({"A1", "A2"}, invoice.docRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
+            End Using
+            Assert.Equal(0, till.GetTempDocuments().Count)
+        End Sub)
     End Sub
 
     ' Job: a quote from the till, behind its licence gate (the window the order button opens when the licence allows it, on
     ' the sale's rows and customer): saving it keeps the rows as a quote for the customer.
     <Fact>
     Public Sub QuoteFromTheTillBehindItsGateKeepsTheSaleRows()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
-                till.LoadClient(customer.gid)
-                AddLine(till, "A1")
-                AddLine(till, "A2")
-                Using answers = AnswerMessages(), quote As New DataEntryForm2(customer, till.GetSecondarySession(), Guid.Empty)
-                    OnDialog(Of DataEntryForm2)(Sub(f) f.btnsalva.PerformClick())
-                    Assert.Equal(DialogResult.OK, quote.ShowDialog(till.ParentForm))
-                End Using
-                Using uow As New UnitOfWork()
-                    Dim saved = Assert.Single(New XPCollection(Of savedDocTes)(uow))
-                    Assert.Equal("Rossi", saved.idCliente.descrizione)
-                    Assert.Equal({"A1", "A2"}, saved.savedDocRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
-                End Using
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
+            till.LoadClient(customer.gid)
+            AddLine(till, "A1")
+            AddLine(till, "A2")
+            Using answers = AnswerMessages(), quote As New DataEntryForm2(customer, till.GetSecondarySession(), Guid.Empty)
+                OnDialog(Of DataEntryForm2)(Sub(f) f.btnsalva.PerformClick())
+                Assert.Equal(DialogResult.OK, quote.ShowDialog(till.ParentForm))
+            End Using
+            Using uow As New UnitOfWork()
+                Dim saved = Assert.Single(New XPCollection(Of savedDocTes)(uow))
+                Assert.Equal("Rossi", saved.idCliente.descrizione)
+                Assert.Equal({"A1", "A2"}, saved.savedDocRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
+            End Using
+        End Sub)
     End Sub
 
     ' Job: a delivery note from the till, behind its licence gate (the window the delivery note button opens when the licence
@@ -390,87 +361,69 @@ Public Class SalesTests
     ' transport data.
     <Fact>
     Public Sub DeliveryNoteFromTheTillBehindItsGateKeepsTheSaleRows()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
-                till.LoadClient(customer.gid)
-                AddLine(till, "A1")
-                AddLine(till, "A3")
-                Using answers = AnswerMessages(), note As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), DocumentBuilder.eTipoDocumento.DeliveryNote, Guid.Empty)
-                    OnDialog(Of DataEntryForm3)(Sub(f) f.GetInvoiceButton().PerformClick())
-                    Assert.Equal(DialogResult.OK, note.ShowDialog(till.ParentForm))
-                End Using
-                Using uow As New UnitOfWork()
-                    Dim saved = Assert.Single(New XPCollection(Of savedDocTes)(uow))
-                    Assert.Equal(("Rossi", DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote)), (saved.idCliente.descrizione, saved.tipoDoc))
-                    Assert.Equal({"A1", "A3"}, saved.savedDocRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
-                    Assert.Equal(saved.gid, Assert.Single(New XPCollection(Of savedDocDati)(uow)).idDocTes.gid)
-                End Using
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
+            till.LoadClient(customer.gid)
+            AddLine(till, "A1")
+            AddLine(till, "A3")
+            Using answers = AnswerMessages(), note As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), DocumentBuilder.eTipoDocumento.DeliveryNote, Guid.Empty)
+                OnDialog(Of DataEntryForm3)(Sub(f) f.GetInvoiceButton().PerformClick())
+                Assert.Equal(DialogResult.OK, note.ShowDialog(till.ParentForm))
+            End Using
+            Using uow As New UnitOfWork()
+                Dim saved = Assert.Single(New XPCollection(Of savedDocTes)(uow))
+                Assert.Equal(("Rossi", DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote)), (saved.idCliente.descrizione, saved.tipoDoc))
+                Assert.Equal({"A1", "A3"}, saved.savedDocRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
+                Assert.Equal(saved.gid, Assert.Single(New XPCollection(Of savedDocDati)(uow)).idDocTes.gid)
+            End Using
+        End Sub)
     End Sub
 
     ' Job: a cash movement from the till's actions (its "?" item's flyout) is recorded for this workstation, in or out.
     <Fact>
     Public Sub CashMovementFromTheTillActionsIsRecordedForTheWorkstation()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                till.saveBarButton.PerformClick()
-                OnDialog(Of CashMovementForm)(Sub(f)
-                                                  f.OutflowCheck.Checked = True
-                                                  f.AmountSpin.EditValue = 20D
-                                                  f.NoteMemo.Text = "versamento"
-                                                  f.OkButton.PerformClick()
-                                              End Sub)
-                AllControls(till.secondFlyoutContent).OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Text = "Movimento di cassa").PerformClick()
-                Using uow As New UnitOfWork()
-                    Dim m = Assert.Single(New XPCollection(Of movimentiDiCassa)(uow))
-                    Assert.Equal(-20D, m.importo)
-                    Assert.Equal("versamento", m.note)
-                    Assert.Equal(New Guid(AppPaths.LoadStoredAppId()), m.postazione.gid)
-                End Using
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            till.saveBarButton.PerformClick()
+            OnDialog(Of CashMovementForm)(Sub(f)
+                                              f.OutflowCheck.Checked = True
+                                              f.AmountSpin.EditValue = 20D
+                                              f.NoteMemo.Text = "versamento"
+                                              f.OkButton.PerformClick()
+                                          End Sub)
+            AllControls(till.secondFlyoutContent).OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Text = "Movimento di cassa").PerformClick()
+            Using uow As New UnitOfWork()
+                Dim m = Assert.Single(New XPCollection(Of movimentiDiCassa)(uow))
+                Assert.Equal(-20D, m.importo)
+                Assert.Equal("versamento", m.note)
+                Assert.Equal(New Guid(AppPaths.LoadStoredAppId()), m.postazione.gid)
+            End Using
+        End Sub)
     End Sub
 
     ' Job: customising the till from its actions: the columns list shows the rows grid's columns beside the till, a column
     ' unchecked there is hidden when the list closes, and keeping the layout is refused without a licence.
     <Fact>
     Public Sub TillColumnsAreCustomisedFromItsActionsAndKeepingThemNeedsALicence()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                Dim refused As Boolean
-                till.saveBarButton.PerformClick()
-                AllControls(till.secondFlyoutContent).OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Text = "Colonne").PerformClick()
-                Dim list = Application.OpenForms.OfType(Of Form)().SelectMany(Function(f) AllControls(f)).OfType(Of CheckedListBox)().Single()
-                list.SetItemChecked(list.Items.IndexOf("sconto"), False)
-                Dim tmr As New Timer With {.Interval = 50}
-                AddHandler tmr.Tick, Sub()
-                                         Dim box = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
-                                         If box Is Nothing Then Return
-                                         tmr.Dispose()
-                                         refused = True
-                                         box.Close()
-                                     End Sub
-                tmr.Start()
-                list.FindForm().Close()
-                Assert.False(till._columnDiscount.Visible)
-                Assert.True(till._columnQuantity.Visible)
-                Assert.True(refused)
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            Dim refused As Boolean
+            till.saveBarButton.PerformClick()
+            AllControls(till.secondFlyoutContent).OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Text = "Colonne").PerformClick()
+            Dim list = Application.OpenForms.OfType(Of Form)().SelectMany(Function(f) AllControls(f)).OfType(Of CheckedListBox)().Single()
+            list.SetItemChecked(list.Items.IndexOf("sconto"), False)
+            Dim tmr As New Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     Dim box = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                                     If box Is Nothing Then Return
+                                     tmr.Dispose()
+                                     refused = True
+                                     box.Close()
+                                 End Sub
+            tmr.Start()
+            list.FindForm().Close()
+            Assert.False(till._columnDiscount.Visible)
+            Assert.True(till._columnQuantity.Visible)
+            Assert.True(refused)
+        End Sub)
     End Sub
 
     ' Job: a split payment at the till (the split button's window, a deposit paid in cash for the customer) keeps the sale's
@@ -478,67 +431,55 @@ Public Class SalesTests
     ' priced on the generic article, which is found by the hidden criterion 358650635: the job stops there.)
     <Fact>
     Public Sub SplitPaymentKeepsTheSaleWithItsDeposit()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                Using s As New Session()
-                    till.LoadClient(New XPCollection(Of cliente)(s).Single(Function(c) c.idCliente = 105).gid)
-                End Using
-                AddLine(till, "A1")
-                AddLine(till, "A3")
-                OnDialog(Of PaymentForm4)(Sub(f)
-                                              f.AmountEdit.EditValue = 10D
-                                              f.CashButton.PerformClick()
-                                          End Sub)
-                Using AnswerMessages()
-                    till.pasteButton.PerformClick()
-                End Using
-                Using uow As New UnitOfWork()
-                    Dim saved = Assert.Single(New XPCollection(Of savedDocTes)(uow))
-                    Assert.Equal((10D, "Rossi"), (saved.acconto, saved.idCliente.descrizione))
-                    Assert.Equal({"A1", "A3"}, saved.savedDocRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
-                End Using
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            Using s As New Session()
+                till.LoadClient(New XPCollection(Of cliente)(s).Single(Function(c) c.idCliente = 105).gid)
+            End Using
+            AddLine(till, "A1")
+            AddLine(till, "A3")
+            OnDialog(Of PaymentForm4)(Sub(f)
+                                          f.AmountEdit.EditValue = 10D
+                                          f.CashButton.PerformClick()
+                                      End Sub)
+            Using AnswerMessages()
+                till.pasteButton.PerformClick()
+            End Using
+            Using uow As New UnitOfWork()
+                Dim saved = Assert.Single(New XPCollection(Of savedDocTes)(uow))
+                Assert.Equal((10D, "Rossi"), (saved.acconto, saved.idCliente.descrizione))
+                Assert.Equal({"A1", "A3"}, saved.savedDocRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
+            End Using
+        End Sub)
     End Sub
 
     ' Job: paying at the till with a gift card (the gift card button's window, the card's code typed, paid in cash): the
     ' receipt is saved and the card's balance is used for the sale's total.
     <Fact>
     Public Sub GiftCardPaymentAtTheTillUsesTheCardBalance()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                Using uow As New UnitOfWork()
-                    Dim card As New giftCard(uow) With {.gid = Guid.NewGuid(), .bCode = "GC9", .intestatario = "Rossi"}
-                    Dim load As New giftCardsMovimento(uow) With {.gid = Guid.NewGuid(), .giftCard = card, .valore = 50D}
-                    uow.CommitChanges()
-                End Using
-                AddLine(till, "A1")
-                AddLine(till, "A2")
-                ' The sale's total, as the till's on-screen total (the hidden expression 358667916) would give it.
-                GetType(ctlEmissioneDocumento).GetField("_discountTotal", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(till, 6.5D)
-                OnDialog(Of GiftCardPaymentForm)(Sub(f)
-                                                     f.CodeEdit.Text = "GC9"
-                                                     f.ValidateChildren()
-                                                     f.CashButton.PerformClick()
-                                                 End Sub)
-                Using AnswerMessages()
-                    till.undoButton.PerformClick()
-                End Using
-                Using uow As New UnitOfWork()
-                    Dim receipt = Assert.Single(New XPCollection(Of docTes)(uow))
-                    Assert.Equal((6.5D, ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eCASH)), (receipt.totDocIvato, receipt.modalitaPagamento))
-                    Assert.Equal(43.5D, New XPCollection(Of giftCard)(uow).Single().bilancio)
-                End Using
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            Using uow As New UnitOfWork()
+                Dim card As New giftCard(uow) With {.gid = Guid.NewGuid(), .bCode = "GC9", .intestatario = "Rossi"}
+                Dim load As New giftCardsMovimento(uow) With {.gid = Guid.NewGuid(), .giftCard = card, .valore = 50D}
+                uow.CommitChanges()
+            End Using
+            AddLine(till, "A1")
+            AddLine(till, "A2")
+            ' The sale's total, as the till's on-screen total (the hidden expression 358667916) would give it.
+            GetType(ctlEmissioneDocumento).GetField("_discountTotal", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(till, 6.5D)
+            OnDialog(Of GiftCardPaymentForm)(Sub(f)
+                                                 f.CodeEdit.Text = "GC9"
+                                                 f.ValidateChildren()
+                                                 f.CashButton.PerformClick()
+                                             End Sub)
+            Using AnswerMessages()
+                till.undoButton.PerformClick()
+            End Using
+            Using uow As New UnitOfWork()
+                Dim receipt = Assert.Single(New XPCollection(Of docTes)(uow))
+                Assert.Equal((6.5D, ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eCASH)), (receipt.totDocIvato, receipt.modalitaPagamento))
+                Assert.Equal(43.5D, New XPCollection(Of giftCard)(uow).Single().bilancio)
+            End Using
+        End Sub)
     End Sub
 
     ' Job: a return at the till: the rows window (its button) finds today's last receipt with its today button, and the rows
@@ -546,86 +487,68 @@ Public Class SalesTests
     ' criterion 358860201, which the test lifts, as its own step.
     <Fact>
     Public Sub ReturnBringsTheReceiptRowsBackNegated()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                AddLine(till, "A1")
-                AddLine(till, "A2")
-                till.sendButton.PerformClick()
-                OnDialog(Of DocumentRowsForm)(Sub(f)
-                                                  f.TodayButton.PerformClick()
-                                                  f.Rows.Criteria = Nothing
-                                                  f.Rows.Reload()
-                                                  f.RowsView.SelectAll()
-                                                  f.SelectRowsButton.PerformClick()
-                                              End Sub)
-                Using AnswerMessages()
-                    till.copyButton.PerformClick()
-                End Using
-                Assert.Equal({"A1 -1", "A2 -1"}, till.GetTempDocuments().Select(Function(t) t.idArticolo & " " & t.qta.ToString("0")).OrderBy(Function(x) x))
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            AddLine(till, "A1")
+            AddLine(till, "A2")
+            till.sendButton.PerformClick()
+            OnDialog(Of DocumentRowsForm)(Sub(f)
+                                              f.TodayButton.PerformClick()
+                                              f.Rows.Criteria = Nothing
+                                              f.Rows.Reload()
+                                              f.RowsView.SelectAll()
+                                              f.SelectRowsButton.PerformClick()
+                                          End Sub)
+            Using AnswerMessages()
+                till.copyButton.PerformClick()
+            End Using
+            Assert.Equal({"A1 -1", "A2 -1"}, till.GetTempDocuments().Select(Function(t) t.idArticolo & " " & t.qta.ToString("0")).OrderBy(Function(x) x))
+        End Sub)
     End Sub
 
     ' Job: lines loaded into the till from a file (the import button, a file picked in its browse dialog), as the saved
     ' documents page exports one: each article comes in with its quantity.
     <Fact>
     Public Sub LinesAreLoadedFromAnExportedFile()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                Dim file = IO.Path.Combine(dir, "righe.nf")
-                Using uow As New UnitOfWork()
-                    Dim d As New savedDocTes(uow) With {.gid = Guid.NewGuid()}
-                    For Each line In {("A1", 2D), ("A3", 1D)}
-                        Dim r As New savedDocRig(uow) With {.gid = Guid.NewGuid(), .idSavedDocTes = d, .idArticolo = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = line.Item1), .Qta = line.Item2}
-                    Next
-                    uow.CommitChanges()
-                    SavedDocumentService.ExportDocumentToXml(d, file)
-                End Using
-                OnDialog(Of ReceiptPickerForm)(Sub(f)
-                                                   ChooseFile(file)
-                                                   f.BrowseButton.PerformClick()
-                                               End Sub)
-                Using AnswerMessages()
-                    till.openButton.PerformClick()
-                End Using
-                Assert.Equal({"A1 2", "A3 1"}, till.GetTempDocuments().Select(Function(t) t.idArticolo & " " & t.qta.ToString("0")).OrderBy(Function(x) x))
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            Dim file = IO.Path.Combine(dir, "righe.nf")
+            Using uow As New UnitOfWork()
+                Dim d As New savedDocTes(uow) With {.gid = Guid.NewGuid()}
+                For Each line In {("A1", 2D), ("A3", 1D)}
+                    Dim r As New savedDocRig(uow) With {.gid = Guid.NewGuid(), .idSavedDocTes = d, .idArticolo = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = line.Item1), .Qta = line.Item2}
+                Next
+                uow.CommitChanges()
+                SavedDocumentService.ExportDocumentToXml(d, file)
+            End Using
+            OnDialog(Of ReceiptPickerForm)(Sub(f)
+                                               ChooseFile(file)
+                                               f.BrowseButton.PerformClick()
+                                           End Sub)
+            Using AnswerMessages()
+                till.openButton.PerformClick()
+            End Using
+            Assert.Equal({"A1 2", "A3 1"}, till.GetTempDocuments().Select(Function(t) t.idArticolo & " " & t.qta.ToString("0")).OrderBy(Function(x) x))
+        End Sub)
     End Sub
 
     ' Job: the pro-forma bill (the pre-bill button's window, print) prints the sale's rows on the bill's report (shown in the
     ' preview here, where no printer is installed), keeps the bill as a pre-bill and empties the till.
     <Fact>
     Public Sub ProFormaBillIsPrintedAndKept()
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
-        Using UseOwnSettings(dir)
-            Dim till = OpenTill(dir)
-            Try
-                AddLine(till, "A1")
-                AddLine(till, "A3")
-                OnDialog(Of PreContoDialog)(Sub(f) f.PrintButton.PerformClick())
-                Using AnswerMessages()
-                    till.selectButton.PerformClick()
-                End Using
-                Dim printed = Application.OpenForms.OfType(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)().Single().Controls.OfType(Of TextBox)().Single().Lines
-                Assert.Contains(printed, Function(l) l.Contains("Articolo 1"))
-                Assert.Contains(printed, Function(l) l.Contains("Articolo 3"))
-                Using uow As New UnitOfWork()
-                    Assert.Equal(CStr(PrinterSettings.ReceiptKind.PRE_CONTO), Assert.Single(New XPCollection(Of tmpObj)(uow)).myType)
-                End Using
-                Assert.Equal(0, till.GetTempDocuments().Count)
-            Finally
-                CloseTill(till)
-            End Try
-        End Using
+        WithTill(Sub(till, dir)
+            AddLine(till, "A1")
+            AddLine(till, "A3")
+            OnDialog(Of PreContoDialog)(Sub(f) f.PrintButton.PerformClick())
+            Using AnswerMessages()
+                till.selectButton.PerformClick()
+            End Using
+            Dim printed = Application.OpenForms.OfType(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)().Single().Controls.OfType(Of TextBox)().Single().Lines
+            Assert.Contains(printed, Function(l) l.Contains("Articolo 1"))
+            Assert.Contains(printed, Function(l) l.Contains("Articolo 3"))
+            Using uow As New UnitOfWork()
+                Assert.Equal(CStr(PrinterSettings.ReceiptKind.PRE_CONTO), Assert.Single(New XPCollection(Of tmpObj)(uow)).myType)
+            End Using
+            Assert.Equal(0, till.GetTempDocuments().Count)
+        End Sub)
     End Sub
 
     ' Job 88: deleting a saved document removes it with its rows and transport data, and leaves the others.
