@@ -176,19 +176,19 @@ Partial Class rptGiftCard
         'Azi
         '
         Me.Azi.Description = "Parameter1"
-        Me.Azi.Name = "intestazione"
+        Me.Azi.Name = "Azi"
         Me.Azi.Visible = False
         '
         'Address
         '
         Me.Address.Description = "Parameter1"
-        Me.Address.Name = "aziendaIndirizzo"
+        Me.Address.Name = "Address"
         Me.Address.Visible = False
         '
         'CCP
         '
         Me.CCP.Description = "Parameter1"
-        Me.CCP.Name = "aziendaSocial"
+        Me.CCP.Name = "CCP"
         Me.CCP.Visible = False
         '
         'XrLabel5
