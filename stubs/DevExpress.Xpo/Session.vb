@@ -181,7 +181,7 @@ Namespace DevExpress.Xpo
             Dim key = NormKey(row(Array.IndexOf(cols, ci.KeyProperty)))
             Dim map = MapOf(ci)
             Dim obj As PersistentBase = Nothing
-            If map.TryGetValue(key, obj) AndAlso Not refill Then Return obj
+            If map.TryGetValue(key, obj) AndAlso Not refill AndAlso Not Outdated(obj, row) Then Return obj
             If obj Is Nothing Then
                 _loading += 1
                 Try
@@ -199,6 +199,20 @@ Namespace DevExpress.Xpo
             End If
             Fill(obj, row)
             Return obj
+        End Function
+
+        ' An unchanged object of the identity map whose stored version moved on is read again, as XPO does by its optimistic
+        ' lock field (lite objects have none); the stand-in keeps no version: a row unlike the one the object holds tells (a
+        ' REAL column reads back as Single, so the two are compared at that precision).
+        Private Shared Function Outdated(obj As PersistentBase, row As Object()) As Boolean
+            If TypeOf obj Is XPLiteObject OrElse obj.Stored Is Nothing OrElse IsModified(obj) Then Return False
+            Dim cols = obj.ClassInfo.Columns
+            For i = 0 To cols.Length - 1
+                Dim v = InMemoryDataStore.ToDb(row(i)), was = obj.Stored(i)
+                If TypeOf v Is Single AndAlso CriteriaOperator.IsNumber(was) Then was = Convert.ToSingle(was)
+                If cols(i).Converter Is Nothing AndAlso Not If(CriteriaOperator.IsNumber(v) AndAlso CriteriaOperator.IsNumber(was), CriteriaOperator.Compare(v, was) = 0, SameValue(v, was)) Then Return True
+            Next
+            Return False
         End Function
 
         Private Sub Fill(obj As PersistentBase, row As Object())

@@ -169,6 +169,33 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
+    ' Promotions CRUD+ (edit from the promotions page): a new discount saved in the editor (set on the record, as the editors'
+    ' hidden bindings would) reprices the promotion's articles on Yes: 12.20 less 20% is 9.76, 8.00 without VAT.
+    <Fact>
+    Public Sub EditedDiscountRepricesThePromotionArticles()
+        UseFreshStore()
+        Dim id = StoredPromotion()
+        Using main = UseMainWindow(), host As New Form(), answers = AnswerMessages()
+            Dim page = PromotionsPage(host)
+            OnDialog(Of PromotionEditForm)(Sub(f)
+                                               CType(f.GetRecords()(0), promozione).sconto = 20D
+                                               EditWindowFieldsTests.Typed(f.GetTitleEdit(), "Saldi")
+                                               EditWindowFieldsTests.Typed(f.GetStartDateEdit(), Today)
+                                               EditWindowFieldsTests.Typed(f.GetEndDateEdit(), Today.AddDays(10))
+                                               EditWindowFieldsTests.Typed(f.GetSearchEdit(), "P1")
+                                               EditWindowFieldsTests.Typed(f.GetAmountSpinEdit(), 20D)
+                                               f.ConfirmDialog()
+                                               If f.DialogResult = DialogResult.None Then f.DialogResult = DialogResult.Cancel
+                                           End Sub)
+            page.TopPanel.ThirdButton.PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Dim promotion = uow.GetObjectByKey(Of promozione)(id)
+            Assert.Equal(20D, promotion.sconto)
+            Assert.Equal({"9.76/8.00/20", "9.76/8.00/20"}, promotion.articoli.Select(Function(a) String.Format(Globalization.CultureInfo.InvariantCulture, "{0:0.00}/{1:0.00}/{2:0}", a.prezzoIvato, a.prezzo, a.sconto)).ToArray())
+        End Using
+    End Sub
+
     ' Promotions CRUD+ (delete): the focused promotion goes, with its articles, on Yes.
     <Fact>
     Public Sub DeletedPromotionTakesItsArticles()
