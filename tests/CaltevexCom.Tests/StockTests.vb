@@ -1,4 +1,4 @@
-' Stock: article locks, stock movements, extra loads and lots; the inventory tile makes the first inventory through its wizard, one producer's inventory takes its articles.
+' Stock: article locks, stock movements, extra loads and lots; the inventory tile makes the first inventory through its wizard, one producer's inventory takes its articles; the inventory page's count, print and new inventory; counts imported from an XML file.
 
 Public Class StockTests
 
@@ -167,6 +167,102 @@ Public Class StockTests
         Using uow As New UnitOfWork()
             Dim moved = Assert.Single(New XPCollection(Of logMov)(uow))
             Assert.Equal((2D, "CORREZIONE DELLE ESISTENZE"), (moved.qta, moved.chiamante))
+        End Using
+    End Sub
+
+    ' Opens the inventory page through its tile on an inventory of articles A1 and B1 (5 each) made beforehand.
+    Private Shared Function OpenInventoryPage(main As MainForm2) As InventoryView
+        Startup.SetMainForm(main)
+        SaveArticle("A1", "8000000000024")
+        SaveArticle("B1", "8000000000017")
+        InventoryOperations.GenerateInventory(InventoryOperations.InventoryScope.AllProducers, Nothing)
+        GetType(MainForm2).GetField("ServiceRestricted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(main, False)
+        main.Show()
+        Application.DoEvents()
+        AllButtons(main).Single(Function(b) b.Tag Is main.Tile88).PerformClick()
+        Return CType(main.GetWindowsUIView().ActiveDocument.Control, InventoryView)
+    End Function
+
+    ' Inventory page, print: the preview shows a line a row of the inventory that the page's filter keeps, under the title and
+    ' the columns' captions (the cells' bindings are hidden, 358619109, 358618943, 358806391, 358661380: each shows its text).
+    <Fact>
+    Public Sub InventoryPrintShowsTheFilteredRows()
+        UseFreshStore()
+        Dim main As New MainForm2()
+        Try
+            Dim view = OpenInventoryPage(main)
+            ' A row's line starts with its first cell; the captions' line also holds the fifth caption, which a row leaves empty.
+            Dim printedRows = Function()
+                                  Dim printed As String() = Nothing
+                                  OnDialog(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)(Sub(f)
+                                                                                                          printed = f.Controls.OfType(Of TextBox)().Single().Lines
+                                                                                                          f.Close()
+                                                                                                      End Sub)
+                                  view.PrintButton.PerformClick()
+                                  Return printed.Count(Function(l) l.StartsWith("358619109") AndAlso Not l.Contains("358980323"))
+                              End Function
+            Assert.Equal(2, printedRows())
+            view.GridView.ActiveFilterCriteria = CriteriaOperator.Parse("idArticolo = ?", "A1")
+            Assert.Equal(1, printedRows())
+        Finally
+            main.Hide()
+        End Try
+    End Sub
+
+    ' New inventory (Yes): the articles kept out of stock are put under stock, and the page goes back to the tiles.
+    <Fact>
+    Public Sub NewInventoryPutsArticlesUnderStockAndGoesBack()
+        UseFreshStore()
+        Dim main As New MainForm2()
+        Try
+            Dim view = OpenInventoryPage(main)
+            Using uow As New UnitOfWork()
+                Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "S1", .movimentaMagazzino = False}
+                uow.CommitChanges()
+            End Using
+            Using AnswerMessages()
+                view.OpenContainerButton.PerformClick()
+            End Using
+            Assert.Same(main.TileContainer1, main.GetWindowsUIView().ActiveContentContainer)
+        Finally
+            main.Hide()
+        End Try
+        Using uow As New UnitOfWork()
+            Assert.True(uow.FindObject(Of articolo)(CriteriaOperator.Parse("idArticolo = ?", "S1")).movimentaMagazzino)
+        End Using
+    End Sub
+
+    ' Import tile: an XML file of counts (an inv element an article: gid, idarticolo, esi) chosen and imported books each count.
+    <Fact>
+    Public Sub InventoryCountsImportedFromXml()
+        UseFreshStore()
+        Dim main As New MainForm2()
+        Startup.SetMainForm(main)
+        Dim art = SaveArticle("A1", "8000000000024")
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-inv-" & Guid.NewGuid().ToString("N") & ".xml")
+        IO.File.WriteAllText(file, "<inventario><inv><gid>" & art.gid.ToString() & "</gid><idarticolo>A1</idarticolo><esi>7</esi></inv></inventario>")
+        Using UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-invxml-" & Guid.NewGuid().ToString("N")))
+            SettingsProvider.GetSettings().setValue(ResourceStringResolver.GetString(358682159), Guid.NewGuid().ToString(), ResourceStringResolver.GetString(358670069))
+            Try
+                main.Show()
+                Application.DoEvents()
+                OnDialog(Of ImportDialog)(Sub(d)
+                                              ChooseFile(file)
+                                              d.TxtFileCedole.PerformClick(d.TxtFileCedole.Properties.Buttons(0))
+                                              Using AnswerMessages()
+                                                  d.CmdImporta.PerformClick()
+                                              End Using
+                                              d.Close()
+                                          End Sub)
+                AllButtons(main).Single(Function(b) b.Tag Is main.Tile79).PerformClick()
+            Finally
+                main.Hide()
+                IO.File.Delete(file)
+            End Try
+        End Using
+        Using uow As New UnitOfWork()
+            Dim moved = Assert.Single(New XPCollection(Of logMov)(uow))
+            Assert.Equal((2D, "RILEVAZIONE"), (moved.qta, moved.chiamante))
         End Using
     End Sub
 
