@@ -52,4 +52,63 @@ Public Class AppointmentTests
         End Using
     End Sub
 
+    ' Job: the working days and hours saved with OK in the configuration window are the schedule's own when the main window
+    ' shows it: its work days, and its day view widened by half an hour on each side of the work day.
+    <Fact>
+    Public Sub WorkingDaysAndHoursSetInTheConfigurationAreTheSchedules()
+        UseFreshStore()
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-schedule-" & Guid.NewGuid().ToString("N"))), main = UseMainWindow()
+            Using cfg As New ConfigurationForm()
+                cfg.Show()
+                Application.DoEvents()
+                For Each box In cfg.GetWeekDaysEdit().Controls.OfType(Of CheckBox)()
+                    box.Checked = (CInt(box.Tag) And (DevExpress.XtraScheduler.WeekDays.Tuesday Or DevExpress.XtraScheduler.WeekDays.Saturday)) <> 0
+                Next
+                cfg.GetWorkDayStartEdit().EditValue = New TimeSpan(9, 0, 0)
+                cfg.GetWorkDayEndEdit().EditValue = New TimeSpan(19, 0, 0)
+                cfg.GetCustomVisibleTimeCheck().Checked = True
+                DirectCast(Controls(cfg).Single(Function(c) c.Name = "OkButton"), IButtonControl).PerformClick()
+            End Using
+            Startup.GetMainForm().ShowChildForm()
+            Dim schedule = Startup.GetMainForm().GetChildForm().Scheduler
+            Dim monday = Today.AddDays(DayOfWeek.Monday - Today.DayOfWeek)
+            Assert.Equal({False, True, False, False, False, True, False}, Enumerable.Range(0, 7).Select(Function(i) schedule.WorkDays.IsWorkDay(monday.AddDays(i))))
+            Assert.Equal(New TimeSpan(8, 30, 0), schedule.DayView.VisibleTime.Start)
+            Assert.Equal(New TimeSpan(19, 30, 0), schedule.DayView.VisibleTime.End)
+            Startup.GetMainForm().GetChildForm().Visible = False
+        End Using
+    End Sub
+
+    ' Job: an appointment of today, entered in the salon from the main window's appointments page, is billed at the till with
+    ' its articles (a cash receipt with their rows), and the sale closes the appointment (time out, actual duration).
+    <Fact>
+    Public Sub AppointmentEnteredInTheSalonIsBilledAtTheTillWithItsArticles()
+        SalesTests.WithTill(Sub(till, dir)
+            Dim gid = Guid.NewGuid()
+            Using uow As New UnitOfWork()
+                Dim app As New appuntamento(uow) With {.gid = gid, .dataInizio = Now, .resource = New staff(uow) With {.gid = Guid.NewGuid(), .nome = "Anna"}}
+                For Each code In {"A1", "A3"}
+                    app.appuntamentoArticoli.Add(New appuntamentoArticoli(uow) With {.gid = Guid.NewGuid(), .qta = 1D, .articolo = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = code)})
+                Next
+                uow.CommitChanges()
+            End Using
+            Dim main = Startup.GetMainForm()
+            ' The appointments page's tile, as the main window's view handles its click.
+            main.GetWindowsUIView().GetType().GetMethod("OnTileClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main.GetWindowsUIView(), {main.Tile60})
+            Application.DoEvents()
+            Dim page = Controls(main).OfType(Of ActivationHandler)().Single()
+            DirectCast(Controls(page).Single(Function(c) c.Name = "btn_out"), IButtonControl).PerformClick()
+            till.sendButton.PerformClick()
+            Using uow As New UnitOfWork()
+                Dim doc = Assert.Single(New XPCollection(Of docTes)(uow))
+                Assert.Equal({"A1", "A3"}, doc.docRigs.OrderBy(Function(r) r.nRiga).Select(Function(r) r.idArticolo.idArticolo))
+                Assert.Equal(27.5D, doc.totDocIvato)
+                Dim app = uow.GetObjectByKey(Of appuntamento)(gid)
+                Assert.True(app.outSalone.HasValue)
+                Assert.Equal(0, app.durataEffettiva)
+            End Using
+            Assert.Null(Startup.GetCurrentAppointment())
+        End Sub)
+    End Sub
+
 End Class

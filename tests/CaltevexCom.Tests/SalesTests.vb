@@ -145,7 +145,7 @@ Public Class SalesTests
     End Sub
 
     ' Runs a till job on a till opened on a database of its own in dir (the settings folder too), then closes it.
-    Private Shared Sub WithTill(job As Action(Of ctlEmissioneDocumento, String))
+    Friend Shared Sub WithTill(job As Action(Of ctlEmissioneDocumento, String))
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-till-" & Guid.NewGuid().ToString("N"))
         Using UseOwnSettings(dir)
             Dim till = OpenTill(dir)
