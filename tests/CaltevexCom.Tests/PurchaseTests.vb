@@ -299,28 +299,7 @@ Public Class PurchaseTests
         Dim field = Function(id As Integer) Newtonsoft.Json.JsonConvert.ToString(ResourceStringResolver.GetString(id))
         Dim answer = "{""returnCode"":""0"",""message"":[{""metadata"":[{" & field(358718046) & ":""Forniture Srl""," & field(358718012) & ":""FT-77""," &
             field(358718181) & ":""SDI-1""," & field(358715741) & ":""fattura.xml""}],""file"":""PEZhdHR1cmEvPg==""}]}"
-        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        listener.Start()
-        Dim server = Threading.Tasks.Task.Run(Function()
-                                                  Using client = listener.AcceptTcpClient(), stream = client.GetStream(), reader As New IO.StreamReader(stream)
-                                                      Dim request = reader.ReadLine()
-                                                      Dim length = 0
-                                                      Do
-                                                          Dim line = reader.ReadLine()
-                                                          If String.IsNullOrEmpty(line) Then Exit Do
-                                                          If line.StartsWith("Content-Length:", StringComparison.OrdinalIgnoreCase) Then length = CInt(line.Substring(15).Trim())
-                                                      Loop
-                                                      Dim body(length - 1) As Char
-                                                      reader.ReadBlock(body, 0, length)
-                                                      Dim bytes = Text.Encoding.UTF8.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Type: application/json" & vbCrLf & "Content-Length: " & Text.Encoding.UTF8.GetByteCount(answer) & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & answer)
-                                                      stream.Write(bytes, 0, bytes.Length)
-                                                      listener.Stop()
-                                                      Return request
-                                                  End Using
-                                              End Function)
-        Dim proxy = Net.WebRequest.DefaultWebProxy
-        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & CType(listener.LocalEndpoint, Net.IPEndPoint).Port)
-        Try
+        Using proxy As New LocalProxy(answer, "application/json")
             Using answers = AnswerMessages(), download As New frmTTScaricaFattureFornitori()
                 Dim main As New MainForm2()
                 download.Show()
@@ -329,10 +308,8 @@ Public Class PurchaseTests
                 Dim invoice = CType(download.GridView1.GetRow(0), clsFE_Da_Importare)
                 Assert.Equal({"Forniture Srl", "FT-77", "SDI-1"}, {invoice.fornitore, invoice.numFat, invoice.SDI_ID})
             End Using
-            Assert.StartsWith("POST http://", server.Result)
-        Finally
-            Net.WebRequest.DefaultWebProxy = proxy
-        End Try
+            Assert.StartsWith("POST http://", proxy.Request.Result)
+        End Using
     End Sub
 
     ' Job: an attachment picked in an expense document, opened from the expense documents page's edit button, is filed

@@ -13,35 +13,6 @@ Public Class SalesTests
         GC.WaitForPendingFinalizers()
     End Sub
 
-    ' A small SMTP server on 127.0.0.1 that takes one mail and keeps what the client sent after DATA.
-    Private Shared Function StartSmtpServer(ByRef port As Integer) As Threading.Tasks.Task(Of String)
-        Dim listener As New TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        port = CType(listener.LocalEndpoint, IPEndPoint).Port
-        Return Threading.Tasks.Task.Run(Function()
-                                            Using client = listener.AcceptTcpClient(), stream = client.GetStream(),
-                                                  reader As New IO.StreamReader(stream), writer As New IO.StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
-                                                Dim data As New Text.StringBuilder
-                                                writer.WriteLine("220 localhost")
-                                                Do
-                                                    Dim line = reader.ReadLine()
-                                                    If line Is Nothing OrElse line.StartsWith("QUIT", StringComparison.OrdinalIgnoreCase) Then writer.WriteLine("221 bye") : Exit Do
-                                                    If line.StartsWith("DATA", StringComparison.OrdinalIgnoreCase) Then
-                                                        writer.WriteLine("354 go on")
-                                                        Do
-                                                            line = reader.ReadLine()
-                                                            If line = "." Then Exit Do
-                                                            data.AppendLine(line)
-                                                        Loop
-                                                    End If
-                                                    writer.WriteLine("250 ok")
-                                                Loop
-                                                listener.Stop()
-                                                Return data.ToString()
-                                            End Using
-                                        End Function)
-    End Function
-
     ' The parts of a multipart mail as a mail reader finds them (what precedes the first boundary is no part): headers and
     ' decoded content.
     Private Shared Function MailParts(mail As String) As List(Of KeyValuePair(Of String, String))
@@ -68,10 +39,9 @@ Public Class SalesTests
             uow.CommitChanges()
             Startup.SetCurrentCompany(company)
         End Using
-        Dim port As Integer
-        Dim received = StartSmtpServer(port)
+        Dim mail As New LocalMailServer()
         MailSettings.SetSmtpHost("127.0.0.1")
-        MailSettings.SetSmtpPort(port)
+        MailSettings.SetSmtpPort(mail.Port)
         Dim main = UseMainWindow()
         Dim answer As EventHandler = Sub()
                                          For Each f In Application.OpenForms.Cast(Of Form)().ToList()
@@ -93,9 +63,9 @@ Public Class SalesTests
         Finally
             RemoveHandler Application.Idle, answer
             main.Dispose()
+            mail.Dispose()
         End Try
-        Assert.True(received.Wait(10000))
-        Dim parts = MailParts(received.Result)
+        Dim parts = MailParts(Assert.Single(mail.Messages))
         Assert.Contains(parts, Function(p) p.Value.Contains("Buongiorno, ecco il documento."))
         Assert.Contains(parts, Function(p) p.Key.Contains("attachment") AndAlso p.Value.StartsWith("%PDF"))
     End Sub
@@ -880,11 +850,10 @@ Public Class SalesTests
     <Fact>
     Public Sub QuotesPageMailsAQuote()
         UseFreshStore()
-        Dim port As Integer
-        Dim received = StartSmtpServer(port)
-        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-quotemail-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Form()
+        Dim sent As String
+        Using mail As New LocalMailServer(), settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-quotemail-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Form()
             MailSettings.SetSmtpHost("127.0.0.1")
-            MailSettings.SetSmtpPort(port)
+            MailSettings.SetSmtpPort(mail.Port)
             Using uow As New UnitOfWork()
                 Dim company As New Company(uow) With {.gid = Guid.NewGuid(), .descrizione = "Negozio", .email = "negozio@example.com", .dataCreazione = Now, .dataUltimaModifica = Now}
                 uow.CommitChanges()
@@ -895,10 +864,10 @@ Public Class SalesTests
             Dim page = OpenQuotes(host)
             OnDialog(Of EmailComposeForm)(Sub(f) f.AcceptButton.PerformClick())
             page.PreviewButton.PerformClick()
+            sent = Assert.Single(mail.Messages)
         End Using
-        Assert.True(received.Wait(10000))
-        Assert.Contains("rossi@example.com", received.Result)
-        Assert.Contains(MailParts(received.Result), Function(p) p.Key.Contains("attachment") AndAlso p.Value.StartsWith("%PDF"))
+        Assert.Contains("rossi@example.com", sent)
+        Assert.Contains(MailParts(sent), Function(p) p.Key.Contains("attachment") AndAlso p.Value.StartsWith("%PDF"))
     End Sub
 
     ' Job: the chosen quote opens in the till with its rows.

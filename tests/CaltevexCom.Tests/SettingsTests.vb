@@ -341,22 +341,7 @@ Public Class SettingsTests
     Public Sub ServiceStatusCheckShowsTheServicesAnswer()
         Dim f = Function(id As Integer) ResourceStringResolver.GetString(id)
         Dim answer = f(358703610) & "=" & f(358703264) & "&" & f(358703250) & "=12.50&" & f(358703232) & "=3&" & f(358703344) & "=7"
-        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        listener.Start()
-        Dim server = Threading.Tasks.Task.Run(Function()
-                                                  Using client = listener.AcceptTcpClient(), stream = client.GetStream(), reader As New IO.StreamReader(stream)
-                                                      Dim request = reader.ReadLine()
-                                                      Do While reader.ReadLine() <> ""
-                                                      Loop
-                                                      Dim bytes = Text.Encoding.UTF8.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: " & answer.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & answer)
-                                                      stream.Write(bytes, 0, bytes.Length)
-                                                      listener.Stop()
-                                                      Return request
-                                                  End Using
-                                              End Function)
-        Dim proxy = Net.WebRequest.DefaultWebProxy
-        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & CType(listener.LocalEndpoint, Net.IPEndPoint).Port)
-        Try
+        Using proxy As New LocalProxy(answer)
             WithConfiguration(
                 Sub(cfg)
                     Dim messages As New List(Of String)
@@ -365,10 +350,8 @@ Public Class SettingsTests
                     End Using
                     Assert.Equal({f(358943117)}, messages)
                 End Sub)
-            Assert.StartsWith(f(358703607) & " " & f(358704880) & " ", server.Result)
-        Finally
-            Net.WebRequest.DefaultWebProxy = proxy
-        End Try
+            Assert.StartsWith(f(358703607) & " " & f(358704880) & " ", proxy.Request.Result)
+        End Using
     End Sub
 
     ' Banks: two banks added from the list's new button, the first then renamed from its edit button.

@@ -200,6 +200,42 @@ Friend Module TestData
         End Sub
     End Class
 
+    ' A web proxy on 127.0.0.1 for a test's own use, the program's proxy until disposed: it answers the first request with the
+    ' given text (of the given content type, if one is given) and keeps that request's first line.
+    Friend Class LocalProxy
+        Implements IDisposable
+        Private ReadOnly listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Private ReadOnly before As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Friend ReadOnly Request As Threading.Tasks.Task(Of String)
+
+        Friend Sub New(answer As String, Optional contentType As String = Nothing)
+            listener.Start()
+            Request = Threading.Tasks.Task.Run(Function()
+                                                   Using client = listener.AcceptTcpClient(), stream = client.GetStream(), reader As New IO.StreamReader(stream)
+                                                       Dim first = reader.ReadLine()
+                                                       Dim length = 0
+                                                       Do
+                                                           Dim line = reader.ReadLine()
+                                                           If String.IsNullOrEmpty(line) Then Exit Do
+                                                           If line.StartsWith("Content-Length:", StringComparison.OrdinalIgnoreCase) Then length = CInt(line.Substring(15).Trim())
+                                                       Loop
+                                                       Dim body(length - 1) As Char
+                                                       reader.ReadBlock(body, 0, length)
+                                                       Dim bytes = Text.Encoding.UTF8.GetBytes("HTTP/1.1 200 OK" & vbCrLf & If(contentType Is Nothing, "", "Content-Type: " & contentType & vbCrLf) & "Content-Length: " & Text.Encoding.UTF8.GetByteCount(answer) & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & answer)
+                                                       stream.Write(bytes, 0, bytes.Length)
+                                                       listener.Stop()
+                                                       Return first
+                                                   End Using
+                                               End Function)
+            Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & CType(listener.LocalEndpoint, Net.IPEndPoint).Port)
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Net.WebRequest.DefaultWebProxy = before
+            listener.Stop()
+        End Sub
+    End Class
+
     ' A mail server on 127.0.0.1 for a test's own use: it accepts every message and keeps its text.
     Friend Class LocalMailServer
         Implements IDisposable
