@@ -654,12 +654,7 @@ Public Class SalesTests
             Dim archive = OpenArchive(host)
             archive.GetPageTabs().SelectedTabPageIndex = 2
             archive.GetRecordView().FocusedRowHandle = 0
-            Dim preview As String() = Nothing
-            OnDialog(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)(Sub(f)
-                                                                                    preview = f.Controls.OfType(Of Windows.Forms.TextBox)().Single().Lines
-                                                                                    f.Close()
-                                                                                End Sub)
-            archive.GetPageTabs().SelectedTabPageIndex = 0
+            Dim preview = PreviewLines(Sub() archive.GetPageTabs().SelectedTabPageIndex = 0)
             Assert.Contains("Rossi", preview)
             Assert.Contains(preview, Function(l) l.StartsWith("Vaso  3"))
             Assert.Contains((36.6D).ToString("c"), preview)
@@ -833,12 +828,7 @@ Public Class SalesTests
         Using answers = AnswerMessages(), host As New Form()
             SaveQuotes(1)
             Dim page = OpenQuotes(host)
-            Dim preview As String() = Nothing
-            OnDialog(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)(Sub(f)
-                                                                                    preview = f.Controls.OfType(Of TextBox)().Single().Lines
-                                                                                    f.Close()
-                                                                                End Sub)
-            page.ActionsButton.PerformClick()
+            Dim preview = PreviewLines(Sub() page.ActionsButton.PerformClick())
             page.ActionsButton.HideDropDown()
             ' Its actions panel now sits in the drop-down, out of the page: disposed here, not by Mono's finalizers at the run's end.
             page.ActionsButton.DropDownControl.Dispose()
@@ -983,12 +973,7 @@ Public Class SalesTests
         Using answers = AnswerMessages(), host As New Form()
             SaveDeliveryNote(4D)
             Dim page = OpenSavedDocuments(host)
-            Dim preview As String() = Nothing
-            OnDialog(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)(Sub(f)
-                                                                                    preview = f.Controls.OfType(Of TextBox)().Single().Lines
-                                                                                    f.Close()
-                                                                                End Sub)
-            page.btn_print.PerformClick()
+            Dim preview = PreviewLines(Sub() page.btn_print.PerformClick())
             page.btn_print.HideDropDown()
             ' Its print panel now sits in the drop-down, out of the page: disposed here, not by Mono's finalizers at the run's end.
             page.btn_print.DropDownControl.Dispose()

@@ -193,12 +193,7 @@ Public Class StockTests
             Dim view = OpenInventoryPage(main)
             ' A row's line starts with its first cell; the captions' line also holds the fifth caption, which a row leaves empty.
             Dim printedRows = Function()
-                                  Dim printed As String() = Nothing
-                                  OnDialog(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)(Sub(f)
-                                                                                                          printed = f.Controls.OfType(Of TextBox)().Single().Lines
-                                                                                                          f.Close()
-                                                                                                      End Sub)
-                                  view.PrintButton.PerformClick()
+                                  Dim printed = PreviewLines(Sub() view.PrintButton.PerformClick())
                                   Return printed.Count(Function(l) l.StartsWith("358619109") AndAlso Not l.Contains("358980323"))
                               End Function
             Assert.Equal(2, printedRows())

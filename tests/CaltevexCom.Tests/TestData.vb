@@ -58,6 +58,17 @@ Friend Module TestData
         tmr.Start()
     End Sub
 
+    ' The lines of the print preview that job opens, closed then as the user would.
+    Friend Function PreviewLines(job As Action) As String()
+        Dim lines As String() = Nothing
+        OnDialog(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)(Sub(f)
+                                                                                lines = f.Controls.OfType(Of Windows.Forms.TextBox)().Single().Lines
+                                                                                f.Close()
+                                                                            End Sub)
+        job()
+        Return lines
+    End Function
+
     ' Answers every message box the program shows until disposed, as the user would: Yes where it asks, else OK; error
     ' windows are closed.
     Friend Function AnswerMessages() As IDisposable
