@@ -188,23 +188,26 @@ Public Class CustomerTests
         End Using
     End Sub
 
+    ' A new instalment plan of 1000 for the customer on the scheme given (saved first), due on the date given, from the balances
+    ' page's new button.
+    Private Shared Sub RecordPlan(page As PaymentListControl, customer As Guid, scheme As pagamento, due As Date, note As String)
+        scheme.Save()
+        OnDialog(Of PaymentForm5)(Sub(f)
+                                      f.CustomerEdit.EditValue = customer
+                                      f.AmountEdit.EditValue = 1000D
+                                      f.DueDateEdit.EditValue = due
+                                      f.NoteEdit.EditValue = note
+                                      f.SchemeEdit.EditValue = scheme.gid
+                                      f.SaveButton.PerformClick()
+                                  End Sub)
+        page.NewButton.PerformClick()
+    End Sub
+
     ' Customer balances page, new instalment plan: 1000 on a payment scheme with a 10% down payment and no instalments gives
     ' a document of the customer with the down payment and the rest as its paid rows.
     <Fact>
     Public Sub BalancesPageRecordsADownPaymentPlan()
-        Dim customer = OnBalancesPage(Sub(page, c, t)
-                                          Dim scheme As New pagamento(New Session()) With {.gid = Guid.NewGuid(), .descrizione = "Acconto 10%", .acconto = 10D}
-                                          scheme.Save()
-                                          OnDialog(Of PaymentForm5)(Sub(f)
-                                                                        f.CustomerEdit.EditValue = c
-                                                                        f.AmountEdit.EditValue = 1000D
-                                                                        f.DueDateEdit.EditValue = New Date(2025, 3, 31)
-                                                                        f.NoteEdit.EditValue = "rif. 7"
-                                                                        f.SchemeEdit.EditValue = scheme.gid
-                                                                        f.SaveButton.PerformClick()
-                                                                    End Sub)
-                                          page.NewButton.PerformClick()
-                                      End Sub)
+        Dim customer = OnBalancesPage(Sub(page, c, t) RecordPlan(page, c, New pagamento(New Session()) With {.gid = Guid.NewGuid(), .descrizione = "Acconto 10%", .acconto = 10D}, New Date(2025, 3, 31), "rif. 7"))
         Using s As New Session()
             Dim d = Assert.Single(New XPCollection(Of docTes)(s))
             Assert.Equal({customer.ToString(), "rif. 7"}, {d.idCliente.gid.ToString(), d.sNumDoc})
@@ -217,19 +220,7 @@ Public Class CustomerTests
     ' its month) with a 10% down payment: the down payment is paid, the rest falls due in two halves on those days.
     <Fact>
     Public Sub BalancesPageRecordsAnInstalmentPlan()
-        OnBalancesPage(Sub(page, c, t)
-                           Dim scheme As New pagamento(New Session()) With {.gid = Guid.NewGuid(), .descrizione = "30/60 fm", .acconto = 10D, .nRate = 2, .s1 = 30, .s2 = 60, .FM2 = True}
-                           scheme.Save()
-                           OnDialog(Of PaymentForm5)(Sub(f)
-                                                         f.CustomerEdit.EditValue = c
-                                                         f.AmountEdit.EditValue = 1000D
-                                                         f.DueDateEdit.EditValue = New Date(2025, 1, 15)
-                                                         f.NoteEdit.EditValue = "rif. 8"
-                                                         f.SchemeEdit.EditValue = scheme.gid
-                                                         f.SaveButton.PerformClick()
-                                                     End Sub)
-                           page.NewButton.PerformClick()
-                       End Sub)
+        OnBalancesPage(Sub(page, c, t) RecordPlan(page, c, New pagamento(New Session()) With {.gid = Guid.NewGuid(), .descrizione = "30/60 fm", .acconto = 10D, .nRate = 2, .s1 = 30, .s2 = 60, .FM2 = True}, New Date(2025, 1, 15), "rif. 8"))
         Using s As New Session()
             Dim rows = Assert.Single(New XPCollection(Of docTes)(s)).movimenti.OrderBy(Function(m) m.nScadenza).ToList()
             Assert.Equal({"100 100", "450 0 2025-02-15", "450 0 2025-03-31"}, rows.Select(Function(m) $"{m.importoDovuto:0} {m.importoRicevuto:0}" & If(m.nScadenza > 1, $" {m.dataMovimento:yyyy-MM-dd}", "")))
