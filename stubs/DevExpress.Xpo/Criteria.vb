@@ -1,6 +1,7 @@
 ' Stand-in for DevExpress.Data.Filtering: criteria operators, a parser for their text form, and their evaluation against objects.
 ' A criterion or expression that is only a hidden-string placeholder (the number of a hidden string) is unknown here and
-' is not decoded: as a filter it selects nothing, as an expression it gives 0 (nothing counted or summed).
+' is not decoded: as a filter it selects nothing; Session.Evaluate gives it no value (Nothing, as for an aggregate over no
+' rows), so a count the program hides is never made up; elsewhere, as an expression, it gives 0.
 
 Namespace DevExpress.Data.Filtering
     Public Enum BinaryOperatorType

@@ -342,7 +342,7 @@ Namespace DevExpress.Xpo
             Dim objs = GetObjects(XPDictionary.Default.GetClassInfo(classType), criteria)
             Dim agg = TryCast(expression, AggregateOperand)
             If agg IsNot Nothing AndAlso agg.CollectionProperty Is Nothing Then Return agg.Over(objs)
-            If TypeOf expression Is UnknownOperator Then Return expression.Eval(Nothing)
+            If TypeOf expression Is UnknownOperator Then Return Nothing ' a hidden expression has no value
             Return If(objs.Count = 0 OrElse expression Is Nothing, Nothing, expression.Eval(objs(0)))
         End Function
 
