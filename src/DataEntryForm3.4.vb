@@ -10,6 +10,9 @@ Partial Public NotInheritable Class DataEntryForm3
     'rate
     'dettagli
 
+    ' The key and description of the counter GetNextDocumentNumber read the window's number from.
+    Private _numberCounter As String()
+
 
 #Region "rate"
     Private Sub LoadPaymentData()
@@ -298,12 +301,14 @@ Partial Public NotInheritable Class DataEntryForm3
 
     ''' <summary>
     ''' Returns the next number, -1 when issuing is blocked (the action menu is also disabled), or 0
-    ''' when no number could be determined.
+    ''' when no number could be determined. The counter read is kept (NumberCounter) for saving to
+    ''' move it on (MoveNumberCounterOn).
     ''' </summary>
     Private Function GetNextDocumentNumber() As Integer
+        Me._numberCounter = Nothing
         If Me._documentType = DocumentBuilder.eTipoDocumento.FATTURA Then
             If Me.GetCategoryLookUp().EditValue Is Nothing Then
-                Using newNumber As New SequenceCounter(Me.GetDataSession().DataLayer, ResourceStringResolver.GetString(358667833), ResourceStringResolver.GetString(358667823), Guid.Empty)
+                Using newNumber As SequenceCounter = NumberCounter(ResourceStringResolver.GetString(358667833), ResourceStringResolver.GetString(358667823))
                     Dim newN As Integer = newNumber.GetValuePlusOne(False)
                     ' While _isEditable is set, numbers above 3 are refused.
                     If Me._isEditable AndAlso newN > 3 Then
@@ -320,7 +325,7 @@ Partial Public NotInheritable Class DataEntryForm3
                 ' If the series is not found, the code falls through to return 0.
                 If fatturaSerie IsNot Nothing Then
                     If fatturaSerie.costante IsNot Nothing Then
-                        Using newNumber As New SequenceCounter(Me.GetDataSession().DataLayer, fatturaSerie.costante.idCostante, fatturaSerie.costante.descrizione, Guid.Empty)
+                        Using newNumber As SequenceCounter = NumberCounter(fatturaSerie.costante.idCostante, fatturaSerie.costante.descrizione)
                             Return newNumber.GetValuePlusOne(False)
                         End Using
                     Else
@@ -339,7 +344,7 @@ Partial Public NotInheritable Class DataEntryForm3
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358866733), ResourceStringResolver.GetString(358637498), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Return -1
                 End If
-                Using newNumber As New SequenceCounter(Me.GetDataSession().DataLayer, ResourceStringResolver.GetString(358661245), ResourceStringResolver.GetString(358661219), Guid.Empty)
+                Using newNumber As SequenceCounter = NumberCounter(ResourceStringResolver.GetString(358661245), ResourceStringResolver.GetString(358661219))
                     Dim newN As Integer = newNumber.GetValuePlusOne(False)
                     If Me._isEditable AndAlso newN > 3 Then
                         Me.GetActionDropDown().Enabled = False
@@ -351,7 +356,7 @@ Partial Public NotInheritable Class DataEntryForm3
                 End Using
 
             ElseIf Me._documentType = DocumentBuilder.eTipoDocumento.BUONO_DI_CONSEGNA Then
-                Using newNumber As New SequenceCounter(Me.GetDataSession().DataLayer, ResourceStringResolver.GetString(358667449), ResourceStringResolver.GetString(358667436), Guid.Empty)
+                Using newNumber As SequenceCounter = NumberCounter(ResourceStringResolver.GetString(358667449), ResourceStringResolver.GetString(358667436))
                     Dim newN As Integer = newNumber.GetValuePlusOne(False)
                     If Me._isEditable AndAlso newN > 3 Then
                         Me.GetActionDropDown().Enabled = False
@@ -372,6 +377,32 @@ Partial Public NotInheritable Class DataEntryForm3
 
         Return 0
     End Function
+
+    ''' <summary>The counter, by its key and description, that the window's number is read from.</summary>
+    Private Function NumberCounter(ByVal key As String, ByVal description As String) As SequenceCounter
+        Me._numberCounter = {key, description}
+        Return New SequenceCounter(Me.GetDataSession().DataLayer, key, description, Guid.Empty)
+    End Function
+
+    ''' <summary>
+    ''' On saving, the counter the window's number was read from takes that number, as the till's
+    ''' receipts move their counter on. False, and nothing moves, when the number is not one of a
+    ''' counter (an existing document's, or -1 and 0 from GetNextDocumentNumber).
+    ''' </summary>
+    Private Function MoveNumberCounterOn() As Boolean
+        Dim number As Integer = CInt(Me.GetTextEdit1().Text)
+        If Me._numberCounter Is Nothing OrElse number <= 0 Then Return False
+        Using counter As New SequenceCounter(Me.GetDataSession().DataLayer, Me._numberCounter(0), Me._numberCounter(1), Guid.Empty)
+            counter.SetValue(number)
+            counter.Save()
+        End Using
+        Return True
+    End Function
+
+    ''' <summary>A new invoice takes its number from the series chosen for it, or from the invoice counter without one.</summary>
+    Private Sub OnSeriesChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If Me._documentType = DocumentBuilder.eTipoDocumento.FATTURA AndAlso Me.GetTextEdit1().ReadOnly Then Me.GetTextEdit1().Text = CStr(GetNextDocumentNumber())
+    End Sub
 #End Region
 
 

@@ -290,6 +290,11 @@ continua:
                 ' A null carrier converts to Guid.Empty. Both catch blocks return Nothing, which
                 ' makes the caller stop the save.
                 mitem = mClsFE.SaveHeader(_docItems, _customer, CType(GetTertiaryLookUp().EditValue, Guid), _isDirty, buonoDocTes, ResourceStringResolver.GetString(358639838))
+                ' A document numbered from its counter keeps the window's number, which the counter takes.
+                If MoveNumberCounterOn() Then
+                    mitem.numDoc = CInt(GetTextEdit1().Text)
+                    mitem.Save()
+                End If
             Catch ex As CupSyncException
                 Dim l As New ErrorReporter(ResourceStringResolver.GetString(358860510), ex, ResourceStringResolver.GetString(358860338))
                 l.ShowErrorDialog(True)

@@ -113,6 +113,7 @@ Partial NotInheritable Class DataEntryForm3
         AddHandler simpleButton2.Click, AddressOf OnSaveClicked
         AddHandler simpleButton3.Click, AddressOf OnSaveClicked
         AddHandler _gridLookUpEdit2.EditValueChanged, AddressOf OnPaymentSelected
+        AddHandler _lookUpEdit3.EditValueChanged, AddressOf OnSeriesChanged
         AddHandler lookUpEdit5.ProcessNewValue, AddressOf HandleCarrierNewValue
 
         ClientSize = New Size(920, 640)
@@ -416,6 +417,8 @@ Partial NotInheritable Class DataEntryForm3
         Dim doc As CALTEVEX.COM.dati.docTes = New DocumentBuilder(GetDataSession()).IssueDocument(_docItems, DocumentBuilder.PaymentType.eFATTURATO, Nothing, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA), _customer, _documentGuid, Guid.Empty, String.Empty, Nothing, True, False, Nothing)
         doc.dataDoc = CDate(GetDateEdit1().EditValue)
         doc.numDoc = CInt(GetTextEdit1().Text)
+        MoveNumberCounterOn()
+        doc.serie = GetDataSession().GetObjectByKey(Of CALTEVEX.COM.dati.fattureSerie)(GetCategoryLookUp().EditValue)
         doc.idPagamento = _payment
         doc.Save()
         Return doc

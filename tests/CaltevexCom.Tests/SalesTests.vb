@@ -349,6 +349,79 @@ Public Class SalesTests
         End Sub)
     End Sub
 
+    ' Opens the invoice (or delivery) window on the till's sale to its customer, as the till does once its check passes, and
+    ' saves it with its invoice button after fill, answering the messages; gives the number the window showed.
+    Private Shared Function IssueFromWindow(till As ctlEmissioneDocumento, kind As DocumentBuilder.eTipoDocumento, fill As Action(Of DataEntryForm3)) As String
+        Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
+        Dim shown As String = Nothing
+        Using answers = AnswerMessages(), window As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), kind, Guid.Empty)
+            OnDialog(Of DataEntryForm3)(Sub(f)
+                                            fill(f)
+                                            shown = f.GetTextEdit1().Text
+                                            f.GetInvoiceButton().PerformClick()
+                                        End Sub)
+            Assert.Equal(DialogResult.OK, window.ShowDialog(till.ParentForm))
+        End Using
+        Return shown
+    End Function
+
+    Private Shared Sub PickInvoiceType(f As DataEntryForm3)
+        f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
+    End Sub
+
+    ' Job: invoices issued one after the other in the invoice window are numbered in turn: each shows and takes the invoice
+    ' counter's next number (1, then 2) and moves the counter on to it.
+    <Fact>
+    Public Sub InvoicesAreNumberedInTurnFromTheInvoiceCounter()
+        WithTill(Sub(till, dir)
+            AddLine(till, "A1")
+            Assert.Equal({"1", "2"}, {IssueFromWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, AddressOf PickInvoiceType), IssueFromWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, AddressOf PickInvoiceType)})
+            Using uow As New UnitOfWork()
+                Assert.Equal({1, 2}, New XPCollection(Of docTes)(uow).Select(Function(d) d.numDoc).OrderBy(Function(n) n))
+            End Using
+            Assert.Equal(2, InvoiceController.LoadNextNumber())
+        End Sub)
+    End Sub
+
+    ' Job: an invoice of a series chosen in the invoice window is numbered from that series' own counter (at 7, it shows and
+    ' takes 8, and keeps its series) and moves that counter on, not the invoice counter.
+    <Fact>
+    Public Sub InvoiceOfASeriesMovesThatSeriesCounterOnly()
+        WithTill(Sub(till, dir)
+            Dim series As Guid
+            Using uow As New UnitOfWork()
+                Dim counter As New Costanti(uow) With {.gid = Guid.NewGuid(), .idCostante = "serieB", .descrizione = "Serie B", .Valore = 7}
+                series = New fattureSerie(uow) With {.gid = Guid.NewGuid(), .serie = "B", .costante = counter}.gid
+                uow.CommitChanges()
+            End Using
+            AddLine(till, "A1")
+            Assert.Equal("8", IssueFromWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, Sub(f)
+                                                                                               f.GetCategoryLookUp().EditValue = series
+                                                                                               PickInvoiceType(f)
+                                                                                           End Sub))
+            Using uow As New UnitOfWork()
+                Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
+                Assert.Equal((8, "B"), (invoice.numDoc, invoice.serie.serie))
+                Assert.Equal(8, uow.GetObjectByKey(Of fattureSerie)(series).costante.Valore)
+            End Using
+            Assert.Equal(0, InvoiceController.LoadNextNumber())
+        End Sub)
+    End Sub
+
+    ' Job: delivery vouchers issued one after the other in the delivery window (the delivery note's own numbering waits
+    ' behind a licence feature) take their counter's numbers in turn, 1 then 2, and not the packages typed in the transport.
+    <Fact>
+    Public Sub DeliveryVouchersAreNumberedInTurnFromTheirCounter()
+        WithTill(Sub(till, dir)
+            AddLine(till, "A1")
+            Dim packages As Action(Of DataEntryForm3) = Sub(f) f.GetQuantitySpin().EditValue = 5D
+            Assert.Equal({"1", "2"}, {IssueFromWindow(till, DocumentBuilder.eTipoDocumento.BUONO_DI_CONSEGNA, packages), IssueFromWindow(till, DocumentBuilder.eTipoDocumento.BUONO_DI_CONSEGNA, packages)})
+            Using uow As New UnitOfWork()
+                Assert.Equal({1, 2}, New XPCollection(Of savedDocTes)(uow).Select(Function(d) d.numDoc).OrderBy(Function(n) n))
+            End Using
+        End Sub)
+    End Sub
+
     ' Job: a cash movement from the till's actions (its "?" item's flyout) is recorded for this workstation, in or out.
     <Fact>
     Public Sub CashMovementFromTheTillActionsIsRecordedForTheWorkstation()
