@@ -386,7 +386,7 @@ Partial Class rptPreventivo
         '
         'XrLabel9
         '
-        Me.XrLabel9.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "savedDocRig.idDocumento")})
+        Me.XrLabel9.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "savedDocRig.idDocumento.dataDoc", "{0:d}")})
         Me.XrLabel9.Dpi = 254.0!
         Me.XrLabel9.LocationFloat = New DevExpress.Utils.PointFloat(1008.673!, 186.455!)
         Me.XrLabel9.Name = "XrLabel9"
@@ -396,7 +396,7 @@ Partial Class rptPreventivo
         '
         'XrLabel8
         '
-        Me.XrLabel8.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "savedDocRig.documento")})
+        Me.XrLabel8.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "savedDocRig.documento.numDoc")})
         Me.XrLabel8.Dpi = 254.0!
         Me.XrLabel8.LocationFloat = New DevExpress.Utils.PointFloat(1008.673!, 124.7773!)
         Me.XrLabel8.Name = "XrLabel8"
@@ -450,6 +450,7 @@ Partial Class rptPreventivo
         '
         'XrLabel4
         '
+        Me.XrLabel4.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "savedDocTes.descrCondPagamento")})
         Me.XrLabel4.Dpi = 254.0!
         Me.XrLabel4.LocationFloat = New DevExpress.Utils.PointFloat(0.0!, 410.1042!)
         Me.XrLabel4.Name = "XrLabel4"

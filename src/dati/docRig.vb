@@ -36,7 +36,8 @@ Namespace Global.CALTEVEX.COM.dati
 
         <PersistentAlias("nRiga")> Public ReadOnly Property ordinamento As Integer
         <PersistentAlias("idIVA.Percentuale")> Public ReadOnly Property aliquotaIVA As Decimal
-        <PersistentAlias("listinoIvato")> Public ReadOnly Property prezzoUnitario As Decimal
+        <PersistentAlias("listinoNetto")> Public ReadOnly Property prezzoUnitario As Decimal
+        <PersistentAlias("sconto")> Public ReadOnly Property quotaSconto As Decimal
         Public Property totImpostaRigo As Decimal
         Public Property totRigoNetto As Decimal
         Public Property totRigoIva As Decimal

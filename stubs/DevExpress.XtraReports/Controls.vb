@@ -146,11 +146,11 @@ Namespace DevExpress.XtraReports.UI
         Public Event SummaryCalculated As EventHandler(Of TextFormatEventArgs)
 
         ''' Applies the bindings and summary for the current row of the report, raises BeforePrint and returns the printed lines.
+        ''' A bound control's summary is computed over its range (with none set, the group or report it prints in).
         Friend Function Output(report As XtraReportBase) As List(Of String)
             For Each b In DataBindings
-                Dim v = BoundValue(report, b)
-                If Summary IsNot Nothing AndAlso Summary.Running <> SummaryRunning.None Then v = Summarize(report, b)
-                If b.PropertyName = "Text" Then Text = DataAccess.Format(v, If(Summary IsNot Nothing AndAlso Summary.Running <> SummaryRunning.None, Summary.FormatString, b.FormatString))
+                Dim v = If(Summary Is Nothing, BoundValue(report, b), Summarize(report, b))
+                If b.PropertyName = "Text" Then Text = DataAccess.Format(v, If(Summary Is Nothing, b.FormatString, Summary.FormatString))
             Next
             If DataBindings.Count = 0 AndAlso Summary IsNot Nothing AndAlso Summary.Running <> SummaryRunning.None Then Text = DataAccess.Format(Summarize(report, Nothing), Summary.FormatString)
             Dim e As New PrintEventArgs()
@@ -186,9 +186,19 @@ Namespace DevExpress.XtraReports.UI
             Return DataAccess.ListValue(DataAccess.Items(b.DataSource).FirstOrDefault(), b.DataSource, "", b.DataMember)
         End Function
 
+        ''' The controls within this one, table rows and cells included.
+        Friend Overridable Function Parts() As IEnumerable(Of XRControl)
+            Return Controls
+        End Function
+
+        ''' Resets its summary, as its range (the report, or a group) begins.
+        Friend Sub ResetSummary()
+            RaiseEvent SummaryReset(Me, EventArgs.Empty)
+        End Sub
+
+        ''' Its summary over the rows of its range: each row raises SummaryRowChanged, then SummaryGetResult may give the result.
         Private Function Summarize(report As XtraReportBase, b As XRBinding) As Object
             Dim values As New List(Of Object)
-            RaiseEvent SummaryReset(Me, EventArgs.Empty)
             Dim saved = report.CurrentRow
             For Each row In report.SummaryRows(Summary.Running)
                 report.CurrentRow = row
@@ -254,6 +264,9 @@ Namespace DevExpress.XtraReports.UI
         Inherits XRControl
         Public Property Weight As Double
         Public ReadOnly Property Cells As New XRCollection(Of XRTableCell)
+        Friend Overrides Function Parts() As IEnumerable(Of XRControl)
+            Return Cells
+        End Function
         Protected Friend Overrides Function Content(report As XtraReportBase) As List(Of String)
             Return New List(Of String) From {String.Join("  ", Cells.Select(Function(c) String.Join(" ", c.Output(report))))}
         End Function
@@ -262,6 +275,9 @@ Namespace DevExpress.XtraReports.UI
     Public Class XRTable
         Inherits XRControl
         Public ReadOnly Property Rows As New XRCollection(Of XRTableRow)
+        Friend Overrides Function Parts() As IEnumerable(Of XRControl)
+            Return Rows
+        End Function
         Protected Friend Overrides Function Content(report As XtraReportBase) As List(Of String)
             Return Rows.SelectMany(Function(r) r.Output(report)).ToList()
         End Function

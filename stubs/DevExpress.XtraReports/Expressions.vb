@@ -50,12 +50,19 @@ Namespace DevExpress.XtraReports.UI
         End Function
 
         ''' The value at a dotted path of a row of a source, read past a leading list name: the source's data member, else the
-        ''' source's own list name ("docRig.Qta" on an XPCollection of docRig); or NotFound.
+        ''' source's own list name ("docRig.Qta" on an XPCollection of docRig, or on a docRig given alone); or NotFound.
         Function ListValue(row As Object, source As Object, member As String, path As String) As Object
-            For Each list In {member, TryCast(source, ITypedList)?.GetListName(Nothing)}
+            For Each list In {member, ListName(source)}
                 If list <> "" AndAlso path.StartsWith(list & ".", StringComparison.OrdinalIgnoreCase) Then path = path.Substring(list.Length + 1) : Exit For
             Next
             Return If(row Is Nothing, NotFound, GetValue(row, path))
+        End Function
+
+        ''' A source's list name: a typed list's own, or the class name of a single object.
+        Function ListName(source As Object) As String
+            If TypeOf source Is ITypedList Then Return DirectCast(source, ITypedList).GetListName(Nothing)
+            If source Is Nothing OrElse TypeOf source Is IEnumerable OrElse TypeOf source Is IListSource Then Return Nothing
+            Return source.GetType().Name
         End Function
 
         ''' The value at a dotted path of a row, or NotFound.

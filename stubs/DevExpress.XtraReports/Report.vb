@@ -245,16 +245,26 @@ Namespace DevExpress.XtraReports.UI
             Dim parent As Object = Nothing
             Dim row = CurrentRow
             While v Is DataAccess.NotFound AndAlso row IsNot Nothing AndAlso _parents.TryGetValue(row, parent)
-                v = DataAccess.GetValue(parent, name)
+                v = DataAccess.ListValue(parent, DataSource, DataMember, name)
                 row = parent
             End While
             If v Is DataAccess.NotFound AndAlso Master IsNot Nothing Then Return Master.GetFieldValue(name)
             Return v
         End Function
 
+        ''' The rows of a summary's range: the group printing (for a group summary, or one with no range set), else all rows.
         Friend Function SummaryRows(running As SummaryRunning) As List(Of Object)
-            Return If(running = SummaryRunning.Group AndAlso _groups.Count > 0, _groups.Peek(), _all)
+            Return If((running = SummaryRunning.Group OrElse running = SummaryRunning.None) AndAlso _groups.Count > 0, _groups.Peek(), _all)
         End Function
+
+        ''' Raises SummaryReset of the summaries of these bands whose range is one of these, as that range begins.
+        Private Shared Sub ResetSummaries(bands As IEnumerable(Of Band), ranges As SummaryRunning())
+            Dim within As Func(Of XRControl, IEnumerable(Of XRControl)) = Nothing
+            within = Function(c) {c}.Concat(c.Parts().SelectMany(within))
+            For Each c In bands.Where(Function(b) b IsNot Nothing AndAlso Not TypeOf b Is XtraReportBase).SelectMany(within)
+                If c.Summary IsNot Nothing AndAlso ranges.Contains(c.Summary.Running) Then c.ResetSummary()
+            Next
+        End Sub
 
         Private Function SourceRows() As List(Of Object)
             If Master IsNot Nothing AndAlso (DataSource Is Nothing OrElse DataSource Is Master.DataSource) Then
@@ -284,6 +294,7 @@ Namespace DevExpress.XtraReports.UI
                     End Function)).ToList()
             End If
             CurrentRow = _all.FirstOrDefault()
+            ResetSummaries(Bands, {SummaryRunning.Report, SummaryRunning.Page, SummaryRunning.None})
             Print(Bands(BandKind.ReportHeader), lines)
             Print(Bands(BandKind.PageHeader), lines)
             RenderGroups(headers, 0, _all, lines)
@@ -316,27 +327,32 @@ Namespace DevExpress.XtraReports.UI
             End If
             Dim header = headers(index)
             Dim footer = Bands.OfType(Of GroupFooterBand).FirstOrDefault(Function(f) f.Level = header.Level)
-            Dim i = 0
-            While i < rows.Count
-                Dim key = GroupKey(header, rows(i))
-                Dim group As New List(Of Object)
-                While i < rows.Count AndAlso GroupKey(header, rows(i)) = key
-                    group.Add(rows(i))
-                    i += 1
-                End While
+            For Each group In rows.GroupBy(Function(r) GroupKey(header, r), New SameKey()).Select(Function(g) g.ToList()).ToList()
                 _groups.Push(group)
+                ResetSummaries({header, footer}, {SummaryRunning.Group, SummaryRunning.None})
                 CurrentRow = group(0)
                 Print(header, lines)
                 RenderGroups(headers, index + 1, group, lines)
                 CurrentRow = group(group.Count - 1)
                 Print(footer, lines)
                 _groups.Pop()
-            End While
+            Next
         End Sub
 
-        Private Function GroupKey(header As GroupHeaderBand, row As Object) As String
-            Return String.Join(vbTab, header.GroupFields.Select(Function(f) Convert.ToString(ValueOf(row, f.FieldName))))
+        Private Function GroupKey(header As GroupHeaderBand, row As Object) As Object()
+            Return header.GroupFields.Select(Function(f) ValueOf(row, f.FieldName)).ToArray()
         End Function
+
+        ''' Rows are of one group when each of their group values is equal: a record is its own value, whatever its text.
+        Private Class SameKey
+            Implements IEqualityComparer(Of Object())
+            Public Shadows Function Equals(x As Object(), y As Object()) As Boolean Implements IEqualityComparer(Of Object()).Equals
+                Return x.SequenceEqual(y)
+            End Function
+            Public Shadows Function GetHashCode(key As Object()) As Integer Implements IEqualityComparer(Of Object()).GetHashCode
+                Return key.Aggregate(0, Function(h, v) (h << 5) Xor If(v?.GetHashCode(), 0))
+            End Function
+        End Class
 
         Private Sub Print(band As Band, lines As List(Of String))
             If band IsNot Nothing Then lines.AddRange(band.Output(Me))

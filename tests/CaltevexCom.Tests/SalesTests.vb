@@ -638,15 +638,20 @@ Public Class SalesTests
     End Sub
 
     ' Job: reprinting an invoice from the sales archive (its first tab chosen again) previews the invoice with its rows and
-    ' total, on the invoice report's own layout (no layout file is stored).
+    ' total, on the invoice report's own layout (no layout file is stored), and its VAT summary: a line for each VAT code
+    ' (its description, the net taxable amount, the rate, the tax) and the totals of both.
     <Fact>
     Public Sub ArchiveReprintsAnInvoice()
         UseFreshStore()
         Using answers = AnswerMessages(), host As New Windows.Forms.Form()
             Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
                 Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi"}
-                Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D}
+                Dim vat22 As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D, .descrizione = "IVA 22"}
+                Dim vat10 As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 10D, .descrizione = "IVA 10"}
+                Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D, .idCodiceIVA = vat22}
+                Dim b As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART2", .descrizione = "Tazza", .listinoVendita = 4D, .listinoVenditaIvato = 4.4D, .idCodiceIVA = vat10}
                 DocumentBuilder.ToTmpDoc(a, scratch, 3D)
+                DocumentBuilder.ToTmpDoc(b, scratch, 2D)
                 Dim builder As New DocumentBuilder(uow)
                 builder.IssueDocument(New XPCollection(Of tmp.tmpDoc)(scratch), DocumentBuilder.PaymentType.eFATTURATO, Nothing, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA), c, Guid.Empty, Guid.Empty, "", Nothing, True, False, Nothing)
                 uow.CommitChanges()
@@ -657,7 +662,10 @@ Public Class SalesTests
             Dim preview = PreviewLines(Sub() archive.GetPageTabs().SelectedTabPageIndex = 0)
             Assert.Contains("Rossi", preview)
             Assert.Contains(preview, Function(l) l.StartsWith("Vaso  3"))
-            Assert.Contains((36.6D).ToString("c"), preview)
+            Assert.Contains((45.4D).ToString("c"), preview)
+            Assert.Contains(String.Format("IVA 22  {0:n2}  22  {1:n2}", 30D, 6.6D), preview)
+            Assert.Contains(String.Format("IVA 10  {0:n2}  10  {1:n2}", 8D, 0.8D), preview)
+            Assert.Contains(String.Format("{0:n2}  {1:n2}", 38D, 7.4D), preview)
         End Using
     End Sub
 
@@ -821,18 +829,34 @@ Public Class SalesTests
         Return page
     End Function
 
-    ' Job: the quotes page previews the chosen quote with its rows.
+    ' Job: the quotes page previews the chosen quote, its rows changed as the quote window saves them: its header with the
+    ' quote's number and date and the customer's VAT number, its rows, and under them the net and gross amounts and the total
+    ' of all rows.
     <Fact>
     Public Sub QuotesPagePrintsAQuote()
         UseFreshStore()
         Using answers = AnswerMessages(), host As New Form()
-            SaveQuotes(1)
+            Dim quote = SaveQuotes(1)(0)
+            Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+                DocumentBuilder.ToTmpDoc(uow.FindObject(Of articolo)(CriteriaOperator.Parse("idArticolo = 'ART1'")), scratch, 3D)
+                DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART2", .descrizione = "Piatto", .listinoVendita = 5D, .listinoVenditaIvato = 6.1D}, scratch, 1D)
+                DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART3", .descrizione = "Tazza", .listinoVendita = 4D, .listinoVenditaIvato = 4.88D}, scratch, 1D)
+                Dim builder As New DocumentBuilder(uow)
+                builder.UpdateDocumentRows(New XPCollection(Of tmp.tmpDoc)(scratch), False, uow.GetObjectByKey(Of savedDocTes)(quote))
+                uow.CommitChanges()
+            End Using
             Dim page = OpenQuotes(host)
             Dim preview = PreviewLines(Sub() page.ActionsButton.PerformClick())
             page.ActionsButton.HideDropDown()
             ' Its actions panel now sits in the drop-down, out of the page: disposed here, not by Mono's finalizers at the run's end.
             page.ActionsButton.DropDownControl.Dispose()
-            Assert.Contains(preview, Function(l) l.StartsWith("Vaso") AndAlso l.Contains((24.4D).ToString("c")))
+            Assert.Contains(preview, Function(l) l.StartsWith("Vaso") AndAlso l.Contains((36.6D).ToString("c")))
+            Assert.DoesNotContain(preview, Function(l) l.Contains("savedDocTes"))
+            Assert.Contains(Today.ToString("d"), preview)
+            Assert.Contains("01234567890", preview)
+            Assert.Contains("Ivato  " & (47.58D).ToString("c"), preview)
+            Assert.Contains("Netto  " & (39D).ToString("c"), preview)
+            Assert.Contains("Totale  " & (47.58D).ToString("c"), preview)
         End Using
     End Sub
 
