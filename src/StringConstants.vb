@@ -48,10 +48,12 @@ Friend NotInheritable Class LOG_APP
 End Class
 
 Friend NotInheritable Class SQLCostanti
-    Public Const DBT_Reports_IDReport As String = "DBT_Reports_IDReport"
-    Public Const DBT_Reports_PathFile As String = "DBT_Reports_PathFile"
+    ' Columns of the layouts' table that ReportDataBuilder.CreateDataSet builds (hidden names): the layout's own file (none for
+    ' a built-in one), its model file name and its kind (the name of its layouts' folder). That table has no subtype column.
+    Public Shared ReadOnly DBT_Reports_IDReport As String = ResourceStringResolver.GetString(358710718)
+    Public Shared ReadOnly DBT_Reports_PathFile As String = ResourceStringResolver.GetString(358710689)
     Public Const DBT_Reports_SottotipoReport As String = "DBT_Reports_SottotipoReport"
-    Public Const DBT_Reports_TipoReport As String = "DBT_Reports_TipoReport"
+    Public Shared ReadOnly DBT_Reports_TipoReport As String = ResourceStringResolver.GetString(358686388)
     Public Const PRM_NOMETITOLARITRATT As String = "PRM_NOMETITOLARITRATT"
     Public Const PRM_RAGSOCTITOLARITRATT As String = "PRM_RAGSOCTITOLARITRATT"
 End Class

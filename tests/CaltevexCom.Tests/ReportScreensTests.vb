@@ -254,6 +254,19 @@ Public Class ReportScreensTests
         End Using
     End Sub
 
+    ' Print layouts (DocumentPrintForm): opening the invoice's built-in layout from the list reads its row (its file, model and
+    ' kind) and answers for its kind; that kind is a hidden text the screen does not know, so it says so.
+    <Fact>
+    Public Sub PrintLayoutsAnswerForTheOpenedLayout()
+        StartWithMainWindow()
+        Using f As New DocumentPrintForm()
+            f.Show() : Application.DoEvents()
+            f.ItemsGridView.FocusedRowHandle = Enumerable.Range(0, f.ItemsGridView.RowCount).First(Function(h) CInt(f.ItemsGridView.GetDataRow(h)(ResourceStringResolver.GetString(358710675))) = ReportTypeResolver.eTIPI_REPORT.FATTURA)
+            Dim shown = DialogsDuring(Sub() f.OpenButton.PerformClick())
+            Assert.Contains(shown, Function(d) d.Contains("Report non supportato."))
+        End Using
+    End Sub
+
     ' Rental options: the article window opens the dialog with the article's VAT code; entering the gross price fills the net one.
     <Fact>
     Public Sub RentalOptionsFormWorksOutTheNetPrice()
