@@ -8,6 +8,7 @@ Namespace Global.CALTEVEX.COM.dati
 
         <Association("articolo-promozioneArticoloes")>
         Public Property idArticolo As articolo
+        <PersistentAlias("idArticolo")> Public ReadOnly Property articolo As articolo
         Public Property prezzoIvato As Decimal
         <Association("promozione-articoli")>
         Public Property idPromozione As promozione

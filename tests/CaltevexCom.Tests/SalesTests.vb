@@ -238,6 +238,28 @@ Public Class SalesTests
         End Sub)
     End Sub
 
+    ' Job: an article in today's discount promotion is priced at the till with its discount there, found by the till's
+    ' promotion lookup for the article; another article keeps its price. The till's list of today's promotions is selected by
+    ' a hidden criterion, so the test gives it its rows.
+    <Fact>
+    Public Sub ArticleInAPromotionIsPricedWithItsDiscount()
+        WithTill(Sub(till, dir)
+            Using uow As New UnitOfWork()
+                Dim promo As New promozione(uow) With {.gid = Guid.NewGuid(), .descrizione = "Saldi", .tipo = 1, .dataInizio = Today, .dataFine = Today}
+                promo.articoli.Add(New promozioneArticolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = "A1"), .sconto = 20D})
+                uow.CommitChanges()
+            End Using
+            GetType(ctlEmissioneDocumento).GetField("_activePromotions", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(till, New XPCollection(Of promozioneArticolo)(till.GetSession()))
+            AddLine(till, "A1")
+            AddLine(till, "A2")
+            Dim line = Function(code As String) till.GetTempDocuments().Single(Function(t) t.idArticolo = code)
+            Assert.True(line("A1").isPromo)
+            Assert.Equal(2D, line("A1").totRigoIvato)
+            Assert.False(line("A2").isPromo)
+            Assert.Equal(4D, line("A2").totRigoIvato)
+        End Sub)
+    End Sub
+
     ' Job: with the tax code box ticked, the code typed when paying is printed on the receipt (saved with it).
     <Fact>
     Public Sub TaxCodeTypedWhenPayingIsSavedOnTheReceipt()
