@@ -500,7 +500,7 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub OnCalendarTileClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs)
-        OpenForm(ResourceStringResolver.GetString(358636647))
+        ShowChildForm()
     End Sub
 
     ''' <summary>

@@ -79,6 +79,21 @@ Public Class AppointmentTests
         End Using
     End Sub
 
+    ' Job: the main window's calendar tile shows the appointment calendar.
+    <Fact>
+    Public Sub CalendarTileOfTheMainWindowShowsTheCalendar()
+        UseFreshStore()
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-calendar-" & Guid.NewGuid().ToString("N"))), main = UseMainWindow(), answers = AnswerMessages()
+            Dim window = Startup.GetMainForm()
+            window.Show()
+            Application.DoEvents()
+            Controls(window).OfType(Of Button)().Single(Function(b) b.Tag Is window.Tile94).PerformClick()
+            Assert.True(window.GetChildForm().Visible)
+            window.GetChildForm().Dispose()
+            window.Hide()
+        End Using
+    End Sub
+
     ' Job: an appointment of today, entered in the salon from the main window's appointments page, is billed at the till with
     ' its articles (a cash receipt with their rows), and the sale closes the appointment (time out, actual duration).
     <Fact>
