@@ -554,7 +554,7 @@ Namespace DevExpress.XtraScheduler
     ''' <summary>Lists the appointments of the shown days in order of start; double-click edits, Insert adds, Delete removes.</summary>
     Public Class SchedulerControl
         Inherits Panel
-        Implements ISupportInitialize
+        Implements ISupportInitialize, XtraPrinting.IPrintedLines
 
         Private ReadOnly _list As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .HideSelection = False, .ShowItemToolTips = True}
         Private _storage As SchedulerStorage
@@ -651,6 +651,11 @@ Namespace DevExpress.XtraScheduler
         Public Sub ShowPrintPreview(Optional style As Printing.SchedulerPrintStyle = Nothing)
             ActivePrintStyle = If(style, ActivePrintStyle)
         End Sub
+
+        ''' <summary>Printed, it gives what its view shows: a line for each appointment of the shown days, with its times and text.</summary>
+        Friend Function PrintedLines() As List(Of String) Implements XtraPrinting.IPrintedLines.PrintedLines
+            Return _list.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("  ", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(c) c.Text)).TrimEnd()).ToList()
+        End Function
 
         Private Sub OnRefreshed(sender As Object, e As EventArgs)
             RefreshList()

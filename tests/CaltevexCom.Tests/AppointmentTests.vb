@@ -1,4 +1,4 @@
-' Appointments: the articles of a new appointment; the appointment card's recent appointments and no-shows, counted over the stored window.
+' Appointments: the articles of a new appointment; the appointment card's recent appointments and no-shows, counted over the stored window; the calendar, shown from the main window, and its print.
 Public Class AppointmentTests
 
     ' New appointment in the calendar (Insert): the articles added in its window are saved with it.
@@ -91,6 +91,34 @@ Public Class AppointmentTests
             Assert.True(window.GetChildForm().Visible)
             window.GetChildForm().Dispose()
             window.Hide()
+        End Using
+    End Sub
+
+    ' Job: the calendar's print lists the appointments it shows, a line each with their times and customer; one of another
+    ' day, out of the days on screen, is left out.
+    <Fact>
+    Public Sub CalendarPrintListsTheAppointmentsOnScreen()
+        UseFreshStore()
+        Dim customer As Guid
+        Using uow As New UnitOfWork()
+            customer = (New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 1, .descrizione = "Rossi"}).gid
+            uow.CommitChanges()
+        End Using
+        Using schedule As New ScheduleForm()
+            schedule.Show()
+            For Each day In {Today, Today.AddDays(1)}
+                OnDialog(Of AppointmentForm)(Sub(f)
+                                                 f.cmdanag.Focus()
+                                                 f.GridLookUpEdit1.EditValue = customer
+                                                 f.cmdincarico.PerformClick()
+                                             End Sub)
+                schedule.Scheduler.EditAppointment(New DevExpress.XtraScheduler.Appointment With {.Start = day.AddHours(9), .[End] = day.AddHours(10)})
+            Next
+            schedule.PrintButton.PerformClick()
+            Using preview = Application.OpenForms.OfType(Of DevExpress.XtraPrinting.Preview.PrintPreviewRibbonFormEx)().Single()
+                Dim lines = preview.Controls.OfType(Of TextBox)().Single().Lines
+                Assert.Equal({Today.AddHours(9).ToString("g") & "  " & Today.AddHours(10).ToString("g") & "  Rossi"}, lines)
+            End Using
         End Using
     End Sub
 
