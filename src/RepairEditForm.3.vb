@@ -110,7 +110,7 @@ Partial Public NotInheritable Class RepairEditForm
         ' With an empty gid, the row counts as never saved. RemoveArticleClick then drops it from
         ' the list without queuing a delete.
         det.gid = Guid.Empty 'così viene salvato in base al riferimento al documento
-        listaArticoli.Add(det)
+        ArticleRows.Add(det)
         GetRecordsGridView.RefreshData()
         cmpCodiceABarre.Text = String.Empty
         cmpCodiceABarre.Focus()
@@ -153,7 +153,7 @@ Partial Public NotInheritable Class RepairEditForm
             ' session just leave the list.
             If Det.gid <> Guid.Empty Then _deletedArticleIds.Add(Det.gid)
             GetRecordsGridView.BeginDataUpdate()
-            listaArticoli.Remove(Det)
+            ArticleRows.Remove(Det)
             GetRecordsGridView.EndDataUpdate()
         End If
     End Sub

@@ -59,8 +59,11 @@ Namespace My.Resources
         Friend Const WARNING As String = "WARNING"
 
         Friend NotInheritable Class Fornitori
-            Friend Const sql_vuoto As String = "sql_vuoto"
-            Friend Const supportati As String = "supportati"
+            ' Both read only as parts of the repair card's file filter (RepairEditForm's files), pairs of
+            ' "description|pattern": each its name as the description of the pattern *.* (every file), as the
+            ' hidden file filters are; supportati, the first pair, ends with the "|" before the second.
+            Friend Const sql_vuoto As String = "sql_vuoto|*.*"
+            Friend Const supportati As String = "supportati|*.*|"
         End Class
 
         Friend NotInheritable Class Messaggi

@@ -233,38 +233,98 @@ Public Class RepairTests
         f.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
-    ' Repairs page (Add): the repair is saved with its code and its first status in the history, and shows in the list once
-    ' the page's filter button (its criterion is a hidden text) is off.
-    <Fact>
-    Public Sub NewRepairIsSavedWithItsFirstStatusAndListed()
-        UseFreshStore()
+    ' Repairs page (Add), on the store as it is, with customer Rossi and the repair statuses: the edit window's required
+    ' fields typed (their bindings are hidden texts), the job done in it, then OK; the repair card that follows is closed.
+    Private Shared Sub AddRepair(job As Action(Of RepairEditForm), Optional listed As Action(Of RepairsControl) = Nothing)
         Dim customer = Guid.NewGuid()
         Using uow As New UnitOfWork()
             RepairInvoicing.SeedRepairStatuses(uow)
             Dim c As New cliente(uow) With {.gid = customer, .idCliente = 1, .descrizione = "Rossi"}
             uow.CommitChanges()
         End Using
-        Dim status = RepairInvoicing.RepairStatusKeys()(1)
         Using host As New System.Windows.Forms.Form(), page As New RepairsControl()
             host.Controls.Add(page)
             host.Show()
             OnDialog(Of RepairEditForm)(Sub(f)
                                             OnDialog(Of RepairForm)(Sub(card) card.Close())
                                             f.GetStateLookup().EditValue = customer
-                                            f.GetCityLookup().EditValue = status
+                                            f.GetCityLookup().EditValue = RepairInvoicing.RepairStatusKeys()(1)
                                             EditWindowFieldsTests.Typed(f.GetReviewDateEdit(), Today.AddDays(7))
                                             EditWindowFieldsTests.Typed(f.GetNameEdit(), "Schermo rotto")
+                                            job(f)
                                             f.ConfirmDialog()
                                             If f.DialogResult <> System.Windows.Forms.DialogResult.OK Then f.Close()
                                         End Sub)
             page.AddButton.PerformClick()
-            page.FilterToggle.Checked = False
-            Assert.Equal(1, page.RepairView.RowCount)
+            If listed IsNot Nothing Then listed(page)
         End Using
+    End Sub
+
+    ' Repairs page (Add): the repair is saved with its code and its first status in the history, and shows in the list once
+    ' the page's filter button (its criterion is a hidden text) is off.
+    <Fact>
+    Public Sub NewRepairIsSavedWithItsFirstStatusAndListed()
+        UseFreshStore()
+        AddRepair(Sub(f)
+                  End Sub,
+                  Sub(page)
+                      page.FilterToggle.Checked = False
+                      Assert.Equal(1, page.RepairView.RowCount)
+                  End Sub)
         Using uow As New UnitOfWork()
             Dim repair = Assert.Single(New XPCollection(Of riparazione)(uow))
             Assert.False(String.IsNullOrEmpty(repair.codice))
-            Assert.Equal(status, repair.stato.stato.gid)
+            Assert.Equal(RepairInvoicing.RepairStatusKeys()(1), repair.stato.stato.gid)
+        End Using
+    End Sub
+
+    ' Repair card (Add): two articles typed by their description in the card's quick entry are saved as the repair's rows,
+    ' with their prices, and make its totals.
+    <Fact>
+    Public Sub ArticlesAddedToANewRepairAreSavedAsItsRows()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim glass As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "V1", .descrizione = "Vetro display", .listinoVendita = 50D, .listinoVenditaIvato = 61D}
+            Dim battery As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "B1", .descrizione = "Batteria", .listinoVendita = 20D, .listinoVenditaIvato = 24.4D}
+            uow.CommitChanges()
+        End Using
+        AddRepair(Sub(f)
+                      For Each typed In {"Vetro", "Batteria"}
+                          f.GetQuickEntryEdit().Text = typed
+                          f.GetClearButton().PerformClick()
+                      Next
+                  End Sub)
+        Using uow As New UnitOfWork()
+            Dim repair = Assert.Single(New XPCollection(Of riparazione)(uow))
+            Dim rows = New XPCollection(Of riparazioneRiga)(uow).OrderBy(Function(r) r.idArticolo).ToList()
+            Assert.Equal({"B1", "V1"}, rows.Select(Function(r) r.idArticolo))
+            Assert.Equal({24.4D, 61D}, rows.Select(Function(r) r.listinoIvato))
+            Assert.All(rows, Sub(r) Assert.Equal(repair.gid, r.riparazione.gid))
+            Assert.Equal(85.4D, repair.importoIvato)
+        End Using
+    End Sub
+
+    ' Repair card (Add), files: the file picked in the card's file dialog is copied into the repair's own folder under the
+    ' repairs' documents folder (set here) and recorded with the repair.
+    <Fact>
+    Public Sub FilePickedForANewRepairIsKeptWithIt()
+        UseFreshStore()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-repair-" & Guid.NewGuid().ToString("N"))
+        Using UseOwnSettings(dir)
+            Dim photo = IO.Path.Combine(dir, "foto.jpg")
+            IO.Directory.CreateDirectory(dir)
+            IO.File.WriteAllText(photo, "foto")
+            RepairInvoicing.SetDocumentFolderSetting(IO.Path.Combine(dir, "Riparazioni"))
+            AddRepair(Sub(f)
+                          ChooseFile(photo)
+                          f.GetOpenLinkButton().PerformClick()
+                      End Sub)
+            Using uow As New UnitOfWork()
+                Dim repair = Assert.Single(New XPCollection(Of riparazione)(uow))
+                Dim file = Assert.Single(New XPCollection(Of riparazioneDocumento)(uow))
+                Assert.Equal({"foto.jpg", repair.codice}, {file.nomeFile, file.riparazione.codice})
+                Assert.True(IO.File.Exists(IO.Path.Combine(dir, "Riparazioni", repair.codice, "foto.jpg")))
+            End Using
         End Using
     End Sub
 
