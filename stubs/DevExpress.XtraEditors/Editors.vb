@@ -644,11 +644,25 @@ Namespace DevExpress.XtraEditors
         ''' <summary>The value for a picked row: the row itself when the value is a reference (the editor holds a persistent object, or its
         ''' EditValue is bound to a property of a persistent class), else the row's ValueMember.</summary>
         Protected Function RowValue(row As Object) As Object
-            If TypeOf EditValue Is Global.DevExpress.Xpo.PersistentBase Then Return row
+            Return If(TypeOf EditValue Is Global.DevExpress.Xpo.PersistentBase OrElse BoundToReference(), row, Properties.GetKeyValue(row))
+        End Function
+        Private Function BoundToReference() As Boolean
             Dim b = DataBindings("EditValue")
             Dim p = If(b?.BindingManagerBase Is Nothing, Nothing, b.BindingManagerBase.GetItemProperties().Find(b.BindingMemberInfo.BindingField, True))
-            Return If(p IsNot Nothing AndAlso GetType(Global.DevExpress.Xpo.PersistentBase).IsAssignableFrom(p.PropertyType), row, Properties.GetKeyValue(row))
+            Return p IsNot Nothing AndAlso GetType(Global.DevExpress.Xpo.PersistentBase).IsAssignableFrom(p.PropertyType)
         End Function
+        ''' <summary>A row's key given to an editor bound to a reference (as code sets a picked record's gid) is that row, as a picked row is.</summary>
+        Public Overrides Property EditValue As Object
+            Get
+                Return MyBase.EditValue
+            End Get
+            Set(value As Object)
+                If value IsNot Nothing AndAlso Not TypeOf value Is Global.DevExpress.Xpo.PersistentBase AndAlso BoundToReference() Then
+                    value = If(Properties.GetDataSourceRowByKeyValue(value), value)
+                End If
+                MyBase.EditValue = value
+            End Set
+        End Property
         ''' <summary>Typed text: the row shown with it, else ProcessNewValue decides.</summary>
         Protected Overrides Function ConvertText(text As String) As Object
             If text.Trim() = "" Then Return Nothing

@@ -511,6 +511,41 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
+    ' Barcodes page (New): the article chosen in the article window that F8 opens from the barcode window (it hands on the
+    ' article's key) is the new barcode's; the barcode is saved with the code typed and listed right after OK.
+    <Fact>
+    Public Sub BarcodeIsSavedForTheArticleChosenWithF8()
+        UseFreshStore()
+        GetType(Startup).GetMethod("LoadConfigFiles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+        Using uow As New UnitOfWork()
+            StoredArticle(uow, "MAG01", 0D)
+            StoredArticle(uow, "MAG02", 0D)
+            uow.CommitChanges()
+        End Using
+        Using host As New Form(), page As New BarcodeForm With {.Dock = DockStyle.Fill}
+            host.Controls.Add(page)
+            host.Show()
+            OnDialog(Of BarcodeEditForm)(Sub(f)
+                                             OnDialog(Of ArticleSelectionForm2)(Sub(pick)
+                                                                                    pick.GridView.FocusedRowHandle = Enumerable.Range(0, pick.GridView.RowCount).Single(Function(i) CType(pick.GridView.GetRow(i), articolo).idArticolo = "MAG02")
+                                                                                    pick.OkButton.PerformClick()
+                                                                                End Sub)
+                                             GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.F8)})
+                                             EditWindowFieldsTests.Typed(f.CodeEdit, "8001234567897")
+                                             f.ConfirmDialog()
+                                             If f.DialogResult = DialogResult.None Then f.CancelDialog()
+                                         End Sub)
+            Using AnswerMessages()
+                page.GetTopPanel().FirstButton.PerformClick()
+            End Using
+            Assert.Equal("MAG02", Assert.Single(Enumerable.Range(0, page.BarcodeView.RowCount).Select(Function(i) CType(page.BarcodeView.GetRow(i), CodiciABarre).idArticolo.idArticolo)))
+        End Using
+        Using uow As New UnitOfWork()
+            Dim barcode = Assert.Single(New XPCollection(Of CodiciABarre)(uow))
+            Assert.Equal({"8001234567897", "MAG02"}, {barcode.codiceABarre, barcode.idArticolo.idArticolo})
+        End Using
+    End Sub
+
     ' Articles with variants (article list): the window opens on the chosen saved article and shows its code and description.
     <Fact>
     Public Sub ArticleVariantWindowShowsTheChosenArticle()
