@@ -1,5 +1,5 @@
-' Catalogue tables: a season typed in its edit window, confirmed as the user does; the VAT codes, sizes, categories and
-' departments pages, each as the main window shows it, with the jobs of their toolbars.
+' Catalogue tables: a season typed in its edit window, confirmed as the user does; the VAT codes, sizes, categories,
+' departments and statistical groups pages, each as the main window shows it, with the jobs of their toolbars.
 
 Public Class ArticleCatalogueTests
 
@@ -117,6 +117,27 @@ Public Class ArticleCatalogueTests
             Assert.Equal((7, "Maglieria"), (category.idMerceologica, category.descrizione))
             Dim department = Assert.Single(New XPCollection(Of Dipartimenti)(uow))
             Assert.Equal((2, "Reparto due"), (department.idDipartimento, department.descrizione))
+        End Using
+    End Sub
+
+    ' Statistical groups page (New): the code typed in the group's window is saved and the group is in the page's list right
+    ' after OK.
+    <Fact>
+    Public Sub NewStatisticalGroupIsSavedAndListed()
+        UseFreshStore()
+        Dim listed As New List(Of String)
+        Dim page As New StatisticalGroupForm()
+        OnPage(page, Sub(bar)
+                         OnDialog(Of StatisticGroupForm)(Sub(f)
+                                                             EditWindowFieldsTests.Typed(f.NameEdit, "G1")
+                                                             f.ConfirmDialog()
+                                                         End Sub)
+                         bar.FirstButton.PerformClick()
+                         listed.AddRange(Enumerable.Range(0, page.GridView.RowCount).Select(Function(i) CType(page.GridView.GetRow(i), gruppoStatistico).codice))
+                     End Sub)
+        Assert.Equal({"G1"}, listed)
+        Using uow As New UnitOfWork()
+            Assert.Equal("G1", Assert.Single(New XPCollection(Of gruppoStatistico)(uow)).codice)
         End Using
     End Sub
 
