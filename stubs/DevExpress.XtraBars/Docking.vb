@@ -177,7 +177,6 @@ Namespace DevExpress.XtraBars.Docking2010.Views
         Public Property Caption As String
         Public Property Control As Control
         Public Property ControlName As String
-        Public Property ControlTypeName As String
         Public Property Tag As Object
     End Class
 

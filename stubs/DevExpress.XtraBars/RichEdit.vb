@@ -210,12 +210,6 @@ Namespace DevExpress.XtraRichEdit.API.Native
             Return New DocumentRange(New DocumentPosition(p), New DocumentPosition(p + 1))
         End Function
 
-        Public Function AppendText(text As String) As DocumentRange
-            Dim p = _box.TextLength
-            InsertText(p, If(text, ""))
-            Return New DocumentRange(New DocumentPosition(p), New DocumentPosition(_box.TextLength))
-        End Function
-
         ''' <summary>Shows the HTML's text at the position and keeps the HTML for export; in a table cell it becomes the cell's content.</summary>
         Public Function InsertHtmlText(pos As DocumentPosition, html As String) As DocumentRange
             Dim shown = WebUtility.HtmlDecode(Regex.Replace(Regex.Replace(If(html, ""), "<br\s*/?>|</p>|</tr>", vbLf, RegexOptions.IgnoreCase), "<[^>]+>", ""))

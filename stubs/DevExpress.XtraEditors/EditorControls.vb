@@ -382,7 +382,6 @@ Namespace DevExpress.XtraEditors.Mask
         Public Property MaskType As MaskType
         Public Property EditMask As String = ""
         Public Property UseMaskAsDisplayFormat As Boolean
-        Public Property PlaceHolder As Char = "_"c
         Public Sub BeginUpdate()
         End Sub
         Public Sub EndUpdate()

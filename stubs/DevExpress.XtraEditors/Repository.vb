@@ -197,7 +197,6 @@ Namespace DevExpress.XtraEditors.Repository
             AddHandler Items.CollectionChanged, Sub(s, e) OnPropertiesChanged()
         End Sub
         Public ReadOnly Property Items As New ComboBoxItemCollection
-        Public Property Sorted As Boolean
         Public Property AutoComplete As Boolean = True
         Public Event SelectedIndexChanged As EventHandler
         Public Sub RaiseSelectedIndexChanged(sender As Object, e As EventArgs)
@@ -437,7 +436,6 @@ Namespace DevExpress.XtraEditors.Repository
     ''' <summary>Calculator edit settings: edited as a number, like a spin editor.</summary>
     Public Class RepositoryItemCalcEdit
         Inherits RepositoryItemSpinEdit
-        Public Property Precision As Integer = 6
     End Class
 
     Public Class RepositoryItemMemoEdit

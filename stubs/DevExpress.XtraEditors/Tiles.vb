@@ -40,7 +40,6 @@ Namespace DevExpress.XtraEditors
     ''' <summary>Appearance of a tile in its states (settings without effect).</summary>
     Public Class TileItemAppearances
         Public ReadOnly Property Normal As New AppearanceObject
-        Public ReadOnly Property Pressed As New AppearanceObject
         Public ReadOnly Property Selected As New AppearanceObject
     End Class
 

@@ -731,15 +731,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Set
         End Property
 
-        Public Property ActiveFilterString As String
-            Get
-                Return If(_filter Is Nothing, "", _filter.ToString())
-            End Get
-            Set(value As String)
-                ActiveFilterCriteria = If(String.IsNullOrEmpty(value), Nothing, CriteriaOperator.Parse(value))
-            End Set
-        End Property
-
         Public Property FindFilterText As String
             Get
                 Return _findText
