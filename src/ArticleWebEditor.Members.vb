@@ -132,9 +132,9 @@ Partial Class ArticleWebEditor
         GalleryControl01 = New DevExpress.XtraBars.Ribbon.GalleryControl With {.Name = "GalleryControl01"}
         _gallery = GalleryControl01
 
-        Dim general As New DevExpress.XtraLayout.LayoutControlGroup With {.Name = "General", .Text = "General"}
+        Dim general As New DevExpress.XtraLayout.LayoutControlGroup With {.Name = "General", .Text = "Generale"}
         Dim web As New DevExpress.XtraLayout.LayoutControlGroup With {.Name = "Web", .Text = "Web"}
-        Dim images As New DevExpress.XtraLayout.LayoutControlGroup With {.Name = "Images", .Text = "Images"}
+        Dim images As New DevExpress.XtraLayout.LayoutControlGroup With {.Name = "Images", .Text = "Immagini"}
         firstPanelItem = ArticleEditForm.Item(nameEdit)
         secondPanelItem = ArticleEditForm.Item(_webPriceEdit)
         ArticleEditForm.Stack(general, firstPanelItem, ArticleEditForm.Item(supplierLookup), ArticleEditForm.Item(lkp_IdProduttore), ArticleEditForm.Item(lkp_IdMerceologica),

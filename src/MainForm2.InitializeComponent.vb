@@ -186,9 +186,9 @@ Partial Public NotInheritable Class MainForm2
         AddHandler Tile69.Click, AddressOf OnOpenWindowTile
         Tile70 = New Tile With {.Name = "Tile70", .Caption = "OpenDialogTile"}
         AddHandler Tile70.Click, AddressOf OnOpenDialogTile
-        Tile71 = New Tile With {.Name = "Tile71", .Caption = "Home"}
+        Tile71 = New Tile With {.Name = "Tile71", .Caption = "Inizio"}
         AddHandler Tile71.Click, AddressOf OnHomeTileClick
-        Tile72 = New Tile With {.Name = "Tile72", .Caption = "Stock"}
+        Tile72 = New Tile With {.Name = "Tile72", .Caption = "Magazzino"}
         AddHandler Tile72.Click, AddressOf OnStockTileClick
         Tile73 = New Tile With {.Name = "Tile73", .Caption = "ImportArticles"}
         AddHandler Tile73.Click, AddressOf OnImportArticlesClick
@@ -196,51 +196,51 @@ Partial Public NotInheritable Class MainForm2
         AddHandler Tile74.Click, AddressOf OnReportWizardClick
         Tile75 = New Tile With {.Name = "Tile75", .Caption = "FirstContainer"}
         AddHandler Tile75.Click, AddressOf ActivateFirstContainer
-        Tile76 = New Tile With {.Name = "Tile76", .Caption = "Sales"}
+        Tile76 = New Tile With {.Name = "Tile76", .Caption = "Vendite"}
         AddHandler Tile76.Click, AddressOf OnSalesTileClick
-        Tile77 = New Tile With {.Name = "Tile77", .Caption = "Purchases"}
+        Tile77 = New Tile With {.Name = "Tile77", .Caption = "Acquisti"}
         AddHandler Tile77.Click, AddressOf OnPurchasesTileClick
         Tile78 = New Tile With {.Name = "Tile78", .Caption = "SecondContainer"}
         AddHandler Tile78.Click, AddressOf ActivateSecondContainer
-        Tile79 = New Tile With {.Name = "Tile79", .Caption = "About"}
+        Tile79 = New Tile With {.Name = "Tile79", .Caption = "Informazioni"}
         AddHandler Tile79.Click, AddressOf OnAboutClick
         Tile80 = New Tile With {.Name = "Tile80", .Caption = "ThirdContainer"}
         AddHandler Tile80.Click, AddressOf ActivateThirdContainer
-        Tile81 = New Tile With {.Name = "Tile81", .Caption = "Customers"}
+        Tile81 = New Tile With {.Name = "Tile81", .Caption = "Clienti"}
         AddHandler Tile81.Click, AddressOf OnCustomersTileClick
-        Tile82 = New Tile With {.Name = "Tile82", .Caption = "Suppliers"}
+        Tile82 = New Tile With {.Name = "Tile82", .Caption = "Fornitori"}
         AddHandler Tile82.Click, AddressOf OnSuppliersTileClick
-        Tile83 = New Tile With {.Name = "Tile83", .Caption = "Articles"}
+        Tile83 = New Tile With {.Name = "Tile83", .Caption = "Articoli"}
         AddHandler Tile83.Click, AddressOf OnArticlesTileClick
-        Tile84 = New Tile With {.Name = "Tile84", .Caption = "Orders"}
+        Tile84 = New Tile With {.Name = "Tile84", .Caption = "Ordini"}
         AddHandler Tile84.Click, AddressOf OnOrdersTileClick
-        Tile85 = New Tile With {.Name = "Tile85", .Caption = "Invoices"}
+        Tile85 = New Tile With {.Name = "Tile85", .Caption = "Fatture"}
         AddHandler Tile85.Click, AddressOf OnInvoicesTileClick
-        Tile86 = New Tile With {.Name = "Tile86", .Caption = "Payments"}
+        Tile86 = New Tile With {.Name = "Tile86", .Caption = "Pagamenti"}
         AddHandler Tile86.Click, AddressOf OnPaymentsTileClick
-        Tile87 = New Tile With {.Name = "Tile87", .Caption = "Alert"}
+        Tile87 = New Tile With {.Name = "Tile87", .Caption = "Avvisi"}
         AddHandler Tile87.Click, AddressOf OnAlertTileClick
-        Tile88 = New Tile With {.Name = "Tile88", .Caption = "Inventory"}
+        Tile88 = New Tile With {.Name = "Tile88", .Caption = "Inventario"}
         AddHandler Tile88.Click, AddressOf OnInventoryTileClick
-        Tile89 = New Tile With {.Name = "Tile89", .Caption = "Website"}
+        Tile89 = New Tile With {.Name = "Tile89", .Caption = "Sito web"}
         AddHandler Tile89.Click, AddressOf OnWebsiteClick
-        Tile90 = New Tile With {.Name = "Tile90", .Caption = "Support"}
+        Tile90 = New Tile With {.Name = "Tile90", .Caption = "Assistenza"}
         AddHandler Tile90.Click, AddressOf OnSupportClick
-        Tile91 = New Tile With {.Name = "Tile91", .Caption = "Help"}
+        Tile91 = New Tile With {.Name = "Tile91", .Caption = "Aiuto"}
         AddHandler Tile91.Click, AddressOf OnHelpClick
         Tile92 = New Tile With {.Name = "Tile92", .Caption = "OpenFile"}
         AddHandler Tile92.Click, AddressOf OnOpenFileTileClick
-        Tile93 = New Tile With {.Name = "Tile93", .Caption = "License"}
+        Tile93 = New Tile With {.Name = "Tile93", .Caption = "Licenza"}
         AddHandler Tile93.Click, AddressOf OnLicenseClick
-        Tile94 = New Tile With {.Name = "Tile94", .Caption = "Calendar"}
+        Tile94 = New Tile With {.Name = "Tile94", .Caption = "Calendario"}
         AddHandler Tile94.Click, AddressOf OnCalendarTileClick
-        Tile95 = New Tile With {.Name = "Tile95", .Caption = "First"}
+        Tile95 = New Tile With {.Name = "Tile95", .Caption = "Primo"}
         AddHandler Tile95.Click, AddressOf OnFirstTileClick
-        Tile96 = New Tile With {.Name = "Tile96", .Caption = "Second"}
+        Tile96 = New Tile With {.Name = "Tile96", .Caption = "Secondo"}
         AddHandler Tile96.Click, AddressOf OnSecondTileClick
-        Tile97 = New Tile With {.Name = "Tile97", .Caption = "Third"}
+        Tile97 = New Tile With {.Name = "Tile97", .Caption = "Terzo"}
         AddHandler Tile97.Click, AddressOf OnThirdTileClick
-        Tile98 = New Tile With {.Name = "Tile98", .Caption = "Fourth"}
+        Tile98 = New Tile With {.Name = "Tile98", .Caption = "Quarto"}
         AddHandler Tile98.Click, AddressOf OnFourthTileClick
         Tile99 = New Tile With {.Name = "Tile99", .Caption = "TileContainer9", .ActivationTarget = TileContainer9}
         Tile100 = New Tile With {.Name = "Tile100", .Caption = "TileContainer10", .ActivationTarget = TileContainer10}

@@ -75,50 +75,50 @@ Partial Public Class ctlEmissioneDocumento
         recurringCheck = New DevExpress.XtraEditors.CheckEdit()
         terminalLink = New ClickablePanel()
 
-        _detailGroup = New DevExpress.XtraLayout.LayoutControlGroup() With {.Location = New Point(0, 0), .Size = New Size(980, 150)}
-        _mainGroup = New DevExpress.XtraLayout.LayoutControlGroup() With {.Location = New Point(0, 150), .Size = New Size(700, 380)}
-        summaryGroup = New DevExpress.XtraLayout.LayoutControlGroup() With {.Location = New Point(700, 150), .Size = New Size(280, 380)}
-        footerGroup = New DevExpress.XtraLayout.LayoutControlGroup() With {.Location = New Point(0, 530), .Size = New Size(980, 60)}
+        _detailGroup = New DevExpress.XtraLayout.LayoutControlGroup() With {.Location = New Point(0, 0), .Size = New Size(980, 120), .TextVisible = False}
+        _mainGroup = New DevExpress.XtraLayout.LayoutControlGroup() With {.Location = New Point(0, 120), .Size = New Size(700, 377), .TextVisible = False}
+        summaryGroup = New DevExpress.XtraLayout.LayoutControlGroup() With {.Location = New Point(700, 120), .Size = New Size(280, 377), .TextVisible = False}
+        footerGroup = New DevExpress.XtraLayout.LayoutControlGroup() With {.Location = New Point(0, 497), .Size = New Size(980, 44), .TextVisible = False}
         _layoutControl.Root.Items.AddRange({_detailGroup, _mainGroup, summaryGroup, footerGroup})
-        Place(_detailGroup, codeBox, 0, 0, 460, 26, "Code")
-        Place(_detailGroup, lookupButtonEdit, 470, 0, 460, 26, "Customer")
-        _websiteItem = Place(_detailGroup, _websiteLink, 470, 30, 460, 26, "")
-        _dateItem = Place(_detailGroup, _searchBox, 470, 60, 230, 26, "")
-        _notesItem = Place(_detailGroup, _notesMemo, 700, 60, 230, 50, "")
-        _totalItem = Place(_detailGroup, _totalLabel, 0, 30, 230, 26, "")
-        footerItem = Place(_detailGroup, footerLabel, 0, 60, 460, 26, "")
-        Place(_detailGroup, statusLabel, 240, 30, 220, 26, "")
-        logoItem = Place(_detailGroup, terminalLink, 0, 90, 230, 26, "")
-        Place(_mainGroup, _gridControl, 0, 0, 680, 340, "")
-        _amountItem = Place(summaryGroup, _amountBox, 0, 0, 260, 26, "Discount")
-        referenceItem = Place(summaryGroup, referenceBox, 0, 30, 260, 26, "Total")
-        autoPrintItem = Place(summaryGroup, autoPrintCheck, 0, 60, 260, 26, "")
-        recurringItem = Place(summaryGroup, recurringCheck, 0, 90, 260, 26, "")
+        Place(_detailGroup, codeBox, 0, 0, 460, 26, "Codice")
+        Place(_detailGroup, lookupButtonEdit, 470, 0, 460, 26, "Cliente")
+        _websiteItem = Place(_detailGroup, _websiteLink, 470, 28, 460, 26, "")
+        _dateItem = Place(_detailGroup, _searchBox, 470, 56, 230, 26, "")
+        _notesItem = Place(_detailGroup, _notesMemo, 700, 56, 230, 50, "")
+        _totalItem = Place(_detailGroup, _totalLabel, 0, 28, 230, 26, "")
+        footerItem = Place(_detailGroup, footerLabel, 0, 56, 460, 26, "")
+        Place(_detailGroup, statusLabel, 240, 28, 220, 26, "")
+        logoItem = Place(_detailGroup, terminalLink, 0, 84, 230, 26, "")
+        Place(_mainGroup, _gridControl, 0, 0, 680, 357, "")
+        _amountItem = Place(summaryGroup, _amountBox, 0, 0, 260, 26, "Sconto")
+        referenceItem = Place(summaryGroup, referenceBox, 0, 28, 260, 26, "Totale")
+        autoPrintItem = Place(summaryGroup, autoPrintCheck, 0, 56, 128, 24, "")
+        recurringItem = Place(summaryGroup, recurringCheck, 130, 56, 128, 24, "")
 
         Dim buttons As DevExpress.XtraEditors.SimpleButton() = {
-            MakeButton(closeButton, AddressOf OnCloseClicked, "F9"), MakeButton(sendButton, AddressOf OnCashPayment, "Cash"),
-            MakeButton(emailButton, AddressOf OnBancomatPayment, "Card"), MakeButton(verifyButton, AddressOf OnCreditPayment, "Credit card"),
-            MakeButton(closeInvoiceButton, AddressOf OnDebitPayment, "Debit"), MakeButton(moveButton, AddressOf OnCheckPayment, "Cheque"),
-            MakeButton(deleteButton, AddressOf OnTransferPayment, "Transfer"), MakeButton(pasteButton, AddressOf OnSplitPayment, "Split"),
-            MakeButton(undoButton, AddressOf OnDiscountClicked, "Gift card"), MakeButton(_refreshButton, AddressOf OnRefreshClicked, "Non fiscal")}
+            MakeButton(closeButton, AddressOf OnCloseClicked, "Nuovo (F9)"), MakeButton(sendButton, AddressOf OnCashPayment, "Contanti"),
+            MakeButton(emailButton, AddressOf OnBancomatPayment, "Bancomat"), MakeButton(verifyButton, AddressOf OnCreditPayment, "C. credito"),
+            MakeButton(closeInvoiceButton, AddressOf OnDebitPayment, "A debito"), MakeButton(moveButton, AddressOf OnCheckPayment, "Assegno"),
+            MakeButton(deleteButton, AddressOf OnTransferPayment, "Bonifico"), MakeButton(pasteButton, AddressOf OnSplitPayment, "Pag. misto"),
+            MakeButton(undoButton, AddressOf OnDiscountClicked, "Gift card"), MakeButton(_refreshButton, AddressOf OnRefreshClicked, "Non fiscale")}
         For i As Integer = 0 To buttons.Length - 1
-            Place(footerGroup, buttons(i), i * 96, 0, 94, 36, "")
+            Place(footerGroup, buttons(i), i * 96, 0, 94, 32, "")
         Next
-        buttons = {MakeButton(_printButton, AddressOf OnInvoiceClick, "Invoice"), MakeButton(printPreviewButton, AddressOf OnDdtClick, "DDT"),
-            MakeButton(exportButton, AddressOf OnPrintDdtClick, "Print DDT"), MakeButton(newButton, AddressOf OnOrderClick, "Order"),
-            MakeButton(_addButton, AddressOf OnSaveReceiptClicked, "Save"), MakeButton(openButton, AddressOf OnImportClicked, "Import"),
-            MakeButton(selectButton, AddressOf OpenCustomerDialog, "Pre-bill"), MakeButton(applyButton, AddressOf OnDiscountButtonClick, "Quantity"),
-            MakeButton(scanButton, AddressOf OnCodeLookupClick, "Articles"), MakeButton(_backButton, AddressOf OnActionButtonClick, "Delete row"),
-            MakeButton(_confirmButton, AddressOf OnConfirmButtonClick, "Fidelity"), MakeButton(copyButton, AddressOf OnRowsImport, "Rows"),
-            MakeButton(_cancelButton, AddressOf RedistributeDiscount, "Spread discount"), MakeButton(_removeButton, AddressOf AddArticleStock, "Stock"),
-            MakeButton(logoButton, AddressOf ShowBeak, "Staff"), MakeButton(_helpButton, AddressOf ShowHelpBeak, "?"),
-            MakeButton(resetButton, AddressOf ConfirmDocument, "Confirm"), MakeButton(faxButton, AddressOf OnPaymentClick, "Pay")}
+        buttons = {MakeButton(_printButton, AddressOf OnInvoiceClick, "Fattura"), MakeButton(printPreviewButton, AddressOf OnDdtClick, "DDT"),
+            MakeButton(exportButton, AddressOf OnPrintDdtClick, "Stampa DDT"), MakeButton(newButton, AddressOf OnOrderClick, "Preventivo"),
+            MakeButton(_addButton, AddressOf OnSaveReceiptClicked, "Salva"), MakeButton(openButton, AddressOf OnImportClicked, "Importa"),
+            MakeButton(selectButton, AddressOf OpenCustomerDialog, "Preconto"), MakeButton(applyButton, AddressOf OnDiscountButtonClick, "Quantità"),
+            MakeButton(scanButton, AddressOf OnCodeLookupClick, "Articoli"), MakeButton(_backButton, AddressOf OnActionButtonClick, "Elimina riga"),
+            MakeButton(_confirmButton, AddressOf OnConfirmButtonClick, "Punti fedeltà"), MakeButton(copyButton, AddressOf OnRowsImport, "Righe"),
+            MakeButton(_cancelButton, AddressOf RedistributeDiscount, "Ripartisci sconto"), MakeButton(_removeButton, AddressOf AddArticleStock, "Magazzino"),
+            MakeButton(logoButton, AddressOf ShowBeak, "Operatore"), MakeButton(_helpButton, AddressOf ShowHelpBeak, "?"),
+            MakeButton(resetButton, AddressOf ConfirmDocument, "Conferma"), MakeButton(faxButton, AddressOf OnPaymentClick, "Paga")}
         For i As Integer = 0 To buttons.Length - 2
-            Place(summaryGroup, buttons(i), (i Mod 2) * 130, 120 + (i \ 2) * 24, 128, 22, "")
+            Place(summaryGroup, buttons(i), (i Mod 2) * 130, 82 + (i \ 2) * 31, 128, 31, "")
         Next
-        spacer2Item = New DevExpress.XtraLayout.EmptySpaceItem() With {.Location = New Point(0, 350), .Size = New Size(260, 4)}
+        spacer2Item = New DevExpress.XtraLayout.EmptySpaceItem() With {.Location = New Point(0, 361), .Size = New Size(260, 4)}
         summaryGroup.Items.Add(spacer2Item)
-        faxItem = Place(_layoutControl.Root, faxButton, 700, 590, 280, 36, "")
+        faxItem = Place(_layoutControl.Root, faxButton, 700, 507, 280, 32, "")
 
         _flyoutPanel = New DevExpress.Utils.FlyoutPanel() With {.OwnerControl = _helpButton}
         secondFlyoutPanel = New DevExpress.Utils.FlyoutPanel() With {.OwnerControl = _gridControl}

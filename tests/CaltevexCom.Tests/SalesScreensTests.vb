@@ -13,17 +13,23 @@ Public Class SalesScreensTests
         End Using
     End Function
 
-    ' Till: the main window's sale page opens the till with its rows grid and its payment buttons laid out.
+    ' Till (its window as the main window opens it): at the window's default size every button the till shows lies in its
+    ' visible area, the row of payment buttons or, with the single payment button setting, the pay button.
     <Fact>
-    Public Sub TillOpensWithRowsGridAndPaymentButtons()
-        UseFreshStore()
-        UseWorkstation()
-        Using f As New DocumentIssueForm()
-            f.Show() : Application.DoEvents()
-            Dim till = f.Controls.OfType(Of ctlEmissioneDocumento)().Single()
-            Assert.Same(till.GetTempDocuments(), till._gridControl.DataSource)
-            Assert.NotNull(till._gridView.Columns("qta"))
-            Assert.Contains(till.sendButton, till._layoutControl.Controls.Cast(Of Control)())
+    Public Sub TillShowsEveryButtonAtItsDefaultSize()
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-tillsize-" & Guid.NewGuid().ToString("N"))), main = UseMainWindow()
+            UseFreshStore()
+            UseWorkstation()
+            For Each singleButton In {False, True}
+                ctlEmissioneDocumento.pulsantePagamentoUnico = singleButton
+                Using f As New DocumentIssueForm()
+                    f.Show() : Application.DoEvents()
+                    Dim layout = f.Controls.OfType(Of ctlEmissioneDocumento)().Single()._layoutControl
+                    Dim shown = layout.Controls.OfType(Of DevExpress.XtraEditors.SimpleButton)().Where(Function(b) b.Visible).ToList()
+                    Assert.Equal(If(singleButton, 18, 27), shown.Count)
+                    Assert.All(shown, Sub(b) Assert.True(layout.ClientRectangle.Contains(b.Bounds), b.Text))
+                End Using
+            Next
         End Using
     End Sub
 
