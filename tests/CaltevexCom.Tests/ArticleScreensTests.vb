@@ -2,36 +2,21 @@
 
 Public Class ArticleScreensTests
 
-    ' The repair card layouts the panel's lookup offers.
-    Private Shared Function CardLayouts(panel As SelectionPanel) As DataView
-        Return CType(panel.LookUpEdit.Properties.DataSource, DataTable).DefaultView
-    End Function
-
-    ' Repair jobs list (main window page): the page opens and its panel offers the built-in repair card layout.
+    ' Print after a new repair: the dialog RepairsControl opens for the new job prints the job's repair card (its card button).
     <Fact>
-    Public Sub RepairsPageOpensWithTheRepairCardLayoutInItsPanel()
+    Public Sub NewRepairDialogPrintsTheRepairCard()
         UseFreshStore()
-        Using host As New Form()
-            Dim page As New RepairsControl With {.Dock = DockStyle.Fill}
-            host.Controls.Add(page)
-            host.Show()
-            Application.DoEvents()
-            Dim row = Assert.Single(CardLayouts(page.MenuPanel).Cast(Of DataRowView)())
-            Assert.Equal(ReportTypeResolver.eTIPI_REPORT.SCHEDA_RIPARAZIONE, row(ResourceStringResolver.GetString(358710675)))
-            Assert.Equal(ResourceStringResolver.GetString(358710718), page.MenuPanel.LookUpEdit.Properties.ValueMember)
+        Dim gid = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Rossi"}
+            Dim r As New riparazione(uow) With {.gid = gid, .codice = "RIP_0002", .cliente = c, .dataCreazione = Now, .dataIngresso = Today}
+            uow.CommitChanges()
         End Using
-    End Sub
-
-    ' Print after a new repair: the dialog RepairsControl opens for the new job shows its panel with the card layout.
-    <Fact>
-    Public Sub NewRepairDialogOpensWithItsPanel()
-        UseFreshStore()
         Using uow As New UnitOfWork(), page As New RepairsControl()
-            Using f As New RepairForm(page, New riparazione(uow))
+            Using f As New RepairForm(page, uow.GetObjectByKey(Of riparazione)(gid))
                 f.Show()
-                Application.DoEvents()
-                Assert.True(f.RepairPanel.Visible)
-                Assert.Equal(1, CardLayouts(f.RepairPanel).Count)
+                Dim preview = PreviewLines(Sub() f.RepairPanel.ActionButton.PerformClick())
+                Assert.Contains(preview, Function(l) l.Contains("RIP_0002  Rossi"))
             End Using
         End Using
     End Sub

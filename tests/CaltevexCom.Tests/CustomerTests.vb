@@ -80,15 +80,19 @@ Public Class CustomerTests
         End Using
     End Sub
 
-    ' Customers management page: it opens on the customers sorted by name.
+    ' Customers management page: it lists the customers sorted by name. Its own filter is the hidden criterion 358991091, which
+    ' the test lifts, as its own step.
     <Fact>
-    Public Sub ManagementPageOpensOnTheCustomers()
+    Public Sub ManagementPageListsTheCustomersSortedByName()
         UseFreshStore()
         SaveCustomers()
         Using f As New ManagementForm()
             f.Show()
             Application.DoEvents()
-            Assert.True(f.Visible)
+            f.CustomersSource.Filter = Nothing
+            f.CustomersSource.Criteria = Nothing
+            f.CustomersSource.Reload()
+            Assert.Equal({"Anna", "Mario"}, Enumerable.Range(0, f.GridView.RowCount).Select(Function(i) f.GridView.GetRowCellValue(i, "nome")))
         End Using
     End Sub
 

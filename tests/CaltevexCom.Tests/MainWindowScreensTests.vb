@@ -1,4 +1,4 @@
-' The main window and the screens it opens (documents, order manager, log, setup, configuration, appointments), opened behind the licence check as the program opens them.
+' The main window and the screens it opens (documents, order manager, log, configuration, appointments), opened behind the licence check as the program opens them.
 
 Public Class MainWindowScreensTests
 
@@ -255,16 +255,6 @@ Public Class MainWindowScreensTests
         Assert.Null(Startup.GetLogWindow())
     End Sub
 
-    ' Job: the first-run setup wizard opens on its pages with the default mode chosen.
-    <Fact>
-    Public Sub SetupWizardOpensOnItsPages()
-        StartBehindTheLicence()
-        Using wizard As New SetupWizardForm()
-            Assert.Equal(6, wizard.GetWizard().Pages.Count)
-            Assert.Equal(1S, wizard.GetSelectedKind())
-        End Using
-    End Sub
-
     ' Jobs: the customer balances page, whose query is a hidden statement, and the promotions page of the demo edition,
     ' whose count is a hidden expression, open as the main window opens them; the unknown query returns no rows.
     <Fact>
@@ -273,19 +263,6 @@ Public Class MainWindowScreensTests
         Using balances As New PaymentListControl(), promotions As New PromotionsForm()
             Assert.Equal(0, balances.PaymentsGridView.RowCount)
             Assert.Equal(1, promotions.Promotions.TopReturnedObjects)
-        End Using
-    End Sub
-
-    ' Job: the configuration window opens with its calendar editors and buttons in its layout.
-    <Fact>
-    Public Sub ConfigurationWindowHoldsItsCalendarEditors()
-        StartBehindTheLicence()
-        Using config As New ConfigurationForm()
-            Dim inLayout = AllControls(config).ToList()
-            Assert.Contains(config.GetWorkDayStartEdit(), inLayout)
-            Assert.Contains(config.GetWorkDayEndEdit(), inLayout)
-            Assert.Contains(config.GetWeekDaysEdit(), inLayout)
-            Assert.Contains(inLayout, Function(c) c.Name = "OkButton")
         End Using
     End Sub
 

@@ -83,9 +83,10 @@ Public Class OtherScreensTests
         End Using
     End Sub
 
-    ' Staff permissions: the dialog opens from the staff window (its groups collapse on Load) and its confirm button hands back the exclusions.
+    ' Staff permissions: the dialog opens from the staff window (its groups collapse on Load) and its confirm button hands back
+    ' the functions switched off as the exclusions.
     <Fact>
-    Public Sub ExclusionDialogOpensAndConfirms()
+    Public Sub ExclusionDialogHandsBackTheFunctionsSwitchedOff()
         UseFreshStore()
         Dim fault As Exception = Nothing
         Dim onFault As Threading.ThreadExceptionEventHandler = Sub(s, e) fault = e.Exception
@@ -95,9 +96,10 @@ Public Class OtherScreensTests
                 f.Show() : Application.DoEvents()
                 Assert.Null(fault)
                 Assert.False(f.FirstGroup.Expanded)
+                f.ToggleSwitch02.IsOn = False
                 f.ConfirmButton.PerformClick()
                 Assert.Equal(DialogResult.OK, f.DialogResult)
-                Assert.NotNull(f.GetExcludedEntries())
+                Assert.Equal(f.ToggleSwitch02.Tag, Assert.Single(f.GetExcludedEntries()).GetFieldName())
             End Using
         Finally
             RemoveHandler Application.ThreadException, onFault

@@ -139,13 +139,19 @@ Public Class ReportScreensTests
     ' the time of issue): the print of today takes today's invoices (the report's bindings are hidden names).
     <Fact>
     Public Sub DailyInvoicesPrintTakesTodaysIssuedInvoices()
+        OnTheFourDocuments(Of frmReportGiornaliero)(Sub(f) Assert.StartsWith("PrintPreviewRibbonFormEx", Assert.Single(DialogsDuring(Sub() f.PrintButton.PerformClick()))))
+    End Sub
+
+    ' Runs the job on the report screen opened as the main window opens it (no fault while it opens), with the main window
+    ' started, on the four documents of TestData, in settings of the test's own.
+    Private Shared Sub OnTheFourDocuments(Of T As Form)(job As Action(Of T))
         Using OwnSettings()
             StartWithMainWindow()
             IssueFourDocuments()
             Dim fault As Exception = Nothing
-            Using f = OpenAsTheMainWindowDoes(Of frmReportGiornaliero)(fault)
+            Using f = OpenAsTheMainWindowDoes(Of T)(fault)
                 Assert.Null(fault)
-                Assert.StartsWith("PrintPreviewRibbonFormEx", Assert.Single(DialogsDuring(Sub() f.PrintButton.PerformClick())))
+                job(f)
             End Using
         End Using
     End Sub
@@ -160,16 +166,13 @@ Public Class ReportScreensTests
     ' quantity and unit price with VAT; its receipt row and the other producer's rows are left out.
     <Fact>
     Public Sub SalesPerProducerPrintsTodaysInvoicedRowsOfThePickedProducer()
-        Using OwnSettings()
-            StartWithMainWindow()
-            IssueFourDocuments()
-            Dim fault As Exception = Nothing
-            Using f = OpenAsTheMainWindowDoes(Of frmVendutoPerProduttore)(fault), s As New Session()
-                Assert.Null(fault)
-                f.SupplierLookUp.EditValue = s.FindObject(Of produttori)(DevExpress.Data.Filtering.CriteriaOperator.Parse("idProduttore = 3")).gid
+        OnTheFourDocuments(Of frmVendutoPerProduttore)(
+            Sub(f)
+                Using s As New Session()
+                    f.SupplierLookUp.EditValue = s.FindObject(Of produttori)(DevExpress.Data.Filtering.CriteriaOperator.Parse("idProduttore = 3")).gid
+                End Using
                 Assert.Equal({"ART1  Maglia  2  12.2", "ART3  Cappello  3  6.1"}, ArticleLines(Assert.Single(DialogsDuring(Sub() f.PrintButton.PerformClick()))))
-            End Using
-        End Using
+            End Sub)
     End Sub
 
     ' Monthly VAT report, opened as the main window opens it, quarterly layout (rows shown), on the four documents: a line for each
@@ -177,17 +180,12 @@ Public Class ReportScreensTests
     ' receipts' rows are left out. Its amounts bind docRig members the program never writes (ImportoLire, prezzoListino, ...).
     <Fact>
     Public Sub MonthlyVatReportListsTheRowsOfTheMonthsInvoices()
-        Using OwnSettings()
-            StartWithMainWindow()
-            IssueFourDocuments()
-            Dim fault As Exception = Nothing
-            Using f = OpenAsTheMainWindowDoes(Of frmReportIVAMensile)(fault)
-                Assert.Null(fault)
+        OnTheFourDocuments(Of frmReportIVAMensile)(
+            Sub(f)
                 f.RadioGroup1.EditValue = False
                 Dim rows = ArticleLines(Assert.Single(DialogsDuring(Sub() f.btnVenEff.PerformClick())))
                 Assert.Equal({"ART1  Maglia", "ART2  Pantalone", "ART3  Cappello"}, rows.Select(Function(l) l.Substring(0, l.IndexOf("  ", 6))))
-            End Using
-        End Using
+            End Sub)
     End Sub
 
     ' Sold-articles dashboard: its layout, shipped in the program, is loaded and its two sources, each on its page, show the month's

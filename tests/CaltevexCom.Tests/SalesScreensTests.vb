@@ -143,11 +143,18 @@ Public Class SalesScreensTests
         IO.File.Delete(path)
     End Sub
 
-    ' Any error shown to the user: the error report takes the program's name and version from the application.
+    ' Any error shown to the user (the report takes the program's name and version from the application): the error window
+    ' shows what was being done and the message, and hands back the user's answer.
     <Fact>
-    Public Sub ErrorReportIsMadeWithoutEntryAssembly()
-        Dim report As New ErrorReporter("apertura del documento", New InvalidOperationException("x"))
-        Assert.NotNull(report)
+    Public Sub ErrorWindowShowsTheErrorToTheUser()
+        Dim shown As String() = Nothing
+        OnDialog(Of ErrorForm)(Sub(f)
+                                   shown = {f.Message, f.CustomMessage}
+                                   f.DialogResult = DialogResult.Cancel
+                               End Sub)
+        Dim answer = New ErrorReporter("apertura del documento", New InvalidOperationException("x"), "Riprovare più tardi").ShowErrorDialog(True)
+        Assert.Equal({"apertura del documento", "Riprovare più tardi"}, shown)
+        Assert.Equal(DialogResult.Cancel, answer)
     End Sub
 
     ' Till, free quote: the quote entry window opens for the sale's customer.

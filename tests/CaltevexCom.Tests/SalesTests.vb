@@ -813,6 +813,15 @@ Public Class SalesTests
         End Using
     End Function
 
+    ' The lines of the print preview a page's print button opens. Its panel then sits in the drop-down, out of the page: it is
+    ' disposed here, not by Mono's finalizers at the run's end.
+    Private Shared Function DropDownPreview(button As DevExpress.XtraEditors.DropDownButton) As String()
+        Dim preview = PreviewLines(Sub() button.PerformClick())
+        button.HideDropDown()
+        button.DropDownControl.Dispose()
+        Return preview
+    End Function
+
     ' The quotes page as the main window opens it, on this month's quotes.
     Private Shared Function OpenQuotes(host As Form) As QuoteListForm
         Dim page As New QuoteListForm()
@@ -827,11 +836,7 @@ Public Class SalesTests
         UseFreshStore()
         Using answers = AnswerMessages(), host As New Form()
             SaveQuotes(1)
-            Dim page = OpenQuotes(host)
-            Dim preview = PreviewLines(Sub() page.ActionsButton.PerformClick())
-            page.ActionsButton.HideDropDown()
-            ' Its actions panel now sits in the drop-down, out of the page: disposed here, not by Mono's finalizers at the run's end.
-            page.ActionsButton.DropDownControl.Dispose()
+            Dim preview = DropDownPreview(OpenQuotes(host).ActionsButton)
             Assert.Contains(preview, Function(l) l.StartsWith("Vaso") AndAlso l.Contains((24.4D).ToString("c")))
         End Using
     End Sub
@@ -972,11 +977,7 @@ Public Class SalesTests
         UseFreshStore()
         Using answers = AnswerMessages(), host As New Form()
             SaveDeliveryNote(4D)
-            Dim page = OpenSavedDocuments(host)
-            Dim preview = PreviewLines(Sub() page.btn_print.PerformClick())
-            page.btn_print.HideDropDown()
-            ' Its print panel now sits in the drop-down, out of the page: disposed here, not by Mono's finalizers at the run's end.
-            page.btn_print.DropDownControl.Dispose()
+            Dim preview = DropDownPreview(OpenSavedDocuments(host).btn_print)
             Assert.Contains(preview, Function(l) l.StartsWith("ART1  Vaso  4"))
         End Using
     End Sub
