@@ -65,30 +65,45 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
-    ' Sizes page (New): the size typed under the size system picked is saved; without the licence's sizes feature a second size
-    ' is refused with a message.
+    ' Sizes page (New), behind its demo limit (the size window the New button opens once the count of sizes allows it, saved
+    ' through the page): the size typed under the size system picked is saved.
     <Fact>
-    Public Sub NewSizeIsSavedAndASecondIsRefusedUnlicensed()
+    Public Sub NewSizeIsSavedBehindTheDemoLimit()
         UseFreshStore()
         Using uow As New UnitOfWork()
             Dim sizes As New tgSistema(uow) With {.gid = Guid.NewGuid, .descrizione = "EU"}
             uow.CommitChanges()
         End Using
-        Dim refused As List(Of String) = Nothing
-        OnPage(New SizeForm(), Sub(bar)
-                                   OnDialog(Of SizeEditForm)(Sub(f)
-                                                                 EditWindowFieldsTests.Typed(f.CodeEdit, "M")
-                                                                 f.ParentLookUp.ItemIndex = 0
-                                                                 f.ParentLookUp.DoValidate()
-                                                                 f.ConfirmDialog()
-                                                             End Sub)
-                                   bar.FirstButton.PerformClick()
-                                   refused = DialogsDuring(Sub() bar.FirstButton.PerformClick())
-                               End Sub)
-        Assert.Contains(ResourceStringResolver.GetString(359035290), Assert.Single(refused))
+        Using answers = AnswerMessages(), page As New SizeForm()
+            Using f As New SizeEditForm(New taglia(page.GetDataSession()) With {.gid = Guid.Empty}, AddressOf page.TrySave, Nothing)
+                OnDialog(Of SizeEditForm)(Sub(d)
+                                              EditWindowFieldsTests.Typed(d.CodeEdit, "M")
+                                              d.ParentLookUp.ItemIndex = 0
+                                              d.ParentLookUp.DoValidate()
+                                              d.ConfirmDialog()
+                                          End Sub)
+                Assert.Equal(DialogResult.OK, f.ShowDialog())
+            End Using
+        End Using
         Using uow As New UnitOfWork()
             Dim size = Assert.Single(New XPCollection(Of taglia)(uow))
             Assert.Equal({"M", "EU"}, {size.descrizione, size.sistema.descrizione})
+        End Using
+    End Sub
+
+    ' Sizes page, demo edition: the count of sizes is a hidden expression with no value, and a failed count refuses as the page
+    ' says: it opens with its message and its New button off, and New then opens no window and saves nothing.
+    <Fact>
+    Public Sub DemoEditionRefusesNewSizes()
+        UseFreshStore()
+        Dim page As SizeForm = Nothing
+        Dim refused = DialogsDuring(Sub() page = New SizeForm())
+        Assert.Contains(ResourceStringResolver.GetString(359035549), Assert.Single(refused))
+        OnPage(page, Sub(bar)
+                         Assert.Empty(DialogsDuring(Sub() bar.FirstButton.PerformClick()))
+                     End Sub)
+        Using uow As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of taglia)(uow))
         End Using
     End Sub
 
