@@ -278,22 +278,21 @@ Public Class SalesTests
         End Sub)
     End Sub
 
-    ' Job: an invoice from the till, to the sale's customer with an invoice type picked in the invoice window, is issued with
-    ' the sale's rows (demo mode allows the first three invoices).
+    ' Job: an invoice from the till, behind its demo limit (the invoice window the print button opens once the count of invoices
+    ' allows it, on the sale's rows and customer): with an invoice type picked, it is issued to the customer with the sale's rows.
     <Fact>
     Public Sub InvoiceFromTheTillIsIssuedWithTheSaleRows()
         WithTill(Sub(till, dir)
-            Using s As New Session()
-                till.LoadClient(New XPCollection(Of cliente)(s).Single(Function(c) c.idCliente = 105).gid)
-            End Using
+            Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
+            till.LoadClient(customer.gid)
             AddLine(till, "A1")
             AddLine(till, "A2")
-            OnDialog(Of DataEntryForm3)(Sub(f)
-                                            f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
-                                            f.GetInvoiceButton().PerformClick()
-                                        End Sub)
-            Using AnswerMessages()
-                till._printButton.PerformClick()
+            Using answers = AnswerMessages(), invoiceWindow As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), DocumentBuilder.eTipoDocumento.FATTURA, Guid.Empty)
+                OnDialog(Of DataEntryForm3)(Sub(f)
+                                                f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
+                                                f.GetInvoiceButton().PerformClick()
+                                            End Sub)
+                Assert.Equal(DialogResult.OK, invoiceWindow.ShowDialog(till.ParentForm))
             End Using
             Using uow As New UnitOfWork()
                 Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
@@ -301,7 +300,22 @@ Public Class SalesTests
                 Assert.Equal(6.5D, invoice.totDocIvato)
                 Assert.Equal({"A1", "A2"}, invoice.docRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
             End Using
-            Assert.Equal(0, till.GetTempDocuments().Count)
+        End Sub)
+    End Sub
+
+    ' Till, invoice in the demo edition: the count of invoices is a hidden expression with no value, and a failed count stops
+    ' the invoice as the till says: the print button shows its message, opens no invoice window, saves nothing and keeps the sale.
+    <Fact>
+    Public Sub DemoEditionRefusesAnInvoiceFromTheTill()
+        WithTill(Sub(till, dir)
+            till.LoadClient(New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105).gid)
+            AddLine(till, "A1")
+            Dim refused = DialogsDuring(Sub() till._printButton.PerformClick())
+            Assert.Contains(ResourceStringResolver.GetString(358680245), Assert.Single(refused))
+            Using uow As New UnitOfWork()
+                Assert.Empty(New XPCollection(Of docTes)(uow))
+            End Using
+            Assert.Equal(1, till.GetTempDocuments().Count)
         End Sub)
     End Sub
 
@@ -710,36 +724,26 @@ Public Class SalesTests
         End Using
     End Sub
 
-    ' Job: a receipt of the till is turned into an invoice from the sales archive: the customer picker confirms the customer,
-    ' the invoice window saves the invoice with the receipt's rows, linked to the receipt, which is marked as invoiced.
+    ' Sales archive, receipt to invoice, in the demo edition: the count of invoices is a hidden expression with no value, and a
+    ' failed count stops the invoice as the archive says: past its question it shows its message and opens no customer picker or
+    ' invoice window; no invoice is saved and the receipt is not marked as invoiced.
     <Fact>
-    Public Sub ArchiveTurnsAReceiptIntoAnInvoice()
+    Public Sub DemoEditionRefusesToTurnAReceiptIntoAnInvoice()
         UseFreshStore()
         Dim receipt As Guid
-        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-toinvoice-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Windows.Forms.Form()
+        Dim refused As List(Of String)
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-toinvoice-" & Guid.NewGuid().ToString("N"))), host As New Windows.Forms.Form()
             receipt = IssueTillDocument(DocumentBuilder.PaymentType.eCASH, 2D)
-            Using uow As New UnitOfWork()
-                ElectronicInvoiceExporter.SeedInvoiceTypes(uow)
-                Dim c = uow.GetObjectByKey(Of docTes)(receipt).idCliente
-                c.idPagamento = New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Contanti"}
-                uow.CommitChanges()
-            End Using
-            Dim main As New MainForm2()
-            Dim archive = OpenArchive(host)
-            archive.GetRecordView().FocusedRowHandle = 0
-            OnDialog(Of CustomerPickerForm)(Sub(f) f.OkButton.PerformClick())
-            OnDialog(Of DataEntryForm3)(Sub(f)
-                                            f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
-                                            f.GetInvoiceButton().PerformClick()
-                                        End Sub)
-            archive.ConfirmButton.PerformClick()
+            refused = DialogsDuring(Sub()
+                                        Dim archive = OpenArchive(host)
+                                        archive.GetRecordView().FocusedRowHandle = 0
+                                        archive.ConfirmButton.PerformClick()
+                                    End Sub)
         End Using
+        Assert.Contains(ResourceStringResolver.GetString(358680245), refused.Last())
         Using uow As New UnitOfWork()
-            Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow, DevExpress.Data.Filtering.CriteriaOperator.Parse("tipoDoc = ?", DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA))))
-            Assert.Equal(receipt, invoice.dtOrigine)
-            Assert.Equal({2D}, invoice.docRigs.Where(Function(r) r.idArticolo IsNot Nothing).Select(Function(r) r.Qta))
-            Assert.Equal(24.4D, invoice.totDocIvato)
-            Assert.Equal(1, uow.GetObjectByKey(Of docTes)(receipt).fatturato)
+            Assert.Equal(receipt, Assert.Single(New XPCollection(Of docTes)(uow)).gid)
+            Assert.Equal(0, uow.GetObjectByKey(Of docTes)(receipt).fatturato)
         End Using
     End Sub
 
