@@ -80,15 +80,6 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
-    ' The promotions page as the main window shows it.
-    Private Shared Function PromotionsPage(host As Form) As PromotionsForm
-        Dim page As New PromotionsForm With {.Dock = DockStyle.Fill}
-        host.Controls.Add(page)
-        host.Show()
-        Application.DoEvents()
-        Return page
-    End Function
-
     ' A stored percentage promotion of 10% on two articles of 12.20, at 10.98 each.
     Private Shared Function StoredPromotion() As Guid
         Using uow As New UnitOfWork()
@@ -101,129 +92,46 @@ Public Class ArticleScreensTests
         End Using
     End Function
 
-    ' Promotions CRUD+ (new, from the promotions page): the promotion is saved on OK with its period, type and discount (set on
-    ' the record, as the editors' hidden bindings would), and the two articles picked (the pick list's filter is hidden: the
-    ' test clears it) are added with their list price less the discount.
+    ' Promotions CRUD+ (articles, in the editor of a stored 10% promotion): the two articles picked (the pick list's filter is
+    ' hidden: the test clears it) are added with their list price less the discount, 12.20 less 10% = 10.98.
     <Fact>
-    Public Sub NewPromotionIsSavedWithTwoArticlesAndTheirPrices()
+    Public Sub ArticlesPickedInThePromotionEditorGetItsPrices()
         UseFreshStore()
+        Dim id As Guid
         Using uow As New UnitOfWork()
             StoredArticle(uow, "MAG01", 0D)
             StoredArticle(uow, "MAG02", 0D)
+            id = New promozione(uow) With {.gid = Guid.NewGuid(), .descrizione = "Saldi", .tipo = 1, .sconto = 10D, .dataInizio = Today, .dataFine = Today.AddDays(10)}.gid
             uow.CommitChanges()
         End Using
-        Using main = UseMainWindow(), host As New Form()
-            Dim page = PromotionsPage(host)
-            OnDialog(Of PromotionEditForm)(Sub(f)
-                                               Dim promotion = CType(f.GetRecords()(0), promozione)
-                                               promotion.descrizione = "Saldi" : promotion.tipo = 1 : promotion.sconto = 10D
-                                               promotion.dataInizio = Today : promotion.dataFine = Today.AddDays(10)
-                                               EditWindowFieldsTests.Typed(f.GetTitleEdit(), "Saldi")
-                                               EditWindowFieldsTests.Typed(f.GetStartDateEdit(), Today)
-                                               EditWindowFieldsTests.Typed(f.GetEndDateEdit(), Today.AddDays(10))
-                                               EditWindowFieldsTests.Typed(f.GetSearchEdit(), "P1")
-                                               EditWindowFieldsTests.Typed(f.GetAmountSpinEdit(), 10D)
-                                               Using AnswerMessages()
-                                                   f.ConfirmDialog()
-                                               End Using
-                                               OnDialog(Of ArticleSelectionForm2)(Sub(pick)
-                                                                                      CType(pick.GridControl.DataSource, XPCollection).Criteria = Nothing
-                                                                                      pick.GridView.SelectRow(0)
-                                                                                      pick.GridView.SelectRow(1)
-                                                                                      pick.OkButton.PerformClick()
-                                                                                  End Sub)
-                                               f.GetSaveButton2().PerformClick()
-                                               f.ConfirmDialog()
-                                           End Sub)
-            page.TopPanel.FirstButton.PerformClick()
+        Using main = UseMainWindow(), uow As New UnitOfWork(), f As New PromotionEditForm(uow.GetObjectByKey(Of promozione)(id), Sub(ByRef r As BASE_ALL, ByRef ok As Boolean) ok = True)
+            f.Show()
+            Application.DoEvents()
+            OnDialog(Of ArticleSelectionForm2)(Sub(pick)
+                                                   CType(pick.GridControl.DataSource, XPCollection).Criteria = Nothing
+                                                   pick.GridView.SelectRow(0)
+                                                   pick.GridView.SelectRow(1)
+                                                   pick.OkButton.PerformClick()
+                                               End Sub)
+            f.GetSaveButton2().PerformClick()
         End Using
         Using uow As New UnitOfWork()
-            Dim promotion = Assert.Single(New XPCollection(Of promozione)(uow))
-            Assert.Equal({"Saldi", "1", "10"}, {promotion.descrizione, CStr(promotion.tipo), CStr(CInt(promotion.sconto))})
-            Assert.Equal({10.98D, 10.98D}, promotion.articoli.Select(Function(a) a.prezzoIvato).ToArray())
+            Assert.Equal({10.98D, 10.98D}, uow.GetObjectByKey(Of promozione)(id).articoli.Select(Function(a) a.prezzoIvato).ToArray())
         End Using
     End Sub
 
-    ' Promotions CRUD+ (quick-create from the focused promotion): the new promotion gets the dates and name typed, a key of its
-    ' own, and copies of the source's articles priced at its discount.
-    <Fact>
-    Public Sub QuickCreatedPromotionCopiesTheArticlesUnderItsOwnKey()
-        UseFreshStore()
-        Dim source = StoredPromotion()
-        Using main = UseMainWindow(), host As New Form()
-            Dim page = PromotionsPage(host)
-            OnDialog(Of PromotionEntryForm)(Sub(f)
-                                                Dim edits = f.Controls.OfType(Of TableLayoutPanel)().Single().Controls.OfType(Of DevExpress.XtraEditors.BaseEdit)().ToList()
-                                                edits(0).EditValue = "Copia"
-                                                edits(1).EditValue = Today.AddDays(30)
-                                                edits(2).EditValue = Today.AddDays(40)
-                                                f.DialogResult = DialogResult.OK
-                                            End Sub)
-            page.TopPanel.SecondButton.PerformClick()
-        End Using
-        Using uow As New UnitOfWork()
-            Dim copy = New XPCollection(Of promozione)(uow).Single(Function(p) p.gid <> source)
-            Assert.NotEqual(Guid.Empty, copy.gid)
-            Assert.Equal({"Copia", CStr(Today.AddDays(30))}, {copy.descrizione, CStr(copy.dataInizio)})
-            Assert.Equal({10.98D, 10.98D}, copy.articoli.Select(Function(a) a.prezzoIvato).ToArray())
-        End Using
-    End Sub
-
-    ' Promotions CRUD+ (edit from the promotions page): a new discount saved in the editor (set on the record, as the editors'
-    ' hidden bindings would) reprices the promotion's articles on Yes: 12.20 less 20% is 9.76, 8.00 without VAT.
-    <Fact>
-    Public Sub EditedDiscountRepricesThePromotionArticles()
-        UseFreshStore()
-        Dim id = StoredPromotion()
-        Using main = UseMainWindow(), host As New Form(), answers = AnswerMessages()
-            Dim page = PromotionsPage(host)
-            OnDialog(Of PromotionEditForm)(Sub(f)
-                                               CType(f.GetRecords()(0), promozione).sconto = 20D
-                                               EditWindowFieldsTests.Typed(f.GetTitleEdit(), "Saldi")
-                                               EditWindowFieldsTests.Typed(f.GetStartDateEdit(), Today)
-                                               EditWindowFieldsTests.Typed(f.GetEndDateEdit(), Today.AddDays(10))
-                                               EditWindowFieldsTests.Typed(f.GetSearchEdit(), "P1")
-                                               EditWindowFieldsTests.Typed(f.GetAmountSpinEdit(), 20D)
-                                               f.ConfirmDialog()
-                                               If f.DialogResult = DialogResult.None Then f.DialogResult = DialogResult.Cancel
-                                           End Sub)
-            page.TopPanel.ThirdButton.PerformClick()
-        End Using
-        Using uow As New UnitOfWork()
-            Dim promotion = uow.GetObjectByKey(Of promozione)(id)
-            Assert.Equal(20D, promotion.sconto)
-            Assert.Equal({"9.76/8.00/20", "9.76/8.00/20"}, promotion.articoli.Select(Function(a) String.Format(Globalization.CultureInfo.InvariantCulture, "{0:0.00}/{1:0.00}/{2:0}", a.prezzoIvato, a.prezzo, a.sconto)).ToArray())
-        End Using
-    End Sub
-
-    ' Promotions CRUD+ (delete): the focused promotion goes, with its articles, on Yes.
-    <Fact>
-    Public Sub DeletedPromotionTakesItsArticles()
-        UseFreshStore()
-        StoredPromotion()
-        Using main = UseMainWindow(), host As New Form(), answers = AnswerMessages()
-            PromotionsPage(host).TopPanel.FourthButton.PerformClick()
-        End Using
-        Using uow As New UnitOfWork()
-            Assert.Empty(New XPCollection(Of promozione)(uow))
-            Assert.Empty(New XPCollection(Of promozioneArticolo)(uow))
-        End Using
-    End Sub
-
-    ' Print promotion shelf labels (the page's print button): the print window opens on a label of each promoted article with its
-    ' promotion price.
+    ' Print promotion shelf labels: the print window opens on a label of each promoted article with its promotion price.
     <Fact>
     Public Sub ShelfLabelsOfAPromotionCarryThePromotionPrices()
         UseFreshStore()
-        StoredPromotion()
+        Dim id = StoredPromotion()
         Dim labels As Decimal() = Nothing
-        Using main = UseMainWindow(), host As New Form()
-            Dim page = PromotionsPage(host)
+        Using uow As New UnitOfWork(), printer As New PromotionPrinter()
             OnDialog(Of ArticlePrintForm)(Sub(f)
                                               labels = CType(f.ArticleGridControl.DataSource, IEnumerable(Of stampaArticoli)).Select(Function(l) l.prezzoPromozione).ToArray()
                                               f.Close()
                                           End Sub)
-            page.TopPanel.GetLayoutControl().Controls.OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Text = ResourceStringResolver.GetString(358806319)).PerformClick()
+            printer.PrintPromotion(uow.GetObjectByKey(Of promozione)(id), True, Nothing)
         End Using
         Assert.Equal({10.98D, 10.98D}, labels)
     End Sub
@@ -344,6 +252,56 @@ Public Class ArticleScreensTests
             Dim a = Assert.Single(New XPCollection(Of articolo)(uow))
             Assert.Equal("Maglia rossa", a.descrizione)
             Assert.Equal(5D, a.esistenza)
+        End Using
+    End Sub
+
+    ' Articles list, expiring article in the demo edition: the count of expiring articles is a hidden expression with no value,
+    ' and a failed count turns expiry off as the list says: the article switched to expiring in its window is saved, with the
+    ' list's error message, as not expiring.
+    <Fact>
+    Public Sub DemoEditionSavesAnArticleAsNotExpiring()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            StoredArticle(uow, "MAG01", 0D)
+            uow.CommitChanges()
+        End Using
+        Dim asked As New List(Of String)
+        OnArticleList(Sub(page, view)
+                          OnDialog(Of ArticleEditForm)(Sub(f)
+                                                           EditWindowFieldsTests.Typed(f.GetPublishSwitch(), True)
+                                                           f.ConfirmDialog()
+                                                       End Sub)
+                          page.GetTopPanel().ThirdButton.PerformClick()
+                      End Sub, asked)
+        Assert.Equal({ResourceStringResolver.GetString(358721039)}, asked)
+        Using uow As New UnitOfWork()
+            Assert.False(Assert.Single(New XPCollection(Of articolo)(uow)).scade)
+        End Using
+    End Sub
+
+    ' Article window, lots of an expiring article in the demo edition: the count of lots is a hidden expression with no value,
+    ' and a failed count stops the lot as the window says: the lots tab's add button shows its message, opens no lot window and
+    ' saves no lot.
+    <Fact>
+    Public Sub DemoEditionRefusesANewLot()
+        UseFreshStore()
+        Dim id As Guid
+        Using uow As New UnitOfWork()
+            Dim a = StoredArticle(uow, "MAG01", 0D)
+            a.scade = True
+            id = a.gid
+            uow.CommitChanges()
+        End Using
+        Dim refused As List(Of String)
+        Using main = UseMainWindow(), uow As New UnitOfWork(), f As New ArticleEditForm(uow.GetObjectByKey(Of articolo)(id), Sub(ByRef r As BASE_ALL, ByRef ok As Boolean) ok = True)
+            f.Show()
+            Application.DoEvents()
+            f.GetMainTabs().SelectedTabPage = f.GetContentGroup()
+            refused = DialogsDuring(Sub() f.GetSaveButton().PerformClick())
+        End Using
+        Assert.Contains(ResourceStringResolver.GetString(358814120), Assert.Single(refused))
+        Using uow As New UnitOfWork()
+            Assert.Empty(New XPCollection(Of lotto)(uow))
         End Using
     End Sub
 

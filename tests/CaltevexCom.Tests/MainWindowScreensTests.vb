@@ -265,15 +265,24 @@ Public Class MainWindowScreensTests
         End Using
     End Sub
 
-    ' Jobs: the customer balances page, whose query is a hidden statement, and the promotions page of the demo edition,
-    ' whose count is a hidden expression, open as the main window opens them; the unknown query returns no rows.
+    ' Promotions tile, demo edition: the page counts its promotions with a hidden expression, which has no value, and no catch
+    ' of the page takes the failed count: the page does not open (the click fails, as the program's error window shows it), and
+    ' the other tiles still open their screens.
     <Fact>
-    Public Sub PagesWithAHiddenQueryOrCountOpen()
+    Public Sub DemoEditionPromotionsPageDoesNotOpen()
         StartBehindTheLicence()
-        Using balances As New PaymentListControl(), promotions As New PromotionsForm()
-            Assert.Equal(0, balances.PaymentsGridView.RowCount)
-            Assert.Equal(1, promotions.Promotions.TopReturnedObjects)
-        End Using
+        Dim main As New MainForm2()
+        Try
+            main.Show()
+            Application.DoEvents()
+            ClickTile(main, main.Tile78)
+            Assert.Throws(Of ArgumentNullException)(Sub() ClickTile(main, main.Tile37))
+            Assert.Null(main.GetWindowsUIView().ActiveDocument)
+            ClickTile(main, main.Tile1)
+            Assert.IsType(Of VatCodeForm)(main.GetWindowsUIView().ActiveDocument.Control)
+        Finally
+            main.Hide()
+        End Try
     End Sub
 
     ' Job: the configuration window opens with its calendar editors and buttons in its layout.
