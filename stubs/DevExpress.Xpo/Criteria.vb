@@ -207,7 +207,8 @@ Namespace DevExpress.Data.Filtering
         End Function
     End Class
 
-    ' A criterion or expression that is only a hidden-string placeholder: unknown, it gives 0, which as a filter fits no object.
+    ' A criterion or expression that is only a hidden-string placeholder: unknown, it gives 0, which as a filter fits no object
+    ' (Session.Evaluate gives it no value).
     Friend Class UnknownOperator
         Inherits CriteriaOperator
         Private ReadOnly _text As String
