@@ -18,6 +18,7 @@ Namespace Global.CALTEVEX.COM.dati
         Public Property residuo As Boolean
         Public Property nScadenza As Short
         Public Property pagato As Decimal
+        Public Property saldato As Boolean
 
         <PersistentAlias("docTes.idCliente")> Public ReadOnly Property idCliente As cliente
         <PersistentAlias("docTes.idCliente")> Public ReadOnly Property cliente As cliente

@@ -166,13 +166,21 @@ Public Class CustomerTests
         Return customer
     End Function
 
-    ' Customer balances page, register a payment received: 100 from the customer, with no open item to allocate it to (the
-    ' allocation window lists them by hidden SQL), is kept as a residual movement on a payment document of the company.
+    ' Customer balances page, register a payment received: 100 from a customer with an open instalment, the customer entered
+    ' first and left for the other fields as a user does, with no open item to allocate it to (the allocation window lists
+    ' them by hidden SQL), is kept as a residual movement on a payment document of the company.
     <Fact>
     Public Sub BalancesPageRegistersAPaymentReceived()
         Dim customer = OnBalancesPage(Sub(page, c, t)
+                                          Using s As New UnitOfWork()
+                                              Dim plan As New docTes(s) With {.gid = Guid.NewGuid(), .idCliente = s.GetObjectByKey(Of cliente)(c), .tipoDoc = ResourceStringResolver.GetString(358639838), .totDocIvato = 450D}
+                                              Dim open As New movimento(s) With {.gid = Guid.NewGuid(), .docTes = plan, .nScadenza = 1, .importoDovuto = 450D}
+                                              s.CommitChanges()
+                                          End Using
                                           OnDialog(Of MovementEditForm)(Sub(f)
+                                                                            f.CustomerLookUp.Focus()
                                                                             f.CustomerLookUp.EditValue = c
+                                                                            f.PaymentTypeLookUp.Focus()
                                                                             f.PaymentTypeLookUp.EditValue = t
                                                                             f.AmountEdit.EditValue = 100D
                                                                             f.OkButton.PerformClick()
@@ -181,7 +189,7 @@ Public Class CustomerTests
                                           page.RegisterButton.PerformClick()
                                       End Sub)
         Using s As New Session()
-            Dim m = Assert.Single(New XPCollection(Of movimento)(s))
+            Dim m = Assert.Single(New XPCollection(Of movimento)(s).Where(Function(x) x.importoDovuto = 0D))
             Assert.Equal({100D, 1D}, {m.importoRicevuto, If(m.residuo, 1D, 0D)})
             Assert.Equal(customer, m.docTes.idCliente.gid)
             Assert.NotNull(m.docTes.idAzienda)
