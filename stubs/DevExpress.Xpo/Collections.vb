@@ -709,10 +709,12 @@ Namespace DevExpress.Xpo
         End Sub
     End Class
 
-    ' Rows of a query's result, typed by its properties.
+    ' Rows of a query's result, typed by its properties; the alias members of the class it was populated from follow its
+    ' stored columns, each computed from the row's values.
     Public Class XPDataView
         Inherits XPBaseCollection
         Public ReadOnly Property Properties As New DataViewPropertiesCollection
+        Private ReadOnly _aliases As New List(Of XPMemberInfo)
 
         Public Sub New()
         End Sub
@@ -727,8 +729,13 @@ Namespace DevExpress.Xpo
 
         Public Sub PopulateProperties(classInfo As XPClassInfo)
             Properties.Clear()
+            _aliases.Clear()
             For Each m In classInfo.Columns
                 AddProperty(m.Name, If(m.ReferenceType?.KeyProperty?.MemberType, m.MemberType))
+            Next
+            _aliases.AddRange(classInfo.Members.Where(Function(m) m.IsAlias))
+            For Each m In _aliases
+                AddProperty(m.Name, m.MemberType)
             Next
         End Sub
 
@@ -740,7 +747,11 @@ Namespace DevExpress.Xpo
                 For i = 0 To Math.Min(names.Length, r.Values.Length) - 1
                     vals(i) = If(r.Values(i) Is Nothing, Nothing, XPMemberInfo.ConvertTo(r.Values(i), If(Properties(i).ValueType, GetType(Object))))
                 Next
-                rows.Add(New DataViewRecord(names, vals))
+                Dim rec As New DataViewRecord(names, vals)
+                For Each m In _aliases
+                    vals(Array.IndexOf(names, m.Name)) = m.GetValue(rec)
+                Next
+                rows.Add(rec)
             Next
             SetItems(rows)
         End Sub

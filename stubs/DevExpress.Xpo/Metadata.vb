@@ -200,6 +200,12 @@ Namespace DevExpress.Xpo.Metadata
             End Get
         End Property
 
+        Friend ReadOnly Property IsAlias As Boolean
+            Get
+                Return _alias IsNot Nothing
+            End Get
+        End Property
+
         ' An alias member gives its expression's value; set, it sets the member its expression names.
         Public Function GetValue(theObject As Object) As Object
             If _alias IsNot Nothing Then Return ConvertTo(_alias.Eval(theObject), _pi.PropertyType)

@@ -114,7 +114,8 @@ Public Class ReportScreensTests
     End Function
 
     ' Sales by supplier and brand: on opening (this year up to today) the grid holds the invoiced article rows summed by supplier
-    ' and brand (the receipts left out); with "more detail" a row per article, under its code; a supplier picked keeps its rows.
+    ' and brand (the receipts left out), with their quantity and amount in the grid's columns; with "more detail" a row per
+    ' article, under its code; a supplier picked keeps its rows.
     <Fact>
     Public Sub SalesBySupplierAndBrandSumsTheInvoicedRows()
         Using OwnSettings()
@@ -122,8 +123,9 @@ Public Class ReportScreensTests
             IssueFourDocuments()
             Dim fault As Exception = Nothing
             Using f = OpenAsTheMainWindowDoes(Of frmVendutoPerFornitoreEMarca)(fault)
-                Dim rows = Function() DirectCast(f.Grid.DataSource, XPDataView).Cast(Of ViewRecord)().Select(
-                               Function(r) String.Format(Globalization.CultureInfo.InvariantCulture, "{0} {1} {2} {3:0.00} {4}", r("codice"), r("marca"), r("quantita"), r("euro"), If(r.Item(0), ""))).OrderBy(Function(x) x).ToList()
+                Dim v = f.GridView
+                Dim rows = Function() Enumerable.Range(0, v.RowCount).Select(
+                               Function(i) String.Format(Globalization.CultureInfo.InvariantCulture, "{0} {1} {2} {3:0.00} {4}", v.GetRowCellValue(i, "codice"), v.GetRowCellValue(i, f.SecondDataColumn), v.GetRowCellValue(i, f.FourthDataColumn), v.GetRowCellValue(i, f.TenthDataColumn), If(DirectCast(v.GetRow(i), ViewRecord)(0), ""))).OrderBy(Function(x) x).ToList()
                 Assert.Null(fault)
                 Assert.Equal({"7 Marca A 2 24.40 7", "7 Marca B 1 24.40 7", "8 Marca A 3 18.30 8"}, rows())
                 f.BarcodeCheckBox.Checked = True
