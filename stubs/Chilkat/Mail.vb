@@ -139,6 +139,7 @@ Namespace Chilkat
         Public Function SendEmail(email As Email) As Boolean
             Try
                 Using msg = email.ToMailMessage(), client As New SmtpClient(SmtpHost, SmtpPort)
+                    If msg.To.Count + msg.CC.Count + msg.Bcc.Count = 0 Then Throw New InvalidOperationException("The mail has no recipient.")
                     client.EnableSsl = StartTLS OrElse SmtpSsl
                     If Not String.IsNullOrEmpty(SmtpUsername) Then client.Credentials = New NetworkCredential(SmtpUsername, SmtpPassword)
                     For Each token In If(DsnNotify, String.Empty).Split(","c)

@@ -120,20 +120,21 @@ Public Class PurchaseTests
         End Using
     End Sub
 
-    ' Order list, send by mail: the order's print goes to the supplier from the company's address, as one PDF named
-    ' after the order and its date (to a mail server the test starts on 127.0.0.1).
-    <Fact>
-    Public Sub MailsTheOrderToItsSupplierAsOnePdf()
+    ' The open order no. 5 of a supplier with the mail address given, sent by mail from the order list (to a mail server the
+    ' test starts on 127.0.0.1), the compose window confirmed as it opens, and answer set to answer the windows it shows
+    ' then: the mails the server got.
+    Private Shared Function MailOrder(supplierMail As String, Optional answer As Action = Nothing) As List(Of String)
         UseFreshStore()
         Dim pdf As String
         Using uow As New UnitOfWork()
             Dim shop As New Company(uow) With {.gid = Guid.NewGuid(), .descrizione = "Negozio", .email = "negozio@test.example"}
-            Dim supplier As New fornitore(uow) With {.gid = Guid.NewGuid(), .descrizione = "Grossista", .eMail = "ordini@test.example"}
+            Dim supplier As New fornitore(uow) With {.gid = Guid.NewGuid(), .descrizione = "Grossista", .eMail = supplierMail}
             Dim order As New ordineTes(uow) With {.gid = Guid.NewGuid(), .fornitore = supplier, .azienda = shop, .numOrdine = 5, .dataCreazione = New Date(2025, 3, 4, 10, 5, 0)}
             uow.CommitChanges()
             pdf = OrderManager.BuildExportPath(order)
             IO.File.Delete(pdf)
         End Using
+        answer?.Invoke()
         Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), mail As New LocalMailServer(), answers = AnswerMessages(), main = UseMainWindow(), host As New Form(), page As New OrderListControl()
             MailSettings.SetSmtpHost("127.0.0.1")
             MailSettings.SetSmtpPort(mail.Port)
@@ -143,13 +144,29 @@ Public Class PurchaseTests
             page.OrderGridView.FocusedRowHandle = 0
             OnDialog(Of EmailComposeForm)(Sub(f) f.DialogResult = DialogResult.OK)
             page.SendEmailButton.PerformClick()
-            Dim sent = Assert.Single(mail.Messages)
-            Assert.Contains("From: ""Negozio"" <negozio@test.example>", sent)
-            Assert.Contains("To: ordini@test.example", sent)
-            Dim attached = sent.Split({vbCr(0), vbLf(0)}, StringSplitOptions.RemoveEmptyEntries).Where(Function(l) l.StartsWith("content-disposition: attachment")).ToList()
-            Assert.Equal({"content-disposition: attachment; filename=""Odine 5 - Creato il 04-03-2025 10.05.00.pdf"""}, attached)
             IO.File.Delete(pdf)
+            Return mail.Messages.ToList()
         End Using
+    End Function
+
+    ' Order list, send by mail: the order's print goes to the supplier from the company's address, as one PDF named
+    ' after the order and its date.
+    <Fact>
+    Public Sub MailsTheOrderToItsSupplierAsOnePdf()
+        Dim sent = Assert.Single(MailOrder("ordini@test.example"))
+        Assert.Contains("From: ""Negozio"" <negozio@test.example>", sent)
+        Assert.Contains("To: ordini@test.example", sent)
+        Dim attached = sent.Split({vbCr(0), vbLf(0)}, StringSplitOptions.RemoveEmptyEntries).Where(Function(l) l.StartsWith("content-disposition: attachment")).ToList()
+        Assert.Equal({"content-disposition: attachment; filename=""Odine 5 - Creato il 04-03-2025 10.05.00.pdf"""}, attached)
+    End Sub
+
+    ' Order list, send by mail to a supplier whose address is not valid: after the warning the mail has no recipient, so
+    ' nothing is sent and the program reports the failed sending (its error window, not the one of an error thrown).
+    <Fact>
+    Public Sub MailWithNoRecipientIsNotSent()
+        Dim report As String = Nothing
+        Assert.Empty(MailOrder("ordini presso grossista", Sub() OnDialog(Of ErrorForm)(Sub(f) report = f.Message)))
+        Assert.Equal("attenzione, il sentitore ha rifiutato il mex", report)
     End Sub
 
     ' A supplier with two articles (supplier codes F-1 and F-2) and an open order of six of each, as the reorder page saves it.
