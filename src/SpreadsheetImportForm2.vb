@@ -529,7 +529,7 @@ Public Class SpreadsheetImportForm2
 
             ' An evaluated value of 99 or more leaves no allowance, so nothing is imported.
             If dataImpli < 1 Then
-                Startup.GetMainForm().close()
+                Startup.GetMainForm().CloseWaitForm()
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358875817), ResourceStringResolver.GetString(358875680), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return
             End If
@@ -550,11 +550,11 @@ Public Class SpreadsheetImportForm2
             ' through collections, an exception is turned into Abort so the user decides.
             resul = SF.ImportProducers()
         Catch ex As Exception
-            Startup.GetMainForm().close()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show(ResourceStringResolver.GetString(358875656) & ex.Message, ResourceStringResolver.GetString(358867889), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End Try
-        Startup.GetMainForm().close()
+        Startup.GetMainForm().CloseWaitForm()
         'controlli per vedere se prosegue o si ferma
         If resul = Windows.Forms.DialogResult.Cancel Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358875568), ResourceStringResolver.GetString(358875527), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -580,12 +580,12 @@ Public Class SpreadsheetImportForm2
         Try
             resul = SF.ImportMerceologiche()
         Catch ex As Exception
-            Startup.GetMainForm().close()
+            Startup.GetMainForm().CloseWaitForm()
             Dim lt1 As New ErrorReporter(ResourceStringResolver.GetString(358875316), ex, String.Format(ResourceStringResolver.GetString(358875305), ResourceStringResolver.GetString(358635765), ex.Message))
             lt1.ShowErrorDialog(True)
             Return
         End Try
-        Startup.GetMainForm().close()
+        Startup.GetMainForm().CloseWaitForm()
         'controlli per vedere se prosegue o si ferma
         If resul = Windows.Forms.DialogResult.Cancel Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358875568), ResourceStringResolver.GetString(358875527), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -605,12 +605,12 @@ Public Class SpreadsheetImportForm2
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358691074))
             resul = SF.ImportSuppliers(dataFornitori)
         Catch ex As Exception
-            Startup.GetMainForm().close()
+            Startup.GetMainForm().CloseWaitForm()
             resul = Windows.Forms.DialogResult.Abort
             Dim lt1 As New ErrorReporter(ResourceStringResolver.GetString(358879128), ex, ResourceStringResolver.GetString(358634157))
             lt1.ShowErrorDialog(True)
         End Try
-        Startup.GetMainForm().close()
+        Startup.GetMainForm().CloseWaitForm()
         'controlli per vedere se prosegue o si ferma
         If resul = Windows.Forms.DialogResult.Cancel Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358875568), ResourceStringResolver.GetString(358875527), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -630,12 +630,12 @@ Public Class SpreadsheetImportForm2
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358690850))
             resul = SF.ImportSizes()
         Catch ex As Exception
-            Startup.GetMainForm().close()
+            Startup.GetMainForm().CloseWaitForm()
             resul = Windows.Forms.DialogResult.Abort
             Dim lt1 As New ErrorReporter(ResourceStringResolver.GetString(358878891), ex, ResourceStringResolver.GetString(358634157))
             lt1.ShowErrorDialog(True)
         End Try
-        Startup.GetMainForm().close()
+        Startup.GetMainForm().CloseWaitForm()
         'controlli per vedere se prosegue o si ferma
         If resul = Windows.Forms.DialogResult.Cancel Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358875568), ResourceStringResolver.GetString(358875527), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -655,12 +655,12 @@ Public Class SpreadsheetImportForm2
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358694880))
             resul = SF.ImportColors()
         Catch ex As Exception
-            Startup.GetMainForm().close()
+            Startup.GetMainForm().CloseWaitForm()
             resul = Windows.Forms.DialogResult.Abort
             Dim lt1 As New ErrorReporter(ResourceStringResolver.GetString(358878643), ex, ResourceStringResolver.GetString(358634157))
             lt1.ShowErrorDialog(True)
         End Try
-        Startup.GetMainForm().close()
+        Startup.GetMainForm().CloseWaitForm()
 
         'controlli per vedere se prosegue o si ferma
         If resul = Windows.Forms.DialogResult.Cancel Then
@@ -681,12 +681,12 @@ Public Class SpreadsheetImportForm2
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358694720))
             resul = SF.ImportCoppe()
         Catch ex As Exception
-            Startup.GetMainForm().close()
+            Startup.GetMainForm().CloseWaitForm()
             resul = Windows.Forms.DialogResult.Abort
             Dim lt1 As New ErrorReporter(ResourceStringResolver.GetString(358878557), ex, ResourceStringResolver.GetString(358634157))
             lt1.ShowErrorDialog(True)
         End Try
-        Startup.GetMainForm().close()
+        Startup.GetMainForm().CloseWaitForm()
 
         'controlli per vedere se prosegue o si ferma
         If resul = Windows.Forms.DialogResult.Cancel Then
@@ -707,12 +707,12 @@ Public Class SpreadsheetImportForm2
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358694528))
             resul = SF.ImportGenders()
         Catch ex As Exception
-            Startup.GetMainForm().close()
+            Startup.GetMainForm().CloseWaitForm()
             resul = Windows.Forms.DialogResult.Abort
             Dim lt1 As New ErrorReporter(ResourceStringResolver.GetString(358878295), ex, ResourceStringResolver.GetString(358634157))
             lt1.ShowErrorDialog(True)
         End Try
-        Startup.GetMainForm().close()
+        Startup.GetMainForm().CloseWaitForm()
 
         'controlli per vedere se prosegue o si ferma
         If resul = Windows.Forms.DialogResult.Cancel Then
@@ -733,12 +733,12 @@ Public Class SpreadsheetImportForm2
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358878060))
             resul = SF.ImportCollections()
         Catch ex As Exception
-            Startup.GetMainForm().close()
+            Startup.GetMainForm().CloseWaitForm()
             resul = Windows.Forms.DialogResult.Abort
             Dim lt1 As New ErrorReporter(ResourceStringResolver.GetString(358878030), ex, ResourceStringResolver.GetString(358634157))
             lt1.ShowErrorDialog(True)
         End Try
-        Startup.GetMainForm().close()
+        Startup.GetMainForm().CloseWaitForm()
         'controlli per vedere se prosegue o si ferma
         If resul = Windows.Forms.DialogResult.Cancel Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358875568), ResourceStringResolver.GetString(358875527), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -760,7 +760,7 @@ Public Class SpreadsheetImportForm2
             ' are still shown.
             resul = SF.ImportArticles()
         Catch ex As Exception
-            Startup.GetMainForm().close()
+            Startup.GetMainForm().CloseWaitForm()
             Dim lt1 As New ErrorReporter(ResourceStringResolver.GetString(358877771), ex, ResourceStringResolver.GetString(358877574))
             lt1.ShowErrorDialog(True)
         End Try
@@ -777,7 +777,7 @@ Public Class SpreadsheetImportForm2
                 messaggio &= ResourceStringResolver.GetString(358877506)
             End If
             messaggio &= ResourceStringResolver.GetString(358868156)
-            Startup.GetMainForm().close()
+            Startup.GetMainForm().CloseWaitForm()
             If XtraMessageBox.Show(messaggio, ResourceStringResolver.GetString(358868121), MessageBoxButtons.YesNo, MessageBoxIcon.Error) = Windows.Forms.DialogResult.Yes Then
                 SaveDialog.Filter = ResourceStringResolver.GetString(358824271)
                 SaveDialog.FileName = ResourceStringResolver.GetString(358877355)
@@ -809,7 +809,7 @@ Public Class SpreadsheetImportForm2
 
         ' A failure here is ignored so the summary is always shown.
         Try
-            Startup.GetMainForm().close()
+            Startup.GetMainForm().CloseWaitForm()
         Catch
 
         End Try
@@ -859,7 +859,7 @@ Public Class SpreadsheetImportForm2
         End If
     End Sub
     Private Sub SpreadsheetImportForm2_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        Startup.GetMainForm().close()
+        Startup.GetMainForm().CloseWaitForm()
 
     End Sub
 

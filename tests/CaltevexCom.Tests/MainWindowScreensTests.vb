@@ -1,4 +1,4 @@
-' The main window and the screens it opens (documents, order manager, log, setup, configuration, appointments), opened behind the licence check as the program opens them.
+' The main window and the screens it opens (documents, order manager, log, setup, configuration, appointments, the article import window), opened behind the licence check as the program opens them.
 
 Public Class MainWindowScreensTests
 
@@ -218,6 +218,41 @@ Public Class MainWindowScreensTests
             Assert.Contains(LicenseService.getCurrentLicenseStatus().ToString(), licence)
         Finally
             main.Hide()
+        End Try
+    End Sub
+
+    ' Job: the article import tile: its wizard, given a spreadsheet's path and finished, opens the import window on the sheet,
+    ' whose value column offers the sheet's columns (after the fixed value) to map. The maps themselves are found by the
+    ' hidden criterion 358681252, where an import stops.
+    <Fact>
+    Public Sub ArticleImportTileShowsTheSheetsColumns()
+        StartBehindTheLicence()
+        Dim sheet = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-articles-" & Guid.NewGuid().ToString("N") & ".xlsx")
+        Using book As New DevExpress.Spreadsheet.Workbook()
+            book.Worksheets(0)(0, 0).Value = "Codice" : book.Worksheets(0)(0, 1).Value = "Descrizione" : book.Worksheets(0)(0, 2).Value = "Prezzo"
+            book.Worksheets(0)(1, 0).Value = "A1" : book.Worksheets(0)(1, 1).Value = "Vaso" : book.Worksheets(0)(1, 2).Value = 12.5
+            book.SaveDocument(sheet)
+        End Using
+        Dim main As New MainForm2()
+        Try
+            Using answers = AnswerMessages()
+                main.Show()
+                Application.DoEvents()
+                OnDialog(Of ImportWizardForm)(Sub(w)
+                                                  w.WizardControl1.GoNext()
+                                                  w.GetFileEdit().EditValue = sheet
+                                                  w.WizardControl1.GoNext()
+                                                  w.WizardControl1.Finish()
+                                              End Sub)
+                ClickTile(main, main.Tile73)
+            End Using
+            Using f = Application.OpenForms.OfType(Of SpreadsheetImportForm2)().Single()
+                Assert.True(f.Visible)
+                Assert.Equal({ResourceStringResolver.GetString(358760522), "Codice", "Descrizione", "Prezzo"}, DirectCast(f.LookupEditor.DataSource, XPCollection).Cast(Of memMaps.campiDaImportare)().Select(Function(c) c.descrizione))
+            End Using
+        Finally
+            main.Hide()
+            IO.File.Delete(sheet)
         End Try
     End Sub
 
