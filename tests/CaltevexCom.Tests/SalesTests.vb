@@ -305,17 +305,10 @@ Public Class SalesTests
     <Fact>
     Public Sub InvoiceFromTheTillIsIssuedWithTheSaleRows()
         WithTill(Sub(till, dir)
-            Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
-            till.LoadClient(customer.gid)
+            till.LoadClient(New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105).gid)
             AddLine(till, "A1")
             AddLine(till, "A2")
-            Using answers = AnswerMessages(), invoiceWindow As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), DocumentBuilder.eTipoDocumento.FATTURA, Guid.Empty)
-                OnDialog(Of DataEntryForm3)(Sub(f)
-                                                f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
-                                                f.GetInvoiceButton().PerformClick()
-                                            End Sub)
-                Assert.Equal(DialogResult.OK, invoiceWindow.ShowDialog(till.ParentForm))
-            End Using
+            IssueFromWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, AddressOf PickInvoiceType)
             Using uow As New UnitOfWork()
                 Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
                 Assert.Equal("Rossi", invoice.idCliente.descrizione)
@@ -368,14 +361,10 @@ Public Class SalesTests
     <Fact>
     Public Sub DeliveryNoteFromTheTillBehindItsGateKeepsTheSaleRows()
         WithTill(Sub(till, dir)
-            Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
-            till.LoadClient(customer.gid)
+            till.LoadClient(New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105).gid)
             AddLine(till, "A1")
             AddLine(till, "A3")
-            Using answers = AnswerMessages(), note As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), DocumentBuilder.eTipoDocumento.DeliveryNote, Guid.Empty)
-                OnDialog(Of DataEntryForm3)(Sub(f) f.GetInvoiceButton().PerformClick())
-                Assert.Equal(DialogResult.OK, note.ShowDialog(till.ParentForm))
-            End Using
+            IssueFromWindow(till, DocumentBuilder.eTipoDocumento.DeliveryNote)
             Using uow As New UnitOfWork()
                 Dim saved = Assert.Single(New XPCollection(Of savedDocTes)(uow))
                 Assert.Equal(("Rossi", DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote)), (saved.idCliente.descrizione, saved.tipoDoc))
@@ -386,13 +375,13 @@ Public Class SalesTests
     End Sub
 
     ' Opens the invoice (or delivery) window on the till's sale to its customer, as the till does once its check passes, and
-    ' saves it with its invoice button after fill, answering the messages; gives the number the window showed.
-    Private Shared Function IssueFromWindow(till As ctlEmissioneDocumento, kind As DocumentBuilder.eTipoDocumento, fill As Action(Of DataEntryForm3)) As String
+    ' saves it with its invoice button after fill (if any), answering the messages; gives the number the window showed.
+    Private Shared Function IssueFromWindow(till As ctlEmissioneDocumento, kind As DocumentBuilder.eTipoDocumento, Optional fill As Action(Of DataEntryForm3) = Nothing) As String
         Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
         Dim shown As String = Nothing
         Using answers = AnswerMessages(), window As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), kind, Guid.Empty)
             OnDialog(Of DataEntryForm3)(Sub(f)
-                                            fill(f)
+                                            fill?.Invoke(f)
                                             shown = f.GetTextEdit1().Text
                                             f.GetInvoiceButton().PerformClick()
                                         End Sub)
