@@ -145,7 +145,7 @@ Partial Public NotInheritable Class RepairEditForm
         End If
     End Sub
 
-    Private Sub RemoveArticleClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RemoveArticleClick(ByVal sender As Object, ByVal e As EventArgs) Handles DeleteButtonEdit.ButtonClick
         ''recupero la riga selezionata nella griglia
         Dim Det As clsRiparazioneArticolo = ViewHelpers.GetFocusedRow(Of clsRiparazioneArticolo)(GetRecordsGridView)
         If Det IsNot Nothing Then

@@ -55,6 +55,8 @@ Partial Public NotInheritable Class RepairEditForm
         Me.SetDateColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetAmountColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetCodeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.DeleteColumn = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.DeleteButtonEdit = New DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit()
         Me.SetGroupLookup(New DevExpress.XtraEditors.LookUpEdit())
         Me.SetGroupsCollection(New DevExpress.Xpo.XPCollection(Me._components))
         Me.SetSearchButton(New DevExpress.XtraEditors.SimpleButton())
@@ -375,11 +377,11 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetGridHost().MainView = Me.GetRecordsGridView()
         Me.GetGridHost().MenuManager = Me.GetBarManager()
         Me.GetGridHost().Name = ResourceStringResolver.GetString(358725468)
-        Me.GetGridHost().RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.GetNameRepositoryEdit()})
+        Me.GetGridHost().RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.GetNameRepositoryEdit(), Me.DeleteButtonEdit})
         Me.GetGridHost().Size = New System.Drawing.Size(916, 467)
         Me.GetGridHost().TabIndex = 4
         Me.GetGridHost().ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GetRecordsGridView()})
-        Me.GetRecordsGridView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetTotalColumn(), Me.GetIdColumn(), Me.GetNameColumn(), Me.GetStatusColumn(), Me.GetDateColumn(), Me.GetAmountColumn(), Me.GetCodeColumn()})
+        Me.GetRecordsGridView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetTotalColumn(), Me.GetIdColumn(), Me.GetNameColumn(), Me.GetStatusColumn(), Me.GetDateColumn(), Me.GetAmountColumn(), Me.GetCodeColumn(), Me.DeleteColumn})
         Me.GetRecordsGridView().GridControl = Me.GetGridHost()
         Me.GetRecordsGridView().Name = ResourceStringResolver.GetString(358725451)
         Me.GetRecordsGridView().OptionsView.ShowFooter = True
@@ -429,6 +431,15 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetCodeColumn().Visible = True
         Me.GetCodeColumn().VisibleIndex = 4
         Me.GetCodeColumn().Width = 203
+        Me.DeleteColumn.ColumnEdit = Me.DeleteButtonEdit
+        Me.DeleteColumn.Name = "DeleteColumn"
+        Me.DeleteColumn.Visible = True
+        Me.DeleteColumn.VisibleIndex = 5
+        Me.DeleteColumn.Width = 40
+        Me.DeleteButtonEdit.AutoHeight = False
+        Me.DeleteButtonEdit.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
+        Me.DeleteButtonEdit.Name = "DeleteButtonEdit"
+        Me.DeleteButtonEdit.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.HideTextEditor
         Me.GetGroupLookup().DataBindings.Add(New System.Windows.Forms.Binding(ResourceStringResolver.GetString(358793286), Me.GetPersonsCollection(), ResourceStringResolver.GetString(358919882), True))
         Me.GetGroupLookup().Location = New System.Drawing.Point(586, 185)
         Me.GetGroupLookup().MenuManager = Me.GetBarManager()
