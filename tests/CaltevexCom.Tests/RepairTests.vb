@@ -278,10 +278,9 @@ Public Class RepairTests
         End Using
     End Sub
 
-    ' Repair card (Add): two articles typed by their description in the card's quick entry are saved as the repair's rows,
-    ' with their prices, and make its totals.
-    <Fact>
-    Public Sub ArticlesAddedToANewRepairAreSavedAsItsRows()
+    ' A repair added on a fresh store with two articles (V1 at 61, B1 at 24.4), typed by their description in the card's
+    ' quick entry.
+    Private Shared Sub AddRepairWithTwoArticles()
         UseFreshStore()
         Using uow As New UnitOfWork()
             Dim glass As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "V1", .descrizione = "Vetro display", .listinoVendita = 50D, .listinoVenditaIvato = 61D}
@@ -294,6 +293,13 @@ Public Class RepairTests
                           f.GetClearButton().PerformClick()
                       Next
                   End Sub)
+    End Sub
+
+    ' Repair card (Add): two articles typed by their description in the card's quick entry are saved as the repair's rows,
+    ' with their prices, and make its totals.
+    <Fact>
+    Public Sub ArticlesAddedToANewRepairAreSavedAsItsRows()
+        AddRepairWithTwoArticles()
         Using uow As New UnitOfWork()
             Dim repair = Assert.Single(New XPCollection(Of riparazione)(uow))
             Dim rows = New XPCollection(Of riparazioneRiga)(uow).OrderBy(Function(r) r.idArticolo).ToList()
@@ -301,6 +307,32 @@ Public Class RepairTests
             Assert.Equal({24.4D, 61D}, rows.Select(Function(r) r.listinoIvato))
             Assert.All(rows, Sub(r) Assert.Equal(repair.gid, r.riparazione.gid))
             Assert.Equal(85.4D, repair.importoIvato)
+        End Using
+    End Sub
+
+    ' Repair card (Edit): of a repair saved with two articles, the one removed with its row's delete button goes from the
+    ' store on saving; the other stays.
+    <Fact>
+    Public Sub ArticleRemovedWithItsRowButtonIsDeletedOnSaving()
+        AddRepairWithTwoArticles()
+        Dim removed As String = Nothing
+        OnRepairsPage(Sub(page)
+                          OnDialog(Of RepairEditForm)(Sub(f)
+                                                          f.GetStateLookup().EditValue = New XPCollection(Of cliente)(f.DataSession).Single().gid
+                                                          EditWindowFieldsTests.Typed(f.GetReviewDateEdit(), Today.AddDays(7))
+                                                          EditWindowFieldsTests.Typed(f.GetNameEdit(), "Schermo rotto")
+                                                          removed = CType(f.GetRecordsGridView().GetRow(0), clsRiparazioneArticolo).idArticolo
+                                                          Dim table = Controls(f.GetGridHost()).OfType(Of DataGridView)().Single()
+                                                          table.CurrentCell = table(table.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Tag Is f.DeleteColumn).Index, 0)
+                                                          table.BeginEdit(True)
+                                                          CType(f.GetRecordsGridView().ActiveEditor, ButtonEdit).PerformClick(f.DeleteButtonEdit.Buttons(0))
+                                                          f.ConfirmDialog()
+                                                          If f.DialogResult <> DialogResult.OK Then f.Close()
+                                                      End Sub)
+                          page.EditButton.PerformClick()
+                      End Sub)
+        Using uow As New UnitOfWork()
+            Assert.NotEqual(removed, Assert.Single(New XPCollection(Of riparazioneRiga)(uow)).idArticolo)
         End Using
     End Sub
 
