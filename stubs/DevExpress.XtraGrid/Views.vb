@@ -189,7 +189,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private ReadOnly _sortColumns As New List(Of GridColumn)
         Private _filter As CriteriaOperator
         Private _findText As String = ""
-        Private _lock As Integer, _refreshing As Boolean
+        Private _lock As Integer, _refreshing As Boolean, _autoColumns As Boolean
         Private _focused As Integer = NoRow
         Private _dirtyRow As Integer = NoRow
         Private _editor As BaseEdit, _editRow As Integer, _editColumn As GridColumn
@@ -294,6 +294,12 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
             bl = TryCast(_list, IBindingList)
             If bl IsNot Nothing Then AddHandler bl.ListChanged, AddressOf OnListChanged
+            ' Columns made from an earlier list whose fields this one lacks (a DataSet's tables, before its DataMember
+            ' names one) give way to this list's own.
+            If _autoColumns AndAlso _list IsNot Nothing AndAlso Columns.Any(Function(c) ListProperties().Find(c.FieldName, True) Is Nothing) Then
+                _autoColumns = False
+                Columns.Clear()
+            End If
             LayoutChanged()
             RefreshData()
         End Sub
@@ -308,14 +314,19 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
-        Private Sub PopulateColumns()
+        Private Function ListProperties() As PropertyDescriptorCollection
             Dim props = ListBindingHelper.GetListItemProperties(_list)
             If props.Count = 0 AndAlso _list.Count > 0 Then props = TypeDescriptor.GetProperties(_list(0))
+            Return props
+        End Function
+
+        Private Sub PopulateColumns()
             _lock += 1
-            For Each pd As PropertyDescriptor In props
+            For Each pd As PropertyDescriptor In ListProperties()
                 Columns.Add(New GridColumn() With {.FieldName = pd.Name, .Name = "col" & pd.Name, .VisibleIndex = Columns.Count})
             Next
             _lock -= 1
+            _autoColumns = True
             LayoutChanged()
         End Sub
 
