@@ -334,13 +334,14 @@ Friend NotInheritable Class AppPaths
         Return rv
     End Function
 
-    ''' <summary>The report subtypes of the reports table (compared in upper case).</summary>
-    Friend Const SOTTOTIPO_REPORT_LBL_EAN As String = "LBL_EAN"
-    Friend Const SOTTOTIPO_REPORT_LBL_FRONT As String = "LBL_FRONT"
-    Friend Const SOTTOTIPO_REPORT_STAMPA_SCONTRINO As String = "STAMPA_SCONTRINO"
-    Friend Const SOTTOTIPO_REPORT_STAMPA_SCONTRINO_NO_SCONTO As String = "STAMPA_SCONTRINO_NO_SCONTO"
-    Friend Const SOTTOTIPO_REPORT_STAMPA_SCONTRINO_CORTESIA As String = "STAMPA_SCONTRINO_CORTESIA"
-    Friend Const SOTTOTIPO_REPORT_STATIS_VEND_PER_PRODUTT As String = "STATIS_VEND_PER_PRODUTT"
+    ''' <summary>The report subtypes of the reports table: the ReportTypeResolver.eTIPI_REPORT values its subtype column holds,
+    ''' as the column gives them back (a DataColumn of an enum type stores the enum's number).</summary>
+    Friend Shared ReadOnly SOTTOTIPO_REPORT_LBL_EAN As String = CInt(ReportTypeResolver.eTIPI_REPORT.BARCODE).ToString()
+    Friend Shared ReadOnly SOTTOTIPO_REPORT_LBL_FRONT As String = CInt(ReportTypeResolver.eTIPI_REPORT.FRONTALINI).ToString()
+    Friend Shared ReadOnly SOTTOTIPO_REPORT_STAMPA_SCONTRINO As String = CInt(ReportTypeResolver.eTIPI_REPORT.SCONTRINO).ToString()
+    Friend Shared ReadOnly SOTTOTIPO_REPORT_STAMPA_SCONTRINO_NO_SCONTO As String = CInt(ReportTypeResolver.eTIPI_REPORT.SCONTRINO_NO_SCONTI).ToString()
+    Friend Shared ReadOnly SOTTOTIPO_REPORT_STAMPA_SCONTRINO_CORTESIA As String = CInt(ReportTypeResolver.eTIPI_REPORT.SCONTRINO_DI_CORTESIA).ToString()
+    Friend Shared ReadOnly SOTTOTIPO_REPORT_STATIS_VEND_PER_PRODUTT As String = CInt(ReportTypeResolver.eTIPI_REPORT.STATIS_VEND_PER_PROD).ToString()
 
     Public Enum PrintMode
         PRINT

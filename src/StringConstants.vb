@@ -49,10 +49,11 @@ End Class
 
 Friend NotInheritable Class SQLCostanti
     ' Columns of the layouts' table that ReportDataBuilder.CreateDataSet builds (hidden names): the layout's own file (none for
-    ' a built-in one), its model file name and its kind (the name of its layouts' folder). That table has no subtype column.
+    ' a built-in one), its model file name, its subtype (the ReportTypeResolver.eTIPI_REPORT it is) and its kind (the name of
+    ' its layouts' folder).
     Public Shared ReadOnly DBT_Reports_IDReport As String = ResourceStringResolver.GetString(358710718)
     Public Shared ReadOnly DBT_Reports_PathFile As String = ResourceStringResolver.GetString(358710689)
-    Public Const DBT_Reports_SottotipoReport As String = "DBT_Reports_SottotipoReport"
+    Public Shared ReadOnly DBT_Reports_SottotipoReport As String = ResourceStringResolver.GetString(358710675)
     Public Shared ReadOnly DBT_Reports_TipoReport As String = ResourceStringResolver.GetString(358686388)
     Public Const PRM_NOMETITOLARITRATT As String = "PRM_NOMETITOLARITRATT"
     Public Const PRM_RAGSOCTITOLARITRATT As String = "PRM_RAGSOCTITOLARITRATT"

@@ -267,6 +267,32 @@ Public Class ReportScreensTests
         End Using
     End Sub
 
+    ' Print layouts: the grid shows the layouts' table, its file and kind columns hidden; a barcode label's and a receipt's layout
+    ' files, listed as LoadReportFiles lists them, open in the designer from the open button, each with its own layout.
+    <Fact>
+    Public Sub PrintLayoutsOpenTheLayoutFilesOfALabelAndAReceipt()
+        StartWithMainWindow()
+        Using f As New DocumentPrintForm()
+            f.Show() : Application.DoEvents()
+            Assert.Equal({358685094, 358710689, 358710675}.Select(Function(id) ResourceStringResolver.GetString(id)), f.ItemsGridView.Columns.Where(Function(c) c.Visible).Select(Function(c) c.FieldName))
+            Assert.Contains(OpenLayoutFile(f, AppPaths.DocumentKind.ARTICOLI, 358710272, New rptBarCode(Nothing), "Etichette del negozio"), Function(d) d.StartsWith("XRDesignRibbonForm") AndAlso d.Contains("Etichette del negozio"))
+            Assert.Contains(OpenLayoutFile(f, AppPaths.DocumentKind.SCONTRINO, 358710227, New rptScontrino(), "Scontrino del negozio"), Function(d) d.StartsWith("XRDesignRibbonForm") AndAlso d.Contains("Scontrino del negozio"))
+        End Using
+    End Sub
+
+    ' Saves a layout of the report, with a label of the text in its header, in its kind's folder; lists it as
+    ' ReportDataBuilder.LoadReportFiles does once a licence lets it list files (the type is what ReportTypeResolver.ParseReportType
+    ' reads from the class name, a hidden name, className) and opens it from the list; returns the windows that shows.
+    Private Shared Function OpenLayoutFile(f As DocumentPrintForm, kind As AppPaths.DocumentKind, className As Integer, report As DevExpress.XtraReports.UI.XtraReport, text As String) As List(Of String)
+        Dim file = ReportDataBuilder.ResolveText(text, kind)
+        report.Bands(DevExpress.XtraReports.UI.BandKind.ReportHeader).Controls.Add(New DevExpress.XtraReports.UI.XRLabel With {.Text = text})
+        report.SaveLayout(file)
+        Dim type = ReportTypeResolver.ParseReportType(ResourceStringResolver.GetString(className))
+        DirectCast(f.ItemsGrid.DataSource, Data.DataSet).Tables(0).Rows.Add(kind.ToString(), Path.GetFileNameWithoutExtension(file), file, ReportTypeResolver.GetReportFileName(type), type)
+        f.ItemsGridView.FocusedRowHandle = f.ItemsGridView.RowCount - 1
+        Return DialogsDuring(Sub() f.OpenButton.PerformClick())
+    End Function
+
     ' Rental options: the article window opens the dialog with the article's VAT code; entering the gross price fills the net one.
     <Fact>
     Public Sub RentalOptionsFormWorksOutTheNetPrice()
