@@ -85,8 +85,9 @@ End Class
 
 ' The sales-by-supplier-and-brand queries (frmVendutoPerFornitoreEMarca): the invoiced article rows between two dates,
 ' summed by supplier and brand (whereScadenzaPrev) or by article too (whereScadenzaCons), in the order of the columns of
-' VendutoPerFornitoreEMarca (...WIthBarCode: the bar code first); whereFornitori, appended, keeps one supplier. The
-' caller names the start and end dates alike, so the values are taken by position: start, end, payment text, supplier.
+' VendutoPerFornitoreEMarca (...WIthBarCode: the bar code first), whose last are the supplier's code and name and the
+' article's bar code (none when summed by brand); whereFornitori, appended, keeps one supplier. The caller names the start
+' and end dates alike, so the values are taken by position: start, end, payment text, supplier.
 Friend NotInheritable Class mdb
     Public Const DBSCADENZARIO_DATA_DEL_PAGAMENTO As String = "DBSCADENZARIO_DATA_DEL_PAGAMENTO"
     Public Const GETDATA_DATA_FINE_FINE_MESE_PREVISIONE_PAGAMENTO As String = "GETDATA_DATA_FINE_FINE_MESE_PREVISIONE_PAGAMENTO"
@@ -95,14 +96,15 @@ Friend NotInheritable Class mdb
     Private Const venduto As String = "f.idFornitore, f.descrizione, p.descrizione, " &
         "CASE WHEN SUM(v.listino) <> 0 THEN 100 * (SUM(v.listino) - SUM(v.euro)) / SUM(v.listino) ELSE 0 END, SUM(v.listino) - SUM(v.euro), " &
         "SUM(v.euro), SUM(v.giacenza), NULL, SUM(v.quantita), SUM(v.netto), " &
-        "CASE WHEN SUM(v.quantita) <> 0 THEN SUM(v.euro) / SUM(v.quantita) ELSE 0 END, p.idProduttore, f.idFornitore, MAX(v.obsoleto) " &
-        "FROM (SELECT a.gid, a.idArticolo, a.fornitore, a.idProduttore, a.giacenza, a.fuoriAssortimento AS obsoleto, SUM(r.Qta) AS quantita, " &
+        "CASE WHEN SUM(v.quantita) <> 0 THEN SUM(v.euro) / SUM(v.quantita) ELSE 0 END, p.idProduttore, f.idFornitore, MAX(v.obsoleto), " &
+        "f.idFornitore, f.descrizione, "
+    Private Const vendutoDa As String = "FROM (SELECT a.gid, a.idArticolo, a.fornitore, a.idProduttore, a.giacenza, a.fuoriAssortimento AS obsoleto, SUM(r.Qta) AS quantita, " &
         "SUM(r.Qta * r.listinoIvato) AS listino, SUM(r.Qta * r.listinoNettoIvato) AS euro, SUM(r.Qta * r.listinoNetto) AS netto " &
         "FROM docRig r JOIN docTes d ON d.gid = r.idDocTes JOIN articolo a ON a.gid = r.idArticolo " &
         "WHERE d.dataDoc >= ? AND d.dataDoc <= ? AND d.modalitaPagamento = ? GROUP BY a.gid) v " &
         "LEFT JOIN fornitore f ON f.gid = v.fornitore LEFT JOIN produttori p ON p.gid = v.idProduttore "
-    Public Const whereScadenzaCons As String = "SELECT v.idArticolo, " & venduto & "GROUP BY f.gid, p.gid, v.gid HAVING COUNT(*) > 0"
-    Public Const whereScadenzaPrev As String = "SELECT " & venduto & "GROUP BY f.gid, p.gid HAVING COUNT(*) > 0"
+    Public Const whereScadenzaCons As String = "SELECT v.idArticolo, " & venduto & "v.idArticolo " & vendutoDa & "GROUP BY f.gid, p.gid, v.gid HAVING COUNT(*) > 0"
+    Public Const whereScadenzaPrev As String = "SELECT " & venduto & "NULL " & vendutoDa & "GROUP BY f.gid, p.gid HAVING COUNT(*) > 0"
 End Class
 
 Friend NotInheritable Class ApliNero

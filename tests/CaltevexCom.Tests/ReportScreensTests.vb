@@ -114,8 +114,8 @@ Public Class ReportScreensTests
     End Function
 
     ' Sales by supplier and brand: on opening (this year up to today) the grid holds the invoiced article rows summed by supplier
-    ' and brand (the receipts left out), with their quantity and amount in the grid's columns; with "more detail" a row per
-    ' article, under its code; a supplier picked keeps its rows.
+    ' and brand (the receipts left out), with the supplier's code and name, the brand, quantity and amount in the grid's columns;
+    ' with "more detail" a row per article, with its bar code; a supplier picked keeps its rows.
     <Fact>
     Public Sub SalesBySupplierAndBrandSumsTheInvoicedRows()
         Using OwnSettings()
@@ -125,14 +125,14 @@ Public Class ReportScreensTests
             Using f = OpenAsTheMainWindowDoes(Of frmVendutoPerFornitoreEMarca)(fault)
                 Dim v = f.GridView
                 Dim rows = Function() Enumerable.Range(0, v.RowCount).Select(
-                               Function(i) String.Format(Globalization.CultureInfo.InvariantCulture, "{0} {1} {2} {3:0.00} {4}", v.GetRowCellValue(i, "codice"), v.GetRowCellValue(i, f.SecondDataColumn), v.GetRowCellValue(i, f.FourthDataColumn), v.GetRowCellValue(i, f.TenthDataColumn), If(DirectCast(v.GetRow(i), ViewRecord)(0), ""))).OrderBy(Function(x) x).ToList()
+                               Function(i) String.Format(Globalization.CultureInfo.InvariantCulture, "{0} {1} {2} {3} {4:0.00} {5}", v.GetRowCellValue(i, f.FirstDataColumn), v.GetRowCellValue(i, f.ThirdDataColumn), v.GetRowCellValue(i, f.SecondDataColumn), v.GetRowCellValue(i, f.FourthDataColumn), v.GetRowCellValue(i, f.TenthDataColumn), v.GetRowCellValue(i, f.NinthDataColumn)).TrimEnd()).OrderBy(Function(x) x).ToList()
                 Assert.Null(fault)
-                Assert.Equal({"7 Marca A 2 24.40 7", "7 Marca B 1 24.40 7", "8 Marca A 3 18.30 8"}, rows())
+                Assert.Equal({"7 Fornitore Sette Marca A 2 24.40", "7 Fornitore Sette Marca B 1 24.40", "8 Fornitore Otto Marca A 3 18.30"}, rows())
                 f.BarcodeCheckBox.Checked = True
                 f.RefreshButton.PerformClick()
-                Assert.Equal({"7 Marca A 2 24.40 ART1", "7 Marca B 1 24.40 ART2", "8 Marca A 3 18.30 ART3"}, rows())
+                Assert.Equal({"7 Fornitore Sette Marca A 2 24.40 ART1", "7 Fornitore Sette Marca B 1 24.40 ART2", "8 Fornitore Otto Marca A 3 18.30 ART3"}, rows())
                 Assert.Null(FaultWhile(Sub() f.SupplierLookUp.EditValue = 8))
-                Assert.Equal({"8 Marca A 3 18.30 ART3"}, rows())
+                Assert.Equal({"8 Fornitore Otto Marca A 3 18.30 ART3"}, rows())
             End Using
         End Using
     End Sub
