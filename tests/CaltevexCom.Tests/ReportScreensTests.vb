@@ -114,8 +114,8 @@ Public Class ReportScreensTests
     End Function
 
     ' Sales by supplier and brand: on opening (this year up to today) the grid holds the invoiced article rows summed by supplier
-    ' and brand (the receipts left out), with their quantity and amount in the grid's columns; with "more detail" a row per
-    ' article, under its code; a supplier picked keeps its rows.
+    ' and brand (the receipts left out), with the supplier's code and name, the brand, quantity and amount in the grid's columns;
+    ' with "more detail" a row per article, with its bar code; a supplier picked keeps its rows.
     <Fact>
     Public Sub SalesBySupplierAndBrandSumsTheInvoicedRows()
         Using OwnSettings()
@@ -125,14 +125,14 @@ Public Class ReportScreensTests
             Using f = OpenAsTheMainWindowDoes(Of frmVendutoPerFornitoreEMarca)(fault)
                 Dim v = f.GridView
                 Dim rows = Function() Enumerable.Range(0, v.RowCount).Select(
-                               Function(i) String.Format(Globalization.CultureInfo.InvariantCulture, "{0} {1} {2} {3:0.00} {4}", v.GetRowCellValue(i, "codice"), v.GetRowCellValue(i, f.SecondDataColumn), v.GetRowCellValue(i, f.FourthDataColumn), v.GetRowCellValue(i, f.TenthDataColumn), If(DirectCast(v.GetRow(i), ViewRecord)(0), ""))).OrderBy(Function(x) x).ToList()
+                               Function(i) String.Format(Globalization.CultureInfo.InvariantCulture, "{0} {1} {2} {3} {4:0.00} {5}", v.GetRowCellValue(i, f.FirstDataColumn), v.GetRowCellValue(i, f.ThirdDataColumn), v.GetRowCellValue(i, f.SecondDataColumn), v.GetRowCellValue(i, f.FourthDataColumn), v.GetRowCellValue(i, f.TenthDataColumn), v.GetRowCellValue(i, f.NinthDataColumn)).TrimEnd()).OrderBy(Function(x) x).ToList()
                 Assert.Null(fault)
-                Assert.Equal({"7 Marca A 2 24.40 7", "7 Marca B 1 24.40 7", "8 Marca A 3 18.30 8"}, rows())
+                Assert.Equal({"7 Fornitore Sette Marca A 2 24.40", "7 Fornitore Sette Marca B 1 24.40", "8 Fornitore Otto Marca A 3 18.30"}, rows())
                 f.BarcodeCheckBox.Checked = True
                 f.RefreshButton.PerformClick()
-                Assert.Equal({"7 Marca A 2 24.40 ART1", "7 Marca B 1 24.40 ART2", "8 Marca A 3 18.30 ART3"}, rows())
+                Assert.Equal({"7 Fornitore Sette Marca A 2 24.40 ART1", "7 Fornitore Sette Marca B 1 24.40 ART2", "8 Fornitore Otto Marca A 3 18.30 ART3"}, rows())
                 Assert.Null(FaultWhile(Sub() f.SupplierLookUp.EditValue = 8))
-                Assert.Equal({"8 Marca A 3 18.30 ART3"}, rows())
+                Assert.Equal({"8 Fornitore Otto Marca A 3 18.30 ART3"}, rows())
             End Using
         End Using
     End Sub
@@ -266,6 +266,32 @@ Public Class ReportScreensTests
             Assert.Contains(shown, Function(d) d.Contains("Report non supportato."))
         End Using
     End Sub
+
+    ' Print layouts: the grid shows the layouts' table, its file and kind columns hidden; a barcode label's and a receipt's layout
+    ' files, listed as LoadReportFiles lists them, open in the designer from the open button, each with its own layout.
+    <Fact>
+    Public Sub PrintLayoutsOpenTheLayoutFilesOfALabelAndAReceipt()
+        StartWithMainWindow()
+        Using f As New DocumentPrintForm()
+            f.Show() : Application.DoEvents()
+            Assert.Equal({358685094, 358710689, 358710675}.Select(Function(id) ResourceStringResolver.GetString(id)), f.ItemsGridView.Columns.Where(Function(c) c.Visible).Select(Function(c) c.FieldName))
+            Assert.Contains(OpenLayoutFile(f, AppPaths.DocumentKind.ARTICOLI, 358710272, New rptBarCode(Nothing), "Etichette del negozio"), Function(d) d.StartsWith("XRDesignRibbonForm") AndAlso d.Contains("Etichette del negozio"))
+            Assert.Contains(OpenLayoutFile(f, AppPaths.DocumentKind.SCONTRINO, 358710227, New rptScontrino(), "Scontrino del negozio"), Function(d) d.StartsWith("XRDesignRibbonForm") AndAlso d.Contains("Scontrino del negozio"))
+        End Using
+    End Sub
+
+    ' Saves a layout of the report, with a label of the text in its header, in its kind's folder; lists it as
+    ' ReportDataBuilder.LoadReportFiles does once a licence lets it list files (the type is what ReportTypeResolver.ParseReportType
+    ' reads from the class name, a hidden name, className) and opens it from the list; returns the windows that shows.
+    Private Shared Function OpenLayoutFile(f As DocumentPrintForm, kind As AppPaths.DocumentKind, className As Integer, report As DevExpress.XtraReports.UI.XtraReport, text As String) As List(Of String)
+        Dim file = ReportDataBuilder.ResolveText(text, kind)
+        report.Bands(DevExpress.XtraReports.UI.BandKind.ReportHeader).Controls.Add(New DevExpress.XtraReports.UI.XRLabel With {.Text = text})
+        report.SaveLayout(file)
+        Dim type = ReportTypeResolver.ParseReportType(ResourceStringResolver.GetString(className))
+        DirectCast(f.ItemsGrid.DataSource, Data.DataSet).Tables(0).Rows.Add(kind.ToString(), Path.GetFileNameWithoutExtension(file), file, ReportTypeResolver.GetReportFileName(type), type)
+        f.ItemsGridView.FocusedRowHandle = f.ItemsGridView.RowCount - 1
+        Return DialogsDuring(Sub() f.OpenButton.PerformClick())
+    End Function
 
     ' Rental options: the article window opens the dialog with the article's VAT code; entering the gross price fills the net one.
     <Fact>
