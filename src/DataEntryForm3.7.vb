@@ -103,12 +103,14 @@ Partial NotInheritable Class DataEntryForm3
         gridView3 = NewView(gridControl1)
         AddItem(layoutControlGroup18, gridControl1, 0, 0).Size = New Size(880, 480)
 
-        dropDownButton1 = New DevExpress.XtraEditors.DropDownButton() With {.Text = "Preventivo"}
-        simpleButton2 = New DevExpress.XtraEditors.SimpleButton() With {.Text = "Nota di credito"}
-        simpleButton3 = New DevExpress.XtraEditors.SimpleButton() With {.Text = "Fattura"}
+        ' The credit note and invoice buttons sit in the action drop-down's popup (which OnSaveClicked closes first), as the
+        ' program's other drop-downs hold theirs: a disabled drop-down leaves neither to press.
+        simpleButton2 = New DevExpress.XtraEditors.SimpleButton() With {.Text = "Nota di credito", .Dock = DockStyle.Top}
+        simpleButton3 = New DevExpress.XtraEditors.SimpleButton() With {.Text = "Fattura", .Dock = DockStyle.Top}
+        Dim popup As New DevExpress.XtraBars.PopupControlContainer(_components) With {.Size = New Size(150, 46)}
+        popup.Controls.AddRange({simpleButton2, simpleButton3})
+        dropDownButton1 = New DevExpress.XtraEditors.DropDownButton() With {.Text = "Preventivo", .DropDownControl = popup}
         AddItem(_layoutControl.Root, dropDownButton1, 19, 0)
-        AddItem(_layoutControl.Root, simpleButton2, 19, 1)
-        AddItem(_layoutControl.Root, simpleButton3, 20, 0)
         AddHandler dropDownButton1.Click, AddressOf OnSaveClicked
         AddHandler simpleButton2.Click, AddressOf OnSaveClicked
         AddHandler simpleButton3.Click, AddressOf OnSaveClicked

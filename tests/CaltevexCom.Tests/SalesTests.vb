@@ -377,17 +377,22 @@ Public Class SalesTests
     ' Opens the invoice (or delivery) window on the till's sale to its customer, as the till does once its check passes, and
     ' saves it with its invoice button after fill (if any), answering the messages; gives the number the window showed.
     Private Shared Function IssueFromWindow(till As ctlEmissioneDocumento, kind As DocumentBuilder.eTipoDocumento, Optional fill As Action(Of DataEntryForm3) = Nothing) As String
-        Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
         Dim shown As String = Nothing
-        Using answers = AnswerMessages(), window As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), kind, Guid.Empty)
-            OnDialog(Of DataEntryForm3)(Sub(f)
-                                            fill?.Invoke(f)
-                                            shown = f.GetTextEdit1().Text
-                                            f.GetInvoiceButton().PerformClick()
-                                        End Sub)
-            Assert.Equal(DialogResult.OK, window.ShowDialog(till.ParentForm))
-        End Using
+        Assert.Equal(DialogResult.OK, InDocumentWindow(till, kind, Sub(f)
+                                                                        fill?.Invoke(f)
+                                                                        shown = f.GetTextEdit1().Text
+                                                                        f.GetInvoiceButton().PerformClick()
+                                                                    End Sub))
         Return shown
+    End Function
+
+    ' Opens that window and runs act in it, answering the messages; gives how the window closed.
+    Private Shared Function InDocumentWindow(till As ctlEmissioneDocumento, kind As DocumentBuilder.eTipoDocumento, act As Action(Of DataEntryForm3)) As DialogResult
+        Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
+        Using answers = AnswerMessages(), window As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), kind, Guid.Empty)
+            OnDialog(Of DataEntryForm3)(act)
+            Return window.ShowDialog(till.ParentForm)
+        End Using
     End Function
 
     Private Shared Sub PickInvoiceType(f As DataEntryForm3)
@@ -405,6 +410,29 @@ Public Class SalesTests
                 Assert.Equal({1, 2}, New XPCollection(Of docTes)(uow).Select(Function(d) d.numDoc).OrderBy(Function(n) n))
             End Using
             Assert.Equal(2, InvoiceController.LoadNextNumber())
+        End Sub)
+    End Sub
+
+    ' The invoice window's limit of three holds for every button that saves: with the invoice counter at 3 (three invoices,
+    ' 1 to 3) the window shows -1 with its action drop-down off, whose popup holds the credit note and invoice buttons, so
+    ' no button a user can reach (shown and enabled) saves a fourth.
+    <Fact>
+    Public Sub InvoiceWindowOverItsLimitLeavesNoButtonThatSaves()
+        WithTill(Sub(till, dir)
+            AddLine(till, "A1")
+            For i = 1 To 3
+                IssueFromWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, AddressOf PickInvoiceType)
+            Next
+            InDocumentWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, Sub(f)
+                                                                                PickInvoiceType(f)
+                                                                                For Each b In {f.GetActionDropDown(), f.GetCreditNoteButton(), f.GetInvoiceButton()}
+                                                                                    If b.CanSelect Then b.PerformClick()
+                                                                                Next
+                                                                                f.Close()
+                                                                            End Sub)
+            Using uow As New UnitOfWork()
+                Assert.Equal({1, 2, 3}, New XPCollection(Of docTes)(uow).Select(Function(d) d.numDoc).OrderBy(Function(n) n))
+            End Using
         End Sub)
     End Sub
 
