@@ -94,6 +94,11 @@ Friend NotInheritable Class ResourceStringResolver
     ''' (a hidden filter selects nothing). The label layouts listed by ArticlePrintForm.
     ''' </summary>
     Private Const RowFilterId As Integer = 358956197
+    ''' <summary>
+    ''' Read by Integer.ToString as a numeric format: "0", the number's own digits. ConfigurationForm.5's
+    ''' CreateInvoiceSeries formats the new series' number with it into its counter's key, so each series has its own.
+    ''' </summary>
+    Private Const NumberFormatId As Integer = 358954555
 
     Public Shared Function GetString(id As Integer) As String
         Dim number As String = id.ToString(Globalization.CultureInfo.InvariantCulture)
@@ -107,6 +112,7 @@ Friend NotInheritable Class ResourceStringResolver
         If FileFilterIds.Contains(id) Then Return number & "|*.*"
         If ServiceUrlIds.Contains(id) Then Return "http://" & number & ".invalid/"
         If id = RowFilterId Then Return "'" & number & "' = ''"
+        If id = NumberFormatId Then Return "0"
         Return number
     End Function
 

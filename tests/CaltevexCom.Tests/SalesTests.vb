@@ -436,26 +436,31 @@ Public Class SalesTests
         End Sub)
     End Sub
 
-    ' Job: an invoice of a series chosen in the invoice window is numbered from that series' own counter (at 7, it shows and
-    ' takes 8, and keeps its series) and moves that counter on, not the invoice counter.
+    ' Job: each invoice series made in the configuration window counts on its own: invoices of series B, A, then B, chosen in
+    ' the invoice window, are numbered 1, 1 and 2 from their series' counters, which they move on, not the invoice counter.
     <Fact>
     Public Sub InvoiceOfASeriesMovesThatSeriesCounterOnly()
         WithTill(Sub(till, dir)
-            Dim series As Guid
-            Using uow As New UnitOfWork()
-                Dim counter As New Costanti(uow) With {.gid = Guid.NewGuid(), .idCostante = "serieB", .descrizione = "Serie B", .Valore = 7}
-                series = New fattureSerie(uow) With {.gid = Guid.NewGuid(), .serie = "B", .costante = counter}.gid
-                uow.CommitChanges()
+            Using answers = AnswerMessages(), cfg As New ConfigurationForm()
+                cfg.Show()
+                For Each name In {"A", "B"}
+                    OnDialog(Of NameDialog)(Sub(d)
+                                                d.SetText(name)
+                                                d.OkButton.PerformClick()
+                                            End Sub)
+                    DirectCast(AllControls(cfg).Single(Function(c) c.Name = "CreateInvoiceSeries"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Next
             End Using
+            Dim series = New XPCollection(Of fattureSerie)(till.GetSession()).ToDictionary(Function(s) s.serie, Function(s) s.gid)
             AddLine(till, "A1")
-            Assert.Equal("8", IssueFromWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, Sub(f)
-                                                                                               f.GetCategoryLookUp().EditValue = series
-                                                                                               PickInvoiceType(f)
-                                                                                           End Sub))
+            Dim issue = Function(name As String) IssueFromWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, Sub(f)
+                                                                                                                   f.GetCategoryLookUp().EditValue = series(name)
+                                                                                                                   PickInvoiceType(f)
+                                                                                                               End Sub)
+            Assert.Equal({"1", "1", "2"}, {issue("B"), issue("A"), issue("B")})
             Using uow As New UnitOfWork()
-                Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
-                Assert.Equal((8, "B"), (invoice.numDoc, invoice.serie.serie))
-                Assert.Equal(8, uow.GetObjectByKey(Of fattureSerie)(series).costante.Valore)
+                Assert.Equal({"A1", "B1", "B2"}, New XPCollection(Of docTes)(uow).Select(Function(d) d.serie.serie & d.numDoc).OrderBy(Function(x) x))
+                Assert.Equal({1, 2}, New XPCollection(Of fattureSerie)(uow).OrderBy(Function(s) s.serie).Select(Function(s) s.costante.Valore))
             End Using
             Assert.Equal(0, InvoiceController.LoadNextNumber())
         End Sub)
