@@ -377,17 +377,22 @@ Public Class SalesTests
     ' Opens the invoice (or delivery) window on the till's sale to its customer, as the till does once its check passes, and
     ' saves it with its invoice button after fill (if any), answering the messages; gives the number the window showed.
     Private Shared Function IssueFromWindow(till As ctlEmissioneDocumento, kind As DocumentBuilder.eTipoDocumento, Optional fill As Action(Of DataEntryForm3) = Nothing) As String
-        Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
         Dim shown As String = Nothing
-        Using answers = AnswerMessages(), window As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), kind, Guid.Empty)
-            OnDialog(Of DataEntryForm3)(Sub(f)
-                                            fill?.Invoke(f)
-                                            shown = f.GetTextEdit1().Text
-                                            f.GetInvoiceButton().PerformClick()
-                                        End Sub)
-            Assert.Equal(DialogResult.OK, window.ShowDialog(till.ParentForm))
-        End Using
+        Assert.Equal(DialogResult.OK, InDocumentWindow(till, kind, Sub(f)
+                                                                        fill?.Invoke(f)
+                                                                        shown = f.GetTextEdit1().Text
+                                                                        f.GetInvoiceButton().PerformClick()
+                                                                    End Sub))
         Return shown
+    End Function
+
+    ' Opens that window and runs act in it, answering the messages; gives how the window closed.
+    Private Shared Function InDocumentWindow(till As ctlEmissioneDocumento, kind As DocumentBuilder.eTipoDocumento, act As Action(Of DataEntryForm3)) As DialogResult
+        Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
+        Using answers = AnswerMessages(), window As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), kind, Guid.Empty)
+            OnDialog(Of DataEntryForm3)(act)
+            Return window.ShowDialog(till.ParentForm)
+        End Using
     End Function
 
     Private Shared Sub PickInvoiceType(f As DataEntryForm3)
@@ -408,26 +413,54 @@ Public Class SalesTests
         End Sub)
     End Sub
 
-    ' Job: an invoice of a series chosen in the invoice window is numbered from that series' own counter (at 7, it shows and
-    ' takes 8, and keeps its series) and moves that counter on, not the invoice counter.
+    ' The invoice window's limit of three holds for every button that saves: with the invoice counter at 3 (three invoices,
+    ' 1 to 3) the window shows -1 with its action drop-down off, whose popup holds the credit note and invoice buttons, so
+    ' no button a user can reach (shown and enabled) saves a fourth.
+    <Fact>
+    Public Sub InvoiceWindowOverItsLimitLeavesNoButtonThatSaves()
+        WithTill(Sub(till, dir)
+            AddLine(till, "A1")
+            For i = 1 To 3
+                IssueFromWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, AddressOf PickInvoiceType)
+            Next
+            InDocumentWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, Sub(f)
+                                                                                PickInvoiceType(f)
+                                                                                For Each b In {f.GetActionDropDown(), f.GetCreditNoteButton(), f.GetInvoiceButton()}
+                                                                                    If b.CanSelect Then b.PerformClick()
+                                                                                Next
+                                                                                f.Close()
+                                                                            End Sub)
+            Using uow As New UnitOfWork()
+                Assert.Equal({1, 2, 3}, New XPCollection(Of docTes)(uow).Select(Function(d) d.numDoc).OrderBy(Function(n) n))
+            End Using
+        End Sub)
+    End Sub
+
+    ' Job: each invoice series made in the configuration window counts on its own: invoices of series B, A, then B, chosen in
+    ' the invoice window, are numbered 1, 1 and 2 from their series' counters, which they move on, not the invoice counter.
     <Fact>
     Public Sub InvoiceOfASeriesMovesThatSeriesCounterOnly()
         WithTill(Sub(till, dir)
-            Dim series As Guid
-            Using uow As New UnitOfWork()
-                Dim counter As New Costanti(uow) With {.gid = Guid.NewGuid(), .idCostante = "serieB", .descrizione = "Serie B", .Valore = 7}
-                series = New fattureSerie(uow) With {.gid = Guid.NewGuid(), .serie = "B", .costante = counter}.gid
-                uow.CommitChanges()
+            Using answers = AnswerMessages(), cfg As New ConfigurationForm()
+                cfg.Show()
+                For Each name In {"A", "B"}
+                    OnDialog(Of NameDialog)(Sub(d)
+                                                d.SetText(name)
+                                                d.OkButton.PerformClick()
+                                            End Sub)
+                    DirectCast(AllControls(cfg).Single(Function(c) c.Name = "CreateInvoiceSeries"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Next
             End Using
+            Dim series = New XPCollection(Of fattureSerie)(till.GetSession()).ToDictionary(Function(s) s.serie, Function(s) s.gid)
             AddLine(till, "A1")
-            Assert.Equal("8", IssueFromWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, Sub(f)
-                                                                                               f.GetCategoryLookUp().EditValue = series
-                                                                                               PickInvoiceType(f)
-                                                                                           End Sub))
+            Dim issue = Function(name As String) IssueFromWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, Sub(f)
+                                                                                                                   f.GetCategoryLookUp().EditValue = series(name)
+                                                                                                                   PickInvoiceType(f)
+                                                                                                               End Sub)
+            Assert.Equal({"1", "1", "2"}, {issue("B"), issue("A"), issue("B")})
             Using uow As New UnitOfWork()
-                Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
-                Assert.Equal((8, "B"), (invoice.numDoc, invoice.serie.serie))
-                Assert.Equal(8, uow.GetObjectByKey(Of fattureSerie)(series).costante.Valore)
+                Assert.Equal({"A1", "B1", "B2"}, New XPCollection(Of docTes)(uow).Select(Function(d) d.serie.serie & d.numDoc).OrderBy(Function(x) x))
+                Assert.Equal({1, 2}, New XPCollection(Of fattureSerie)(uow).OrderBy(Function(s) s.serie).Select(Function(s) s.costante.Valore))
             End Using
             Assert.Equal(0, InvoiceController.LoadNextNumber())
         End Sub)
