@@ -364,9 +364,11 @@ Namespace DevExpress.XtraEditors
             Return {MakeButton(b.Caption, b.Image, Sub() PressButton(b), b.Kind)}
         End Function
         Protected Function MakeButton(caption As String, image As Image, action As Action, Optional kind As ButtonPredefines = ButtonPredefines.Glyph) As Button
-            Dim glyph = If(caption <> "" OrElse image IsNot Nothing, caption, GlyphText(kind))
-            Dim btn As New Button With {.Text = glyph, .Image = image, .FlatStyle = FlatStyle.Flat, .TabStop = False, .Margin = Padding.Empty}
+            Dim glyph = If(caption <> "" OrElse image IsNot Nothing, "", GlyphText(kind))
+            Dim btn As New Button With {.Text = caption, .Image = image, .FlatStyle = FlatStyle.Flat, .TabStop = False, .Margin = Padding.Empty}
             btn.FlatAppearance.BorderSize = 0
+            ' Mono draws no caption on a button lower than its font's line and margins (an editor's, a grid row's): the glyph is painted.
+            If glyph <> "" Then AddHandler btn.Paint, Sub(s, e) TextRenderer.DrawText(e.Graphics, glyph, btn.Font, btn.ClientRectangle, btn.ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
             AddHandler btn.Click, Sub(s, e) action()
             Return btn
         End Function
