@@ -406,6 +406,9 @@ Public NotInheritable Class DocumentBuilder
             CopyValues(t, row)
             row.idSavedDocTes = doc
             row.Qta = t.qta
+            row.perSconto = If(t.sconto, 0D)
+            row.imponibileScontato = t.totRigo
+            row.ivaScontato = t.totRigoIvato - t.totRigo
             If withArticles AndAlso t.gidArticolo <> Guid.Empty Then row.idArticolo = doc.Session.GetObjectByKey(Of articolo)(t.gidArticolo)
             If Not String.IsNullOrEmpty(t.idLotto) AndAlso row.idArticolo IsNot Nothing Then row.idLotto = doc.Session.FindObject(Of lotto)(CriteriaOperator.Parse("idLotto = ? And idArticolo = ?", t.idLotto, row.idArticolo))
             row.Save()
@@ -487,12 +490,20 @@ Public NotInheritable Class DocumentBuilder
             If TypeOf department Is Dipartimenti Then t.idDipartimento = CShort(DirectCast(department, Dipartimenti).idDipartimento)
             Dim lot As lotto = TryCast(PropertyValue(source, "idLotto"), lotto)
             If lot IsNot Nothing Then t.idLotto = lot.idLotto
+            ' A saved row keeps its line's discount (perSconto) beside the list price net of VAT and the discounted price
+            ' with VAT: the row is priced again as the till prices a discounted line.
+            Dim discount As Object = PropertyValue(source, "perSconto")
+            If discount IsNot Nothing AndAlso CDec(discount) <> 0D Then
+                t.sconto = CDec(discount)
+                t.listino = DateFormatter.RemoveVat(t.listinoIvato, t.percIva)
+                t.listinoNettoIvato = Math.Round(PriceMath.AddVat(t.listinoNetto, t.percIva), 2, MidpointRounding.AwayFromZero)
+            End If
         End If
         If t.listinoNetto = 0D Then t.listinoNetto = t.listino
         If t.listinoNettoIvato = 0D Then t.listinoNettoIvato = t.listinoIvato
         If quantity IsNot Nothing Then t.qta = CDec(quantity)
-        t.totRigo = t.listinoNetto * t.qta
-        t.totRigoIvato = t.listinoNettoIvato * t.qta
+        t.totRigo = If(t.sconto.GetValueOrDefault() = 0D, t.listinoNetto, t.listino) * t.qta
+        t.totRigoIvato = If(t.sconto.GetValueOrDefault() = 0D, t.listinoNettoIvato, t.listinoIvato) * t.qta
         t.Save()
         Return t
     End Function

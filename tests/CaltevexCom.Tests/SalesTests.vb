@@ -712,6 +712,14 @@ Public Class SalesTests
         Return archive
     End Function
 
+    ' The print preview of the sales archive's first document, which choosing its summary tab reprints.
+    Private Shared Function ReprintFirstDocument(host As Windows.Forms.Form) As String()
+        Dim archive = OpenArchive(host)
+        archive.GetPageTabs().SelectedTabPageIndex = 2
+        archive.GetRecordView().FocusedRowHandle = 0
+        Return PreviewLines(Sub() archive.GetPageTabs().SelectedTabPageIndex = 0)
+    End Function
+
     ' Job: a non-fiscal document that the till saved opens again in the till from the sales archive, with its rows; the till
     ' keeps its copy in the company data folder, which no start creates.
     <Fact>
@@ -754,10 +762,7 @@ Public Class SalesTests
                 builder.IssueDocument(New XPCollection(Of tmp.tmpDoc)(scratch), DocumentBuilder.PaymentType.eFATTURATO, Nothing, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA), c, Guid.Empty, Guid.Empty, "", Nothing, True, False, Nothing)
                 uow.CommitChanges()
             End Using
-            Dim archive = OpenArchive(host)
-            archive.GetPageTabs().SelectedTabPageIndex = 2
-            archive.GetRecordView().FocusedRowHandle = 0
-            Dim preview = PreviewLines(Sub() archive.GetPageTabs().SelectedTabPageIndex = 0)
+            Dim preview = ReprintFirstDocument(host)
             Assert.Contains("Rossi", preview)
             Assert.Contains(preview, Function(l) l.StartsWith("Vaso  3"))
             Assert.Contains((45.4D).ToString("c"), preview)
@@ -769,8 +774,10 @@ Public Class SalesTests
 
     ' Job: two delivery notes of a customer, chosen on the saved documents page, are merged into one deferred invoice: the
     ' invoice window opens on the customer with its default payment, the user picks the invoice type and saves, and the
-    ' invoice holds both notes' rows while the notes are gone. The page lists its documents by a hidden criterion, which
-    ' the test lifts.
+    ' invoice holds both notes' rows, a line's discount with them, while the notes are gone; reprinted from the sales archive,
+    ' its VAT summary is the one the till's own invoice of the rows prints. The notes hold rows as the till prices them: 1 x
+    ' P22A (10.00 + 22%) and 5 x P10B (4.00 + 10%) at 10% off (3.96 with VAT), then 2 x P22C (5.00 + 22%). The page lists its
+    ' documents by a hidden criterion, which the test lifts.
     <Fact>
     Public Sub MergesDeliveryNotesIntoAnInvoice()
         UseFreshStore()
@@ -779,18 +786,24 @@ Public Class SalesTests
             ElectronicInvoiceExporter.SeedInvoiceTypes(uow)
             Dim pay As New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Bonifico", .nRate = 1, .s1 = 30}
             Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi", .PIVA = "01234567890", .idPagamento = pay}
-            Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D}
+            Dim vat22 As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D, .descrizione = "IVA 22"}
+            Dim vat10 As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 10D, .descrizione = "IVA 10"}
             customer = c.gid
+            Dim data As New SavedDocumentService()
+            data.SetTimestamp(Today)
             Dim builder As New DocumentBuilder(uow)
-            For Each q In {2D, 3D}
-                Dim data As New SavedDocumentService()
-                data.SetTimestamp(Today)
-                DocumentBuilder.ToTmpDoc(a, scratch, q)
-                builder.SaveHeader(New XPCollection(Of tmp.tmpDoc)(scratch), c, Guid.Empty, True, data, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote))
-                scratch.Delete(New XPCollection(Of tmp.tmpDoc)(scratch))
-            Next
+            DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "P22A", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D, .idCodiceIVA = vat22}, scratch, 1D)
+            With DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "P10B", .descrizione = "Libro", .listinoVendita = 4D, .listinoVenditaIvato = 4.4D, .idCodiceIVA = vat10}, scratch, 5D)
+                .sconto = 10D : .listinoIvato = 3.96D : .listino = 3.6D : .totRigo = 18D : .totRigoIvato = 19.8D
+                .Save()
+            End With
+            builder.SaveHeader(New XPCollection(Of tmp.tmpDoc)(scratch), c, Guid.Empty, True, data, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote))
+            scratch.Delete(New XPCollection(Of tmp.tmpDoc)(scratch))
+            DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "P22C", .descrizione = "Tazza", .listinoVendita = 5D, .listinoVenditaIvato = 6.1D, .idCodiceIVA = vat22}, scratch, 2D)
+            builder.SaveHeader(New XPCollection(Of tmp.tmpDoc)(scratch), c, Guid.Empty, True, data, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote))
             uow.CommitChanges()
         End Using
+        Dim preview As String()
         Using answers = AnswerMessages(), host As New Windows.Forms.Form()
             Dim main As New MainForm2()
             Dim page As New DocumentsControl()
@@ -805,15 +818,20 @@ Public Class SalesTests
                                             f.GetInvoiceButton().PerformClick()
                                         End Sub)
             page.btn_aggrega.PerformClick()
+            preview = ReprintFirstDocument(host)
         End Using
         Using uow As New UnitOfWork()
             Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
             Assert.Equal(DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA), invoice.tipoDoc)
-            Assert.Equal({2D, 3D}, invoice.docRigs.Where(Function(r) r.idArticolo IsNot Nothing).Select(Function(r) r.Qta).OrderBy(Function(q) q))
-            Assert.Equal(61D, invoice.totDocIvato)
+            Assert.Equal((38D, 44.2D), (invoice.totDoc, invoice.totDocIvato))
+            Assert.Equal(10D, invoice.docRigs.Single(Function(r) r.idArt = "P10B").sconto)
             Assert.Equal("Bonifico", invoice.idPagamento.descrizione)
             Assert.Empty(New XPCollection(Of savedDocTes)(uow))
         End Using
+        Assert.Contains("Libro  5  10  " & (4.4D).ToString("c"), preview)
+        Assert.Contains(String.Format("IVA 22  {0:n2}  22  {1:n2}", 20D, 4.4D), preview)
+        Assert.Contains(String.Format("IVA 10  {0:n2}  10  {1:n2}", 18D, 1.8D), preview)
+        Assert.Contains(String.Format("{0:n2}  {1:n2}", 38D, 6.2D), preview)
     End Sub
 
     ' Sales archive, receipt to invoice, in the demo edition: the count of invoices is a hidden expression with no value, and a
@@ -950,6 +968,18 @@ Public Class SalesTests
             Assert.Contains("Ivato  " & (47.58D).ToString("c"), preview)
             Assert.Contains("Netto  " & (39D).ToString("c"), preview)
             Assert.Contains("Totale  " & (47.58D).ToString("c"), preview)
+        End Using
+    End Sub
+
+    ' Job: the quotes page shows the chosen quote's rows, each with its total (its taxable amount and its VAT).
+    <Fact>
+    Public Sub QuotesPageShowsTheRowTotals()
+        UseFreshStore()
+        Using answers = AnswerMessages(), host As New Form()
+            SaveQuotes(1)
+            Dim page = OpenQuotes(host)
+            page.BandedView.FocusedRowHandle = 0
+            Assert.Equal(24.4D, CDec(page.RowsView.GetRowCellValue(0, page.DetailTotalColumn)))
         End Using
     End Sub
 
