@@ -52,7 +52,7 @@ Namespace Global.CALTEVEX.COM.dati
         <PersistentAlias("savedDocRigs")> Public ReadOnly Property savedDocRig As XPCollection(Of savedDocRig)
         <PersistentAlias("idCliente.CF")> Public ReadOnly Property codFiscale As String
         <PersistentAlias("idCliente.PIVA")> Public ReadOnly Property piva As String
-        <PersistentAlias("idPagamento.descrizione")> Public ReadOnly Property descrCondPagamento As String
+        <PersistentAlias("idCliente.idPagamento.descrizione")> Public ReadOnly Property descrCondPagamento As String
         Public Property indirizzoDest As String
         Public Property localitaDest As String
         Public Property tipoAziendaCliente As String

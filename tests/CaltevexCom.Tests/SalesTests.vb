@@ -945,8 +945,8 @@ Public Class SalesTests
     End Function
 
     ' Job: the quotes page previews the chosen quote, its rows changed as the quote window saves them: its header with the
-    ' quote's number and date and the customer's VAT number, its rows, and under them the net and gross amounts and the total
-    ' of all rows.
+    ' quote's number and date and the customer's VAT number and payment condition, its rows, and under them the net and gross
+    ' amounts and the total of all rows.
     <Fact>
     Public Sub QuotesPagePrintsAQuote()
         UseFreshStore()
@@ -965,6 +965,7 @@ Public Class SalesTests
             Assert.DoesNotContain(preview, Function(l) l.Contains("savedDocTes"))
             Assert.Contains(Today.ToString("d"), preview)
             Assert.Contains("01234567890", preview)
+            Assert.Contains("Contanti", preview)
             Assert.Contains("Ivato  " & (47.58D).ToString("c"), preview)
             Assert.Contains("Netto  " & (39D).ToString("c"), preview)
             Assert.Contains("Totale  " & (47.58D).ToString("c"), preview)
