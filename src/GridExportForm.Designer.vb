@@ -116,7 +116,7 @@ Partial Class GridExportForm
         'FourthColumn
         '
         Me.FourthColumn.Caption = "Q.tà"
-        Me.FourthColumn.FieldName = "Q.tà"
+        Me.FourthColumn.FieldName = "Quantita"
         Me.FourthColumn.Name = "qta"
         Me.FourthColumn.Visible = True
         Me.FourthColumn.VisibleIndex = 3

@@ -363,7 +363,7 @@ Public Class PurchaseTests
         End Using
     End Sub
 
-    ' Job: the e-invoice attached to an expense document, viewed from the expense documents page, lists its lines, and
+    ' Job: the e-invoice attached to an expense document, viewed from the expense documents page, lists its lines with their quantities, and
     ' saving them to Excel from that window writes a workbook of those lines.
     <Fact>
     Public Sub AttachedEInvoiceLinesAreViewedAndSavedToExcel()
@@ -375,8 +375,8 @@ Public Class PurchaseTests
             IO.Directory.CreateDirectory(IO.Path.Combine(DataFolder.GetDatabaseFilePath(), "2026"))
             IO.File.WriteAllText(IO.Path.Combine(DataFolder.GetDatabaseFilePath(), "2026", "fattura.xml"), "<FatturaFornitore><RiferimentoFattura>1</RiferimentoFattura><Tipo>TD01</Tipo><Data>2026-11-20</Data>" &
                 "<Numero>FT-77</Numero><ImportoTotale>183.00</ImportoTotale><IdCodice>09876543210</IdCodice><Denominazione>Forniture Srl</Denominazione>" &
-                "<DettagliLinee><NumeroLinea>1</NumeroLinea><Descrizione>Carta</Descrizione><Quantita>10.00</Quantita><PrezzoTotale>50.00</PrezzoTotale><AliquotaIVA>22.00</AliquotaIVA></DettagliLinee>" &
-                "<DettagliLinee><NumeroLinea>2</NumeroLinea><Descrizione>Toner</Descrizione><Quantita>1.00</Quantita><PrezzoTotale>100.00</PrezzoTotale><AliquotaIVA>10.00</AliquotaIVA></DettagliLinee>" &
+                "<DettagliLinee><NumeroLinea>1</NumeroLinea><Descrizione>Carta</Descrizione><Quantita>2.00</Quantita><PrezzoTotale>50.00</PrezzoTotale><AliquotaIVA>22.00</AliquotaIVA></DettagliLinee>" &
+                "<DettagliLinee><NumeroLinea>2</NumeroLinea><Descrizione>Toner</Descrizione><Quantita>5.00</Quantita><PrezzoTotale>100.00</PrezzoTotale><AliquotaIVA>10.00</AliquotaIVA></DettagliLinee>" &
                 "<DatiRiepilogo><AliquotaIVA>22.00</AliquotaIVA><ImponibileImporto>50.00</ImponibileImporto></DatiRiepilogo>" &
                 "<DettaglioPagamento><DataScadenzaPagamento>2026-12-20</DataScadenzaPagamento><ImportoPagamento>91.50</ImportoPagamento></DettaglioPagamento></FatturaFornitore>")
             Using uow As New UnitOfWork()
@@ -397,7 +397,7 @@ Public Class PurchaseTests
             Using wb As New DevExpress.Spreadsheet.Workbook()
                 wb.LoadDocument(book)
                 Dim ws = wb.Worksheets(0)
-                Assert.Equal({"1 Carta", "2 Toner", " "}, {1, 2, 3}.Select(Function(r) ws(r, 0).Value.ToString() & " " & ws(r, 1).Value.ToString()))
+                Assert.Equal({"1 Carta 2.00", "2 Toner 5.00", "  "}, {1, 2, 3}.Select(Function(r) ws(r, 0).Value.ToString() & " " & ws(r, 1).Value.ToString() & " " & ws(r, 2).Value.ToString()))
             End Using
         End Using
     End Sub
