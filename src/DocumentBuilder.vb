@@ -406,7 +406,9 @@ Public NotInheritable Class DocumentBuilder
             CopyValues(t, row)
             row.idSavedDocTes = doc
             row.Qta = t.qta
-            row.perSconto = If(t.sconto, 0D)
+            ' As the quote print reads a saved row: the line's taxable unit price after its discount and its VAT rate.
+            row.listinoIvato = t.listino
+            row.perSconto = t.percIva
             row.imponibileScontato = t.totRigo
             row.ivaScontato = t.totRigoIvato - t.totRigo
             If withArticles AndAlso t.gidArticolo <> Guid.Empty Then row.idArticolo = doc.Session.GetObjectByKey(Of articolo)(t.gidArticolo)
@@ -490,13 +492,17 @@ Public NotInheritable Class DocumentBuilder
             If TypeOf department Is Dipartimenti Then t.idDipartimento = CShort(DirectCast(department, Dipartimenti).idDipartimento)
             Dim lot As lotto = TryCast(PropertyValue(source, "idLotto"), lotto)
             If lot IsNot Nothing Then t.idLotto = lot.idLotto
-            ' A saved row keeps its line's discount (perSconto) beside the list price net of VAT and the discounted price
-            ' with VAT: the row is priced again as the till prices a discounted line.
-            Dim discount As Object = PropertyValue(source, "perSconto")
-            If discount IsNot Nothing AndAlso CDec(discount) <> 0D Then
-                t.sconto = CDec(discount)
-                t.listino = DateFormatter.RemoveVat(t.listinoIvato, t.percIva)
+            ' The row is priced again as the till prices a discounted line: a saved row keeps the line's taxable unit price
+            ' after its discount (listinoIvato) beside the list price net of VAT, an issued row its discount (sconto) beside
+            ' the discounted price with VAT.
+            If TypeOf source Is savedDocRig Then
+                t.listino = t.listinoIvato
+                t.listinoIvato = Math.Round(PriceMath.AddVat(t.listino, t.percIva), 2, MidpointRounding.AwayFromZero)
                 t.listinoNettoIvato = Math.Round(PriceMath.AddVat(t.listinoNetto, t.percIva), 2, MidpointRounding.AwayFromZero)
+                t.sconto = Math.Round(PriceMath.ComputeDiscountPercent(t.listinoNettoIvato, t.listinoIvato), 2, MidpointRounding.AwayFromZero)
+            ElseIf TypeOf source Is docRig AndAlso DirectCast(source, docRig).sconto <> 0D Then
+                t.sconto = DirectCast(source, docRig).sconto
+                t.listino = DateFormatter.RemoveVat(t.listinoIvato, t.percIva)
             End If
         End If
         If t.listinoNetto = 0D Then t.listinoNetto = t.listino

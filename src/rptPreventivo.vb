@@ -5,7 +5,7 @@ Imports CALTEVEX.COM.dati
 Public Class rptPreventivo
 
     Private Sub totRigoNetto_GetValue(ByVal sender As Object, ByVal e As DevExpress.XtraReports.UI.GetValueEventArgs) Handles totRigoNetto.GetValue
-        Dim imponibile As Decimal = CDec(GetCurrentColumnValue("listinoNetto"))
+        Dim imponibile As Decimal = CDec(GetCurrentColumnValue("listinoIvato"))
         Dim qta As Decimal = CDec(GetCurrentColumnValue("qtaDichiarata"))
         ' AwayFromZero rounds 0.125 to 0.13, where banker's rounding gives 0.12.
         e.Value = Math.Round(imponibile * qta, 2, MidpointRounding.AwayFromZero)

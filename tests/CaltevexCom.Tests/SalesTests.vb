@@ -583,26 +583,66 @@ Public Class SalesTests
         End Sub)
     End Sub
 
-    ' Job: a return at the till: the rows window (its button) finds today's last receipt with its today button, and the rows
-    ' picked there come back into the till with their quantity negated. The window lists the receipt's rows by the hidden
-    ' criterion 358860201, which the test lifts, as its own step.
+    ' The rows of the document that find opens in the till's rows window (its button), all picked, brought into the till
+    ' with their quantity negated. The window lists the document's rows by the hidden criterion 358860201, which the test
+    ' lifts, as its own step.
+    Private Shared Sub TakeRowsBack(till As ctlEmissioneDocumento, find As Action(Of DocumentRowsForm))
+        OnDialog(Of DocumentRowsForm)(Sub(f)
+                                          find(f)
+                                          f.Rows.Criteria = Nothing
+                                          f.Rows.Reload()
+                                          f.RowsView.SelectAll()
+                                          f.SelectRowsButton.PerformClick()
+                                      End Sub)
+        Using AnswerMessages()
+            till.copyButton.PerformClick()
+        End Using
+    End Sub
+
+    ' Job: a return at the till: the rows window finds today's last receipt with its today button, and the rows picked there
+    ' come back into the till with their quantity negated.
     <Fact>
     Public Sub ReturnBringsTheReceiptRowsBackNegated()
         WithTill(Sub(till, dir)
             AddLine(till, "A1")
             AddLine(till, "A2")
             till.sendButton.PerformClick()
-            OnDialog(Of DocumentRowsForm)(Sub(f)
-                                              f.TodayButton.PerformClick()
-                                              f.Rows.Criteria = Nothing
-                                              f.Rows.Reload()
-                                              f.RowsView.SelectAll()
-                                              f.SelectRowsButton.PerformClick()
-                                          End Sub)
-            Using AnswerMessages()
-                till.copyButton.PerformClick()
-            End Using
+            TakeRowsBack(till, Sub(f) f.TodayButton.PerformClick())
             Assert.Equal({"A1 -1", "A2 -1"}, till.GetTempDocuments().Select(Function(t) t.idArticolo & " " & t.qta.ToString("0")).OrderBy(Function(x) x))
+        End Sub)
+    End Sub
+
+    ' Job: a credit note from an invoice: the rows window finds the invoice by its date and number, its rows come into the
+    ' till negated, a line's discount with them, and the invoice window saves them with its credit note button. The invoice
+    ' holds its rows as the till prices them: 2 x D10 (10.00 + 22%) at 10% off (10.98 with VAT) and 1 x U05 (5.00 + 22%).
+    <Fact>
+    Public Sub CreditNoteFromAnInvoiceKeepsItsLineDiscount()
+        WithTill(Sub(till, dir)
+            Dim invoice As docTes
+            Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+                Dim vat = New XPCollection(Of codiciIVA)(uow).First()
+                With DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "D10", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D, .idCodiceIVA = vat}, scratch, 2D)
+                    .sconto = 10D : .listinoIvato = 10.98D : .listino = 9D : .totRigo = 18D : .totRigoIvato = 21.96D
+                    .Save()
+                End With
+                DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "U05", .descrizione = "Tazza", .listinoVendita = 5D, .listinoVenditaIvato = 6.1D, .idCodiceIVA = vat}, scratch, 1D)
+                invoice = New DocumentBuilder(uow).IssueDocument(New XPCollection(Of tmp.tmpDoc)(scratch), DocumentBuilder.PaymentType.eFATTURATO, Nothing, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA), Nothing, Guid.Empty, Guid.Empty, "", Nothing, True, False, Nothing)
+                uow.CommitChanges()
+            End Using
+            TakeRowsBack(till, Sub(f)
+                                   f.DateEdit.EditValue = Today
+                                   f.QuantityEdit.EditValue = invoice.numDoc
+                                   f.ApplyButton.PerformClick()
+                               End Sub)
+            InDocumentWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, Sub(f)
+                                                                                PickInvoiceType(f)
+                                                                                f.GetCreditNoteButton().PerformClick()
+                                                                            End Sub)
+            Using uow As New UnitOfWork()
+                Dim note = New XPCollection(Of docTes)(uow).Single(Function(d) d.gid <> invoice.gid)
+                Assert.Equal((-23D, -28.06D), (note.totDoc, note.totDocIvato))
+                Assert.Equal(10D, note.docRigs.Single(Function(r) r.idArt = "D10").sconto)
+            End Using
         End Sub)
     End Sub
 
@@ -943,13 +983,13 @@ Public Class SalesTests
         End Using
     End Sub
 
-    ' Quotes made as the quote window makes them (DocumentBuilder.SaveNewDocument), of today, for one customer.
+    ' Quotes made as the quote window makes them (DocumentBuilder.SaveNewDocument), of today, for one customer: 2 x ART1 (10.00 + 22%).
     Private Shared Function SaveQuotes(count As Integer) As Guid()
         Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
             ElectronicInvoiceExporter.SeedInvoiceTypes(uow)
             Dim pay As New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Contanti"}
             Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi", .PIVA = "01234567890", .email = "rossi@example.com", .idPagamento = pay}
-            Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D}
+            Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART1", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D, .idCodiceIVA = New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D}}
             DocumentBuilder.ToTmpDoc(a, scratch, 2D)
             Dim workflow As New QuoteWorkflow()
             workflow.SetLastSendDate(Today)
@@ -977,31 +1017,44 @@ Public Class SalesTests
         Return page
     End Function
 
-    ' Job: the quotes page previews the chosen quote, its rows changed as the quote window saves them: its header with the
-    ' quote's number and date and the customer's VAT number and payment condition, its rows, and under them the net and gross
-    ' amounts and the total of all rows.
+    ' Job: the quotes page previews the chosen quote, its rows and totals changed as the quote window saves them: its header
+    ' with the quote's number and date and the customer's VAT number and payment condition, its rows, and under them the net
+    ' and gross amounts and the total of all rows, the quote's own. The rows, as the till prices them: 2 x N22 (20.00 + 22%),
+    ' 3 x N10 (10.00 + 10%) at 10% off (9.90 with VAT) and 1 x Q22 (5.00 + 22%).
     <Fact>
     Public Sub QuotesPagePrintsAQuote()
         UseFreshStore()
         Using answers = AnswerMessages(), host As New Form()
             Dim quote = SaveQuotes(1)(0)
+            Dim saved As savedDocTes
             Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
-                DocumentBuilder.ToTmpDoc(uow.FindObject(Of articolo)(CriteriaOperator.Parse("idArticolo = 'ART1'")), scratch, 3D)
-                DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART2", .descrizione = "Piatto", .listinoVendita = 5D, .listinoVenditaIvato = 6.1D}, scratch, 1D)
-                DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART3", .descrizione = "Tazza", .listinoVendita = 4D, .listinoVenditaIvato = 4.88D}, scratch, 1D)
+                Dim vat22 As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D}
+                Dim vat10 As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 10D}
+                DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "N22", .descrizione = "Vaso", .listinoVendita = 20D, .listinoVenditaIvato = 24.4D, .idCodiceIVA = vat22}, scratch, 2D)
+                With DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "N10", .descrizione = "Libro", .listinoVendita = 10D, .listinoVenditaIvato = 11D, .idCodiceIVA = vat10}, scratch, 3D)
+                    .sconto = 10D : .listinoIvato = 9.9D : .listino = 9D : .totRigo = 27D : .totRigoIvato = 29.7D
+                    .Save()
+                End With
+                DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "Q22", .descrizione = "Tazza", .listinoVendita = 5D, .listinoVenditaIvato = 6.1D, .idCodiceIVA = vat22}, scratch, 1D)
+                Dim rows As New XPCollection(Of tmp.tmpDoc)(scratch)
+                saved = uow.GetObjectByKey(Of savedDocTes)(quote)
+                saved.totDoc = DocumentBuilder.GetTotal(rows)
+                saved.totDocIvato = DocumentBuilder.GetTotalWithVat(rows)
                 Dim builder As New DocumentBuilder(uow)
-                builder.UpdateDocumentRows(New XPCollection(Of tmp.tmpDoc)(scratch), False, uow.GetObjectByKey(Of savedDocTes)(quote))
+                builder.UpdateDocumentRows(rows, False, saved)
                 uow.CommitChanges()
             End Using
             Dim preview = DropDownPreview(OpenQuotes(host).ActionsButton)
-            Assert.Contains(preview, Function(l) l.StartsWith("Vaso") AndAlso l.Contains((36.6D).ToString("c")))
+            Assert.Contains(preview, Function(l) l.StartsWith("Vaso") AndAlso l.Contains((48.8D).ToString("c")))
+            Assert.Contains(preview, Function(l) l.StartsWith("Libro") AndAlso l.Contains((29.7D).ToString("c")))
             Assert.DoesNotContain(preview, Function(l) l.Contains("savedDocTes"))
             Assert.Contains(Today.ToString("d"), preview)
             Assert.Contains("01234567890", preview)
             Assert.Contains("Contanti", preview)
-            Assert.Contains("Ivato  " & (47.58D).ToString("c"), preview)
-            Assert.Contains("Netto  " & (39D).ToString("c"), preview)
-            Assert.Contains("Totale  " & (47.58D).ToString("c"), preview)
+            Assert.Equal((72D, 84.6D), (saved.totDoc, saved.totDocIvato))
+            Assert.Contains("Ivato  " & saved.totDocIvato.ToString("c"), preview)
+            Assert.Contains("Netto  " & saved.totDoc.ToString("c"), preview)
+            Assert.Contains("Totale  " & saved.totDocIvato.ToString("c"), preview)
         End Using
     End Sub
 
