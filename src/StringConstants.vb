@@ -87,7 +87,8 @@ End Class
 ' summed by supplier and brand (whereScadenzaPrev) or by article too (whereScadenzaCons), in the order of the columns of
 ' VendutoPerFornitoreEMarca (...WIthBarCode: the bar code first), whose last are the supplier's code and name and the
 ' article's bar code (none when summed by brand); whereFornitori, appended, keeps one supplier. The caller names the start
-' and end dates alike, so the values are taken by position: start, end, payment text, supplier.
+' and end dates alike, so the values are taken by position: start, end, payment text, supplier. An issued row (docRig)
+' holds its list price with VAT as listinoNettoIvato (net of VAT: listinoNetto), its price sold with VAT as listinoIvato.
 Friend NotInheritable Class mdb
     Public Const DBSCADENZARIO_DATA_DEL_PAGAMENTO As String = "DBSCADENZARIO_DATA_DEL_PAGAMENTO"
     Public Const GETDATA_DATA_FINE_FINE_MESE_PREVISIONE_PAGAMENTO As String = "GETDATA_DATA_FINE_FINE_MESE_PREVISIONE_PAGAMENTO"
@@ -99,7 +100,7 @@ Friend NotInheritable Class mdb
         "CASE WHEN SUM(v.quantita) <> 0 THEN SUM(v.euro) / SUM(v.quantita) ELSE 0 END, p.idProduttore, f.idFornitore, MAX(v.obsoleto), " &
         "f.idFornitore, f.descrizione, "
     Private Const vendutoDa As String = "FROM (SELECT a.gid, a.idArticolo, a.fornitore, a.idProduttore, a.giacenza, a.fuoriAssortimento AS obsoleto, SUM(r.Qta) AS quantita, " &
-        "SUM(r.Qta * r.listinoIvato) AS listino, SUM(r.Qta * r.listinoNettoIvato) AS euro, SUM(r.Qta * r.listinoNetto) AS netto " &
+        "SUM(r.Qta * r.listinoNettoIvato) AS listino, SUM(r.Qta * r.listinoIvato) AS euro, SUM(r.Qta * r.listinoNetto * r.listinoIvato / r.listinoNettoIvato) AS netto " &
         "FROM docRig r JOIN docTes d ON d.gid = r.idDocTes JOIN articolo a ON a.gid = r.idArticolo " &
         "WHERE d.dataDoc >= ? AND d.dataDoc <= ? AND d.modalitaPagamento = ? GROUP BY a.gid) v " &
         "LEFT JOIN fornitore f ON f.gid = v.fornitore LEFT JOIN produttori p ON p.gid = v.idProduttore "

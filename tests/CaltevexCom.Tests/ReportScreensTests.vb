@@ -115,24 +115,35 @@ Public Class ReportScreensTests
 
     ' Sales by supplier and brand: on opening (this year up to today) the grid holds the invoiced article rows summed by supplier
     ' and brand (the receipts left out), with the supplier's code and name, the brand, quantity and amount in the grid's columns;
-    ' with "more detail" a row per article, with its bar code; a supplier picked keeps its rows.
+    ' with "more detail" a row per article, with its bar code; a supplier picked keeps its rows. A line at 10% off (2 x ART3,
+    ' 5.00 + 22%, as the till prices it: 5.49 with VAT) counts at its price sold: 3 x 6.10 + 2 x 5.49 = 29.28, net 24.00, a
+    ' discount of 1.22 on the list price, 4%.
     <Fact>
     Public Sub SalesBySupplierAndBrandSumsTheInvoicedRows()
         Using OwnSettings()
             UseFreshStore()
             IssueFourDocuments()
+            Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+                With DocumentBuilder.ToTmpDoc(uow.FindObject(Of articolo)(CriteriaOperator.Parse("idArticolo = 'ART3'")), scratch, 2D)
+                    .sconto = 10D : .listinoIvato = 5.49D : .listino = 4.5D : .totRigo = 9D : .totRigoIvato = 10.98D
+                    .Save()
+                End With
+                Call New DocumentBuilder(uow).IssueDocument(New XPCollection(Of tmp.tmpDoc)(scratch), DocumentBuilder.PaymentType.eFATTURATO, Nothing, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA), Nothing, Guid.Empty, Guid.Empty, "", Nothing, True, False, Nothing)
+                uow.CommitChanges()
+            End Using
             Dim fault As Exception = Nothing
             Using f = OpenAsTheMainWindowDoes(Of frmVendutoPerFornitoreEMarca)(fault)
                 Dim v = f.GridView
                 Dim rows = Function() Enumerable.Range(0, v.RowCount).Select(
                                Function(i) String.Format(Globalization.CultureInfo.InvariantCulture, "{0} {1} {2} {3} {4:0.00} {5}", v.GetRowCellValue(i, f.FirstDataColumn), v.GetRowCellValue(i, f.ThirdDataColumn), v.GetRowCellValue(i, f.SecondDataColumn), v.GetRowCellValue(i, f.FourthDataColumn), v.GetRowCellValue(i, f.TenthDataColumn), v.GetRowCellValue(i, f.NinthDataColumn)).TrimEnd()).OrderBy(Function(x) x).ToList()
                 Assert.Null(fault)
-                Assert.Equal({"7 Fornitore Sette Marca A 2 24.40", "7 Fornitore Sette Marca B 1 24.40", "8 Fornitore Otto Marca A 3 18.30"}, rows())
+                Assert.Equal({"7 Fornitore Sette Marca A 2 24.40", "7 Fornitore Sette Marca B 1 24.40", "8 Fornitore Otto Marca A 5 29.28"}, rows())
                 f.BarcodeCheckBox.Checked = True
                 f.RefreshButton.PerformClick()
-                Assert.Equal({"7 Fornitore Sette Marca A 2 24.40 ART1", "7 Fornitore Sette Marca B 1 24.40 ART2", "8 Fornitore Otto Marca A 3 18.30 ART3"}, rows())
+                Assert.Equal({"7 Fornitore Sette Marca A 2 24.40 ART1", "7 Fornitore Sette Marca B 1 24.40 ART2", "8 Fornitore Otto Marca A 5 29.28 ART3"}, rows())
                 Assert.Null(FaultWhile(Sub() f.SupplierLookUp.EditValue = 8))
-                Assert.Equal({"8 Fornitore Otto Marca A 3 18.30 ART3"}, rows())
+                Assert.Equal({"8 Fornitore Otto Marca A 5 29.28 ART3"}, rows())
+                Assert.Equal("4.00 1.22 24.00", String.Format(Globalization.CultureInfo.InvariantCulture, "{0:0.00} {1:0.00} {2:0.00}", v.GetRowCellValue(0, f.FifthDataColumn), v.GetRowCellValue(0, f.SixthDataColumn), v.GetRowCellValue(0, f.FourteenthDataColumn)))
             End Using
         End Using
     End Sub
