@@ -101,11 +101,13 @@ Partial Public NotInheritable Class AffiliateCommissions
         'load ditta
         If MailSettings.IsConfigured() = False Then
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358637818)) 'perche ditta non configurata
+            Exit Sub
         End If
         Dim lac As New DevExpress.Xpo.XPCollection(Of dati.Company)(clieCr.Session)
         If lac.Count < 1 Then
             Dim dal As New ErrorReporter(ResourceStringResolver.GetString(358637591), Nothing, ResourceStringResolver.GetString(358637581))
             dal.ShowErrorDialog(True)
+            Exit Sub
         End If
         Using spsFe As Chilkat.MailMan = MailSettings.CreateMailer()
             Using msg As New Chilkat.Email
