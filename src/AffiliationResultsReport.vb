@@ -213,6 +213,7 @@ Public NotInheritable Class AffiliationResultsReport
         Me.PrimaryFooterSumLabel.StylePriority.UseFont = False
         Me.PrimaryFooterSumLabel.StylePriority.UseTextAlignment = False
         xrSummary1.FormatString = "{0}"
+        xrSummary1.Func = DevExpress.XtraReports.UI.SummaryFunc.Count
         xrSummary1.Running = DevExpress.XtraReports.UI.SummaryRunning.Group
         Me.PrimaryFooterSumLabel.Summary = xrSummary1
         Me.PrimaryFooterSumLabel.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopRight
@@ -228,6 +229,7 @@ Public NotInheritable Class AffiliationResultsReport
         Me.PrimaryFooterTotalLabel.StylePriority.UseFont = False
         Me.PrimaryFooterTotalLabel.StylePriority.UseTextAlignment = False
         xrSummary2.FormatString = "{0}"
+        xrSummary2.Func = DevExpress.XtraReports.UI.SummaryFunc.Count
         xrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Group
         Me.PrimaryFooterTotalLabel.Summary = xrSummary2
         Me.PrimaryFooterTotalLabel.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopRight
@@ -305,6 +307,7 @@ Public NotInheritable Class AffiliationResultsReport
         Me.SecondaryFooterSumLabel.StylePriority.UseFont = False
         Me.SecondaryFooterSumLabel.StylePriority.UseTextAlignment = False
         xrSummary3.FormatString = "{0}"
+        xrSummary3.Func = DevExpress.XtraReports.UI.SummaryFunc.Count
         xrSummary3.Running = DevExpress.XtraReports.UI.SummaryRunning.Group
         Me.SecondaryFooterSumLabel.Summary = xrSummary3
         Me.SecondaryFooterSumLabel.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopRight
@@ -320,6 +323,7 @@ Public NotInheritable Class AffiliationResultsReport
         Me.SecondaryFooterTotalLabel.StylePriority.UseFont = False
         Me.SecondaryFooterTotalLabel.StylePriority.UseTextAlignment = False
         xrSummary4.FormatString = "{0}"
+        xrSummary4.Func = DevExpress.XtraReports.UI.SummaryFunc.Count
         xrSummary4.Running = DevExpress.XtraReports.UI.SummaryRunning.Group
         Me.SecondaryFooterTotalLabel.Summary = xrSummary4
         Me.SecondaryFooterTotalLabel.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopRight

@@ -96,6 +96,28 @@ Public Class FidelityTests
         End Using
     End Sub
 
+    ' Referrals, the customer card's report of a referrer's commissions: each date's footer counts the commissions of that date
+    ' (two, from the same till), the report printing instead of failing on the till's name.
+    <Fact>
+    Public Sub CommissionsReportCountsTheCommissionsOfEachDate()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim referrer As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 1}
+            Dim till As New postazioni(uow) With {.gid = Guid.NewGuid(), .descrizione = "Cassa 1"}
+            For Each amount In {3.82D, 1.5D}
+                Dim sale As New docTes(uow) With {.gid = Guid.NewGuid(), .postazione = till, .totDocIvato = 38.2D}
+                Dim ris As New affiliazioniRisultato(uow) With {.gid = Guid.NewGuid(), .cliente = referrer, .documento = sale, .importo = amount, .data = New Date(2025, 3, 4)}
+            Next
+            uow.CommitChanges()
+        End Using
+        Dim lines As String()
+        Using uow As New UnitOfWork(), report As New AffiliationResultsReport()
+            report.DataSource = New XPCollection(Of affiliazioniRisultato)(uow)
+            lines = PreviewLines(Sub() Call New DevExpress.XtraReports.UI.ReportPrintTool(report).ShowRibbonPreviewDialog())
+        End Using
+        Assert.Contains(lines, Function(l) l.Contains("Tot. prodotti inseriti:") AndAlso l.Contains(" 2"))
+    End Sub
+
     ' Loyalty cards page: the customers holding a card are listed with its number, those without one are not.
     <Fact>
     Public Sub CardsPageListsTheCustomersWithACard()
