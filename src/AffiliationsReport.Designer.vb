@@ -129,7 +129,7 @@ Partial Class AffiliationsReport
         Me.GroupHeaderFirstLabel.Padding = New DevExpress.XtraPrinting.PaddingInfo(2, 2, 0, 0, 100.0!)
         Me.GroupHeaderFirstLabel.SizeF = New System.Drawing.SizeF(100.0!, 23.0!)
         Me.GroupHeaderFirstLabel.StylePriority.UseTextAlignment = False
-        Me.GroupHeaderFirstLabel.Text = "Fatturato"
+        Me.GroupHeaderFirstLabel.Text = "Pagamento"
         Me.GroupHeaderFirstLabel.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopRight
         '
         'GroupHeaderSecondLabel
@@ -139,7 +139,7 @@ Partial Class AffiliationsReport
         Me.GroupHeaderSecondLabel.Padding = New DevExpress.XtraPrinting.PaddingInfo(2, 2, 0, 0, 100.0!)
         Me.GroupHeaderSecondLabel.SizeF = New System.Drawing.SizeF(100.0!, 23.0!)
         Me.GroupHeaderSecondLabel.StylePriority.UseTextAlignment = False
-        Me.GroupHeaderSecondLabel.Text = "Pagamento"
+        Me.GroupHeaderSecondLabel.Text = "Fatturato"
         Me.GroupHeaderSecondLabel.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopRight
         '
         'GroupHeaderLabel
