@@ -69,7 +69,7 @@ Public NotInheritable Class AllocationForm
             GridControl1.DataSource = dt
 
         Catch Exc As Exception
-            System.Diagnostics.Debugger.Break()
+            Throw
         Finally
             Me.GridView1.EndDataUpdate()
         End Try
@@ -124,8 +124,8 @@ Public NotInheritable Class AllocationForm
             row("DaScaricareAssegnato") = 0
         Next
 
-        Me.preparaDati()
         Me.txtImporto.EditValue = 0D
+        Me.preparaDati()
         Me.applicataRipartizione = False
 
 
