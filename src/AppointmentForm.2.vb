@@ -213,12 +213,14 @@ Partial Public Class AppointmentForm
             Startup.GetMainForm().GetActiveView().ReloadData()
             Dim lex As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358795097), ex, ResourceStringResolver.GetString(358794901))
             lex.ShowErrorDialog(True)
+            Return
 
 
         Catch ex As Exception
 
             Dim lex As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358795097), ex, ResourceStringResolver.GetString(358794811))
             lex.ShowErrorDialog(True)
+            Return
         End Try
 
 
@@ -371,7 +373,7 @@ Partial Public Class AppointmentForm
 
                     Else
                         Dim art = MainUnitOfWork.GetObjectByKey(Of articolo)(FrmGRU.SelectedGuid)
-                        AddArticle(art)
+                        If Not art Is Nothing Then AddArticle(art)
 
                     End If
                 End If
