@@ -42,6 +42,11 @@ Friend NotInheritable Class ArticleBatchOperations
                 ' The article is loaded in the same session as aliquota, because XPO only links
                 ' objects that belong to one session.
                 Dim art As articolo = sessione.GetObjectByKey(Of articolo)(elemento.gid)
+                ' An article that no longer exists in the database counts as not changed.
+                If art Is Nothing Then
+                    nonModificati = nonModificati + 1
+                    Continue For
+                End If
                 art.idCodiceIVA = aliquota
                 If tipoPrezzo = ResourceStringResolver.GetString(358647653) Then
                     art.listinoVendita = DateFormatter.calcolaPrezzoIvato(art.listinoVenditaIvato, aliquota.Percentuale)
