@@ -254,6 +254,9 @@ Public NotInheritable Class ArticleCatalogControl
             saved = True
 
         Catch ex As DevExpress.Xpo.DB.Exceptions.ConstraintViolationException
+            If isNew Then
+                record.gid = Guid.Empty
+            End If
             Dim duplicate As CALTEVEX.COM.dati.articolo
             duplicate = record
             If duplicate IsNot Nothing Then
