@@ -78,9 +78,13 @@ Public NotInheritable Class ArticleEditDialog
         Finally
             LayoutControl.EndUpdate()
         End Try
-        ' Opens on the first tab. A SetSelectionMode call made before the form is shown loses its
-        ' tab choice here, though _selectedTabPage keeps the mode.
-        TabbedGroup.SelectedTabPageIndex = 0
+        ' Opens on the tab matching _selectedTabPage, so a SetSelectionMode call made before the
+        ' form is shown keeps its tab choice.
+        If _selectedTabPage = ArticleStock.ArticleOptionKind.Tab2_OrdiniFornitori Then
+            TabbedGroup.SelectedTabPageIndex = 1
+        Else
+            TabbedGroup.SelectedTabPageIndex = 0
+        End If
 
     End Sub
     Private Sub frmSelezionearticoloDaArchivio_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
