@@ -57,6 +57,9 @@ Partial Public NotInheritable Class ArticleEditForm
                     End Try
                 End If
             End Using
+            If Not intses Is Nothing Then
+                intses.Dispose()
+            End If
         End If
     End Sub
 
@@ -100,6 +103,9 @@ Partial Public NotInheritable Class ArticleEditForm
                     End Try
                 End If
             End Using
+            If Not intses Is Nothing Then
+                intses.Dispose()
+            End If
         End If
     End Sub
 
@@ -143,6 +149,9 @@ Partial Public NotInheritable Class ArticleEditForm
                     End Try
                 End If
             End Using
+            If Not intses Is Nothing Then
+                intses.Dispose()
+            End If
         End If
     End Sub
 
