@@ -199,7 +199,7 @@ Partial Public NotInheritable Class ArticleEditForm
     Private Sub ApplyProducerFromCode(sender As Object, e As EventArgs)
         If _article.gid = Guid.Empty Then
             If ArticleStock.GetStockMode() = ArticleStock.StockMode.ProducerCode Then
-                If GetNameEdit().Text.Length > 0 Then
+                If GetNameEdit().Text.Length > 1 Then
                     ' The first two characters are the producer code.
                     Dim CodiceProduttore = GetNameEdit().Text.Substring(0, 2)
                     Try
@@ -215,7 +215,9 @@ Partial Public NotInheritable Class ArticleEditForm
                     ' GetDecimalPlacesSetting. With code "AB012X" and a setting of 3, producer is
                     ' "AB" and category is CInt("012") = 12. Leading zeros are dropped before the
                     ' lookup.
-                    Dim CodiceMerceologiaLegacy As Integer = CInt(GetNameEdit().Text.Substring(2, CInt(ArticleStock.GetDecimalPlacesSetting())))
+                    Dim LunghezzaMerceologia As Integer = CInt(ArticleStock.GetDecimalPlacesSetting())
+                    Dim CodiceMerceologiaLegacy As Integer
+                    If GetNameEdit().Text.Length < 2 + LunghezzaMerceologia OrElse Not Integer.TryParse(GetNameEdit().Text.Substring(2, LunghezzaMerceologia), CodiceMerceologiaLegacy) Then Return
                     Try
                         _article.idMerceologica = CType(DataSession.FindObject(GetType(Merceologiche), CriteriaOperator.Parse(ResourceStringResolver.GetString(358692452), CodiceMerceologiaLegacy)), Merceologiche)
                         GetCityLookUp().EditValue = _article.idMerceologica.gid
@@ -411,6 +413,7 @@ Partial Public NotInheritable Class ArticleEditForm
             Dim view As GridView = GetLinesView()
             Dim riga = ViewHelpers.GetFocusedRow(Of lotto)(view)
             SetLinesView(view)
+            If riga Is Nothing Then Return
             ' The focused lot is reopened in a separate session for editing.
             Dim obj As lotto = NewSession.GetObjectByKey(Of lotto)(riga.gid)
             Using FormNewTransf As New LottoEditForm(obj, obj.idArticolo)
@@ -430,6 +433,7 @@ Partial Public NotInheritable Class ArticleEditForm
         Dim view As GridView = GetLinesView()
         Dim riga = ViewHelpers.GetFocusedRow(Of lotto)(view)
         SetLinesView(view)
+        If riga Is Nothing Then Return
         ' Deletion and the stock recalculation share one unit of work, so both commit together. If
         ' either fails, nothing is committed.
         Using uow As New UnitOfWork
@@ -464,6 +468,10 @@ Partial Public NotInheritable Class ArticleEditForm
         End Using
     End Sub
     Private Sub PrintLabels(sender As Object, e As EventArgs)
+        If _context IsNot Nothing Then
+            _context.Close()
+            If _context IsNot Nothing Then Return
+        End If
         InitializeReportSchema()
 
         ' This session and the data layer are disposed when the print form closes.
