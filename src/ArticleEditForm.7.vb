@@ -535,7 +535,7 @@ Partial Public NotInheritable Class ArticleEditForm
                         reporter.ShowErrorDialog(True)
                     End Try
                 Else
-                    uow.RollbackTransaction()
+                    DataSession.Reload(item)
                 End If
             End Using
         End Using
