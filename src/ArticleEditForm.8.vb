@@ -134,6 +134,8 @@ Partial Public NotInheritable Class ArticleEditForm
                 Catch ex As Exception
                     Dim reporter As New ErrorReporter("", ex, "eccezione in costruzione dati per generazione resource in formato jpg")
                     reporter.ShowErrorDialog(True)
+                    nestedUow.RollbackTransaction()
+                    Return
                 End Try
 
                 barcode.Save()
@@ -390,12 +392,12 @@ Partial Public NotInheritable Class ArticleEditForm
                         ' salvo relazione
                         ArticleListForm.LinkArticleImage(_article, articleImage)
 
-                        GetGalleryControl17.Gallery.Groups(0).Items.Add(New GalleryItem(articleImage.immagine, articleImage.descrizione, String.Empty))
+                        GetGalleryControl17.Gallery.Groups(0).Items.Add(New GalleryItem(articleImage.immagine, articleImage.descrizione, String.Empty) With {.Tag = articleImage.gid})
                     Else
                         ' immagine di archivio già salvata su db
                         ' salvo relazione
                         If ArticleListForm.LinkArticleImage(_article, articleImage) > 0 Then
-                            GetGalleryControl17.Gallery.Groups(0).Items.Add(New GalleryItem(articleImage.immagine, articleImage.descrizione, String.Empty))
+                            GetGalleryControl17.Gallery.Groups(0).Items.Add(New GalleryItem(articleImage.immagine, articleImage.descrizione, String.Empty) With {.Tag = articleImage.gid})
                         End If
                     End If
                 Else
@@ -423,6 +425,7 @@ Partial Public NotInheritable Class ArticleEditForm
                     ' InvalidOperationException.
                     If record.GetFirstValue = checkedItem.Tag.ToString Then
                         _itemRecords.Remove(record)
+                        GetGalleryControl17.Gallery.Groups(0).Items.Remove(checkedItem)
                         Exit For
                     End If
                 Next
@@ -539,6 +542,13 @@ Partial Public NotInheritable Class ArticleEditForm
     Private Sub RemoveWebCategory(ByVal sender As Object, ByVal e As EventArgs)
         Dim selectedCategory As clsArticoloMerceologicaWebTmp = ViewHelpers.GetFocusedRow(Of clsArticoloMerceologicaWebTmp)(GetGridView30)
         If selectedCategory Is Nothing Then Return
+
+        If _article.gid = Guid.Empty Then
+            _addedCategoryGuids.Remove(selectedCategory.gid)
+            _merchandiseWebTemps.Remove(selectedCategory)
+            GetGridControl29.RefreshDataSource()
+            Return
+        End If
 
         Dim category As categoriaWeb = DataSession.GetObjectByKey(Of categoriaWeb)(selectedCategory.gid)
         ' Only relations present in DataSession can be removed; when none is found the row stays
