@@ -87,7 +87,7 @@ Public NotInheritable Class ArticleListControl
 
     Public Sub onActivate() Implements IActivatable.onActivate
 
-        Me.ReleasePrintSession()
+        If Me.printForm Is Nothing Then Me.ReleasePrintSession()
         If Not TagliaService.xme() Then
             Me.SizeColumn.Visible = False
             Me.ColorColumn.Visible = False
@@ -210,6 +210,7 @@ Public NotInheritable Class ArticleListControl
         Me.MainView.ShowCustomization()
         ' The handler is removed when the form hides, so the layout is saved once per
         ' customisation.
+        RemoveHandler Me.MainView.HideCustomizationForm, AddressOf Me.MainView_HideCustomizationForm
         AddHandler Me.MainView.HideCustomizationForm, AddressOf Me.MainView_HideCustomizationForm
     End Sub
 
