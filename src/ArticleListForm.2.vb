@@ -116,10 +116,12 @@ Partial Public NotInheritable Class ArticleListForm
             art = TryCast(item, articolo)
             ' Services and subscriptions never move stock, so their stock flag is forced off
             ' whatever was entered.
-            Select Case CType(art.tipo, ArticleStock.ArticleKind)
-                Case ArticleStock.ArticleKind.SERVIZIO, ArticleStock.ArticleKind.ABBONAMENTO
-                    art.movimentaMagazzino = False
-            End Select
+            If art IsNot Nothing Then
+                Select Case CType(art.tipo, ArticleStock.ArticleKind)
+                    Case ArticleStock.ArticleKind.SERVIZIO, ArticleStock.ArticleKind.ABBONAMENTO
+                        art.movimentaMagazzino = False
+                End Select
+            End If
             ' Without the feature, an expiring article may be saved only while the evaluated count
             ' allows it.
             If art IsNot Nothing AndAlso art.scade AndAlso _
@@ -147,6 +149,9 @@ Partial Public NotInheritable Class ArticleListForm
             End If
             saved = True
         Catch ex2 As DevExpress.Xpo.[DB].Exceptions.ConstraintViolationException
+            If isNew Then
+                item.gid = Guid.Empty
+            End If
             art = TryCast(item, articolo)
             If art IsNot Nothing Then
                 ' The lookup includes deleted objects, so a clash with a deleted article is still
