@@ -193,9 +193,7 @@ Partial Public NotInheritable Class ArticleListForm
         Me._amount = _NewArt.listinoVenditaIvato
         _currentTitle = ResourceStringResolver.GetString(358721657)
         Using Tst As New ArticleEditForm(_NewArt, AddressOf SaveArticle)
-            Dim ie As CodiciABarre
             Dim ia As articolo
-            Dim il As CodiciABarre
 
             If Tst.ShowDialog = DialogResult.OK Then
 
@@ -263,24 +261,6 @@ Partial Public NotInheritable Class ArticleListForm
                 End If
             End If
 
-            ' eliminazione codici a barre
-            If Tst.GetDeletedBarcodeOids().Count > 0 Then
-                For Each ik As Integer In Tst.GetDeletedBarcodeOids()
-                    ie = GetPrimaryCollection().Session.GetObjectByKey(Of CodiciABarre)(ik)
-                    If ie IsNot Nothing Then
-                        ie.Delete()
-                    End If
-                Next
-            End If
-
-            If Tst.GetBarcodes().Count > 0 Then
-                For Each ir As String In Tst.GetBarcodes()
-                    il = New CodiciABarre(GetPrimaryCollection().Session)
-                    il.idArticolo = art
-                    il.codiceABarre = ir
-                    il.Save()
-                Next
-            End If
         End Using
     End Sub
 
@@ -386,6 +366,9 @@ Partial Public NotInheritable Class ArticleListForm
                 ae = GetDataSession().GetObjectByKey(Of tgSistema)(res(ResourceStringResolver.GetString(358723777)))
                 If Not ae Is Nothing Then
                     ' Kept in a field so the click handler can dispose it after the dialog closes.
+                    If Not _filteredSizes Is Nothing Then
+                        _filteredSizes.Dispose()
+                    End If
                     _filteredSizes = New XPCollection(Of taglia)(GetDataSession(), CriteriaOperator.Parse(ResourceStringResolver.GetString(358732908), ae))
                     r2.Properties.DataSource = _filteredSizes
                 End If
