@@ -316,11 +316,12 @@ Partial Public NotInheritable Class ArticleListForm
 
         ' Edits made in the dialog go to a nested unit of work, so they stay apart from the main
         ' session until the save callback commits them.
+        Dim guidNewArticle As Guid = Guid.Empty
         _nestedUnitOfWork = GetDataSession().BeginNestedUnitOfWork()
+        Try
 
         Dim articoloAggiunto As New dati.articolo(_nestedUnitOfWork)
         articoloAggiunto.gid = Guid.Empty
-        Dim guidNewArticle As Guid = Guid.Empty
         _currentTitle = ResourceStringResolver.GetString(358722897)
         Using f As New ArticleEditForm(articoloAggiunto, AddressOf SaveArticle)
             If f.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -377,6 +378,7 @@ Partial Public NotInheritable Class ArticleListForm
             End If
         End Using
 
+        Finally
         ' The nested unit of work is disposed whether or not the dialog returned OK. A failure
         ' here is reported and not rethrown.
         Try
@@ -386,6 +388,7 @@ Partial Public NotInheritable Class ArticleListForm
             Dim dlog As New ErrorReporter(ResourceStringResolver.GetString(358722794), ex, ResourceStringResolver.GetString(358722755))
 
             dlog.SendReport()
+        End Try
         End Try
 
         Dim artSelezionato As dati.articolo = Nothing
