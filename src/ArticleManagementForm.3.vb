@@ -203,8 +203,8 @@ Partial Public NotInheritable Class ArticleManagementForm
         If GetMainView().SelectedRowsCount > 1 Then
             Dim so() As Integer = GetMainView().GetSelectedRows
             Dim arto As articolo
-            ' qa is not reset between rows. A row whose scortaMinima is zero or less takes the
-            ' current value, which is 1 until an earlier row sets it.
+            ' qa is reset for each row. A row whose scortaMinima is zero or less takes the
+            ' default value of 1.
             Dim qa As Integer = 1
 
             Try
@@ -214,12 +214,16 @@ Partial Public NotInheritable Class ArticleManagementForm
                     arto = GetMainView().GetRow(ro)
                     If arto.scortaMinima > 0 Then
                         qa = CInt(CalculateOrderQuantity(arto))
+                    Else
+                        qa = 1
                     End If
                     CreateOrderLine(arto, qa)
                 Next
 
             Catch ex As Exception
-
+                Dim el As New ErrorReporter("Impossibile aggiungere gli articoli all'ordine", ex, "ordini.ApplyReorderQuantities")
+                el.ShowErrorDialog(True)
+                Return
             Finally
                 GetSecondaryView().EndDataUpdate()
             End Try
@@ -310,9 +314,9 @@ Partial Public NotInheritable Class ArticleManagementForm
             Dim codeParser As New PriceTagCodeParser(GetSearch().Text)
 
             If codeParser.HasEntry Then
-                f = CriteriaOperator.Parse("articolo.codart = ? || CarbRig.CodiceABarre = ? || CarbRig.CodiceAlfabetico = ?", codeParser.ExtractValue)
+                f = CriteriaOperator.Parse("articolo.codart = ? || CarbRig.CodiceABarre = ? || CarbRig.CodiceAlfabetico = ?", codeParser.ExtractValue, codeParser.ExtractValue, codeParser.ExtractValue)
             Else
-                f = CriteriaOperator.Parse("articolo.codart = ? || CarbRig.CodiceABarre = ? || CarbRig.CodiceAlfabetico = ?", GetSearch().Text)
+                f = CriteriaOperator.Parse("articolo.codart = ? || CarbRig.CodiceABarre = ? || CarbRig.CodiceAlfabetico = ?", GetSearch().Text, GetSearch().Text, GetSearch().Text)
             End If
 
             Using coll As New XPCollection(Of CodiciABarre)(GetSession(), f)
@@ -429,13 +433,16 @@ Partial Public NotInheritable Class ArticleManagementForm
                 End If
 
                 ' The unit price is treated as VAT-inclusive. The net total is derived from it
-                ' only when percIva is above zero; otherwise totale keeps its previous value.
+                ' with percIva, or with the article's VAT rate when percIva is zero (lines made from
+                ' a customer order leave it unset); with -1 (no VAT code) totale keeps its value.
                 o.totaleIvato = (o.prezzoUnitario) * o.qta
                 o.totRigoAcquisto = o.prezzoAcquistoNetto * o.qta
                 o.totRigoAcquistoIvato = o.prezzoAcquistoIvato * o.qta
 
                 If o.percIva > 0 Then
                     o.totale = PriceMath.RemoveVatRounded(o.totaleIvato, o.percIva)
+                ElseIf o.percIva = 0 AndAlso art IsNot Nothing AndAlso art.idCodiceIVA IsNot Nothing Then
+                    o.totale = PriceMath.RemoveVatRounded(o.totaleIvato, art.idCodiceIVA.Percentuale)
                 End If
 
                 o.Save()

@@ -46,16 +46,16 @@ Public Class PurchaseTests
         Assert.Equal(100D, lines(0).totale)
     End Sub
 
-    ' Job: the supplier reorder page orders the articles under their minimum stock, each rounded up to its reorder lot, and
-    ' saves the order with the cart's totals. Its article list filters on hidden fields, so the test lifts that filter.
+    ' Job: the supplier reorder page orders the articles under their minimum stock, each rounded up to its reorder lot (one
+    ' with no minimum stock after them, one lot), and saves the order with the cart's totals. Its article list filters on hidden fields, so the test lifts that filter.
     <Fact>
     Public Sub ReorderPageSavesTheOrderWithItsTotals()
         UseFreshStore()
         Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-reorder-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Windows.Forms.Form()
             Using uow As New UnitOfWork()
                 Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D}
-                For Each code In {"A1", "A2"}
-                    Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = code, .idCodiceIVA = vat, .scortaMinima = 10D, .riordinoMinimo = 6D, .prezzoAcquisto = 5D, .listinoVenditaIvato = 12.2D}
+                For Each a In {("A1", 10D), ("A2", 10D), ("A3", 0D)}
+                    Dim art As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = a.Item1, .idCodiceIVA = vat, .scortaMinima = a.Item2, .riordinoMinimo = 6D, .prezzoAcquisto = 5D, .listinoVenditaIvato = 12.2D}
                 Next
                 uow.CommitChanges()
             End Using
@@ -71,10 +71,10 @@ Public Class PurchaseTests
         End Using
         Using uow As New UnitOfWork()
             Dim order = Assert.Single(New XPCollection(Of ordineTes)(uow))
-            Assert.Equal({12D, 12D}, order.ordineRigs.Select(Function(r) r.qtaOrdinata))
-            Assert.Equal(120D, order.totaleNetto)
-            Assert.Equal(292.8D, order.totaleListinoIvato)
-            Assert.Equal(240D, order.totaleListinoNetto)
+            Assert.Equal({12D, 12D, 6D}, order.ordineRigs.OrderBy(Function(r) r.articolo.idArticolo).Select(Function(r) r.qtaOrdinata))
+            Assert.Equal(150D, order.totaleNetto)
+            Assert.Equal(366D, order.totaleListinoIvato)
+            Assert.Equal(300D, order.totaleListinoNetto)
         End Using
     End Sub
 
