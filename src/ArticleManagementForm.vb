@@ -108,6 +108,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         End If
 
         'Dichiarazione dell'oggetto dataLayer.
+        Dim previousDataLayer As DevExpress.Xpo.IDataLayer = _dataLayer
         _dataLayer = DevExpress.Xpo.XpoDefault.GetDataLayer(AppPaths.GetSecondaryConnectionString(), providerVuoto, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
 
         'connessione della session.
@@ -115,6 +116,10 @@ Partial Public NotInheritable Class ArticleManagementForm
         ' The old session is disposed and cleared before the new one is assigned. The value
         ' returned on the line above must not be Nothing, or Dispose throws.
         SetSecondarySession(Nothing)
+        Dim previousDisposable As IDisposable = TryCast(previousDataLayer, IDisposable)
+        If previousDisposable IsNot Nothing Then
+            previousDisposable.Dispose()
+        End If
         SetSecondarySession(New DevExpress.Xpo.Session(_dataLayer))
         ' Connect runs here, so connection errors surface in the constructor.
         GetSecondarySession().Connect()
