@@ -123,6 +123,7 @@ Public NotInheritable Class ArticlePriceForm
         Startup.GetMainForm().SplashScreenSetCaption(ResourceStringResolver.GetString(358883869))
         Startup.GetMainForm().SplashScreenSetDescription(ResourceStringResolver.GetString(358883956))
         If Startup.GetCurrentPriceList() Is Nothing Then
+            Startup.GetMainForm().SplashScreenChiudi()
             Dim mFRM As New ErrorReporter(ResourceStringResolver.GetString(358883944), Nothing, ResourceStringResolver.GetString(358883761))
             mFRM.ShowErrorDialog(True)
 
@@ -132,6 +133,7 @@ Public NotInheritable Class ArticlePriceForm
         ' objects from the same session as the collection.
         Dim listinoCorrente As listino = Me.DataSession.GetObjectByKey(Of listino)(Startup.GetCurrentPriceList().gid)
         If listinoCorrente Is Nothing Then
+            Startup.GetMainForm().SplashScreenChiudi()
             Dim mFRM As New ErrorReporter(ResourceStringResolver.GetString(358883799), Nothing, ResourceStringResolver.GetString(358883646))
             mFRM.ShowErrorDialog(True)
 
