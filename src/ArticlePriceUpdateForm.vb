@@ -115,9 +115,9 @@ Public NotInheritable Class ArticlePriceUpdateForm
             ' Runs even when saving fails, so changes made after the last batch commit are not
             ' written.
             uow.Dispose()
+            Startup.GetMainForm().CloseWaitForm()
+            pListaArticoli.Filter = Nothing
         End Try
-        Startup.GetMainForm().CloseWaitForm()
-        pListaArticoli.Filter = Nothing
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
     Private Sub btn_vedi_Click(sender As Object, e As EventArgs) Handles btn_vedi.Click
