@@ -334,6 +334,7 @@ Public NotInheritable Class ArticlePrintForm
                 Dim currGrid As GridControl = CType(sender, GridControl)
                 Dim currView As GridView = CType(currGrid.MainView, GridView)
                 Dim currRow As stampaArticoli = CType(currView.GetFocusedRow(), stampaArticoli)
+                If (currRow Is Nothing) Then Exit Sub
                 ' Removing the article from the collection drops it from the grid and from the
                 ' next print. Delete then marks it as deleted in the session.
                 _articoliDaInviareListino.Remove(CType(currView.GetFocusedRow(), stampaArticoli))
