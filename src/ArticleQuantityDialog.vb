@@ -48,6 +48,7 @@ Public NotInheritable Class ArticleQuantityDialog
             Me.BarcodeEdit.EditValue = Me._vIdCollabili
         Else
             ltcTotaleRc.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+            Me.BarcodeEdit.EditValue = Me._vIdCollabili
         End If
     End Sub
 
@@ -86,6 +87,9 @@ Public NotInheritable Class ArticleQuantityDialog
                 Dim art As articolo = Session.FindObject(Of articolo)(DevExpress.Data.Filtering.CriteriaOperator.Parse("[codiceArticolo]=?", e.DisplayValue.ToString))
                 If art IsNot Nothing AndAlso art.confezione Then
                     Me.BarcodeEdit.EditValue = art.gid
+                    Exit Sub
+                ElseIf art Is Nothing Then
+                    DevExpress.XtraEditors.XtraMessageBox.Show("Codice non presente in archivio", "Errore")
                     Exit Sub
                 Else
                     DevExpress.XtraEditors.XtraMessageBox.Show("Solo una confezione ha codice a barre", "NEGOZIO FACILE - CONFEZIONE", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
