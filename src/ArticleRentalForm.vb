@@ -69,7 +69,7 @@ Public NotInheritable Class ArticleRentalForm
         ' Runs only while the form is shown, so values set before display are not recomputed.
         If Not Me.Visible Then Exit Sub
 
-        DaysEdit.EditValue = DateDiff(DateInterval.Day, EndDateEdit.EditValue, Date.Today)
+        DaysEdit.EditValue = DateDiff(DateInterval.Day, Date.Today, EndDateEdit.EditValue)
     End Sub
 
     Private Sub DaysEdit_Validated(sender As Object, e As EventArgs) Handles DaysEdit.Validated
@@ -90,15 +90,16 @@ Public NotInheritable Class ArticleRentalForm
         If TypeOf mOpz Is clsArticoloOpzioniNoleggio Then
             With mOpz
                 mIntervallo = clsArticoloOpzioniNoleggio.eINTERVALLO2DateInterval(.intervallo)
+                DescriptionEdit.EditValue = .importoIvato
+                IntervalEdit.EditValue = CShort(.intervallo)
+                QuantityEdit.EditValue = .Quantità
                 ' End date is now plus the quantity of the option's interval units; quantity 2 on
                 ' a weekly option ends 14 days from now.
                 EndDateEdit.EditValue = DateAdd(mIntervallo, .Quantità, mDataCorrente)
-                DescriptionEdit.EditValue = .importoIvato
-                QuantityEdit.EditValue = .Quantità
-                IntervalEdit.EditValue = CShort(.intervallo)
                 ' Total is price times quantity: a price of 12.50 with quantity 3 gives 37.50,
-                ' shown in the total field.
+                ' shown in the total field and stored as the total.
                 DaysEdit.EditValue = DescriptionEdit.EditValue * QuantityEdit.EditValue
+                SetTotal(DaysEdit.EditValue)
             End With
         End If
     End Sub
@@ -118,6 +119,7 @@ Public NotInheritable Class ArticleRentalForm
         mIntervallo = clsArticoloOpzioniNoleggio.eINTERVALLO2DateInterval(mPeriodo)
         EndDateEdit.EditValue = DateAdd(mIntervallo, QuantityEdit.EditValue, Date.Now)
         DaysEdit.EditValue = DescriptionEdit.EditValue * QuantityEdit.EditValue
+        SetTotal(DaysEdit.EditValue)
     End Sub
 
     Private Sub OkButton_Click(sender As Object, e As EventArgs) Handles OkButton.Click
