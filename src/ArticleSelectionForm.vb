@@ -178,6 +178,7 @@ Public NotInheritable Class ArticleSelectionForm
             Dim _Alert As New ErrorReporter("Articolo", Nothing, "Non presente")
             _Alert.SetDetails("Impossibibile trovare articolo" & m.Tag.ToString())
             _Alert.ShowErrorDialog(True)
+            Exit Sub
         End If
         _selectSubCriteria = _oart.idArticolo
         _gidArticolo = _oart.gid
