@@ -709,7 +709,7 @@ Partial Public NotInheritable Class ArticleStock
                 Dim finalReporter As New ErrorReporter(ResourceStringResolver.GetString(358651667), ex, ResourceStringResolver.GetString(358639727))
                 finalReporter.SetDetails(String.Format(ResourceStringResolver.GetString(358651772), codePrefix.Length, codePrefix, xpc.Count))
                 finalReporter.SendReport()
-                Return codePrefix.PadRight(GetCodeDigits(), "0"c)
+                Return codePrefix.PadRight(GetCodeDigits() + codePrefix.Length, "0"c)
             End Try
         Finally
             xpc.Dispose()
@@ -741,7 +741,7 @@ Partial Public NotInheritable Class ArticleStock
                 End If
                 Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358651667), ex, ResourceStringResolver.GetString(358639727))
                 reporter.SendReport()
-                Return codePrefix.PadRight(GetCodeDigits(), "0"c)
+                Return codePrefix.PadRight(GetCodeDigits() + codePrefix.Length, "0"c)
             End Try
         Finally
             xpc.Dispose()
@@ -1280,11 +1280,13 @@ Partial Public NotInheritable Class ArticleStock
 
         Dim risOp As String = obj.sendToServer()
         Try
-            ' If the reply is not valid JSON, the value returned is whatever risCast held from
-            ' validation or the last dependency step, not a server reply.
+            ' If the reply is not valid JSON, a new unsuccessful result carrying the raw reply
+            ' is returned.
             risCast = JsonConvert.DeserializeObject(Of clsRisultatoOperazione)(risOp)
         Catch ex As Exception
 
+            risCast = New clsRisultatoOperazione
+            risCast.portalResult = risOp
             Dim lWLog As New clsWLog
             If risOp.StartsWith(ResourceStringResolver.GetString(358653508)) Then
                 Return risCast
@@ -1358,13 +1360,13 @@ Partial Public NotInheritable Class ArticleStock
 #Region "Gestione Articoli Classe nuova"
     Public Shared Function GetMarginPercent(ByVal art As articolo) As Decimal?
         ' Margin on the selling price, not markup: guadagno 25 on a net price of 100 gives 25.
-        Dim ris As Object = IIf(art.listinoVendita > 0, art.guadagno / art.listinoVendita * 100, Nothing)
+        Dim ris As Object = If(art.listinoVendita > 0, CObj(art.guadagno / art.listinoVendita * 100), Nothing)
         If ris Is Nothing Then Return Nothing
         Return DirectCast(ris, Decimal?)
     End Function
     Public Shared Function ComputeMarginPercent(ByVal prezzoAcq As Decimal, ByVal prezzoVendita As Decimal) As Decimal?
         ' Margin on the selling price: bought at 60 and sold at 100 gives 40, not the 66.7 markup.
-        Dim ris As Object = IIf(prezzoVendita > 0, (prezzoVendita - prezzoAcq) / prezzoVendita * 100, Nothing)
+        Dim ris As Object = If(prezzoVendita > 0, CObj((prezzoVendita - prezzoAcq) / prezzoVendita * 100), Nothing)
         If ris Is Nothing Then Return Nothing
         Return DirectCast(ris, Decimal?)
     End Function
