@@ -23,6 +23,7 @@ Public NotInheritable Class ArticleVariantForm
         If p_articolo Is Nothing Then
             XtraMessageBox.Show("eu.il sistema non ha passato nessun articolo da clonare", "tiposto.defaultName", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Me.Close()
+            Exit Sub
         End If
 
         ' The source is reloaded through the form's Session because XPO lets an object reference
@@ -156,7 +157,7 @@ Public NotInheritable Class ArticleVariantForm
         Else
             'verifico che esista almeno una taglia selezionata
 
-            If Me.SizeCheckList.SelectedItems.Count = 0 Then
+            If Me.SizeCheckList.CheckedItems.Count = 0 Then
                 XtraMessageBox.Show("lbxTaglieDisponibile_nessunaTagliaSelezionata_dialogBox", "selezione taglie", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             Else
