@@ -60,6 +60,7 @@ Partial Public NotInheritable Class ArticleWebEditor
         Dim articoloMerceologicaWeb As famigliaCategorieWeb = DataSession.FindObject(Of famigliaCategorieWeb)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358706181), _family, selectedCategoria))
         If articoloMerceologicaWeb IsNot Nothing Then articoloMerceologicaWeb.Delete()
 
+        If _family.gid = Guid.Empty Then _addedCategoryIds.Remove(objToBeDeleted.gid)
         _articles.Remove(objToBeDeleted)
         articoliMerceologicheWebGridControl.RefreshDataSource()
     End Sub
@@ -117,11 +118,11 @@ Partial Public NotInheritable Class ArticleWebEditor
                         immagineArticolo.Save()
                         ' The record is saved before it is linked to the family.
                         FamilyPublisher.AddFamilyImage(_family, immagineArticolo)
-                        GalleryControl01.Gallery.Groups(0).Items.Add(New DevExpress.XtraBars.Ribbon.GalleryItem(immagineArticolo.immagine, immagineArticolo.descrizione, String.Empty))
+                        GalleryControl01.Gallery.Groups(0).Items.Add(New DevExpress.XtraBars.Ribbon.GalleryItem(immagineArticolo.immagine, immagineArticolo.descrizione, String.Empty) With {.Tag = immagineArticolo.gid})
                     Else
                         ' The gallery gains an item only when this call returns more than zero.
                         If FamilyPublisher.AddFamilyImage(_family, immagineArticolo) > 0 Then
-                            GalleryControl01.Gallery.Groups(0).Items.Add(New DevExpress.XtraBars.Ribbon.GalleryItem(immagineArticolo.immagine, immagineArticolo.descrizione, String.Empty))
+                            GalleryControl01.Gallery.Groups(0).Items.Add(New DevExpress.XtraBars.Ribbon.GalleryItem(immagineArticolo.immagine, immagineArticolo.descrizione, String.Empty) With {.Tag = immagineArticolo.gid})
                         End If
                     End If
                 Else
