@@ -98,6 +98,7 @@ Partial Public NotInheritable Class ArticleEditForm
             SetGridView61(view)
             If selObj IsNot Nothing Then
                 _linkedArticles.Remove(selObj)
+                GetGridView61().RefreshData()
             End If
         Else
             Dim view As GridView = GetGridView61()
@@ -179,6 +180,7 @@ Partial Public NotInheritable Class ArticleEditForm
             SetFirstGridView(view)
             If selObj IsNot Nothing Then
                 _linkedArticleList.Remove(selObj)
+                GetFirstGridView().RefreshData()
             End If
         Else
             Dim view As GridView = GetFirstGridView()
@@ -286,8 +288,6 @@ Public NotInheritable Class ProductImageService
             If res.rid <> Guid.Empty Then
                 ' The rid is written through its own UnitOfWork, looked up by gid and committed
                 ' there. This stores it without committing the caller's session.
-                immagine.Session.Reload(immagine)
-
                 Using uw As New UnitOfWork
                     Dim img As immaginiArticolo = uw.GetObjectByKey(Of immaginiArticolo)(immagine.gid)
                     ' If the row is not yet in the data store, no rid is recorded.
@@ -297,6 +297,8 @@ Public NotInheritable Class ProductImageService
                         uw.CommitChanges()
                     End If
                 End Using
+
+                immagine.Session.Reload(immagine)
             End If
         Else
             Startup.WriteLogWithResult(ResourceStringResolver.GetString(358681426), clsWLog.LogLevel.LogError)
