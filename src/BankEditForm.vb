@@ -111,6 +111,7 @@ Public NotInheritable Class BankEditForm
                                 Me.LookUpEdit1.Text = banca.descrizione
                                 Me.LookUpEdit1.EditValue = banca.gid
                                 Me.LookUpEdit1.ClosePopup()
+                                e.Handled = True
                             End If
                         Catch ex As Exception
                             Dim aa As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
