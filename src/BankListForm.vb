@@ -48,8 +48,8 @@ Public NotInheritable Class BankListForm
 
     ''' <summary>
     ''' Callback handed to BankEditForm2. It commits through _uow when ufaModifica has set one,
-    ''' otherwise through a nested unit of work opened on the grid's session. The Finally block
-    ''' always disposes _uow and resets it to Nothing, so each call ends the current unit of work.
+    ''' otherwise through a nested unit of work opened on the grid's session. After a successful
+    ''' commit the Finally block disposes _uow and resets it to Nothing, ending the current unit of work.
     ''' </summary>
     Friend Sub SaveBank(ByRef Obj As CALTEVEX.COM.dati.BASE_ALL, ByRef result As Boolean)
 
@@ -85,8 +85,10 @@ Public NotInheritable Class BankListForm
             Dim lEx As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, "NODATA")
             lEx.ShowErrorDialog(True)
         Finally
-            _uow.Dispose()
-            _uow = Nothing
+            If result Then
+                _uow.Dispose()
+                _uow = Nothing
+            End If
         End Try
 
 
@@ -114,6 +116,10 @@ Public NotInheritable Class BankListForm
             End If
         Finally
             lForm.Dispose()
+            If _uow IsNot Nothing Then
+                _uow.Dispose()
+                _uow = Nothing
+            End If
         End Try
 
     End Sub
@@ -142,6 +148,10 @@ Public NotInheritable Class BankListForm
             End If
         Finally
             lForm.Dispose()
+            If _uow IsNot Nothing Then
+                _uow.Dispose()
+                _uow = Nothing
+            End If
         End Try
 
     End Sub
