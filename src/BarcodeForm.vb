@@ -82,6 +82,7 @@ Public NotInheritable Class BarcodeForm
                         f.Dispose()
                     End Try
                 End If
+                ' codice belongs to the grid's session, where the caller adds it, so it is saved there.
                 codice.Save()
                 nUOW.CommitChanges()
                 salvato = True
@@ -97,7 +98,7 @@ Public NotInheritable Class BarcodeForm
     End Sub
 
     Private Sub CodiciABarreAFocusedValueChanged(ByVal sender As Object, ByVal e As EventArgs)
-        Dim nUOW = Me.Barcodes.Session.BeginNestedUnitOfWork
+        Using nUOW = Me.Barcodes.Session.BeginNestedUnitOfWork
         Dim rValue As CodiciABarre = ViewHelpers.GetFocusedRow(Of CodiciABarre)(BarcodeView)
         Dim selValue As CodiciABarre = rValue
         If MessageBox.Show(String.Format("il valore '{0}' verrà eliminato,'{1}' Sei Sicuro ?",
@@ -111,6 +112,7 @@ Public NotInheritable Class BarcodeForm
                 MessageBox.Show("Il valore non può essere eliminato.", "Elmina fallita", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
+        End Using
     End Sub
 
     Protected Friend Overrides Sub onActivate()
@@ -195,7 +197,7 @@ Public NotInheritable Class BarcodeForm
                     ' once, then set back to the saved value.
                     Me.TopPanel.SearchInput.Properties.FindDelay = 0
                     Me.TopPanel.SearchInput.EditValue = Nothing
-                    Me.BarcodeView.ActiveFilterCriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("Contains(idArticolo.idArticolo, ?)", xpo(0).idArticolo.idArticolo)
+                    Me.BarcodeView.ActiveFilterCriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("idArticolo.idArticolo = ?", xpo(0).idArticolo.idArticolo)
                     Me.TopPanel.SearchInput.Properties.FindDelay = misura
                     Return
                 End If
