@@ -106,9 +106,10 @@ Partial Public NotInheritable Class CategoryEditForm2
             ofd.CheckFileExists = True
             '
             If ofd.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                Me.ImageEdit.Image = Image.FromFile(ofd.FileName)
+                Dim imgBytes As Byte() = System.IO.File.ReadAllBytes(ofd.FileName)
+                Me.ImageEdit.Image = Image.FromStream(New System.IO.MemoryStream(imgBytes))
                 oggetto.imgThumb = ImageHelper.LoadResizedBitmap(ofd.FileName, ImageHelper.GetThumbnailHeight())
-                oggetto.image = Image.FromFile(ofd.FileName)
+                oggetto.image = Image.FromStream(New System.IO.MemoryStream(imgBytes))
                 oggetto.imageFileName = System.IO.Path.GetFileName(ofd.FileName)
             End If
         Finally
