@@ -90,9 +90,11 @@ Partial Public NotInheritable Class CategoryManagerForm
             Dim s As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
             s.ShowErrorDialog(True)
         Finally
-            ' Always clears uoW, so the next save never reuses a disposed unit of work.
-            uoW.Dispose()
-            uoW = Nothing
+            ' Clears uoW only after a successful commit, so a retry from the open dialog reuses it.
+            If isValid Then
+                uoW.Dispose()
+                uoW = Nothing
+            End If
         End Try
 
 
@@ -113,6 +115,10 @@ Partial Public NotInheritable Class CategoryManagerForm
                 End Try
             End If
         End Using
+        If uoW IsNot Nothing Then
+            uoW.Dispose()
+            uoW = Nothing
+        End If
 
 
     End Sub
@@ -142,6 +148,10 @@ Partial Public NotInheritable Class CategoryManagerForm
                 End Try
             End If
         End Using
+        If uoW IsNot Nothing Then
+            uoW.Dispose()
+            uoW = Nothing
+        End If
 
 
     End Sub
