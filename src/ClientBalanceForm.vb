@@ -136,7 +136,11 @@ Public NotInheritable Class ClientBalanceForm
                 ' paidAmount holds the value from the last successful validation, not the current
                 ' text.
                 If paidAmount < Me.totalAmount Then
-                    RegisterOutstanding(Me.totalAmount - Me.paidAmount)
+                    Try
+                        RegisterOutstanding(Me.totalAmount - Me.paidAmount)
+                    Catch
+                        Exit Sub
+                    End Try
                     Me.confirmed = True
                 End If
             End If
@@ -186,10 +190,11 @@ Public NotInheritable Class ClientBalanceForm
 
         Catch ex As Exception
 
-            ' Errors are only reported here, and the caller still sets confirmed and closes with
-            ' OK.
+            ' Errors are reported here and passed on, so the caller neither confirms nor closes
+            ' with OK.
             Dim myErr As New ErrorReporter("saveDocTesSospeso", ex, "Errore durante la registrazione del sospeso.")
             myErr.ShowErrorDialog(True)
+            Throw
 
 
         End Try
