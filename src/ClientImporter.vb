@@ -116,7 +116,7 @@ Public NotInheritable Class ClientImporter
             Dim descrizione1 As String = String.Empty
             ' Every field after the name is optional. A missing mapping or an unreadable cell
             ' leaves an empty string and never rejects the row.
-            If Not mdix.Source Is Nothing Then
+            If Not mdix Is Nothing AndAlso Not mdix.Source Is Nothing Then
                 Try
                     If Not rw(mdix.Source.indice).Value.TextValue Is Nothing Then
                         descrizione1 = CStr(rw(mdix.Source.indice).Value.TextValue).Trim
@@ -159,7 +159,7 @@ Public NotInheritable Class ClientImporter
                 Try
                     ' Postal code cells that hold numbers are converted with ToString, so a cell
                     ' typed as the number 00184 arrives as "184".
-                    If rw(md6.Source.indice).Value.TextValue Is Nothing Then
+                    If rw(md6.Source.indice).Value.IsNumeric Then
                         sppdv = rw(md6.Source.indice).Value.NumericValue.ToString
                     Else
                         sppdv = rw(md6.Source.indice).Value.TextValue
@@ -377,6 +377,7 @@ Public NotInheritable Class ClientImporter
             Return System.Windows.Forms.DialogResult.OK
         End If
 
+        Startup.GetMainForm().CloseProgress()
         Dim msgf As ClientImportForm = New ClientImportForm
         Using msgf
             msgf.BindClients(importedClients)
