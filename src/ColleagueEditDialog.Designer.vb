@@ -86,7 +86,7 @@ Partial Class ColleagueEditDialog
         Me.OkButton.Size = New System.Drawing.Size(252, 38)
         Me.OkButton.StyleController = Me.LayoutControl
         Me.OkButton.TabIndex = 50
-        Me.OkButton.Text = "Annulla"
+        Me.OkButton.Text = "Salva"
         '
         'CancelButton
         '
@@ -97,7 +97,7 @@ Partial Class ColleagueEditDialog
         Me.CancelButton.Size = New System.Drawing.Size(211, 38)
         Me.CancelButton.StyleController = Me.LayoutControl
         Me.CancelButton.TabIndex = 49
-        Me.CancelButton.Text = "Salva"
+        Me.CancelButton.Text = "Annulla"
         '
         'SecondaryTextEdit
         '
