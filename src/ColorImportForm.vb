@@ -25,16 +25,15 @@ Public NotInheritable Class ColorImportForm
         MyBase.Text = "Colori"
 
         GridView.Columns("gid").Visible = False
-        GridView.Columns("descrizione").Visible = False
+        GridView.Columns("descrizione").Visible = True
 
     End Sub
 
     Private Function CHECKPRIMA() As Boolean
         Dim col = CType(GridControl.DataSource, XPCollection(Of impColore))
-        ' One empty descrizione stops the whole import before any save. A Nothing descrizione
-        ' makes Length throw instead of showing the message.
+        ' One empty or Nothing descrizione stops the whole import before any save.
         Dim x = From r In col.AsEnumerable()
-                Where r.descrizione.Length < 1
+                Where String.IsNullOrEmpty(r.descrizione)
                 Select r.descrizione
 
         If x.Count > 0 Then
@@ -73,9 +72,9 @@ Public NotInheritable Class ColorImportForm
                 Catch ex As DevExpress.Xpo.DB.Exceptions.ConstraintViolationException
                     XtraMessageBox.Show("Descrizione esistente " + item.descrizione + "già presente nel db, provvedere a cambiare la descrizione duplicata", "Errore conclamato", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     isErr = True
-                    erroriString.Append(item.descrizione + Environment.NewLine)
+                    erroriString.Append(item.descrizione + " (già presente)" + Environment.NewLine)
                 Catch ex As Exception
-                    erroriString.Append(item.descrizione + Environment.NewLine)
+                    erroriString.Append(item.descrizione + " (" + ex.Message + ")" + Environment.NewLine)
                     isErr = True
                 End Try
                 ' The import row is saved only when its colore was saved. isErr is reset on every
@@ -86,7 +85,7 @@ Public NotInheritable Class ColorImportForm
                 isErr = False
             Next
         End Using
-        _errMsg = "I colori seguenti non sono stati aggiunti perchè già presenti : " + erroriString.ToString()
+        _errMsg = "I colori seguenti non sono stati aggiunti : " + erroriString.ToString()
         ' Example: three rows with one duplicate leave the count at 2, list that description, and
         ' close with Abort.
         If erroriString.ToString.Length > 0 Then

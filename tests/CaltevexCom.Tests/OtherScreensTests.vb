@@ -106,7 +106,8 @@ Public Class OtherScreensTests
         End Try
     End Sub
 
-    ' Colour import: the rows read from the sheet fill the grid with the record's members only, no XPO bookkeeping columns.
+    ' Colour import: the rows read from the sheet fill the grid with the record's members only, no XPO bookkeeping columns,
+    ' the description shown; a row left without a description stops the import with the form's message, nothing saved.
     <Fact>
     Public Sub ColorImportFormListsTheColoursToImport()
         UseFreshStore()
@@ -118,6 +119,10 @@ Public Class OtherScreensTests
             Assert.Contains("descrizione", fields)
             Assert.DoesNotContain("Session", fields)
             Assert.DoesNotContain("ClassInfo", fields)
+            Assert.True(f.GridView.Columns("descrizione").Visible)
+            rows.Add(New memMaps.impColore(uow) With {.gid = Guid.NewGuid()})
+            Assert.Contains(DialogsDuring(Sub() f.ImportButton.PerformClick()), Function(t) t.Contains("Descrizione non valida"))
+            Assert.Empty(New XPCollection(Of colore)(uow))
         End Using
     End Sub
 
