@@ -79,6 +79,8 @@ Partial Class ColorsForm
         '
         Me.clmDescrizione.FieldName = "descrizione"
         Me.clmDescrizione.Name = "clmDescrizione"
+        Me.clmDescrizione.Visible = True
+        Me.clmDescrizione.VisibleIndex = 0
         '
         'gcCodice
         '
@@ -95,7 +97,7 @@ Partial Class ColorsForm
         Me.gcPeso.FieldName = "peso"
         Me.gcPeso.Name = "gcPeso"
         Me.gcPeso.Visible = True
-        Me.gcPeso.VisibleIndex = 0
+        Me.gcPeso.VisibleIndex = 1
         '
         'gcUM
         '
