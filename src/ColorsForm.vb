@@ -56,8 +56,8 @@ Public NotInheritable Class ColorsForm
     ''' <summary>
     ''' Callback handed to ColoreEditor. An empty gid marks a new record, which gets a fresh gid and
     ''' creation date before saving. It commits through myUnit if one is set; otherwise it opens a
-    ''' nested unit of work on the list session. The Finally block always disposes and clears
-    ''' myUnit.
+    ''' nested unit of work on the list session. The Finally block disposes and clears myUnit
+    ''' after a successful save.
     ''' </summary>
     Friend Sub salva(ByRef obj As CALTEVEX.COM.dati.BASE_ALL, ByRef res As Boolean)
         res = False
@@ -90,7 +90,7 @@ Public NotInheritable Class ColorsForm
             Dim mydlg = New ErrorReporter("La registrazione non é stata effettuataaaaa", ex, "Attenzione")
             mydlg.ShowErrorDialog(True)
         Finally
-            If Not myUnit Is Nothing Then
+            If res AndAlso Not myUnit Is Nothing Then
                 myUnit.Dispose()
                 myUnit = Nothing
             End If
@@ -119,6 +119,10 @@ Public NotInheritable Class ColorsForm
             End If
         Finally
             dlg.Dispose()
+            If Not myUnit Is Nothing Then
+                myUnit.Dispose()
+                myUnit = Nothing
+            End If
         End Try
 
 
@@ -149,6 +153,10 @@ Public NotInheritable Class ColorsForm
                 End If
             Finally
                 dlg.Dispose()
+                If Not myUnit Is Nothing Then
+                    myUnit.Dispose()
+                    myUnit = Nothing
+                End If
             End Try
         Else
             XtraMessageBox.Show("Selezionare il colore da modificare", "selezionare la colore da modificare", MessageBoxButtons.OK, MessageBoxIcon.Information)
