@@ -112,13 +112,13 @@ Public NotInheritable Class CompanyDetailsControl
     End Sub
 
     Private Sub TaxCodeEdit_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TaxCodeEdit.Validating
-        If TaxCodeValidator.IsValidVatNumber(CType(sender, TextEdit).Text) Then Exit Sub
+        If TaxCodeValidator.IsValidTaxCode(CType(sender, TextEdit).Text) Then Exit Sub
         ' Answering No cancels validation and keeps focus in the editor.
         If XtraMessageBox.Show("conferma inserimento valori nulli ?", "attenzione ...", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.No Then e.Cancel = True
     End Sub
 
     Private Sub VatNumberEdit_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles VatNumberEdit.Validating
-        If TaxCodeValidator.IsValidTaxCode(VatNumberEdit.Text) Then Exit Sub
+        If TaxCodeValidator.IsValidVatNumber(VatNumberEdit.Text) Then Exit Sub
         If XtraMessageBox.Show("conferma inserimento valori nulli ?", "Attenzione ...", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.No Then e.Cancel = True
     End Sub
 
