@@ -45,13 +45,13 @@ Friend NotInheritable Class CompositeKey(Of T0, T1)
     End Function
 
     Public Overrides Function GetHashCode() As Integer
-        Dim result As Integer = 141250719
-        result *= -1521134295
+        Dim result As Long = 141250719
+        result = (result * -1521134295) And &HFFFFFFFFL
         ' A part that is Nothing adds nothing to the hash, so equal keys still hash alike.
-        If Not Me._itemA Is Nothing Then result += _itemA.GetHashCode()
-        result *= -1521134295
-        If Not Me._itemB Is Nothing Then result += _itemB.GetHashCode()
-        Return result
+        If Not Me._itemA Is Nothing Then result = (result + _itemA.GetHashCode()) And &HFFFFFFFFL
+        result = (result * -1521134295) And &HFFFFFFFFL
+        If Not Me._itemB Is Nothing Then result = (result + _itemB.GetHashCode()) And &HFFFFFFFFL
+        Return CInt(If(result > Integer.MaxValue, result - &H100000000L, result))
     End Function
 
 #End Region
