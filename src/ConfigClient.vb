@@ -282,8 +282,9 @@ Public Class ConfigClient
         Dim FileDest As String
 
         ' The file goes into the given folder under the stored file name with its extension
-        ' removed.
+        ' removed, followed by a timestamp when one is requested.
         FileDest = Path.Combine(ItemBarcode, Path.GetFileNameWithoutExtension(Me._fileName))
+        If conTimestamp Then FileDest = FileDest & "_" & DateTime.Now.ToString("yyyyMMddHHmmssfff", System.Globalization.CultureInfo.InvariantCulture)
 
         Dim Obj = New Chilkat.BinData
 
