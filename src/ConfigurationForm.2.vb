@@ -293,6 +293,7 @@ Partial Public NotInheritable Class ConfigurationForm
         GetLookUpBox39.EditValue = GetLookUpBox39.Properties.GetKeyValueByDisplayText(22)
         GetLookUpBox39.ItemIndex = 0
         GetLookUpBox39.Properties.GetDataSourceRowByKeyValue(22)
+        GetLookUpBox39.EditValue = AffiliateCommissions.ReadIntSetting()
 
         GetLookUpBox37.ItemIndex = GetLookUpBox37.Properties.GetDataSourceRowIndex(ResourceStringResolver.GetString(358618881), AffiliateCommissions.ReadSecondaryIntSetting())
 
@@ -383,7 +384,7 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
 
     Private Sub SyncPrimaryButtonEnabled(sender As Object, e As EventArgs)
-        GetSpinEdit6.Enabled = GetToggleSwitch3.Enabled
+        GetSpinEdit6.Enabled = GetToggleSwitch3.IsOn
     End Sub
 
 End Class

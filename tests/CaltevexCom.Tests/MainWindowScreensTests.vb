@@ -334,6 +334,7 @@ Public Class MainWindowScreensTests
                                                    f.GetEndpointUserTextEdit().EditValue = "negozio7"
                                                    f.GetAccessTokenEdit().EditValue = "tok-42"
                                                    f.GetWorkDayStartEdit().EditValue = New TimeSpan(8, 30, 0)
+                                                   f.GetLookUpBox39().EditValue = 30
                                                    DirectCast(AllControls(f).Single(Function(c) c.Name = "OkButton"), IButtonControl).PerformClick()
                                                    result = f.DialogResult
                                                    If result <> DialogResult.OK Then f.Close()
@@ -342,11 +343,11 @@ Public Class MainWindowScreensTests
                 Assert.Equal(DialogResult.OK, result)
                 Dim shown As Object() = Nothing
                 OnDialog(Of ConfigurationForm)(Sub(f)
-                                                   shown = {f.GetSmtpHostEdit().EditValue, f.GetEndpointUserTextEdit().EditValue, f.GetAccessTokenEdit().EditValue, f.GetWorkDayStartEdit().EditValue}
+                                                   shown = {f.GetSmtpHostEdit().EditValue, f.GetEndpointUserTextEdit().EditValue, f.GetAccessTokenEdit().EditValue, f.GetWorkDayStartEdit().EditValue, f.GetLookUpBox39().EditValue}
                                                    f.Close()
                                                End Sub)
                 ClickTile(main, main.Tile69)
-                Assert.Equal(New Object() {"mail.negozio.test", "negozio7", "tok-42", New TimeSpan(8, 30, 0)}, shown)
+                Assert.Equal(New Object() {"mail.negozio.test", "negozio7", "tok-42", New TimeSpan(8, 30, 0), 30}, shown)
                 Assert.Empty(errors)
             Finally
                 RemoveHandler Application.Idle, closeErrors
