@@ -238,10 +238,12 @@ Partial Public NotInheritable Class ConfigurationForm
 	            File.Delete(AppPaths.GetSecondaryDatabasePath())
 	            File.Delete(AppPaths.GetTertiaryDatabasePath())
 	        Catch ex As Exception
-	            ' The error is shown only in debug mode. Otherwise it is swallowed with no
-	            ' message.
+	            ' In debug mode the raw message is shown. Otherwise the error is reported in a
+	            ' message box.
 	            If AppPaths.IsDebugMode() Then
 	                MsgBox(ex.Message)
+	            Else
+	                XtraMessageBox.Show(ex.Message, ResourceStringResolver.GetString(358615339), MessageBoxButtons.OK, MessageBoxIcon.Error)
 	            End If
 	        End Try
 	    End If
@@ -352,13 +354,16 @@ Partial Public NotInheritable Class ConfigurationForm
 	''' </summary>
 	Private Sub OnRebuildClick(sender As Object, e As EventArgs)
 	    Startup.GetMainForm().ShowWaitForm()
-	    Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358954832))
-	    
-	    ' The unit of work is disposed when the recalculation returns.
-	    Using unit = New UnitOfWork
-	        AppHelpers.RecalculateCustomerBalances(unit)
-	    End Using
-	    Startup.GetMainForm().CloseWaitForm()
+	    Try
+	        Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358954832))
+	        
+	        ' The unit of work is disposed when the recalculation returns.
+	        Using unit = New UnitOfWork
+	            AppHelpers.RecalculateCustomerBalances(unit)
+	        End Using
+	    Finally
+	        Startup.GetMainForm().CloseWaitForm()
+	    End Try
 	End Sub
 	Private Sub OnOpenFormClick(sender As Object, e As EventArgs)
 	    Dim frm = New BlockListForm()
