@@ -156,7 +156,7 @@ Partial Public NotInheritable Class ConfigurationForm
             Finally
                 If oContatore IsNot Nothing Then
                     oContatore.Dispose()
-                    oContatore.Dispose()
+                    oContatore = Nothing
                 End If
             End Try
         Finally
@@ -171,8 +171,9 @@ Partial Public NotInheritable Class ConfigurationForm
 
             GetSeriesCollection().Reload()
 
-        Catch
-
+        Catch ex2 As Exception
+            Dim msgDlg As New ErrorReporter(ex2.Message, ex2, ResourceStringResolver.GetString(358634157))
+            msgDlg.ShowErrorDialog(True)
         Finally
             GetSeriesGridView().EndDataUpdate()
         End Try
