@@ -14,8 +14,8 @@ Public NotInheritable Class ContractService
             AppPaths.IsClockExpired()
         End If
 
-        Dim numero As New SequenceCounter(session.DataLayer, ResourceStringResolver.GetString(358648208), ResourceStringResolver.GetString(358648199), Guid.Empty)
         Dim nuovoCon As dati.contratto
+        Using numero As New SequenceCounter(session.DataLayer, ResourceStringResolver.GetString(358648208), ResourceStringResolver.GetString(358648199), Guid.Empty)
         Using innerSession As DevExpress.Xpo.NestedUnitOfWork = session.BeginNestedUnitOfWork()
             nuovoCon = New dati.contratto(innerSession)
             nuovoCon.gid = Guid.NewGuid
@@ -109,7 +109,7 @@ Public NotInheritable Class ContractService
             ' The counter is saved only after the commit. An early return leaves the stored number
             ' unchanged.
             numero.Save()
-            numero.Dispose()
+        End Using
         End Using
         Return nuovoCon
     End Function
