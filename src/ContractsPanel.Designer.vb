@@ -163,6 +163,7 @@ Partial Class ContractsPanel
         Me.MainBand.Columns.Add(Me.PriceColumn)
         Me.MainBand.Columns.Add(Me.ValueColumn)
         Me.MainBand.Columns.Add(Me.DetailsColumn)
+        Me.MainBand.Columns.Add(Me.FlagColumn)
         Me.MainBand.Name = "BandedGridColumn1"
         Me.MainBand.VisibleIndex = 0
         Me.MainBand.Width = 1042
@@ -248,7 +249,7 @@ Partial Class ContractsPanel
         '
         Me.AmountColumn.Caption = "Report"
         Me.AmountColumn.DisplayFormat.FormatString = "n2"
-        Me.AmountColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.AmountColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.AmountColumn.FieldName = "report"
         Me.AmountColumn.Name = "commento"
         Me.AmountColumn.Visible = True
