@@ -19,7 +19,7 @@ Partial Public NotInheritable Class CoppaImportForm
         ' This reads the grid's data source, so BindRecords must have run first.
         Dim utenti As DevExpress.Xpo.XPCollection(Of CaltevexCom.memMaps.impCoppa) = GridControl1.DataSource
         Dim ex As IEnumerable(Of String) = From k As CaltevexCom.memMaps.impCoppa In utenti _
-                                            Where k.descrizione.Length < 1 _
+                                            Where String.IsNullOrEmpty(k.descrizione) _
                                             Select k.descrizione
         Dim conteggio As Integer = ex.Count
         If conteggio > 0 Then
