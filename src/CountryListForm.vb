@@ -70,11 +70,12 @@ Public Class CountryListForm
             End If
             finito = False
         Finally
-            ' Every call ends by disposing and clearing unit_interno, whether it succeeds or
-            ' fails. A second save from the same dialog therefore starts a new nested unit of
-            ' DataSession.
-            unit_interno.Dispose()
-            unit_interno = Nothing
+            ' unit_interno is disposed and cleared only after a successful save. After a failure
+            ' it stays open, so a second save from the same dialog goes through the same unit.
+            If finito Then
+                unit_interno.Dispose()
+                unit_interno = Nothing
+            End If
         End Try
     End Sub
 
@@ -154,9 +155,11 @@ Public Class CountryListForm
 
                 End Try
             Else
-                unit_interno.RollbackTransaction()
-                unit_interno.Dispose()
-                unit_interno = Nothing
+                If unit_interno IsNot Nothing Then
+                    unit_interno.RollbackTransaction()
+                    unit_interno.Dispose()
+                    unit_interno = Nothing
+                End If
             End If
         End Using
 
