@@ -42,7 +42,7 @@ Public NotInheritable Class CurrencyListForm
 #Region "Codice fisso mschera"
 
     ''' <summary>
-    ''' The unit of work is opened only when none is pending and is disposed only after a successful
+    ''' The unit of work is opened only when none is pending and is disposed here only after a successful
     ''' commit. After a failure it stays open, so a retry from the dialog commits through the same
     ''' unit.
     ''' </summary>
@@ -113,6 +113,10 @@ Public NotInheritable Class CurrencyListForm
 
         ' The dialog edits a separate copy in its own unit of work. The grid sees the changes only
         ' through the reload after OK.
+        If UOW IsNot Nothing Then
+            CType(UOW, Global.System.ComponentModel.Component).Dispose()
+            UOW = Nothing
+        End If
         Me.UOW = New DevExpress.Xpo.UnitOfWork()
 
         'quindi attraverso l'uow.. mi ricarico l'oggetto
@@ -130,6 +134,11 @@ Public NotInheritable Class CurrencyListForm
                     End Try
             End Select
         End Using
+
+        If UOW IsNot Nothing Then
+            CType(UOW, Global.System.ComponentModel.Component).Dispose()
+            UOW = Nothing
+        End If
 
     End Sub
 
