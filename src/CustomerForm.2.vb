@@ -147,6 +147,7 @@ Partial Public NotInheritable Class CustomerForm
                 Throw New Exception(ResourceStringResolver.GetString(358814727))
             End If
             Dim objNumerator As SequenceCounter = Nothing
+            Dim customerSaved As Boolean = False
             Try
                 With Customer
                     .gid = Guid.NewGuid
@@ -158,15 +159,19 @@ Partial Public NotInheritable Class CustomerForm
                     ' unchanged.
                     .idCliente = objNumerator.Increment(False)
                     .Save()
+                    customerSaved = True
                     If objNumerator IsNot Nothing Then
                         objNumerator.Save()
                     End If
                 End With
                 DialogResult = System.Windows.Forms.DialogResult.OK
             Catch ex As Exception
-                ' Resetting gid to Guid.Empty after a failed save lets the user confirm again,
-                ' since the check above rejects any customer that already has a gid.
-                Customer.gid = Guid.Empty
+                ' Resetting gid to Guid.Empty after a failed customer save lets the user confirm
+                ' again, since the check above rejects any customer that already has a gid; a
+                ' customer already saved keeps its gid.
+                If Not customerSaved Then
+                    Customer.gid = Guid.Empty
+                End If
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358649031))
             Finally
                 ' The counter is disposed whether the save succeeded or failed.
