@@ -46,6 +46,7 @@ Partial Public NotInheritable Class CustomerForm
         If OwnerLookUp.EditValue Is Nothing Then
             XtraMessageBox.Show("Compilare correttamente il campo nazione.", ResourceStringResolver.GetString(358825410), MessageBoxButtons.OK, MessageBoxIcon.Error)
             OwnerLookUp.Focus()
+            Return False
         End If
 
         'Check if there is already a customer with the same pIva
@@ -226,6 +227,7 @@ Partial Public NotInheritable Class CustomerForm
 
                         'Close the popup editor
                         TypeLookUp.ClosePopup()
+                        e.Handled = True
 
                         IsLoaded = True
 
