@@ -253,7 +253,7 @@ Partial Public NotInheritable Class CustomerForm
         GetStartDateEdit().EditValue = Today
         ' Limits the collection to this customer and to dates between the two edit values. The
         ' upper bound goes through FineGiornata.
-        GetAffiliationsCollection().Criteria = CriteriaOperator.Parse("cliente=? AND data>=? AND data<=?", Me.Customer, GetEndDateEdit().EditValue, DateFormatter.FineGiornata(CDate(GetStartDateEdit().EditValue)))
+        GetAffiliationsCollection().Criteria = CriteriaOperator.Parse("cliente=? AND data>=? AND data<=?", Me.Customer, GetStartDateEdit().EditValue, DateFormatter.FineGiornata(CDate(GetEndDateEdit().EditValue)))
         GetAffiliationsCollection().Reload()
     End Sub
 

@@ -69,7 +69,8 @@ Public Class FidelityTests
         End Using
     End Sub
 
-    ' Referrals: a sale to a referred customer records the referrer's commission, each row rounded to cents on its own; a refund records none.
+    ' Referrals: a sale to a referred customer records the referrer's commission, each row rounded to cents on its own; a refund records none;
+    ' the referrer's card lists it.
     <Fact>
     Public Sub SaleToReferredCustomerRecordsRoundedCommissionForTheReferrer()
         UseFreshStore()
@@ -93,6 +94,13 @@ Public Class FidelityTests
             Assert.Equal(3.82D, ris.importo)
             Assert.Equal(1, ris.cliente.idCliente)
             Assert.Equal(2, ris.affiliato.idCliente)
+            ' The referrer's card (with referrals on) lists the day's commission.
+            Using UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-referral-" & Guid.NewGuid().ToString("N")))
+                AffiliateCommissions.WriteBoolSetting(True)
+                Using f As New CustomerForm(ris.cliente, Nothing)
+                    Assert.Equal(1, f.GetAffiliationsCollection().Count)
+                End Using
+            End Using
         End Using
     End Sub
 
