@@ -62,7 +62,8 @@ Public NotInheritable Class CustomerForm2
             ' instead of reusing cached objects.
             GetDataSession().DropIdentityMap()
             caricaGrid()
-        Catch
+        Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             MainView.EndUpdate()
         End Try
@@ -144,10 +145,12 @@ Public NotInheritable Class CustomerForm2
             errP.ShowErrorDialog(True)
             Return
         Finally
-            ' The unit of work is disposed and cleared on every path, so the next save starts a
-            ' new one.
-            If uow IsNot Nothing Then uow.Dispose()
-            uow = Nothing
+            ' The unit of work is disposed and cleared only after a successful save; after a
+            ' failure it stays open, so a retry from the dialog saves through the same unit.
+            If saved Then
+                If uow IsNot Nothing Then uow.Dispose()
+                uow = Nothing
+            End If
             If Not idElem Is Nothing Then idElem.Dispose()
         End Try
 
@@ -250,8 +253,10 @@ Public NotInheritable Class CustomerForm2
                 ' Mandatory:
                 ' The user clicked the 'Cancel' button,
                 ' therefore discard the uow and all the changes.
-                uow.RollbackTransaction()
-                uow.Dispose()
+                If uow IsNot Nothing Then
+                    uow.RollbackTransaction()
+                    uow.Dispose()
+                End If
                 uow = Nothing
             End If
         Finally
