@@ -13,8 +13,8 @@ Public NotInheritable Partial Class CustomerListForm
     End Sub
 
     Private Sub BottoneAnnulla_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BottoneAnnulla.Click
-        ' Closing with OK is what lets the caller open the records in a document.
-        DialogResult = System.Windows.Forms.DialogResult.OK
+        ' Closing with Cancel tells the caller not to open the records in a document.
+        DialogResult = System.Windows.Forms.DialogResult.Cancel
     End Sub
 
     Private Sub PulsanteOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PulsanteOK.Click
