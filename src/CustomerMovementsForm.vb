@@ -7,7 +7,7 @@ Imports CALTEVEX.COM.dati
 Partial Public NotInheritable Class CustomerMovementsForm
 
     ''' <summary>
-    ''' Set by add payment, delete and reset. Read through IsChanged.
+    ''' Set by add payment, allocation, delete and reset. Read through IsChanged.
     ''' </summary>
     Private docTesChangedByAddDelpayment_flag As Boolean
     Private cliente_gid As Guid
@@ -224,6 +224,7 @@ Partial Public NotInheritable Class CustomerMovementsForm
     ''' </summary>
     Private Sub Reline_Async()
         Me.Session.DropIdentityMap()
+        docTesCache_gid = Guid.Empty
         currentCliente = Me.Session.GetObjectByKey(Of cliente)(Me.cliente_gid)
 
         cacheMovimenti.Criteria = CriteriaOperator.Parse("idCliente = ?", currentCliente)
@@ -463,6 +464,8 @@ Partial Public NotInheritable Class CustomerMovementsForm
                     selected_movimento.Delete()
 
                     Reline_Async()
+
+                    docTesChangedByAddDelpayment_flag = True
                 End If
             End Using
         End Using
@@ -541,6 +544,8 @@ Partial Public NotInheritable Class CustomerMovementsForm
                 d_obj.Save()
             Next
         End Using
+
+        Reline_Async()
 
         docTesChangedByAddDelpayment_flag = True
     End Sub
