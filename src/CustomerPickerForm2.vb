@@ -118,10 +118,14 @@ Partial Public NotInheritable Class CustomerPickerForm2
         ' Only a double-click on a row selects; clicks on headers or empty space are ignored.
         If hitInfo.InRow OrElse hitInfo.InRowCell Then
 
-            selectedCode = CType(CustomerGridView.GetFocusedRow(), DevExpress.Xpo.ViewRecord).Item("idCliente").ToString()
+            If TypeOf CustomerGridView.GetFocusedRow() Is DevExpress.Xpo.ViewRecord Then
+                selectedCode = CType(CustomerGridView.GetFocusedRow(), DevExpress.Xpo.ViewRecord).Item("idCliente").ToString()
 
-            selectedGuid = CType(CType(CustomerGridView.GetFocusedRow(), DevExpress.Xpo.ViewRecord).Item("gid"), Guid)
-            Me.DialogResult = System.Windows.Forms.DialogResult.OK
+                selectedGuid = CType(CType(CustomerGridView.GetFocusedRow(), DevExpress.Xpo.ViewRecord).Item("gid"), Guid)
+                Me.DialogResult = System.Windows.Forms.DialogResult.OK
+            Else
+                SelectCurrentRow()
+            End If
         End If
 
     End Sub

@@ -111,6 +111,25 @@ Public Class CustomerTests
         End Using
     End Sub
 
+    ' Customer picker on a given list of customers (as the payment windows open it): a double-click on a customer's row
+    ' hands that customer back.
+    <Fact>
+    Public Sub CustomerPickerOnAGivenListTakesTheDoubleClickedCustomer()
+        UseFreshStore()
+        SaveCustomers()
+        Using s As New Session(), f As New CustomerPickerForm2(New XPCollection(Of cliente)(s, CriteriaOperator.Parse("idCliente = 150")))
+            f.Show()
+            Application.DoEvents()
+            Dim table = AllControls(f).OfType(Of DataGridView)().Single()
+            Dim cell = table.GetCellDisplayRectangle(table.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index, 0, False)
+            Dim at As New Drawing.Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2)
+            Cursor.Position = table.PointToScreen(at)
+            GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(table, {New MouseEventArgs(MouseButtons.Left, 2, at.X, at.Y, 0)})
+            Assert.Equal(DialogResult.OK, f.DialogResult)
+            Assert.Equal("150", f.GetSelectedCode())
+        End Using
+    End Sub
+
     ' Customer card, account tab: a debit of 100 and a credit of 30 typed in the amount dialog are stored with the
     ' customer's open balance of 70, which the tab shows; deleting the debit leaves the credit and a balance of -30. (The
     ' tab shows only with the sync-at-start setting, which the settings store finds by a hidden criterion, and lists the
