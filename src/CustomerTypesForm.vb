@@ -95,10 +95,10 @@ Partial Public Class CustomerTypesForm
 
             d.Save()
 
+            salvaNow = True
+
             ' Commits the nested unit of work into its parent session.
             Me.sessioneLavoro.CommitChanges()
-
-            salvaNow = True
 
             esito = True
 
