@@ -55,7 +55,7 @@ Partial Public NotInheritable Class DataEntryForm2
             If String.IsNullOrWhiteSpace(Me.txtDelivery.Text) Then
                 docData.destinazioneAlt1 = ResourceStringResolver.GetString(358863579)
             Else
-                docData.destinazioneAlt1 = Me.txtAddress.Text
+                docData.destinazioneAlt1 = Me.txtDelivery.Text
                 docData.destinazioneAlt2 = String.Format(ResourceStringResolver.GetString(358826836), Me.cboDeliveryPostalCode.Text, Me.cboDeliveryCity.Text, Me.cboDeliveryProvince.Text)
                 docData.destinazioneAlt3 = Me.txtDeliveryNotes.Text
                 docData.dCAP = CStr(Me.cboDeliveryPostalCode.EditValue)

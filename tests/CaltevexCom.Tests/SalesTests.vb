@@ -335,7 +335,8 @@ Public Class SalesTests
     End Sub
 
     ' Job: a quote from the till, behind its licence gate (the window the order button opens when the licence allows it, on
-    ' the sale's rows and customer): saving it keeps the rows as a quote for the customer.
+    ' the sale's rows and customer): saving it keeps the rows as a quote for the customer, and the delivery address typed in
+    ' its delivery field as the quote's delivery destination.
     <Fact>
     Public Sub QuoteFromTheTillBehindItsGateKeepsTheSaleRows()
         WithTill(Sub(till, dir)
@@ -344,13 +345,17 @@ Public Class SalesTests
             AddLine(till, "A1")
             AddLine(till, "A2")
             Using answers = AnswerMessages(), quote As New DataEntryForm2(customer, till.GetSecondarySession(), Guid.Empty)
-                OnDialog(Of DataEntryForm2)(Sub(f) f.btnsalva.PerformClick())
+                OnDialog(Of DataEntryForm2)(Sub(f)
+                                                f.noteEdit.Text = "Via Verdi 3"
+                                                f.btnsalva.PerformClick()
+                                            End Sub)
                 Assert.Equal(DialogResult.OK, quote.ShowDialog(till.ParentForm))
             End Using
             Using uow As New UnitOfWork()
                 Dim saved = Assert.Single(New XPCollection(Of savedDocTes)(uow))
                 Assert.Equal("Rossi", saved.idCliente.descrizione)
                 Assert.Equal({"A1", "A2"}, saved.savedDocRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
+                Assert.Equal("Via Verdi 3", Assert.Single(New XPCollection(Of savedDocDati)(uow)).destinazioneAlt1)
             End Using
         End Sub)
     End Sub
