@@ -769,11 +769,11 @@ Partial Class DataEntryForm2
         'as
         '
         Me.[as].Control = Me.txtaspbeni
-        Me.[as].CustomizationFormText = "Cambio"
+        Me.[as].CustomizationFormText = "Aspetto Beni"
         Me.[as].Location = New System.Drawing.Point(0, 24)
         Me.[as].Name = "as"
         Me.[as].Size = New System.Drawing.Size(457, 24)
-        Me.[as].Text = "Cambio"
+        Me.[as].Text = "Aspetto Beni"
         Me.[as].TextSize = New System.Drawing.Size(77, 13)
         '
         'ass
