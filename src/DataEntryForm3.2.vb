@@ -95,18 +95,22 @@ Partial Public NotInheritable Class DataEntryForm3
                 ' A malformed linked-documents payload is reported with the raw text attached and
                 ' then ignored, so the form still opens with an empty list.
                 Try
-                    _linkedDocuments = JsonConvert.DeserializeObject(Of List(Of clsDocCollegato))(_document.documentiCollegati)
+                    Dim storedDocs = JsonConvert.DeserializeObject(Of List(Of clsDocCollegato))(_document.documentiCollegati)
+                    If storedDocs IsNot Nothing Then
+                        If _linkedDocuments IsNot Nothing Then storedDocs.AddRange(_linkedDocuments)
+                        _linkedDocuments = storedDocs
+                    End If
                 Catch ex As Exception
                     Dim uu = New ErrorReporter(ResourceStringResolver.GetString(358863501), ex, ResourceStringResolver.GetString(358634157))
                     uu.SetDetails(_document.documentiCollegati)
                     uu.SendReport()
                 End Try
 
-                ' The stored document type is restored only when linked-document text is present.
-                If _document.eTipoDoc IsNot Nothing Then
-                    GetCurrencyLookUp().EditValue = _document.eTipoDoc.gid
-                End If
+            End If
 
+            ' The stored document type is restored whenever one is set.
+            If _document.eTipoDoc IsNot Nothing Then
+                GetCurrencyLookUp().EditValue = _document.eTipoDoc.gid
             End If
 
             If _document.serie IsNot Nothing Then GetCategoryLookUp().EditValue = _document.serie.gid
