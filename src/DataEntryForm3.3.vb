@@ -131,8 +131,8 @@ Partial Public NotInheritable Class DataEntryForm3
 
 
             End If
-            loadSPECEXTRA()
         End If
+        loadSPECEXTRA()
 
 
     End Sub
