@@ -176,7 +176,10 @@ continua:
 
             Dim mTes As docTes
             mTes = SaveInvoiceHeader()
-            If mTes Is Nothing Then Exit Sub
+            If mTes Is Nothing Then
+                Startup.GetMainForm().CloseWaitForm()
+                Exit Sub
+            End If
             Try
                 ' A non-empty document GUID links the new invoice to that riparazione.
                 If Me._documentGuid <> Guid.Empty Then
@@ -221,7 +224,10 @@ continua:
 
             Dim msavedDocTes As savedDocTes = Nothing
             msavedDocTes = SaveDocumentHeader()
-            If msavedDocTes Is Nothing Then Exit Sub
+            If msavedDocTes Is Nothing Then
+                Startup.GetMainForm().CloseWaitForm()
+                Exit Sub
+            End If
 
             SaveDeliveryNote(msavedDocTes)
             Me._documentGid = msavedDocTes.gid
@@ -229,6 +235,7 @@ continua:
         Else
             Dim l As New ErrorReporter(ResourceStringResolver.GetString(358860651), Nothing, ResourceStringResolver.GetString(358860617))
             l.SetDetails(ResourceStringResolver.GetString(358860429) & CStr(_documentType))
+            Startup.GetMainForm().CloseWaitForm()
             l.ShowErrorDialog(True)
             Exit Sub
         End If
