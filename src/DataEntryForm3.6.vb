@@ -196,12 +196,12 @@ Partial Public NotInheritable Class DataEntryForm3
 
         For Each detail In _paymentDetails
 
-            ' An existing payment is reused by detail.gid. A new record gets its own fresh gid,
-            ' not detail.gid.
+            ' An existing payment is reused by detail.gid. A new record takes detail.gid too, or a
+            ' fresh gid when detail.gid is empty.
             docPayment = doc.Session.GetObjectByKey(Of docTesPagamento)(detail.gid)
             If docPayment Is Nothing Then
                 docPayment = New docTesPagamento(doc.Session)
-                docPayment.gid = Guid.NewGuid
+                docPayment.gid = If(detail.gid = Guid.Empty, Guid.NewGuid, detail.gid)
                 docPayment.dataCreazione = Date.Now
                 docPayment.docTes = doc
             End If
