@@ -12,13 +12,13 @@ Public NotInheritable Class DateRangeForm
 
     Private Sub ReportTile_ItemClick(sender As Object, e As DevExpress.XtraEditors.TileItemEventArgs) Handles ReportTile.ItemClick
         Using sessione As New DevExpress.Xpo.Session
-            Using vd As New DevExpress.Xpo.XPCollection(Of dati.documentoDiSpesa_Rig)(sessione, DevExpress.Data.Filtering.CriteriaOperator.Parse("cliente.cognomeNome='Vendita al banco' AND cliente.abilitato And Datadocumento between ( @da @e @a ) order By numeroDocumento", StartDateEdit.EditValue, EndDateEdit.EditValue))
+            Using vd As New DevExpress.Xpo.XPCollection(Of dati.documentoDiSpesa_Rig)(sessione, DevExpress.Data.Filtering.CriteriaOperator.Parse("cliente.cognomeNome='Vendita al banco' AND cliente.abilitato And Datadocumento between (?, ?)", StartDateEdit.EditValue, EndDateEdit.EditValue), New DevExpress.Xpo.SortProperty("numeroDocumento", DevExpress.Xpo.DB.SortingDirection.Ascending))
 
 
                 Using bmlr As New ExpenseDocumentReport
                     bmlr.DataSource = vd
 
-                    If vd.Count = 0 Then System.Diagnostics.Debugger.Break()
+                    If vd.Count = 0 AndAlso System.Diagnostics.Debugger.IsAttached Then System.Diagnostics.Debugger.Break()
                     ' The preview dialog is modal, so the report reads the collection while the
                     ' session and collection are still open; showing it after these Using blocks
                     ' would leave it without its data.

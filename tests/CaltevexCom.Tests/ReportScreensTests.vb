@@ -51,6 +51,17 @@ Public Class ReportScreensTests
         Assert.StartsWith("PrintPreviewRibbonFormEx", Assert.Single(DialogsDuring(Sub() frmReportGiornaliero.PrintReport(Today, Today))))
     End Sub
 
+    ' Purchase accounts, report for a period (DateRangeForm, its preview tile): the report's preview opens on the period's
+    ' expense rows (none here).
+    <Fact>
+    Public Sub PeriodReportTileOpensItsPreview()
+        UseFreshStore()
+        Using f As New DateRangeForm()
+            f.Show()
+            Assert.StartsWith("PrintPreviewRibbonFormEx", Assert.Single(DialogsDuring(Sub() f.ReportTile.PerformItemClick())))
+        End Using
+    End Sub
+
     ' Monthly VAT report (frmReportIVAMensile): the rows of the month's invoiced documents are printed; without any, a message says so.
     <Fact>
     Public Sub MonthlyVatReportPrintsTheInvoicedRowsOfTheMonth()
