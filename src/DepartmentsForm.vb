@@ -85,9 +85,11 @@ Partial Public NotInheritable Class DepartmentsForm
       logg.ShowErrorDialog(True)
 
     Finally
-      ' Cleared on every outcome, so the next call never reuses a disposed unit.
-      oUOW.Dispose()
-      oUOW = Nothing
+      ' Cleared only after a successful commit, so a retry in the same dialog reuses the unit.
+      If Valid Then
+        oUOW.Dispose()
+        oUOW = Nothing
+      End If
 
     End Try
   End Sub
@@ -123,6 +125,10 @@ Partial Public NotInheritable Class DepartmentsForm
         End Try
       End If
     End Using
+    If oUOW IsNot Nothing Then
+      oUOW.Dispose()
+      oUOW = Nothing
+    End If
   End Sub
 
   Private Sub Modifica() Handles TopPanel.ThirdButtonClicked
@@ -174,6 +180,10 @@ Partial Public NotInheritable Class DepartmentsForm
           End Try
         End If
       End Using
+      If oUOW IsNot Nothing Then
+        oUOW.Dispose()
+        oUOW = Nothing
+      End If
   End Sub
 
   Private Sub Elimina() Handles TopPanel.FourthButtonClicked
