@@ -104,7 +104,7 @@ Partial Public NotInheritable Class DiscountEditForm
     End Sub
 
     Private Function ValidateInput() As Boolean
-        If currentDiscount.gid = Guid.Empty AndAlso Me.CategoryLookup Is Nothing Then
+        If currentDiscount.gid = Guid.Empty AndAlso Me.CategoryLookup.EditValue Is Nothing Then
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358924790),
                                                        ResourceStringResolver.GetString(358924763),
                                                        MessageBoxButtons.OK,
@@ -136,10 +136,9 @@ Partial Public NotInheritable Class DiscountEditForm
                 Dim spin As DevExpress.XtraEditors.SpinEdit = TryCast(Me.DataLayout.Controls.Find(ResourceStringResolver.GetString(358890152) & index, True)(0), DevExpress.XtraEditors.SpinEdit)
 
                 If (spin IsNot Nothing) Then
-                    ' Only a leading sign and the culture's decimal point are allowed. Empty text,
-                    ' spaces or group separators throw into the Catch below. For example, "-5"
-                    ' parses to -5 and "150" parses to 150.
-                    Dim value As Decimal = Decimal.Parse(spin.Text, System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowDecimalPoint)
+                    ' The spin's numeric value is checked, so its display format does not matter
+                    ' and empty text reads as 0. For example, -5 stays -5 and 150 stays 150.
+                    Dim value As Decimal = spin.Value
 
                     ' Exactly 100 passes. The first field over 100 stops the check and gets the
                     ' focus.
