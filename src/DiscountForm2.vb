@@ -139,8 +139,10 @@ Public NotInheritable Class DiscountForm2
 
     Private Sub mostraFormModifica() Handles TopPanel.ThirdButtonClicked
         Dim scontoCorrente = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.sconto)(GridView)
+        If scontoCorrente Is Nothing Then Return
         ' A separate unit of work loads its own instance, so edits in the dialog do not touch the
         ' grid row until SaveRecord commits.
+        If _Uow IsNot Nothing Then _Uow.Dispose()
         _Uow = New DevExpress.Xpo.UnitOfWork
 
         'carica una istanza distinta dello stesso modello
@@ -169,6 +171,7 @@ Public NotInheritable Class DiscountForm2
 
     Private Sub eliminaSelezionati() Handles TopPanel.FourthButtonClicked
         Dim sco = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.sconto)(GridView)
+        If sco Is Nothing Then Return
         ' Checked before the confirmation text, which reads merceologica.descrizione.
         If sco.merceologica Is Nothing Then
             XtraMessageBox.Show("Devi prima selezionare una merceologica", "Ricerca sconto fallita", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
