@@ -417,7 +417,7 @@ Partial NotInheritable Class DocumentEditDialog
         Me.TransferButton.StyleController = Me.LayoutControl
         Me.TransferButton.TabIndex = 12
         Me.TransferButton.TabStop = False
-        Me.TransferButton.Text = "Assegno B"
+        Me.TransferButton.Text = "Bonifico"
         '
         'TransferItem
         '
