@@ -106,7 +106,6 @@ Public Class DocumentEditDialog
                     DevExpress.XtraEditors.XtraMessageBox.Show(My.Resources.Documenti_posRegionale_dropped_in_saveddoc, _
                                                         My.Resources.Documenti_Posregionale_attention, _
                                                         MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Return
                 End If
 
                 Me.DialogResult = Windows.Forms.DialogResult.OK
