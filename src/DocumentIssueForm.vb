@@ -102,6 +102,7 @@ Public NotInheritable Class DocumentIssueForm
             ' The handler runs only for the next alert and removes itself, so only alerts with the
             ' document link are pinned and tracked in currentAlert.
             AddHandler AlertControl1.FormLoad, AddressOf AlertControl1_FormLoad
+            AlertControl1.Buttons(0).Visible = True
         Else
             AlertControl1.Buttons(0).Visible = False
         End If
