@@ -132,7 +132,7 @@ Public NotInheritable Class DocumentIssuer
                     '****** imposto $dtOrigine e $dtOrigine_MP nelle righe del vero doc creato
                     If lngTipoDoc = DocumentBuilder.eTipoDocumento.FATTURA Then
                         ' The new invoice points back to the sale, takes the sale's payment type
-                        ' as a number and gets fatturato 2. Errors here are ignored, so the sale
+                        ' as a number and gets fatturato 2. Errors here are reported, and the sale
                         ' is still updated afterwards.
                         Try
                             Dim lDocTes As docTes = Me.mSession.GetObjectByKey(Of docTes)(lForm.GetDocumentGid())
@@ -143,10 +143,12 @@ Public NotInheritable Class DocumentIssuer
                                 lDocTes.Save()
                             End If
                         Catch ex As Exception
+                            Dim lNotFt As New ErrorReporter(ResourceStringResolver.GetString(358680180), ex, ResourceStringResolver.GetString(358680132))
+                            lNotFt.ShowErrorDialog(True)
                         End Try
 
                         ' The sale is marked as invoiced and paid with fatturato 1. If saving the
-                        ' held object fails, it is fetched again by gid from the same session and
+                        ' held object fails, it is reloaded by gid from the database and
                         ' saved once more.
                         Try
                             Me.mDoc.modalitaPagamento = ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO)
@@ -154,7 +156,7 @@ Public NotInheritable Class DocumentIssuer
                             Me.mDoc.fatturato = 1
                             Me.mDoc.Save()
                         Catch ex As Exception
-                            Dim lDocTes As docTes = Me.mSession.GetObjectByKey(Of docTes)(Me.mDoc.gid)
+                            Dim lDocTes As docTes = Me.mSession.GetObjectByKey(Of docTes)(Me.mDoc.gid, True)
                             If lDocTes IsNot Nothing Then
                                 lDocTes.modalitaPagamento = ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO)
                                 lDocTes.pagato = True
@@ -181,6 +183,8 @@ Public NotInheritable Class DocumentIssuer
                                 End Try
                             End If
                         Catch ex As Exception
+                            Dim lNotSd As New ErrorReporter(ResourceStringResolver.GetString(358680180), ex, ResourceStringResolver.GetString(358680132))
+                            lNotSd.ShowErrorDialog(True)
                         End Try
                     End If
 
