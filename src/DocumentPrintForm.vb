@@ -69,6 +69,9 @@ Partial Friend NotInheritable Class DocumentPrintForm
         _dsSource = ReportDataBuilder.CreateDataSet()
 
         Call ReportDataBuilder.LoadReportFiles(_dsSource)
+
+        Me.ItemsGrid.DataSource = _dsSource
+        Me.ItemsGrid.DataMember = _dsSource.Tables(0).TableName
     End Sub
 
 #End Region
@@ -253,12 +256,15 @@ Partial Friend NotInheritable Class DocumentPrintForm
                     Call Me.ReloadData()
                 End Using
             End Using
+        Catch ex As Exception
+            Dim msg As New ErrorReporter("Errore in stampa.", ex, "Report")
+            msg.ShowErrorDialog(True)
         Finally
             Call Startup.GetMainForm().CloseWaitForm()
         End Try
 
-        ' Reached only when no exception escapes the Try. This method has no Catch, so an error
-        ' leaves the path and subtype set.
+        ' Reached after the Try completes or after the Catch has shown an error, so the path
+        ' and subtype are reset in both cases.
         Me._PathNomeReportSelezionato = String.Empty
         Me._SottotipoRptSel = String.Empty
     End Sub
@@ -293,6 +299,8 @@ Partial Friend NotInheritable Class DocumentPrintForm
             End Using
 
         Catch ex As Exception
+            Dim msg As New ErrorReporter("Errore in stampa.", ex, "Report")
+            msg.ShowErrorDialog(True)
         Finally
             Call Startup.GetMainForm().CloseWaitForm()
         End Try
@@ -389,7 +397,7 @@ Partial Friend NotInheritable Class DocumentPrintForm
     End Sub
 
     ''' <summary>
-    ''' Opens rptTesseraClienti with the same steps. An exception ends the run without a message.
+    ''' Opens rptTesseraClienti with the same steps. Errors are shown through ErrorReporter.
     ''' </summary>
     Private Sub run_ReportClienti(ByVal key As String)
         Dim qrIds As New List(Of dati.cliente)
@@ -419,6 +427,8 @@ Partial Friend NotInheritable Class DocumentPrintForm
                 End Using
             End Using
         Catch ex As Exception
+            Dim msg As New ErrorReporter("Errore in stampa.", ex, "Report")
+            msg.ShowErrorDialog(True)
         Finally
             Call Startup.GetMainForm().CloseWaitForm()
         End Try
@@ -615,6 +625,8 @@ Partial Friend NotInheritable Class DocumentPrintForm
                 End Using
             End Using
         Catch ex As Exception
+            Dim msg As New ErrorReporter("Errore in stampa.", ex, "Report")
+            msg.ShowErrorDialog(True)
         Finally
             Call Startup.GetMainForm().CloseWaitForm()
         End Try
@@ -933,6 +945,8 @@ Partial Friend NotInheritable Class DocumentPrintForm
             End Using
 
         Catch ex As Exception
+            Dim msg As New ErrorReporter("Errore in stampa.", ex, "Report")
+            msg.ShowErrorDialog(True)
         Finally
             Call Startup.GetMainForm().CloseWaitForm()
         End Try
