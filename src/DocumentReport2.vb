@@ -264,7 +264,7 @@ Public NotInheritable Class DocumentReport2
         'DocumentReport2
         '
         Me.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.DetailBand, Me.TopMarginBand, Me.BottomMarginBand, Me.ReportHeaderBand})
-        Me.DataMember = "Doc.Beni"
+        Me.DataMember = "T0900"
         Me.DataSource = Me.DocumentSource
         Me.Dpi = 254.0!
         Me.Font = New System.Drawing.Font("Arial", 9.75!)
