@@ -196,7 +196,7 @@ Partial Class DocumentReport4
         '
         'HeaderDescriptionLabel
         '
-        Me.HeaderDescriptionLabel.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Me.Companies, "docRig.imprimibile")})
+        Me.HeaderDescriptionLabel.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "docRig.imprimibile")})
         Me.HeaderDescriptionLabel.Dpi = 254.0!
         Me.HeaderDescriptionLabel.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Bold)
         Me.HeaderDescriptionLabel.LocationFloat = New DevExpress.Utils.PointFloat(439.102!, 0.0!)
