@@ -455,7 +455,7 @@ Partial Class DocumentRowsReport
         '
         Me.TotalCalculatedField.DataSource = Me.LogoRecords
         Me.TotalCalculatedField.Expression = "[azi.rowError]"
-        Me.TotalCalculatedField.Name = "azi.indir"
+        Me.TotalCalculatedField.Name = "TotalCalculatedField"
         '
         'DocumentRowsReport
         '
