@@ -379,10 +379,12 @@ Public NotInheritable Class FamilyPublisher
 
         serverResponse = webFamily.sendToServer()
         Try
-            ' If the response is not valid JSON, the result from validation or the last
-            ' linked-record sync is returned.
+            ' If the response is not valid JSON, a failed result holding the response is returned.
             result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of clsRisultatoOperazione)(serverResponse)
         Catch
+            result = New clsRisultatoOperazione
+            result.validationResult = False
+            result.portalResult = serverResponse
             Dim logRecord As New clsWLog
             If serverResponse.StartsWith("Errore in importazione") Then
                 Return result
@@ -394,6 +396,10 @@ Public NotInheritable Class FamilyPublisher
             Return result
         End Try
 
+        If result Is Nothing Then
+            Startup.WriteLogWithResult("Risposta NULLA dal server al comando Crea Aggiorna Famiglia", clsWLog.LogLevel.Errore)
+            Return New clsRisultatoOperazione
+        End If
         ' Ids are stored, and variants sent, only when the server returned a non-empty rid.
         If result.rid <> Guid.Empty Then
             familySession.Reload(family)
@@ -451,7 +457,7 @@ Public NotInheritable Class FamilyPublisher
                 For Each article As dati.articolo In family.articoli
                     Startup.WriteLogWithResult(String.Format("Aggiorno la variante n° {0} su {1}", variantIndex, variantCount), clsWLog.LogLevel.Info)
                     Dim variantResult As clsRisultatoOperazione = ArticleStock.SynchronizeArticleToWeb(article, family.idWC, True, True)
-                    If variantResult.portalResult = "Creazione Variazione completata" Then Return variantResult
+                    If variantResult.portalResult = "Creazione Variazione completata" Then result = variantResult
                     variantIndex += 1
                 Next
             End If
