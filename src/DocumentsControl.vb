@@ -116,8 +116,9 @@ Public NotInheritable Class DocumentsControl
             ' customer alone.
             Using docCollection As New XPCollection(Of savedDocTes)(session_starting_doc_start, getCriteria())
                 For Each mydoc As savedDocTes In docCollection
-                    ' Customers with idCliente below 99 never appear in the lookup.
-                    If mydoc.idCliente.idCliente >= 99 Then
+                    ' Customers with idCliente below 99, and documents without a customer, never
+                    ' appear in the lookup.
+                    If mydoc.idCliente IsNot Nothing AndAlso mydoc.idCliente.idCliente >= 99 Then
                         ' The gid list keeps each customer once, however many documents it has in
                         ' range.
                         If listaClientiGid.Contains(mydoc.idCliente.gid) Then
@@ -143,14 +144,16 @@ Public NotInheritable Class DocumentsControl
 
             lc_pag.Properties.DataSource = lstClienti
 
-        Catch
-            ' On any failure the list may be only partly filled and is left unbound. In debug mode
-            ' the debugger stops here.
+        Catch ex As Exception
+            ' On any failure the list may be only partly filled; it is still bound in Finally and
+            ' the error is reported. In debug mode the debugger stops here.
             If AppPaths.IsDebugMode() Then
                 Debugger.Break()
             End If
+            Dim lf As New ErrorReporter(ex.Message, ex, ResourceStringResolver.GetString(358634157))
+            lf.ShowErrorDialog(True)
         Finally
-
+            lc_pag.Properties.DataSource = lstClienti
         End Try
 
     End Sub
@@ -271,6 +274,7 @@ Public NotInheritable Class DocumentsControl
 
         makeStartDocSession()
 
+        Try
         Dim CurrentCliente As cliente = session_starting_doc_start.GetObjectByKey(Of cliente)(lc_pag.EditValue)
         If CurrentCliente Is Nothing Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358859507), ResourceStringResolver.GetString(358751448), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -333,7 +337,7 @@ Public NotInheritable Class DocumentsControl
 
             For Each row As Integer In sel_nums
                 Dim mydoc As savedDocTes = CType(grid_row.GetRow(row), savedDocTes)
-                If mydoc Is Nothing Then Continue For
+                If mydoc Is Nothing OrElse Not disablelist.Contains(mydoc.gid) Then Continue For
 
                 Dim DDTFatturato As New CaltevexCom.clsDocCollegato
                 DDTFatturato.tipoDoc = ElectronicInvoiceExporter.eDOC_COLLEGATI.DeliveryNote
@@ -389,7 +393,9 @@ Public NotInheritable Class DocumentsControl
         End Using
 
         ' This is reached whether the form returned OK or not.
-        distroyStartDocSession()
+        Finally
+            distroyStartDocSession()
+        End Try
 
     End Sub
 
@@ -667,7 +673,7 @@ Public NotInheritable Class DocumentsControl
         Dim lstFiles As New List(Of String)
         lstFiles.Add(TmpFile)
 
-        ' Any failure in export or in the mail dialog ends the send silently.
+        ' Any failure in export or in the mail dialog ends the send and is reported.
         Try
             '
             ' Salvo il documento
@@ -696,7 +702,11 @@ Public NotInheritable Class DocumentsControl
                 File.Delete(TmpFile)
             Catch
             End Try
-        Catch
+        Catch ex As Exception
+            Dim lf As New ErrorReporter(ex.Message, ex, ResourceStringResolver.GetString(358634157))
+            lf.ShowErrorDialog(True)
+        Finally
+            Startup.GetMainForm().sbj()
         End Try
 
     End Sub

@@ -912,6 +912,51 @@ Public Class SalesTests
         Assert.Contains(String.Format("{0:n2}  {1:n2}", 38D, 6.2D), preview)
     End Sub
 
+    ' Job: delivery notes merged into an invoice, the selection holding another customer's note as well: that note, refused,
+    ' is not among the invoice's linked documents; the customer's own note is.
+    <Fact>
+    Public Sub MergeLinksOnlyTheCustomersDeliveryNotes()
+        UseFreshStore()
+        Dim customer As Guid
+        Dim ownNumber As String
+        Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+            ElectronicInvoiceExporter.SeedInvoiceTypes(uow)
+            Dim pay As New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Bonifico", .nRate = 1, .s1 = 30}
+            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi", .PIVA = "01234567890", .idPagamento = pay}
+            Dim other As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 121, .descrizione = "Bianchi", .PIVA = "09876543210", .idPagamento = pay}
+            Dim vat22 As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D, .descrizione = "IVA 22"}
+            customer = c.gid
+            Dim data As New SavedDocumentService()
+            data.SetTimestamp(Today)
+            Dim builder As New DocumentBuilder(uow)
+            Dim vaso As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "P22A", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D, .idCodiceIVA = vat22}
+            For Each owner In {other, c}
+                DocumentBuilder.ToTmpDoc(vaso, scratch, 1D)
+                builder.SaveHeader(New XPCollection(Of tmp.tmpDoc)(scratch), owner, Guid.Empty, True, data, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote))
+                scratch.Delete(New XPCollection(Of tmp.tmpDoc)(scratch))
+            Next
+            uow.CommitChanges()
+            ownNumber = CStr(New XPCollection(Of savedDocTes)(uow).Single(Function(d) d.idCliente.gid = customer).numDoc)
+        End Using
+        Dim linked As New List(Of String)
+        Using answers = AnswerMessages(), host As New Windows.Forms.Form()
+            Dim main As New MainForm2()
+            Dim page As New DocumentsControl()
+            host.Controls.Add(page)
+            host.Show()
+            page.lc_pag.EditValue = customer
+            page.xpcDocumenti.Criteria = Nothing
+            page.xpcDocumenti.Reload()
+            page.grid_row.SelectAll()
+            OnDialog(Of DataEntryForm3)(Sub(f)
+                                            linked.AddRange(CType(f.GetLinkedDocumentsGrid().DataSource, List(Of CaltevexCom.clsDocCollegato)).Select(Function(d) d.numDoc))
+                                            f.Close()
+                                        End Sub)
+            page.btn_aggrega.PerformClick()
+        End Using
+        Assert.Equal({ownNumber}, linked)
+    End Sub
+
     ' Sales archive, receipt to invoice, in the demo edition: the count of invoices is a hidden expression with no value, and a
     ' failed count stops the invoice as the archive says: past its question it shows its message and opens no customer picker or
     ' invoice window; no invoice is saved and the receipt is not marked as invoiced.
