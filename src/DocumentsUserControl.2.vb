@@ -171,6 +171,7 @@ Partial Public NotInheritable Class DocumentsUserControl
 
             ' Each load builds a new view. The previous one is disposed before it is replaced.
             If DocumentView IsNot Nothing Then
+                DocumentGrid.DataSource = Nothing
                 DocumentView.Dispose()
                 DocumentView = Nothing
             End If
