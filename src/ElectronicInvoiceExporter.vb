@@ -355,6 +355,7 @@ Partial Public NotInheritable Class ElectronicInvoiceExporter
                                     Case eDOC_COLLEGATI.FATTURE_COLLEGATE
                                         writer.WriteStartElement(ResourceStringResolver.GetString(358683332))
                                     Case eDOC_COLLEGATI.ProgressStatement
+                                        Continue For
                                     Case eDOC_COLLEGATI.DeliveryNote
                                         writer.WriteStartElement(ResourceStringResolver.GetString(358683195))
                                 End Select
