@@ -122,6 +122,7 @@ Public NotInheritable Class ElectronicInvoiceForm
 
         If String.IsNullOrWhiteSpace(docToImport.azienda.codice) Then
             XtraMessageBox.Show("Inserire il codice fiscale/partita iva del fornitore.", ResourceStringResolver.GetString(358851331), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return
         Else
             forn = DataSession.FindObject(Of fornitore)(CriteriaOperator.Parse("piva=?", docToImport.azienda.codice))
         End If
