@@ -35,7 +35,7 @@ Public NotInheritable Class EmailSender
               Dim result As ImportSettings = New ImportSettings
               result.SetIsEnabled(False)
               result.SetDefaultLabel(ResourceStringResolver.GetString(358693314))
-              result.SetLabelText(String.Format(ResourceStringResolver.GetString(358693239), filePath, ResourceStringResolver.GetString(358635765), r.LastErrorText))
+              result.SetLabelText(String.Format(ResourceStringResolver.GetString(358693239), filePath, ResourceStringResolver.GetString(358635765), w.LastErrorText))
               Return result
             End If
           End If
