@@ -132,7 +132,7 @@ Partial NotInheritable Class EntityEditForm
         ConditionValidationRule3.ConditionOperator = DevExpress.XtraEditors.DXErrorProvider.ConditionOperator.AnyOf
         ConditionValidationRule3.ErrorText = "Valore non valido"
         ConditionValidationRule3.Values.Add("1")
-        ConditionValidationRule3.Values.Add("2")
+        ConditionValidationRule3.Values.Add("0")
         Me.ValidationProvider.SetValidationRule(Me.StatusEdit, ConditionValidationRule3)
         '
         'RootGroup

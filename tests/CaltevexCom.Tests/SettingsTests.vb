@@ -513,7 +513,7 @@ Public Class SettingsTests
         UseFreshStore()
         WithPage(New CurrencyListForm(),
             Sub(page)
-                For Each c In {New Object() {"Banconota 50", 50D, 1}, New Object() {"Moneta 2", 2D, 2}, New Object() {"Gettone", 1D, 0}}
+                For Each c In {New Object() {"Banconota 50", 50D, 1}, New Object() {"Moneta 2", 2D, 0}, New Object() {"Gettone", 1D, 2}}
                     Confirm(Of EntityEditForm)(page.GetTopPanel().FirstButton,
                         Sub(d)
                             d.NameEdit.EditValue = c(0)
