@@ -65,7 +65,7 @@ Partial Public NotInheritable Class ErrorReporter
 			If dueBottoni Then
 				bla.CustomMessage = customMessage
 			Else
-				bla.CustomMessage = String.Format("Il pulsante 'Tenta' non è disponibile.{0}{0}Per risolvere il problema e' necessario chiudere ed aprire il programma.", exTFN)
+				bla.CustomMessage = String.Format("Il pulsante 'Tenta' non è disponibile.{0}{0}Per risolvere il problema e' necessario chiudere ed aprire il programma.", vbCrLf)
 			End If
 			uscitaWF = bla.ShowDialog()
 			' A report goes out only when the form returns OK and Send was chosen.
@@ -119,7 +119,7 @@ Partial Public NotInheritable Class ErrorReporter
 		Catch : End Try
 		AppPaths.LoadStoredAppId()
 		Try
-			Dim myHttp1 As New Chilkat.Http()
+			Using myHttp1 As New Chilkat.Http()
 			Using rsa As Chilkat.Rsa = RsaKeyFactory.BuildPublicRsa()
 				' Without a public key nothing is sent.
 				If rsa Is Nothing Then
@@ -148,6 +148,7 @@ Partial Public NotInheritable Class ErrorReporter
 						Return True
 					End Using
 				End Using
+			End Using
 			End Using
 		Catch
 			' Any failure gives False and never reaches the caller.
