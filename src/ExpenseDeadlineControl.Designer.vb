@@ -149,7 +149,7 @@ Partial Class ExpenseDeadlineControl
         'SupplierColumn
         '
         Me.SupplierColumn.Caption = "Pagata"
-        Me.SupplierColumn.ColumnEdit = Me.SupplierLookUp
+        Me.SupplierColumn.ColumnEdit = Nothing
         Me.SupplierColumn.FieldName = "checkpagata"
         Me.SupplierColumn.Name = "ckvisita"
         Me.SupplierColumn.OptionsColumn.AllowEdit = False
