@@ -233,7 +233,7 @@ Public NotInheritable Class ExpenseDeadlineControl
                 Dim sc As ExpenseDueForm = New ExpenseDueForm(r1, AddressOf modificaScadenzaAction)
                 Try
 
-                    If sc.ShowDialog(Me.ParentForm) Then
+                    If sc.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.OK Then
 
                         ' The grid's copy is reloaded from the database before the list is
                         ' refetched.

@@ -430,4 +430,33 @@ Public Class PurchaseTests
         End Using
     End Sub
 
+    ' Payables schedule: an instalment edit that is cancelled leaves the instalment as it was, also once another instalment's
+    ' edit is then confirmed.
+    <Fact>
+    Public Sub PayablesScheduleKeepsACancelledEditOut()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim d1 As New documentoDiSpesa_Scadenza(uow) With {.gid = Guid.NewGuid(), .nScadenza = 1S, .importoIvato = 91.5D, .dataScadenza = Today}
+            Dim d2 As New documentoDiSpesa_Scadenza(uow) With {.gid = Guid.NewGuid(), .nScadenza = 2S, .importoIvato = 91.5D, .dataScadenza = Today.AddDays(30)}
+            uow.CommitChanges()
+        End Using
+        Using answers = AnswerMessages(), host As New Form(), page As New ExpenseDeadlineControl()
+            host.Controls.Add(page)
+            host.Show()
+            page.Documents.Criteria = Nothing
+            page.Documents.Reload()
+            For Each nth In {1S, 2S}
+                page.GridView.FocusedRowHandle = Enumerable.Range(0, page.GridView.RowCount).First(Function(h) CType(page.GridView.GetRow(h), documentoDiSpesa_Scadenza).nScadenza = nth)
+                OnDialog(Of ExpenseDueForm)(Sub(f)
+                                                EditWindowFieldsTests.Typed(f.AmountEdit, 50D + nth)
+                                                If nth = 1S Then f.CancelDialog() Else f.ConfirmDialog()
+                                            End Sub)
+                page.ActionButtonEdit.RaiseButtonClick(page.ActionButtonEdit, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(page.ActionButtonEdit.Buttons(0)))
+            Next
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal({91.5D, 52D}, New XPCollection(Of documentoDiSpesa_Scadenza)(uow).OrderBy(Function(d) d.nScadenza).Select(Function(d) d.importoIvato))
+        End Using
+    End Sub
+
 End Class
