@@ -216,7 +216,7 @@ Partial Public NotInheritable Class ExpenseDocumentForm
 
         Else
             ' Without a Validator this form only inserts. A document that already has a gid
-            ' throws, and in this branch only the header is saved.
+            ' throws, and in this branch the header is saved, then its lines and due dates.
             If Me._currentExpense.gid <> Guid.Empty Then
                 Throw New Exception("Questo documento è già stato salvato, procedimento non corretto!")
             Else
@@ -231,6 +231,8 @@ Partial Public NotInheritable Class ExpenseDocumentForm
                         .dataUltimaModifica = Date.Now
                         .Save()
                     End With
+                    Me.SaveExpenseLines()
+                    Me.SaveDueDates()
                     Me.DialogResult = DialogResult.OK
 
                 Catch ex As Exception
