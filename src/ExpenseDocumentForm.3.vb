@@ -118,14 +118,16 @@ Partial Public NotInheritable Class ExpenseDocumentForm
                 If fileAllegato.EndsWith(ResourceStringResolver.GetString(358662941), StringComparison.InvariantCultureIgnoreCase) Then
                     Dim fxDocument As New CaltevexCom.clsFE_Document
                     fxDocument.caricaFile(fileAllegato)
-                    Dim frp As New DocumentReport5
-                    frp.DataSource = fxDocument
-                    ' Each footer subreport is bound to the same clsFE_Document as the main
-                    ' report.
-                    CType(frp.GetFooterLinesSubreport().ReportSource, XtraReport).DataSource = fxDocument
-                    CType(frp.GetFooterTotalsSubreport().ReportSource, XtraReport).DataSource = fxDocument
-                    Dim pt As New ReportPrintTool(frp)
-                    pt.ShowRibbonPreviewDialog()
+                    Using frp As New DocumentReport5
+                        frp.DataSource = fxDocument
+                        ' Each footer subreport is bound to the same clsFE_Document as the main
+                        ' report.
+                        CType(frp.GetFooterLinesSubreport().ReportSource, XtraReport).DataSource = fxDocument
+                        CType(frp.GetFooterTotalsSubreport().ReportSource, XtraReport).DataSource = fxDocument
+                        Using pt As New ReportPrintTool(frp)
+                            pt.ShowRibbonPreviewDialog()
+                        End Using
+                    End Using
                 Else
                     Process.Start(fileAllegato)
                 End If
@@ -473,6 +475,10 @@ Partial Public NotInheritable Class ExpenseDocumentForm
                 End If
             End Using
         End If
+        If Me._unitOfWork IsNot Nothing Then
+            Me._unitOfWork.Dispose()
+            Me._unitOfWork = Nothing
+        End If
     End Sub
 
     ''' <summary>
@@ -514,6 +520,10 @@ Partial Public NotInheritable Class ExpenseDocumentForm
                 ValidateDueDatesTotal()
             End If
         End Using
+        If Me._unitOfWork IsNot Nothing Then
+            Me._unitOfWork.Dispose()
+            Me._unitOfWork = Nothing
+        End If
     End Sub
 
     ''' <summary>
@@ -639,6 +649,9 @@ Partial Public NotInheritable Class ExpenseDocumentForm
                     End Try
                 End If
             End Using
+            If xpoSession IsNot Nothing Then
+                xpoSession.Dispose()
+            End If
         End If
     End Sub
 
