@@ -294,6 +294,7 @@ Public NotInheritable Class ExpenseDocumentsForm
     Private Sub EditRow(ByRef _riga As documentoDiSpesa_Tes)
 
         ' Stored in the field because SaveEntity commits through editUnitOfWork.
+        If Me.editUnitOfWork IsNot Nothing Then Me.editUnitOfWork.Dispose()
         Me.editUnitOfWork = New DevExpress.Xpo.UnitOfWork()
 
         Dim nm As documentoDiSpesa_Tes = Me.editUnitOfWork.GetObjectByKey(Of documentoDiSpesa_Tes)(_riga.gid)
@@ -459,7 +460,7 @@ Public NotInheritable Class ExpenseDocumentsForm
 
 
     Private Sub DocumentsView_RowUpdated(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles DocumentsView.RowUpdated
-        Dim row As colore = CType(e.Row, colore)
+        Dim row As documentoDiSpesa_Tes = CType(e.Row, documentoDiSpesa_Tes)
         row.dataUltimaModifica = DateTime.Now
         row.Save()
     End Sub
@@ -512,12 +513,14 @@ Public NotInheritable Class ExpenseDocumentsForm
                 If strfile.EndsWith(".xml", StringComparison.InvariantCultureIgnoreCase) Then
                     Dim cFED As New clsFE_Document
                     cFED.caricaFile(strfile)
-                    Dim report As New DocumentReport5
-                    report.DataSource = cFED
-                    report.GetFooterLinesSubreport.ReportSource.DataSource = cFED
-                    report.GetFooterTotalsSubreport.ReportSource.DataSource = cFED
-                    Dim r As New DevExpress.XtraReports.UI.ReportPrintTool(report)
-                    r.ShowRibbonPreviewDialog()
+                    Using report As New DocumentReport5
+                        report.DataSource = cFED
+                        report.GetFooterLinesSubreport.ReportSource.DataSource = cFED
+                        report.GetFooterTotalsSubreport.ReportSource.DataSource = cFED
+                        Using r As New DevExpress.XtraReports.UI.ReportPrintTool(report)
+                            r.ShowRibbonPreviewDialog()
+                        End Using
+                    End Using
                 Else
                     Process.Start(strfile)
                 End If

@@ -363,6 +363,36 @@ Public Class PurchaseTests
         End Using
     End Sub
 
+    ' Expense documents page, unlocked for editing: an e-invoice reference typed in a document's row is saved with the row's modification time
+    ' when the row is left.
+    <Fact>
+    Public Sub ExpenseDocumentsPageSavesAReferenceTypedInItsGrid()
+        UseFreshStore()
+        Dim gid = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim t1 As New documentoDiSpesa_Tes(uow) With {.gid = gid, .numDocumento = "45", .dataUltimaModifica = Today.AddDays(-10)}
+            Dim t2 As New documentoDiSpesa_Tes(uow) With {.gid = Guid.NewGuid(), .numDocumento = "46"}
+            uow.CommitChanges()
+        End Using
+        Dim started = Date.Now.AddSeconds(-1)
+        Using answers = AnswerMessages(), host As New Form()
+            Dim page As New ExpenseDocumentsForm()
+            host.Controls.Add(page)
+            host.Show()
+            page.onActivate()
+            page.GetTopPanel().CheckButton.Checked = False
+            Dim h = Enumerable.Range(0, page.DocumentsView.RowCount).First(Function(r) CType(page.DocumentsView.GetRow(r), documentoDiSpesa_Tes).gid = gid)
+            page.DocumentsView.FocusedRowHandle = h
+            page.DocumentsView.SetRowCellValue(h, page.ReferenceColumn, "FPR 12/26")
+            page.DocumentsView.FocusedRowHandle = 1 - h
+        End Using
+        Using uow As New UnitOfWork()
+            Dim t = uow.GetObjectByKey(Of documentoDiSpesa_Tes)(gid)
+            Assert.Equal("FPR 12/26", t.documentoFE)
+            Assert.True(t.dataUltimaModifica >= started)
+        End Using
+    End Sub
+
     ' Job: the e-invoice attached to an expense document, viewed from the expense documents page, lists its lines with their quantities, and
     ' saving them to Excel from that window writes a workbook of those lines.
     <Fact>
