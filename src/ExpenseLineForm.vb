@@ -192,6 +192,8 @@ Public NotInheritable Class ExpenseLineForm
             End If
         End Using
 
+        If uow Is Nothing = False Then uow.Dispose()
+
     End Sub
 
     Friend Function IsAccountAdded() As Boolean
