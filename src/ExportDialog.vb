@@ -18,12 +18,12 @@ Public NotInheritable Class ExportDialog
             Return False
         End If
 
-        If Not IO.Directory.Exists(IO.Path.GetDirectoryName(CStr(Me.cmbCartella.EditValue))) Then
+        If Not IO.Directory.Exists(CStr(Me.cmbCartella.EditValue)) Then
             DevExpress.XtraEditors.XtraMessageBox.Show("La cartella di destinazione non esiste", "Cartella non valida", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End If
 
-        If Not ViewHelpers.IsFolderWritable(IO.Path.GetDirectoryName(CStr(Me.cmbCartella.EditValue))) Then
+        If Not ViewHelpers.IsFolderWritable(CStr(Me.cmbCartella.EditValue)) Then
             DevExpress.XtraEditors.XtraMessageBox.Show("Impossibile scrivere nella cartella di destinazione", "Cartella non valida", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End If
