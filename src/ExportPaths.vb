@@ -8,8 +8,8 @@ Public NotInheritable Class ExportPaths
     Private m_strIniFilePath As String = String.Empty
     Public Sub New()
         MyBase.New()
-        ' Paths are read once here. Only ExportDocumentRows and ExportArticleRows use these
-        ' fields.
+        ' Paths are read once here. The exports read the settings again when they run and do not
+        ' use these fields.
         Me.m_strExeFullPath = GetViewerPath()
         Me.m_strIniFilePath = GetOutputPath()
     End Sub
@@ -40,10 +40,9 @@ Public NotInheritable Class ExportPaths
         ' The thread blocks for the configured delay before the file is opened and truncated.
         Threading.Thread.Sleep(CaltevexCom.ctlEmissioneDocumento.LoadDefaultLimit())
 
-        ' These two exports use the path cached in the constructor, but StartViewer re-reads the
-        ' setting. A later SetOutputPath makes the viewer open a different file from the one
-        ' written.
-        Dim objSw As StreamWriter = New StreamWriter(Me.m_strIniFilePath, False)
+        ' These two exports read the output path setting when they run, as StartViewer does, so
+        ' the viewer opens the file just written.
+        Dim objSw As StreamWriter = New StreamWriter(GetOutputPath(), False)
         Try
             objSw.WriteLine(ResourceStringResolver.GetString(358716273))
             For Each objRig In objPrintedReceipt.docRigs
@@ -188,7 +187,7 @@ Public NotInheritable Class ExportPaths
     End Sub
     Public Sub ExportArticleRows(ByVal objPrintedReceipt As CALTEVEX.COM.dati.docTes)
         Dim objRig As CALTEVEX.COM.dati.docRig
-        Dim objSw As StreamWriter = New StreamWriter(Me.m_strIniFilePath, False)
+        Dim objSw As StreamWriter = New StreamWriter(GetOutputPath(), False)
         Try
             objSw.WriteLine(ResourceStringResolver.GetString(358716273))
             For Each objRig In objPrintedReceipt.docRigs
