@@ -209,7 +209,7 @@ Public NotInheritable Class ExtraLoadControl
         Dim quantita As Decimal = 0
         Try
             ' Parses in the current culture with no leading sign and no thousands separator: a
-            ' trailing sign such as 3- gives -3, which passes the zero check below, while -3 or a
+            ' trailing sign such as 3- gives -3, which the check below rejects, while -3 or a
             ' grouped 1.000 fails here.
             quantita = Decimal.Parse(Me.QuantityEditor.Text, NumberStyles.AllowTrailingSign Or NumberStyles.AllowDecimalPoint)
         Catch ex As Exception
@@ -220,7 +220,7 @@ Public NotInheritable Class ExtraLoadControl
             Exit Sub
         End Try
 
-        If quantita = 0.0 Then
+        If quantita <= 0 Then
             XtraMessageBox.Show("La quanità inserita deve essere maggiore di 0, l'oggetto non verrà caricato.", "Articolo senza quantità", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Me.BeginInvoke(New MethodInvoker(Sub() Me.LayoutControl.FocusHelper.FocusElement(Me.QuantityItem, True)))
             Exit Sub
@@ -494,6 +494,7 @@ Public NotInheritable Class ExtraLoadControl
                 ' With LotCheck on, a repeat scan of the last article reuses its lot without the
                 ' picker; a different article becomes the remembered one with no lot, so the
                 ' picker opens below.
+                Me.lottoSelezionato = Nothing
                 If Me.LotCheck.Checked Then
                     'lotto già caricato
                     If articolotemp.gid = Me.ultimoArticoloAssociatoAlLotto Then
@@ -526,6 +527,7 @@ Public NotInheritable Class ExtraLoadControl
                         Else
                             Me.ResetInput()
                             XtraMessageBox.Show("Non hai associato nessun lotto all'articolo, usa utility lotti e nel form del carico scorte inserisci qta e codice a barre del codice", "Gestione lotti", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            Exit Sub
                         End If
                     End Using
 

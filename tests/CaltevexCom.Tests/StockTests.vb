@@ -73,7 +73,8 @@ Public Class StockTests
     End Sub
 
     ' Extra load page: the article scanned is loaded with the quantity typed (the movement logged; the stock itself moves by
-    ' hidden SQL) and listed; the print button opens the label window for the loads; Delete (Yes) clears the list.
+    ' hidden SQL) and listed, while a quantity typed with a trailing minus (3-) loads nothing; the print button opens the
+    ' label window for the loads; Delete (Yes) clears the list.
     <Fact>
     Public Sub ExtraLoadIsLoggedListedPrintedAndCleared()
         UseFreshStore()
@@ -85,6 +86,11 @@ Public Class StockTests
                 host.Show()
                 page.ArticleLookUp.Text = "8000000000024"
                 page.ArticleLookUp.DoValidate()
+                page.QuantityEditor.Text = "3-"
+                Using AnswerMessages()
+                    page.AddButton.PerformClick()
+                End Using
+                Assert.Equal(0, page.ExtraLoads.Count)
                 page.QuantityEditor.Text = "3"
                 page.AddButton.PerformClick()
                 Assert.Equal(1, page.ExtraLoads.Count)
