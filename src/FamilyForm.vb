@@ -44,8 +44,8 @@ Public NotInheritable Class FamilyForm
         isValid = False
         Dim saveInsert As Boolean = False
         ' The nested unit of work opened by ee_ModificaFamiglia is reused here; otherwise a new
-        ' one is opened. The Finally below always disposes it and sets it to Nothing, so each call
-        ' uses it up and the caller must check for Nothing before rolling back.
+        ' one is opened. The Finally below disposes it and sets it to Nothing once a save succeeds,
+        ' so a failed save can be retried on it and the caller must check for Nothing before rolling back.
         If rUnitOfWork Is Nothing Then
             rUnitOfWork = GetDataSession().BeginNestedUnitOfWork()
         End If
@@ -120,8 +120,10 @@ Public NotInheritable Class FamilyForm
             Dim lt As New ErrorReporter("Impossibile salvare il prodotto. Si è verificato un errore imprevisto. Riprovare più tardi.", ex, ResourceStringResolver.GetString(358634157))
             lt.ShowErrorDialog(True)
         Finally
-            rUnitOfWork.Dispose()
-            rUnitOfWork = Nothing
+            If isValid Then
+                rUnitOfWork.Dispose()
+                rUnitOfWork = Nothing
+            End If
         End Try
     End Sub
 
@@ -359,6 +361,8 @@ Public NotInheritable Class FamilyForm
                 dbI.hash = imgFLN
                 dbI.alt = dtm.GetThirdValue()
                 dbI.Save()
+            Else
+                imgRaw.Dispose()
             End If
             FamilyPublisher.AddFamilyImage(f, dbI)
         Next
@@ -486,9 +490,9 @@ Public NotInheritable Class FamilyForm
         If Not nvet.Contains(AppPaths.GetCurrencySeparator()) Then
             If AppPaths.GetCurrencySeparator() = "€" Then
                 nvet = nvet.Replace("$", AppPaths.GetCurrencySeparator())
+            Else
+                nvet = nvet.Replace("€", AppPaths.GetCurrencySeparator())
             End If
-        Else
-            nvet = nvet.Replace("€", AppPaths.GetCurrencySeparator())
         End If
         e.Value = Decimal.Parse(nvet, Globalization.NumberStyles.Currency)
         e.Handled = True
@@ -520,18 +524,20 @@ Public NotInheritable Class FamilyForm
         If articoli.FocusedColumn.FieldName = "taglia" Then
             If TypeOf articoli.ActiveEditor Is DevExpress.XtraEditors.LookUpEdit Then
                 Dim lookup = CType(articoli.ActiveEditor, DevExpress.XtraEditors.LookUpEdit)
-                Dim lFamigli As articolo = ViewHelpers.GetFocusedRow(Of articolo)(FamilyView)
+                Dim lFamigli As articolo = ViewHelpers.GetFocusedRow(Of articolo)(articoli)
                 Dim sorgenteCorrente = CType(lookup.Properties.DataSource, DevExpress.Xpo.XPCollection)
 
                 'condizioni per filtro Tg
 
                 'costruzione xpo 
+                Dim xpcPrecedente As XPCollection(Of taglia) = xpc_filtroGradoTaglia
                 xpc_filtroGradoTaglia = New DevExpress.Xpo.XPCollection(Of taglia)(GetDataSession())
 
                 xpc_filtroGradoTaglia.Criteria = CriteriaOperator.Parse("sistema=?", lFamigli.tgSistema)
 
                 'assegnazione
                 lookup.Properties.DataSource = xpc_filtroGradoTaglia
+                If xpcPrecedente IsNot Nothing Then xpcPrecedente.Dispose()
 
             End If
         End If
