@@ -137,7 +137,7 @@ Partial Class FidelityPremioForm
         'PointsColumn
         '
         Me.PointsColumn.Caption = "riscossi"
-        Me.PointsColumn.DisplayFormat.FormatString = "c2"
+        Me.PointsColumn.DisplayFormat.FormatString = "n0"
         Me.PointsColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.PointsColumn.FieldName = "nrRiscossi"
         Me.PointsColumn.Name = "Column_utilizzati"
