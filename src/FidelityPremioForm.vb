@@ -123,10 +123,12 @@ Public NotInheritable Class FidelityPremioForm
             m.ShowErrorDialog(True)
         Finally
             ' dispose della session
-            nestedUow.Dispose()
-            ' Cleared after every attempt, success or not, so the next call opens a new unit of
-            ' work.
-            nestedUow = Nothing
+            If cancel Then
+                nestedUow.Dispose()
+                ' Cleared after a successful save, so the next call opens a new unit of
+                ' work; a failed attempt keeps it for a retry from the same dialog.
+                nestedUow = Nothing
+            End If
         End Try
     End Sub
     Private Sub goInsert() Handles TopPanel.FirstButtonClicked
@@ -144,6 +146,10 @@ Public NotInheritable Class FidelityPremioForm
                 End Try
             End If
         End Using
+        If nestedUow IsNot Nothing Then
+            nestedUow.Dispose()
+            nestedUow = Nothing
+        End If
     End Sub
     Private Sub goUpdate() Handles TopPanel.ThirdButtonClicked
         Dim f As fidelityPremio = ViewHelpers.GetFocusedRow(Of fidelityPremio)(GridView)
@@ -170,6 +176,10 @@ Public NotInheritable Class FidelityPremioForm
                 End Try
             End If
         End Using
+        If nestedUow IsNot Nothing Then
+            nestedUow.Dispose()
+            nestedUow = Nothing
+        End If
     End Sub
     Private Sub goDelete() Handles TopPanel.FourthButtonClicked
         Dim f As fidelityPremio = ViewHelpers.GetFocusedRow(Of fidelityPremio)(GridView)
