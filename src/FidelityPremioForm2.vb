@@ -115,6 +115,7 @@ Public NotInheritable Class FidelityPremioForm2
             Dim msgError As New ErrorReporter("Errore di Formato Valuta", ex, "Hai inserito un valore monetario in un formato non riconosciuto")
             msgError.SetDetails(String.Format("L'importo che stai tentando di inserire ({0}), nel seguente formato ({1}), non è stato riconosciuto.", e.Value, _s))
             msgError.ShowErrorDialog(True)
+            Return
         End Try
         e.Handled = True
     End Sub
