@@ -104,7 +104,7 @@ Public NotInheritable Class FileUtilities
       tempPath = Path.GetRandomFileName
       tempPath = Path.GetFileNameWithoutExtension(tempPath)
       tempPath = Path.Combine(Path.GetTempPath(), tempPath)
-    Loop Until False = Directory.Exists(tempPath) Or False = File.Exists(tempPath)
+    Loop Until False = Directory.Exists(tempPath) AndAlso False = File.Exists(tempPath)
 
     Return tempPath
 
@@ -174,7 +174,7 @@ Public NotInheritable Class FileUtilities
       End If
     End If
     Dim destinationFolder As String = Path.GetDirectoryName(destinationFile)
-    If Not Directory.Exists(destinationFolder) Then
+    If destinationFolder <> String.Empty AndAlso Not Directory.Exists(destinationFolder) Then
       Directory.CreateDirectory(destinationFolder)
     End If
     File.Copy(sourceFile, destinationFile, overwrite)
@@ -237,6 +237,8 @@ Public NotInheritable Class FileUtilities
         Return PathKind.Directory
       End If
     Catch ex As FileNotFoundException
+      Return PathKind.NotFound
+    Catch ex As DirectoryNotFoundException
       Return PathKind.NotFound
     End Try
 
