@@ -198,7 +198,8 @@ Public NotInheritable Class FiscalPrinter
             If elenco.Count = 1 AndAlso elenco(0).importo = totScont Then
 
                 ' Reached only when a single payment equals totScont exactly. Only the
-                ' payment-type command is sent, with no amount.
+                ' payment-type command is sent, with no amount, except for gift card, mixed and
+                ' change, which send only the amount.
                 Select Case tipoPag
 
                     Case DocumentBuilder.PaymentType.eASSEGNO, DocumentBuilder.PaymentType.eBONIFICO
@@ -213,6 +214,8 @@ Public NotInheritable Class FiscalPrinter
                         scriviRiga(ser, CStr(LoadCreditCardCode()) + ResourceStringResolver.GetString(358647445))
                     Case DocumentBuilder.PaymentType.eADEBITO
                         scriviRiga(ser, ResourceStringResolver.GetString(358713646))
+                    Case DocumentBuilder.PaymentType.eGIFT_CARD, DocumentBuilder.PaymentType.ePAGAMENTO_MISTO, DocumentBuilder.PaymentType.eRESTO
+                        Me.scriviRiga(ser, elenco(0).importo.ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty) + ResourceStringResolver.GetString(358647677))
                     ' These types send no payment line at all.
                     Case DocumentBuilder.PaymentType.eNONE, DocumentBuilder.PaymentType.eFATTURATO, DocumentBuilder.PaymentType.eNON_FISCALE
 
@@ -301,6 +304,7 @@ Public NotInheritable Class FiscalPrinter
                         Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
 
                         sam.ShowErrorDialog(True)
+                        ser.Write(ResourceStringResolver.GetString(358647661))
                         Continue For
                     End Try
 
