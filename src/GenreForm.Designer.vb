@@ -103,6 +103,8 @@ Partial Class GenreForm
         ' 
         Me.ItemCodeColumn.FieldName = "descrizione"
         Me.ItemCodeColumn.Name = "GridColumn1"
+        Me.ItemCodeColumn.Visible = True
+        Me.ItemCodeColumn.VisibleIndex = 0
         ' 
         ' GridColumn2
         ' 
