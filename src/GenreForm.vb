@@ -55,6 +55,13 @@ Partial Public NotInheritable Class GenreForm
 
     Private MyUnitOfWork_nuovo As UnitOfWork = Nothing
 
+    Private Sub ReleaseUnitOfWork()
+        If MyUnitOfWork_nuovo IsNot Nothing Then
+            MyUnitOfWork_nuovo.Dispose()
+            MyUnitOfWork_nuovo = Nothing
+        End If
+    End Sub
+
     Friend Sub SaveEntity(ByRef current_dataRecord As BASE_ALL, ByRef save_ok As Boolean)
 
         save_ok = False
@@ -92,10 +99,11 @@ Partial Public NotInheritable Class GenreForm
             Dim msg As New ErrorReporter("errore salvataggio", ex, ResourceStringResolver.GetString(358634157))
             msg.ShowErrorDialog(True)
         Finally
-            ' One unit of work per save attempt: it is released whether the commit succeeds or
-            ' fails, and the next save starts clean.
-            MyUnitOfWork_nuovo.Dispose()
-            MyUnitOfWork_nuovo = Nothing
+            ' The unit of work is released once the commit succeeds; after a failure it is kept so
+            ' a retry from the dialog commits through it, and the caller releases it afterwards.
+            If save_ok Then
+                ReleaseUnitOfWork()
+            End If
         End Try
 
     End Sub
@@ -124,6 +132,7 @@ Partial Public NotInheritable Class GenreForm
         Finally
             ' Releases the dialog even when saving throws.
             frm.Dispose()
+            ReleaseUnitOfWork()
         End Try
     End Sub
 
@@ -158,6 +167,7 @@ Partial Public NotInheritable Class GenreForm
             End If
         Finally
             frm.Dispose()
+            ReleaseUnitOfWork()
         End Try
 
     End Sub
@@ -182,7 +192,7 @@ Partial Public NotInheritable Class GenreForm
         End If
 
 
-        If MessageBox.Show(String.Format("conferma cancellazione elemento: 0", current_dataRecord.descrizione), "cancella un genere o una stagione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+        If MessageBox.Show(String.Format("conferma cancellazione elemento: {0}", current_dataRecord.descrizione), "cancella un genere o una stagione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
             'cancella il record
             Try
@@ -254,7 +264,8 @@ Partial Public NotInheritable Class GenreForm
 
     Private Sub GridView_Customization() Handles TopPanel.FlyoutCancelled
         GridView.ShowCustomization()
-        ' Attached on every open and removed after the save, so handlers do not pile up.
+        ' Detached and attached again on every open, so handlers do not pile up.
+        RemoveHandler GridView.HideCustomizationForm, New EventHandler(AddressOf InitTotalSpesaCustomSummary)
         AddHandler GridView.HideCustomizationForm, New EventHandler(AddressOf InitTotalSpesaCustomSummary)
     End Sub
 
