@@ -309,11 +309,11 @@ Partial Class GiftCardForm
         'ciSku
         '
         Me.ciSku.Control = Me.TextEdit5
-        Me.ciSku.CustomizationFormText = "Data di arrivo:"
+        Me.ciSku.CustomizationFormText = "Importo iniziale:"
         Me.ciSku.Location = New System.Drawing.Point(353, 26)
         Me.ciSku.Name = "ciSku"
         Me.ciSku.Size = New System.Drawing.Size(354, 24)
-        Me.ciSku.Text = "Data di arrivo:"
+        Me.ciSku.Text = "Importo iniziale:"
         Me.ciSku.TextSize = New System.Drawing.Size(72, 13)
         '
         'gift_card
