@@ -148,8 +148,12 @@ Partial Public NotInheritable Class GiftCardForm2
             Dim thisEx As New ErrorReporter("FRT200051", ex, "SAVE")
             thisEx.ShowErrorDialog(True)
         Finally
-            Me.UnitOfWork1.Dispose()
-            Me.UnitOfWork1 = Nothing
+            ' Kept after a failure so a retry from the dialog commits through it; the caller
+            ' releases it when the dialog closes.
+            If pvbErrore Then
+                Me.UnitOfWork1.Dispose()
+                Me.UnitOfWork1 = Nothing
+            End If
         End Try
     End Sub
 
@@ -170,6 +174,10 @@ Partial Public NotInheritable Class GiftCardForm2
                 End Try
             End If
         End Using
+        If Me.UnitOfWork1 IsNot Nothing Then
+            Me.UnitOfWork1.Dispose()
+            Me.UnitOfWork1 = Nothing
+        End If
     End Sub
     Private Sub funcEditDoc() Handles TopPanel.ThirdButtonClicked
         Dim vRowSel As giftCard = ViewHelpers.GetFocusedRow(Of giftCard)(Me.MainView)
@@ -192,6 +200,10 @@ Partial Public NotInheritable Class GiftCardForm2
                 End Try
             End If
         End Using
+        If Me.UnitOfWork1 IsNot Nothing Then
+            Me.UnitOfWork1.Dispose()
+            Me.UnitOfWork1 = Nothing
+        End If
     End Sub
     Private Sub funcDeleteDoc() Handles TopPanel.FourthButtonClicked
         'NO UOW nested

@@ -26,13 +26,24 @@ Public Class GiftCardTests
         End Using
     End Sub
 
-    ' Gift cards page (New): the card keeps the amount and description typed, and opens with a movement of that amount.
+    ' Gift cards page (New): the card keeps the amount and description typed, and opens with a movement of that amount; a
+    ' description typed in another card's window that was closed without saving (Edit, cancel) stays unsaved.
     <Fact>
     Public Sub NewCardFromThePageKeepsItsAmountAndDescription()
         UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim card As New giftCard(uow) With {.gid = Guid.NewGuid(), .bCode = "GC0", .descrizione = "Natale"}
+            uow.CommitChanges()
+        End Using
         Using host As New System.Windows.Forms.Form(), page As New GiftCardForm2()
             host.Controls.Add(page)
             host.Show()
+            page.MainView.FocusedRowHandle = 0
+            OnDialog(Of GiftCardForm)(Sub(f)
+                                          EditWindowFieldsTests.Typed(f.txtDescco, "Cambiata")
+                                          f.CancelDialog()
+                                      End Sub)
+            page.GetTopPanel().ThirdButton.PerformClick()
             OnDialog(Of GiftCardForm)(Sub(f)
                                           EditWindowFieldsTests.Typed(f.txtBarcoh, "GC1")
                                           EditWindowFieldsTests.Typed(f.TextEdit5, 50D)
@@ -43,9 +54,10 @@ Public Class GiftCardTests
             page.GetTopPanel().FirstButton.PerformClick()
         End Using
         Using uow As New UnitOfWork()
-            Dim card = Assert.Single(New XPCollection(Of giftCard)(uow))
+            Dim card = New XPCollection(Of giftCard)(uow).Single(Function(c) c.bCode = "GC1")
             Assert.Equal((50D, "Compleanno"), (card.importoIniziale, card.descrizione))
             Assert.Equal(50D, Assert.Single(card.giftCardsMovimenti).valore)
+            Assert.Equal("Natale", New XPCollection(Of giftCard)(uow).Single(Function(c) c.bCode = "GC0").descrizione)
         End Using
     End Sub
 
