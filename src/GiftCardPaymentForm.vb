@@ -120,14 +120,15 @@ Public NotInheritable Class GiftCardPaymentForm
             pos.valore = -_giftCard.bilancio
             _res = _valore + pos.valore
         End If
-        ' The movement is saved before the document. If the document save throws, the error is
-        ' shown and the dialog still closes with OK.
-        pos.Save()
+        ' The movement is saved after the document. If the document save throws, the error is
+        ' shown, the movement is not saved and the dialog stays open.
         Try
             Me.XtraEmissioneDocumentoEstesa1.SaveWithPaymentKind(pag)
+            pos.Save()
         Catch ex As Exception
             Dim iErr As New ErrorReporter(ResourceStringResolver.GetString(358907661), ex, "Impossibile pagare il documento.")
             iErr.ShowErrorDialog(True)
+            Exit Sub
         End Try
         ' The owed-amount dialog appears only for cash, with the flag enabled, and when part of
         ' the amount is still owed.
