@@ -25,7 +25,7 @@ Partial Public NotInheritable Class GridExportForm
 
             ' Impostare il filtro appropriato.
 
-            dialog.Filter = String.Format("Excel 2007 ({0})|{0}|Excel 97-2003 ({1})|{1}", ViewHelpers.GetFooterText(), ViewHelpers.GetHeaderText())
+            dialog.Filter = "Excel 2007 (*.xlsx)|*.xlsx"
 
             dialog.OverwritePrompt = True
 
