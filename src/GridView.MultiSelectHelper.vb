@@ -76,7 +76,7 @@ Public Module GridSelectionHelper
         gv = TryCast(sender, GridView)
         ' KeyDown repeats while Shift is held. Starting only when no state exists keeps the first
         ' focused row as the anchor.
-        If e.KeyData.HasFlag(Keys.ShiftKey) Then
+        If e.KeyCode = Keys.ShiftKey Then
             If Not _IsInMultiSelect(gv) Then
                 '' Inizia multiselezione e memorizza la riga corrente
                 _StartMultiSelect(gv, gv.FocusedRowHandle)
@@ -87,13 +87,13 @@ Public Module GridSelectionHelper
     Private Sub _GVMultiSelectEndWithShift(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Dim gv As GridView
         gv = TryCast(sender, GridView)
-        If e.KeyData.HasFlag(Keys.ShiftKey) Then
+        If e.KeyCode = Keys.ShiftKey Then
             ' Dropping the state here means the next Shift press starts a new range.
             _EndMultiSelect(gv)
         End If
-        Dim selectionkeys As Keys = Keys.Help
+        Dim selectionkeys As Keys() = {Keys.Up, Keys.Down, Keys.PageUp, Keys.PageDown, Keys.Home, Keys.End}
         Dim selrow, beginmultiselectrowhandle, endmultiselectrowhandle As Integer
-        If e.KeyData.HasFlag(selectionkeys) Then
+        If e.Shift AndAlso Array.IndexOf(selectionkeys, e.KeyCode) >= 0 Then
             selrow = gv.FocusedRowHandle
             _GVMultiSelectGeneralGetFocusRowAndIndexes(gv, beginmultiselectrowhandle, endmultiselectrowhandle)
             _GVMultiSelectGeneralDoSelect(gv, beginmultiselectrowhandle, endmultiselectrowhandle, selrow)
@@ -145,6 +145,7 @@ Public Module GridSelectionHelper
             Else
                 GV.SelectRow(rowhandle)
             End If
+            E.Handled = True
         End If
 
     End Sub
@@ -199,7 +200,7 @@ Public Module GridSelectionHelper
         If HI.InColumnPanel Then
             ' Only the column whose name matches this resource string is affected, and other
             ' headers sort as usual.
-            If HI.Column.Name = ResourceStringResolver.GetString(358617933) Then
+            If HI.Column IsNot Nothing AndAlso HI.Column.Name = ResourceStringResolver.GetString(358617933) Then
                 '' Serve a impedire l'ordinamento della colonna della casellina quando si tenta di evidenziare le righe
                 If _IsInMultiSelectByMouse() OrElse _IsInMultiSelectByCheckBox() Then
                     E.Handled = True
