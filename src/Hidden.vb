@@ -130,10 +130,9 @@ Public NotInheritable Class AppHelpers
                 ' The report is disposed even if printing fails. The logo is disposed only after
                 ' the report has been disposed.
                 .Dispose()
+                If (sca IsNot Nothing) Then sca.Dispose()
             End Try
         End With
-
-        If (sca IsNot Nothing) Then sca.Dispose()
     End Sub
 
     ''' <summary>
@@ -314,6 +313,9 @@ Public NotInheritable Class AppHelpers
                                 , MessageBoxButtons.OK _
                                 , MessageBoxIcon.Error _
                                 )
+            If m Then
+                b.gid = Guid.Empty
+            End If
         Catch ex As Exception
             XtraMessageBox.Show("Errore nel salvataggio dei dati")
             If m Then
