@@ -16,13 +16,13 @@ Public NotInheritable Class IbanValidator
     Public Shared Function IsValid(ByVal paramiban As String) As Boolean
         paramiban = IbanValidator.StripSeparators(paramiban)
 
-        paramiban = paramiban.ToUpper()
-
         If String.IsNullOrEmpty(paramiban) Then
             Return False
         End If
 
-        If (Not Regex.IsMatch(paramiban, "^[A-Za-z]{2}\d{2}[A-Z\d]*")) Then ' controllo di formato con un'apposita espressione regolare
+        paramiban = paramiban.ToUpper()
+
+        If (Not Regex.IsMatch(paramiban, "^[A-Za-z]{2}\d{2}[A-Z\d]*$")) Then ' controllo di formato con un'apposita espressione regolare
             Return False
         End If
 
@@ -69,10 +69,11 @@ Public NotInheritable Class IbanValidator
     End Function
 
     Friend Shared Function GetBankSegment(ByVal paramiban As String) As String
-        If Not IsValid(paramiban) Then
+        paramiban = IbanValidator.StripSeparators(paramiban)
+        If Not IsValid(paramiban) OrElse paramiban.Length < 10 Then
             Return String.Empty
         End If
-        ' Reads five characters from index 5 of the caller's string, not the stripped copy.
+        ' Reads five characters from index 5 of the stripped copy.
         Return paramiban.Substring(5, 5)
     End Function
 End Class
