@@ -19,16 +19,19 @@ Friend NotInheritable Class ImageHelper
 
         Dim Result As Bitmap = New Bitmap(CInt(image.Width / sourceratio), CInt(image.Height / sourceratio))
         Result.SetResolution(72, 72)
-        Dim g As Drawing.Graphics = Drawing.Graphics.FromImage(Result)
-        ' Transparent parts of the source come out white.
-        g.Clear(Drawing.Color.White)
-        g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-        g.DrawImage(image, 0, 0, CInt(image.Width / sourceratio), CInt(image.Height / sourceratio))
+        Using g As Drawing.Graphics = Drawing.Graphics.FromImage(Result)
+            ' Transparent parts of the source come out white.
+            g.Clear(Drawing.Color.White)
+            g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+            g.DrawImage(image, 0, 0, CInt(image.Width / sourceratio), CInt(image.Height / sourceratio))
+        End Using
         Return Result
     End Function
 
     Friend Shared Function LoadResizedBitmap(imagefoto As String, cropSize As Integer) As Bitmap
-        Return ResizeBitmap(New Bitmap(imagefoto), cropSize)
+        Using source As New Bitmap(imagefoto)
+            Return ResizeBitmap(source, cropSize)
+        End Using
     End Function
 
     Friend Shared Function GetImageFormat(path As String) As ImageFormat
