@@ -3,6 +3,7 @@ Imports DevExpress.XtraEditors.DXErrorProvider
 Public NotInheritable Class ImageSelectionForm
 
     Private filePath As String
+    Private browsedImage As System.Drawing.Image
 
     Protected Friend Overrides Sub ConfirmDialog()
         ' Confirms only when the image, title and description all pass their not-blank rules;
@@ -57,7 +58,10 @@ Public NotInheritable Class ImageSelectionForm
 
             If ofd.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 ' If loading throws, filePath keeps its previous value.
+                Dim previousImage As System.Drawing.Image = ImagePreview.Image
                 ImagePreview.Image = System.Drawing.Image.FromFile(ofd.FileName)
+                If previousImage IsNot Nothing AndAlso previousImage Is browsedImage Then previousImage.Dispose()
+                browsedImage = ImagePreview.Image
                 filePath = ofd.FileName
             End If
 
