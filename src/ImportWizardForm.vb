@@ -61,7 +61,7 @@ Public NotInheritable Class ImportWizardForm
         ' lettura se valorizzato da EditValue.
 
 
-        If (String.IsNullOrWhiteSpace(Me._selectedFilePath)) Then
+        If (Not String.IsNullOrWhiteSpace(CStr(Me.ttcPathToDatabase.EditValue))) Then
 
             Me._selectedFilePath = CStr(Me.ttcPathToDatabase.EditValue)
 
