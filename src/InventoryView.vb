@@ -24,17 +24,17 @@ Public NotInheritable Class InventoryView
 
         Dim num_dec As Int16 = ArticleStock.GetMinimumStockSetting()
 
-        ' For example, a value of 2 gives the format string "0:n2"; zero or less keeps the
+        ' For example, a value of 2 gives the format string "{0:n2}"; zero or less keeps the
         ' designer formats.
         If num_dec > 0 Then
             ButtonColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            ButtonColumn.DisplayFormat.FormatString = "0:n" & num_dec
+            ButtonColumn.DisplayFormat.FormatString = "{0:n" & num_dec & "}"
 
             TotalColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            TotalColumn.DisplayFormat.FormatString = "0:n" & num_dec
+            TotalColumn.DisplayFormat.FormatString = "{0:n" & num_dec & "}"
 
             RepositoryTextEdit.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            RepositoryTextEdit.EditFormat.FormatString = "0:n" & num_dec
+            RepositoryTextEdit.EditFormat.FormatString = "{0:n" & num_dec & "}"
 
         End If
 
