@@ -199,6 +199,10 @@ Public NotInheritable Class InvoiceController
         Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358658120))
         ' On export failure pdfPath is empty or Nothing, and the compose form still opens with it.
         Dim pdfPath As String = ExportInvoicePdf(invoice, layoutPath)
+        If pdfPath Is Nothing Then
+            Dim exportReporter As New ErrorReporter(ResourceStringResolver.GetString(358674501), Nothing, ResourceStringResolver.GetString(358678435))
+            exportReporter.ShowErrorDialog(True)
+        End If
 
         Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358662046))
         Using composeForm As New EmailComposeForm
@@ -497,10 +501,15 @@ Public NotInheritable Class InvoiceController
 
         CreateTempSession()
 
-
+        Try
         Using session As DevExpress.Xpo.Session = New DevExpress.Xpo.Session()
 
             Dim saved As savedDocTes = session.GetObjectByKey(Of savedDocTes)(savedId)
+            If saved Is Nothing Then
+                Dim missingReporter As New ErrorReporter(ResourceStringResolver.GetString(358677770), Nothing, ResourceStringResolver.GetString(358634157))
+                missingReporter.ShowErrorDialog(True)
+                Return
+            End If
             DocumentBuilder.CreateDocument(String.Format(ResourceStringResolver.GetString(358678008), saved.numDoc, saved.data), tempSession)
 
             ' The rows are sorted ascending and reloaded so they are read back in that order, and
@@ -555,6 +564,9 @@ Public NotInheritable Class InvoiceController
 
             End Using
         End Using
+        Finally
+            CloseTempSession()
+        End Try
 
 
     End Sub
@@ -566,6 +578,7 @@ Public NotInheritable Class InvoiceController
     Private Sub CreateTempSession()
 
         ' DataBase temporaneo in-memory
+        Dim oldDataLayer As Global.DevExpress.Xpo.IDataLayer = tempDataLayer
         tempDataLayer = New SimpleDataLayer(New InMemoryDataStore)
 
 
@@ -581,6 +594,9 @@ Public NotInheritable Class InvoiceController
                 ' se già esisteva elimino la vecchia
                 tempSession.Dispose()
                 tempSession = Nothing
+            End If
+            If oldDataLayer IsNot Nothing Then
+                oldDataLayer.Dispose()
             End If
             ' Ricreo la sessione
             tempSession = New DevExpress.Xpo.Session(tempDataLayer)
