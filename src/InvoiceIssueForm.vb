@@ -102,10 +102,12 @@ Public Class InvoiceIssueForm
         Dim selectedCustomer As cliente = mainSession.GetObjectByKey(Of cliente)(CustomerLookUp.EditValue)
         If selectedCustomer Is Nothing Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358859507), ResourceStringResolver.GetString(358751448), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            DisposeTempSession()
             Return
         End If
         If Not AppPaths.IsDebugMode() AndAlso selectedCustomer.idCliente < 100 Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358738152), ResourceStringResolver.GetString(358671877), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            DisposeTempSession()
             Return
         End If
 
