@@ -180,7 +180,7 @@ Public NotInheritable Class ItemPickerForm
 
                 ' The page step is the count of row entries in the view info less two; with 12
                 ' entries the focus moves 10 rows.
-                GridView.MoveBy(rv.RowsInfo.Count - 2)
+                GridView.MoveBy(Math.Max(1, rv.RowsInfo.Count - 2))
                 e.Handled = True
 
             Case Windows.Forms.Keys.Up
@@ -214,7 +214,7 @@ Public NotInheritable Class ItemPickerForm
                 ' while "rossi" becomes "*rossi".
                 If WildcardCheck.Checked AndAlso Not SearchEdit.Text.Contains("*") Then
                     SearchEdit.EditValue = String.Format("*{0}", SearchEdit.Text)
-                    SearchEdit.SelectionStart = SearchEdit.Text.Length - 1
+                    SearchEdit.SelectionStart = SearchEdit.Text.Length
                 End If
 
         End Select
@@ -235,7 +235,7 @@ Public NotInheritable Class ItemPickerForm
         If ri.InRow OrElse ri.InRowCell Then
             ' Negative handles, such as the auto-filter row, carry no record.
             If ri.RowHandle >= 0 Then ' se non ho preso un header
-                selectedId = CType(GridView.GetRow(ri.RowHandle), CALTEVEX.COM.dati.articolo).gid
+                selectedId = CType(GridView.GetRow(ri.RowHandle), CALTEVEX.COM.dati.BASE_ALL).gid
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             End If
         End If
@@ -294,7 +294,7 @@ Public NotInheritable Class ItemPickerForm
             ' Empty text gets no prefix here; the Space handler adds it later.
             If Not String.IsNullOrWhiteSpace(SearchEdit.Text) AndAlso Not SearchEdit.Text.Contains("*") Then
                 SearchEdit.EditValue = String.Format("*{0}", SearchEdit.Text)
-                SearchEdit.SelectionStart = SearchEdit.Text.Length - 1
+                SearchEdit.SelectionStart = SearchEdit.Text.Length
             End If
 
         End If
