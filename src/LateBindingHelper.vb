@@ -51,6 +51,8 @@ Public NotInheritable Class LateBindingHelper
         For Each constructor As ConstructorInfo In constructors
             Try
                 result = constructor.Invoke(args)
+            Catch ex As TargetInvocationException
+                Throw
             Catch ex As Exception
                 Continue For
             End Try
