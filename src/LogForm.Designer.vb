@@ -128,7 +128,7 @@ Partial Class LogForm
         Me.ResultEditor.AutoHeight = False
         Me.ResultEditor.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo, "", -1, True, False, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Nothing, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject1, "", Nothing, Nothing, True)})
         Me.ResultEditor.GlyphAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.ResultEditor.Items.AddRange(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("Errore", CType(0, Short), 1), New DevExpress.XtraEditors.Controls.ImageComboBoxItem("Avviso", CType(1, Short), 0), New DevExpress.XtraEditors.Controls.ImageComboBoxItem("Info", CType(2, Short), 2), New DevExpress.XtraEditors.Controls.ImageComboBoxItem("Debug", CType(3, Short), 3)})
+        Me.ResultEditor.Items.AddRange(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("Errore", CType(0, Short), 0), New DevExpress.XtraEditors.Controls.ImageComboBoxItem("Avviso", CType(1, Short), 1), New DevExpress.XtraEditors.Controls.ImageComboBoxItem("Info", CType(2, Short), 2), New DevExpress.XtraEditors.Controls.ImageComboBoxItem("Debug", CType(3, Short), 3)})
         Me.ResultEditor.Name = "RepositoryItemImageComboBox1"
         Me.ResultEditor.SmallImages = Me.Images
         '
