@@ -34,7 +34,6 @@ Public NotInheritable Class LogForm
     Public Sub AddMessage(ByVal message As String)
         Dim sLog As New CaltevexCom.clsWLog
         sLog.id = id
-        id = id + 1
         sLog.result = CaltevexCom.clsWLog.LogLevel.info
         sLog.logEntry = message
         sLog.logTime = Date.Now
