@@ -2,7 +2,7 @@ Public NotInheritable Class LoginForm
 
 
     Private Sub LoginForm_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
-
+        OkButton.CausesValidation = False
     End Sub
 
     Private Sub OkButton_Click(sender As Object, e As EventArgs) Handles OkButton.Click
