@@ -81,9 +81,11 @@ Public NotInheritable Class LotListControl
             End If
             e = False
         Finally
-            ' The nested unit is disposed after every attempt. A later save opens a fresh one from
-            ' Session.
-            nuow.Dispose() : nuow = Nothing
+            ' The nested unit is disposed once the changes are committed. After a failed attempt it
+            ' is kept, so a retry saves through it and a cancel rolls it back.
+            If e Then
+                nuow.Dispose() : nuow = Nothing
+            End If
         End Try
     End Sub
 
