@@ -139,8 +139,8 @@ Partial Public NotInheritable Class LotStockService
 
                 Return GetTodayPrefix() & nextNumber.ToString("00000")
             Catch ex As Exception
-                ' Any failure while parsing or querying gives the day's prefix followed by 00000.
-                Return GetTodayPrefix() & (0).ToString("00000")
+                ' Any failure while parsing or querying is passed on to the caller.
+                Throw
             End Try
 
         End Using
