@@ -20,6 +20,7 @@ Public NotInheritable Class LottoEditForm
         InitializeComponent()
         set_pagamenti_dimensioni_options()
         _mylotto = _lotto
+        Validator = r
         If _lotto.idArticolo Is Nothing Then
             Carica_LookUpArticolo()
             LU_idArticolo.Enabled = True
@@ -48,6 +49,8 @@ Public NotInheritable Class LottoEditForm
             LU_idArticolo.EditValue = DirectCast(_lotto.idArticolo, articolo).gid
             LU_idArticolo.Enabled = False
         Else
+            Carica_LookUpArticolo()
+            If _articolo IsNot Nothing Then LU_idArticolo.EditValue = _articolo.gid
             LU_idArticolo.Enabled = True
         End If
         imposta_form_new_edit()
@@ -97,10 +100,10 @@ Public NotInheritable Class LottoEditForm
         If decimali >= 0 Then
             ' stampa
             TextEdit2.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            TextEdit2.Properties.DisplayFormat.FormatString = "0." & decimali
+            TextEdit2.Properties.DisplayFormat.FormatString = "F" & decimali
             ' editing
             TextEdit2.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            TextEdit2.Properties.EditFormat.FormatString = "0." & decimali
+            TextEdit2.Properties.EditFormat.FormatString = "F" & decimali
         End If
 
     End Sub
