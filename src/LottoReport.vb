@@ -286,7 +286,7 @@ Public NotInheritable Class LottoReport
         '
         'DetailLabelRow2
         '
-        Me.DetailLabelRow2.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Me.AziCollection, "DOCUMENTI.CODICE_FISCALE")})
+        Me.DetailLabelRow2.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Me.AziCollection, "azi.CODICE_FISCALE")})
         Me.DetailLabelRow2.Dpi = 254.0!
         Me.DetailLabelRow2.LocationFloat = New DevExpress.Utils.PointFloat(590.0208!, 58.42001!)
         Me.DetailLabelRow2.Name = "XRLabel5"
