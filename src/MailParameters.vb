@@ -102,8 +102,12 @@ Partial Public NotInheritable Class XmlSettings
                             SetMode(CType(reader.Value, ViewMode))
 
                         Case ResourceStringResolver.GetString(358651996)
-                            reader.Read()
-                            SetTitle(reader.Value)
+                            If reader.IsEmptyElement Then
+                                SetTitle(String.Empty)
+                            Else
+                                reader.Read()
+                                SetTitle(reader.Value)
+                            End If
 
                         Case ResourceStringResolver.GetString(358651968)
                             reader.Read()

@@ -565,6 +565,18 @@ Public Class SettingsTests
         End Using
     End Sub
 
+    ' Label settings: a title saved empty loads back empty.
+    <Fact>
+    Public Sub LabelSettingsKeepAnEmptyTitle()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-label-" & Guid.NewGuid().ToString("N"), "etichetta.xml")
+        Dim saved As New XmlSettings()
+        saved.SetTitle(String.Empty)
+        saved.SaveSettings(file)
+        Dim loaded As New XmlSettings()
+        loaded.LoadSettings(file)
+        Assert.Equal(String.Empty, loaded.GetTitle())
+    End Sub
+
     ' Transport reasons: a new reason typed in is saved, and an existing one is not re-saved without the list's check.
     <Fact>
     Public Sub TransportReasonFormSavesNewReason()
