@@ -290,7 +290,9 @@ Partial Public NotInheritable Class MainForm2
                 ' The handler is added before ShowDialog, which blocks until the form closes.
                 ' _reportForm is cleared when it closes.
                 AddHandler _reportForm.FormClosed, AddressOf OnReportFormClosed
-                _reportForm.ShowDialog(Me)
+                Dim reportForm As Form = _reportForm
+                reportForm.ShowDialog(Me)
+                reportForm.Dispose()
             End If
         End Using
     End Sub
@@ -378,6 +380,7 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub OnExpiringLotsCounted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs)
+        If e.Error IsNot Nothing Then Return
         Dim count As Integer = CInt(e.Result)
         ' The alert appears only when at least one lot matches. The count itself is not put into
         ' the alert text.
