@@ -126,6 +126,7 @@ Partial Public NotInheritable Class MainForm2
             End If
             Startup.SetIsLogWindowCreated(True)
         Catch ex As Exception
+            System.Diagnostics.Trace.TraceError(ex.ToString())
         End Try
     End Sub
 
