@@ -77,6 +77,8 @@ Public NotInheritable Class ManagementForm
             DataSession.DropIdentityMap()
             ReloadCustomers()
         Catch ex As Exception
+            Dim m As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+            m.ShowErrorDialog(True)
         Finally
             GridView.EndUpdate()
         End Try
@@ -108,8 +110,8 @@ Public NotInheritable Class ManagementForm
         Dim autocommit As Boolean
 
         Try
-            ' A record with an empty gid is not saved; the Finally block still disposes and clears
-            ' uow.
+            ' A record with an empty gid is not saved; uow stays open for the dialog to save again
+            ' or roll back.
             If Not record.gid <> System.Guid.Empty Then
                 XtraMessageBox.Show("Non riesco a leggere l'ID dell'oggetto da modificare", "Impossibile leggere i dati sull'oggetto", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return
@@ -133,10 +135,12 @@ Public NotInheritable Class ManagementForm
             Dim myble As New ErrorReporter("Si è verificato un errore durante il salvataggio dei dati.", ex, ResourceStringResolver.GetString(358634157))
             myble.ShowErrorDialog(True)
         Finally
-            ' The unit of work is always released here, so each save, successful or not, ends it
-            ' and the next edit must open a new one.
-            uow.Dispose()
-            uow = Nothing
+            ' The unit of work is released here only after a successful save; after a failure it
+            ' stays open so the record can be saved again or rolled back on cancel.
+            If isOk Then
+                uow.Dispose()
+                uow = Nothing
+            End If
         End Try
     End Sub
 
@@ -172,9 +176,11 @@ Public NotInheritable Class ManagementForm
 
                 ' On cancel the dialog's changes are rolled back and the unit of work released,
                 ' leaving the grid rows as they were.
-                uow.RollbackTransaction()
-                uow.Dispose()
-                uow = Nothing
+                If uow IsNot Nothing Then
+                    uow.RollbackTransaction()
+                    uow.Dispose()
+                    uow = Nothing
+                End If
             End If
         End Using ' ClientEditForm
     End Sub
