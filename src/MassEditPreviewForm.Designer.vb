@@ -220,8 +220,8 @@ Partial Class MassEditPreviewForm
         'WebPriceColumn
         '
         Me.WebPriceColumn.Caption = "Classe di sconto"
-        Me.WebPriceColumn.DisplayFormat.FormatString = "c2"
-        Me.WebPriceColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.WebPriceColumn.DisplayFormat.FormatString = ""
+        Me.WebPriceColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.None
         Me.WebPriceColumn.FieldName = "idClasseDiSconto"
         Me.WebPriceColumn.Name = "gridColumn36"
         Me.WebPriceColumn.Visible = True
@@ -250,7 +250,7 @@ Partial Class MassEditPreviewForm
         'UnitColumn
         '
         Me.UnitColumn.Caption = "Metri/pezzi"
-        Me.UnitColumn.DisplayFormat.FormatString = "c2"
+        Me.UnitColumn.DisplayFormat.FormatString = "n"
         Me.UnitColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.UnitColumn.FieldName = "metriPezzi"
         Me.UnitColumn.Name = "gridColumn32"
@@ -270,7 +270,7 @@ Partial Class MassEditPreviewForm
         'LastModifiedColumn
         '
         Me.LastModifiedColumn.Caption = "Metri/pezzi acquisto"
-        Me.LastModifiedColumn.DisplayFormat.FormatString = "c2"
+        Me.LastModifiedColumn.DisplayFormat.FormatString = "n"
         Me.LastModifiedColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.LastModifiedColumn.FieldName = "metriPezziAcq"
         Me.LastModifiedColumn.Name = "gridColumn31"
