@@ -155,6 +155,11 @@ Public NotInheritable Class MerceologicheListForm
 
             End If
 
+            If unit_of_work IsNot Nothing Then
+                unit_of_work.Dispose()
+                unit_of_work = Nothing
+            End If
+
         End Using
 
     End Sub
@@ -184,6 +189,7 @@ Public NotInheritable Class MerceologicheListForm
             If m.ShowDialog = DialogResult.OK Then
 
                 Try
+                    DataSession.DropIdentityMap()
                     Me.MerceologicheItems.Reload()
                 Catch
                     XtraMessageBox.Show("no ci sono riuscitoa salvare""", "dati base", MessageBoxButtons.OK, MessageBoxIcon.Hand)
