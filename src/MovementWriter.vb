@@ -37,6 +37,7 @@ Friend NotInheritable Class MovementWriter
       Dim e As New ErrorReporter("20013", Nothing, "Articolo non trovato: movimento fallito ")
       e.SetDetails("Articolo non trovato: movimento fallito " & chiamante)
       e.SendReport()
+      Return
     End If
 
     Dim nm As New logMov(ses)
