@@ -64,7 +64,7 @@ Partial Public Class NationEditForm
             Try
                 Dim num As Object
                 num = uow.Evaluate(Of Global.CALTEVEX.COM.dati.nazione)(CriteriaOperator.Parse("Count()"), _
-                                        CriteriaOperator.Parse("UPPER(descrizione)=?", Me.sSezCamera.descrizione))
+                                        CriteriaOperator.Parse("UPPER(descrizione)=UPPER(?)", Me.sSezCamera.descrizione))
                 ' A Nothing result counts as no duplicate.
                 If Not num Is Nothing AndAlso Integer.Parse(num) > 0 Then
                     XtraMessageBox.Show(Global.CaltevexCom.My.Resources.rm.nazioneSalva_una_nazione_con_descrizione & Me.sSezCamera.descrizione & _
