@@ -136,6 +136,7 @@ Partial Public NotInheritable Class NumericKeypad
         If tx IsNot Nothing Then
             Dim pos As Integer = tx.SelectionStart
             Dim s As Integer = tx.SelectionLength
+            Dim oldLen As Integer = tx.Text.Length
 
             ' Without the sign text, the button clears the field instead.
             If Me.NegateButton.Text = ResourceStringResolver.GetString(358618115) Then
@@ -151,7 +152,7 @@ Partial Public NotInheritable Class NumericKeypad
                         tx.Text = ResourceStringResolver.GetString(358618115) & tx.Text
                     End If
                 End Try
-                Try : tx.SelectionLength = s : Catch : End Try
+                Try : tx.SelectionStart = Math.Max(0, pos + (tx.Text.Length - oldLen)) : tx.SelectionLength = s : Catch : End Try
             Else
                 tx.Text = String.Empty
             End If
