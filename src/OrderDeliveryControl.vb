@@ -113,6 +113,7 @@ Public NotInheritable Class OrderDeliveryControl
                 Dim gid_ordine_visualizza As Guid = Me.LookUpEdit.EditValue
                 Dim contatore As Integer = 1
                 Dim toLoad As Integer = Me.OrderRows.Count
+                Try
                 ' All perishable lines go into one lot dialog for this order, which is created on
                 ' the first such line.
                 For Each cur As CALTEVEX.COM.dati.ordineRig In Me.OrderRows
@@ -165,10 +166,16 @@ Public NotInheritable Class OrderDeliveryControl
                 Me.LookUpSource.Reload()
                 Me.LookUpEdit.EditValue = Nothing
                 Me.OrderRows.Reload()
+                Catch ex As Exception
+                    Startup.GetMainForm().CloseProgress()
+                    Dim errore As New ErrorReporter("Errore durante l'aggiornamento delle risorse", ex, "Aggiornamento")
+                    errore.ShowErrorDialog(True)
+                Finally
                 If Not (Me.m_Host Is Nothing) Then
                     Me.m_Host.Dispose()
                     Me.m_Host = Nothing
                 End If
+                End Try
             End If
         End If
 
