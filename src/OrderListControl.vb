@@ -143,17 +143,19 @@ Partial Public NotInheritable Class OrderListControl
     End Sub
 
     Private Shared Sub stampareportmultipla(ByVal tipo As String, ByVal id As Guid, ByVal includiRigheDescrittive As Boolean)
-        ' In preview the descrizione sort is applied whatever includiRigheDescrittive says. Only
-        ' the print branch checks it.
+        ' The descrizione sort is applied only when includiRigheDescrittive is set, in preview
+        ' and print alike.
         If tipo.ToUpper = "ANTEPRIMA" Then
             Using previewForm As New PrintPreviewRibbonFormEx()
                 ' Without the thermal layout, OrderReport2 sorts its group detail. With it,
                 ' OrderReport sorts its nested detail band.
                 If TagliaService.UseThermalLayout() = False Then
                     Using Rep As New OrderReport2(id)
-                        Rep.GetGroupDetail().SortFields.Clear()
+                        If includiRigheDescrittive Then
+                            Rep.GetGroupDetail().SortFields.Clear()
 
-                        Rep.GetGroupDetail().SortFields.Add(New GroupField("descrizione", XRColumnSortOrder.Ascending))
+                            Rep.GetGroupDetail().SortFields.Add(New GroupField("descrizione", XRColumnSortOrder.Ascending))
+                        End If
 
                         previewForm.PrintingSystem = Rep.PrintingSystem
 
@@ -162,9 +164,11 @@ Partial Public NotInheritable Class OrderListControl
                     End Using
                 Else
                     Using Rep As New OrderReport(id)
-                        Rep.GetNestedDetailBand().SortFields.Clear()
+                        If includiRigheDescrittive Then
+                            Rep.GetNestedDetailBand().SortFields.Clear()
 
-                        Rep.GetNestedDetailBand().SortFields.Add(New GroupField("descrizione", XRColumnSortOrder.Ascending))
+                            Rep.GetNestedDetailBand().SortFields.Add(New GroupField("descrizione", XRColumnSortOrder.Ascending))
+                        End If
 
                         previewForm.PrintingSystem = Rep.PrintingSystem
 
@@ -305,9 +309,8 @@ Partial Public NotInheritable Class OrderListControl
         Using invia As New EmailComposeForm
             invia.AddAttachment(nomefile)
 
-            ' Any file at the data path is attached, whether it was written just now or left from
-            ' an earlier run.
-            If System.IO.File.Exists(nomefile_dati) Then
+            ' The file at the data path is attached only when the XML export setting is on.
+            If OrderManager.GetFlagSetting() AndAlso System.IO.File.Exists(nomefile_dati) Then
                 invia.AddAttachment(nomefile_dati)
 
             End If
@@ -322,7 +325,10 @@ Partial Public NotInheritable Class OrderListControl
                 Using mailman As Chilkat.MailMan = MailSettings.CreateMailer()
 
                     ' Without a mailer nothing is sent, and the exported files stay on disk.
-                    If mailman Is Nothing Then Return
+                    If mailman Is Nothing Then
+                        Startup.GetMainForm().HideProgress()
+                        Return
+                    End If
 
                     Using Email_Instance As New Chilkat.Email()
 
@@ -473,9 +479,10 @@ Partial Public NotInheritable Class OrderListControl
                     End Using
                 End Using
             Else
-                ' When the compose dialog is cancelled, only the PDF is removed here.
+                Startup.GetMainForm().HideProgress()
+                ' When the compose dialog is cancelled, only a PDF exported by this run is removed here.
                 Try
-                    IO.File.Delete(nomefile)
+                    If stampaAbortita = False Then IO.File.Delete(nomefile)
                 Catch
                 End Try
             End If

@@ -169,6 +169,41 @@ Public Class PurchaseTests
         Assert.Equal("attenzione, il sentitore ha rifiutato il mex", report)
     End Sub
 
+    ' Order list, send by mail when the order's PDF is already there: the user keeps it (declines to overwrite it), then
+    ' cancels the mail; the PDF kept stays as it was.
+    <Fact>
+    Public Sub CancelledMailLeavesTheOrdersPdfTheUserKept()
+        UseFreshStore()
+        Dim pdf As String
+        Using uow As New UnitOfWork()
+            Dim shop As New Company(uow) With {.gid = Guid.NewGuid(), .descrizione = "Negozio", .email = "negozio@test.example"}
+            Dim supplier As New fornitore(uow) With {.gid = Guid.NewGuid(), .descrizione = "Grossista", .eMail = "ordini@test.example"}
+            Dim order As New ordineTes(uow) With {.gid = Guid.NewGuid(), .fornitore = supplier, .azienda = shop, .numOrdine = 6, .dataCreazione = New Date(2025, 3, 4, 10, 5, 0)}
+            uow.CommitChanges()
+            pdf = OrderManager.BuildExportPath(order)
+        End Using
+        IO.File.WriteAllText(pdf, "ordine 6 inviato")
+        Try
+            Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), keep As New Timer With {.Interval = 50}, main = UseMainWindow(), host As New Form(), page As New OrderListControl()
+                AddHandler keep.Tick, Sub()
+                                          For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                                              box.DialogResult = DialogResult.No
+                                          Next
+                                      End Sub
+                keep.Start()
+                host.Controls.Add(page)
+                host.Show()
+                page.onActivate()
+                page.OrderGridView.FocusedRowHandle = 0
+                OnDialog(Of EmailComposeForm)(Sub(f) f.DialogResult = DialogResult.Cancel)
+                page.SendEmailButton.PerformClick()
+            End Using
+            Assert.Equal("ordine 6 inviato", IO.File.ReadAllText(pdf))
+        Finally
+            IO.File.Delete(pdf)
+        End Try
+    End Sub
+
     ' A supplier with two articles (supplier codes F-1 and F-2) and an open order of six of each, as the reorder page saves it.
     Private Shared Function SaveOrder() As Guid
         Using uow As New UnitOfWork()
