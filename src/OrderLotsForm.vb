@@ -23,6 +23,10 @@ Public NotInheritable Class OrderLotsForm
     ''' Shared, so every new form replaces the data layer used by all instances.
     ''' </summary>
     Private Shared xpoDataLayer As IDataLayer
+    ''' <summary>
+    ''' The data layer created by this instance, released when the form is disposed.
+    ''' </summary>
+    Private ownDataLayer As IDataLayer = Nothing
     Sub New()
 
         ' This call is required by the Windows Form Designer.
@@ -65,6 +69,7 @@ Public NotInheritable Class OrderLotsForm
         ' DatabaseAndSchema creates the database and tables on first use, so the working rows need
         ' no prior setup.
         xpoDataLayer = XpoDefault.GetDataLayer(AppPaths.GetTertiaryConnectionString(), dict, AutoCreateOption.DatabaseAndSchema)
+        ownDataLayer = xpoDataLayer
 
         ' init xpoData
         DataSession.Dispose()
@@ -84,6 +89,14 @@ Public NotInheritable Class OrderLotsForm
 
     End Sub
 
+
+    Private Sub OrderLotsForm_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+        Dim _disposable As IDisposable = TryCast(ownDataLayer, IDisposable)
+        If _disposable IsNot Nothing Then
+            _disposable.Dispose()
+        End If
+        ownDataLayer = Nothing
+    End Sub
 
     Friend Sub AddOrderLine(ByVal articolo As articolo, ByVal quantita As Decimal, ByVal gidRigaOrdine As Guid, ByVal gidOrdine As Guid)
         ' Keyed on the order line, so a repeated call adds nothing, and rows left by an earlier
@@ -283,7 +296,7 @@ Public NotInheritable Class OrderLotsForm
             Dim xLotto As lotto = Nothing
 
             ' One match is taken, several ask the user to pick, none offers to create a lot.
-            Dim vwLottoNegoziante As New XPCollection(Of lotto)(Me.LotSession, CriteriaOperator.Parse("idArticolo.gid == ? And idLotto == ?", selectedCombinato.gidArticolo, e.Value))
+            Dim vwLottoNegoziante As New XPCollection(Of lotto)(Me.LotSession, CriteriaOperator.Parse("idArticolo.gid == ? And dataScadenza == ?", selectedCombinato.gidArticolo, e.Value))
             If vwLottoNegoziante.Count = 1 Then
                 xLotto = vwLottoNegoziante.Item(0)
             ElseIf vwLottoNegoziante.Count > 1 Then
