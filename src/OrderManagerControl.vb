@@ -73,7 +73,7 @@ Public NotInheritable Class OrderManagerControl
             Dim num_nuovi As Integer = 0
             Using su As New Session
                 For Each oid As Guid In orderIDs
-                    Startup.GetMainForm().sbl("Scarico ordine " & num_nuovi + 1 & " di " & n)
+                    Startup.GetMainForm().sbl("Scarico ordine " & orderIDs.IndexOf(oid) + 1 & " di " & n)
                     ' Orders already stored under the same key are skipped, so repeated downloads
                     ' never duplicate an order and num_nuovi counts only new ones.
                     Dim xorder As webOrdine = su.GetObjectByKey(Of webOrdine)(oid)
