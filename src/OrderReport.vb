@@ -413,7 +413,7 @@ Public NotInheritable Class OrderReport
         'XrPageInfo1
         '
         Me.XrPageInfo1.Dpi = 254!
-        Me.XrPageInfo1.Format = "Fax: {0}"
+        Me.XrPageInfo1.Format = "{0}"
         Me.XrPageInfo1.LocationFloat = New DevExpress.Utils.PointFloat(1544.688!, 0!)
         Me.XrPageInfo1.Name = "XrPageInfo1"
         Me.XrPageInfo1.Padding = New DevExpress.XtraPrinting.PaddingInfo(5, 5, 0, 0, 254!)
