@@ -47,6 +47,7 @@ Public NotInheritable Class PatternGenerator
 
         'riempio l'array con byte casuali della lunghezza desiderata
         rdRandomGeneraCodice.GetNonZeroBytes(arryBytes)
+        rdRandomGeneraCodice.Dispose()
 
         ' A length of zero yields an empty string, and a negative length fails on the ReDim above.
         Dim sbNewString As System.Text.StringBuilder = New System.Text.StringBuilder(intLenghtlength)
@@ -58,13 +59,13 @@ Public NotInheritable Class PatternGenerator
             ' zero.
             Select Case strPattern(intCounter)
                 Case "A"c
-                    sbNewString.Append(charArrTXT(b Mod (charArrTXT.Length - 1)))
+                    sbNewString.Append(charArrTXT(b Mod charArrTXT.Length))
                 Case "0"c
-                    sbNewString.Append(charArrNUM(b Mod (charArrNUM.Length - 1)))
+                    sbNewString.Append(charArrNUM(b Mod charArrNUM.Length))
                 Case "-"c
                     sbNewString.Append("-"c)
                 Case Else
-                    sbNewString.Append(charArrTXT(b Mod (charArrTXT.Length - 1)))
+                    sbNewString.Append(charArrTXT(b Mod charArrTXT.Length))
             End Select
             intCounter += 1
         Next
