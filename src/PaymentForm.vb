@@ -91,7 +91,11 @@ Public NotInheritable Class PaymentForm
             GetDataSession().DropIdentityMap()
             'Aggiornamento dell'elenco
             RefreshDataInternal()
-        Catch
+        Catch ex As Exception
+            Dim oLog As New ErrorReporter("Impossibile aggiornare l'elenco" & ControlChars.NewLine & ex.Message,
+                               ex,
+                               "Errore")
+            oLog.ShowErrorDialog(False)
         Finally
             GridView.EndUpdate()
         End Try
@@ -125,6 +129,7 @@ Public NotInheritable Class PaymentForm
 
         ' When editing, the unit of work is already created by comandoModifica. Otherwise a nested
         ' unit of the data session is opened.
+        Dim uowLocale As Boolean = xpom_uow Is Nothing
         If xpom_uow Is Nothing Then
             xpom_uow = GetDataSession().BeginNestedUnitOfWork()
         End If
@@ -148,6 +153,9 @@ Public NotInheritable Class PaymentForm
         Catch ex As ConstraintViolationException
             XtraMessageBox.Show("Modifiche non salvate." & ControlChars.NewLine &
                                 "Il nominativo è già presente.", "NegozioFacile", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If isNew Then
+                p.gid = Guid.Empty
+            End If
         Catch ex As Exception
             Dim lg As New ErrorReporter("Impossibile salvare le modifiche" & ControlChars.NewLine & ex.Message,
                              ex,
@@ -162,10 +170,12 @@ Public NotInheritable Class PaymentForm
 
             success = False
         Finally
-            ' The unit is disposed and cleared after every attempt, so each call starts from a
-            ' fresh one.
-            xpom_uow.Dispose()
-            xpom_uow = Nothing
+            ' A unit opened here is disposed and cleared after every attempt, so each call starts
+            ' from a fresh one. The edit unit is kept after a failure so a retry saves the same object.
+            If success OrElse uowLocale Then
+                xpom_uow.Dispose()
+                xpom_uow = Nothing
+            End If
         End Try
 
     End Sub
@@ -247,9 +257,11 @@ Public NotInheritable Class PaymentForm
             Else
                 ' On cancel the separate unit is rolled back and released. On OK, SavePayment has
                 ' already disposed it.
-                xpom_uow.RollbackTransaction()
-                xpom_uow.Dispose()
-                xpom_uow = Nothing
+                If xpom_uow IsNot Nothing Then
+                    xpom_uow.RollbackTransaction()
+                    xpom_uow.Dispose()
+                    xpom_uow = Nothing
+                End If
             End If
         Finally
             f.Dispose()
