@@ -137,8 +137,8 @@ Public NotInheritable Class PaymentForm2
         If textSpese.EditValue > 0 Then
             ' Marks the next textSconto Validated pass to be skipped; textSconto_EditValueChanged
             ' clears the flag again.
-            bEventsBlocked = True
             textSconto.EditValue = (100 - PriceMath.ComputeDiscountPercent(_iva, CDec(textSpese.EditValue)))
+            bEventsBlocked = True
             cbTipoDocumento.Focus()
             ' Queued with BeginInvoke so the focus move runs after the current validation and
             ' focus change have finished.
