@@ -54,7 +54,7 @@ Public NotInheritable Class PaymentForm3
             ' current, e.g. 100.00 - 90.00 = 10.00.
             Dim savedDoc As dati.savedDocTes = doc.Session.GetObjectByKey(Of dati.savedDocTes)(Startup.GetMainForm().scl().GetProcessingAcconto())
             If Not (savedDoc Is Nothing) Then
-                TitleLabel.Text = String.Format("Totale fiscale: {0:c2}{1}modificato rispetto al documento iniziale ({2:c2})", savedDoc.totDocIvato, vbCr, doc.totDocIvato)
+                TitleLabel.Text = String.Format("Totale fiscale: {0:c2}{1}modificato rispetto al documento iniziale ({2:c2})", doc.totDocIvato, vbCr, savedDoc.totDocIvato)
                 BalanceLabel.Text = String.Format("Variazione: {0:c2}", savedDoc.totDocIvato - doc.totDocIvato)
             End If
         End If

@@ -766,6 +766,26 @@ Public Class SalesTests
         End Using
     End Sub
 
+    ' Till, printing a sale that changes a saved document (100.00, now 90.00): the summary window shows the fiscal total of
+    ' this sale, the saved document's as the initial one, and the difference.
+    <Fact>
+    Public Sub PaymentSummaryOfAChangedDocumentShowsItsTotalAndTheInitialOne()
+        UseFreshStore()
+        Dim main As New MainForm2()
+        Startup.SetMainForm(main)
+        main.SetExpiryTracker(New DocumentIssueForm())
+        Using uow As New UnitOfWork()
+            Dim saved As New savedDocTes(uow) With {.gid = Guid.NewGuid(), .totDocIvato = 100D}
+            Dim d As New docTes(uow) With {.gid = Guid.NewGuid(), .totDocIvato = 90D}
+            uow.CommitChanges()
+            main.scl().SetProcessingAcconto(saved.gid)
+            Using f As New PaymentForm3(d)
+                Assert.Equal(String.Format("Totale fiscale: {0:c2}{1}modificato rispetto al documento iniziale ({2:c2})", 90D, vbCr, 100D), f.TitleLabel.Text)
+                Assert.Equal(String.Format("Variazione: {0:c2}", 10D), f.BalanceLabel.Text)
+            End Using
+        End Using
+    End Sub
+
     ' A document issued as the till issues it (DocumentBuilder.Save, with the till's payment), of one article in the quantity.
     Private Shared Function IssueTillDocument(payment As DocumentBuilder.PaymentType, quantity As Decimal) As Guid
         Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
