@@ -236,8 +236,8 @@ Partial Class PaymentForm5
         'PaidDateColumn
         '
         Me.PaidDateColumn.Caption = "Importo dovuto"
-        Me.PaidDateColumn.DisplayFormat.FormatString = "d"
-        Me.PaidDateColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.PaidDateColumn.DisplayFormat.FormatString = "c"
+        Me.PaidDateColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.PaidDateColumn.FieldName = "importoDovuto"
         Me.PaidDateColumn.Name = "GridColumn_importoDovuto"
         Me.PaidDateColumn.Visible = True
