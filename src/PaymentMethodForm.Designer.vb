@@ -84,7 +84,7 @@ Partial NotInheritable Class PaymentMethodForm
         '
         'CancelButton
         '
-        Me.CancelButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.CancelButton.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.CancelButton.Image = ImageResources.CancelIcon
         Me.CancelButton.Location = New System.Drawing.Point(12, 156)
         Me.CancelButton.Name = "btnApplica"
