@@ -27,6 +27,7 @@ Public NotInheritable Class PaymentSender
                     rc.rid = s.rid
                     rc.Save()
                     w.CommitChanges()
+                    rec.Session.Reload(rec)
                 Else
                     Throw New Exception("non è possibile aggiornare il rid nel database")
                 End If
