@@ -391,7 +391,7 @@ Partial Public Class ctlEmissioneDocumento
                 rigo.margine = theArticolo.margine.Value
             End If
         Else
-            rigo.margine = ArticleStock.GetMarginPercent(theArticolo).Value
+            rigo.margine = ArticleStock.GetMarginPercent(theArticolo).GetValueOrDefault()
         End If
         ' A single mix-and-match promotion replaces whatever gidPromo was set from
         ' ComputeDiscount.

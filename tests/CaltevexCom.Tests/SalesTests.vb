@@ -239,24 +239,30 @@ Public Class SalesTests
     End Sub
 
     ' Job: an article in today's discount promotion is priced at the till with its discount there, found by the till's
-    ' promotion lookup for the article; another article keeps its price. The till's list of today's promotions is selected by
-    ' a hidden criterion, so the test gives it its rows.
+    ' promotion lookup for the article; another article keeps its price, and a free one in it is added at 0. The till's list of
+    ' today's promotions is selected by a hidden criterion, so the test gives it its rows.
     <Fact>
     Public Sub ArticleInAPromotionIsPricedWithItsDiscount()
         WithTill(Sub(till, dir)
             Using uow As New UnitOfWork()
                 Dim promo As New promozione(uow) With {.gid = Guid.NewGuid(), .descrizione = "Saldi", .tipo = 1, .dataInizio = Today, .dataFine = Today}
                 promo.articoli.Add(New promozioneArticolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = "A1"), .sconto = 20D})
+                ' A free article (price 0) in the promotion too: its line is added with a margin of 0.
+                Dim a2 = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = "A2")
+                Dim free As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "FREE", .descrizione = "Omaggio", .idCodiceIVA = a2.idCodiceIVA, .idDipartimento = a2.idDipartimento}
+                promo.articoli.Add(New promozioneArticolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = free, .sconto = 20D})
                 uow.CommitChanges()
             End Using
             GetType(ctlEmissioneDocumento).GetField("_activePromotions", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(till, New XPCollection(Of promozioneArticolo)(till.GetSession()))
             AddLine(till, "A1")
             AddLine(till, "A2")
+            AddLine(till, "FREE")
             Dim line = Function(code As String) till.GetTempDocuments().Single(Function(t) t.idArticolo = code)
             Assert.True(line("A1").isPromo)
             Assert.Equal(2D, line("A1").totRigoIvato)
             Assert.False(line("A2").isPromo)
             Assert.Equal(4D, line("A2").totRigoIvato)
+            Assert.Equal((0D, 0D), (line("FREE").totRigoIvato, line("FREE").margine))
         End Sub)
     End Sub
 
