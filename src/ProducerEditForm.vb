@@ -117,8 +117,9 @@ Public NotInheritable Class ProducerEditForm
             openfile.Multiselect = False
             openfile.CheckFileExists = True
             If openfile.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                Me.ImageEdit.Image = Image.FromFile(openfile.FileName)
-                xpcBusinessObject.immagine = Image.FromFile(openfile.FileName)
+                Dim imgBytes As Byte() = System.IO.File.ReadAllBytes(openfile.FileName)
+                Me.ImageEdit.Image = Image.FromStream(New System.IO.MemoryStream(imgBytes))
+                xpcBusinessObject.immagine = Image.FromStream(New System.IO.MemoryStream(imgBytes))
             End If
         Finally
             openfile.Dispose()
