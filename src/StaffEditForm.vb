@@ -147,7 +147,7 @@ Public NotInheritable Class StaffEditForm
             If dialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 ' tImg holds the resized copy shown in the editor; foto keeps the full image.
                 currentStaff.tImg = ImageHelper.LoadResizedBitmap(dialog.FileName, ImageHelper.GetThumbnailHeight)
-                currentStaff.foto = Image.FromFile(dialog.FileName)
+                currentStaff.foto = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(dialog.FileName)))
             End If
         End Using
     End Sub
