@@ -145,7 +145,7 @@ Partial Public NotInheritable Class ConfigurationForm
         AddHandler _checkBox64.CheckedChanged, AddressOf OnCheckboxChanged
         AddHandler _customWorkTimeCheck.CheckedChanged, AddressOf ToggleTimeEditorsEnabled
         AddHandler _roundingCheck.CheckedChanged, AddressOf SyncEnabledWithCheckbox
-        AddHandler _toggleSwitch3.EnabledChanged, AddressOf SyncPrimaryButtonEnabled
+        AddHandler _toggleSwitch3.CheckedChanged, AddressOf SyncPrimaryButtonEnabled
         AddHandler _programToggle.CheckedChanged, AddressOf WarnIfSeriesExist
         For i As Integer = 0 To 10
             _authMethodCombo.Properties.Items.Add(i.ToString())
