@@ -53,12 +53,12 @@ Friend NotInheritable Class ValuePair(Of T0, T1)
     ''' adds nothing.
     ''' </summary>
     Public Overrides Function GetHashCode() As Integer
-        Dim ausFuncInt As Integer = -12673542
-        ausFuncInt *= -1521134295
-        If Not firstValue Is Nothing Then ausFuncInt += firstValue.GetHashCode()
-        ausFuncInt *= -1521134295
-        If Not secondValue Is Nothing Then ausFuncInt += secondValue.GetHashCode()
-        Return ausFuncInt
+        Dim ausFuncInt As Long = -12673542
+        ausFuncInt = (ausFuncInt * -1521134295) And &HFFFFFFFFL
+        If Not firstValue Is Nothing Then ausFuncInt = (ausFuncInt + firstValue.GetHashCode()) And &HFFFFFFFFL
+        ausFuncInt = (ausFuncInt * -1521134295) And &HFFFFFFFFL
+        If Not secondValue Is Nothing Then ausFuncInt = (ausFuncInt + secondValue.GetHashCode()) And &HFFFFFFFFL
+        Return CInt(If(ausFuncInt > Integer.MaxValue, ausFuncInt - &H100000000L, ausFuncInt))
     End Function
 
 #End Region
