@@ -36,7 +36,7 @@ Partial Public NotInheritable Class GenreImportForm
         Dim dd As XPCollection(Of impGenere) = dgC.DataSource
 
         Dim DescrizioneVuote = From p In dd
-                   Where p.descrizione.Length < 1
+                   Where String.IsNullOrEmpty(p.descrizione)
                   Select p.descrizione
 
         If DescrizioneVuote.Count > 0 Then
@@ -45,7 +45,7 @@ Partial Public NotInheritable Class GenreImportForm
         End If
 
         Dim abbreviazioneVuote = From p In dd
-                   Where p.abbreviazione.Length < 1
+                   Where String.IsNullOrEmpty(p.abbreviazione)
                   Select p.descrizione
 
         If abbreviazioneVuote.Count > 0 Then
