@@ -685,7 +685,7 @@ Public NotInheritable Class QuoteWorkflow
                             savedDoc.pagato = True
                             savedDoc.Save()
                         Catch
-                            Dim reloaded = mainSession.GetObjectByKey(Of savedDocTes)(savedDoc.gid)
+                            Dim reloaded = mainSession.GetObjectByKey(Of savedDocTes)(savedDoc.gid, True)
                             If reloaded IsNot Nothing Then
                                 reloaded.modalitaPagamento = ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO)
                                 reloaded.pagato = True
@@ -859,7 +859,7 @@ Public NotInheritable Class QuoteWorkflow
                         savedDoc.pagato = True
                         savedDoc.Save()
                     Catch
-                        reloaded = mainSession.GetObjectByKey(Of savedDocTes)(savedDoc.gid)
+                        reloaded = mainSession.GetObjectByKey(Of savedDocTes)(savedDoc.gid, True)
                         If reloaded IsNot Nothing Then
                             reloaded.modalitaPagamento = ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO)
                             reloaded.pagato = True
