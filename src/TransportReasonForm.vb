@@ -95,7 +95,9 @@ Public NotInheritable Class TransportReasonForm
             ' values.
             Me.DataSession.DropIdentityMap() 'il refresh non funzionava nonostante in più query... ora funziona 
             LoadGrid()
-        Catch
+        Catch ex As Exception
+            Dim _e As New ErrorReporter("Errore durante il caricamento delle causali.", ex, conf.displaySupport_errors_CaratteristicheDato)
+            _e.ShowErrorDialog(False)
         Finally
             ' EndUpdate sits in Finally so the view is never left locked when loading throws.
             Me.GridView.EndUpdate()
@@ -128,6 +130,7 @@ Public NotInheritable Class TransportReasonForm
 
         ' onModify sets uow before opening the editor, so in that case this commits that unit of
         ' work instead of opening a nested one.
+        Dim _uow_locale As Boolean = Me.uow Is Nothing
         If Me.uow Is Nothing Then
             Me.uow = Me.DataSession.BeginNestedUnitOfWork
         End If
@@ -159,9 +162,12 @@ Public NotInheritable Class TransportReasonForm
 
             _esito_ok = False
         Finally
-            ' uow is always disposed and cleared, so each call ends with no pending unit of work.
-            Me.uow.Dispose()
-            Me.uow = Nothing
+            ' A unit opened here is always disposed and cleared; onModify's unit is kept after a
+            ' failure, so a retry saves the same object and a cancel rolls it back.
+            If _esito_ok OrElse _uow_locale Then
+                Me.uow.Dispose()
+                Me.uow = Nothing
+            End If
         End Try
 
     End Sub
