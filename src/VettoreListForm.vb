@@ -69,10 +69,12 @@ Public NotInheritable Class VettoreListForm
         Try
             GridView1.BeginUpdate()
             ' Dropping the identity map makes the reload fetch current values instead of reusing
-            ' cached objects. Errors are swallowed, and the Finally still balances BeginUpdate.
+            ' cached objects. Errors are reported, and the Finally still balances BeginUpdate.
             GetDataSession().DropIdentityMap()
             ReloadData()
-        Catch
+        Catch ex As Exception
+            Dim es As New ErrorReporter(ResourceStringResolver.GetString(358996577), ex, ResourceStringResolver.GetString(358634157))
+            es.ShowErrorDialog(False)
         Finally
             GridView1.EndUpdate()
         End Try
@@ -95,11 +97,12 @@ Public NotInheritable Class VettoreListForm
 
     ''' <summary>
     ''' Called back by the edit form. It reuses the unit of work opened by EditVettore, or else
-    ''' opens a nested one. The Finally always disposes and clears it, so each call commits at most
-    ''' once.
+    ''' opens a nested one. The Finally disposes and clears a nested one always, EditVettore's only
+    ''' after a commit, so a retry saves the same object and a cancel rolls it back.
     ''' </summary>
     Friend Sub SaveRecord(ByRef b As BASE_ALL, ByRef changed As Boolean)
         changed = False
+        Dim uowLocale As Boolean = uow Is Nothing
         If uow Is Nothing Then
             uow = GetDataSession().BeginNestedUnitOfWork()
         End If
@@ -126,8 +129,10 @@ Public NotInheritable Class VettoreListForm
             End If
             changed = False
         Finally
-            uow.Dispose()
-            uow = Nothing
+            If changed OrElse uowLocale Then
+                uow.Dispose()
+                uow = Nothing
+            End If
         End Try
     End Sub
 
