@@ -52,6 +52,7 @@ Public NotInheritable Class VatCodeForm
     ''' </summary>
     Friend Sub saveEntity(ByRef k As BASE_ALL, ByRef b As Boolean)
         b = False
+        Dim sessioneLocale As Boolean = IsNothing(mSession)
         If (IsNothing(mSession)) Then
             mSession = Me.DataSession.BeginNestedUnitOfWork()
         End If
@@ -75,12 +76,15 @@ Public NotInheritable Class VatCodeForm
             End If
             b = False
         Finally
-            ' The nested Try clears mSession even if Dispose throws.
-            Try
-                mSession.Dispose()
-            Finally
-                mSession = Nothing
-            End Try
+            ' The nested Try clears mSession even if Dispose throws. evtEdit's unit is kept after a
+            ' failure, so a retry saves the same object and a cancel rolls it back.
+            If b OrElse sessioneLocale Then
+                Try
+                    mSession.Dispose()
+                Finally
+                    mSession = Nothing
+                End Try
+            End If
         End Try
     End Sub
 
