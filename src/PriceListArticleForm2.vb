@@ -104,6 +104,7 @@ Public NotInheritable Class PriceListArticleForm2
 
 
         ' Reuses the unit that EditItem opened; otherwise nests a new one in the data session.
+        Dim unitLocale As Boolean = unit Is Nothing
         If unit Is Nothing Then unit = GetDataSession.BeginNestedUnitOfWork
         Try
             If obj.gid = Guid.Empty Then
@@ -139,8 +140,12 @@ Public NotInheritable Class PriceListArticleForm2
 
             isOK = False
         Finally
-            unit.Dispose()
-            unit = Nothing
+            ' EditItem's unit is kept after a failure, so a retry saves the same object and a
+            ' cancel rolls it back.
+            If isOK OrElse unitLocale Then
+                unit.Dispose()
+                unit = Nothing
+            End If
 
         End Try
 
