@@ -82,6 +82,7 @@ Public NotInheritable Class PriceListForm
         ko = False
         ' Reuses the unit of work opened by modificaListino; for a new list it opens a nested unit
         ' of work over DataSession.
+        Dim unitaLocale As Boolean = GUow Is Nothing
         If (GUow Is Nothing) Then
             GUow = DataSession.BeginNestedUnitOfWork()
         End If
@@ -122,9 +123,9 @@ Public NotInheritable Class PriceListForm
             ko = False
         Finally
 
-            ' GUow is disposed and cleared only after a successful commit; after a failure it
-            ' stays open, so a retry from the dialog commits in the same unit of work.
-            If (ko) Then
+            ' A unit opened here is disposed after every attempt; modificaListino's GUow only after a
+            ' successful commit, so after a failure a retry from the dialog commits in the same unit.
+            If (ko) OrElse unitaLocale Then
 
 
                 GUow.Dispose()
