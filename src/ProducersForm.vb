@@ -52,8 +52,10 @@ Partial Public NotInheritable Class ProducersForm
     Friend Sub SaveProducer(ByRef pObj As BASE_ALL, ByRef pReturn As Boolean)
 
         pReturn = False
-        ' A failed save keeps this unit of work open, so a retry from the same edit dialog reuses
-        ' it; it is disposed and cleared only after a successful commit.
+        ' A failed save keeps the edit's unit of work open, so a retry from the same edit dialog
+        ' reuses it; it is disposed and cleared only after a successful commit. A unit opened here
+        ' is disposed after every attempt.
+        Dim unitaLocale As Boolean = uoNestedProduttori Is Nothing
         If uoNestedProduttori Is Nothing Then
             uoNestedProduttori = DataSession.BeginNestedUnitOfWork()
         End If
@@ -103,7 +105,7 @@ Partial Public NotInheritable Class ProducersForm
             If generatoreCodice IsNot Nothing Then generatoreCodice.Dispose()
             ' On failure the unit of work is left alive for the retry; the edit handler rolls it
             ' back if the dialog is then cancelled.
-            If pReturn = True Then
+            If pReturn = True OrElse unitaLocale Then
                 uoNestedProduttori.Dispose()
                 uoNestedProduttori = Nothing
             End If
