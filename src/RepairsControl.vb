@@ -97,6 +97,7 @@ Public NotInheritable Class RepairsControl
         saved = False
 
         'init della transazione se non creata
+        Dim unitLocale As Boolean = editUnitOfWork Is Nothing
         If editUnitOfWork Is Nothing Then editUnitOfWork = XpoSession.BeginNestedUnitOfWork
 
         Dim counter As SequenceCounter = Nothing
@@ -141,9 +142,9 @@ Public NotInheritable Class RepairsControl
                 counter.Dispose()
             End If
 
-            ' Disposed only on success. After a failure the same unit of work is reused by the
-            ' next call.
-            If saved Then
+            ' A unit opened here is disposed after every attempt; the edit's unit only on success, so
+            ' after a failure the same unit of work is reused by the next call.
+            If saved OrElse unitLocale Then
                 editUnitOfWork.Dispose()
                 editUnitOfWork = Nothing
             End If
