@@ -46,16 +46,16 @@ Public Class PurchaseTests
         Assert.Equal(100D, lines(0).totale)
     End Sub
 
-    ' Job: the supplier reorder page orders the articles under their minimum stock, each rounded up to its reorder lot, and
-    ' saves the order with the cart's totals. Its article list filters on hidden fields, so the test lifts that filter.
+    ' Job: the supplier reorder page orders the articles under their minimum stock, each rounded up to its reorder lot (one
+    ' with no minimum stock after them, one lot), and saves the order with the cart's totals. Its article list filters on hidden fields, so the test lifts that filter.
     <Fact>
     Public Sub ReorderPageSavesTheOrderWithItsTotals()
         UseFreshStore()
         Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-reorder-" & Guid.NewGuid().ToString("N"))), answers = AnswerMessages(), host As New Windows.Forms.Form()
             Using uow As New UnitOfWork()
                 Dim vat As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D}
-                For Each code In {"A1", "A2"}
-                    Dim a As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = code, .idCodiceIVA = vat, .scortaMinima = 10D, .riordinoMinimo = 6D, .prezzoAcquisto = 5D, .listinoVenditaIvato = 12.2D}
+                For Each a In {("A1", 10D), ("A2", 10D), ("A3", 0D)}
+                    Dim art As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = a.Item1, .idCodiceIVA = vat, .scortaMinima = a.Item2, .riordinoMinimo = 6D, .prezzoAcquisto = 5D, .listinoVenditaIvato = 12.2D}
                 Next
                 uow.CommitChanges()
             End Using
@@ -71,10 +71,10 @@ Public Class PurchaseTests
         End Using
         Using uow As New UnitOfWork()
             Dim order = Assert.Single(New XPCollection(Of ordineTes)(uow))
-            Assert.Equal({12D, 12D}, order.ordineRigs.Select(Function(r) r.qtaOrdinata))
-            Assert.Equal(120D, order.totaleNetto)
-            Assert.Equal(292.8D, order.totaleListinoIvato)
-            Assert.Equal(240D, order.totaleListinoNetto)
+            Assert.Equal({12D, 12D, 6D}, order.ordineRigs.OrderBy(Function(r) r.articolo.idArticolo).Select(Function(r) r.qtaOrdinata))
+            Assert.Equal(150D, order.totaleNetto)
+            Assert.Equal(366D, order.totaleListinoIvato)
+            Assert.Equal(300D, order.totaleListinoNetto)
         End Using
     End Sub
 
@@ -167,6 +167,41 @@ Public Class PurchaseTests
         Dim report As String = Nothing
         Assert.Empty(MailOrder("ordini presso grossista", Sub() OnDialog(Of ErrorForm)(Sub(f) report = f.Message)))
         Assert.Equal("attenzione, il sentitore ha rifiutato il mex", report)
+    End Sub
+
+    ' Order list, send by mail when the order's PDF is already there: the user keeps it (declines to overwrite it), then
+    ' cancels the mail; the PDF kept stays as it was.
+    <Fact>
+    Public Sub CancelledMailLeavesTheOrdersPdfTheUserKept()
+        UseFreshStore()
+        Dim pdf As String
+        Using uow As New UnitOfWork()
+            Dim shop As New Company(uow) With {.gid = Guid.NewGuid(), .descrizione = "Negozio", .email = "negozio@test.example"}
+            Dim supplier As New fornitore(uow) With {.gid = Guid.NewGuid(), .descrizione = "Grossista", .eMail = "ordini@test.example"}
+            Dim order As New ordineTes(uow) With {.gid = Guid.NewGuid(), .fornitore = supplier, .azienda = shop, .numOrdine = 6, .dataCreazione = New Date(2025, 3, 4, 10, 5, 0)}
+            uow.CommitChanges()
+            pdf = OrderManager.BuildExportPath(order)
+        End Using
+        IO.File.WriteAllText(pdf, "ordine 6 inviato")
+        Try
+            Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), keep As New Timer With {.Interval = 50}, main = UseMainWindow(), host As New Form(), page As New OrderListControl()
+                AddHandler keep.Tick, Sub()
+                                          For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                                              box.DialogResult = DialogResult.No
+                                          Next
+                                      End Sub
+                keep.Start()
+                host.Controls.Add(page)
+                host.Show()
+                page.onActivate()
+                page.OrderGridView.FocusedRowHandle = 0
+                OnDialog(Of EmailComposeForm)(Sub(f) f.DialogResult = DialogResult.Cancel)
+                page.SendEmailButton.PerformClick()
+            End Using
+            Assert.Equal("ordine 6 inviato", IO.File.ReadAllText(pdf))
+        Finally
+            IO.File.Delete(pdf)
+        End Try
     End Sub
 
     ' A supplier with two articles (supplier codes F-1 and F-2) and an open order of six of each, as the reorder page saves it.
@@ -363,6 +398,36 @@ Public Class PurchaseTests
         End Using
     End Sub
 
+    ' Expense documents page, unlocked for editing: an e-invoice reference typed in a document's row is saved with the row's modification time
+    ' when the row is left.
+    <Fact>
+    Public Sub ExpenseDocumentsPageSavesAReferenceTypedInItsGrid()
+        UseFreshStore()
+        Dim gid = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim t1 As New documentoDiSpesa_Tes(uow) With {.gid = gid, .numDocumento = "45", .dataUltimaModifica = Today.AddDays(-10)}
+            Dim t2 As New documentoDiSpesa_Tes(uow) With {.gid = Guid.NewGuid(), .numDocumento = "46"}
+            uow.CommitChanges()
+        End Using
+        Dim started = Date.Now.AddSeconds(-1)
+        Using answers = AnswerMessages(), host As New Form()
+            Dim page As New ExpenseDocumentsForm()
+            host.Controls.Add(page)
+            host.Show()
+            page.onActivate()
+            page.GetTopPanel().CheckButton.Checked = False
+            Dim h = Enumerable.Range(0, page.DocumentsView.RowCount).First(Function(r) CType(page.DocumentsView.GetRow(r), documentoDiSpesa_Tes).gid = gid)
+            page.DocumentsView.FocusedRowHandle = h
+            page.DocumentsView.SetRowCellValue(h, page.ReferenceColumn, "FPR 12/26")
+            page.DocumentsView.FocusedRowHandle = 1 - h
+        End Using
+        Using uow As New UnitOfWork()
+            Dim t = uow.GetObjectByKey(Of documentoDiSpesa_Tes)(gid)
+            Assert.Equal("FPR 12/26", t.documentoFE)
+            Assert.True(t.dataUltimaModifica >= started)
+        End Using
+    End Sub
+
     ' Job: the e-invoice attached to an expense document, viewed from the expense documents page, lists its lines with their quantities, and
     ' saving them to Excel from that window writes a workbook of those lines.
     <Fact>
@@ -427,6 +492,35 @@ Public Class PurchaseTests
         Using uow As New UnitOfWork()
             Dim d = New XPCollection(Of documentoDiSpesa_Scadenza)(uow).Single()
             Assert.Equal((Today.AddDays(1), 90D), (d.dataPagamento, d.importoIvato))
+        End Using
+    End Sub
+
+    ' Payables schedule: an instalment edit that is cancelled leaves the instalment as it was, also once another instalment's
+    ' edit is then confirmed.
+    <Fact>
+    Public Sub PayablesScheduleKeepsACancelledEditOut()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim d1 As New documentoDiSpesa_Scadenza(uow) With {.gid = Guid.NewGuid(), .nScadenza = 1S, .importoIvato = 91.5D, .dataScadenza = Today}
+            Dim d2 As New documentoDiSpesa_Scadenza(uow) With {.gid = Guid.NewGuid(), .nScadenza = 2S, .importoIvato = 91.5D, .dataScadenza = Today.AddDays(30)}
+            uow.CommitChanges()
+        End Using
+        Using answers = AnswerMessages(), host As New Form(), page As New ExpenseDeadlineControl()
+            host.Controls.Add(page)
+            host.Show()
+            page.Documents.Criteria = Nothing
+            page.Documents.Reload()
+            For Each nth In {1S, 2S}
+                page.GridView.FocusedRowHandle = Enumerable.Range(0, page.GridView.RowCount).First(Function(h) CType(page.GridView.GetRow(h), documentoDiSpesa_Scadenza).nScadenza = nth)
+                OnDialog(Of ExpenseDueForm)(Sub(f)
+                                                EditWindowFieldsTests.Typed(f.AmountEdit, 50D + nth)
+                                                If nth = 1S Then f.CancelDialog() Else f.ConfirmDialog()
+                                            End Sub)
+                page.ActionButtonEdit.RaiseButtonClick(page.ActionButtonEdit, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(page.ActionButtonEdit.Buttons(0)))
+            Next
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal({91.5D, 52D}, New XPCollection(Of documentoDiSpesa_Scadenza)(uow).OrderBy(Function(d) d.nScadenza).Select(Function(d) d.importoIvato))
         End Using
     End Sub
 

@@ -239,24 +239,30 @@ Public Class SalesTests
     End Sub
 
     ' Job: an article in today's discount promotion is priced at the till with its discount there, found by the till's
-    ' promotion lookup for the article; another article keeps its price. The till's list of today's promotions is selected by
-    ' a hidden criterion, so the test gives it its rows.
+    ' promotion lookup for the article; another article keeps its price, and a free one in it is added at 0. The till's list of
+    ' today's promotions is selected by a hidden criterion, so the test gives it its rows.
     <Fact>
     Public Sub ArticleInAPromotionIsPricedWithItsDiscount()
         WithTill(Sub(till, dir)
             Using uow As New UnitOfWork()
                 Dim promo As New promozione(uow) With {.gid = Guid.NewGuid(), .descrizione = "Saldi", .tipo = 1, .dataInizio = Today, .dataFine = Today}
                 promo.articoli.Add(New promozioneArticolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = "A1"), .sconto = 20D})
+                ' A free article (price 0) in the promotion too: its line is added with a margin of 0.
+                Dim a2 = New XPCollection(Of articolo)(uow).Single(Function(a) a.idArticolo = "A2")
+                Dim free As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "FREE", .descrizione = "Omaggio", .idCodiceIVA = a2.idCodiceIVA, .idDipartimento = a2.idDipartimento}
+                promo.articoli.Add(New promozioneArticolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = free, .sconto = 20D})
                 uow.CommitChanges()
             End Using
             GetType(ctlEmissioneDocumento).GetField("_activePromotions", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(till, New XPCollection(Of promozioneArticolo)(till.GetSession()))
             AddLine(till, "A1")
             AddLine(till, "A2")
+            AddLine(till, "FREE")
             Dim line = Function(code As String) till.GetTempDocuments().Single(Function(t) t.idArticolo = code)
             Assert.True(line("A1").isPromo)
             Assert.Equal(2D, line("A1").totRigoIvato)
             Assert.False(line("A2").isPromo)
             Assert.Equal(4D, line("A2").totRigoIvato)
+            Assert.Equal((0D, 0D), (line("FREE").totRigoIvato, line("FREE").margine))
         End Sub)
     End Sub
 
@@ -335,7 +341,8 @@ Public Class SalesTests
     End Sub
 
     ' Job: a quote from the till, behind its licence gate (the window the order button opens when the licence allows it, on
-    ' the sale's rows and customer): saving it keeps the rows as a quote for the customer.
+    ' the sale's rows and customer): saving it keeps the rows as a quote for the customer, and the delivery address typed in
+    ' its delivery field as the quote's delivery destination.
     <Fact>
     Public Sub QuoteFromTheTillBehindItsGateKeepsTheSaleRows()
         WithTill(Sub(till, dir)
@@ -344,13 +351,17 @@ Public Class SalesTests
             AddLine(till, "A1")
             AddLine(till, "A2")
             Using answers = AnswerMessages(), quote As New DataEntryForm2(customer, till.GetSecondarySession(), Guid.Empty)
-                OnDialog(Of DataEntryForm2)(Sub(f) f.btnsalva.PerformClick())
+                OnDialog(Of DataEntryForm2)(Sub(f)
+                                                f.noteEdit.Text = "Via Verdi 3"
+                                                f.btnsalva.PerformClick()
+                                            End Sub)
                 Assert.Equal(DialogResult.OK, quote.ShowDialog(till.ParentForm))
             End Using
             Using uow As New UnitOfWork()
                 Dim saved = Assert.Single(New XPCollection(Of savedDocTes)(uow))
                 Assert.Equal("Rossi", saved.idCliente.descrizione)
                 Assert.Equal({"A1", "A2"}, saved.savedDocRigs.Select(Function(r) r.idArticolo.idArticolo).OrderBy(Function(x) x))
+                Assert.Equal("Via Verdi 3", Assert.Single(New XPCollection(Of savedDocDati)(uow)).destinazioneAlt1)
             End Using
         End Sub)
     End Sub
@@ -761,6 +772,26 @@ Public Class SalesTests
         End Using
     End Sub
 
+    ' Till, printing a sale that changes a saved document (100.00, now 90.00): the summary window shows the fiscal total of
+    ' this sale, the saved document's as the initial one, and the difference.
+    <Fact>
+    Public Sub PaymentSummaryOfAChangedDocumentShowsItsTotalAndTheInitialOne()
+        UseFreshStore()
+        Dim main As New MainForm2()
+        Startup.SetMainForm(main)
+        main.SetExpiryTracker(New DocumentIssueForm())
+        Using uow As New UnitOfWork()
+            Dim saved As New savedDocTes(uow) With {.gid = Guid.NewGuid(), .totDocIvato = 100D}
+            Dim d As New docTes(uow) With {.gid = Guid.NewGuid(), .totDocIvato = 90D}
+            uow.CommitChanges()
+            main.scl().SetProcessingAcconto(saved.gid)
+            Using f As New PaymentForm3(d)
+                Assert.Equal(String.Format("Totale fiscale: {0:c2}{1}modificato rispetto al documento iniziale ({2:c2})", 90D, vbCr, 100D), f.TitleLabel.Text)
+                Assert.Equal(String.Format("Variazione: {0:c2}", 10D), f.BalanceLabel.Text)
+            End Using
+        End Using
+    End Sub
+
     ' A document issued as the till issues it (DocumentBuilder.Save, with the till's payment), of one article in the quantity.
     Private Shared Function IssueTillDocument(payment As DocumentBuilder.PaymentType, quantity As Decimal) As Guid
         Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
@@ -905,6 +936,51 @@ Public Class SalesTests
         Assert.Contains(String.Format("IVA 22  {0:n2}  22  {1:n2}", 20D, 4.4D), preview)
         Assert.Contains(String.Format("IVA 10  {0:n2}  10  {1:n2}", 18D, 1.8D), preview)
         Assert.Contains(String.Format("{0:n2}  {1:n2}", 38D, 6.2D), preview)
+    End Sub
+
+    ' Job: delivery notes merged into an invoice, the selection holding another customer's note as well: that note, refused,
+    ' is not among the invoice's linked documents; the customer's own note is.
+    <Fact>
+    Public Sub MergeLinksOnlyTheCustomersDeliveryNotes()
+        UseFreshStore()
+        Dim customer As Guid
+        Dim ownNumber As String
+        Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
+            ElectronicInvoiceExporter.SeedInvoiceTypes(uow)
+            Dim pay As New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Bonifico", .nRate = 1, .s1 = 30}
+            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi", .PIVA = "01234567890", .idPagamento = pay}
+            Dim other As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 121, .descrizione = "Bianchi", .PIVA = "09876543210", .idPagamento = pay}
+            Dim vat22 As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D, .descrizione = "IVA 22"}
+            customer = c.gid
+            Dim data As New SavedDocumentService()
+            data.SetTimestamp(Today)
+            Dim builder As New DocumentBuilder(uow)
+            Dim vaso As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "P22A", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D, .idCodiceIVA = vat22}
+            For Each owner In {other, c}
+                DocumentBuilder.ToTmpDoc(vaso, scratch, 1D)
+                builder.SaveHeader(New XPCollection(Of tmp.tmpDoc)(scratch), owner, Guid.Empty, True, data, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote))
+                scratch.Delete(New XPCollection(Of tmp.tmpDoc)(scratch))
+            Next
+            uow.CommitChanges()
+            ownNumber = CStr(New XPCollection(Of savedDocTes)(uow).Single(Function(d) d.idCliente.gid = customer).numDoc)
+        End Using
+        Dim linked As New List(Of String)
+        Using answers = AnswerMessages(), host As New Windows.Forms.Form()
+            Dim main As New MainForm2()
+            Dim page As New DocumentsControl()
+            host.Controls.Add(page)
+            host.Show()
+            page.lc_pag.EditValue = customer
+            page.xpcDocumenti.Criteria = Nothing
+            page.xpcDocumenti.Reload()
+            page.grid_row.SelectAll()
+            OnDialog(Of DataEntryForm3)(Sub(f)
+                                            linked.AddRange(CType(f.GetLinkedDocumentsGrid().DataSource, List(Of CaltevexCom.clsDocCollegato)).Select(Function(d) d.numDoc))
+                                            f.Close()
+                                        End Sub)
+            page.btn_aggrega.PerformClick()
+        End Using
+        Assert.Equal({ownNumber}, linked)
     End Sub
 
     ' Sales archive, receipt to invoice, in the demo edition: the count of invoices is a hidden expression with no value, and a

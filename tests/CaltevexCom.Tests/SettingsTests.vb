@@ -513,7 +513,7 @@ Public Class SettingsTests
         UseFreshStore()
         WithPage(New CurrencyListForm(),
             Sub(page)
-                For Each c In {New Object() {"Banconota 50", 50D, 1}, New Object() {"Moneta 2", 2D, 2}, New Object() {"Gettone", 1D, 0}}
+                For Each c In {New Object() {"Banconota 50", 50D, 1}, New Object() {"Moneta 2", 2D, 0}, New Object() {"Gettone", 1D, 2}}
                     Confirm(Of EntityEditForm)(page.GetTopPanel().FirstButton,
                         Sub(d)
                             d.NameEdit.EditValue = c(0)
@@ -563,6 +563,18 @@ Public Class SettingsTests
             WithPage(New UtilityControl(), Sub(page) AllControls(page).OfType(Of SimpleButton)().First().PerformClick())
             Assert.Equal({ResourceStringResolver.GetString(358668507), ResourceStringResolver.GetString(358668337)}, IO.File.ReadAllLines(IO.Path.Combine(dir, "documenti", ReceiptPrinter6.ReadReceiptPath())))
         End Using
+    End Sub
+
+    ' Label settings: a title saved empty loads back empty.
+    <Fact>
+    Public Sub LabelSettingsKeepAnEmptyTitle()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-label-" & Guid.NewGuid().ToString("N"), "etichetta.xml")
+        Dim saved As New XmlSettings()
+        saved.SetTitle(String.Empty)
+        saved.SaveSettings(file)
+        Dim loaded As New XmlSettings()
+        loaded.LoadSettings(file)
+        Assert.Equal(String.Empty, loaded.GetTitle())
     End Sub
 
     ' Transport reasons: a new reason typed in is saved, and an existing one is not re-saved without the list's check.
