@@ -142,10 +142,8 @@ Public NotInheritable Class DocumentsControl
                 Next
             End Using
 
-            lc_pag.Properties.DataSource = lstClienti
-
         Catch ex As Exception
-            ' On any failure the list may be only partly filled; it is still bound in Finally and
+            ' On any failure the list may be only partly filled; it is bound in Finally either way and
             ' the error is reported. In debug mode the debugger stops here.
             If AppPaths.IsDebugMode() Then
                 Debugger.Break()
