@@ -880,22 +880,28 @@ Public Class SalesTests
     ' invoice window opens on the customer with its default payment, the user picks the invoice type and saves, and the
     ' invoice holds both notes' rows, a line's discount with them, while the notes are gone; reprinted from the sales archive,
     ' its VAT summary is the one the till's own invoice of the rows prints. The notes hold rows as the till prices them: 1 x
-    ' P22A (10.00 + 22%) and 5 x P10B (4.00 + 10%) at 10% off (3.96 with VAT), then 2 x P22C (5.00 + 22%). The page lists its
-    ' documents by a hidden criterion, which the test lifts.
+    ' P22A (10.00 + 22%) and 5 x P10B (4.00 + 10%) at 10% off (3.96 with VAT), then 2 x P22C (5.00 + 22%). The selection holds
+    ' another customer's note as well: refused, it is neither merged nor linked. The page lists its documents by a hidden
+    ' criterion, which the test lifts.
     <Fact>
     Public Sub MergesDeliveryNotesIntoAnInvoice()
         UseFreshStore()
         Dim customer As Guid
+        Dim ownNumbers As String()
         Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
             ElectronicInvoiceExporter.SeedInvoiceTypes(uow)
             Dim pay As New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Bonifico", .nRate = 1, .s1 = 30}
             Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi", .PIVA = "01234567890", .idPagamento = pay}
+            Dim other As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 121, .descrizione = "Bianchi", .PIVA = "09876543210", .idPagamento = pay}
             Dim vat22 As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D, .descrizione = "IVA 22"}
             Dim vat10 As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 10D, .descrizione = "IVA 10"}
             customer = c.gid
             Dim data As New SavedDocumentService()
             data.SetTimestamp(Today)
             Dim builder As New DocumentBuilder(uow)
+            DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "P22X", .descrizione = "Piatto", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D, .idCodiceIVA = vat22}, scratch, 1D)
+            builder.SaveHeader(New XPCollection(Of tmp.tmpDoc)(scratch), other, Guid.Empty, True, data, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote))
+            scratch.Delete(New XPCollection(Of tmp.tmpDoc)(scratch))
             DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "P22A", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D, .idCodiceIVA = vat22}, scratch, 1D)
             With DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "P10B", .descrizione = "Libro", .listinoVendita = 4D, .listinoVenditaIvato = 4.4D, .idCodiceIVA = vat10}, scratch, 5D)
                 .sconto = 10D : .listinoIvato = 3.96D : .listino = 3.6D : .totRigo = 18D : .totRigoIvato = 19.8D
@@ -906,64 +912,9 @@ Public Class SalesTests
             DocumentBuilder.ToTmpDoc(New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "P22C", .descrizione = "Tazza", .listinoVendita = 5D, .listinoVenditaIvato = 6.1D, .idCodiceIVA = vat22}, scratch, 2D)
             builder.SaveHeader(New XPCollection(Of tmp.tmpDoc)(scratch), c, Guid.Empty, True, data, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote))
             uow.CommitChanges()
+            ownNumbers = New XPCollection(Of savedDocTes)(uow).Where(Function(d) d.idCliente.gid = customer).Select(Function(d) CStr(d.numDoc)).OrderBy(Function(n) n).ToArray()
         End Using
         Dim preview As String()
-        Using answers = AnswerMessages(), host As New Windows.Forms.Form()
-            Dim main As New MainForm2()
-            Dim page As New DocumentsControl()
-            host.Controls.Add(page)
-            host.Show()
-            page.lc_pag.EditValue = customer
-            page.xpcDocumenti.Criteria = Nothing
-            page.xpcDocumenti.Reload()
-            page.grid_row.SelectAll()
-            OnDialog(Of DataEntryForm3)(Sub(f)
-                                            f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
-                                            f.GetInvoiceButton().PerformClick()
-                                        End Sub)
-            page.btn_aggrega.PerformClick()
-            preview = ReprintFirstDocument(host)
-        End Using
-        Using uow As New UnitOfWork()
-            Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
-            Assert.Equal(DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA), invoice.tipoDoc)
-            Assert.Equal((38D, 44.2D), (invoice.totDoc, invoice.totDocIvato))
-            Assert.Equal(10D, invoice.docRigs.Single(Function(r) r.idArt = "P10B").sconto)
-            Assert.Equal("Bonifico", invoice.idPagamento.descrizione)
-            Assert.Empty(New XPCollection(Of savedDocTes)(uow))
-        End Using
-        Assert.Contains("Libro  5  10  " & (4.4D).ToString("c"), preview)
-        Assert.Contains(String.Format("IVA 22  {0:n2}  22  {1:n2}", 20D, 4.4D), preview)
-        Assert.Contains(String.Format("IVA 10  {0:n2}  10  {1:n2}", 18D, 1.8D), preview)
-        Assert.Contains(String.Format("{0:n2}  {1:n2}", 38D, 6.2D), preview)
-    End Sub
-
-    ' Job: delivery notes merged into an invoice, the selection holding another customer's note as well: that note, refused,
-    ' is not among the invoice's linked documents; the customer's own note is.
-    <Fact>
-    Public Sub MergeLinksOnlyTheCustomersDeliveryNotes()
-        UseFreshStore()
-        Dim customer As Guid
-        Dim ownNumber As String
-        Using uow As New UnitOfWork(), scratch As New Session(New SimpleDataLayer(New InMemoryDataStore()))
-            ElectronicInvoiceExporter.SeedInvoiceTypes(uow)
-            Dim pay As New pagamento(uow) With {.gid = Guid.NewGuid(), .descrizione = "Bonifico", .nRate = 1, .s1 = 30}
-            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 120, .descrizione = "Rossi", .PIVA = "01234567890", .idPagamento = pay}
-            Dim other As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 121, .descrizione = "Bianchi", .PIVA = "09876543210", .idPagamento = pay}
-            Dim vat22 As New codiciIVA(uow) With {.gid = Guid.NewGuid(), .Percentuale = 22D, .descrizione = "IVA 22"}
-            customer = c.gid
-            Dim data As New SavedDocumentService()
-            data.SetTimestamp(Today)
-            Dim builder As New DocumentBuilder(uow)
-            Dim vaso As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "P22A", .descrizione = "Vaso", .listinoVendita = 10D, .listinoVenditaIvato = 12.2D, .idCodiceIVA = vat22}
-            For Each owner In {other, c}
-                DocumentBuilder.ToTmpDoc(vaso, scratch, 1D)
-                builder.SaveHeader(New XPCollection(Of tmp.tmpDoc)(scratch), owner, Guid.Empty, True, data, DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.DeliveryNote))
-                scratch.Delete(New XPCollection(Of tmp.tmpDoc)(scratch))
-            Next
-            uow.CommitChanges()
-            ownNumber = CStr(New XPCollection(Of savedDocTes)(uow).Single(Function(d) d.idCliente.gid = customer).numDoc)
-        End Using
         Dim linked As New List(Of String)
         Using answers = AnswerMessages(), host As New Windows.Forms.Form()
             Dim main As New MainForm2()
@@ -976,11 +927,25 @@ Public Class SalesTests
             page.grid_row.SelectAll()
             OnDialog(Of DataEntryForm3)(Sub(f)
                                             linked.AddRange(CType(f.GetLinkedDocumentsGrid().DataSource, List(Of CaltevexCom.clsDocCollegato)).Select(Function(d) d.numDoc))
-                                            f.Close()
+                                            f.GetCurrencyLookUp().EditValue = CType(f.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
+                                            f.GetInvoiceButton().PerformClick()
                                         End Sub)
             page.btn_aggrega.PerformClick()
+            preview = ReprintFirstDocument(host)
         End Using
-        Assert.Equal({ownNumber}, linked)
+        Using uow As New UnitOfWork()
+            Dim invoice = Assert.Single(New XPCollection(Of docTes)(uow))
+            Assert.Equal(DocumentBuilder.TypeText(DocumentBuilder.eTipoDocumento.FATTURA), invoice.tipoDoc)
+            Assert.Equal((38D, 44.2D), (invoice.totDoc, invoice.totDocIvato))
+            Assert.Equal(10D, invoice.docRigs.Single(Function(r) r.idArt = "P10B").sconto)
+            Assert.Equal("Bonifico", invoice.idPagamento.descrizione)
+            Assert.Equal(121, Assert.Single(New XPCollection(Of savedDocTes)(uow)).idCliente.idCliente)
+        End Using
+        Assert.Equal(ownNumbers, linked.OrderBy(Function(n) n))
+        Assert.Contains("Libro  5  10  " & (4.4D).ToString("c"), preview)
+        Assert.Contains(String.Format("IVA 22  {0:n2}  22  {1:n2}", 20D, 4.4D), preview)
+        Assert.Contains(String.Format("IVA 10  {0:n2}  10  {1:n2}", 18D, 1.8D), preview)
+        Assert.Contains(String.Format("{0:n2}  {1:n2}", 38D, 6.2D), preview)
     End Sub
 
     ' Sales archive, receipt to invoice, in the demo edition: the count of invoices is a hidden expression with no value, and a
