@@ -63,6 +63,7 @@ Public NotInheritable Class PaymentTypesForm
     ''' </summary>
     Friend Sub SavePaymentType(ByRef objToUpdate As BASE_ALL, ByRef e As Boolean)
         e = False
+        Dim unitaLocale As Boolean = m_UnitOfWork Is Nothing
         If m_UnitOfWork Is Nothing Then
             m_UnitOfWork = xpCollection1.Session.BeginNestedUnitOfWork
         End If
@@ -89,10 +90,13 @@ Public NotInheritable Class PaymentTypesForm
             Dim myException As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
             myException.ShowErrorDialog(True)
         Finally
-            ' Cleared even on failure, so a second save from the same dialog opens a nested unit
-            ' of work instead.
-            m_UnitOfWork.Dispose()
-            m_UnitOfWork = Nothing
+            ' A unit opened here is cleared after every attempt; editTipoPagamento's only after a
+            ' successful commit, so a second save from the same dialog reuses the unit of work that
+            ' owns the edited object.
+            If e OrElse unitaLocale Then
+                m_UnitOfWork.Dispose()
+                m_UnitOfWork = Nothing
+            End If
         End Try
 
     End Sub
@@ -135,6 +139,7 @@ Public NotInheritable Class PaymentTypesForm
         Try
             If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Try
+                    DataSession.DropIdentityMap()
                     xpCollection1.Reload()
 
                 Catch ex As Exception
@@ -143,6 +148,10 @@ Public NotInheritable Class PaymentTypesForm
                 End Try
             End If
         Finally
+            If m_UnitOfWork IsNot Nothing Then
+                m_UnitOfWork.Dispose()
+                m_UnitOfWork = Nothing
+            End If
             frm.Dispose()
         End Try
 
@@ -226,6 +235,7 @@ Public NotInheritable Class PaymentTypesForm
     End Sub
     Private Sub CustomizeGridLayout() Handles TopPanel.FlyoutCancelled
         GridView1.ShowCustomization()
+        RemoveHandler GridView1.HideCustomizationForm, AddressOf abilitaNascondiAutorizzazioni
         AddHandler GridView1.HideCustomizationForm, AddressOf abilitaNascondiAutorizzazioni
     End Sub
     ''' <summary>
