@@ -91,13 +91,9 @@ Partial Public NotInheritable Class PostRequest
         Dim result As String = number.Replace(".", String.Empty).Replace(" ", String.Empty).Replace("-", String.Empty).Replace("/", String.Empty).Replace("=", String.Empty)
         ' Mid is 1-based, so this drops the first two characters: "393331234567" becomes
         ' "3331234567" and then "+393331234567".
-        If result.StartsWith("39") Then result = Mid(result, 3)
+        If result.StartsWith("39") AndAlso result.Length > 10 Then result = Mid(result, 3)
         If Not result.StartsWith("+39") Then
             result = "+39" & result
-        Else
-            If result.Length <= 10 Then
-                result = "+39" & result
-            End If
         End If
         Return result
     End Function
@@ -123,7 +119,7 @@ Partial Public NotInheritable Class PostRequest
                 If i > 0 Then
                     sb.Append("&"c)
                 End If
-                sb.AppendFormat("MESSAGE[{0}]={1}&", i, msg.usm)
+                sb.AppendFormat("MESSAGE[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.usm))
                 ' In VB, Nothing compares equal to String.Empty, so a Nothing value is skipped
                 ' here as well.
                 If msg.uso <> String.Empty Then
@@ -224,6 +220,7 @@ Partial Public NotInheritable Class PostRequest
             ' path too.
             oResp = oReq.GetResponse()
         Catch ex As System.Net.WebException
+            If ex.Response IsNot Nothing Then ex.Response.Close()
             myDictionary.Add(ResourceStringResolver.GetString(358703610), ResourceStringResolver.GetString(358703599))
             myDictionary.Add(ResourceStringResolver.GetString(358703568), "ERR_HTTPREQ_SMS")
             myDictionary.Add(ResourceStringResolver.GetString(358709696), ex.Message)

@@ -304,6 +304,17 @@ Public Class CustomerTests
         End Function
     End Class
 
+    ' The SMS service's account, as the configuration holds it, and the test's web server that stands for the service.
+    Private Shared Function StartSmsService() As LocalWebServer
+        Dim sms As New LocalWebServer("RESULT=OK&ID=12")
+        ToLocalServer.Url = sms.Url
+        Net.WebRequest.RegisterPrefix("https://go.example/", New ToLocalServer())
+        PostRequest.SaveClientCode("negozio7")
+        PostRequest.SaveAccessToken("segreto")
+        PostRequest.SaveStoredCode("NEGOZIOFACILE")
+        Return sms
+    End Function
+
     ' SMS from the customer's card: the text typed in the SMS window goes out as the message, from the sender the
     ' configuration holds, to the SMS service (a web server the test starts on 127.0.0.1).
     <Fact>
@@ -314,12 +325,7 @@ Public Class CustomerTests
             Dim c As New cliente(uow) With {.gid = gid, .idCliente = 150, .descrizione = "Rossi", .mobile = "333 123 4567"}
             uow.CommitChanges()
         End Using
-        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), sms As New LocalWebServer("RESULT=OK&ID=12"), answers = AnswerMessages()
-            ToLocalServer.Url = sms.Url
-            Net.WebRequest.RegisterPrefix("https://go.example/", New ToLocalServer())
-            PostRequest.SaveClientCode("negozio7")
-            PostRequest.SaveAccessToken("segreto")
-            PostRequest.SaveStoredCode("NEGOZIOFACILE")
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), sms = StartSmsService(), answers = AnswerMessages()
             Using uow As New UnitOfWork(), f As New CustomerForm(uow.GetObjectByKey(Of cliente)(gid), Sub(ByRef b As BASE_ALL, ByRef ok As Boolean) AppHelpers.SaveEntity(b, ok, uow))
                 f.Show()
                 OnDialog(Of NotificationForm)(Sub(n)
@@ -330,8 +336,33 @@ Public Class CustomerTests
             End Using
             Dim body = Assert.Single(sms.Bodies)
             Assert.Contains("SENDER=NEGOZIOFACILE&", body)
-            Assert.Contains("MESSAGE[0]=Riparazione pronta&", body)
+            Assert.Contains("MESSAGE[0]=Riparazione+pronta&", body)
             Assert.Contains("RECIPIENTS[0]=333+123+4567&", body)
+        End Using
+    End Sub
+
+    ' SMS of a repair (repairs page, SMS button): it goes to the customer's mobile with Italy's prefix before it; a number whose
+    ' own digits start with 39 keeps them.
+    <Fact>
+    Public Sub SendsARepairSmsToTheCustomersMobileWithTheCountryPrefix()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            RepairInvoicing.SeedRepairStatuses(uow)
+            Dim c As New cliente(uow) With {.gid = Guid.NewGuid(), .idCliente = 150, .descrizione = "Rossi", .mobile = "392 123 4567"}
+            Dim r As New riparazione(uow) With {.gid = Guid.NewGuid(), .codice = "RIP_0001", .cliente = c, .dataCreazione = Now, .dataIngresso = Today}
+            r.stato = New riparazioneStatoHistory(uow) With {.gid = Guid.NewGuid(), .riparazione = r, .stato = uow.GetObjectByKey(Of riparazioneStato)(RepairInvoicing.RepairStatusKeys()(1))}
+            uow.CommitChanges()
+        End Using
+        Using settings = UseOwnSettings(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())), sms = StartSmsService(), answers = AnswerMessages()
+            Using main = UseMainWindow(), host As New Form(), page As New RepairsControl()
+                host.Controls.Add(page)
+                host.Show()
+                page.FilterToggle.Checked = False
+                page.RepairView.FocusedRowHandle = 0
+                OnDialog(Of NotificationForm)(Sub(n) n.AcceptButton.PerformClick())
+                page.MenuPanel.ExportButton.PerformClick()
+            End Using
+            Assert.Contains("RECIPIENTS[0]=%2b393921234567&", Assert.Single(sms.Bodies))
         End Using
     End Sub
 
