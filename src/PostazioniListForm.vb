@@ -71,8 +71,8 @@ Partial Public NotInheritable Class PostazioniListForm
 #Region " I tasti "
 
     ''' <summary>
-    ''' Called back by the edit dialog. fAldo reports success. The unit of work is always disposed
-    ''' and cleared in Finally, so each call commits at most once.
+    ''' Called back by the edit dialog. fAldo reports success. The unit of work is disposed and
+    ''' cleared in Finally after a successful commit, so each call commits at most once.
     ''' </summary>
     Friend Sub SaveItem(ByRef bpa As CALTEVEX.COM.dati.BASE_ALL, ByRef fAldo As Boolean)
         fAldo = False
@@ -94,8 +94,10 @@ Partial Public NotInheritable Class PostazioniListForm
             sd.ShowErrorDialog(True)
             fAldo = False
         Finally
-            uowFiglio.Dispose()
-            uowFiglio = Nothing
+            If fAldo Then
+                uowFiglio.Dispose()
+                uowFiglio = Nothing
+            End If
         End Try
     End Sub
 
@@ -130,6 +132,7 @@ Partial Public NotInheritable Class PostazioniListForm
                 Try
                     ' The changes are already saved at this point, so a failed reload is only
                     ' reported.
+                    DataSession.DropIdentityMap()
                     Stations.Reload()
                 Catch ex As Exception
                     Dim sd As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
@@ -137,6 +140,10 @@ Partial Public NotInheritable Class PostazioniListForm
                 End Try
             End If
         End Using
+        If uowFiglio IsNot Nothing Then
+            uowFiglio.Dispose()
+            uowFiglio = Nothing
+        End If
     End Sub
 
     Private Sub DeleteItem() Handles TopPanel.FourthButtonClicked 'Cancellazione elimina una riga assegnata.
