@@ -151,6 +151,7 @@ Public NotInheritable Class PriceListArticleForm
             Dim lmsg As New ErrorReporter("Errore Prezzo", ex, "Errore")
             lmsg.SetDetails("Valore: " & NetEdit.Text)
             lmsg.ShowErrorDialog(True)
+            Exit Sub
         End Try
 
         Try
@@ -181,7 +182,10 @@ Public NotInheritable Class PriceListArticleForm
                 NetEdit.Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.VatAmountEdit.Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
                 NetEdit.EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.VatAmountEdit.Text, Globalization.NumberStyles.Currency), iva.Percentuale)
                 currentItem.netto = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.VatAmountEdit.Text, Globalization.NumberStyles.Currency), iva.Percentuale)
-                CalculateMargin(ViewHelpers.GetLookUpSourceRow(Of articolo)(Me.ArticleLookUp), True)
+                Dim art As articolo = ViewHelpers.GetLookUpSourceRow(Of articolo)(Me.ArticleLookUp)
+                If art IsNot Nothing Then
+                    CalculateMargin(art, True)
+                End If
             Catch ex As Exception
                 Dim lmsg As New ErrorReporter("Errore Calcolo", ex, "Errore Fatale")
                 lmsg.ShowErrorDialog(True)
