@@ -97,7 +97,7 @@ Partial Class PriceListArticleForm2
         Me.ComputedColumn.FieldName = "articolo"
         Me.ComputedColumn.Name = "articolo"
         Me.ComputedColumn.UnboundExpression = "idArticolo.barcode"
-        Me.ComputedColumn.UnboundType = DevExpress.Data.UnboundColumnType.[Decimal]
+        Me.ComputedColumn.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         Me.ComputedColumn.Visible = True
         Me.ComputedColumn.VisibleIndex = 8
         '
