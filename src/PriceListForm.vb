@@ -55,12 +55,14 @@ Public NotInheritable Class PriceListForm
         TopPanel.ShowFifthButtonItem()
 
         TopPanel.FifthButton.Image = CType(ImageResources.aagm, Image)
-        TopPanel.FifthButton.Text = "Stampa"
+        TopPanel.FifthButton.Text = "Vedi prezzi"
         Dim toolTipSalva As New SuperToolTip()
         Dim title As New ToolTipTitleItem()
-        title.Text = "Note rapide"
+        title.Text = "Vedi prezzi"
         Dim tip As New ToolTipItem()
-        tip.Text = "Inserisci una nota che verrà salvata all'uscita dell'elemento selezionato."
+        tip.Text = "Apre la pagina dei prezzi del listino selezionato."
+        toolTipSalva.Items.Add(title)
+        toolTipSalva.Items.Add(tip)
 
         TopPanel.FifthButton.SuperTip = toolTipSalva
     End Sub
@@ -222,6 +224,7 @@ Public NotInheritable Class PriceListForm
             If (f.ShowDialog = DialogResult.OK) Then
 
                 Try
+                    DataSession.DropIdentityMap()
                     PriceLists.Reload()
                     Return
                 Catch ex As Exception
