@@ -79,6 +79,8 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
         ' Clearing the key column forces a fresh choice for the new file before the validation
         ' rule passes.
         PrimaryLookup.EditValue = Nothing
+        SellingPriceLookup.EditValue = Nothing
+        AcquisitionPriceLookup.EditValue = Nothing
     End Sub
     Private Sub AddColumn(ByVal name As String, ByVal index As Integer)
         Dim column As New CaltevexCom.colonna(index, name)
@@ -151,9 +153,9 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
                         criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358951755), code)
                         Dim matchCount As Integer = ArticleStock.CountArticles(criteria, workSession)
                         ' With more than one match the row is skipped, not applied to whichever
-                        ' article FindObject would return; the error records x + 1.
+                        ' article FindObject would return; the error records x.
                         If matchCount > 1 Then
-                            errors.Add(New CaltevexCom.clsErrore(x + 1, code, String.Format(ResourceStringResolver.GetString(358989126), matchCount)))
+                            errors.Add(New CaltevexCom.clsErrore(x, code, String.Format(ResourceStringResolver.GetString(358989126), matchCount)))
                             ambiguousCount = ambiguousCount + 1
                             Continue For
                         End If
