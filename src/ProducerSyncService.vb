@@ -62,7 +62,7 @@ Public NotInheritable Class ProducerSyncService
                 Catch
                 End Try
                 log.result = clsWLog.LogLevel.errore
-                log.logEntry = ResourceStringResolver.GetString(358653514)
+                If String.IsNullOrEmpty(log.logEntry) Then log.logEntry = ResourceStringResolver.GetString(358653514)
                 Startup.WriteLogEntry(log)
                 Return risp
             End If
