@@ -186,7 +186,7 @@ Partial Public NotInheritable Class ProducersForm
             'cancello gli sconti
             If oggetto.sconti.Count > 0 Then
                 ' Discounts belong to the producer and are deleted before it.
-                For i = 0 To oggetto.sconti.Count - 1
+                For i = oggetto.sconti.Count - 1 To 0 Step -1
                     oggetto.sconti.Object(i).Delete()
                 Next
             End If
