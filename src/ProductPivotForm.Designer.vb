@@ -68,7 +68,7 @@ Partial Class ProductPivotForm
         Me.FirstUnboundField.Name = "pgUNBOUND_STATO"
         Me.FirstUnboundField.UnboundExpression = "Iif([stato]=1,'a',iif([stato]=2,'e',iif([stato]=12,'i','d')))"
         Me.FirstUnboundField.UnboundFieldName = "pgUNBOUND_STATO"
-        Me.FirstUnboundField.UnboundType = DevExpress.Data.UnboundColumnType.[Decimal]
+        Me.FirstUnboundField.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         Me.FirstUnboundField.Width = 196
         '
         'SecondUnboundField
@@ -79,7 +79,7 @@ Partial Class ProductPivotForm
         Me.SecondUnboundField.Name = "pgUNBOUND_TIPO"
         Me.SecondUnboundField.UnboundExpression = "iif([tipo]=0,'a',iif([tipo]=1,'p',iif([tipo]=2,'p')))"
         Me.SecondUnboundField.UnboundFieldName = "pgUNBOUND_TIPO"
-        Me.SecondUnboundField.UnboundType = DevExpress.Data.UnboundColumnType.[Decimal]
+        Me.SecondUnboundField.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         Me.SecondUnboundField.Width = 176
         '
         'Session
