@@ -49,12 +49,13 @@ Partial Public NotInheritable Class PromotionEditForm
 
                                         ' A fixed discount at or above the list price gives a zero
                                         ' or negative price. The price is clamped to 0 and the
-                                        ' article gets its own warning. It is then skipped before
-                                        ' Save and before being added to the grid, so it never
-                                        ' reaches the conflict list.
+                                        ' article gets its own warning. It is then deleted from the
+                                        ' session and skipped before Save and before being added to
+                                        ' the grid, so it never reaches the conflict list.
                                         If (promoArticolo.prezzoIvato <= 0) Then
                                             promoArticolo.prezzoIvato = 0
                                             XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358908106), objArticolo.idArticolo, objArticolo.descrizione), ResourceStringResolver.GetString(358907976), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
+                                            promoArticolo.Delete()
                                             Continue For
                                         End If
 
@@ -337,7 +338,8 @@ Partial Public NotInheritable Class PromotionEditForm
 
     Private Sub ShowGridCustomization(sender As Object, e As EventArgs) Handles ResetButton.Click
         Me.GetOrderGridView().ShowCustomization()
-        ' Each call attaches one more handler, which is detached only after a save.
+        ' A handler left attached by a refused save is detached first, so only one is attached.
+        RemoveHandler Me.GetOrderGridView().HideCustomizationForm, New EventHandler(AddressOf SaveGridLayoutOnHide)
         AddHandler Me.GetOrderGridView().HideCustomizationForm, New EventHandler(AddressOf SaveGridLayoutOnHide)
     End Sub
 End Class

@@ -78,30 +78,35 @@ Public Class ArticleScreensTests
     End Function
 
     ' Promotions CRUD+ (articles, in the editor of a stored 10% promotion): the two articles picked (the pick list's filter is
-    ' hidden: the test clears it) are added with their list price less the discount, 12.20 less 10% = 10.98.
+    ' hidden: the test clears it) are added with their list price less the discount, 12.20 less 10% = 10.98. In a promotion of a
+    ' fixed 15.00 off, an article of 12.20 is left out after its warning: nothing is stored for it at a price of 0.
     <Fact>
     Public Sub ArticlesPickedInThePromotionEditorGetItsPrices()
         UseFreshStore()
-        Dim id As Guid
+        Dim id, fixedId As Guid
         Using uow As New UnitOfWork()
             StoredArticle(uow, "MAG01", 0D)
             StoredArticle(uow, "MAG02", 0D)
             id = New promozione(uow) With {.gid = Guid.NewGuid(), .descrizione = "Saldi", .tipo = 1, .sconto = 10D, .dataInizio = Today, .dataFine = Today.AddDays(10)}.gid
+            fixedId = New promozione(uow) With {.gid = Guid.NewGuid(), .descrizione = "Fuori tutto", .tipo = 1, .tipoSconto = 1, .sconto = 15D, .dataInizio = Today, .dataFine = Today.AddDays(10)}.gid
             uow.CommitChanges()
         End Using
-        Using main = UseMainWindow(), uow As New UnitOfWork(), f As New PromotionEditForm(uow.GetObjectByKey(Of promozione)(id), Sub(ByRef r As BASE_ALL, ByRef ok As Boolean) ok = True)
-            f.Show()
-            Application.DoEvents()
-            OnDialog(Of ArticleSelectionForm2)(Sub(pick)
-                                                   CType(pick.GridControl.DataSource, XPCollection).Criteria = Nothing
-                                                   pick.GridView.SelectRow(0)
-                                                   pick.GridView.SelectRow(1)
-                                                   pick.OkButton.PerformClick()
-                                               End Sub)
-            f.GetSaveButton2().PerformClick()
-        End Using
+        For Each promotion In {id, fixedId}
+            Using main = UseMainWindow(), answers = AnswerMessages(), uow As New UnitOfWork(), f As New PromotionEditForm(uow.GetObjectByKey(Of promozione)(promotion), Sub(ByRef r As BASE_ALL, ByRef ok As Boolean) ok = True)
+                f.Show()
+                Application.DoEvents()
+                OnDialog(Of ArticleSelectionForm2)(Sub(pick)
+                                                       CType(pick.GridControl.DataSource, XPCollection).Criteria = Nothing
+                                                       pick.GridView.SelectRow(0)
+                                                       If promotion = id Then pick.GridView.SelectRow(1)
+                                                       pick.OkButton.PerformClick()
+                                                   End Sub)
+                f.GetSaveButton2().PerformClick()
+            End Using
+        Next
         Using uow As New UnitOfWork()
             Assert.Equal({10.98D, 10.98D}, uow.GetObjectByKey(Of promozione)(id).articoli.Select(Function(a) a.prezzoIvato).ToArray())
+            Assert.Empty(uow.GetObjectByKey(Of promozione)(fixedId).articoli)
         End Using
     End Sub
 
