@@ -577,6 +577,7 @@ Partial Class PromotionEditForm
         GetTypeCombo().Size = New System.Drawing.Size(700, 20)
         GetTypeCombo().StyleController = GetLayoutControl()
         GetTypeCombo().TabIndex = 7
+        ConditionValidationRule4.ConditionOperator = DevExpress.XtraEditors.DXErrorProvider.ConditionOperator.IsNotBlank
         ConditionValidationRule4.ErrorText = ResourceStringResolver.GetString(358809745)
         GetValidator().SetValidationRule(GetTypeCombo(), ConditionValidationRule4)
         GetAmountSpinEdit().DataBindings.Add(New System.Windows.Forms.Binding(ResourceStringResolver.GetString(358793286), GetRecords(), ResourceStringResolver.GetString(358705618), True))
