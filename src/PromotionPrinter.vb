@@ -53,6 +53,7 @@ Partial Public NotInheritable Class PromotionPrinter
          Exit Sub
       End If
 
+      Try
       'crea il database in memoria
       creaDatalayerInMemoria()
       'crea tutti i record che servono per la stampa
@@ -71,13 +72,15 @@ Partial Public NotInheritable Class PromotionPrinter
          Next
 
          Using maschera As New ArticlePrintForm(stampati)
-            ' The dialog is modal, so teardown waits until it closes. If an exception escapes
-            ' before teardown, only Dispose releases the session and data layer.
+            ' The dialog is modal, so teardown waits until it closes. Teardown also runs if an
+            ' exception escapes.
             maschera.ShowDialog(parenteFerma)
          End Using
       End Using
+      Finally
       'termina la connessione e poi elimina il database in memoria
       distruggiDataLayerInMemoria()
+      End Try
    End Sub
 
    Friend Enum PromotionType
