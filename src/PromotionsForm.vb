@@ -505,6 +505,11 @@ Public NotInheritable Class PromotionsForm
 
         End If
 
+        If Me.mioUowAggiornaPrezzi IsNot Nothing Then
+            Me.mioUowAggiornaPrezzi.Dispose()
+            Me.mioUowAggiornaPrezzi = Nothing
+        End If
+
     End Sub
 
     Private Sub eeEdit_Click() Handles TopPanel.FlyoutConfirmed
@@ -581,6 +586,7 @@ Public NotInheritable Class PromotionsForm
 
         Me.PromotionView.ShowCustomization()
 
+        RemoveHandler Me.PromotionView.HideCustomizationForm, AddressOf mLayoutSave
         AddHandler Me.PromotionView.HideCustomizationForm, AddressOf mLayoutSave
 
     End Sub
@@ -688,6 +694,8 @@ Public NotInheritable Class PromotionsForm
                 pTemp.prendi = rif.GetTake()
                 pTemp.paghi = rif.GetPay()
                 pTemp.sconto = rif.GetDiscount()
+                pTemp.dataCreazione = DateTime.Now
+                pTemp.dataUltimaModifica = DateTime.Now
 
                 Dim lErr As List(Of clsPromozioniErroriDiInserimento) = New List(Of clsPromozioniErroriDiInserimento)
 
@@ -725,6 +733,7 @@ Public NotInheritable Class PromotionsForm
 
                         End If
 
+                        pTemp.Save()
                         bPrm.Save()
 
                     Else
