@@ -170,7 +170,7 @@ Partial Public NotInheritable Class QuoteListForm
         'DetailDateColumn
         '
         Me.DetailDateColumn.Caption = "Numero"
-        Me.DetailDateColumn.DisplayFormat.FormatString = "c2"
+        Me.DetailDateColumn.DisplayFormat.FormatString = ""
         Me.DetailDateColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.DetailDateColumn.FieldName = "numDoc"
         Me.DetailDateColumn.Name = "GridColumn12"
