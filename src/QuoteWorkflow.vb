@@ -180,7 +180,9 @@ Public NotInheritable Class QuoteWorkflow
 
                 Dim pdfPath As String = GetQuotePdfPath(quote)
                 If File.Exists(pdfPath) Then
-                    XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358658102), Path.GetFileName(pdfPath)), ResourceStringResolver.GetString(358658144), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                    If XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358658102), Path.GetFileName(pdfPath)), ResourceStringResolver.GetString(358658144), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
+                        Exit Sub
+                    End If
                 End If
 
                 Startup.GetMainForm().ShowWaitForm()
@@ -206,6 +208,7 @@ Public NotInheritable Class QuoteWorkflow
                 End Using
 
                 Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358662046))
+                Startup.GetMainForm().CloseWaitForm()
 
 
                 Using dlg As New EmailComposeForm
@@ -451,7 +454,7 @@ Public NotInheritable Class QuoteWorkflow
         ' Stock is adjusted only when the new status is CONFERMATO, and dataConferma is stamped at
         ' that moment. The early return above stops a repeated confirmation from deducting stock
         ' twice.
-        If Not quote.statoPreventivo = QuoteStatus.CONFERMATO Or Not quote.statoPreventivo = QuoteStatus.FATTURATO Then
+        If Not quote.statoPreventivo = QuoteStatus.CONFERMATO AndAlso Not quote.statoPreventivo = QuoteStatus.FATTURATO Then
             quote.statoPreventivo = newStatus
 
             If newStatus = QuoteStatus.CONFERMATO Then
@@ -489,18 +492,21 @@ Public NotInheritable Class QuoteWorkflow
 
         ' Each failed check closes the wait form first, so the warning is not left behind it.
         If article Is Nothing Then
+            CloseTempSession()
             Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show(ResourceStringResolver.GetString(358652888), ResourceStringResolver.GetString(358652703), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
         End If
 
         If vat Is Nothing Then
+            CloseTempSession()
             Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show(ResourceStringResolver.GetString(358708750), ResourceStringResolver.GetString(358695769), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
         End If
 
         If department Is Nothing AndAlso docType = DocumentBuilder.eTipoDocumento.SCONTRINO Then
+            CloseTempSession()
             Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show(ResourceStringResolver.GetString(358708827), ResourceStringResolver.GetString(358695540), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
@@ -560,6 +566,7 @@ Public NotInheritable Class QuoteWorkflow
         End If
 
 
+        CloseTempSession()
         Return True
     End Function
 
@@ -834,6 +841,7 @@ Public NotInheritable Class QuoteWorkflow
         ' The customer is validated before any scratch rows are built.
         If Not InvoiceController.ValidateClient(customer, validationMessage) Then
             XtraMessageBox.Show(validationMessage, ResourceStringResolver.GetString(358697003), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            CloseTempSession()
             Return False
         End If
 
