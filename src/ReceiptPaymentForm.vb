@@ -244,7 +244,7 @@ Public NotInheritable Class ReceiptPaymentForm
 
             ' The change is recorded as an extra eRESTO row before the dialog closes.
             If Me._OutDifferenza <> 0 Then
-                Me.agg(DocumentBuilder.PaymentType.eRESTO, Me._OutDifferenza)
+                Me._ListPg.Add(New CaltevexCom.clsPagamentoScontrino(DocumentBuilder.PaymentType.eRESTO, Me._OutDifferenza))
             End If
             Me.DialogResult = Windows.Forms.DialogResult.OK
 
