@@ -255,6 +255,10 @@ Friend NotInheritable Class ReceiptPrinter
             If Not (img Is Nothing) Then
                 img.Dispose()
             End If
+
+            RemoveHandler report.PrintingSystem.StartPrint, AddressOf setCopiesScontrino
+
+            report.Dispose()
         End Using
     End Sub
 
