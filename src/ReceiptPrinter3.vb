@@ -252,6 +252,7 @@ exitImportoDefault:
             keys.Add(ResourceStringResolver.GetString(358707767))
             keys.Add(ResourceStringResolver.GetString(358707558))
 
+            sw.WriteLine(keys.Count)
             For Each A In keys
                 sw.WriteLine(A)
             Next
