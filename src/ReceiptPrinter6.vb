@@ -48,7 +48,7 @@ Public NotInheritable Class ReceiptPrinter6
 					' give the item at 12.00 and a discount of 6.00.
 					If ctlEmissioneDocumento.LoadBoolFlagA() AndAlso (rg.Qta > 0 And rg.listinoNettoIvato - rg.listinoIvato > 0) Then
 						' stampo l'articolo al prezzo pieno e poi lo sconto
-						sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669251), rg.desCassa, rg.Qta.ToString(ResourceStringResolver.GetString(358669706)), rg.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669706)), rg.idDipartimento.idDipartimento))
+						sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669251), rg.desCassa, rg.Qta.ToString(ResourceStringResolver.GetString(358669706)), rg.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669822)), rg.idDipartimento.idDipartimento))
 						sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669098), ((rg.listinoNettoIvato - rg.listinoIvato) * rg.Qta).ToString(ResourceStringResolver.GetString(358669822)), rg.idDipartimento.idDipartimento))
 					Else
 						Dim s As String = String.Empty
@@ -132,9 +132,8 @@ Public NotInheritable Class ReceiptPrinter6
 						' Debit writes a fixed line with no amount.
 						sw.WriteLine(ResourceStringResolver.GetString(358668612))
 					Case DocumentBuilder.PaymentType.eASSEGNO, DocumentBuilder.PaymentType.eBONIFICO
-						' The label comes from the TipoPagamento argument, so it is the same for
-						' every payment in the list.
-						sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668439), pg.importo, ViewHelpers.PaymentTypeToText(TipoPagamento)))
+						' The label comes from the entry's own payment type.
+						sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668439), pg.importo, ViewHelpers.PaymentTypeToText(pg.eTipoPagamento)))
 					' Gift card, mixed and change entries write nothing.
 					Case DocumentBuilder.PaymentType.eGIFT_CARD
 					Case DocumentBuilder.PaymentType.ePAGAMENTO_MISTO
