@@ -65,7 +65,7 @@ Friend NotInheritable Class ReceiptPrinter7
                         ' discount line. Example: 12.00 against 10.00 with quantity 3 gives a
                         ' discount of 6.00.
                         If CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA() AndAlso (r.Qta > 0 And (r.listinoNettoIvato - r.listinoIvato) > 0) Then
-                            swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697889), r.desCassa, r.Qta.ToString(ResourceStringResolver.GetString(358669706)), r.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669706)), r.idDipartimento.idDipartimento))
+                            swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697889), r.desCassa, r.Qta.ToString(ResourceStringResolver.GetString(358669706)), r.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669822)), r.idDipartimento.idDipartimento))
                             swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697857), ((r.listinoNettoIvato - r.listinoIvato) * r.Qta).ToString(ResourceStringResolver.GetString(358669822))))
                         Else
                             Dim MM As String = String.Empty
@@ -167,8 +167,9 @@ Friend NotInheritable Class ReceiptPrinter7
                     Catch ex As Exception
                         Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358697635), ex, ResourceStringResolver.GetString(358664181))
                         reporter.ShowErrorDialog(False)
-                        ' Continuing here leaves the Using, so the file keeps only the opening
-                        ' line and has no closing line.
+                        ' The closing line is written before continuing, so the script is
+                        ' still terminated.
+                        swFido.WriteLine(ResourceStringResolver.GetString(358697629))
                         Continue For
                     End Try
                     swFido.WriteLine(ResourceStringResolver.GetString(358697629))
