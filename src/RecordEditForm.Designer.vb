@@ -87,8 +87,8 @@ Partial Class RecordEditForm
         Me.StatusCombo.TabIndex = 9
         ConditionValidationRule1.ConditionOperator = DevExpress.XtraEditors.DXErrorProvider.ConditionOperator.Between
         ConditionValidationRule1.ErrorText = "Il valore inserito non è corretto"
-        ConditionValidationRule1.Value1 = "Percentuale"
-        ConditionValidationRule1.Value2 = "Imposta"
+        ConditionValidationRule1.Value1 = "Imponibile"
+        ConditionValidationRule1.Value2 = "Percentuale"
         Me.ValidationProvider.SetValidationRule(Me.StatusCombo, ConditionValidationRule1)
         '
         'QuantitySpin
