@@ -5,6 +5,8 @@ Public NotInheritable Class RecordEditForm
         ' Index 2 is "Agevolato", the only entry type that shows the lookup hidden at design time.
         If ModeCombo.SelectedIndex = 2 Then
             LookUpItem.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+        Else
+            LookUpItem.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
         End If
 
     End Sub
