@@ -132,6 +132,10 @@ Public Class RecordListForm
             End If
         Finally
             f.Dispose()
+            If XiaUnit IsNot Nothing Then
+                XiaUnit.Dispose()
+                XiaUnit = Nothing
+            End If
         End Try
 
     End Sub

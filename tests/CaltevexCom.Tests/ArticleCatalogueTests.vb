@@ -349,6 +349,31 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
+    ' Cups page (Edit, New): an edit cancelled in the cup window changes nothing, not even once a new cup is then saved.
+    <Fact>
+    Public Sub CancelledCupEditIsNotSavedWithTheNextNewCup()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim cup As New coppa(uow) With {.gid = Guid.NewGuid, .descrizione = "Coppa A"}
+            uow.CommitChanges()
+        End Using
+        OnPage(New RecordListForm(), Sub(bar)
+                                         OnDialog(Of CoppaEditForm)(Sub(f)
+                                                                        EditWindowFieldsTests.Typed(f.tbGiri, "Altra")
+                                                                        f.CancelDialog()
+                                                                    End Sub)
+                                         bar.ThirdButton.PerformClick()
+                                         OnDialog(Of CoppaEditForm)(Sub(f)
+                                                                        EditWindowFieldsTests.Typed(f.tbGiri, "Coppa B")
+                                                                        f.ConfirmDialog()
+                                                                    End Sub)
+                                         bar.FirstButton.PerformClick()
+                                     End Sub)
+        Using uow As New UnitOfWork()
+            Assert.Equal({"Coppa A", "Coppa B"}, New XPCollection(Of coppa)(uow).Select(Function(c) c.descrizione).OrderBy(Function(d) d))
+        End Using
+    End Sub
+
     Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
     End Function
