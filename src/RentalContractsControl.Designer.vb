@@ -217,7 +217,7 @@ Partial Class RentalContractsControl
         '
         Me.EndDateColumn.Caption = "Importo"
         Me.EndDateColumn.DisplayFormat.FormatString = "n2"
-        Me.EndDateColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.EndDateColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.EndDateColumn.FieldName = "importo"
         Me.EndDateColumn.Name = "GridColumn13"
         Me.EndDateColumn.Visible = True
@@ -462,7 +462,7 @@ Partial Class RentalContractsControl
         '
         Me.ReturnDateColumn.Caption = "Mesi"
         Me.ReturnDateColumn.DisplayFormat.FormatString = "n2"
-        Me.ReturnDateColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.ReturnDateColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.ReturnDateColumn.FieldName = "nrMesi"
         Me.ReturnDateColumn.Name = "GridColumn17"
         Me.ReturnDateColumn.Visible = True
