@@ -18,7 +18,7 @@ Public NotInheritable Class RentalContractsControl
         Dim contr As CALTEVEX.COM.dati.contratto = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.contratto)(Me.ItemsDetailView)
         Dim c As CALTEVEX.COM.dati.contratto = contr
         If c Is Nothing Then Exit Sub
-        Dim frm As New ContractArticlesForm(c)
+        Using frm As New ContractArticlesForm(c)
         If frm.ShowDialog = DialogResult.OK Then
             c.dataStipula = frm.GetSignDate()
             c.cadenza = frm.GetTerm()
@@ -31,6 +31,7 @@ Public NotInheritable Class RentalContractsControl
             CType(c.articoloInNoleggios, DevExpress.Xpo.XPBaseCollection).Reload()
             CType(Me.ContractsCollection, DevExpress.Xpo.XPBaseCollection).Reload()
         End If
+        End Using
     End Sub
 
     Private Sub NewContractButton_Click(sender As Object, e As EventArgs) Handles NewContractButton.Click
@@ -56,7 +57,7 @@ Public NotInheritable Class RentalContractsControl
                 If Not (frm.tdoc Is Nothing) Then
                     CType(Me.ContractsCollection, DevExpress.Xpo.XPBaseCollection).Reload()
                 Else
-                    Stop
+                    DevExpress.XtraEditors.XtraMessageBox.Show("Nessun documento creato !", "Documento da creare a cliente", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
 
             Else
@@ -95,6 +96,7 @@ Public NotInheritable Class RentalContractsControl
                         End If
                     End If
                 Catch ex As System.Exception
+                    DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, "Movimento magazzino", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             End If
         Next
