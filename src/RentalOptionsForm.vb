@@ -104,7 +104,7 @@ Public NotInheritable Class RentalOptionsForm
 
     Public Sub SetOperationType(value As CaltevexCom.clsArticoloOpzioniNoleggio.RentalInterval)
 
-        TypeComboBox.EditValue = value
+        TypeComboBox.EditValue = CShort(value)
 
     End Sub
 
