@@ -30,16 +30,20 @@ Public Class RepairDataContext
 
 
     Protected Sub InitializeDataLayer()
+        Dim previousLayer As DevExpress.Xpo.IDataLayer = DataLayer
         DataLayer = New DevExpress.Xpo.SimpleDataLayer(New DevExpress.Xpo.DB.InMemoryDataStore)
         Dim schemaSession As DevExpress.Xpo.Session = New DevExpress.Xpo.Session(DataLayer)
         Try
             ' The schema must exist in the in-memory store before a session connects to it.
             schemaSession.UpdateSchema(GetType(CaltevexCom.tmp.tmpDoc).Assembly)
             schemaSession.CreateObjectTypeRecords()
-            ' A repeated call drops the earlier connected session first.
+            ' A repeated call drops the earlier connected session first, then the data layer it used.
             If ConnectedSession IsNot Nothing Then
                 ConnectedSession.Dispose()
                 ConnectedSession = Nothing
+            End If
+            If previousLayer IsNot Nothing Then
+                previousLayer.Dispose()
             End If
             ConnectedSession = New DevExpress.Xpo.Session(DataLayer)
             ConnectedSession.Connect()
