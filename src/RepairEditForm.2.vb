@@ -98,12 +98,12 @@ Partial Public NotInheritable Class RepairEditForm
                     ' formatted into codice before the job is saved.
                     counter = New SequenceCounter(Me.DataSession.DataLayer, ResourceStringResolver.GetString(358709547), ResourceStringResolver.GetString(358709521), Guid.Empty)
                     .codice = RepairInvoicing.FormatDocumentNumber(counter.Increment(False))
-                    ' The job is saved before the counter, so if this Save throws, counter.Save is
-                    ' never reached.
-                    .Save()
+                    ' The counter is saved before the job, so if counter.Save throws, the job is
+                    ' never saved.
                     If counter IsNot Nothing Then
                         counter.Save()
                     End If
+                    .Save()
                 End With
                 ' DialogResult is set only after both saves have completed.
                 Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -211,7 +211,7 @@ Partial Public NotInheritable Class RepairEditForm
         Dim mRet As CALTEVEX.COM.dati.cliente = Nothing
 
         If Me.DataSession Is Nothing Then Return Nothing
-        If Me.GetStateLookup().EditValue Is Nothing Or Me.GetStateLookup() Is System.DBNull.Value Then Return Nothing
+        If Me.GetStateLookup().EditValue Is Nothing Or Me.GetStateLookup().EditValue Is System.DBNull.Value Then Return Nothing
         Try
             mRet = Me.DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.cliente)(Me.GetStateLookup().EditValue)
         Catch
@@ -311,6 +311,7 @@ Partial Public NotInheritable Class RepairEditForm
                     End Try
                 End If
             End Using
+            If s IsNot Nothing Then s.Dispose()
 
         End If
 
@@ -363,6 +364,7 @@ Partial Public NotInheritable Class RepairEditForm
                     End Try
                 End If
             End Using
+            If s IsNot Nothing Then s.Dispose()
 
         End If
 
@@ -418,6 +420,7 @@ Partial Public NotInheritable Class RepairEditForm
 
             End If
         End Using
+        If s IsNot Nothing Then s.Dispose()
     End Sub
 
 
@@ -482,6 +485,7 @@ Partial Public NotInheritable Class RepairEditForm
                     End Try
                 End If
             End Using
+            If s IsNot Nothing Then s.Dispose()
 
         End If
     End Sub
