@@ -215,7 +215,7 @@ Partial Public NotInheritable Class RepairLabForm
         Me.TextTelefono.Location = New System.Drawing.Point(796, 60)
         Me.TextTelefono.MenuManager = Me.GetBarManager()
         Me.TextTelefono.Name = "TextTelefono"
-        Me.TextTelefono.Properties.MaxLength = 4
+        Me.TextTelefono.Properties.MaxLength = 0
         Me.TextTelefono.Size = New System.Drawing.Size(75, 20)
         Me.TextTelefono.StyleController = Me.DataLayoutControl1
         Me.TextTelefono.TabIndex = 8
