@@ -53,8 +53,8 @@ Public NotInheritable Class RepairListForm
 #Region "salvataggio"
     ''' <summary>
     ''' Called back by RepairLabForm. Uses the unit of work opened by EditRecord if one is set,
-    ''' otherwise a nested one on the grid's session. Finally always disposes and clears it, so each
-    ''' call starts fresh.
+    ''' otherwise a nested one on the grid's session. Finally disposes and clears it after a successful
+    ''' commit, so a retry reuses the same one; the calling dialog code releases it otherwise.
     ''' </summary>
     Friend Sub SaveRecord(ByRef record As BASE_ALL, ByRef success As Boolean)
         success = False
@@ -88,8 +88,10 @@ Public NotInheritable Class RepairListForm
             Dim reporter = New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
             reporter.ShowErrorDialog(True)
         Finally
-            _unitOfWork.Dispose()
-            _unitOfWork = Nothing
+            If success Then
+                _unitOfWork.Dispose()
+                _unitOfWork = Nothing
+            End If
         End Try
     End Sub
 #End Region
@@ -110,6 +112,10 @@ Public NotInheritable Class RepairListForm
                 End Try
             End If
         End Using
+        If Me._unitOfWork IsNot Nothing Then
+            Me._unitOfWork.Dispose()
+            Me._unitOfWork = Nothing
+        End If
     End Sub
 
     Private Sub EditRecord() Handles TopPanel.ThirdButtonClicked
@@ -134,6 +140,10 @@ Public NotInheritable Class RepairListForm
                 End Try
             End If
         End Using
+        If Me._unitOfWork IsNot Nothing Then
+            Me._unitOfWork.Dispose()
+            Me._unitOfWork = Nothing
+        End If
     End Sub
 
     Private Sub DeleteRecord() Handles TopPanel.FourthButtonClicked
@@ -209,6 +219,7 @@ Public NotInheritable Class RepairListForm
 
     Private Sub ShowLayoutCustomization() Handles TopPanel.FlyoutCancelled
         _gv.ShowCustomization()
+        RemoveHandler _gv.HideCustomizationForm, AddressOf OnHideCustomizationForm
         AddHandler _gv.HideCustomizationForm, AddressOf OnHideCustomizationForm
     End Sub
 
