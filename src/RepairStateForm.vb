@@ -57,10 +57,12 @@ Public NotInheritable Class RepairStateForm
         ' Cleared first so the caller sees failure on every path that does not reach the commit.
         r = False
         Dim e1IsNew As Boolean
+        Dim createdHere As Boolean
         ' EditObject opens its own unit of work beforehand; a nested one is opened only when none
         ' exists.
         If _unitOfWork Is Nothing Then
             _unitOfWork = RepairStates.Session.BeginNestedUnitOfWork
+            createdHere = True
         End If
         Try
             If v.gid = Guid.Empty Then
@@ -81,9 +83,11 @@ Public NotInheritable Class RepairStateForm
             Dim yui As New ErrorReporter(e.ERR_SAVE_COLORE, ex, e.SAVE_NEW_COLORE_ERROR)
             yui.ShowErrorDialog(True)
         Finally
-            ' Always disposed and cleared, so the next save starts with a fresh unit of work.
-            _unitOfWork.Dispose()
-            _unitOfWork = Nothing
+            ' Disposed and cleared unless a failed save must be retried on the caller's unit of work.
+            If createdHere OrElse r Then
+                _unitOfWork.Dispose()
+                _unitOfWork = Nothing
+            End If
         End Try
     End Sub
 
@@ -137,6 +141,10 @@ Public NotInheritable Class RepairStateForm
             End If
         Finally
             l.Dispose()
+            If _unitOfWork IsNot Nothing Then
+                _unitOfWork.Dispose()
+                _unitOfWork = Nothing
+            End If
         End Try
     End Sub
     Private Sub DeleteObject() Handles TopPanel.FourthButtonClicked
@@ -208,8 +216,9 @@ Public NotInheritable Class RepairStateForm
         RemoveHandler GridView.HideCustomizationForm, AddressOf LayoutChanged
     End Sub
     Private Sub CustomizeGrid() Handles TopPanel.FlyoutCancelled
-        ' Each call attaches LayoutChanged again; it detaches itself only after saving the layout.
+        ' LayoutChanged is attached once; it detaches itself only after saving the layout.
         GridView.ShowCustomization()
+        RemoveHandler GridView.HideCustomizationForm, AddressOf LayoutChanged
         AddHandler GridView.HideCustomizationForm, AddressOf LayoutChanged
     End Sub
 
