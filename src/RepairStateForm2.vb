@@ -3,6 +3,7 @@ Imports CALTEVEX.COM.dati
 
 Public NotInheritable Class RepairStateForm2
     Private ReadOnly myDataSource As riparazioneStato = Nothing
+    Private closeOnShown As Boolean = False
 
     Friend Sub New(ByVal a As riparazioneStato, ByVal e As ToolbarForm.RecordCheckHandler)
         MyBase.New()
@@ -23,7 +24,7 @@ Public NotInheritable Class RepairStateForm2
                 sdl.SendReport()
 
                 DevExpress.XtraEditors.XtraMessageBox.Show(My.Resources.dimostraIllusString1, My.Resources.attecioneString1, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Me.Close()
+                closeOnShown = True
                 Return
             End If
             SetDateCaptions(a.dataCreazione, a.dataUltimaModifica)
@@ -62,6 +63,10 @@ Public NotInheritable Class RepairStateForm2
     End Sub
 
     Private Sub RepairStateForm2_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If closeOnShown Then
+            MyBase.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+            Return
+        End If
         ' Deferred so the focus is set after the Shown handler returns.
         MyBase.BeginInvoke(New MethodInvoker(AddressOf Me.FocusDescriptionItem))
     End Sub
