@@ -74,7 +74,7 @@ Partial Class RepairStatusDialog
         Me.OkButton.Size = New System.Drawing.Size(288, 38)
         Me.OkButton.StyleController = Me.LayoutControl
         Me.OkButton.TabIndex = 7
-        Me.OkButton.Text = "Annulla"
+        Me.OkButton.Text = "Ok"
         '
         'CancelButton
         '
@@ -85,7 +85,7 @@ Partial Class RepairStatusDialog
         Me.CancelButton.Size = New System.Drawing.Size(287, 38)
         Me.CancelButton.StyleController = Me.LayoutControl
         Me.CancelButton.TabIndex = 6
-        Me.CancelButton.Text = "Ok"
+        Me.CancelButton.Text = "Annulla"
         '
         'StatusLookUp
         '
@@ -120,6 +120,7 @@ Partial Class RepairStatusDialog
         Me.CodeEdit.Size = New System.Drawing.Size(485, 20)
         Me.CodeEdit.StyleController = Me.LayoutControl
         Me.CodeEdit.TabIndex = 4
+        ConditionValidationRule2.ConditionOperator = DevExpress.XtraEditors.DXErrorProvider.ConditionOperator.IsNotBlank
         ConditionValidationRule2.ErrorText = "Specificare il valore"
         Me.ValidationProvider.SetValidationRule(Me.CodeEdit, ConditionValidationRule2)
         '

@@ -28,8 +28,8 @@ Public Class RepairTests
         End Using
     End Sub
 
-    ' Repairs page, status cell (read-only button off): the status picked in the status window becomes the repair's status,
-    ' with the first one kept in the history.
+    ' Repairs page, status cell (read-only button off): the status picked in the status window (confirmed with its button
+    ' captioned Ok) becomes the repair's status, with the first one kept in the history.
     <Fact>
     Public Sub StatusPickedFromTheListIsAddedToTheHistory()
         Dim repair = StoredRepair()
@@ -39,7 +39,7 @@ Public Class RepairTests
                           Dim table = Controls(page.RepairGrid).OfType(Of System.Windows.Forms.DataGridView)().Single()
                           OnDialog(Of RepairStatusDialog)(Sub(f)
                                                               f.StatusLookUp.EditValue = working
-                                                              f.OkButton.PerformClick()
+                                                              Controls(f).OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Text = "Ok").PerformClick()
                                                           End Sub)
                           table.CurrentCell = table(table.Columns.Cast(Of System.Windows.Forms.DataGridViewColumn)().Single(Function(c) c.Tag Is page.ColumnStatus).Index, 0)
                           table.BeginEdit(True)
