@@ -422,7 +422,12 @@ Public NotInheritable Class RepairsControl
             End If
 
             'copio il doc
-            System.IO.File.Copy(item.fullPath, newFilePath)
+            Try
+                System.IO.File.Copy(item.fullPath, newFilePath)
+            Catch ex As Exception
+                DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, ResourceStringResolver.GetString(359023095), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End Try
 
             'inserisco la righe nel db
             Dim doc As riparazioneDocumento
@@ -564,9 +569,9 @@ Public NotInheritable Class RepairsControl
             If repair.files.Count > 0 Then
                 ' File delete failures are ignored, and the repair is still deleted.
                 For i As Integer = 0 To repair.files.Count - 1
-                    If File.Exists(RepairInvoicing.CombineWithDocumentRoot(repair.files(i).nomeFile)) Then
+                    If File.Exists(Path.Combine(RepairInvoicing.GetDocumentFolderSetting(), repair.codice, repair.files(i).nomeFile)) Then
                         Try
-                            File.Delete(RepairInvoicing.CombineWithDocumentRoot(repair.files(i).nomeFile))
+                            File.Delete(Path.Combine(RepairInvoicing.GetDocumentFolderSetting(), repair.codice, repair.files(i).nomeFile))
                         Catch
 
                         End Try
@@ -619,8 +624,8 @@ Public NotInheritable Class RepairsControl
                     statusDialog.Dispose()
                 End Try
             End If
-            ' The editor is not cancelled, so the inline editor still opens after the dialog.
-            e.Cancel = False
+            ' The editor is cancelled, so the inline editor does not open after the dialog.
+            e.Cancel = True
         End If
     End Sub
 
@@ -718,12 +723,13 @@ Public NotInheritable Class RepairsControl
     End Sub
 
     ''' <summary>
-    ''' Each call attaches the save handler again.
+    ''' Each call detaches any earlier save handler and attaches it once.
     ''' </summary>
     Private Sub ShowColumnCustomization()
         Me.RepairView.ShowCustomization()
 
         'gestione dei change della lista per verifica licenza
+        RemoveHandler Me.RepairView.HideCustomizationForm, AddressOf Me.SaveGridLayout
         AddHandler Me.RepairView.HideCustomizationForm, AddressOf Me.SaveGridLayout
     End Sub
 
@@ -809,6 +815,7 @@ Public NotInheritable Class RepairsControl
     End Sub
 
     Friend Sub PrintRepairReport(ByVal source As riparazione, ByVal layoutFile As String)
+        If source Is Nothing Then Exit Sub
         Dim repair As riparazione
         repair = Me.XpoSession.GetObjectByKey(Of riparazione)(source.gid)
 
@@ -863,6 +870,11 @@ Public NotInheritable Class RepairsControl
     Private Sub ShowSelectedRepairTotals()
         Dim repair As riparazione = ViewHelpers.GetFocusedRow(Of riparazione)(Me.RepairView)
         Me.MenuFlyout.HideBeakForm()
+
+        If (repair Is Nothing) Then
+            DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(359022604), ResourceStringResolver.GetString(359022663), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         ShowRepairTotals(repair)
     End Sub
@@ -996,6 +1008,7 @@ Public NotInheritable Class RepairsControl
         'scheda riparazione sel
         Dim repair As riparazione = ViewHelpers.GetFocusedRow(Of riparazione)(Me.RepairView)
         Me.MenuFlyout.HideBeakForm()
+        If repair Is Nothing Then Exit Sub
         PrintRepairCard(repair)
     End Sub
 

@@ -96,6 +96,19 @@ Public Class RepairTests
         End Using
     End Sub
 
+    ' Repairs page with no repair listed, actions menu: the totals (a message to pick a repair) and the card leave the page
+    ' without an error.
+    <Fact>
+    Public Sub MenuTotalsAndCardWithNoRepairStopQuietly()
+        UseFreshStore()
+        OnRepairsPage(Sub(page)
+                          Using AnswerMessages()
+                              page.MenuPanel.CloseButton.PerformClick()
+                              page.MenuPanel.ActionButton.PerformClick()
+                          End Using
+                      End Sub)
+    End Sub
+
     ' Repairs page, totals: a deposit of 20 taken by invoice (through the invoice window, TD01) makes an invoice of 20 linked to
     ' the repair and books the deposit; settling it by invoice then makes the closing invoice and marks the repair settled.
     <Fact>
@@ -337,7 +350,7 @@ Public Class RepairTests
     End Sub
 
     ' Repair card (Add), files: the file picked in the card's file dialog is copied into the repair's own folder under the
-    ' repairs' documents folder (set here) and recorded with the repair.
+    ' repairs' documents folder (set here) and recorded with the repair; Delete (Yes) on the repairs page removes the copy.
     <Fact>
     Public Sub FilePickedForANewRepairIsKeptWithIt()
         UseFreshStore()
@@ -351,12 +364,20 @@ Public Class RepairTests
                           ChooseFile(photo)
                           f.GetOpenLinkButton().PerformClick()
                       End Sub)
+            Dim codice As String
             Using uow As New UnitOfWork()
                 Dim repair = Assert.Single(New XPCollection(Of riparazione)(uow))
+                codice = repair.codice
                 Dim file = Assert.Single(New XPCollection(Of riparazioneDocumento)(uow))
                 Assert.Equal({"foto.jpg", repair.codice}, {file.nomeFile, file.riparazione.codice})
                 Assert.True(IO.File.Exists(IO.Path.Combine(dir, "Riparazioni", repair.codice, "foto.jpg")))
             End Using
+            OnRepairsPage(Sub(page)
+                              Using AnswerMessages()
+                                  page.DeleteButton.PerformClick()
+                              End Using
+                          End Sub)
+            Assert.False(IO.File.Exists(IO.Path.Combine(dir, "Riparazioni", codice, "foto.jpg")))
         End Using
     End Sub
 
