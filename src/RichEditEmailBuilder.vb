@@ -30,11 +30,14 @@ Public NotInheritable Class RichEditEmailBuilder
 
         ' Passing Me as the URI provider makes the export call CreateImageUri for each picture and
         ' CreateCssUri for stylesheets.
-        Dim result As String = (DirectCast(_richEditControl.Document, SubDocument)).GetHtmlText((DirectCast(_richEditControl.Document, SubDocument)).Range, Me)
-
-        ' The handler is attached only for this one export, so other exports from the control keep
-        ' their own options.
-        RemoveHandler _richEditControl.BeforeExport, AddressOf OnBeforeExport
+        Dim result As String
+        Try
+            result = (DirectCast(_richEditControl.Document, SubDocument)).GetHtmlText((DirectCast(_richEditControl.Document, SubDocument)).Range, Me)
+        Finally
+            ' The handler is attached only for this one export, so other exports from the control keep
+            ' their own options.
+            RemoveHandler _richEditControl.BeforeExport, AddressOf OnBeforeExport
+        End Try
         Return result
     End Function
 
@@ -82,7 +85,11 @@ Public NotInheritable Class RichEditEmailBuilder
             ' The temp file is deleted whether or not attaching it succeeded.
             System.IO.File.Delete(file)
         End Try
-        ' If attaching fails, guidcid stays empty and only the prefix is returned.
+        ' If attaching fails, the error is shown and only the prefix is returned; the message is
+        ' still built and sent without the picture.
+        If String.IsNullOrEmpty(guidcid) Then
+            DevExpress.XtraEditors.XtraMessageBox.Show(_email.LastErrorText)
+        End If
         Return ResourceStringResolver.GetString(358709540) & guidcid
     End Function
 End Class
