@@ -110,7 +110,7 @@ Public NotInheritable Class SalesReport
         '
         'AmountLabel
         '
-        Me.AmountLabel.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "CalculatedField1")})
+        Me.AmountLabel.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "Valore")})
         Me.AmountLabel.LocationFloat = New DevExpress.Utils.PointFloat(610.4167!, 0.0!)
         Me.AmountLabel.Name = "XrLabel5"
         Me.AmountLabel.Padding = New DevExpress.XtraPrinting.PaddingInfo(2, 2, 0, 0, 100.0!)
