@@ -128,7 +128,9 @@ Public NotInheritable Class SavedDocumentService
         '******************** pdf************
         Dim filePdfRichiesta As String = SavedDocumentService.BuildDocumentPath(objSavedDocTes)
         If (File.Exists(filePdfRichiesta)) Then
-            XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358658102), Path.GetFileName(filePdfRichiesta)), ResourceStringResolver.GetString(358658144), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            If XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358658102), Path.GetFileName(filePdfRichiesta)), ResourceStringResolver.GetString(358658144), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
+                Exit Sub
+            End If
         End If
 
         Startup.GetMainForm().ShowWaitForm()
@@ -148,6 +150,7 @@ Public NotInheritable Class SavedDocumentService
             FormEmailer.SetSubject(Path.GetFileNameWithoutExtension(filePdfRichiesta))
 
             ' A cancelled dialog sends nothing, but the PDF is still deleted below.
+            Startup.GetMainForm().CloseWaitForm()
             If FormEmailer.ShowDialog(Startup.GetMainForm()) = System.Windows.Forms.DialogResult.OK Then
                 Using sender As MailMan = MailSettings.CreateMailer()
                     ' Without a mailer the method returns at once. The Finally still disposes the
