@@ -60,7 +60,7 @@ Public NotInheritable Class ScheduleForm
             End If
         Catch ex As Exception
         Finally
-            Me.Scheduler.EndUpdate()
+            Me.Scheduler.WorkDays.EndUpdate()
         End Try
     End Sub
 
@@ -196,7 +196,9 @@ Public NotInheritable Class ScheduleForm
                 app.outSalone = Nothing
 
                 'popolo array di articoli
-                insertAppuntamentoArticoli(app)
+                If Me.xpoSessionTemp IsNot Nothing Then
+                    insertAppuntamentoArticoli(app)
+                End If
                 ' The items are attached before Save so the appointment and its item rows are
                 ' saved together in the same session.
                 app.Save()
@@ -367,6 +369,7 @@ Public NotInheritable Class ScheduleForm
         Finally
             ' Disposed in Finally so the dialog is released even when ShowDialog throws.
             app.Dispose()
+            xpoAppointmentsForLists_dropConnections()
         End Try
     End Sub
 #End Region
@@ -557,11 +560,9 @@ Public NotInheritable Class ScheduleForm
         style.CalendarHeaderVisible = False
         ' The printed day covers only the configured work hours.
         style.PrintTime = New TimeOfDayInterval(TimeSpan.Parse(GetWorkDayStart()), TimeSpan.Parse(GetWorkDayEnd()))
-        Me.Scheduler.ShowPrintPreview(style)
 
         Dim link As New PrintableComponentLink(New PrintingSystem())
         link.Component = Me.Scheduler
-        Me.Scheduler.PrintStyles.Add(style)
         Me.Scheduler.ActivePrintStyle = style
         link.ShowRibbonPreview(Me.Scheduler.LookAndFeel)
     End Sub
