@@ -186,8 +186,9 @@ Public NotInheritable Class SchemaUpdater
 	''' column leaves things as they are.
 	''' </summary>
 	Friend Shared Sub RemoveObsoleteColumn(ses As Session)
+		Dim toDispose As IDisposable() = Nothing
 		Try
-			Dim ssch = XpoDefault.GetConnectionProvider(ses.ConnectionString, AutoCreateOption.None)
+			Dim ssch = XpoDefault.GetConnectionProvider(ses.ConnectionString, AutoCreateOption.None, toDispose)
 
 			Dim sks = DirectCast(ssch, IDataStoreSchemaExplorer)
 			Dim TablesString = New String(0) {}
@@ -205,6 +206,12 @@ Public NotInheritable Class SchemaUpdater
 		Catch ex As Exception
 			If AppPaths.IsDebugMode() Then
 				Debugger.Break()
+			End If
+		Finally
+			If toDispose IsNot Nothing Then
+				For Each d As IDisposable In toDispose
+					d.Dispose()
+				Next
 			End If
 		End Try
 	End Sub
