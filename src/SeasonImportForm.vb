@@ -70,7 +70,7 @@ Public NotInheritable Class SeasonImportForm
                     esitoimportazione.Append(st.descrizione & " già presente nel database. <br>")
                 Catch ex As Exception
 
-                    esitoimportazione.Append(st.descrizione & " già presente nel database. <br>")
+                    esitoimportazione.Append(st.descrizione & " non importata: " & ex.Message & " <br>")
                     esiste = True
                 End Try
                 ' The source row is saved only after its season saved without an exception, so a
