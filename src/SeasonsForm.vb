@@ -50,8 +50,9 @@ Public NotInheritable Class SeasonsForm
     End Sub
 
     ''' <summary>
-    ''' Every save commits through _unitOfWork, then disposes it and clears it in Finally, so no
-    ''' unit of work carries over between saves. When none was prepared beforehand, a nested unit of
+    ''' Every save commits through _unitOfWork, then disposes it and clears it once the commit
+    ''' succeeds; after a failure it is kept for a retry from the same dialog and the caller releases
+    ''' it when the dialog closes. When none was prepared beforehand, a nested unit of
     ''' work is opened on the collection's session.
     ''' </summary>
     Friend Sub SaveSeason(ByRef d As BASE_ALL, ByRef ok As Boolean)
@@ -84,8 +85,10 @@ Public NotInheritable Class SeasonsForm
             Dim msg As New ErrorReporter("", ex, "")
             msg.ShowErrorDialog(True)
         Finally
-            _unitOfWork.Dispose()
-            _unitOfWork = Nothing
+            If ok Then
+                _unitOfWork.Dispose()
+                _unitOfWork = Nothing
+            End If
         End Try
 
     End Sub
@@ -106,6 +109,11 @@ Public NotInheritable Class SeasonsForm
                 End Try
             End If
         End Using
+
+        If _unitOfWork IsNot Nothing Then
+            _unitOfWork.Dispose()
+            _unitOfWork = Nothing
+        End If
 
     End Sub
 
@@ -133,6 +141,11 @@ Public NotInheritable Class SeasonsForm
                 End Try
             End If
         End Using
+
+        If _unitOfWork IsNot Nothing Then
+            _unitOfWork.Dispose()
+            _unitOfWork = Nothing
+        End If
 
     End Sub
 
@@ -213,6 +226,7 @@ Public NotInheritable Class SeasonsForm
     Private Sub personalizzaVISTA() Handles TopPanel.FlyoutCancelled
 
         GridView.ShowCustomization()
+        RemoveHandler GridView.HideCustomizationForm, AddressOf onCustomization_Hide
         AddHandler GridView.HideCustomizationForm, AddressOf onCustomization_Hide
 
     End Sub
