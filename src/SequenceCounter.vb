@@ -69,9 +69,10 @@ Friend NotInheritable Class SequenceCounter
                 If _Contatore Is Nothing Then
                     _Contatore = _Session.FindObject(Of Costanti)(Getfiltro())
                     If _Contatore Is Nothing Then
-                        ' A missing counter is created with Valore 1 but only flushed or committed
-                        ' by a later call. This call still reports 0.
+                        ' A missing counter is created with Valore 0 but only flushed or committed
+                        ' by a later call. This call reports 0.
                         Registra()
+                        _Contatore.Valore = 0
                         Return 0
                     End If
                 End If
