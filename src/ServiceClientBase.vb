@@ -172,6 +172,7 @@ Public Class ServiceClientBase
             End Try
 
             dataStream.Write(byteArray, 0, byteArray.Length)
+            dataStream.Close()
 
         End If
 
@@ -245,11 +246,9 @@ Public Class ServiceClientBase
 
         End If
 
-        Using ms As MemoryStream = New MemoryStream(bytes)
+        Dim ms As MemoryStream = New MemoryStream(bytes)
 
-            Return Image.FromStream(ms)
-
-        End Using
+        Return Image.FromStream(ms)
 
     End Function
 
