@@ -26,7 +26,7 @@ Public NotInheritable Class SettingsForm
     End Sub
 
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
-        chkFields()
+        If Not chkFields() AndAlso (String.IsNullOrEmpty(KeyEdit.Text) OrElse String.IsNullOrEmpty(SecretEdit.Text) OrElse String.IsNullOrEmpty(HostEdit.Text)) Then Return
         EndpointProvider.SetTitle(CStr(TitleEdit.EditValue))
         EndpointProvider.SetDescription(CStr(DescriptionEdit.EditValue))
         EndpointProvider.SetCaption(CStr(CaptionEdit.EditValue))
