@@ -110,7 +110,7 @@ Partial Public NotInheritable Class SettingsForm2
         Me.MaskedTextEdit.Location = New System.Drawing.Point(12, 28)
         Me.MaskedTextEdit.Name = "txtPercorsoCartellaDati"
         Me.MaskedTextEdit.Properties.Mask.EditMask = "N00"
-        Me.MaskedTextEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
+        Me.MaskedTextEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.None
         Me.MaskedTextEdit.Size = New System.Drawing.Size(293, 20)
         Me.MaskedTextEdit.StyleController = Me.LayoutControl
         Me.MaskedTextEdit.TabIndex = 4
