@@ -18,6 +18,10 @@ Partial Public NotInheritable Class SiteEditForm
         Me.siteRecord = row
         Me.Validator = x_callback
 
+        ' setta sessione
+        Me.DataSession = row.Session
+        Me.SiteCollection.Session = Me.DataSession
+
         If row.idCliente Is Nothing Then
             ' nuovo
             Me.LoadCustomers()
