@@ -177,6 +177,9 @@ Public Class SizeForm
         ' The edit uses its own UnitOfWork and a copy loaded by key, so cancelling the dialog
         ' leaves the grid's objects untouched. Because the field is now set, TrySave commits this
         ' unit directly instead of nesting one.
+        If testateUowNestedMantainer IsNot Nothing Then
+            testateUowNestedMantainer.Dispose()
+        End If
         testateUowNestedMantainer = New UnitOfWork
 
         Dim datoEdit As taglia = testateUowNestedMantainer.GetObjectByKey(Of taglia)(dato.gid)
@@ -196,6 +199,10 @@ Public Class SizeForm
             Finally
                 fed.Dispose()
             End Try
+        End If
+        If testateUowNestedMantainer IsNot Nothing Then
+            testateUowNestedMantainer.Dispose()
+            testateUowNestedMantainer = Nothing
         End If
     End Sub
 

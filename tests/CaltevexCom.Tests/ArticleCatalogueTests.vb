@@ -66,28 +66,39 @@ Public Class ArticleCatalogueTests
     End Sub
 
     ' Sizes page (New), behind its demo limit (the size window the New button opens once the count of sizes allows it, saved
-    ' through the page): the size typed under the size system picked is saved.
+    ' through the page): the size typed under the size system picked is saved; an edit of a stored size cancelled on the page
+    ' before it is not saved with it.
     <Fact>
     Public Sub NewSizeIsSavedBehindTheDemoLimit()
         UseFreshStore()
         Using uow As New UnitOfWork()
             Dim sizes As New tgSistema(uow) With {.gid = Guid.NewGuid, .descrizione = "EU"}
+            Dim stored As New taglia(uow) With {.gid = Guid.NewGuid, .descrizione = "XL", .sistema = sizes}
             uow.CommitChanges()
         End Using
-        Using answers = AnswerMessages(), page As New SizeForm()
-            Using f As New SizeEditForm(New taglia(page.GetDataSession()) With {.gid = Guid.Empty}, AddressOf page.TrySave, Nothing)
-                OnDialog(Of SizeEditForm)(Sub(d)
-                                              EditWindowFieldsTests.Typed(d.CodeEdit, "M")
-                                              d.ParentLookUp.ItemIndex = 0
-                                              d.ParentLookUp.DoValidate()
-                                              d.ConfirmDialog()
-                                          End Sub)
-                Assert.Equal(DialogResult.OK, f.ShowDialog())
-            End Using
+        Using answers = AnswerMessages()
+            Dim page As New SizeForm()
+            OnPage(page, Sub(bar)
+                             OnDialog(Of SizeEditForm)(Sub(d)
+                                                           EditWindowFieldsTests.Typed(d.CodeEdit, "L")
+                                                           d.CancelDialog()
+                                                       End Sub)
+                             bar.ThirdButton.PerformClick()
+                             Using f As New SizeEditForm(New taglia(page.GetDataSession()) With {.gid = Guid.Empty}, AddressOf page.TrySave, Nothing)
+                                 OnDialog(Of SizeEditForm)(Sub(d)
+                                                               EditWindowFieldsTests.Typed(d.CodeEdit, "M")
+                                                               d.ParentLookUp.ItemIndex = 0
+                                                               d.ParentLookUp.DoValidate()
+                                                               d.ConfirmDialog()
+                                                           End Sub)
+                                 Assert.Equal(DialogResult.OK, f.ShowDialog())
+                             End Using
+                         End Sub)
         End Using
         Using uow As New UnitOfWork()
-            Dim size = Assert.Single(New XPCollection(Of taglia)(uow))
-            Assert.Equal({"M", "EU"}, {size.descrizione, size.sistema.descrizione})
+            Dim sizes = New XPCollection(Of taglia)(uow).OrderBy(Function(t) t.descrizione).ToList()
+            Assert.Equal({"M", "XL"}, sizes.Select(Function(t) t.descrizione))
+            Assert.Equal("EU", sizes(0).sistema.descrizione)
         End Using
     End Sub
 
