@@ -74,8 +74,9 @@ Partial Public NotInheritable Class SpreadsheetDialog
                 Return
             End If
             DialogResult = System.Windows.Forms.DialogResult.Cancel
+            Return
         End If
-        ' Reached after a save or a confirmed close; the caller receives OK.
+        ' Reached only after a save; the caller receives OK.
         DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
