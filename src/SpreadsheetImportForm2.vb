@@ -115,7 +115,7 @@ Public Class SpreadsheetImportForm2
             conn.CreateObjectTypeRecords()
             ' The designer Session is replaced, so both collections must be re-pointed and
             ' reloaded or they would keep reading the disposed one.
-            Session.Dispose()
+            If Session IsNot Nothing Then Session.Dispose()
             Session = Nothing
             Session = New DevExpress.Xpo.Session(dataLayer)
             Session.Connect()
