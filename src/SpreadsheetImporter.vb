@@ -614,7 +614,7 @@ Public NotInheritable Class SpreadsheetImporter
                 If API_PRODUTTORE.Source.indice = -9 Then
                     codice = API_PRODUTTORE.valoreFisso
                 Else
-                    codice = r(API_PRODUTTORE.Source.indice).Value.TextValue
+                    codice = If(r(API_PRODUTTORE.Source.indice).Value.TextValue, String.Empty)
                 End If
 
                 If ProdottiGuidAL.ContainsKey(codice) Then
@@ -666,7 +666,7 @@ Public NotInheritable Class SpreadsheetImporter
                 If API_MERCE.Source.indice = -9 Then
                     merceo = API_MERCE.valoreFisso
                 Else
-                    merceo = r(API_MERCE.Source.indice).Value.TextValue
+                    merceo = If(r(API_MERCE.Source.indice).Value.TextValue, String.Empty)
                 End If
 
                 If MerceologicheGuidAL.ContainsKey(merceo) Then
@@ -1072,7 +1072,11 @@ Public NotInheritable Class SpreadsheetImporter
                 End If
             Else
 
-                strCodice = r(ArtCod_map.Source.indice).Value.TextValue
+                If r(ArtCod_map.Source.indice).Value.IsNumeric Then
+                    strCodice = r(ArtCod_map.Source.indice).Value.NumericValue.ToString()
+                Else
+                    strCodice = r(ArtCod_map.Source.indice).Value.TextValue
+                End If
             End If
             '=========================================================
             Dim PercIVAArticolo As ClientFieldMap = _XPColl.Session.FindObject(Of ClientFieldMap)(CriteriaOperator.Parse("api=?", ResourceStringResolver.GetString(358691825)))
@@ -1109,7 +1113,7 @@ Public NotInheritable Class SpreadsheetImporter
             ' dialog is shown. Yes moves on to the next row.
             If BaseCodIVA Is Nothing Then
                 Dim strrmex As String = String.Empty
-                If ivaIndex = -9 Then
+                If PercIVAArticolo.Source Is Nothing OrElse ivaIndex = -9 Then
                     strrmex = String.Format("Non è stata trovata nessuna percentuale per il codice IVA {0}. Selezionarne un'altra?", PercIVAArticolo.valoreFisso, ResourceStringResolver.GetString(358635765))
 
                 Else
