@@ -159,6 +159,10 @@ Public NotInheritable Class StaffListForm
                 End Try
             End If
         End Using
+        If myUow IsNot Nothing Then
+            myUow.Dispose()
+            myUow = Nothing
+        End If
     End Sub
 
     Private Sub TopPanel_Delete() Handles TopPanel.FourthButtonClicked
@@ -236,6 +240,7 @@ Public NotInheritable Class StaffListForm
 
     Private Sub TopPanel_Settings() Handles TopPanel.FlyoutCancelled
         Me.GridView.ShowCustomization()
+        RemoveHandler Me.GridView.HideCustomizationForm, AddressOf Me.OnCustomizationClosed
         AddHandler Me.GridView.HideCustomizationForm, AddressOf Me.OnCustomizationClosed
     End Sub
 
