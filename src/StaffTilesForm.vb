@@ -21,7 +21,7 @@ Public NotInheritable Class StaffTilesForm
         ' The designer must not open a session or query staff.
         If DesignMode Then Return
         session = New Session
-        staffs = New XPCollection(Of staff)(session, DevExpress.Data.Filtering.CriteriaOperator.Parse("deleted=?", True))
+        staffs = New XPCollection(Of staff)(session, DevExpress.Data.Filtering.CriteriaOperator.Parse("deleted=?", False))
         Dim tmpTiles As New List(Of Tile)
         For Each c In staffs
             Dim tile As New Tile()
@@ -45,6 +45,13 @@ Public NotInheritable Class StaffTilesForm
             tmpTiles.Add(tile)
         Next
         TileContainer.Items.AddRange(tmpTiles)
+    End Sub
+
+    Private Sub StaffPicker_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If session IsNot Nothing Then
+            session.Dispose()
+            session = Nothing
+        End If
     End Sub
 
     Private Function GetContrastiveColor(ByVal color As Color) As Color

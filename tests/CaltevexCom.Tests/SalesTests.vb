@@ -491,6 +491,26 @@ Public Class SalesTests
         End Sub)
     End Sub
 
+    ' Job: the till's operator button offers a tile for each operator still in use, not for one deleted.
+    <Fact>
+    Public Sub OperatorButtonOffersTheOperatorsInUse()
+        WithTill(Sub(till, dir)
+            Dim anna As Guid
+            Using uow As New UnitOfWork()
+                anna = New staff(uow) With {.gid = Guid.NewGuid(), .nome = "Anna", .attivo = True}.gid
+                Dim gone As New staff(uow) With {.gid = Guid.NewGuid(), .nome = "Bruno", .deleted = True}
+                uow.CommitChanges()
+            End Using
+            till.logoButton.PerformClick()
+            Application.DoEvents()
+            Try
+                Assert.Equal({anna}, till.thirdFlyoutContent.TileContainer.Items.Cast(Of DevExpress.XtraBars.Docking2010.Views.WindowsUI.BaseTile)().Select(Function(t) CType(t.Tag, Guid)))
+            Finally
+                till.GetFlyoutPanel().Dispose()
+            End Try
+        End Sub)
+    End Sub
+
     ' Job: a cash movement from the till's actions (its "?" item's flyout) is recorded for this workstation, in or out.
     <Fact>
     Public Sub CashMovementFromTheTillActionsIsRecordedForTheWorkstation()
