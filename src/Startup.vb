@@ -602,6 +602,7 @@ fnd:
         DL = XpoDefault.GetDataLayer(_a, DevExpress.Xpo.DB.AutoCreateOption.DatabaseAndSchema)
 
         'Crea session Xpo
+        Using DL
         Using X As New Session(DL)
 
             X.UpdateSchema(GetType(articolo).Assembly)
@@ -631,6 +632,7 @@ fnd:
             ElectronicInvoiceExporter.SeedPaymentTypes(X)
             ElectronicInvoiceExporter.SeedInvoiceTypes(X)
 
+        End Using
         End Using
 
     End Sub
