@@ -163,6 +163,11 @@ Public NotInheritable Class StatisticalGroupForm
 
         End Using
 
+        If _uow IsNot Nothing Then
+            _uow.Dispose()
+            _uow = Nothing
+        End If
+
     End Sub
 
     Private Sub doOnDelete() Handles TopPanel.FourthButtonClicked
@@ -253,6 +258,7 @@ Public NotInheritable Class StatisticalGroupForm
     Private Sub doOnCustomize() Handles TopPanel.FlyoutCancelled
         GridView.ShowCustomization()
 
+        RemoveHandler GridView.HideCustomizationForm, AddressOf OnHideCustomization
         AddHandler GridView.HideCustomizationForm, AddressOf OnHideCustomization
     End Sub
 

@@ -146,8 +146,8 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
-    ' Statistical groups page (New): the code typed in the group's window is saved and the group is in the page's list right
-    ' after OK.
+    ' Statistical groups page (New, Edit): the code typed in the group's window is saved and the group is in the page's list
+    ' right after OK; an edit cancelled then is not saved by the next new group.
     <Fact>
     Public Sub NewStatisticalGroupIsSavedAndListed()
         UseFreshStore()
@@ -160,10 +160,21 @@ Public Class ArticleCatalogueTests
                                                          End Sub)
                          bar.FirstButton.PerformClick()
                          listed.AddRange(Enumerable.Range(0, page.GridView.RowCount).Select(Function(i) CType(page.GridView.GetRow(i), gruppoStatistico).codice))
+                         page.GridView.FocusedRowHandle = 0
+                         OnDialog(Of StatisticGroupForm)(Sub(f)
+                                                             EditWindowFieldsTests.Typed(f.NameEdit, "G9")
+                                                             f.CancelDialog()
+                                                         End Sub)
+                         bar.ThirdButton.PerformClick()
+                         OnDialog(Of StatisticGroupForm)(Sub(f)
+                                                             EditWindowFieldsTests.Typed(f.NameEdit, "G2")
+                                                             f.ConfirmDialog()
+                                                         End Sub)
+                         bar.FirstButton.PerformClick()
                      End Sub)
         Assert.Equal({"G1"}, listed)
         Using uow As New UnitOfWork()
-            Assert.Equal("G1", Assert.Single(New XPCollection(Of gruppoStatistico)(uow)).codice)
+            Assert.Equal({"G1", "G2"}, New XPCollection(Of gruppoStatistico)(uow).Select(Function(g) g.codice).OrderBy(Function(c) c))
         End Using
     End Sub
 
