@@ -156,6 +156,9 @@ Public NotInheritable Class StockMovementForm
                     FV.impostaArticolo(row_articolo)
                     If FV.ShowDialog(Startup.GetMainForm()) = System.Windows.Forms.DialogResult.OK Then
                         Me.ArticleLookUp.EditValue = Nothing
+                    Else
+                        Me.articoloSelezionato = Nothing
+                        Me.Aggiornamento_txt()
                     End If
                     Exit Sub
                 Finally
