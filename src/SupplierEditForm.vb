@@ -25,8 +25,9 @@ Public NotInheritable Class SupplierEditForm
         ' the path without a Validator, ConfirmDialog assigns idFornitore again from Increment.
         If dbc.gid = Guid.Empty Then
             Me.Text = My.Resources.frmGestionale_InsertTitle
-            Dim counter As New SequenceCounter(Me.DataSession.DataLayer, StringLookup.FetchTextOne(), StringLookup.FetchTextTwo(), Guid.Empty)
-            Me.supplier.idFornitore = counter.GetValuePlusOne(False)
+            Using counter As New SequenceCounter(Me.DataSession.DataLayer, StringLookup.FetchTextOne(), StringLookup.FetchTextTwo(), Guid.Empty)
+                Me.supplier.idFornitore = counter.GetValuePlusOne(False)
+            End Using
             Me.SetDateCaptions(Date.Now, Date.Now)
             Me.Icon = DevExpress.Utils.ResourceImageHelper.CreateIconFromResourcesEx("NegozioFacile.Resources.vimgsp.ico", GetType(ToolbarForm).Assembly)
         Else
