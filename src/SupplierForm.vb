@@ -168,6 +168,7 @@ Public NotInheritable Class SupplierForm : Inherits PageHostControl
         If fre IsNot Nothing Then
             ' Edits go through a separate unit of work, so changes made in the dialog stay out of
             ' the grid's objects until SaveSupplier commits them.
+            If unitOfWork_nestedForm IsNot Nothing Then unitOfWork_nestedForm.Dispose()
             unitOfWork_nestedForm = New UnitOfWork
             Dim salvato As fornitore = unitOfWork_nestedForm.GetObjectByKey(Of fornitore)(fre.gid)
             ' If the supplier can no longer be found by its key, the dialog is not shown.
@@ -191,6 +192,10 @@ Public NotInheritable Class SupplierForm : Inherits PageHostControl
                 Finally
                     fc.Dispose()
                 End Try
+            End If
+            If unitOfWork_nestedForm IsNot Nothing Then
+                unitOfWork_nestedForm.Dispose()
+                unitOfWork_nestedForm = Nothing
             End If
         Else
             XtraMessageBox.Show(ResourceStringResolver.GetString(358734557), ResourceStringResolver.GetString(358734396), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -255,6 +260,7 @@ Public NotInheritable Class SupplierForm : Inherits PageHostControl
         GridView.ShowCustomization()
         ' When the customization form closes, stopLayout saves the layout and then detaches
         ' itself.
+        RemoveHandler GridView.HideCustomizationForm, AddressOf stopLayout
         AddHandler GridView.HideCustomizationForm, AddressOf stopLayout
 
     End Sub
