@@ -493,6 +493,10 @@ Public NotInheritable Class SupplierPriceImportForm
                         Dim netPrice As Decimal = New Decimal(-1, -1, -1, True, 0)
                         Dim grossPrice As Decimal = New Decimal(-1, -1, -1, True, 0)
 
+                        If netPriceMap.Source Is Nothing AndAlso grossPriceMap.Source Is Nothing Then
+                            Continue For
+                        End If
+
                         ' A mapped net column takes precedence; the gross column is used to derive
                         ' the net only when no net column is mapped.
                         If netPriceMap.Source IsNot Nothing Then
@@ -657,7 +661,7 @@ Public NotInheritable Class SupplierPriceImportForm
                                 targetRow.CopyFrom(Spreadsheet.ActiveWorksheet.Rows.Item(sourceIndex))
                             Catch
                                 'imposta le righe correttamente, in questo caso copia riga a riga
-                                For columnIndex As Integer = 0 To fileColumns.Count - 1
+                                For columnIndex As Integer = 0 To usedRange.ColumnCount - 1
                                     Try
                                         'prende la colonna dal file originale
                                         targetRow(columnIndex).CopyFrom(Spreadsheet.ActiveWorksheet.Rows.Item(sourceIndex)(columnIndex))
