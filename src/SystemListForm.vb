@@ -249,7 +249,11 @@ Public NotInheritable Class SystemListForm
         Dim sing As tgSistema = DirectCast(sessioneWindow.GetObjectByKey(Of tgSistema)(singola.gid), tgSistema)
 
         ' The record may no longer exist under that key; in that case nothing opens.
-        If (sing Is Nothing) Then Exit Sub
+        If (sing Is Nothing) Then
+            sessioneWindow.Dispose()
+            sessioneWindow = Nothing
+            Exit Sub
+        End If
 
         Dim HD As New SystemEditForm(sing, AddressOf SaveEntity)
         Dim ris As DialogResult
@@ -267,6 +271,10 @@ Public NotInheritable Class SystemListForm
             End If
         Finally
             HD.Dispose()
+            If sessioneWindow IsNot Nothing Then
+                sessioneWindow.Dispose()
+                sessioneWindow = Nothing
+            End If
         End Try
 
     End Sub
@@ -326,8 +334,8 @@ Public NotInheritable Class SystemListForm
 
         Me.GridView.SaveLayoutToRegistry(AppPaths.BuildTitle("griglia_gestione_listini_file_registro"))
 
-        ' The handler is removed only after a save. On the early exits above it stays attached and
-        ' runs again the next time customisation closes.
+        ' The handler is removed only after a save. On the early exits above it stays attached until
+        ' the next customisation detaches and attaches it again.
         RemoveHandler Me.GridView.HideCustomizationForm, AddressOf overDef
 
     End Sub
@@ -337,6 +345,7 @@ Public NotInheritable Class SystemListForm
         Me.GridView.ShowCustomization()
 
         ' The layout is saved when the customisation form is closed.
+        RemoveHandler Me.GridView.HideCustomizationForm, AddressOf overDef
         AddHandler Me.GridView.HideCustomizationForm, AddressOf overDef
 
     End Sub
@@ -378,11 +387,11 @@ Public NotInheritable Class SystemListForm
             WebCatalogSync.SyncWithWebCatalog(selRow)
             ' The row is reloaded so it shows whatever the catalogue sync changed.
             selRow.Session.Reload(selRow)
+
+            Startup.WriteLogWithResult(IT_string.inventcomplfin, clsWLog.LogLevel.successo)
         Catch ex As Exception
             Dim exc As New ErrorReporter("Errore ricaricamento dati su classificazione down!", ex, Me.Name)
             exc.SendReport()
-
-            Startup.WriteLogWithResult(IT_string.inventcomplfin, clsWLog.LogLevel.successo)
         End Try
 
 
