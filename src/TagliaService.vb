@@ -10,7 +10,7 @@ Public NotInheritable Class TagliaService
     Public Shared Function nextID() As Integer
         Try
             Using xpoSession As Session = New Session
-                Return Integer.Parse(CStr(xpoSession.Evaluate(Of taglia)(CriteriaOperator.Parse("Max(Oid)"), Nothing)))
+                Return Integer.Parse(CStr(xpoSession.Evaluate(Of taglia)(CriteriaOperator.Parse("Max(Oid)"), Nothing))) + 1
             End Using
         Catch
             Return 6
@@ -117,8 +117,8 @@ Public NotInheritable Class TagliaService
             rr = Newtonsoft.Json.JsonConvert.DeserializeObject(Of CaltevexCom.clsRisultatoOperazione)(sss)
         Catch ex As Exception
             Dim log As New CaltevexCom.clsWLog
-            ' An HTML reply returns without logging; either way rr keeps its earlier value,
-            ' Nothing or the system's sync result.
+            rr = Nothing
+            ' An HTML reply returns without logging; either way Nothing is returned.
             If sss.StartsWith("<html>") Then
                 Return rr
             Else
@@ -155,7 +155,7 @@ Public NotInheritable Class TagliaService
             If rr.portalResult = "OK" Then
                 Startup.WriteLogWithResult("I dati sono stati registrati con successo sul repository del web.", CaltevexCom.clsWLog.LogLevel.Success)
                 If rr.idWC > 0 Then
-                    Startup.WriteLogWithResult(String.Format(actionCode, curObj.descrizione, rr.idWC), CaltevexCom.clsWLog.LogLevel.Success)
+                    Startup.WriteLogWithResult(String.Format(actionCode & " della taglia ""{0}"" completato, ID web {1}.", curObj.descrizione, rr.idWC), CaltevexCom.clsWLog.LogLevel.Success)
                 Else
                     Startup.WriteLogWithResult("Repository locale e web disallineati. Messaggio di salvataggio sul server: " & rr.WCmessage, CaltevexCom.clsWLog.LogLevel.Failure)
                 End If
