@@ -167,7 +167,7 @@ PROSEGUI:
         ' call
         i_out = LoadValue(peNOMEinilNOMEsezione, New Object)
         ' result
-        If i_out Is Nothing Then Return Guid.Empty
+        If i_out Is Nothing Then Return e
         ' -----------------------------------
         Dim encoding As New UTF8Encoding
         ' The Guid is stored as text (see SaveGuid). New Guid throws FormatException if the bytes
