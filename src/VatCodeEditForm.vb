@@ -83,7 +83,7 @@ Public NotInheritable Class VatCodeEditForm
                 End With
                 Me.DialogResult = DialogResult.OK
             Catch
-                Me.codiceIvaCorrente.gid = Guid.NewGuid
+                Me.codiceIvaCorrente.gid = Nothing
                 DevExpress.XtraEditors.XtraMessageBox.Show("E' avvenuto un errore durante il salvataggio dei dati.")
             End Try
         End If
