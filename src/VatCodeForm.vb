@@ -166,9 +166,11 @@ Public NotInheritable Class VatCodeForm
                     Me.XpoCollectionSource1.Reload()
                 End Try
             Else
-                mSession.RollbackTransaction() 'Rollback modifiche
-                mSession.Dispose()
-                mSession = Nothing
+                If mSession IsNot Nothing Then
+                    mSession.RollbackTransaction() 'Rollback modifiche
+                    mSession.Dispose()
+                    mSession = Nothing
+                End If
             End If
         Finally
             f.Dispose()
@@ -267,6 +269,7 @@ Public NotInheritable Class VatCodeForm
     Private Sub evtLayoutCustomization() Handles TopPanel.FlyoutCancelled
         Me.GridView1.ShowCustomization()
         ' The layout is saved when the customization form closes.
+        RemoveHandler GridView1.HideCustomizationForm, AddressOf evtSaveLayout
         AddHandler GridView1.HideCustomizationForm, AddressOf evtSaveLayout
     End Sub
 
