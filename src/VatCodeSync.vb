@@ -52,7 +52,7 @@ Public NotInheritable Class VatCodeSync
             If ris.StartsWith("<br") Then
                 Return RES_OP
             Else
-                Startup.WriteLogWithResult("problemi invio codice IVA al sito (errmsg:", CaltevexCom.clsWLog.LogLevel.err)
+                Startup.WriteLogWithResult("problemi invio codice IVA al sito (errmsg:" & ex.Message & ")", CaltevexCom.clsWLog.LogLevel.err)
                 Return RES_OP
             End If
 
@@ -63,8 +63,6 @@ Public NotInheritable Class VatCodeSync
         If RES_OP IsNot Nothing AndAlso RES_OP.rid <> Guid.Empty Then
 
             REM se ci ho fatto un update con i dati finali del servizio web salvo il rid qui, altrimenti salvero il rid sul servizio principale
-            d.Session.Reload(d)
-
             Using nuow As New DevExpress.Xpo.UnitOfWork
                 Startup.WriteLogWithResult("salvo rid inviato da portale in codice IVA", CaltevexCom.clsWLog.LogLevel.info)
                 ' The write goes through a separate unit of work that loads the rate again by gid.
@@ -85,6 +83,7 @@ Public NotInheritable Class VatCodeSync
                 End If
 
             End Using
+            d.Session.Reload(d)
         End If
 
 
