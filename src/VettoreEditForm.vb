@@ -111,6 +111,8 @@ Public NotInheritable Class VettoreEditForm
 
                                 CountryEdit.ClosePopup()
                                 Modificato = True
+                                e.DisplayValue = nuovo.descrizione
+                                e.Handled = True
                             End If
 
                         Catch ex As Exception
