@@ -171,7 +171,7 @@ Partial Class VettoreListForm
         Me.RepositoryItemLookUpEdit1.DataSource = Me.NazioniCollection
         Me.RepositoryItemLookUpEdit1.DisplayMember = "descrizione"
         Me.RepositoryItemLookUpEdit1.Name = "RepositoryItemLookUpEdit1"
-        Me.RepositoryItemLookUpEdit1.ValueMember = "dataCreazione"
+        Me.RepositoryItemLookUpEdit1.ValueMember = "This"
         '
         'NazioniCollection
         '
