@@ -120,6 +120,9 @@ Public NotInheritable Class VettoreListForm
             changed = True
         Catch ex As ConstraintViolationException
             XtraMessageBox.Show(ResourceStringResolver.GetString(358996722), ResourceStringResolver.GetString(358649061), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If isNew Then
+                b.gid = Guid.Empty
+            End If
         Catch ex As Exception
             Dim es As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
             es.ShowErrorDialog(False)
@@ -188,9 +191,11 @@ Public NotInheritable Class VettoreListForm
                     es.ShowErrorDialog(False)
                 End Try
             Else
-                uow.RollbackTransaction()
-                uow.Dispose()
-                uow = Nothing
+                If uow IsNot Nothing Then
+                    uow.RollbackTransaction()
+                    uow.Dispose()
+                    uow = Nothing
+                End If
             End If
         Finally
             ef.Dispose()
@@ -255,12 +260,13 @@ Public NotInheritable Class VettoreListForm
         End If
         GridView1.SaveLayoutToRegistry(AppPaths.BuildTitle(_layoutKey))
         ' The handler is removed only after a successful save. On an early return it stays
-        ' attached and runs on the next close.
+        ' attached until ShowCustomization detaches and attaches it again.
         RemoveHandler GridView1.HideCustomizationForm, AddressOf OnCustomizationFormHidden
     End Sub
 
     Private Sub ShowCustomization() Handles TopPanel.FlyoutCancelled
         GridView1.ShowCustomization()
+        RemoveHandler GridView1.HideCustomizationForm, AddressOf OnCustomizationFormHidden
         AddHandler GridView1.HideCustomizationForm, AddressOf OnCustomizationFormHidden
     End Sub
 
