@@ -313,7 +313,7 @@ Public NotInheritable Class ViewHelpers
         ' A negative setting leaves the column's format as it was.
         If DecimPriceINV_ >= 0 Then
             column.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            column.DisplayFormat.FormatString = "0.00##" & CStr(CInt(DecimPriceINV_))
+            column.DisplayFormat.FormatString = "F" & CStr(CInt(DecimPriceINV_))
         End If
     End Sub
 
