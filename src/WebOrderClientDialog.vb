@@ -52,6 +52,10 @@ Public Class WebOrderClientDialog
     End Function
 
     Private Sub WebOrderClientDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If weOrdine Is Nothing Then
+            DialogResult = System.Windows.Forms.DialogResult.Cancel
+            Return
+        End If
         ' A web customer that is already linked is preselected, and its selection is locked.
         If Not wePersistent Is Nothing AndAlso Not wePersistent.idCliente Is Nothing Then
             ClientLookup.EditValue = wePersistent.idCliente.gid
@@ -65,12 +69,16 @@ Public Class WebOrderClientDialog
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358959543), ResourceStringResolver.GetString(358651428))
             Return
         End If
+        If wePersistent Is Nothing Then
+            Return
+        End If
 
         Using uow2 = New DevExpress.Xpo.Session
             Dim A1 = uow2.GetObjectByKey(Of CALTEVEX.COM.dati.cliente)(ClientLookup.EditValue)
             If A1 Is Nothing Then
                 Dim x = New ErrorReporter(ResourceStringResolver.GetString(358751448), Nothing, ResourceStringResolver.GetString(358959507))
                 x.ShowErrorDialog(True)
+                Return
             End If
             ' Uses a separate Session and reloads the web customer from the database before
             ' assigning the link.
@@ -83,6 +91,9 @@ Public Class WebOrderClientDialog
     End Sub
 
     Private Sub CreateClientButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateClientButton.Click
+        If wePersistent Is Nothing Then
+            Return
+        End If
         Dim wiclienti As New dati.cliente(Session)
         ' With no azienda, the web names fill the two description fields; otherwise azienda is the
         ' description and the names form the reference name.
