@@ -160,6 +160,7 @@ Public NotInheritable Class WebOrderDocumentService
 
         If InvoiceController.ValidateClient(m_order.cliente, MSG) = False Then
             XtraMessageBox.Show(MSG, ResourceStringResolver.GetString(358697003), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            FreeTempSession()
 
             Return False
         End If
@@ -179,7 +180,7 @@ Public NotInheritable Class WebOrderDocumentService
                         Dim tmp As webOrdine
                         Try
                             ' Same single retry as for invoices, but a second failure here reaches
-                            ' the outer Catch, which shows nothing.
+                            ' the outer Catch, which reports it.
                             UpdateOrder(.GetDocumentGid(), ResourceStringResolver.GetString(358639838))
                         Catch
                             tmp = m_session.GetObjectByKey(Of webOrdine)(m_order.gid)
@@ -213,7 +214,9 @@ Public NotInheritable Class WebOrderDocumentService
                     End If
                 End With
             End Using
-        Catch
+        Catch ex As Exception
+            Dim err As New ErrorReporter(ResourceStringResolver.GetString(358697133), ex, ResourceStringResolver.GetString(358697215))
+            err.ShowErrorDialog(True)
         Finally
             FreeTempSession()
         End Try
@@ -286,7 +289,7 @@ Public NotInheritable Class WebOrderDocumentService
 
                 If AffiliateCommissions.ReadBoolSetting() = True Then
                     ' A commission is recorded only when the customer was referred by someone.
-                    If m_order.cliente.presentatoDa Is Nothing = False Then AffiliateCommissions.RecordAffiliateCommission(doc)
+                    If IsNothing(m_order.cliente) = False AndAlso m_order.cliente.presentatoDa Is Nothing = False Then AffiliateCommissions.RecordAffiliateCommission(doc)
                 End If
             End If
         End Using
