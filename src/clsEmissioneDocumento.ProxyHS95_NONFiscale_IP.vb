@@ -6,7 +6,7 @@ Imports CALTEVEX.COM.dati
 #Region "Proxy Host Server formato NON Fiscale"
 ''' <summary>
 ''' Sends text commands to a network receipt printer over raw TCP. Each print method opens its own
-''' connection. Host and port are read once, in New, so SetHost and SetPort only affect instances
+''' connection. Host and port are read in New, so SetHost and SetPort only affect instances
 ''' created afterwards.
 ''' </summary>
 Friend NotInheritable Class ReceiptPrinter2
@@ -21,13 +21,15 @@ Friend NotInheritable Class ReceiptPrinter2
         _ip = GetHost()
         _port = GetPort()
 
-        ' _ip already holds the blank value read above, so an address saved in this dialog is only
-        ' used by a new instance.
+        ' When no host is stored, the settings dialog is shown and host and port are read again, so
+        ' an address saved in this dialog is used by this instance.
         If String.IsNullOrWhiteSpace(_ip) Then
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358713405), ResourceStringResolver.GetString(358713408))
             Using salvaIP As New SettingsForm2
                 salvaIP.ShowDialog()
             End Using
+            _ip = GetHost()
+            _port = GetPort()
         End If
 
     End Sub
