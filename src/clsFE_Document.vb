@@ -53,12 +53,13 @@ Public Class clsFE_Document
     End Sub
 
     ''' <summary>
-    ''' Me.New loads the file before _SDI_ID is assigned, so caricaFile's SetNote sees the previous
-    ''' (empty) value, not sdi_id.
+    ''' Me.New loads the file before _SDI_ID is assigned, so the protocol record's note is set again
+    ''' with sdi_id once it is stored.
     ''' </summary>
     Sub New(fullPath As String, sdi_id As String)
         Me.New(fullPath)
         _SDI_ID = sdi_id
+        If _registroprotocollo IsNot Nothing Then _registroprotocollo.SetNote(_SDI_ID)
     End Sub
 
     ''' <summary>
@@ -285,33 +286,33 @@ Public Class clsFE_Document
             XMLparser.I = i
             Dim ele As New clsFE_DatiRiepilogo()
 
-            stagname = "AliquotaIVA"
+            stagname = "DatiRiepilogo[i]|AliquotaIVA"
             If XMLparser.HasChildWithTag(stagname) Then
                 ele.AliquotaIVA = DateFormatter.FromStrToCurr(XMLparser.GetChildContent(stagname))
             End If
 
 
-            stagname = "ImponibileImporto"
+            stagname = "DatiRiepilogo[i]|ImponibileImporto"
             If XMLparser.HasChildWithTag(stagname) Then
                 ele.imponibileImporto = DateFormatter.FromStrToCurr(XMLparser.GetChildContent(stagname))
             End If
 
-            stagname = "Imposta"
+            stagname = "DatiRiepilogo[i]|Imposta"
             If XMLparser.HasChildWithTag(stagname) Then
                 ele.imposta = DateFormatter.FromStrToCurr(XMLparser.GetChildContent(stagname))
             End If
 
-            stagname = "EsigibilitaIVA"
+            stagname = "DatiRiepilogo[i]|EsigibilitaIVA"
             If XMLparser.HasChildWithTag(stagname) Then
                 ele.esigibilitaIVA = XMLparser.GetChildContent(stagname)
             End If
 
-            stagname = "Natura"
+            stagname = "DatiRiepilogo[i]|Natura"
             If XMLparser.HasChildWithTag(stagname) Then
                 ele.Natura = XMLparser.GetChildContent(stagname)
             End If
 
-            stagname = "RiferimentoNormativo"
+            stagname = "DatiRiepilogo[i]|RiferimentoNormativo"
             If XMLparser.HasChildWithTag(stagname) Then
                 ele.riferimentoNormativo = XMLparser.GetChildContent(stagname)
             End If
@@ -337,7 +338,7 @@ Public Class clsFE_Document
             Dim dbRiga As New clsFE_Riga
             XMLparser.I = i
 
-            staginfo = "NumeroLinea"
+            staginfo = "DettagliLinee[i]|NumeroLinea"
             If XMLparser.HasChildWithTag(staginfo) Then
                 ' GetChildIntValue already returns an Integer, so the conversion keeps the same
                 ' number.
@@ -346,43 +347,43 @@ Public Class clsFE_Document
 
             dbRiga.FE_Codice = New clsFE_CodiceArticolo()
 
-            staginfo = "CodiceTipo"
+            staginfo = "DettagliLinee[i]|CodiceTipo"
             If XMLparser.HasChildWithTag(staginfo) Then
                 dbRiga.FE_Codice.CodiceTipo = XMLparser.GetChildContent(staginfo)
             End If
 
-            staginfo = "CodiceValore"
+            staginfo = "DettagliLinee[i]|CodiceValore"
             If XMLparser.HasChildWithTag(staginfo) Then
                 dbRiga.FE_Codice.CodiceValore = XMLparser.GetChildContent(staginfo)
                 ' CodiceValore also becomes idArticolo, so both hold the same text.
                 dbRiga.idArticolo = XMLparser.GetChildContent(staginfo)
             End If
 
-            staginfo = "Descrizione"
+            staginfo = "DettagliLinee[i]|Descrizione"
             If XMLparser.HasChildWithTag(staginfo) Then
                 dbRiga.Descrizione = XMLparser.GetChildContent(staginfo)
             End If
 
-            staginfo = "Quantita"
+            staginfo = "DettagliLinee[i]|Quantita"
             If XMLparser.HasChildWithTag(staginfo) Then
                 dbRiga.Quantita = DateFormatter.FromStrToCurr(XMLparser.GetChildContent(staginfo))
             End If
 
 
-            staginfo = "PrezzoUnitario"
+            staginfo = "DettagliLinee[i]|PrezzoUnitario"
             If XMLparser.HasChildWithTag(staginfo) Then
                 dbRiga.PrezzoUnitario = DateFormatter.FromStrToCurr(XMLparser.GetChildContent(staginfo))
             End If
 
             ' Always created, so scontoMaggiorazione is never Nothing on a loaded line.
             dbRiga.scontoMaggiorazione = New clsFE_ScontoMaggiorazione
-            staginfo = "Tipo"
+            staginfo = "DettagliLinee[i]|Tipo"
             If XMLparser.HasChildWithTag(staginfo) Then
                 dbRiga.scontoMaggiorazione.Tipo = XMLparser.GetChildContent(staginfo)
             End If
 
 
-            staginfo = "Percentuale"
+            staginfo = "DettagliLinee[i]|Percentuale"
             If XMLparser.HasChildWithTag(staginfo) Then
                 dbRiga.scontoMaggiorazione.Percentuale = DateFormatter.FromStrToCurr(XMLparser.GetChildContent(staginfo))
                 ' Percentuale is stored twice, in scontoMaggiorazione and in sconto, so both start
@@ -390,17 +391,17 @@ Public Class clsFE_Document
                 dbRiga.sconto = DateFormatter.FromStrToCurr(XMLparser.GetChildContent(staginfo))
             End If
 
-            staginfo = "PrezzoTotale"
+            staginfo = "DettagliLinee[i]|PrezzoTotale"
             If XMLparser.HasChildWithTag(staginfo) Then
                 dbRiga.prezzoTotale = DateFormatter.FromStrToCurr(XMLparser.GetChildContent(staginfo))
             End If
 
-            staginfo = "AliquotaIVA"
+            staginfo = "DettagliLinee[i]|AliquotaIVA"
             If XMLparser.HasChildWithTag(staginfo) Then
                 dbRiga.aliquotaIVA = DateFormatter.FromStrToCurr(XMLparser.GetChildContent(staginfo))
             End If
 
-            staginfo = "Natura"
+            staginfo = "DettagliLinee[i]|Natura"
             If XMLparser.HasChildWithTag(staginfo) Then
                 dbRiga.natura = XMLparser.GetChildContent(staginfo)
             End If
@@ -429,28 +430,28 @@ Public Class clsFE_Document
                 Dim currScadenza As New clsFE_Scadenza()
                 XMLparser.I = qta
 
-                s = "ModalitaPagamento"
+                s = "DettaglioPagamento[i]|ModalitaPagamento"
                 If XMLparser.HasChildWithTag(s) Then
                     currScadenza.modalitaPagamento = XMLparser.GetChildContent(s)
                 End If
 
 
-                s = "DataScadenzaPagamento"
+                s = "DettaglioPagamento[i]|DataScadenzaPagamento"
                 If XMLparser.HasChildWithTag(s) Then
                     currScadenza.strDataScadenza = XMLparser.GetChildContent(s)
                 End If
 
-                s = "ImportoPagamento"
+                s = "DettaglioPagamento[i]|ImportoPagamento"
                 If XMLparser.HasChildWithTag(s) Then
                     currScadenza.importoPagamento = DateFormatter.FromStrToCurr(XMLparser.GetChildContent(s))
                 End If
 
-                s = "IstitutoFinanziario"
+                s = "DettaglioPagamento[i]|IstitutoFinanziario"
                 If XMLparser.HasChildWithTag(s) Then
                     currScadenza.IstitutoFinanziario = XMLparser.GetChildContent(s)
                 End If
 
-                s = "IBAN"
+                s = "DettaglioPagamento[i]|IBAN"
                 If XMLparser.HasChildWithTag(s) Then
                     currScadenza.IBAN = XMLparser.GetChildContent(s)
                 End If
