@@ -95,7 +95,7 @@ Public Class clsRigaFattura
     ''' </summary>
     Public ReadOnly Property imposta As Decimal
         Get
-            Return Math.Round(_importoNettoIva * _aliquotaIVA / 100, 2, MidpointRounding.AwayFromZero)
+            Return Math.Round(_importoNettoIva * CDec(_aliquotaIVA) / 100D, 2, MidpointRounding.AwayFromZero)
         End Get
     End Property
 End Class
