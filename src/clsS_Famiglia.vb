@@ -48,7 +48,11 @@ Public Class clsS_Famiglia
                 Dim cNewImg As String = System.IO.Path.Combine(ImageHelper.GetBackupFolder(), w.imgFileName)
                 If System.IO.File.Exists(cNewImg) Then cImg = cNewImg
             End If
-            If System.IO.File.Exists(cImg) Then _image = DateFormatter.kkk(New Bitmap(cImg))
+            If System.IO.File.Exists(cImg) Then
+                Using bmp As New Bitmap(cImg)
+                    _image = DateFormatter.kkk(bmp)
+                End Using
+            End If
         End If
 
         _imgThumb = DateFormatter.kkk(w.imgThumb)
