@@ -23,7 +23,9 @@ Public Class clsS_ImmagineArticolo
             Dim pre As String = ImageHelper.GetExportFolder()
             Dim cImg As String = Path.Combine(pre, w.gid.ToString & Path.GetExtension(w.flName))
             If File.Exists(cImg) Then
-                _immagine = DateFormatter.kkk(New Bitmap(cImg))
+                Using bmp As New Bitmap(cImg)
+                    _immagine = DateFormatter.kkk(bmp)
+                End Using
             Else
                 _immagine = DateFormatter.kkk(w.immagine) 'nel tab dovrebbe essére null
             End If
