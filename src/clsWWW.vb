@@ -22,7 +22,7 @@ Public Class clsS_CategoriaWeb
     'added 2019
     Private _desEstesa As String
     ''' <summary>
-    ''' Serialized as "desEstesa". It is read from categoriaWeb in the constructor but not written
+    ''' Serialized as "desEstesa". It is read from categoriaWeb in the constructor and written
     ''' back by deserialize.
     ''' </summary>
     Property desEstesa As String
@@ -118,6 +118,7 @@ Public Class clsS_CategoriaWeb
         ret.parent = Me.parent
         ret.display = Me.display
         ret.menu_order = Me.menu_order
+        ret.desEstesa = Me.desEstesa
         ' The parent is resolved by key in the session. If it is not found there, parent_gid stays
         ' Nothing, so a parent has to exist before its children are deserialized.
         If Me.parent_gid <> Guid.Empty Then
@@ -498,7 +499,9 @@ Public Class clsS_Articolo
             End If
 
             If IO.File.Exists(dr) Then
-                Me.immagine = DateFormatter.ImageToByteArray(New Bitmap(dr))
+                Using bmp As New Bitmap(dr)
+                    Me.immagine = DateFormatter.ImageToByteArray(bmp)
+                End Using
             End If
 
         End If
@@ -664,10 +667,11 @@ Public Class clsS_Articolo_MiniUpdate
     Public Sub New()
     End Sub
     ''' <summary>
-    ''' idFamiglia is not copied here, so the serialized idFamiglia stays -1 unless the property is
-    ''' set afterwards.
+    ''' idFamiglia is copied here, so the serialized idFamiglia carries the value passed in unless
+    ''' the property is set afterwards.
     ''' </summary>
     Public Sub New(ByVal a As articolo, ByVal idFamiglia As Integer)
+        _idF = idFamiglia
         Me.gid = a.gid
         Me.carico = a.carico
         Me.giacenza = a.giacenza
