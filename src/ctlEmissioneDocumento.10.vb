@@ -19,17 +19,19 @@ Partial Public Class ctlEmissioneDocumento
         _cashPaymentEnabled = False
 
         If ReportInvalidRows(False) Then
+            _cashPaymentEnabled = keepDirectClose
             Return
         End If
 
         ' Debit sales are refused for customers whose idCliente is below 100. ValidateDocument
         ' applies the same limit to every document.
-        If _paymentType = DocumentBuilder.PaymentType.eADEBITO And _customer.idCliente < 100 Then
+        If _paymentType = DocumentBuilder.PaymentType.eADEBITO AndAlso (IsNothing(_customer) OrElse _customer.idCliente < 100) Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358738909),
                                 ResourceStringResolver.GetString(358651428),
                                 MessageBoxButtons.OK,
                                 MessageBoxIcon.Warning)
 
+            _cashPaymentEnabled = keepDirectClose
             Return
         End If
 
