@@ -27,7 +27,7 @@ Partial Public Class ctlEmissioneDocumento
         If ReportInvalidRows(False) Then Return
         ' Customers with idCliente below 100 cannot get a debit. RecordSuspendedDebit applies the
         ' same limit, and only ids above 99 get their fiscal code prefilled.
-        If (_paymentType = DocumentBuilder.PaymentType.eADEBITO) And _customer.idCliente < 100 Then
+        If (_paymentType = DocumentBuilder.PaymentType.eADEBITO) AndAlso (_customer Is Nothing OrElse _customer.idCliente < 100) Then
             XtraMessageBox.Show("Non è possibile emettere un Addebito per questo Cliente!", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
@@ -68,6 +68,7 @@ Partial Public Class ctlEmissioneDocumento
         Startup.GetMainForm().CloseWaitForm()
         Dim lvenditaTesAppena As docTes = Nothing
         If lvenditaSaverDocTesAppena IsNot Nothing Then lvenditaTesAppena = GetSession().GetObjectByKey(Of docTes)(lvenditaSaverDocTesAppena.gid)
+        If lvenditaTesAppena Is Nothing Then Return
         lvenditaTesAppena.FE_Status = Nothing
         lvenditaTesAppena.Save()
         ' For a sale in progress, the deposit document identified by _accontoScontrinoId is linked
@@ -318,6 +319,7 @@ Partial Public Class ctlEmissioneDocumento
             lFhe.SetDetails(lFhe.GetDetails() & " GUID gift = " & aidGiftCard.ToString)
 
             lFhe.ShowErrorDialog(True)
+            Return
         End If
 
 
