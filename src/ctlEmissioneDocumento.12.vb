@@ -56,7 +56,10 @@ Partial Public Class ctlEmissioneDocumento
                             End If
                         Next
 
-                    Catch
+                    Catch ex As Exception
+                        Dim importErr As New ErrorReporter("Importazione non disponibile", ex, "Errore durante il caricamento degli articoli")
+                        importErr.ShowErrorDialog(True)
+                        Return False
                     Finally
                         GetMainGridView().EndDataUpdate()
                     End Try
