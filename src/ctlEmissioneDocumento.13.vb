@@ -18,6 +18,7 @@ Partial Public Class ctlEmissioneDocumento
         ' Creates or overwrites the export file on every call; WriteStartDocument(True) marks the
         ' declaration standalone.
         Dim w As New XmlTextWriter(AppPaths.GetExportsPath(), System.Text.Encoding.UTF8)
+        Try
         w.WriteStartDocument(True)
         w.Formatting = System.Xml.Formatting.Indented
         w.Indentation = 3
@@ -42,7 +43,9 @@ Partial Public Class ctlEmissioneDocumento
         'Write Close tag for Root element.
         w.WriteEndElement()
         w.WriteEndDocument()
-        w.Close()
+        Finally
+            w.Close()
+        End Try
         w = Nothing
 
     End Sub
@@ -707,6 +710,7 @@ Partial Public Class ctlEmissioneDocumento
     Private Sub ShowCustomizationPanel()
         GetFlyoutPanel2().HideBeakForm()
         GetMainGridView().ShowCustomization()
+        RemoveHandler GetMainGridView().HideCustomizationForm, AddressOf OnLayoutFormHidden
         AddHandler GetMainGridView().HideCustomizationForm, AddressOf OnLayoutFormHidden
 
     End Sub
