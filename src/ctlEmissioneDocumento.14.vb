@@ -39,7 +39,7 @@ Partial Public Class ctlEmissioneDocumento
         If Not _appointmentId = Guid.Empty Then
             uniq &= ResourceStringResolver.GetString(358750551)
         End If
-        GetMainGridView().SaveLayoutToRegistry(AppPaths.BuildTitle(ResourceStringResolver.GetString(358740486)))
+        GetMainGridView().SaveLayoutToRegistry(AppPaths.BuildTitle(uniq))
         ' Detached only after a successful save. The early exits above leave the handler attached.
         RemoveHandler GetMainGridView().HideCustomizationForm, AddressOf OnLayoutFormHidden
     End Sub
@@ -149,12 +149,13 @@ Partial Public Class ctlEmissioneDocumento
                         ' The per-unit share is truncated to cents, not rounded. For example,
                         ' 10.00 over 3 units gives 3.33 each, and the 0.01 left over goes to
                         ' residuoRigo.
-                        Dim entroTot As Decimal = Math.Truncate(CDbl(Decimal.Divide(sc2, rimasti)) * 100) / 100
+                        Dim entroTot As Decimal = Math.Truncate(Decimal.Divide(sc2, rimasti) * 100) / 100
                         ' A unit priced below the share cannot absorb all of it. The shortfall
                         ' (share minus price) times qty goes into residuoTot, and those units are
                         ' counted in sottoSoglia.
                         For idx As Integer = 0 To cnt - 1
                             Dim rig As tmpDoc = GetDocumentRows()(idx)
+                            If Not frm.GetSelectedArticles().Contains(rig.Oid) Then Continue For
                             If rig.listinoIvato >= entroTot Then Continue For
                             residuoTot = Decimal.Add(residuoTot, Decimal.Multiply(Decimal.Subtract(entroTot, rig.listinoIvato), rig.qta))
                             sottoSoglia += rig.qta
@@ -169,7 +170,7 @@ Partial Public Class ctlEmissioneDocumento
                         If residuoTot > 0 Then
                             Dim rimasti2 As Integer = rimasti - sottoSoglia
                             If rimasti2 > 0 Then
-                                extraScontoTot = Math.Truncate(CDbl(Decimal.Divide(residuoTot, rimasti2)) * 100) / 100
+                                extraScontoTot = Math.Truncate(Decimal.Divide(residuoTot, rimasti2) * 100) / 100
                                 If Decimal.Multiply(extraScontoTot, rimasti2) <> residuoTot Then
                                     extraScontoRigo = Decimal.Subtract(residuoTot, Decimal.Multiply(extraScontoTot, rimasti2))
                                 End If
@@ -199,7 +200,7 @@ Partial Public Class ctlEmissioneDocumento
                                 If residuoRigo > 0 Then
                                     If rig.listinoIvato >= residuoRigo Then
                                         If rig.qta > 1 Then
-                                            Dim noSalvo As Decimal = Math.Truncate(CDbl(Decimal.Divide(residuoRigo, rig.qta)) * 100) / 100
+                                            Dim noSalvo As Decimal = Math.Truncate(Decimal.Divide(residuoRigo, rig.qta) * 100) / 100
                                             If CDbl(noSalvo) >= 0.01 Then
                                                 rig.listinoIvato = Decimal.Subtract(rig.listinoIvato, noSalvo)
                                                 tot = Decimal.Add(tot, Decimal.Multiply(noSalvo, rig.qta))
@@ -228,12 +229,14 @@ Partial Public Class ctlEmissioneDocumento
                                             rig.listinoIvato = Decimal.Subtract(rig.listinoIvato, extraScontoRigo)
                                             tot = Decimal.Add(tot, extraScontoRigo)
                                             residuoTot = Decimal.Subtract(residuoTot, extraScontoRigo)
+                                            extraScontoRigo = 0
                                         ElseIf rig.qta > 1 Then
-                                            Dim tmp As Decimal = Math.Truncate(CDbl(Decimal.Divide(extraScontoRigo, rig.qta)) * 100) / 100
+                                            Dim tmp As Decimal = Math.Truncate(Decimal.Divide(extraScontoRigo, rig.qta) * 100) / 100
                                             If CDbl(tmp) >= 0.01 Then
                                                 rig.listinoIvato = Decimal.Subtract(rig.listinoIvato, tmp)
                                                 tot = Decimal.Add(tot, Decimal.Multiply(tmp, rig.qta))
                                                 residuoTot = Decimal.Subtract(residuoTot, Decimal.Multiply(tmp, rig.qta))
+                                                extraScontoRigo = Decimal.Subtract(extraScontoRigo, Decimal.Multiply(tmp, rig.qta))
                                             End If
                                         End If
                                     End If
@@ -402,8 +405,9 @@ Partial Public Class ctlEmissioneDocumento
     End Sub
     Friend Sub LoadClient(cid As Guid)
         ' An unknown id leaves the previous customer and _clientLoaded unchanged.
-        _customer = GetSession().GetObjectByKey(Of cliente)(cid)
-        If _customer Is Nothing Then Exit Sub
+        Dim found As cliente = GetSession().GetObjectByKey(Of cliente)(cid)
+        If found Is Nothing Then Exit Sub
+        _customer = found
         _clientLoaded = True
         RefreshClientInfo()
     End Sub

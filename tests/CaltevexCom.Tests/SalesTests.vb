@@ -238,6 +238,30 @@ Public Class SalesTests
         End Sub)
     End Sub
 
+    ' Job: spreading a discount at the till (the amount to pay typed below the total, the rows ticked in the dialog) takes it
+    ' from the ticked rows only: 31.50 brought to 25.50 over A2 (4.00) and A3 (25.00) takes 3.00 from each, and A1 (2.50),
+    ' unticked and below that share, stays as it is. The till's total comes from a hidden expression, so the test gives it.
+    <Fact>
+    Public Sub SpreadDiscountTakesTheAmountFromTheTickedRowsOnly()
+        WithTill(Sub(till, dir)
+            AddLine(till, "A1")
+            AddLine(till, "A2")
+            AddLine(till, "A3")
+            GetType(ctlEmissioneDocumento).GetField("_discountTotal", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(till, 31.5D)
+            till.GetSecondTextBox().Text = 25.5D.ToString()
+            OnDialog(Of DiscountDialog)(Sub(f)
+                                            Dim list = AllControls(f).OfType(Of CheckedListBox)().Single()
+                                            list.SetItemChecked(list.Items.Cast(Of tmp.tmpDoc)().ToList().FindIndex(Function(t) t.idArticolo = "A1"), False)
+                                            f.AcceptButton.PerformClick()
+                                        End Sub)
+            Using AnswerMessages()
+                till._cancelButton.PerformClick()
+            End Using
+            Dim price = Function(code As String) till.GetTempDocuments().Single(Function(t) t.idArticolo = code).totRigoIvato
+            Assert.Equal((2.5D, 1D, 22D), (price("A1"), price("A2"), price("A3")))
+        End Sub)
+    End Sub
+
     ' Job: an article in today's discount promotion is priced at the till with its discount there, found by the till's
     ' promotion lookup for the article; another article keeps its price, and a free one in it is added at 0. The till's list of
     ' today's promotions is selected by a hidden criterion, so the test gives it its rows.
