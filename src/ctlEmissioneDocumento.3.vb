@@ -96,7 +96,7 @@ Partial Public Class ctlEmissioneDocumento
 
         Using xpcClienti As New XPCollection(Of cliente)(GetSession())
 
-            Dim result = From w In xpcClienti Select First = w.tessera, Second = w.gid
+            Dim result = From w In xpcClienti Where Not String.IsNullOrEmpty(w.tessera) Select First = w.tessera, Second = w.gid
 
             For Each w In result
                 _clientCollection.Add(New testClass(GetSession(), w.Second, CStr(w.First)))
