@@ -153,12 +153,14 @@ Partial Public Class ctlEmissioneDocumento
         'recupera l'articolo "card"
         Dim art As articolo = GetDataSession().FindObject(Of articolo)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358650635), ResourceStringResolver.GetString(358641208)))
 
-        ' Seeding errors are ignored. The voucher is refused in any case, so it has to be
-        ' scanned again once the card article exists.
+        ' Seeding errors are shown to the operator. The voucher is refused in any case, so it
+        ' has to be scanned again once the card article exists.
         If art Is Nothing Then
             Try
                 Call Startup.SeedArticles(GetDataSession())
-            Catch
+            Catch ex As Exception
+                XtraMessageBox.Show(ex.Message, String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return False
             End Try
             XtraMessageBox.Show(ResourceStringResolver.GetString(358743618), ResourceStringResolver.GetString(358743465), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return False
@@ -317,7 +319,7 @@ Partial Public Class ctlEmissioneDocumento
         Dim g As Guid
 
         'mi trovo un articolo promozionato
-        If _articlePromotions.Count <> 1 AndAlso Not HasSinglePromotion(art) Then Exit Sub
+        If Not HasSinglePromotion(art) Then Exit Sub
 
         'recupera la qta ordinata
         If _articlePromotions(0).idPromozione.mixMatch Then
