@@ -96,10 +96,10 @@ Partial Public Class ctlEmissioneDocumento
 
                             If qty >= promo.minPezziTrigger Then
                                 Return New LineAmount(System.Guid.Empty, promoArticle.sconto, promo.gid)
-                            Else
-                                Return New LineAmount(System.Guid.Empty, 0, promo.gid)
                             End If
                         Next
+
+                        Return New LineAmount(System.Guid.Empty, 0, promo.gid)
 
                     End If
 
