@@ -229,8 +229,8 @@ Partial Public Class ctlEmissioneDocumento
 
         If theArticolo.chiediSN Then
             Using frmInput As New InputDialog2()
-                ' Any result other than None takes the typed text.
-                If frmInput.ShowDialog(Me.ParentForm) <> DialogResult.None Then
+                ' Only OK takes the typed text.
+                If frmInput.ShowDialog(Me.ParentForm) = DialogResult.OK Then
                     serial = frmInput.GetInputText()
                 End If
             End Using
@@ -460,6 +460,7 @@ Partial Public Class ctlEmissioneDocumento
         End If
         If isNoleggio Then
             rigo.dataScadenzaNoleggio = _documentDate
+            rigo.Save()
         End If
         RefreshCursorPosition()
         If Not String.IsNullOrWhiteSpace(GetMainTextEdit().Text) Then
