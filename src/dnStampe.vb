@@ -110,13 +110,13 @@ Public NotInheritable Class ReceiptWriter
 
 
     ''' <summary>
-    ''' Writes AppPaths.GetStoredFolder() under the same path, key and section that
+    ''' Writes the given path under the same path, key and section that
     ''' LoadStorageFolder reads.
     ''' </summary>
     Friend Shared Sub SaveStoragePath(path As String)
         Dim val As New CaltevexCom.DNSettings(CaltevexCom.DNSettings.eTipoStorage.eRegistro)
         val.percorso = ResourceStringResolver.GetString(358714877)
-        val.scrivi(ResourceStringResolver.GetString(358714841), AppPaths.GetStoredFolder(), ResourceStringResolver.GetString(358714673))
+        val.scrivi(ResourceStringResolver.GetString(358714841), path, ResourceStringResolver.GetString(358714673))
     End Sub
 
     ''' <summary>
