@@ -75,6 +75,9 @@ Public Class frmDashMovimentatoArticoli
                         If itemOrdine.articolo Is Nothing Then
                             Continue For
                         End If
+                        If ArticleStock.IsExcludedCode(itemOrdine.articolo.idArticolo) Then
+                            Continue For
+                        End If
                         clsart = New clsArticoliMovimentato
                         With clsart
                             .idArticolo = itemOrdine.articolo.idArticolo

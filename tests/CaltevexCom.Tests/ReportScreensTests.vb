@@ -91,7 +91,8 @@ Public Class ReportScreensTests
     End Sub
 
     ' Purchased articles dashboard (frmDashMovimentatoArticoli): it opens on the period's purchase documents and supplier orders,
-    ' a row for the article of the month's order with the quantity delivered.
+    ' a row for the article of the month's order with the quantity delivered; an article of an excluded code in the order is
+    ' left out, as purchase rows leave it out.
     <Fact>
     Public Sub PurchasedArticlesDashboardOpensOnThePeriodsOrders()
         StartWithMainWindow()
@@ -99,6 +100,8 @@ Public Class ReportScreensTests
         Using uow As New UnitOfWork()
             Dim o As New ordineTes(uow) With {.gid = Guid.NewGuid(), .dataCreazione = Today}
             Dim r As New ordineRig(uow) With {.gid = Guid.NewGuid(), .ordine = o, .articolo = uow.FindObject(Of articolo)(Nothing), .qtaConsegnata = 2}
+            Dim excluded As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = ArticleStock.ExcludedCodes()(0), .descrizione = "Escluso"}
+            Dim r2 As New ordineRig(uow) With {.gid = Guid.NewGuid(), .ordine = o, .articolo = excluded, .qtaConsegnata = 3}
             uow.CommitChanges()
         End Using
         Using f As New frmDashMovimentatoArticoli()
