@@ -104,15 +104,17 @@ Public Class frmTTScaricaFattureFornitori
             ' The Finally always ends the data update, even when one invoice throws. Rows added
             ' before the failure stay in the list.
             GridView1.BeginDataUpdate()
+            listaFatture.Clear()
             Dim daniente As Boolean = False
             If export IsNot Nothing Then
                 ' Mostra il totale delle fatture scaricate
                 BarStaticItem1.Caption = export.message.Count & " fatture scaricate..."
 
 
-                ' The catch is outside the loop, so one failing invoice stops all the ones after
-                ' it.
+                ' Each invoice has its own catch, so one failing invoice does not stop the ones
+                ' after it.
                 For Each FA As FAmetadata In export.message
+                  Try
                     ' A new UpdateService per invoice, so one invoice's metadata settings never
                     ' carry over to the next.
                     Dim sv3 As New UpdateService
@@ -174,10 +176,15 @@ Public Class frmTTScaricaFattureFornitori
 
                     End If
 
-                    ' The list is never cleared, so downloading again appends the same invoices a
-                    ' second time.
+                    ' The list is cleared before each download, so invoices are not appended twice.
                     listaFatture.Add(FE)
 
+                  Catch exFa As Exception
+                    Startup.GetMainForm().sbj()
+                    Dim lfx As New ErrorReporter("Attenzione", exFa, "Elaborazione fattura non riuscita")
+                    lfx.ShowErrorDialog(True)
+                    Startup.GetMainForm().sbi()
+                  End Try
                 Next
             End If
         Catch ex As Exception
