@@ -41,6 +41,7 @@ Partial Public Class frmTaglieColoriGriglia
         If FamilyLookUp.EditValue Is Nothing Then
             If String.IsNullOrWhiteSpace(SearchTextEdit.Text) Then
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358951807))
+                Return
             Else
                 ArticleCollection.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358951755), SearchTextEdit.Text)
             End If
@@ -117,9 +118,9 @@ Partial Public Class frmTaglieColoriGriglia
     Private Sub PickArticleButton_Click(sender As Object, e As EventArgs) Handles PickArticleButton.Click
         Using f4 As New ArticleSelectionForm2
             Dim result As DialogResult
+            f4.EnableMultiSelect(False)
             result = f4.ShowDialog(Me)
             If (result = DialogResult.OK) Then 'se mi ritorna il valore
-                f4.EnableMultiSelect(False)
                 Dim ag As CALTEVEX.COM.dati.articolo = Session.GetObjectByKey(Of CALTEVEX.COM.dati.articolo)(f4.SelectedGuid())
                 If ag IsNot Nothing Then
                     ' An article without a supplier code stops here and leaves the search text
