@@ -12,9 +12,9 @@ Public Class frmVendutoPerFornitoreEMarca
         ' A negative setting keeps the designer formats.
         If impostazione >= 0 Then
             Me.NinthDataColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            Me.NinthDataColumn.DisplayFormat.FormatString = "#,0.00" & CStr(impostazione)
+            Me.NinthDataColumn.DisplayFormat.FormatString = "N" & CStr(impostazione)
             Me.EighthDataColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            Me.EighthDataColumn.DisplayFormat.FormatString = "#,0.00" & CStr(impostazione)
+            Me.EighthDataColumn.DisplayFormat.FormatString = "N" & CStr(impostazione)
         End If
 
         ' The default period runs from the first of January of this year to today.
