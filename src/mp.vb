@@ -300,11 +300,12 @@ Public NotInheritable Class LoyaltyPoints
 
         Using appSession = New Session()
             Dim documento = appSession.GetObjectByKey(Of docTes)(GidDocumento)
-            ' A missing document is only reported, and processing carries on.
+            ' A missing document is reported, and no article is processed.
             If (documento Is Nothing) Then
                 Dim segnalazione As New ErrorReporter(ResourceStringResolver.GetString(358679499), Nothing, ResourceStringResolver.GetString(358679328))
                 segnalazione.SetDetails(ResourceStringResolver.GetString(358679393) & GidDocumento.ToString)
                 segnalazione.SendReport()
+                Return 0
             End If
             '''''''''''''''''''''''''''''''''''
             '' Aggiunge movimenti su documento per ogni punto decurtato nello scarico
