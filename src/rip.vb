@@ -305,9 +305,9 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
         'verifico sess
         InitializeDataLayer()
 
-        ' Adds a deposit row for rip and emits it. It returns False only when a required article,
-        ' VAT code or department is missing. A new Session is created only if InitializeDataLayer
-        ' left none.
+        ' Adds a deposit row for rip and emits it. It returns False when a required article, VAT
+        ' code or department is missing, or when the invoice dialog is cancelled. A new Session is
+        ' created only if InitializeDataLayer left none.
         If DataSession Is Nothing Then DataSession = New DevExpress.Xpo.Session
 
         'recupero l'articolo, il codiceIva e il dipartimento
@@ -396,6 +396,8 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
                         InvoiceController.PrintInvoice(DataSession, frmDocR.GetDocumentGid(), String.Empty, False)
                     End If
 
+                Else
+                    Return False
                 End If
 
             Finally
@@ -536,8 +538,8 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
                         ' document.
                         tmpArt.listinoVenditaIvato = Math.Round(doc.totDocIvato, 2, MidpointRounding.AwayFromZero)
                         tmpArt.listinoVendita = DateFormatter.kkp(tmpArt.listinoVenditaIvato, tmpIVA.Percentuale)
-                        ' Produces "- <data> - <numDoc>".
-                        tmpArt.descrizione = String.Format("- {1} - {0}", doc.numDoc, doc.data, descrx)
+                        ' Produces "<tipo> - <data> - <numDoc>".
+                        tmpArt.descrizione = String.Format("{2} - {1} - {0}", doc.numDoc, doc.data, descrx)
                         tmpArt.descrizioneCassa = "Doc. storico riparazione"
                         tmpArt.sconto = 0D
 

@@ -110,7 +110,8 @@ Public Class RepairTests
     End Sub
 
     ' Repairs page, totals: a deposit of 20 taken by invoice (through the invoice window, TD01) makes an invoice of 20 linked to
-    ' the repair and books the deposit; settling it by invoice then makes the closing invoice and marks the repair settled.
+    ' the repair and books the deposit (one whose invoice window is closed first books nothing); settling it by invoice then
+    ' makes the closing invoice and marks the repair settled.
     <Fact>
     Public Sub DepositAndSettlementAreInvoicedForTheRepair()
         Dim repair = StoredRepair()
@@ -126,17 +127,26 @@ Public Class RepairTests
                           d.GetCurrencyLookUp().EditValue = CType(d.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
                           d.GetInvoiceButton().PerformClick()
                       End Sub
+        Dim deposit = Sub(answer As Action(Of DataEntryForm3))
+                          OnDialog(Of TotalsDialog)(Sub(f)
+                                                        OnDialog(Of DataEntryForm3)(answer)
+                                                        Controls(f).OfType(Of DevExpress.XtraEditors.SpinEdit)().Single().EditValue = 20D
+                                                        Dim lookUps = Controls(f).OfType(Of DevExpress.XtraEditors.LookUpEdit)().ToList()
+                                                        lookUps(0).EditValue = vat
+                                                        lookUps(1).EditValue = department
+                                                        TotalsChoices(f, 0, DocumentBuilder.eTipoDocumento.FATTURA)
+                                                    End Sub)
+                      End Sub
+        Dim booked As Decimal
         OnRepairsPage(Sub(page)
                           Using AnswerMessages()
-                              OnDialog(Of TotalsDialog)(Sub(f)
-                                                            OnDialog(Of DataEntryForm3)(invoice)
-                                                            Controls(f).OfType(Of DevExpress.XtraEditors.SpinEdit)().Single().EditValue = 20D
-                                                            Dim lookUps = Controls(f).OfType(Of DevExpress.XtraEditors.LookUpEdit)().ToList()
-                                                            lookUps(0).EditValue = vat
-                                                            lookUps(1).EditValue = department
-                                                            TotalsChoices(f, 0, DocumentBuilder.eTipoDocumento.FATTURA)
-                                                        End Sub)
+                              deposit(Sub(d) d.Close())
                               page.TotalsButton.PerformClick()
+                              deposit(invoice)
+                              page.TotalsButton.PerformClick()
+                              Using uow As New UnitOfWork()
+                                  booked = uow.GetObjectByKey(Of riparazione)(repair).accontoVersato
+                              End Using
                               OnDialog(Of TotalsDialog)(Sub(f)
                                                             OnDialog(Of DataEntryForm3)(invoice)
                                                             TotalsChoices(f, 1, DocumentBuilder.eTipoDocumento.FATTURA)
@@ -144,6 +154,7 @@ Public Class RepairTests
                               page.TotalsButton.PerformClick()
                           End Using
                       End Sub)
+        Assert.Equal(20D, booked)
         Using uow As New UnitOfWork()
             Dim saved = uow.GetObjectByKey(Of riparazione)(repair)
             Assert.True(saved.Saldata)
