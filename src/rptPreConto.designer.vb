@@ -240,7 +240,7 @@ Partial Class rptPreConto
         Me.XrLabel4.SizeF = New System.Drawing.SizeF(261.327!, 46.20845!)
         Me.XrLabel4.StylePriority.UseTextAlignment = False
         XrSummary2.FormatString = "{0:n2}"
-        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.XrLabel4.Summary = XrSummary2
         Me.XrLabel4.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
         '
