@@ -151,7 +151,7 @@ Partial Class rptPreventivo
         '
         'lblListinoIvato
         '
-        Me.lblListinoIvato.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "savedDocRig.totRigoNetto", "{0:c}")})
+        Me.lblListinoIvato.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "savedDocRig.listinoIvatoF", "{0:c}")})
         Me.lblListinoIvato.Dpi = 254.0!
         Me.lblListinoIvato.LocationFloat = New DevExpress.Utils.PointFloat(1410.229!, 0.0!)
         Me.lblListinoIvato.Name = "lblListinoIvato"
@@ -315,7 +315,7 @@ Partial Class rptPreventivo
         'XrTableCell15
         '
         Me.XrTableCell15.Borders = CType((DevExpress.XtraPrinting.BorderSide.Right Or DevExpress.XtraPrinting.BorderSide.Bottom), DevExpress.XtraPrinting.BorderSide)
-        Me.XrTableCell15.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "savedDocRig.importoIvato", "{0:p}")})
+        Me.XrTableCell15.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "savedDocRig.importoIvato", "{0:c}")})
         Me.XrTableCell15.Dpi = 254.0!
         Me.XrTableCell15.Name = "XrTableCell15"
         Me.XrTableCell15.Padding = New DevExpress.XtraPrinting.PaddingInfo(10, 0, 0, 0, 254.0!)
@@ -523,7 +523,7 @@ Partial Class rptPreventivo
         '
         Me.GroupHeader1.Controls.AddRange(New DevExpress.XtraReports.UI.XRControl() {Me.XrLabel24, Me.XrLabel23, Me.XrLabel22, Me.XrLabel21, Me.XrLabel20, Me.XrLabel18})
         Me.GroupHeader1.Dpi = 254.0!
-        Me.GroupHeader1.GroupFields.AddRange(New DevExpress.XtraReports.UI.GroupField() {New DevExpress.XtraReports.UI.GroupField("savedDocRig.nrRigo", DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending)})
+        Me.GroupHeader1.GroupFields.AddRange(New DevExpress.XtraReports.UI.GroupField() {New DevExpress.XtraReports.UI.GroupField("savedDocRig.idDocumento", DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending)})
         Me.GroupHeader1.HeightF = 66.14584!
         Me.GroupHeader1.Name = "GroupHeader1"
         Me.GroupHeader1.RepeatEveryPage = True
@@ -623,7 +623,7 @@ Partial Class rptPreventivo
         Me.XrLabel28.StylePriority.UseFont = False
         Me.XrLabel28.StylePriority.UseTextAlignment = False
         XrSummary13.FormatString = "{0:c}"
-        XrSummary13.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary13.Running = DevExpress.XtraReports.UI.SummaryRunning.Group
         Me.XrLabel28.Summary = XrSummary13
         Me.XrLabel28.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
         '
@@ -665,7 +665,7 @@ Partial Class rptPreventivo
         Me.XrLabel27.StylePriority.UseFont = False
         Me.XrLabel27.StylePriority.UseTextAlignment = False
         XrSummary14.FormatString = "{0:c}"
-        XrSummary14.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary14.Running = DevExpress.XtraReports.UI.SummaryRunning.Group
         Me.XrLabel27.Summary = XrSummary14
         Me.XrLabel27.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
         '

@@ -1103,9 +1103,9 @@ Public Class SalesTests
     End Function
 
     ' Job: the quotes page previews the chosen quote, its rows and totals changed as the quote window saves them: its header
-    ' with the quote's number and date and the customer's VAT number and payment condition, its rows, and under them the net
-    ' and gross amounts and the total of all rows, the quote's own. The rows, as the till prices them: 2 x N22 (20.00 + 22%),
-    ' 3 x N10 (10.00 + 10%) at 10% off (9.90 with VAT) and 1 x Q22 (5.00 + 22%).
+    ' with the quote's number and date and the customer's VAT number and payment condition, its rows with their unit price
+    ' with VAT, and under them the net and gross amounts and the total of all rows, the quote's own. The rows, as the till
+    ' prices them: 2 x N22 (20.00 + 22%), 3 x N10 (10.00 + 10%) at 10% off (9.90 with VAT) and 1 x Q22 (5.00 + 22%).
     <Fact>
     Public Sub QuotesPagePrintsAQuote()
         UseFreshStore()
@@ -1130,7 +1130,7 @@ Public Class SalesTests
                 uow.CommitChanges()
             End Using
             Dim preview = DropDownPreview(OpenQuotes(host).ActionsButton)
-            Assert.Contains(preview, Function(l) l.StartsWith("Vaso") AndAlso l.Contains((48.8D).ToString("c")))
+            Assert.Contains(preview, Function(l) l.StartsWith("Vaso") AndAlso l.Contains((48.8D).ToString("c")) AndAlso l.Contains((24.4D).ToString("c")))
             Assert.Contains(preview, Function(l) l.StartsWith("Libro") AndAlso l.Contains((29.7D).ToString("c")))
             Assert.DoesNotContain(preview, Function(l) l.Contains("savedDocTes"))
             Assert.Contains(Today.ToString("d"), preview)
