@@ -274,7 +274,7 @@ Partial Class rptScontrinoNoSconto
         Me.XrLabel6.SizeF = New System.Drawing.SizeF(285.434!, 58.42!)
         Me.XrLabel6.StylePriority.UseTextAlignment = False
         XrSummary1.FormatString = "{0:N2}"
-        XrSummary1.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary1.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.XrLabel6.Summary = XrSummary1
         Me.XrLabel6.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
         '
