@@ -59,21 +59,19 @@ Public NotInheritable Class WebCatalogSync
         End If
 
         Dim wc As New clsS_TgSistema(tgS)
-        Startup.WriteLogWithResult(String.Format(wMsgKO, tgS.descrizione), clsWLog.LogLevel.INFO)
         Dim res As String = wc.sendToServer()
         Try
             ' A response that is not valid JSON leaves resultVal as the validation result, which
-            ' has validationResult True.
+            ' is then marked as failed.
             resultVal = Newtonsoft.Json.JsonConvert.DeserializeObject(Of clsRisultatoOperazione)(res)
 
         Catch ex As Exception
             Dim myLog As New clsWLog
-            If res.StartsWith("") Then
-                Return resultVal
-            End If
+            resultVal.validationResult = False
             myLog.result = clsWLog.LogLevel.ERRORE
             myLog.logEntry = "impossibile comunicare al web; risposta anomala"
             Startup.WriteLogEntry(myLog)
+            Startup.WriteLogWithResult(String.Format(wMsgKO, tgS.descrizione), clsWLog.LogLevel.ERRORE)
             Return resultVal
         End Try
         ' An empty rid means the server did not accept the record, so nothing is written locally.
@@ -118,9 +116,11 @@ Public NotInheritable Class WebCatalogSync
                 End If
             Else
                 Startup.WriteLogWithResult("ko: nessuna risposta da sito web", clsWLog.LogLevel.ERRORE)
+                Startup.WriteLogWithResult(String.Format(wMsgKO, tgS.descrizione), clsWLog.LogLevel.ERRORE)
             End If
         Else
             Startup.WriteLogWithResult("ko: errore sconosciuto", clsWLog.LogLevel.ERRORE)
+            Startup.WriteLogWithResult(String.Format(wMsgKO, tgS.descrizione), clsWLog.LogLevel.ERRORE)
         End If
         Return resultVal
     End Function
