@@ -97,7 +97,7 @@ Public NotInheritable Class ProducerEditForm
     Private Sub descrizione_validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles CodeEdit.Validating
         If String.IsNullOrWhiteSpace(CodeEdit.Text) = False Then
             Dim p As produttori = ProducerSyncService.FindProducerByName(Me.CodeEdit.Text, DataSession)
-            If p IsNot Nothing Then
+            If p IsNot Nothing AndAlso p.gid <> xpcBusinessObject.gid Then
                 ' A non-null GCRecord marks an XPO soft-deleted row, so deleted codes are rejected
                 ' too, with a different message.
                 If p.GetMemberValue(DevExpress.Xpo.Metadata.Helpers.GCRecordField.StaticName) IsNot Nothing Then
