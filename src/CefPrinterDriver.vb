@@ -242,9 +242,8 @@ Public NotInheritable Class CefPrinterDriver
                         Continue For
                     Case Else
                         __TotaleScontrino = ResourceStringResolver.GetString(358646301)
-                        ' Unlisted types take their label from the pagamento argument, not from
-                        ' this entry's own type.
-                        __TP = ViewHelpers.PaymentTypeToText(pagamento)
+                        ' Unlisted types take their label from this entry's own type.
+                        __TP = ViewHelpers.PaymentTypeToText(mio.eTipoPagamento)
                 End Select
 
                 ' The length prefix measures the label __TP, which is written before the amount.
