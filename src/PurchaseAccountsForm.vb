@@ -91,11 +91,13 @@ Public NotInheritable Class PurchaseAccountsForm
 
     ''' <summary>
     ''' Called by the edit dialog on save. EditItem sets its own unit of work first; otherwise a
-    ''' nested unit of the grid's session is started here. The field is cleared after every call, so
-    ''' a later call starts a new nested unit.
+    ''' nested unit of the grid's session is started here and cleared after every call. EditItem's
+    ''' is cleared only after a successful save, so a retry saves the same object; EditItem releases
+    ''' it when its dialog closes.
     ''' </summary>
     Friend Sub SaveItem(ByRef myObj As CALTEVEX.COM.dati.BASE_ALL, ByRef mySaved As Boolean)
         mySaved = False
+        Dim unitaLocale As Boolean = UOWdettValidation Is Nothing
         If UOWdettValidation Is Nothing Then
             UOWdettValidation = CType(Me.PurchaseAccounts, DevExpress.Xpo.XPBaseCollection).Session.BeginNestedUnitOfWork
         End If
@@ -128,8 +130,10 @@ Public NotInheritable Class PurchaseAccountsForm
             Dim errore As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
             errore.ShowErrorDialog(True)
         Finally
-            UOWdettValidation.Dispose()
-            UOWdettValidation = Nothing
+            If mySaved OrElse unitaLocale Then
+                UOWdettValidation.Dispose()
+                UOWdettValidation = Nothing
+            End If
         End Try
 
     End Sub
@@ -179,6 +183,10 @@ Public NotInheritable Class PurchaseAccountsForm
                 End Try
             End If
         End Using
+        If UOWdettValidation IsNot Nothing Then
+            UOWdettValidation.Dispose()
+            UOWdettValidation = Nothing
+        End If
     End Sub
 
     Private Sub AddItem() Handles TopPanel.FirstButtonClicked
