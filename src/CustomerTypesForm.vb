@@ -72,6 +72,7 @@ Partial Public Class CustomerTypesForm
     Friend Sub TrySaveCustomerType(ByRef d As CALTEVEX.COM.dati.BASE_ALL, ByRef esito As Boolean)
 
         Dim salvaNow As Boolean = False
+        Dim sessioneLocale As Boolean = Me.sessioneLavoro Is Nothing
 
         esito = False
 
@@ -131,11 +132,15 @@ Partial Public Class CustomerTypesForm
 
             'chiusura della sessione annidata
             '--------------
-            Me.sessioneLavoro.Dispose()
+            ' The editor's session is kept after a failed save, so a retry saves the same object;
+            ' its cancel branch rolls it back and disposes it.
+            If esito OrElse sessioneLocale Then
+                Me.sessioneLavoro.Dispose()
 
-            ' Cleared so the cancel branch in the editor does not roll back or dispose it a second
-            ' time.
-            Me.sessioneLavoro = Nothing
+                ' Cleared so the cancel branch in the editor does not roll back or dispose it a
+                ' second time.
+                Me.sessioneLavoro = Nothing
+            End If
 
         End Try
 
