@@ -134,6 +134,10 @@ Public NotInheritable Class UnitOfMeasureForm2
 				End If
 			End Using
 		End If
+		If unitOfWork IsNot Nothing Then
+			unitOfWork.Dispose()
+			unitOfWork = Nothing
+		End If
 
 	End Sub
 
