@@ -315,6 +315,8 @@ Public NotInheritable Class ExpenseDocumentsForm
                 End Try
             End If
         End Using
+        Me.editUnitOfWork.Dispose()
+        Me.editUnitOfWork = Nothing
     End Sub
 
     Private Sub EditRow() Handles TopPanel.ThirdButtonClicked
