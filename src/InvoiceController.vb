@@ -212,6 +212,7 @@ Public NotInheritable Class InvoiceController
             End If
             composeForm.SetSubject(System.IO.Path.GetFileNameWithoutExtension(pdfPath))
 
+            Startup.GetMainForm().CloseWaitForm()
             If composeForm.ShowDialog(Startup.GetMainForm()) = System.Windows.Forms.DialogResult.OK Then
 
                 ' Invio della mail con chilkat
