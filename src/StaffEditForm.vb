@@ -147,7 +147,9 @@ Public NotInheritable Class StaffEditForm
             If dialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 ' tImg holds the resized copy shown in the editor; foto keeps the full image.
                 currentStaff.tImg = ImageHelper.LoadResizedBitmap(dialog.FileName, ImageHelper.GetThumbnailHeight)
+                Dim oldFoto As Image = currentStaff.foto
                 currentStaff.foto = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(dialog.FileName)))
+                If oldFoto IsNot Nothing Then oldFoto.Dispose()
             End If
         End Using
     End Sub
