@@ -201,6 +201,7 @@ Partial Public NotInheritable Class CustomerForm
             Else
                 Customer.idCliente = nnuovostorico
             End If
+            counter.Dispose()
             ' A new customer shows the current time as both creation and last-modified date.
             SetDateCaptions(Date.Now, Date.Now)
             ' The second and third tabs are disabled until the customer exists. For an existing
