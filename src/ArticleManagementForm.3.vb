@@ -368,6 +368,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         'mi salvo il avire corrente
         _currentFilter = GetSecondaryView().Name
 
+        RemoveHandler GetSecondaryView().HideCustomizationForm, AddressOf SaveGridLayoutOnHide
         AddHandler GetSecondaryView().HideCustomizationForm, AddressOf SaveGridLayoutOnHide
     End Sub
     Private Sub SaveGridLayoutOnHide(ByVal a As Object, ByVal e As EventArgs)
@@ -407,6 +408,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         'mi salvo il avire corrente
         _currentFilter = GetMainView().Name
 
+        RemoveHandler GetMainView().HideCustomizationForm, AddressOf SaveGridLayoutOnHide
         AddHandler GetMainView().HideCustomizationForm, AddressOf SaveGridLayoutOnHide
     End Sub
 
