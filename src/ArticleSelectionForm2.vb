@@ -229,7 +229,8 @@ Public NotInheritable Class ArticleSelectionForm2
     Private Sub CustomizeButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CustomizeButton.Click
         Me.GridView.ShowCustomization()
         ' The handler is removed only after a successful save. If the license check fails it stays
-        ' attached, and each later click adds it again.
+        ' attached, so it is removed before each click adds it again.
+        RemoveHandler Me.GridView.HideCustomizationForm, AddressOf GridView_HideCustomizationForm
         AddHandler Me.GridView.HideCustomizationForm, AddressOf GridView_HideCustomizationForm
     End Sub
 
