@@ -233,6 +233,7 @@ Public NotInheritable Class BankListForm
 
     Private Sub ufaCustomizza() Handles TopPanel.FlyoutCancelled
         GridView.ShowCustomization()
+        RemoveHandler GridView.HideCustomizationForm, AddressOf onCustomizeHide
         AddHandler GridView.HideCustomizationForm, AddressOf onCustomizeHide
     End Sub
 
