@@ -228,6 +228,7 @@ Partial Public NotInheritable Class CategoryManagerForm
     Private Sub step5dissect() Handles TopPanel.FlyoutCancelled
         MainView.ShowCustomization()
         ' Attached after the form opens, so closing it triggers rsv.
+        RemoveHandler MainView.HideCustomizationForm, AddressOf rsv
         AddHandler MainView.HideCustomizationForm, AddressOf rsv
     End Sub
 
