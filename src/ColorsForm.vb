@@ -259,6 +259,7 @@ Public NotInheritable Class ColorsForm
     Private Sub configuraLayout1() Handles TopPanel.FlyoutCancelled
         GV.ShowCustomization()
 
+        RemoveHandler Me.GV.HideCustomizationForm, AddressOf fjColori_HideCustomization
         AddHandler Me.GV.HideCustomizationForm, AddressOf fjColori_HideCustomization
 
     End Sub
