@@ -261,6 +261,7 @@ Public Class CountryListForm
         CountryView.ShowCustomization()
         ' The handler is attached each time the customization form opens. A successful save
         ' detaches it, so each session saves once.
+        RemoveHandler CountryView.HideCustomizationForm, AddressOf salvaLayoutColonne
         AddHandler CountryView.HideCustomizationForm, AddressOf salvaLayoutColonne
     End Sub
 
