@@ -217,6 +217,7 @@ Public NotInheritable Class CurrencyListForm
 
     Private Sub gestioneLayout() Handles TopPanel.FlyoutCancelled
         Me.GridView.ShowCustomization()
+        RemoveHandler Me.GridView.HideCustomizationForm, AddressOf salvaLayoutAlChiudereDellaCustomizationForm
         AddHandler Me.GridView.HideCustomizationForm, AddressOf salvaLayoutAlChiudereDellaCustomizationForm
     End Sub
 
