@@ -369,6 +369,7 @@ Public NotInheritable Class CustomerForm2
         MainView.ShowCustomization()
         ' Attached each time the customization form opens, so the layout is saved when that form
         ' closes.
+        RemoveHandler MainView.HideCustomizationForm, AddressOf personalizzazione_griglia_chiusura
         AddHandler MainView.HideCustomizationForm, AddressOf personalizzazione_griglia_chiusura
 
     End Sub
