@@ -181,6 +181,7 @@ Partial Public NotInheritable Class CustomerPickerForm2
         CustomerGridView.ShowCustomization()
         ' Attached each time the customization form opens, and detached once the layout has been
         ' saved.
+        RemoveHandler CustomerGridView.HideCustomizationForm, AddressOf CustomerGridView_HideCustomizationForm
         AddHandler CustomerGridView.HideCustomizationForm, AddressOf CustomerGridView_HideCustomizationForm
 
     End Sub
