@@ -269,6 +269,7 @@ Partial Public NotInheritable Class DepartmentsForm
 
   Private Sub Column_chooser() Handles TopPanel.FlyoutCancelled
     GridView.ShowCustomization()
+    RemoveHandler GridView.HideCustomizationForm, AddressOf On_HideCustomizationForm
     AddHandler GridView.HideCustomizationForm, AddressOf On_HideCustomizationForm
 
   End Sub
