@@ -238,6 +238,7 @@ Public NotInheritable Class DiscountForm2
     Private Sub personalizzaLayout() Handles TopPanel.FlyoutCancelled
 
         GridView.ShowCustomization()
+        RemoveHandler GridView.HideCustomizationForm, AddressOf salvaLayout
         AddHandler GridView.HideCustomizationForm, AddressOf salvaLayout
     End Sub
 
