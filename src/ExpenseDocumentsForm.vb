@@ -456,6 +456,7 @@ Public NotInheritable Class ExpenseDocumentsForm
     Private Sub ShowColumnCustomization() Handles TopPanel.FlyoutCancelled
 
         Me.DocumentsView.ShowCustomization()
+        RemoveHandler Me.DocumentsView.HideCustomizationForm, AddressOf OnCustomizationHidden
         AddHandler Me.DocumentsView.HideCustomizationForm, AddressOf OnCustomizationHidden
 
     End Sub
