@@ -279,6 +279,7 @@ Partial Public NotInheritable Class GiftCardForm2
     End Sub
     Private Sub funcPersonalizeLayout() Handles TopPanel.FlyoutCancelled
         Me.MainView.ShowCustomization()
+        RemoveHandler Me.MainView.HideCustomizationForm, AddressOf funcAfterLayoutRestored
         AddHandler Me.MainView.HideCustomizationForm, AddressOf funcAfterLayoutRestored
     End Sub
 
