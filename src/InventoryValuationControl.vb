@@ -153,6 +153,7 @@ Public NotInheritable Class InventoryValuationControl
         Me.GridView.ShowCustomization()
         ' The handler is removed only after a layout save. If the licence check refuses, it stays
         ' attached.
+        RemoveHandler Me.GridView.HideCustomizationForm, AddressOf GridView_HideCustomizationForm
         AddHandler Me.GridView.HideCustomizationForm, AddressOf GridView_HideCustomizationForm
     End Sub
 
