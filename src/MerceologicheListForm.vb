@@ -332,6 +332,7 @@ Public NotInheritable Class MerceologicheListForm
         Me.ItemView.ShowCustomization()
 
         'QUANDO LO CHIUDO LANCIO IL SALVATAGGIO
+        RemoveHandler Me.ItemView.HideCustomizationForm, AddressOf WN_CLIENTI_toEndLoad
         AddHandler Me.ItemView.HideCustomizationForm, AddressOf WN_CLIENTI_toEndLoad
 
     End Sub
