@@ -377,6 +377,7 @@ Public NotInheritable Class PaymentForm
         GridView.ShowCustomization()
 
         ' Hooked after showing, so closing the customization form triggers the layout save.
+        RemoveHandler GridView.HideCustomizationForm, AddressOf SaveMyCustomizationFromCustomForm
         AddHandler GridView.HideCustomizationForm, AddressOf SaveMyCustomizationFromCustomForm
 
 
