@@ -250,6 +250,7 @@ Public NotInheritable Class PurchaseAccountsForm
 
     Private Sub ShowColumnCustomization() Handles TopPanel.FlyoutCancelled
         GridView.ShowCustomization()
+        RemoveHandler GridView.HideCustomizationForm, AddressOf GridView_HideCustomizationForm
         AddHandler GridView.HideCustomizationForm, AddressOf GridView_HideCustomizationForm
     End Sub
 
