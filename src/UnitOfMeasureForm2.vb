@@ -192,6 +192,7 @@ Public NotInheritable Class UnitOfMeasureForm2
     Private Sub onCustomize() Handles TopPanel.FlyoutCancelled
 
 		Me.GetGridView.ShowCustomization()
+		RemoveHandler GetGridView.HideCustomizationForm, AddressOf GridView2_HideCustomizationForm
 		AddHandler GetGridView.HideCustomizationForm, AddressOf GridView2_HideCustomizationForm
 	End Sub
 	''' <summary>
