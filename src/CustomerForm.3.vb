@@ -135,6 +135,8 @@ Partial Public NotInheritable Class CustomerForm
 
                         'Close the popup editor
                         OwnerLookUp.ClosePopup()
+                        e.DisplayValue = obje.descrizione
+                        e.Handled = True
 
                         IsLoaded = True
 
