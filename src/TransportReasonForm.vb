@@ -302,6 +302,7 @@ Public NotInheritable Class TransportReasonForm
 
     Private Sub onCustomize() Handles TopPanel.FlyoutCancelled
         Me.GridView.ShowCustomization()
+        RemoveHandler Me.GridView.HideCustomizationForm, AddressOf dlgW_HideCustomizationForm
         AddHandler Me.GridView.HideCustomizationForm, AddressOf dlgW_HideCustomizationForm
     End Sub
 
