@@ -315,6 +315,8 @@ Public NotInheritable Class ExpenseDocumentsForm
                 End Try
             End If
         End Using
+        Me.editUnitOfWork.Dispose()
+        Me.editUnitOfWork = Nothing
     End Sub
 
     Private Sub EditRow() Handles TopPanel.ThirdButtonClicked
@@ -454,6 +456,7 @@ Public NotInheritable Class ExpenseDocumentsForm
     Private Sub ShowColumnCustomization() Handles TopPanel.FlyoutCancelled
 
         Me.DocumentsView.ShowCustomization()
+        RemoveHandler Me.DocumentsView.HideCustomizationForm, AddressOf OnCustomizationHidden
         AddHandler Me.DocumentsView.HideCustomizationForm, AddressOf OnCustomizationHidden
 
     End Sub

@@ -134,6 +134,10 @@ Public NotInheritable Class UnitOfMeasureForm2
 				End If
 			End Using
 		End If
+		If unitOfWork IsNot Nothing Then
+			unitOfWork.Dispose()
+			unitOfWork = Nothing
+		End If
 
 	End Sub
 
@@ -188,6 +192,7 @@ Public NotInheritable Class UnitOfMeasureForm2
     Private Sub onCustomize() Handles TopPanel.FlyoutCancelled
 
 		Me.GetGridView.ShowCustomization()
+		RemoveHandler GetGridView.HideCustomizationForm, AddressOf GridView2_HideCustomizationForm
 		AddHandler GetGridView.HideCustomizationForm, AddressOf GridView2_HideCustomizationForm
 	End Sub
 	''' <summary>

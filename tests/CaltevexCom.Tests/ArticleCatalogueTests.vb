@@ -66,28 +66,39 @@ Public Class ArticleCatalogueTests
     End Sub
 
     ' Sizes page (New), behind its demo limit (the size window the New button opens once the count of sizes allows it, saved
-    ' through the page): the size typed under the size system picked is saved.
+    ' through the page): the size typed under the size system picked is saved; an edit of a stored size cancelled on the page
+    ' before it is not saved with it.
     <Fact>
     Public Sub NewSizeIsSavedBehindTheDemoLimit()
         UseFreshStore()
         Using uow As New UnitOfWork()
             Dim sizes As New tgSistema(uow) With {.gid = Guid.NewGuid, .descrizione = "EU"}
+            Dim stored As New taglia(uow) With {.gid = Guid.NewGuid, .descrizione = "XL", .sistema = sizes}
             uow.CommitChanges()
         End Using
-        Using answers = AnswerMessages(), page As New SizeForm()
-            Using f As New SizeEditForm(New taglia(page.GetDataSession()) With {.gid = Guid.Empty}, AddressOf page.TrySave, Nothing)
-                OnDialog(Of SizeEditForm)(Sub(d)
-                                              EditWindowFieldsTests.Typed(d.CodeEdit, "M")
-                                              d.ParentLookUp.ItemIndex = 0
-                                              d.ParentLookUp.DoValidate()
-                                              d.ConfirmDialog()
-                                          End Sub)
-                Assert.Equal(DialogResult.OK, f.ShowDialog())
-            End Using
+        Using answers = AnswerMessages()
+            Dim page As New SizeForm()
+            OnPage(page, Sub(bar)
+                             OnDialog(Of SizeEditForm)(Sub(d)
+                                                           EditWindowFieldsTests.Typed(d.CodeEdit, "L")
+                                                           d.CancelDialog()
+                                                       End Sub)
+                             bar.ThirdButton.PerformClick()
+                             Using f As New SizeEditForm(New taglia(page.GetDataSession()) With {.gid = Guid.Empty}, AddressOf page.TrySave, Nothing)
+                                 OnDialog(Of SizeEditForm)(Sub(d)
+                                                               EditWindowFieldsTests.Typed(d.CodeEdit, "M")
+                                                               d.ParentLookUp.ItemIndex = 0
+                                                               d.ParentLookUp.DoValidate()
+                                                               d.ConfirmDialog()
+                                                           End Sub)
+                                 Assert.Equal(DialogResult.OK, f.ShowDialog())
+                             End Using
+                         End Sub)
         End Using
         Using uow As New UnitOfWork()
-            Dim size = Assert.Single(New XPCollection(Of taglia)(uow))
-            Assert.Equal({"M", "EU"}, {size.descrizione, size.sistema.descrizione})
+            Dim sizes = New XPCollection(Of taglia)(uow).OrderBy(Function(t) t.descrizione).ToList()
+            Assert.Equal({"M", "XL"}, sizes.Select(Function(t) t.descrizione))
+            Assert.Equal("EU", sizes(0).sistema.descrizione)
         End Using
     End Sub
 
@@ -135,8 +146,8 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
-    ' Statistical groups page (New): the code typed in the group's window is saved and the group is in the page's list right
-    ' after OK.
+    ' Statistical groups page (New, Edit): the code typed in the group's window is saved and the group is in the page's list
+    ' right after OK; an edit cancelled then is not saved by the next new group.
     <Fact>
     Public Sub NewStatisticalGroupIsSavedAndListed()
         UseFreshStore()
@@ -149,10 +160,21 @@ Public Class ArticleCatalogueTests
                                                          End Sub)
                          bar.FirstButton.PerformClick()
                          listed.AddRange(Enumerable.Range(0, page.GridView.RowCount).Select(Function(i) CType(page.GridView.GetRow(i), gruppoStatistico).codice))
+                         page.GridView.FocusedRowHandle = 0
+                         OnDialog(Of StatisticGroupForm)(Sub(f)
+                                                             EditWindowFieldsTests.Typed(f.NameEdit, "G9")
+                                                             f.CancelDialog()
+                                                         End Sub)
+                         bar.ThirdButton.PerformClick()
+                         OnDialog(Of StatisticGroupForm)(Sub(f)
+                                                             EditWindowFieldsTests.Typed(f.NameEdit, "G2")
+                                                             f.ConfirmDialog()
+                                                         End Sub)
+                         bar.FirstButton.PerformClick()
                      End Sub)
         Assert.Equal({"G1"}, listed)
         Using uow As New UnitOfWork()
-            Assert.Equal("G1", Assert.Single(New XPCollection(Of gruppoStatistico)(uow)).codice)
+            Assert.Equal({"G1", "G2"}, New XPCollection(Of gruppoStatistico)(uow).Select(Function(g) g.codice).OrderBy(Function(c) c))
         End Using
     End Sub
 
@@ -346,6 +368,31 @@ Public Class ArticleCatalogueTests
             Assert.Equal({"maglie", "uomo"}, categories.Keys.OrderBy(Function(k) k))
             Assert.Equal("Uomo e ragazzo", categories("uomo").descrizione)
             Assert.Equal(categories("uomo").gid, categories("maglie").reparto)
+        End Using
+    End Sub
+
+    ' Cups page (Edit, New): an edit cancelled in the cup window changes nothing, not even once a new cup is then saved.
+    <Fact>
+    Public Sub CancelledCupEditIsNotSavedWithTheNextNewCup()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim cup As New coppa(uow) With {.gid = Guid.NewGuid, .descrizione = "Coppa A"}
+            uow.CommitChanges()
+        End Using
+        OnPage(New RecordListForm(), Sub(bar)
+                                         OnDialog(Of CoppaEditForm)(Sub(f)
+                                                                        EditWindowFieldsTests.Typed(f.tbGiri, "Altra")
+                                                                        f.CancelDialog()
+                                                                    End Sub)
+                                         bar.ThirdButton.PerformClick()
+                                         OnDialog(Of CoppaEditForm)(Sub(f)
+                                                                        EditWindowFieldsTests.Typed(f.tbGiri, "Coppa B")
+                                                                        f.ConfirmDialog()
+                                                                    End Sub)
+                                         bar.FirstButton.PerformClick()
+                                     End Sub)
+        Using uow As New UnitOfWork()
+            Assert.Equal({"Coppa A", "Coppa B"}, New XPCollection(Of coppa)(uow).Select(Function(c) c.descrizione).OrderBy(Function(d) d))
         End Using
     End Sub
 

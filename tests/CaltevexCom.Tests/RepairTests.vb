@@ -28,8 +28,8 @@ Public Class RepairTests
         End Using
     End Sub
 
-    ' Repairs page, status cell (read-only button off): the status picked in the status window becomes the repair's status,
-    ' with the first one kept in the history.
+    ' Repairs page, status cell (read-only button off): the status picked in the status window (confirmed with its button
+    ' captioned Ok) becomes the repair's status, with the first one kept in the history.
     <Fact>
     Public Sub StatusPickedFromTheListIsAddedToTheHistory()
         Dim repair = StoredRepair()
@@ -39,7 +39,7 @@ Public Class RepairTests
                           Dim table = Controls(page.RepairGrid).OfType(Of System.Windows.Forms.DataGridView)().Single()
                           OnDialog(Of RepairStatusDialog)(Sub(f)
                                                               f.StatusLookUp.EditValue = working
-                                                              f.OkButton.PerformClick()
+                                                              Controls(f).OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Text = "Ok").PerformClick()
                                                           End Sub)
                           table.CurrentCell = table(table.Columns.Cast(Of System.Windows.Forms.DataGridViewColumn)().Single(Function(c) c.Tag Is page.ColumnStatus).Index, 0)
                           table.BeginEdit(True)
@@ -96,8 +96,22 @@ Public Class RepairTests
         End Using
     End Sub
 
+    ' Repairs page with no repair listed, actions menu: the totals (a message to pick a repair) and the card leave the page
+    ' without an error.
+    <Fact>
+    Public Sub MenuTotalsAndCardWithNoRepairStopQuietly()
+        UseFreshStore()
+        OnRepairsPage(Sub(page)
+                          Using AnswerMessages()
+                              page.MenuPanel.CloseButton.PerformClick()
+                              page.MenuPanel.ActionButton.PerformClick()
+                          End Using
+                      End Sub)
+    End Sub
+
     ' Repairs page, totals: a deposit of 20 taken by invoice (through the invoice window, TD01) makes an invoice of 20 linked to
-    ' the repair and books the deposit; settling it by invoice then makes the closing invoice and marks the repair settled.
+    ' the repair and books the deposit (one whose invoice window is closed first books nothing); settling it by invoice then
+    ' makes the closing invoice and marks the repair settled.
     <Fact>
     Public Sub DepositAndSettlementAreInvoicedForTheRepair()
         Dim repair = StoredRepair()
@@ -113,17 +127,26 @@ Public Class RepairTests
                           d.GetCurrencyLookUp().EditValue = CType(d.GetCurrencyLookUp().Properties.DataSource, XPCollection).Cast(Of fatturaTipi)().Single(Function(t) t.sigla = "TD01").gid
                           d.GetInvoiceButton().PerformClick()
                       End Sub
+        Dim deposit = Sub(answer As Action(Of DataEntryForm3))
+                          OnDialog(Of TotalsDialog)(Sub(f)
+                                                        OnDialog(Of DataEntryForm3)(answer)
+                                                        Controls(f).OfType(Of DevExpress.XtraEditors.SpinEdit)().Single().EditValue = 20D
+                                                        Dim lookUps = Controls(f).OfType(Of DevExpress.XtraEditors.LookUpEdit)().ToList()
+                                                        lookUps(0).EditValue = vat
+                                                        lookUps(1).EditValue = department
+                                                        TotalsChoices(f, 0, DocumentBuilder.eTipoDocumento.FATTURA)
+                                                    End Sub)
+                      End Sub
+        Dim booked As Decimal
         OnRepairsPage(Sub(page)
                           Using AnswerMessages()
-                              OnDialog(Of TotalsDialog)(Sub(f)
-                                                            OnDialog(Of DataEntryForm3)(invoice)
-                                                            Controls(f).OfType(Of DevExpress.XtraEditors.SpinEdit)().Single().EditValue = 20D
-                                                            Dim lookUps = Controls(f).OfType(Of DevExpress.XtraEditors.LookUpEdit)().ToList()
-                                                            lookUps(0).EditValue = vat
-                                                            lookUps(1).EditValue = department
-                                                            TotalsChoices(f, 0, DocumentBuilder.eTipoDocumento.FATTURA)
-                                                        End Sub)
+                              deposit(Sub(d) d.Close())
                               page.TotalsButton.PerformClick()
+                              deposit(invoice)
+                              page.TotalsButton.PerformClick()
+                              Using uow As New UnitOfWork()
+                                  booked = uow.GetObjectByKey(Of riparazione)(repair).accontoVersato
+                              End Using
                               OnDialog(Of TotalsDialog)(Sub(f)
                                                             OnDialog(Of DataEntryForm3)(invoice)
                                                             TotalsChoices(f, 1, DocumentBuilder.eTipoDocumento.FATTURA)
@@ -131,6 +154,7 @@ Public Class RepairTests
                               page.TotalsButton.PerformClick()
                           End Using
                       End Sub)
+        Assert.Equal(20D, booked)
         Using uow As New UnitOfWork()
             Dim saved = uow.GetObjectByKey(Of riparazione)(repair)
             Assert.True(saved.Saldata)
@@ -337,7 +361,7 @@ Public Class RepairTests
     End Sub
 
     ' Repair card (Add), files: the file picked in the card's file dialog is copied into the repair's own folder under the
-    ' repairs' documents folder (set here) and recorded with the repair.
+    ' repairs' documents folder (set here) and recorded with the repair; Delete (Yes) on the repairs page removes the copy.
     <Fact>
     Public Sub FilePickedForANewRepairIsKeptWithIt()
         UseFreshStore()
@@ -351,12 +375,20 @@ Public Class RepairTests
                           ChooseFile(photo)
                           f.GetOpenLinkButton().PerformClick()
                       End Sub)
+            Dim codice As String
             Using uow As New UnitOfWork()
                 Dim repair = Assert.Single(New XPCollection(Of riparazione)(uow))
+                codice = repair.codice
                 Dim file = Assert.Single(New XPCollection(Of riparazioneDocumento)(uow))
                 Assert.Equal({"foto.jpg", repair.codice}, {file.nomeFile, file.riparazione.codice})
                 Assert.True(IO.File.Exists(IO.Path.Combine(dir, "Riparazioni", repair.codice, "foto.jpg")))
             End Using
+            OnRepairsPage(Sub(page)
+                              Using AnswerMessages()
+                                  page.DeleteButton.PerformClick()
+                              End Using
+                          End Sub)
+            Assert.False(IO.File.Exists(IO.Path.Combine(dir, "Riparazioni", codice, "foto.jpg")))
         End Using
     End Sub
 

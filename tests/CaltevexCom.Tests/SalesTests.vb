@@ -238,6 +238,30 @@ Public Class SalesTests
         End Sub)
     End Sub
 
+    ' Job: spreading a discount at the till (the amount to pay typed below the total, the rows ticked in the dialog) takes it
+    ' from the ticked rows only: 31.50 brought to 25.50 over A2 (4.00) and A3 (25.00) takes 3.00 from each, and A1 (2.50),
+    ' unticked and below that share, stays as it is. The till's total comes from a hidden expression, so the test gives it.
+    <Fact>
+    Public Sub SpreadDiscountTakesTheAmountFromTheTickedRowsOnly()
+        WithTill(Sub(till, dir)
+            AddLine(till, "A1")
+            AddLine(till, "A2")
+            AddLine(till, "A3")
+            GetType(ctlEmissioneDocumento).GetField("_discountTotal", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(till, 31.5D)
+            till.GetSecondTextBox().Text = 25.5D.ToString()
+            OnDialog(Of DiscountDialog)(Sub(f)
+                                            Dim list = AllControls(f).OfType(Of CheckedListBox)().Single()
+                                            list.SetItemChecked(list.Items.Cast(Of tmp.tmpDoc)().ToList().FindIndex(Function(t) t.idArticolo = "A1"), False)
+                                            f.AcceptButton.PerformClick()
+                                        End Sub)
+            Using AnswerMessages()
+                till._cancelButton.PerformClick()
+            End Using
+            Dim price = Function(code As String) till.GetTempDocuments().Single(Function(t) t.idArticolo = code).totRigoIvato
+            Assert.Equal((2.5D, 1D, 22D), (price("A1"), price("A2"), price("A3")))
+        End Sub)
+    End Sub
+
     ' Job: an article in today's discount promotion is priced at the till with its discount there, found by the till's
     ' promotion lookup for the article; another article keeps its price, and a free one in it is added at 0. The till's list of
     ' today's promotions is selected by a hidden criterion, so the test gives it its rows.
@@ -488,6 +512,26 @@ Public Class SalesTests
             Using uow As New UnitOfWork()
                 Assert.Equal({1, 2}, New XPCollection(Of savedDocTes)(uow).Select(Function(d) d.numDoc).OrderBy(Function(n) n))
             End Using
+        End Sub)
+    End Sub
+
+    ' Job: the till's operator button offers a tile for each operator still in use, not for one deleted.
+    <Fact>
+    Public Sub OperatorButtonOffersTheOperatorsInUse()
+        WithTill(Sub(till, dir)
+            Dim anna As Guid
+            Using uow As New UnitOfWork()
+                anna = New staff(uow) With {.gid = Guid.NewGuid(), .nome = "Anna", .attivo = True}.gid
+                Dim gone As New staff(uow) With {.gid = Guid.NewGuid(), .nome = "Bruno", .deleted = True}
+                uow.CommitChanges()
+            End Using
+            till.logoButton.PerformClick()
+            Application.DoEvents()
+            Try
+                Assert.Equal({anna}, till.thirdFlyoutContent.TileContainer.Items.Cast(Of DevExpress.XtraBars.Docking2010.Views.WindowsUI.BaseTile)().Select(Function(t) CType(t.Tag, Guid)))
+            Finally
+                till.GetFlyoutPanel().Dispose()
+            End Try
         End Sub)
     End Sub
 
@@ -1059,9 +1103,9 @@ Public Class SalesTests
     End Function
 
     ' Job: the quotes page previews the chosen quote, its rows and totals changed as the quote window saves them: its header
-    ' with the quote's number and date and the customer's VAT number and payment condition, its rows, and under them the net
-    ' and gross amounts and the total of all rows, the quote's own. The rows, as the till prices them: 2 x N22 (20.00 + 22%),
-    ' 3 x N10 (10.00 + 10%) at 10% off (9.90 with VAT) and 1 x Q22 (5.00 + 22%).
+    ' with the quote's number and date and the customer's VAT number and payment condition, its rows with their unit price
+    ' with VAT, and under them the net and gross amounts and the total of all rows, the quote's own. The rows, as the till
+    ' prices them: 2 x N22 (20.00 + 22%), 3 x N10 (10.00 + 10%) at 10% off (9.90 with VAT) and 1 x Q22 (5.00 + 22%).
     <Fact>
     Public Sub QuotesPagePrintsAQuote()
         UseFreshStore()
@@ -1086,7 +1130,7 @@ Public Class SalesTests
                 uow.CommitChanges()
             End Using
             Dim preview = DropDownPreview(OpenQuotes(host).ActionsButton)
-            Assert.Contains(preview, Function(l) l.StartsWith("Vaso") AndAlso l.Contains((48.8D).ToString("c")))
+            Assert.Contains(preview, Function(l) l.StartsWith("Vaso") AndAlso l.Contains((48.8D).ToString("c")) AndAlso l.Contains((24.4D).ToString("c")))
             Assert.Contains(preview, Function(l) l.StartsWith("Libro") AndAlso l.Contains((29.7D).ToString("c")))
             Assert.DoesNotContain(preview, Function(l) l.Contains("savedDocTes"))
             Assert.Contains(Today.ToString("d"), preview)
