@@ -569,9 +569,10 @@ Public NotInheritable Class RepairsControl
             If repair.files.Count > 0 Then
                 ' File delete failures are ignored, and the repair is still deleted.
                 For i As Integer = 0 To repair.files.Count - 1
-                    If File.Exists(Path.Combine(RepairInvoicing.GetDocumentFolderSetting(), repair.codice, repair.files(i).nomeFile)) Then
+                    Dim filePath As String = Path.Combine(RepairInvoicing.GetDocumentFolderSetting(), repair.codice, repair.files(i).nomeFile)
+                    If File.Exists(filePath) Then
                         Try
-                            File.Delete(Path.Combine(RepairInvoicing.GetDocumentFolderSetting(), repair.codice, repair.files(i).nomeFile))
+                            File.Delete(filePath)
                         Catch
 
                         End Try

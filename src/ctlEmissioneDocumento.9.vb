@@ -375,11 +375,7 @@ Partial Public Class ctlEmissioneDocumento
             End If
 
             dbTmpObj.dataUltimaModifica = Date.Now
-            If _customer Is Nothing Then
-                dbTmpObj.descrizione = DateFormatter.kjr(String.Format(ResourceStringResolver.GetString(358739490), String.Empty, String.Empty), 50)
-            Else
-                dbTmpObj.descrizione = DateFormatter.kjr(String.Format(ResourceStringResolver.GetString(358739490), _customer.idCliente, _customer.RagioneSociale), 50)
-            End If
+            dbTmpObj.descrizione = DateFormatter.kjr(String.Format(ResourceStringResolver.GetString(358739490), _customer?.idCliente, _customer?.RagioneSociale), 50)
 
             dbTmpObj.xmlData = xmlTesto
             dbTmpObj.postazione = xPostazione
