@@ -1,4 +1,4 @@
-' Edit, import and choice windows (issue 14): each opens as the program opens it, with the controls its job needs; the
+' Edit, import and choice windows: each opens as the program opens it, with the controls its job needs; the
 ' utilities page's daily closing for the fiscal printer.
 
 Public Class OtherScreensTests

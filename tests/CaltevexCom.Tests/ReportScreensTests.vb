@@ -1,4 +1,4 @@
-' Report and print screens and their small dialogs (issue 14): each opens as the program opens it, with the controls its job needs.
+' Report and print screens and their small dialogs: each opens as the program opens it, with the controls its job needs.
 
 Public Class ReportScreensTests
 
