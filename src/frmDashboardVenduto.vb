@@ -17,10 +17,10 @@ Public Class frmDashboardVenduto
 
         ''Dashboard 1
 
-        Dim dataInizioSelezionata As DateTime = deDataFine.EditValue
+        Dim dataFineSelezionata As DateTime = deDataFine.EditValue
         ' The end date is pushed to 23:59:59 so documents on the last day that carry a time still
         ' match; 15/03 becomes 15/03 23:59:59.
-        Dim dataPlus = New Date(dataInizioSelezionata.Year, dataInizioSelezionata.Month, dataInizioSelezionata.Day, 23, 59, 59)
+        Dim dataPlus = New Date(dataFineSelezionata.Year, dataFineSelezionata.Month, dataFineSelezionata.Day, 23, 59, 59)
 
         'Data Inizio selezionata in Dashboard : deDataInizio.EditValue 
         XpoDashboardContainer.Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse( _
@@ -81,19 +81,19 @@ Public Class frmDashboardVenduto
         Me.Close()
     End Sub
 
-    Private Sub btnUpdate_Click_1(sender As Object, e As EventArgs) Handles SimpleButton2.Click
+    Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
         LoadXpoCollections()
     End Sub
 
     ''' <summary>
     ''' Fired by btnUpdate, whose flyout holds the date range panel.
     ''' </summary>
-    Private Sub btnOpenFirst_Click_1(sender As Object, e As EventArgs) Handles btnUpdate.Click
+    Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
         FlyoutPanel1.ShowBeakForm(False)
     End Sub
 
 
-    Private Sub DashboardFilterCompareControl1_ApplyCompared(d1 As Date, d2 As Date) Handles DashboardFilterCompareControl1.DateRangeChanged
+    Private Sub DashboardFilterCompareControl1_DateRangeChanged(d1 As Date, d2 As Date) Handles DashboardFilterCompareControl1.DateRangeChanged
         FlyoutPanel1.HideBeakForm()
 
         deDataInizio.EditValue = d1
