@@ -142,39 +142,39 @@ Public NotInheritable Class CefPrinterDriver
 
             Dim __TotaleScontrino As String = String.Empty
 
-            For Each qwe As CALTEVEX.COM.dati.docRig In doc.docRigs
+            For Each riga As CALTEVEX.COM.dati.docRig In doc.docRigs
                 ' Rows flagged NOScontrino are left off the receipt entirely.
-                If qwe.NOScontrino = True Then Continue For
+                If riga.NOScontrino = True Then Continue For
                 Try
-                    Dim s As String = DateFormatter.ToPrintable(DateFormatter.Normalize(qwe.desCassa))
+                    Dim s As String = DateFormatter.ToPrintable(DateFormatter.Normalize(riga.desCassa))
                     ' The length prefix is taken from the description before any quantity prefix
                     ' is added. The substring below keeps the length unchanged, so this value
                     ' stays correct.
                     Dim sl As String = s.Length.ToString(ResourceStringResolver.GetString(358646738))
 
-                    If qwe.idArticolo Is Nothing Then
+                    If riga.idArticolo Is Nothing Then
 
                         __TotaleScontrino = String.Format(ResourceStringResolver.GetString(358646747), sl, s)
 
                         Continue For
                     End If
 
-                    Dim __Reparto As String = qwe.idDipartimento.idDipartimento.ToString(ResourceStringResolver.GetString(358646738))
+                    Dim __Reparto As String = riga.idDipartimento.idDipartimento.ToString(ResourceStringResolver.GetString(358646738))
                     ' Amount in hundredths: Qta 2 at listinoIvato 1.25 gives 250. A negative Qta
                     ' gives a negative amount and selects the other Articoli code below.
-                    Dim Prezzo As String = (qwe.Qta * qwe.listinoIvato * 100).ToString(ResourceStringResolver.GetString(358646729))
+                    Dim Prezzo As String = (riga.Qta * riga.listinoIvato * 100).ToString(ResourceStringResolver.GetString(358646729))
 
                     __TotaleScontrino = ResourceStringResolver.GetString(358646585)
                     Dim Articoli As String = ResourceStringResolver.GetString(358647773)
 
-                    If qwe.Qta < 0 Then
+                    If riga.Qta < 0 Then
                         Articoli = ResourceStringResolver.GetString(358647765)
                     End If
 
                     ' Only quantities above 1 get the prefix. A quantity of 1, or a fraction below
                     ' 1, prints the bare description.
-                    If qwe.Qta > 1 Then
-                        Dim Articoli1 As String = CStr(qwe.Qta) & ResourceStringResolver.GetString(358646572)
+                    If riga.Qta > 1 Then
+                        Dim Articoli1 As String = CStr(riga.Qta) & ResourceStringResolver.GetString(358646572)
                         ' The prefix replaces the end of the text so the length still matches sl.
                         ' A 20-character description with a 3-character prefix keeps its first 17
                         ' characters. A prefix longer than the text makes Substring throw, and the
@@ -185,12 +185,12 @@ Public NotInheritable Class CefPrinterDriver
                     ' This branch applies only to positive quantities whose listinoNettoIvato
                     ' exceeds listinoIvato. The item prints at listinoNettoIvato, and a second
                     ' line then carries the discount.
-                    If CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA() AndAlso (qwe.Qta > 0 And qwe.listinoNettoIvato - qwe.listinoIvato > 0) Then
+                    If CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA() AndAlso (riga.Qta > 0 And riga.listinoNettoIvato - riga.listinoIvato > 0) Then
 
-                        Prezzo = (qwe.Qta * qwe.listinoNettoIvato * 100).ToString(ResourceStringResolver.GetString(358646729))
+                        Prezzo = (riga.Qta * riga.listinoNettoIvato * 100).ToString(ResourceStringResolver.GetString(358646729))
                         ' Discount in hundredths: Qta 2, listinoNettoIvato 10 and listinoNetto 8
                         ' give 400.
-                        Dim s_sc As String = (qwe.Qta * (qwe.listinoNettoIvato - qwe.listinoNetto) * 100).ToString(ResourceStringResolver.GetString(358646729))
+                        Dim s_sc As String = (riga.Qta * (riga.listinoNettoIvato - riga.listinoNetto) * 100).ToString(ResourceStringResolver.GetString(358646729))
 
                         ris = VbCEFWrite(__TotaleScontrino + Articoli + __Reparto + sl + s + Prezzo, handle)
 
@@ -208,7 +208,7 @@ Public NotInheritable Class CefPrinterDriver
                     ' inside the row handler.
                     Dim vai As New ErrorReporter(ResourceStringResolver.GetString(358646535), gir, ResourceStringResolver.GetString(358634157))
                     Try
-                        vai.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA(), qwe.Qta, qwe.idDipartimento.idDipartimento, qwe.desCassa, qwe.listinoIvato))
+                        vai.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA(), riga.Qta, riga.idDipartimento.idDipartimento, riga.desCassa, riga.listinoIvato))
                         ' ris holds the result of the last write that completed before the
                         ' failure, which need not belong to this row.
                         vai.SetDetails(vai.GetDetails() & String.Format(ResourceStringResolver.GetString(358646514), ResourceStringResolver.GetString(358635765), ris, handle))
@@ -348,16 +348,16 @@ Public NotInheritable Class CefPrinterDriver
             ris = VbCEFWrite(ResourceStringResolver.GetString(358646188), handle)
             ris = VbCEFWrite(ResourceStringResolver.GetString(358646150), handle)
 
-            For Each qwe As CALTEVEX.COM.dati.docRig In doc.docRigs
+            For Each riga As CALTEVEX.COM.dati.docRig In doc.docRigs
 
                 Try
 
-                    Dim s As String = DateFormatter.ToPrintable(DateFormatter.Normalize(qwe.desCassa))
+                    Dim s As String = DateFormatter.ToPrintable(DateFormatter.Normalize(riga.desCassa))
 
                     ' Article rows show idArt together with the description. Other rows show the
                     ' description alone.
-                    If qwe.idArticolo IsNot Nothing Then
-                        s = String.Format(ResourceStringResolver.GetString(358646157), DateFormatter.ToPrintable(DateFormatter.Normalize(qwe.idArt)), DateFormatter.ToPrintable(DateFormatter.Normalize(qwe.desCassa)))
+                    If riga.idArticolo IsNot Nothing Then
+                        s = String.Format(ResourceStringResolver.GetString(358646157), DateFormatter.ToPrintable(DateFormatter.Normalize(riga.idArt)), DateFormatter.ToPrintable(DateFormatter.Normalize(riga.desCassa)))
                     End If
 
                     Dim sl As String = s.Length.ToString(ResourceStringResolver.GetString(358646738))
@@ -370,7 +370,7 @@ Public NotInheritable Class CefPrinterDriver
                         ' The details include department and price fields that this listing never
                         ' prints. A row without a department makes this line throw, and the inner
                         ' handler takes over.
-                        vai.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA(), qwe.Qta, qwe.idDipartimento.idDipartimento, qwe.desCassa, qwe.listinoIvato))
+                        vai.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA(), riga.Qta, riga.idDipartimento.idDipartimento, riga.desCassa, riga.listinoIvato))
                         vai.SetDetails(vai.GetDetails() & String.Format(ResourceStringResolver.GetString(358646514), ResourceStringResolver.GetString(358635765), ris, handle))
                     Catch ex As Exception
                         vai.SetDetails(ResourceStringResolver.GetString(358646483) & ex.Message)
