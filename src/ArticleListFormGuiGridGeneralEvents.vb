@@ -82,24 +82,23 @@ Partial Public NotInheritable Class ArticleListForm
     End Sub
 
     Private Sub OnCellValueChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles MainGridView.CellValueChanged
-        Dim art As dati.articolo, dav As dati.articolo
+        Dim art As dati.articolo
 
         Dim ew As DevExpress.XtraGrid.Views.Grid.GridView = GetMainGridView()
         art = ViewHelpers.GetFocusedRow(Of dati.articolo)(ew)
         SetMainGridView(ew)
 
-        dav = art
         Select Case GetMainGridView().FocusedColumn.Name
             Case GetDescriptionColumn().Name
                 ' This makes the next SaveEditedRow call skip saving once; see the flag handling
                 ' there.
                 _isInitialized = True
             Case GetColumnSlot11().Name
-                If dav IsNot Nothing Then
-                    RecalculateSalePrice(dav)
+                If art IsNot Nothing Then
+                    RecalculateSalePrice(art)
                 End If
             Case GetGrossPriceColumn().Name
-                Dim ivs As dati.codiciIVA = dav.idCodiceIVA
+                Dim ivs As dati.codiciIVA = art.idCodiceIVA
                 If ivs Is Nothing Then
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358720257), ResourceStringResolver.GetString(358720189), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
                     Exit Sub
@@ -107,16 +106,16 @@ Partial Public NotInheritable Class ArticleListForm
                 Try
                     ' Only the net price is derived from the edited gross price, using the VAT
                     ' code's Percentuale. The row is then stamped and saved.
-                    dav.listinoVendita = DateFormatter.NetFromGross(dav.listinoVenditaIvato, ivs.Percentuale)
-                    dav.dataUltimaModifica = Date.Now
-                    dav.Save()
+                    art.listinoVendita = DateFormatter.NetFromGross(art.listinoVenditaIvato, ivs.Percentuale)
+                    art.dataUltimaModifica = Date.Now
+                    art.Save()
                 Catch
 
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358720154), ResourceStringResolver.GetString(358640676), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 End Try
             Case GetColumnSlot13().Name
-                If dav IsNot Nothing Then
-                    Dim ivs As dati.codiciIVA = dav.idCodiceIVA
+                If art IsNot Nothing Then
+                    Dim ivs As dati.codiciIVA = art.idCodiceIVA
                     If ivs Is Nothing Then
                         DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358720204), ResourceStringResolver.GetString(358720189), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
                         Exit Sub
@@ -124,62 +123,62 @@ Partial Public NotInheritable Class ArticleListForm
 
                     ' This branch recomputes the VAT-inclusive purchase price but does not call
                     ' Save, unlike the gross-price branch.
-                    dav.prezzoAcquistoIvato = ViewHelpers.SumAmounts(dav.prezzoAcquisto, dav.idCodiceIVA.Percentuale)
+                    art.prezzoAcquistoIvato = ViewHelpers.SumAmounts(art.prezzoAcquisto, art.idCodiceIVA.Percentuale)
                 End If
             Case GetUnitColumn().Name
-                Dim imp As dati.codiciIVA = dav.idCodiceIVA
+                Dim imp As dati.codiciIVA = art.idCodiceIVA
                 If imp Is Nothing Then
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358720111), ResourceStringResolver.GetString(358720189), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
                     Exit Sub
                 End If
                 Try
-                    dav.prezzoAcquisto = ViewHelpers.SumAmountsCurrency(dav.prezzoAcquistoIvato, imp.Percentuale)
-                    dav.dataUltimaModifica = Date.Now
-                    dav.Save()
+                    art.prezzoAcquisto = ViewHelpers.SumAmountsCurrency(art.prezzoAcquistoIvato, imp.Percentuale)
+                    art.dataUltimaModifica = Date.Now
+                    art.Save()
                 Catch
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358720154), ResourceStringResolver.GetString(358640676), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 End Try
             Case GetSerialColumn().Name
-                Dim ivs As dati.codiciIVA = dav.idCodiceIVA
+                Dim ivs As dati.codiciIVA = art.idCodiceIVA
                 If ivs Is Nothing Then
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358719873), ResourceStringResolver.GetString(358720189), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
                     Exit Sub
 
                 End If
                 Try
-                    dav.listinoNoleggio = ViewHelpers.SumAmountsCurrency(dav.listinoNoleggioIvato, ivs.Percentuale)
-                    dav.dataUltimaModifica = Date.Now
-                    dav.Save()
+                    art.listinoNoleggio = ViewHelpers.SumAmountsCurrency(art.listinoNoleggioIvato, ivs.Percentuale)
+                    art.dataUltimaModifica = Date.Now
+                    art.Save()
                 Catch
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358719776), ResourceStringResolver.GetString(358640676), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 End Try
             Case GetBarcodeColumn().Name
-                If dav IsNot Nothing Then
-                    Dim imp As dati.codiciIVA = dav.idCodiceIVA
+                If art IsNot Nothing Then
+                    Dim imp As dati.codiciIVA = art.idCodiceIVA
                     If imp Is Nothing Then
                         DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358719814), ResourceStringResolver.GetString(358720189), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
                     ' This branch updates the VAT-inclusive rental price without calling Save.
-                    dav.listinoNoleggioIvato = ViewHelpers.SumAmounts(dav.listinoNoleggio, dav.idCodiceIVA.Percentuale)
+                    art.listinoNoleggioIvato = ViewHelpers.SumAmounts(art.listinoNoleggio, art.idCodiceIVA.Percentuale)
                 End If
 
             Case GetColumnSlot08().Name
 
 
-                If dav.idCodiceIVA IsNot Nothing Then
+                If art.idCodiceIVA IsNot Nothing Then
                     ' The user picks which side is kept. Yes rebuilds the gross price from the net
                     ' price, and No rebuilds the net price from the gross price. This branch does
                     ' not call Save.
                     If DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358719718), ResourceStringResolver.GetString(358719562), Windows.Forms.MessageBoxButtons.YesNo, Windows.Forms.MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
-                        dav.listinoVenditaIvato = ViewHelpers.SumAmounts(dav.listinoVendita, dav.idCodiceIVA.Percentuale)
+                        art.listinoVenditaIvato = ViewHelpers.SumAmounts(art.listinoVendita, art.idCodiceIVA.Percentuale)
 
                     Else
-                        dav.listinoVendita = DateFormatter.NetFromGross(dav.listinoVenditaIvato, dav.idCodiceIVA.Percentuale)
+                        art.listinoVendita = DateFormatter.NetFromGross(art.listinoVenditaIvato, art.idCodiceIVA.Percentuale)
 
                     End If
-                    dav.dataUltimaModifica = Date.Now
+                    art.dataUltimaModifica = Date.Now
                 Else
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358723485), ResourceStringResolver.GetString(358723548), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
                 End If
@@ -188,22 +187,22 @@ Partial Public NotInheritable Class ArticleListForm
                 ' When the access level is DESCRITTIVO or _canEdit is set, a nonzero scortaMinima
                 ' is reset to 0 and saved. Return then skips all further handling.
                 If _accessLevel = LicenseStatus.DESCRITTIVO OrElse _canEdit Then
-                    If dav.scortaMinima <> 0 Then
+                    If art.scortaMinima <> 0 Then
                         DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358723388), ResourceStringResolver.GetString(358637498), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
-                        dav.scortaMinima = 0
-                        dav.Save()
+                        art.scortaMinima = 0
+                        art.Save()
                         Return
                     End If
                 End If
             Case Else
-                If dav.unitaDiMisura IsNot Nothing Then
+                If art.unitaDiMisura IsNot Nothing Then
                     ' A row that has a unit of measure never keeps qtaRelativa 0. It is raised to
                     ' 1 before saving.
-                    If dav.qtaRelativa = 0 Then dav.qtaRelativa = 1
+                    If art.qtaRelativa = 0 Then art.qtaRelativa = 1
 
                 End If
-                dav.dataUltimaModifica = Date.Now
-                dav.Save()
+                art.dataUltimaModifica = Date.Now
+                art.Save()
 
         End Select
     End Sub
