@@ -506,10 +506,10 @@ Partial Public NotInheritable Class ConfigurationForm
                 ' A change is detected by comparing with the folder held at load. Equal text means
                 ' no dialog and no save. The editor must hold a value, or ToString throws.
                 If _currentCustomerText <> GetButtonBox18().EditValue.ToString() Then
-                    Dim acv = New ConfirmationForm()
+                    Dim confirmation = New ConfirmationForm()
 
                     Try
-                        If acv.ShowDialog() = DialogResult.OK Then
+                        If confirmation.ShowDialog() = DialogResult.OK Then
 
                             Try
                                 ' The path is saved before the folders are opened. If opening
@@ -531,7 +531,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
                         End If
                     Finally
-                        If acv IsNot Nothing Then acv.Dispose()
+                        If confirmation IsNot Nothing Then confirmation.Dispose()
                     End Try
                 End If
 
@@ -584,17 +584,17 @@ Partial Public NotInheritable Class ConfigurationForm
         End If
     End Sub
     Private Sub FolderButtonPressed(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
-        Dim acv = New FolderBrowserDialog()
+        Dim folderDialog = New FolderBrowserDialog()
 
         Try
             ' EditValue must not be Nothing, or ToString throws before the dialog opens.
-            acv.SelectedPath = GetFolderButtonEdit().EditValue.ToString()
+            folderDialog.SelectedPath = GetFolderButtonEdit().EditValue.ToString()
 
-            If acv.ShowDialog() = DialogResult.OK Then
-                GetFolderButtonEdit().EditValue = acv.SelectedPath
+            If folderDialog.ShowDialog() = DialogResult.OK Then
+                GetFolderButtonEdit().EditValue = folderDialog.SelectedPath
             End If
         Finally
-            If acv IsNot Nothing Then acv.Dispose()
+            If folderDialog IsNot Nothing Then folderDialog.Dispose()
         End Try
     End Sub
     Private Sub PrinterButtonPressed(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
@@ -603,7 +603,7 @@ Partial Public NotInheritable Class ConfigurationForm
         ' edit raised the event.
         Dim btnEdit As DevExpress.XtraEditors.ButtonEdit = CType(sender, DevExpress.XtraEditors.ButtonEdit)
 
-        Dim acv = New PrintDialog()
+        Dim printerDialog = New PrintDialog()
 
         Try
 
@@ -613,8 +613,8 @@ Partial Public NotInheritable Class ConfigurationForm
                 ' The dialog edits this document's PrinterSettings, so the chosen name is read
                 ' back from pd after OK.
                 pd.PrinterSettings.PrinterName = btnEdit.EditValue
-                acv.Document = pd
-                If acv.ShowDialog(Me) = DialogResult.OK Then
+                printerDialog.Document = pd
+                If printerDialog.ShowDialog(Me) = DialogResult.OK Then
                     btnEdit.EditValue = pd.PrinterSettings.PrinterName
 
                 End If
@@ -623,7 +623,7 @@ Partial Public NotInheritable Class ConfigurationForm
             End Try
 
         Finally
-            If acv IsNot Nothing Then acv.Dispose()
+            If printerDialog IsNot Nothing Then printerDialog.Dispose()
         End Try
 
     End Sub
