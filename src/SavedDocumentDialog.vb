@@ -10,9 +10,9 @@ Partial Public Class SavedDocumentDialog
     Inherits MainForm
 
     Private Sub OpenButtonEdit_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles OpenButtonEdit.ButtonClick
-        Dim ovv As savedDocTes = CType(ViewHelpers.GetFocusedRow(Of savedDocTes)(DocumentsView), savedDocTes)
+        Dim savedDoc As savedDocTes = ViewHelpers.GetFocusedRow(Of savedDocTes)(DocumentsView)
         If Startup.GetMainForm().scl() IsNot Nothing Then
-            If ovv IsNot Nothing Then
+            If savedDoc IsNot Nothing Then
                 Using sess As New Session(Startup.GetMainForm().scl().GetDataLayer())
                     Using xpc1 As New XPCollection(Of tmpDoc)(sess)
                         If xpc1.Count > 0 Then
@@ -31,19 +31,19 @@ Partial Public Class SavedDocumentDialog
                         End If
                         ' The sort is added before Reload so the lines are passed to ykd in that
                         ' order.
-                        ovv.savedDocRigs.Sorting.Add(New SortProperty(ResourceStringResolver.GetString(358646766), SortingDirection.Ascending))
-                        ovv.Reload()
-                        For Each r1 In ovv.savedDocRigs
+                        savedDoc.savedDocRigs.Sorting.Add(New SortProperty(ResourceStringResolver.GetString(358646766), SortingDirection.Ascending))
+                        savedDoc.Reload()
+                        For Each r1 In savedDoc.savedDocRigs
                             Call DocumentBuilder.ykd(r1, sess, Nothing)
                         Next
                         ' Down payment handling runs only for a positive acconto; zero or negative
                         ' amounts add nothing.
-                        If ovv.acconto > 0 Then
-                            If ovv.documentiCollegati IsNot Nothing Then
+                        If savedDoc.acconto > 0 Then
+                            If savedDoc.documentiCollegati IsNot Nothing Then
                                 ' documentiCollegati must hold a GUID string, or New Guid throws.
                                 ' The linked document is read through the dialog's session, while
                                 ' new lines go into sess.
-                                Dim docT As docTes = Me.XpoSession.GetObjectByKey(Of docTes)(New Guid(ovv.documentiCollegati))
+                                Dim docT As docTes = Me.XpoSession.GetObjectByKey(Of docTes)(New Guid(savedDoc.documentiCollegati))
                                 If docT IsNot Nothing Then
                                     For Each r1 In docT.docRigs
                                         If r1.idArt = ResourceStringResolver.GetString(358641266) Then
@@ -57,17 +57,17 @@ Partial Public Class SavedDocumentDialog
                                 Else
                                     ' Without a linked document, one deposit article for the whole
                                     ' acconto is added.
-                                    Call AddDepositArticle(ovv, sess)
+                                    Call AddDepositArticle(savedDoc, sess)
                                 End If
                             Else
-                                Call AddDepositArticle(ovv, sess)
+                                Call AddDepositArticle(savedDoc, sess)
                             End If
                         End If
                     End Using
                 End Using
                 ' This runs after both sessions are disposed, so every line is already written
                 ' when SetProcessingAcconto gets the key.
-                Startup.GetMainForm().scl().SetProcessingAcconto(ovv.gid)
+                Startup.GetMainForm().scl().SetProcessingAcconto(savedDoc.gid)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             End If
         Else
@@ -95,10 +95,10 @@ Partial Public Class SavedDocumentDialog
     End Sub
 
     Private Sub ClearButtonEdit_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles ClearButtonEdit.ButtonClick
-        Dim ovv As savedDocTes = CType(ViewHelpers.GetFocusedRow(Of savedDocTes)(DocumentsView), savedDocTes)
+        Dim savedDoc As savedDocTes = ViewHelpers.GetFocusedRow(Of savedDocTes)(DocumentsView)
         Dim doTes As docTes
         Dim daCanc As Boolean = False
-        If ovv IsNot Nothing Then
+        If savedDoc IsNot Nothing Then
             If XtraMessageBox.Show(ResourceStringResolver.GetString(358765582), ResourceStringResolver.GetString(358765650), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 ' This second answer only sets daCanc for the delete call.
                 If XtraMessageBox.Show(ResourceStringResolver.GetString(358765641), ResourceStringResolver.GetString(358728809), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
@@ -107,13 +107,13 @@ Partial Public Class SavedDocumentDialog
                 ' If the linked document cannot be found or saved, the saved document is still
                 ' deleted.
                 Try
-                    doTes = Me.XpoSession.GetObjectByKey(Of docTes)(New Guid(ovv.documentiCollegati))
+                    doTes = Me.XpoSession.GetObjectByKey(Of docTes)(New Guid(savedDoc.documentiCollegati))
                     doTes.dtOrigine = Nothing
                     doTes.Save()
                 Catch
 
                 End Try
-                Call SavedDocumentService.DeleteSavedDocument(ovv.gid, Me.XpoSession, daCanc, ResourceStringResolver.GetString(358765471))
+                Call SavedDocumentService.DeleteSavedDocument(savedDoc.gid, Me.XpoSession, daCanc, ResourceStringResolver.GetString(358765471))
             End If
         End If
         Me.SavedDocuments.Reload()
