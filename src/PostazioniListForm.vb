@@ -74,18 +74,18 @@ Partial Public NotInheritable Class PostazioniListForm
     ''' Called back by the edit dialog. fAldo reports success. The unit of work is disposed and
     ''' cleared in Finally after a successful commit, so each call commits at most once.
     ''' </summary>
-    Friend Sub SaveItem(ByRef bpa As CALTEVEX.COM.dati.BASE_ALL, ByRef fAldo As Boolean)
+    Friend Sub SaveItem(ByRef record As CALTEVEX.COM.dati.BASE_ALL, ByRef fAldo As Boolean)
         fAldo = False
         If uowFiglio Is Nothing Then
             uowFiglio = Stations.Session.BeginNestedUnitOfWork()
         End If
         Try
-            If bpa.gid = Guid.Empty Then
+            If record.gid = Guid.Empty Then
                 Throw New Exception(ResourceStringResolver.GetString(359017875))
             End If
             ' The timestamp is set before Save so it goes out in the same commit.
-            bpa.dataUltimaModifica = Date.Now
-            bpa.Save()
+            record.dataUltimaModifica = Date.Now
+            record.Save()
             uowFiglio.CommitChanges()
             fAldo = True
 
@@ -102,19 +102,17 @@ Partial Public NotInheritable Class PostazioniListForm
     End Sub
 
     Private Sub EditItem() Handles TopPanel.ThirdButtonClicked 'Modifica di una riga
-        Dim ct As CALTEVEX.COM.dati.postazioni = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.postazioni)(GridView)
-        Dim bpa As CALTEVEX.COM.dati.postazioni
-        bpa = ct
-        If bpa Is Nothing Then
+        Dim postazione As CALTEVEX.COM.dati.postazioni = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.postazioni)(GridView)
+        If postazione Is Nothing Then
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358734557), ResourceStringResolver.GetString(358734396), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
-        If bpa Is Nothing Then
+        If postazione Is Nothing Then
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(359017770), ResourceStringResolver.GetString(359017847), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
         ' A row with an empty gid cannot be loaded by key, so editing stops here.
-        If bpa.gid = Guid.Empty Then
+        If postazione.gid = Guid.Empty Then
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(359017837), ResourceStringResolver.GetString(358900599), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
@@ -124,7 +122,7 @@ Partial Public NotInheritable Class PostazioniListForm
         Dim ImpBase As CALTEVEX.COM.dati.postazioni
         ' The dialog edits a copy loaded by gid in its own unit of work. The grid's objects change
         ' only through the reload after OK.
-        ImpBase = uowFiglio.GetObjectByKey(Of CALTEVEX.COM.dati.postazioni)(bpa.gid)
+        ImpBase = uowFiglio.GetObjectByKey(Of CALTEVEX.COM.dati.postazioni)(postazione.gid)
         Using dlg As New WorkstationEditForm(ImpBase, AddressOf SaveItem)
             If dlg.ShowDialog() = DialogResult.OK Then
                 'E' stata inserita una riga o e' stato modificato il record scelto
@@ -147,19 +145,17 @@ Partial Public NotInheritable Class PostazioniListForm
     End Sub
 
     Private Sub DeleteItem() Handles TopPanel.FourthButtonClicked 'Cancellazione elimina una riga assegnata.
-        Dim ct As CALTEVEX.COM.dati.postazioni = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.postazioni)(GridView)
-        Dim bpa As CALTEVEX.COM.dati.postazioni
-        bpa = ct
-        If bpa Is Nothing Then
+        Dim postazione As CALTEVEX.COM.dati.postazioni = ViewHelpers.GetFocusedRow(Of CALTEVEX.COM.dati.postazioni)(GridView)
+        If postazione Is Nothing Then
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(359017770), ResourceStringResolver.GetString(358900097), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
         'Seleziona il record da cancellare e poi procedi con conferma dell'utente.
-        If MessageBox.Show(String.Format(ResourceStringResolver.GetString(359017656), bpa.descrizione), ResourceStringResolver.GetString(358900097), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+        If MessageBox.Show(String.Format(ResourceStringResolver.GetString(359017656), postazione.descrizione), ResourceStringResolver.GetString(358900097), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             Try
                 ' The row is deleted in the grid's own session. The reload then drops it from the
                 ' list.
-                bpa.Delete()
+                postazione.Delete()
                 Stations.Reload()
             Catch ex As Exception
                 Dim sd As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
