@@ -60,18 +60,18 @@ Partial Public NotInheritable Class ErrorReporter
 			Startup.GetLogWindow().TopMost = False
 			Startup.GetLogWindow().Close()
 		End If
-		Using bla As New ErrorForm
-			bla.Message = funcNamePrefix
+		Using errorDialog As New ErrorForm
+			errorDialog.Message = funcNamePrefix
 			If dueBottoni Then
-				bla.CustomMessage = customMessage
+				errorDialog.CustomMessage = customMessage
 			Else
-				bla.CustomMessage = String.Format("Il pulsante 'Tenta' non è disponibile.{0}{0}Per risolvere il problema e' necessario chiudere ed aprire il programma.", vbCrLf)
+				errorDialog.CustomMessage = String.Format("Il pulsante 'Tenta' non è disponibile.{0}{0}Per risolvere il problema e' necessario chiudere ed aprire il programma.", vbCrLf)
 			End If
-			uscitaWF = bla.ShowDialog()
+			uscitaWF = errorDialog.ShowDialog()
 			' A report goes out only when the form returns OK and Send was chosen.
 			If uscitaWF = DialogResult.OK Then
-				If bla.Bottone = ReportChoice.Send Then
-					sendErrorWEBadditionalToOnlyErrorMsg(bla.Nome, bla.Mail)
+				If errorDialog.Bottone = ReportChoice.Send Then
+					sendErrorWEBadditionalToOnlyErrorMsg(errorDialog.Nome, errorDialog.Mail)
 				End If
 			End If
 		End Using
