@@ -524,10 +524,10 @@ Partial Public NotInheritable Class ArticleEditForm
     Private Sub CopyNameToDescription(sender As Object, e As EventArgs)
         If String.IsNullOrWhiteSpace(GetEmailEdit().Text) Then Return
         ' The name is copied into the cash description only when that field is empty, so existing
-        ' text is never overwritten. The copy goes through TruncateText with the limit from
+        ' text is never overwritten. The copy goes through Truncate with the limit from
         ' GetDefaultLabelCount.
         If String.IsNullOrWhiteSpace(GetPhoneEdit().Text) Then
-            GetPhoneEdit().Text = DateFormatter.TruncateText(GetEmailEdit().Text, ArticleStock.GetDefaultLabelCount())
+            GetPhoneEdit().Text = DateFormatter.Truncate(GetEmailEdit().Text, ArticleStock.GetDefaultLabelCount())
             _article.descrizioneCassa = GetPhoneEdit().Text
         End If
     End Sub

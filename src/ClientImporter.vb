@@ -185,7 +185,7 @@ Public NotInheritable Class ClientImporter
             Dim md7 As ClientFieldMap = CType(lsdssa.FindObject(Of ClientFieldMap)((CriteriaOperator.Parse(ccmse, ResourceStringResolver.GetString(358682723)))), ClientFieldMap)
             If Not md7 Is Nothing Then
                 Try
-                    lsdsa = DateFormatter.TruncateText(rw(md7.Source.indice).Value.TextValue, 4)
+                    lsdsa = DateFormatter.Truncate(rw(md7.Source.indice).Value.TextValue, 4)
                 Catch ex As Exception
                 End Try
             End If

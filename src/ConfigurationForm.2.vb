@@ -263,7 +263,7 @@ Partial Public NotInheritable Class ConfigurationForm
             GetPasswordEdit.Tag = ConfigClient.GetPassword()
             ' The password is decoded with an integer read by late binding from the object just
             ' stored in Tag. The member name comes from the resource table.
-            GetPasswordEdit.Text = DateFormatter.DecodeText(ConfigClient.GetEncryptedPassword, CInt(CallByName(GetPasswordEdit.Tag, ResourceStringResolver.GetString(358941763), CallType.Get)))
+            GetPasswordEdit.Text = DateFormatter.Truncate(ConfigClient.GetEncryptedPassword, CInt(CallByName(GetPasswordEdit.Tag, ResourceStringResolver.GetString(358941763), CallType.Get)))
             _autoPrintCheck.Checked = ConfigClient.GetDebugMode()
             _codeTextEdit.Text = ConfigClient.GetLogPath()
         End If

@@ -42,7 +42,7 @@ Partial Public NotInheritable Class DataEntryForm2
                 docData.indirizzo = Me.txtAddress.Text
                 docData.CAP = Me.txtPostalCode.Text
                 docData.city = Me.txtCity.Text
-                docData.provincia = DateFormatter.kjr(Me.cboProvince.Text, 4)
+                docData.provincia = DateFormatter.Truncate(Me.cboProvince.Text, 4)
                 docData.email = Me.txtEmail.Text
                 If (Not Me.lkeCountry.EditValue Is Nothing) Then
                     Dim country As CALTEVEX.COM.dati.nazione = nestedUow.GetObjectByKey(Of CALTEVEX.COM.dati.nazione)(Me.lkeCountry.EditValue)

@@ -14,27 +14,6 @@ Public NotInheritable Class DateFormatter
         Return If(text.Length > length, text.Substring(0, length), text)
     End Function
 
-    Friend Shared Function TruncateText(ByVal text As String, ByVal length As Integer) As String
-        Return Truncate(text, length)
-    End Function
-
-    Friend Shared Function tronca(ByVal text As String, ByVal length As Integer) As String
-        Return Truncate(text, length)
-    End Function
-
-    Friend Shared Function LeftB(ByVal text As String, ByVal length As Integer) As String
-        Return Truncate(text, length)
-    End Function
-
-    Friend Shared Function kjr(ByVal text As String, ByVal length As Integer) As String
-        Return Truncate(text, length)
-    End Function
-
-    ''' <summary>Fills an empty field from the first one: its text cut to the length.</summary>
-    Friend Shared Function AddDays(ByVal text As String, ByVal length As Integer) As String
-        Return Truncate(text, length)
-    End Function
-
     ''' <summary>The text trimmed and cut to the length, for the web service.</summary>
     Friend Shared Function stringaPerWeb(ByVal text As String, ByVal length As Integer) As String
         Return Truncate(If(text, String.Empty).Trim(), length)
@@ -136,14 +115,6 @@ Public NotInheritable Class DateFormatter
     ''' <summary>The text made safe for a URL query value.</summary>
     Friend Shared Function Encode(ByVal text As String) As String
         Return Uri.EscapeDataString(If(text, String.Empty))
-    End Function
-
-    ''' <summary>
-    ''' What the password box shows for a stored password: as many characters of the encrypted
-    ''' text as the password has, never the password itself.
-    ''' </summary>
-    Friend Shared Function DecodeText(ByVal encrypted As String, ByVal length As Integer) As String
-        Return Truncate(encrypted, length)
     End Function
 
 #End Region

@@ -269,7 +269,7 @@ Public NotInheritable Class FidelityPremioForm2
             ' The receipt text is derived only while it is blank, so one typed by the user is
             ' never replaced.
             If String.IsNullOrWhiteSpace(CassaDescriptionEdit.Text) Then
-                CassaDescriptionEdit.Text = DateFormatter.kjr(DescriptionEdit.Text, ArticleStock.GetDefaultLabelCount())
+                CassaDescriptionEdit.Text = DateFormatter.Truncate(DescriptionEdit.Text, ArticleStock.GetDefaultLabelCount())
                 _premio.desCassa = CassaDescriptionEdit.Text
             End If
         End If

@@ -96,7 +96,7 @@ Partial Public NotInheritable Class GenreImportForm
                     g.descrizione = r.descrizione
                     ' Validation has already rejected abbreviations over 8 characters, so valid
                     ' rows reach this limit unchanged.
-                    g.abbreviazione = DateFormatter.tronca(r.abbreviazione, 8)
+                    g.abbreviazione = DateFormatter.Truncate(r.abbreviazione, 8)
                     g.Save()
 
                     iRiga = iRiga + 1

@@ -197,7 +197,7 @@ Partial Public NotInheritable Class PromotionEditForm
         ' An end date already entered is kept. Only an empty one is derived from the title
         ' editor's text with the default label count.
         If (String.IsNullOrWhiteSpace(Me.GetEndDateEdit().Text)) Then
-            Me.GetEndDateEdit().Text = DateFormatter.AddDays(Me.GetTitleEdit().Text, ArticleStock.GetDefaultLabelCount())
+            Me.GetEndDateEdit().Text = DateFormatter.Truncate(Me.GetTitleEdit().Text, ArticleStock.GetDefaultLabelCount())
         End If
 
     End Sub

@@ -573,13 +573,13 @@ Public NotInheritable Class SpreadsheetImporter
 
             Dim strDesc As String = String.Empty
             ' The till description comes from its own column when mapped, otherwise from the
-            ' article description. Both pass through DateFormatter.kjr with the default label
+            ' article description. Both pass through DateFormatter.Truncate with the default label
             ' count.
             If (API_DES_ARTICOLO.Source IsNot Nothing) Then
-                strDesc = DateFormatter.kjr(r(API_DES_ARTICOLO.Source.indice).Value.TextValue, ArticleStock.GetDefaultLabelCount())
+                strDesc = DateFormatter.Truncate(r(API_DES_ARTICOLO.Source.indice).Value.TextValue, ArticleStock.GetDefaultLabelCount())
 
             Else
-                strDesc = DateFormatter.kjr(strId_art, ArticleStock.GetDefaultLabelCount())
+                strDesc = DateFormatter.Truncate(strId_art, ArticleStock.GetDefaultLabelCount())
             End If
 
             '==================================================== 
@@ -1854,7 +1854,7 @@ Public NotInheritable Class SpreadsheetImporter
 
     ''' <summary>
     ''' Same flow for genders, without the feature or limit checks. Staged genders also get
-    ''' abbreviazione from DateFormatter.kjr with 5 as its second argument.
+    ''' abbreviazione from DateFormatter.Truncate with 5 as its second argument.
     ''' </summary>
     Public Function ImportGenders() As DialogResult
         _ErrMex = String.Empty
@@ -1901,7 +1901,7 @@ Public NotInheritable Class SpreadsheetImporter
                     Dim InsGenere As New impGenere(_XPColl.Session)
                     InsGenere.gid = System.Guid.NewGuid()
                     InsGenere.descrizione = strDescr
-                    InsGenere.abbreviazione = DateFormatter.kjr(strDescr, 5)
+                    InsGenere.abbreviazione = DateFormatter.Truncate(strDescr, 5)
                     InsGenere.Save()
                     _GenColl.Add(InsGenere)
                 Else

@@ -107,10 +107,10 @@ Public Class WebOrderClientDialog
         ' FindObject returns Nothing when no country matches, which leaves idNazione empty.
         wiclienti.idNazione = Session.FindObject(Of dati.nazione)(DevExpress.Data.Filtering.CriteriaOperator.Parse(ResourceStringResolver.GetString(358913554), New Object() {wePersistent.nazione}))
 
-        wiclienti.indirizzo = DateFormatter.kjr(String.Format(ResourceStringResolver.GetString(358646157), wePersistent.indirizzo_1, wePersistent.indirizzo_2), 100)
+        wiclienti.indirizzo = DateFormatter.Truncate(String.Format(ResourceStringResolver.GetString(358646157), wePersistent.indirizzo_1, wePersistent.indirizzo_2), 100)
         wiclienti.CAP = wePersistent.cap
         wiclienti.city = wePersistent.city
-        wiclienti.provincia = DateFormatter.kjr(wePersistent.provincia, 4)
+        wiclienti.provincia = DateFormatter.Truncate(wePersistent.provincia, 4)
         wiclienti.telefono = wePersistent.telefono
         wiclienti.email = wePersistent.email
 

@@ -411,7 +411,7 @@ Partial Public Class ctlEmissioneDocumento
                     lArticolo.descrizione = lFrmArticolo.GetTitleText()
                     ' The cash-desk description is the description cut to the default label
                     ' length.
-                    lArticolo.descrizioneCassa = DateFormatter.TruncateText(lArticolo.descrizione, ArticleStock.GetDefaultLabelCount())
+                    lArticolo.descrizioneCassa = DateFormatter.Truncate(lArticolo.descrizione, ArticleStock.GetDefaultLabelCount())
                     CurrentQuantity = lFrmArticolo.GetRatePercent()
                     AddDocumentLine(lArticolo, Nothing, Nothing)
                 Else

@@ -184,7 +184,7 @@ Partial Public Class ctlEmissioneDocumento
         End If
 
         art.idDipartimento = DepartmentSync.FindDepartment(art.Session)
-        art.descrizioneCassa = DateFormatter.TruncateText(art.descrizione, ArticleStock.GetDefaultLabelCount())
+        art.descrizioneCassa = DateFormatter.Truncate(art.descrizione, ArticleStock.GetDefaultLabelCount())
 
         ' Set before AddDocumentLine, which adds the voucher line.
         CurrentQuantity = -1

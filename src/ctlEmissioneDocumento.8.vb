@@ -109,7 +109,7 @@ Partial Public Class ctlEmissioneDocumento
         Dim rigo As New tmpDoc(SecondarySession)
         rigo.idArticolo = art.idArticolo
         rigo.descrizione = ResourceStringResolver.GetString(358737131)
-        rigo.desCassa = DateFormatter.LeftB(rigo.descrizione, ArticleStock.GetDefaultLabelCount())
+        rigo.desCassa = DateFormatter.Truncate(rigo.descrizione, ArticleStock.GetDefaultLabelCount())
         rigo.sconto = 0
         rigo.listino = art.listinoVendita
         rigo.listinoIvato = Math.Round(art.listinoVenditaIvato, 2, MidpointRounding.AwayFromZero)

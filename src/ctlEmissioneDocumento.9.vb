@@ -375,7 +375,7 @@ Partial Public Class ctlEmissioneDocumento
             End If
 
             dbTmpObj.dataUltimaModifica = Date.Now
-            dbTmpObj.descrizione = DateFormatter.kjr(String.Format(ResourceStringResolver.GetString(358739490), _customer?.idCliente, _customer?.RagioneSociale), 50)
+            dbTmpObj.descrizione = DateFormatter.Truncate(String.Format(ResourceStringResolver.GetString(358739490), _customer?.idCliente, _customer?.RagioneSociale), 50)
 
             dbTmpObj.xmlData = xmlTesto
             dbTmpObj.postazione = xPostazione
