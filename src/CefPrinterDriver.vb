@@ -146,7 +146,7 @@ Public NotInheritable Class CefPrinterDriver
                 ' Rows flagged NOScontrino are left off the receipt entirely.
                 If qwe.NOScontrino = True Then Continue For
                 Try
-                    Dim s As String = DateFormatter.ToPrintable(DateFormatter.Normalize(qwe.desCassa))
+                    Dim s As String = DateFormatter.ToPrintable(DateFormatter.ToPrintable(qwe.desCassa))
                     ' The length prefix is taken from the description before any quantity prefix
                     ' is added. The substring below keeps the length unchanged, so this value
                     ' stays correct.
@@ -352,12 +352,12 @@ Public NotInheritable Class CefPrinterDriver
 
                 Try
 
-                    Dim s As String = DateFormatter.ToPrintable(DateFormatter.Normalize(qwe.desCassa))
+                    Dim s As String = DateFormatter.ToPrintable(DateFormatter.ToPrintable(qwe.desCassa))
 
                     ' Article rows show idArt together with the description. Other rows show the
                     ' description alone.
                     If qwe.idArticolo IsNot Nothing Then
-                        s = String.Format(ResourceStringResolver.GetString(358646157), DateFormatter.ToPrintable(DateFormatter.Normalize(qwe.idArt)), DateFormatter.ToPrintable(DateFormatter.Normalize(qwe.desCassa)))
+                        s = String.Format(ResourceStringResolver.GetString(358646157), DateFormatter.ToPrintable(DateFormatter.ToPrintable(qwe.idArt)), DateFormatter.ToPrintable(DateFormatter.ToPrintable(qwe.desCassa)))
                     End If
 
                     Dim sl As String = s.Length.ToString(ResourceStringResolver.GetString(358646738))

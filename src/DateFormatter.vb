@@ -44,48 +44,8 @@ Public NotInheritable Class DateFormatter
         Return sb.ToString()
     End Function
 
-    Friend Shared Function ToAscii(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function Normalize(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function ElformaString(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function UserFriendlystring(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function Prepara_x_StampaScontrino(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function ToText(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function Format(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function FormatText(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function kjt(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function kjv(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
     ''' <summary>The printable text without the blanks around it.</summary>
-    Friend Shared Function kjs(ByVal text As String) As String
+    Friend Shared Function ToPrintableTrimmed(ByVal text As String) As String
         Return ToPrintable(text).Trim()
     End Function
 

@@ -48,10 +48,10 @@ Public NotInheritable Class ExportPaths
             For Each objRig In objPrintedReceipt.docRigs
                 Try
                     If objRig.idArticolo Is Nothing Then
-                        objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716260), DateFormatter.ToText(objRig.desCassa)))
+                        objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716260), DateFormatter.ToPrintable(objRig.desCassa)))
                         Continue For
                     End If
-                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716247), DateFormatter.ToText(objRig.idArt), DateFormatter.ToText(objRig.desCassa)))
+                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716247), DateFormatter.ToPrintable(objRig.idArt), DateFormatter.ToPrintable(objRig.desCassa)))
                 Catch ex As Exception
                     Dim objErr As New ErrorReporter(ResourceStringResolver.GetString(358716226), ex, ResourceStringResolver.GetString(358664181))
                     objErr.ShowErrorDialog(False)
@@ -88,7 +88,7 @@ Public NotInheritable Class ExportPaths
                 Try
                     ' A row without an article is written as a description line only.
                     If objRig.idArticolo Is Nothing Then
-                        objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716260), DateFormatter.ToText(objRig.desCassa)))
+                        objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716260), DateFormatter.ToPrintable(objRig.desCassa)))
                         Continue For
                     End If
                     ' The total counts only rows that reach here, so rows with NOScontrino or
@@ -101,7 +101,7 @@ Public NotInheritable Class ExportPaths
                     ' above 0 and a positive difference.
                     If (CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA() AndAlso (CDec(objRig.Qta) > 0 And (CDec(objRig.listinoNettoIvato) - CDec(objRig.listinoIvato) > 0))) Then
                         'scrivo lo sconto sulla riga successiva 
-                        objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716049), DateFormatter.ToText(objRig.desCassa), CDec(objRig.listinoNettoIvato).ToString(ResourceStringResolver.GetString(358669822), CultureInfo.InvariantCulture), CDec(objRig.Qta).ToString(ResourceStringResolver.GetString(358669706), CultureInfo.InvariantCulture), objRig.idDipartimento.idDipartimento))
+                        objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716049), DateFormatter.ToPrintable(objRig.desCassa), CDec(objRig.listinoNettoIvato).ToString(ResourceStringResolver.GetString(358669822), CultureInfo.InvariantCulture), CDec(objRig.Qta).ToString(ResourceStringResolver.GetString(358669706), CultureInfo.InvariantCulture), objRig.idDipartimento.idDipartimento))
                         objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716151), ((CDec(objRig.listinoNettoIvato) - CDec(objRig.listinoIvato)) * CDec(objRig.Qta)).ToString(ResourceStringResolver.GetString(358669822), CultureInfo.InvariantCulture)))
                     Else
                         Dim strRowVoce = String.Empty
@@ -109,10 +109,10 @@ Public NotInheritable Class ExportPaths
                         ' Zero quantity falls to the plain item line.
                         If CDec(objRig.Qta) < 0 Then
                             'scrivo il reso
-                            strRowVoce = String.Format(ResourceStringResolver.GetString(358716153), DateFormatter.ToText(objRig.desCassa), System.Math.Abs(objRig.Qta).ToString(ResourceStringResolver.GetString(358669706), CultureInfo.InvariantCulture), CDec(objRig.listinoIvato).ToString(ResourceStringResolver.GetString(358669822), CultureInfo.InvariantCulture), objRig.idDipartimento.idDipartimento)
+                            strRowVoce = String.Format(ResourceStringResolver.GetString(358716153), DateFormatter.ToPrintable(objRig.desCassa), System.Math.Abs(objRig.Qta).ToString(ResourceStringResolver.GetString(358669706), CultureInfo.InvariantCulture), CDec(objRig.listinoIvato).ToString(ResourceStringResolver.GetString(358669822), CultureInfo.InvariantCulture), objRig.idDipartimento.idDipartimento)
                         Else
                             'scrivo un articolo 
-                            strRowVoce = String.Format(ResourceStringResolver.GetString(358716127), DateFormatter.ToText(objRig.desCassa), objRig.Qta.ToString(ResourceStringResolver.GetString(358669706), CultureInfo.InvariantCulture), CDec(objRig.listinoIvato).ToString(ResourceStringResolver.GetString(358669822), CultureInfo.InvariantCulture), objRig.idDipartimento.idDipartimento)
+                            strRowVoce = String.Format(ResourceStringResolver.GetString(358716127), DateFormatter.ToPrintable(objRig.desCassa), objRig.Qta.ToString(ResourceStringResolver.GetString(358669706), CultureInfo.InvariantCulture), CDec(objRig.listinoIvato).ToString(ResourceStringResolver.GetString(358669822), CultureInfo.InvariantCulture), objRig.idDipartimento.idDipartimento)
                         End If
                         objSw.WriteLine(strRowVoce)
                     End If
@@ -125,17 +125,17 @@ Public NotInheritable Class ExportPaths
             ' Department totals are written only when a department is given and HaDipartimento is
             ' true. The two rate lines are written only for positive values.
             If (iCurrentDipartimento IsNot Nothing AndAlso iCurrentDipartimento.HaDipartimento()) Then
-                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716260), DateFormatter.ToText(LoyaltyPoints.GetPrimarySetting())))
+                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716260), DateFormatter.ToPrintable(LoyaltyPoints.GetPrimarySetting())))
                 iSpaces = LoyaltyPoints.GetMaxSettingLength()
-                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetSecondarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetTotale()))
-                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetTertiarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetSemplice()))
+                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetSecondarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetTotale()))
+                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetTertiarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetSemplice()))
                 If iCurrentDipartimento.GetAliquotaX() > 0 Then
-                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetQuaternarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetAliquotaX()))
+                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetQuaternarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetAliquotaX()))
                 End If
                 If iCurrentDipartimento.GetAliquotaA() > 0 Then
-                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetQuinarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetAliquotaA()))
+                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetQuinarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetAliquotaA()))
                 End If
-                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetSenarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetIva()))
+                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetSenarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetIva()))
             End If
             ' The short form applies only with exactly one payment equal to the summed row total.
             ' Then only the payment type line is written, with no amount. Any other case lists
@@ -193,10 +193,10 @@ Public NotInheritable Class ExportPaths
             For Each objRig In objPrintedReceipt.docRigs
                 Try
                     If objRig.idArticolo Is Nothing Then
-                        objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716260), DateFormatter.ToText(objRig.desCassa)))
+                        objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716260), DateFormatter.ToPrintable(objRig.desCassa)))
                         Continue For
                     End If
-                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715995), DateFormatter.ToText(objRig.idArticolo.idArticolo), DateFormatter.ToText(objRig.desCassa)))
+                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715995), DateFormatter.ToPrintable(objRig.idArticolo.idArticolo), DateFormatter.ToPrintable(objRig.desCassa)))
                 Catch ex As Exception
                     Dim objErr As New ErrorReporter(ResourceStringResolver.GetString(358715957), ex, ResourceStringResolver.GetString(358646535))
                     objErr.ShowErrorDialog(True)

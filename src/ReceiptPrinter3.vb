@@ -33,7 +33,7 @@ Public NotInheritable Class ReceiptPrinter3
                         ' Rows without an article become a text line and add nothing to
                         ' totImporto.
                         If siga.idArticolo Is Nothing Then
-                            keys.Add(String.Format(ResourceStringResolver.GetString(358707773), DateFormatter.kjv(siga.desCassa)))
+                            keys.Add(String.Format(ResourceStringResolver.GetString(358707773), DateFormatter.ToPrintable(siga.desCassa)))
                             Continue For
                         End If
 
@@ -54,14 +54,14 @@ Public NotInheritable Class ReceiptPrinter3
                                                        siga.idDipartimento.idDipartimento,
                                                        FormatAmount(siga.listinoNettoIvato),
                                                        siga.Qta.ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c),
-                                                       DateFormatter.kjv(siga.desCassa)))
+                                                       DateFormatter.ToPrintable(siga.desCassa)))
                                 keys.Add(String.Format(ResourceStringResolver.GetString(358707727), FormatAmount((siga.listinoNettoIvato - siga.listinoIvato) * siga.Qta)))
                             Else
                                 keys.Add(String.Format(ResourceStringResolver.GetString(358707755),
                                                            siga.idDipartimento.idDipartimento,
                                                            FormatAmount(siga.listinoIvato),
                                                            siga.Qta.ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c),
-                                                           DateFormatter.kjv(siga.desCassa)))
+                                                           DateFormatter.ToPrintable(siga.desCassa)))
                             End If
 
                         Else
@@ -73,7 +73,7 @@ Public NotInheritable Class ReceiptPrinter3
                                                    siga.idDipartimento.idDipartimento,
                                                    FormatAmount(siga.listinoIvato),
                                                    Math.Abs(siga.Qta).ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c),
-                                                   DateFormatter.kjv(siga.desCassa)))
+                                                   DateFormatter.ToPrintable(siga.desCassa)))
                         End If
                     Catch ex As Exception
                         Dim da As New ErrorReporter(ResourceStringResolver.GetString(358707820), ex, ResourceStringResolver.GetString(358634157))
@@ -208,7 +208,7 @@ exitImportoDefault:
                     ByVal stampaImportoTotaleScontrino As Boolean)
         If ds Is Nothing OrElse Not ds.ylc() Then Return
 
-        keys.Add(String.Format(ResourceStringResolver.GetString(358707485), DateFormatter.kjv(LoyaltyPoints.GetPrimarySetting())))
+        keys.Add(String.Format(ResourceStringResolver.GetString(358707485), DateFormatter.ToPrintable(LoyaltyPoints.GetPrimarySetting())))
 
         Dim totale As Integer = LoyaltyPoints.GetMaxSettingLength()
         keys.Add(String.Format(ResourceStringResolver.GetString(358707468), LoyaltyPoints.GetSecondarySetting().PadRight(totale).Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c), ds.yld()))

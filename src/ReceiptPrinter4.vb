@@ -114,21 +114,21 @@ Friend NotInheritable Class ReceiptPrinter4
             ' The loyalty summary comes after the payment lines, even though the card was detected
             ' earlier.
             If bonusAdded Then
-                sw.WriteLine(String.Format("T2 Nè cumulabile nè convertibile in denaro {0:dd/MM/yyyy}", DateFormatter.Format(LoyaltyPoints.GetPrimarySetting())))
+                sw.WriteLine(String.Format("T2 Nè cumulabile nè convertibile in denaro {0:dd/MM/yyyy}", DateFormatter.ToPrintable(LoyaltyPoints.GetPrimarySetting())))
                 ' Labels are padded to the longest setting length so the point values line up in
                 ' one column.
                 padR = LoyaltyPoints.GetMaxSettingLength()
-                sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetSecondarySetting()).PadRight(padR), clienteFid.GetReceiptPoints()))
-                sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetTertiarySetting()).PadRight(padR), clienteFid.GetSectorPoints()))
+                sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.ToPrintable(LoyaltyPoints.GetSecondarySetting()).PadRight(padR), clienteFid.GetReceiptPoints()))
+                sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.ToPrintable(LoyaltyPoints.GetTertiarySetting()).PadRight(padR), clienteFid.GetSectorPoints()))
                 ' Bancomat and credit card points are printed only when above zero; receipt,
                 ' sector and total points are always printed.
                 If clienteFid.GetBancomatPoints() > 0 Then
-                    sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetQuaternarySetting()).PadRight(padR), clienteFid.GetBancomatPoints()))
+                    sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.ToPrintable(LoyaltyPoints.GetQuaternarySetting()).PadRight(padR), clienteFid.GetBancomatPoints()))
                 End If
                 If clienteFid.GetCreditCardPoints() > 0 Then
-                    sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetQuinarySetting()).PadRight(padR), clienteFid.GetCreditCardPoints()))
+                    sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.ToPrintable(LoyaltyPoints.GetQuinarySetting()).PadRight(padR), clienteFid.GetCreditCardPoints()))
                 End If
-                sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetSenarySetting()).PadRight(padR), clienteFid.GetTotalPoints()))
+                sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.ToPrintable(LoyaltyPoints.GetSenarySetting()).PadRight(padR), clienteFid.GetTotalPoints()))
 
                 sw.WriteLine("## DATI PROMOZIONALI DA RESTITUIRE")
 

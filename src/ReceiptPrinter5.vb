@@ -90,7 +90,7 @@ Friend NotInheritable Class ReceiptPrinter5
                     ' Rows with no article print only a notice with their till description and are
                     ' not added to righeIvate.
                     If r.idArticolo Is Nothing Then
-                        sw.WriteLine(String.Format("{0}:> dipartimento non gestito!", DateFormatter.ElformaString(r.desCassa)))
+                        sw.WriteLine(String.Format("{0}:> dipartimento non gestito!", DateFormatter.ToPrintable(r.desCassa)))
                         Continue For
                     End If
 
@@ -224,11 +224,11 @@ Friend NotInheritable Class ReceiptPrinter5
                     sw.WriteLine(ResourceStringResolver.GetString(358698243))
                     Try
                         If r.idArticolo Is Nothing Then
-                            sw.WriteLine(String.Format(ResourceStringResolver.GetString(358698386), DateFormatter.UserFriendlystring(DateFormatter.ElformaString(r.desCassa))))
+                            sw.WriteLine(String.Format(ResourceStringResolver.GetString(358698386), DateFormatter.ToPrintable(DateFormatter.ToPrintable(r.desCassa))))
                             Continue For
                         End If
 
-                        sw.WriteLine(String.Format("*{0}* {1}", DateFormatter.UserFriendlystring(DateFormatter.ElformaString(r.idArt)), DateFormatter.UserFriendlystring(DateFormatter.ElformaString(r.desCassa))))
+                        sw.WriteLine(String.Format("*{0}* {1}", DateFormatter.ToPrintable(DateFormatter.ToPrintable(r.idArt)), DateFormatter.ToPrintable(DateFormatter.ToPrintable(r.desCassa))))
                     Catch ex As Exception
                         Dim ncex As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
                         ncex.ShowErrorDialog(True)
@@ -265,13 +265,13 @@ Friend NotInheritable Class ReceiptPrinter5
                 For Each r As docRig In doc.docRigs
                     Try
                         If r.idArticolo Is Nothing Then
-                            sw.WriteLine(String.Format(ResourceStringResolver.GetString(358698386), DateFormatter.UserFriendlystring(DateFormatter.ElformaString(r.desCassa))))
+                            sw.WriteLine(String.Format(ResourceStringResolver.GetString(358698386), DateFormatter.ToPrintable(DateFormatter.ToPrintable(r.desCassa))))
                             ' Continue For skips only this row; the header, barcode and footer are
                             ' still written.
                             Continue For
                         End If
 
-                        sw.WriteLine(String.Format("*{0}* {1}", DateFormatter.UserFriendlystring(DateFormatter.ElformaString(r.idArt)), DateFormatter.UserFriendlystring(DateFormatter.ElformaString(r.desCassa))))
+                        sw.WriteLine(String.Format("*{0}* {1}", DateFormatter.ToPrintable(DateFormatter.ToPrintable(r.idArt)), DateFormatter.ToPrintable(DateFormatter.ToPrintable(r.desCassa))))
                     Catch ex As Exception
                         Dim ncex As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
                         ncex.ShowErrorDialog(True)

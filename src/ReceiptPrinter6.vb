@@ -40,7 +40,7 @@ Public NotInheritable Class ReceiptPrinter6
 					If rg.idArticolo Is Nothing Then
 						' A row without an article is a price request and is written with its
 						' description only, without quantity, price or department.
-						sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669285), DateFormatter.kjt(rg.desCassa)))
+						sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669285), DateFormatter.ToPrintable(rg.desCassa)))
 						Continue For
 					End If
 					' Full price then discount only when the flag is on, Qta is positive and

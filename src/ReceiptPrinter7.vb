@@ -55,7 +55,7 @@ Friend NotInheritable Class ReceiptPrinter7
                     ' Rows without an article are written as plain text lines and do not add to
                     ' the total.
                     If r.idArticolo Is Nothing Then
-                        swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697909), DateFormatter.ToAscii(r.desCassa)))
+                        swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697909), DateFormatter.ToPrintable(r.desCassa)))
                     Else
                         ' The running total is quantity times listinoIvato, e.g. 2 × 10.00 + 1 ×
                         ' 5.50 = 25.50. It is compared below with a single payment amount.
@@ -160,9 +160,9 @@ Friend NotInheritable Class ReceiptPrinter7
                     swFido.WriteLine(ResourceStringResolver.GetString(358697798))
                     Try
                         If r.idArticolo Is Nothing Then
-                            swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697909), DateFormatter.ToAscii(r.desCassa)))
+                            swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697909), DateFormatter.ToPrintable(r.desCassa)))
                         Else
-                            swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697803), r.idArt, DateFormatter.ToAscii(r.desCassa)))
+                            swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697803), r.idArt, DateFormatter.ToPrintable(r.desCassa)))
                         End If
                     Catch ex As Exception
                         Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358697635), ex, ResourceStringResolver.GetString(358664181))
@@ -186,9 +186,9 @@ Friend NotInheritable Class ReceiptPrinter7
                 For Each r As CALTEVEX.COM.dati.docRig In testa.docRigs
                     Try
                         If r.idArticolo Is Nothing Then
-                            swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697909), DateFormatter.ToAscii(r.desCassa)))
+                            swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697909), DateFormatter.ToPrintable(r.desCassa)))
                         Else
-                            swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697803), r.idArt, DateFormatter.ToAscii(r.desCassa)))
+                            swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697803), r.idArt, DateFormatter.ToPrintable(r.desCassa)))
                         End If
                     Catch ex As Exception
                         Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358697635), ex, ResourceStringResolver.GetString(358664181))

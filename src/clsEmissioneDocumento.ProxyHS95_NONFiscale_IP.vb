@@ -161,7 +161,7 @@ Friend NotInheritable Class ReceiptPrinter2
                             ' toward Importopagamento.
                             If r.idArticolo Is Nothing Then 'questa è la riga extra
 
-                                WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.kjs(DateFormatter.kjt(r.desCassa))))
+                                WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.ToPrintableTrimmed(DateFormatter.ToPrintable(r.desCassa))))
 
                             Else
 
@@ -179,7 +179,7 @@ Friend NotInheritable Class ReceiptPrinter2
                                     ' Decimal commas are turned into dots whatever the current
                                     ' culture, and a further string is removed, so the printer
                                     ' always gets the same number format.
-                                    WriteData(n, String.Format(ResourceStringResolver.GetString(358713918), r.idDipartimento.idDipartimento, r.Qta.ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c), r.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty), DateFormatter.kjs(DateFormatter.kjt(r.desCassa))))
+                                    WriteData(n, String.Format(ResourceStringResolver.GetString(358713918), r.idDipartimento.idDipartimento, r.Qta.ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c), r.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty), DateFormatter.ToPrintableTrimmed(DateFormatter.ToPrintable(r.desCassa))))
                                     WriteData(n, String.Format(ResourceStringResolver.GetString(358713878), ((r.listinoNettoIvato - r.listinoIvato) * r.Qta).ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty)))
 
                                 Else
@@ -187,7 +187,7 @@ Friend NotInheritable Class ReceiptPrinter2
                                     ' The quantity is printed without sign. A return (negative
                                     ' quantity) is shown by the prefix added on the next line
                                     ' instead.
-                                    riga = String.Format(ResourceStringResolver.GetString(358713918), r.idDipartimento.idDipartimento, Math.Abs(r.Qta).ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c), r.listinoIvato.ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty), DateFormatter.kjs(DateFormatter.kjt(r.desCassa)))
+                                    riga = String.Format(ResourceStringResolver.GetString(358713918), r.idDipartimento.idDipartimento, Math.Abs(r.Qta).ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c), r.listinoIvato.ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty), DateFormatter.ToPrintableTrimmed(DateFormatter.ToPrintable(r.desCassa)))
                                     If r.Qta < 0 Then riga = ResourceStringResolver.GetString(358713883) & riga 'storno
                                     WriteData(n, riga)
 
@@ -366,11 +366,11 @@ Friend NotInheritable Class ReceiptPrinter2
 
                             If r.idArticolo Is Nothing Then
 
-                                WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.kjs(DateFormatter.kjt(r.desCassa))))
+                                WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.ToPrintableTrimmed(DateFormatter.ToPrintable(r.desCassa))))
 
                             Else
 
-                                WriteData(n, String.Format(ResourceStringResolver.GetString(358713631), DateFormatter.kjs(DateFormatter.kjt(r.idArt)), DateFormatter.kjs(DateFormatter.kjt(r.desCassa))))
+                                WriteData(n, String.Format(ResourceStringResolver.GetString(358713631), DateFormatter.ToPrintableTrimmed(DateFormatter.ToPrintable(r.idArt)), DateFormatter.ToPrintableTrimmed(DateFormatter.ToPrintable(r.desCassa))))
 
                             End If
 
@@ -436,11 +436,11 @@ Friend NotInheritable Class ReceiptPrinter2
 
                             If r.idArticolo Is Nothing Then
 
-                                WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.kjs(DateFormatter.kjt(r.desCassa))))
+                                WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.ToPrintableTrimmed(DateFormatter.ToPrintable(r.desCassa))))
 
                             Else
 
-                                WriteData(n, String.Format(ResourceStringResolver.GetString(358713631), DateFormatter.kjs(DateFormatter.kjt(r.idArt)), DateFormatter.kjs(DateFormatter.kjt(r.desCassa))))
+                                WriteData(n, String.Format(ResourceStringResolver.GetString(358713631), DateFormatter.ToPrintableTrimmed(DateFormatter.ToPrintable(r.idArt)), DateFormatter.ToPrintableTrimmed(DateFormatter.ToPrintable(r.desCassa))))
 
                             End If
 

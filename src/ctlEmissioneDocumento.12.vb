@@ -391,19 +391,19 @@ Partial Public Class ctlEmissioneDocumento
 
             If stampaBfatto Then
                 If _datiPagamento IsNot Nothing AndAlso _datiPagamento.IsFidelityEnabled() Then
-                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669641), DateFormatter.FormatText(LoyaltyPoints.GetPrimarySetting())))
+                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669641), DateFormatter.ToPrintable(LoyaltyPoints.GetPrimarySetting())))
                     Dim larghezzaEtichetta As Integer = LoyaltyPoints.GetMaxSettingLength()
-                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetSecondarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetCardNumber()))
-                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetTertiarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPointsBefore()))
+                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.ToPrintable(LoyaltyPoints.GetSecondarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetCardNumber()))
+                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.ToPrintable(LoyaltyPoints.GetTertiarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPointsBefore()))
                     ' Points earned and points used are printed only when greater than zero.
                     ' Labels are padded to the longest setting length so that the values line up.
                     If _datiPagamento.GetPointsEarned() > 0 Then
-                        txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetQuaternarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPointsEarned()))
+                        txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.ToPrintable(LoyaltyPoints.GetQuaternarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPointsEarned()))
                     End If
                     If _datiPagamento.GetPointsUsed() > 0 Then
-                        txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetQuinarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPointsUsed()))
+                        txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.ToPrintable(LoyaltyPoints.GetQuinarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPointsUsed()))
                     End If
-                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetSenarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPointsTotal()))
+                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.ToPrintable(LoyaltyPoints.GetSenarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPointsTotal()))
                 End If
                 If stampaBarcode Then
                     Dim ean As String = String.Empty
