@@ -105,7 +105,7 @@ Public NotInheritable Class ArticlePriceForm
         If Me.ModeRadio.EditValue = ResourceStringResolver.GetString(358889572) Then
             ' The percentage run is refused before confirmation when the price source fails this
             ' check, and focus returns to the combo.
-            If Not DateFormatter.IntervalliSEGNO(Me.PriceSourceCombo.SelectedIndex, 0, 1) Then
+            If Not DateFormatter.IsBetween(Me.PriceSourceCombo.SelectedIndex, 0, 1) Then
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358884125), ResourceStringResolver.GetString(358884205), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Me.PriceSourceCombo.Focus()
                 Exit Sub

@@ -70,7 +70,7 @@ Partial Public NotInheritable Class CategoryManagerForm
                 x.gid = Guid.NewGuid
                 x.dataCreazione = Date.Now
                 Dim c As categoriaWeb = CType(x, categoriaWeb)
-                If String.IsNullOrWhiteSpace(c.slug) Then c.slug = DateFormatter.FormatKey(c.descrizione)
+                If String.IsNullOrWhiteSpace(c.slug) Then c.slug = DateFormatter.GetSlug(c.descrizione)
                 isNew = True
             End If
 

@@ -68,10 +68,6 @@ Public NotInheritable Class DateFormatter
         Return sb.ToString().TrimEnd("-"c)
     End Function
 
-    Friend Shared Function FormatKey(ByVal text As String) As String
-        Return GetSlug(text)
-    End Function
-
     ''' <summary>The text made safe for a URL query value.</summary>
     Friend Shared Function Encode(ByVal text As String) As String
         Return Uri.EscapeDataString(If(text, String.Empty))
@@ -86,21 +82,9 @@ Public NotInheritable Class DateFormatter
         Return value Is Nothing OrElse TypeOf value Is DBNull OrElse (TypeOf value Is String AndAlso CStr(value).Length = 0)
     End Function
 
-    Friend Shared Function kjy(ByVal value As Object) As Boolean
-        Return IsEmpty(value)
-    End Function
-
     ''' <summary>True when minimum &lt;= value &lt;= maximum.</summary>
     Friend Shared Function IsBetween(ByVal value As Decimal, ByVal minimum As Decimal, ByVal maximum As Decimal) As Boolean
         Return value >= minimum AndAlso value <= maximum
-    End Function
-
-    Friend Shared Function IsInRange(ByVal value As Decimal, ByVal minimum As Decimal, ByVal maximum As Decimal) As Boolean
-        Return IsBetween(value, minimum, maximum)
-    End Function
-
-    Friend Shared Function IntervalliSEGNO(ByVal value As Decimal, ByVal minimum As Decimal, ByVal maximum As Decimal) As Boolean
-        Return IsBetween(value, minimum, maximum)
     End Function
 
     ''' <summary>The item of a checked list whose value is the given one, or Nothing.</summary>

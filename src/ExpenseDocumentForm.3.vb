@@ -239,11 +239,11 @@ Partial Public NotInheritable Class ExpenseDocumentForm
 
                 nAddScadenza = numeroGenerazione - GetLinesCollection().Count
                 ' New instalments are numbered after the highest nScadenza found, and CInt turns a
-                ' missing maximum into 0. Additions go ahead only when IsInRange accepts that
+                ' missing maximum into 0. Additions go ahead only when IsBetween accepts that
                 ' maximum against 1 and 6; otherwise only the error dialog is shown.
                 nPartitaScadenzaAggiungi = CInt(_session.Evaluate(Of documentoDiSpesa_Scadenza)(CriteriaOperator.Parse("Max(nScadenza)"), Nothing))
 
-                If DateFormatter.IsInRange(nPartitaScadenzaAggiungi, 1, 6) Then
+                If DateFormatter.IsBetween(nPartitaScadenzaAggiungi, 1, 6) Then
                     If nAddScadenza > 0 Then
                         For i = 0 To nAddScadenza - 1
                             nPartitaScadenzaAggiungi += 1

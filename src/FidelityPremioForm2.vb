@@ -177,12 +177,12 @@ Public NotInheritable Class FidelityPremioForm2
             End If
         End If
         'è vuoto il codice IVA
-        If DateFormatter.kjy(_premio.codiceIVA) Then
+        If DateFormatter.IsEmpty(_premio.codiceIVA) Then
             Me.TaxCodeLookUp.ErrorText = "SELEZIONARE CODICE IVA"
             res = False
         End If
 
-        If DateFormatter.kjy(_premio.repCassa) Then
+        If DateFormatter.IsEmpty(_premio.repCassa) Then
             Me.DepartmentLookUp.ErrorText = "SELEZIONARE DIPARTIMENTO."
             res = False
         End If
@@ -240,13 +240,13 @@ Public NotInheritable Class FidelityPremioForm2
                 Dim l_articolo As CALTEVEX.COM.dati.articolo = ArticleLookUp.Properties.GetDataSourceRowByKeyValue(Me.ArticleLookUp.EditValue)
                 ' The article only fills a VAT code or department that is still empty, so a value
                 ' the user already chose is kept.
-                If DateFormatter.kjy(_premio.codiceIVA) Then
+                If DateFormatter.IsEmpty(_premio.codiceIVA) Then
                     Dim l_IVA As CALTEVEX.COM.dati.codiciIVA = DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.codiciIVA)(l_articolo.idCodiceIVA.gid)
                     TaxCodeLookUp.EditValue = l_IVA.gid
                     _premio.codiceIVA = l_IVA
                 End If
 
-                If DateFormatter.kjy(_premio.repCassa) Then
+                If DateFormatter.IsEmpty(_premio.repCassa) Then
                     Dim l_dipartimenti As CALTEVEX.COM.dati.Dipartimenti = DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.Dipartimenti)(l_articolo.idDipartimento.gid)
                     DepartmentLookUp.EditValue = l_dipartimenti.gid
                     _premio.repCassa = l_dipartimenti

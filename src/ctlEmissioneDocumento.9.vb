@@ -468,7 +468,7 @@ Partial Public Class ctlEmissioneDocumento
                         If Not xB Is Nothing Then
                             ' Vouchers that fail this check are only shown to the user and are not
                             ' applied.
-                            If Not DateFormatter.kjy(xB.dataUtilizzo) Then
+                            If Not DateFormatter.IsEmpty(xB.dataUtilizzo) Then
                                 DevExpress.XtraEditors.XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358739241), xB.dataCreazione, xB.importo,
                                                                                          xB.dataUtilizzo, ResourceStringResolver.GetString(358635765)), ResourceStringResolver.GetString(358739088), MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Else
