@@ -80,7 +80,7 @@ Partial Public NotInheritable Class CustomerForm
         ' The old error is cleared first so a corrected date does not keep it. A DBNull value
         ' means no date was entered and passes.
         GetDateEdit12.ErrorText = String.Empty
-        If GetDateEdit12.EditValue IsNot DBNull.Value AndAlso Not DateFormatter.kkq(CDate(GetDateEdit12.EditValue)) Then
+        If GetDateEdit12.EditValue IsNot DBNull.Value AndAlso Not DateFormatter.IsNotAfterToday(CDate(GetDateEdit12.EditValue)) Then
             GetDateEdit12.Focus()
             GetDateEdit12.ErrorText = "La data deve essere antecedente o coincidente con la data di sistema"
             XtraMessageBox.Show("Data ultimo acquisto errata.", ResourceStringResolver.GetString(358825410), MessageBoxButtons.OK, MessageBoxIcon.Warning)

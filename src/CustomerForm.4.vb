@@ -249,11 +249,11 @@ Partial Public NotInheritable Class CustomerForm
     ''' </summary>
     Private Sub ReloadFilteredData()
         GetAffiliationsCollection().Session = Me.DataSession
-        GetEndDateEdit().EditValue = DateFormatter.jDateTime(Now)
+        GetEndDateEdit().EditValue = DateFormatter.GetEndOfDay(Now)
         GetStartDateEdit().EditValue = Today
         ' Limits the collection to this customer and to dates between the two edit values. The
-        ' upper bound goes through FineGiornata.
-        GetAffiliationsCollection().Criteria = CriteriaOperator.Parse("cliente=? AND data>=? AND data<=?", Me.Customer, GetStartDateEdit().EditValue, DateFormatter.FineGiornata(CDate(GetEndDateEdit().EditValue)))
+        ' upper bound goes through GetEndOfDay.
+        GetAffiliationsCollection().Criteria = CriteriaOperator.Parse("cliente=? AND data>=? AND data<=?", Me.Customer, GetStartDateEdit().EditValue, DateFormatter.GetEndOfDay(CDate(GetEndDateEdit().EditValue)))
         GetAffiliationsCollection().Reload()
     End Sub
 

@@ -110,34 +110,18 @@ Public NotInheritable Class DateFormatter
         Return value.Date.AddDays(1).AddTicks(-1)
     End Function
 
-    Friend Shared Function FineGiornata(ByVal value As Date) As Date
-        Return GetEndOfDay(value)
-    End Function
-
-    Friend Shared Function getDataTimeEsteso(ByVal value As Date) As Date
-        Return GetEndOfDay(value)
-    End Function
-
-    Friend Shared Function jDateTime(ByVal value As Date) As Date
-        Return GetEndOfDay(value)
-    End Function
-
-    Friend Shared Function kkc(ByVal value As Date) As Date
-        Return GetEndOfDay(value)
-    End Function
-
     ''' <summary>The first day of the month of the date.</summary>
-    Friend Shared Function kka(ByVal value As Date) As Date
+    Friend Shared Function GetStartOfMonth(ByVal value As Date) As Date
         Return New Date(value.Year, value.Month, 1)
     End Function
 
     ''' <summary>The last moment of the month of the date.</summary>
-    Friend Shared Function kkb(ByVal value As Date) As Date
-        Return kka(value).AddMonths(1).AddTicks(-1)
+    Friend Shared Function GetEndOfMonth(ByVal value As Date) As Date
+        Return GetStartOfMonth(value).AddMonths(1).AddTicks(-1)
     End Function
 
     ''' <summary>True when the date is not later than today.</summary>
-    Friend Shared Function kkq(ByVal value As Date) As Boolean
+    Friend Shared Function IsNotAfterToday(ByVal value As Date) As Boolean
         Return value.Date <= Date.Today
     End Function
 
@@ -146,10 +130,6 @@ Public NotInheritable Class DateFormatter
         Dim result As Date
         If Date.TryParseExact(If(text, String.Empty).Trim(), "yyyy-MM-dd", CultureInfo.InvariantCulture, DateTimeStyles.None, result) Then Return result
         Return Date.Parse(text, CultureInfo.CurrentCulture)
-    End Function
-
-    Friend Shared Function kks(ByVal text As String) As Date
-        Return ParseDate(text)
     End Function
 
     ''' <summary>A date as the invoice service takes it (yyyy-MM-dd).</summary>

@@ -41,7 +41,7 @@ Public NotInheritable Class DateRangePanel
 
     Private Sub ThisMonthButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThisMonthButton.Click
 
-        RaiseEvent DateRangeChanged(DateFormatter.kka(Today), DateFormatter.kkb(Today))
+        RaiseEvent DateRangeChanged(DateFormatter.GetStartOfMonth(Today), DateFormatter.GetEndOfMonth(Today))
 
     End Sub
 
@@ -51,7 +51,7 @@ Public NotInheritable Class DateRangePanel
         ' month.
         Dim previousMonth As Date = Today.AddMonths(-1)
 
-        RaiseEvent DateRangeChanged(DateFormatter.kka(previousMonth), DateFormatter.kkb(previousMonth))
+        RaiseEvent DateRangeChanged(DateFormatter.GetStartOfMonth(previousMonth), DateFormatter.GetEndOfMonth(previousMonth))
 
     End Sub
 

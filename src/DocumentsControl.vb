@@ -85,10 +85,10 @@ Public NotInheritable Class DocumentsControl
     ''' </summary>
     Private Function getCriteria() As CriteriaOperator
         If lc_pag.EditValue IsNot Nothing Then
-            Return CriteriaOperator.Parse(ResourceStringResolver.GetString(359001490), DateEditInizio.EditValue, DateFormatter.kkc(CDate(DateEditFine.EditValue)), lc_pag.EditValue)
+            Return CriteriaOperator.Parse(ResourceStringResolver.GetString(359001490), DateEditInizio.EditValue, DateFormatter.GetEndOfDay(CDate(DateEditFine.EditValue)), lc_pag.EditValue)
         End If
 
-        Return CriteriaOperator.Parse(ResourceStringResolver.GetString(359001560), DateEditInizio.EditValue, DateFormatter.kkc(CDate(DateEditFine.EditValue)))
+        Return CriteriaOperator.Parse(ResourceStringResolver.GetString(359001560), DateEditInizio.EditValue, DateFormatter.GetEndOfDay(CDate(DateEditFine.EditValue)))
     End Function
 
     ''' <summary>

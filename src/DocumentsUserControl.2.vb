@@ -155,14 +155,14 @@ Partial Public NotInheritable Class DocumentsUserControl
 
     Private Sub LoadDocumentView()
         Dim paramNames() As String = {ResourceStringResolver.GetString(358635524), ResourceStringResolver.GetString(358635529)}
-        Dim paramCrit() As Object = {EndDateEdit.EditValue, DateFormatter.kkc(CDate(ToDateEdit.EditValue))}
+        Dim paramCrit() As Object = {EndDateEdit.EditValue, DateFormatter.GetEndOfDay(CDate(ToDateEdit.EditValue))}
         Dim sql As String = ReceiptTexts.BuildGiftReceiptDetailed()
 
         ' With a register chosen, the register becomes the first of three parameters and the
         ' compact query is used. Names and values must keep the same length and order.
         If RegisterEdit.EditValue IsNot Nothing Then
             paramNames = New String() {ResourceStringResolver.GetString(358635543), ResourceStringResolver.GetString(358635524), ResourceStringResolver.GetString(358635529)}
-            paramCrit = New Object() {RegisterEdit.EditValue, EndDateEdit.EditValue, DateFormatter.kkc(CDate(ToDateEdit.EditValue))}
+            paramCrit = New Object() {RegisterEdit.EditValue, EndDateEdit.EditValue, DateFormatter.GetEndOfDay(CDate(ToDateEdit.EditValue))}
             sql = ReceiptTexts.BuildGiftReceiptCompact()
         End If
 

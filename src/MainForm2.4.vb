@@ -82,7 +82,7 @@ Partial Public NotInheritable Class MainForm2
             Dim precedent = New Date(2000, 1, 1)
             ' Upper bound is two days from now, so contracts falling due within the next two days
             ' are included. The lower bound of 2000-01-01 reaches back to older dates.
-            Dim successiva = DateFormatter.kkc(DateAdd(DateInterval.Day, 2, Date.Now))
+            Dim successiva = DateFormatter.GetEndOfDay(DateAdd(DateInterval.Day, 2, Date.Now))
 
             Me._dataSession = New Session
             Me._contractCollection = New XPCollection(Of contratto)(_dataSession)

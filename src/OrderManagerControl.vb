@@ -29,9 +29,9 @@ Public NotInheritable Class OrderManagerControl
 
         End Try
 
-        ' The start date is used as entered, while the end date goes through DateFormatter.kkc
+        ' The start date is used as entered, while the end date goes through DateFormatter.GetEndOfDay
         ' before comparison.
-        webOrdineXPCollection.Criteria = CriteriaOperator.Parse("[dataCreazione] >= ? and [dataCreazione] <= ? ", start.EditValue, DateFormatter.kkc(CDate([end].EditValue)))
+        webOrdineXPCollection.Criteria = CriteriaOperator.Parse("[dataCreazione] >= ? and [dataCreazione] <= ? ", start.EditValue, DateFormatter.GetEndOfDay(CDate([end].EditValue)))
         webOrdineXPCollection.Reload()
 
     End Sub

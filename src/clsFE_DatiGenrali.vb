@@ -44,7 +44,7 @@ Public Class clsFE_DatiGenrali
     End Property
     Public ReadOnly Property data() As Date
         Get
-            Return DateFormatter.kks(_strData)
+            Return DateFormatter.ParseDate(_strData)
         End Get
     End Property
     Property Numero() As String

@@ -85,7 +85,7 @@ Public Class frmDashChiusure
                 e.Data = Closings
 
             Case "chiusure2"
-                Dim queryResult = Session1.ExecuteQueryWithMetadata(GetParentChildStatement(), {"idCassa", "data2"}, {Me.FromDateEdit.EditValue, DateFormatter.kkc(CDate(Me.ToDateEdit.EditValue))})
+                Dim queryResult = Session1.ExecuteQueryWithMetadata(GetParentChildStatement(), {"idCassa", "data2"}, {Me.FromDateEdit.EditValue, DateFormatter.GetEndOfDay(CDate(Me.ToDateEdit.EditValue))})
 
                 ' Each data load builds a new view, so the previous one is disposed first.
                 If QueryDataView IsNot Nothing Then

@@ -11,7 +11,7 @@ Public Class frmReportGiornaliero
             Using DocTess As New XPCollection(Of CALTEVEX.COM.dati.docTes)(uow)
                 ' Both bounds are inclusive (the end one to the end of its day, as Data holds the time
                 ' too), and only documents whose tipo matches the invoiced payment text are loaded.
-                DocTess.Criteria = CriteriaOperator.Parse("[Data]>=? and [Data]<=? and [tipo]=? ", DataIni, DateFormatter.kkc(DataFin), ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO))
+                DocTess.Criteria = CriteriaOperator.Parse("[Data]>=? and [Data]<=? and [tipo]=? ", DataIni, DateFormatter.GetEndOfDay(DataFin), ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO))
                 DocTess.Load()
                 If DocTess.Count = 0 Then
                     DevExpress.XtraEditors.XtraMessageBox.Show("Non ci sono fatture da Stampare..")

@@ -21,8 +21,8 @@ Public Class frmRicavi
             Using listaDocumenti As New XPCollection(Of docTes)(sessioneXpo)
                 With listaDocumenti
                     ' Only invoiced documents are taken. The lower bound is compared with the raw
-                    ' EditValue, the upper one through DateFormatter.getDataTimeEsteso.
-                    .Criteria = CriteriaOperator.Parse("[datadoc] >= ? and [datadoc] <= ? and [idTipoDoc] = ?", EndDateEdit.EditValue, DateFormatter.getDataTimeEsteso(CDate(StartDateEdit.EditValue)), ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO))
+                    ' EditValue, the upper one through DateFormatter.GetEndOfDay.
+                    .Criteria = CriteriaOperator.Parse("[datadoc] >= ? and [datadoc] <= ? and [idTipoDoc] = ?", EndDateEdit.EditValue, DateFormatter.GetEndOfDay(CDate(StartDateEdit.EditValue)), ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO))
                     .Load()
                 End With
 
@@ -113,7 +113,7 @@ Public Class frmRicavi
         Dim params() As Object =
     {
         Me.EndDateEdit.EditValue,
-        DateFormatter.getDataTimeEsteso(CDate(Me.StartDateEdit.EditValue)),
+        DateFormatter.GetEndOfDay(CDate(Me.StartDateEdit.EditValue)),
         ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO)
     }
         Dim sql As String = ReceiptTexts.BuildReceiptSummary()

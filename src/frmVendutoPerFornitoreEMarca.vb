@@ -51,7 +51,7 @@ Public Class frmVendutoPerFornitoreEMarca
                                    mdb.DBSCADENZARIO_DATA_DEL_PAGAMENTO, _
                                    mdb.GETDATA_DATA_FINE_FINE_MESE_PREVISIONE_PAGAMENTO}
             ps_value = New Object() {Me.StartDate.EditValue, _
-                                     Global.CaltevexCom.DateFormatter.kkc(CDate(Me.EndDate.EditValue)), _
+                                     Global.CaltevexCom.DateFormatter.GetEndOfDay(CDate(Me.EndDate.EditValue)), _
                                      Global.CaltevexCom.ViewHelpers.PaymentTypeToText(Global.CaltevexCom.DocumentBuilder.PaymentType.eFATTURATO)}
         Else
             ps_nam = New String() {mdb.DBSCADENZARIO_DATA_DEL_PAGAMENTO, _
@@ -59,7 +59,7 @@ Public Class frmVendutoPerFornitoreEMarca
                                    mdb.GETDATA_DATA_FINE_FINE_MESE_PREVISIONE_PAGAMENTO, _
                                    mdb.ID_FORNITORE}
             ps_value = New Object() {Me.StartDate.EditValue, _
-                                     Global.CaltevexCom.DateFormatter.kkc(CDate(Me.EndDate.EditValue)), _
+                                     Global.CaltevexCom.DateFormatter.GetEndOfDay(CDate(Me.EndDate.EditValue)), _
                                      Global.CaltevexCom.ViewHelpers.PaymentTypeToText(Global.CaltevexCom.DocumentBuilder.PaymentType.eFATTURATO), _
                                      Me.SupplierLookUp.EditValue}
         End If

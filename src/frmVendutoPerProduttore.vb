@@ -43,7 +43,7 @@ Public Class frmVendutoPerProduttore
                                                                                  "tipoDOC=?",
                                                                                  SupplierLookUp.EditValue,
                                                                                  StartDateEdit.EditValue,
-                                                                                 DateFormatter.getDataTimeEsteso(CDate(EndDateEdit.EditValue)),
+                                                                                 DateFormatter.GetEndOfDay(CDate(EndDateEdit.EditValue)),
                                                                                  ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eFATTURATO)))
         Try
             Using _report As New rptStatisVendutoPerProduttore
