@@ -107,7 +107,7 @@ Partial Public NotInheritable Class ArticleListForm
                 Try
                     ' Only the net price is derived from the edited gross price, using the VAT
                     ' code's Percentuale. The row is then stamped and saved.
-                    dav.listinoVendita = DateFormatter.NetFromGross(dav.listinoVenditaIvato, ivs.Percentuale)
+                    dav.listinoVendita = DateFormatter.RemoveVat(dav.listinoVenditaIvato, ivs.Percentuale)
                     dav.dataUltimaModifica = Date.Now
                     dav.Save()
                 Catch
@@ -176,7 +176,7 @@ Partial Public NotInheritable Class ArticleListForm
                         dav.listinoVenditaIvato = ViewHelpers.SumAmounts(dav.listinoVendita, dav.idCodiceIVA.Percentuale)
 
                     Else
-                        dav.listinoVendita = DateFormatter.NetFromGross(dav.listinoVenditaIvato, dav.idCodiceIVA.Percentuale)
+                        dav.listinoVendita = DateFormatter.RemoveVat(dav.listinoVenditaIvato, dav.idCodiceIVA.Percentuale)
 
                     End If
                     dav.dataUltimaModifica = Date.Now

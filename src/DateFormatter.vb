@@ -152,61 +152,9 @@ Public NotInheritable Class DateFormatter
         Return PriceMath.AddVat(net, vatPercent)
     End Function
 
-    Friend Shared Function calcolaPrezzo(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return AddVat(net, vatPercent)
-    End Function
-
-    Friend Shared Function getPrezzoIvato(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return AddVat(net, vatPercent)
-    End Function
-
-    Friend Shared Function netto2lordo(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return AddVat(net, vatPercent)
-    End Function
-
-    Friend Shared Function kko(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return AddVat(net, vatPercent)
-    End Function
-
     ''' <summary>The net price of a price with VAT.</summary>
     Friend Shared Function RemoveVat(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
         Return PriceMath.RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function calcolaPrezzoIvato(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function GetNetFromGross(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function GetNetPrice(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function NetFromGross(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function ScorporaIva(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function calcolaScorporoIVA(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function getPrezzoNetto(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function lordo2Netto(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function kkp(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
     End Function
 
     ''' <summary>The price raised by the percentage.</summary>

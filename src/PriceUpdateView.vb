@@ -198,13 +198,13 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
                     If Not SellingPriceLookup.EditValue Is Nothing Then
                         Dim sellingColumn = CInt(SellingPriceLookup.EditValue)
                         ' When the sheet holds VAT-inclusive prices the gross value is read and
-                        ' the net one is derived with kkp, otherwise the reverse with kko.
+                        ' the net one is derived with RemoveVat, otherwise the reverse with AddVat.
                         If SellingVatCheck.Checked Then
                             grossPrice = New Decimal(sheetRow(sellingColumn).Value.NumericValue)
-                            netPrice = DateFormatter.kkp(grossPrice, article.idCodiceIVA.Percentuale)
+                            netPrice = DateFormatter.RemoveVat(grossPrice, article.idCodiceIVA.Percentuale)
                         Else
                             netPrice = New Decimal(sheetRow(sellingColumn).Value.NumericValue)
-                            grossPrice = DateFormatter.kko(netPrice, article.idCodiceIVA.Percentuale)
+                            grossPrice = DateFormatter.AddVat(netPrice, article.idCodiceIVA.Percentuale)
                         End If
                         update.listinoIvatoNew = grossPrice
                         update.listinoNettoNew = netPrice
@@ -214,10 +214,10 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
                         Dim acquisitionColumn = CInt(AcquisitionPriceLookup.EditValue)
                         If AcquisitionVatCheck.Checked Then
                             grossCost = New Decimal(sheetRow(acquisitionColumn).Value.NumericValue)
-                            netCost = DateFormatter.kkp(grossCost, article.idCodiceIVA.Percentuale)
+                            netCost = DateFormatter.RemoveVat(grossCost, article.idCodiceIVA.Percentuale)
                         Else
                             netCost = New Decimal(sheetRow(acquisitionColumn).Value.NumericValue)
-                            grossCost = DateFormatter.kko(netCost, article.idCodiceIVA.Percentuale)
+                            grossCost = DateFormatter.AddVat(netCost, article.idCodiceIVA.Percentuale)
                         End If
                         update.listinoAcquistoIvatoNew = grossCost
                         update.listinoAcquistoNew = netCost

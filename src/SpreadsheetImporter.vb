@@ -1162,13 +1162,13 @@ Public NotInheritable Class SpreadsheetImporter
                 'PREZZO NETTO ESISTENTE--------------------------------------------
                 If MAP_PRICE_NETTO.Source IsNot Nothing Then
                     ' Net price comes from the net column when mapped. Otherwise it is derived
-                    ' from the gross column and the VAT percentage through DateFormatter.kkp. With
+                    ' from the gross column and the VAT percentage through DateFormatter.RemoveVat. With
                     ' neither column mapped it stays Decimal.MinValue.
                     tmp_netto = CDec(r(MAP_PRICE_NETTO.Source.indice).Value.NumericValue)
                 ElseIf MAP_PRICE_IVATO.Source IsNot Nothing Then
                     'PREZZO LORDO ESISTENTE--------------------------------------------
                     pend1 = CDec(r(MAP_PRICE_IVATO.Source.indice).Value.NumericValue)
-                    tmp_netto = DateFormatter.kkp(pend1, BaseCodIVA.Percentuale)
+                    tmp_netto = DateFormatter.RemoveVat(pend1, BaseCodIVA.Percentuale)
                 End If
 
                 ' Gross price comes from its column when mapped. Otherwise it is computed from a

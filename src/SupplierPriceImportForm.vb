@@ -529,7 +529,7 @@ Public NotInheritable Class SupplierPriceImportForm
 
                         ' The stored net price is derived back from the rounded gross, so the two
                         ' prices saved below agree with each other rather than with netPrice.
-                        Dim roundedNetPrice As Decimal = DateFormatter.kkp(roundedGrossPrice, article.idCodiceIVA.Percentuale)
+                        Dim roundedNetPrice As Decimal = DateFormatter.RemoveVat(roundedGrossPrice, article.idCodiceIVA.Percentuale)
 
                         'carica i valori di listino dal file che si sta importando e imposta il prodotto in memoria
                         Dim fileArticle As modArt = New modArt(Session)

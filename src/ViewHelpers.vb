@@ -59,7 +59,7 @@ Public NotInheritable Class ViewHelpers
     End Function
 
     Friend Shared Function SumAmountsCurrency(ByRef total As Decimal, ByVal amount As Decimal) As Decimal
-        Return DateFormatter.kkp(total, amount)
+        Return DateFormatter.RemoveVat(total, amount)
     End Function
 
     ''' <summary>
