@@ -1,7 +1,6 @@
 ''' <summary>
 ''' Shared helpers for text, dates, prices and images: texts cut to a length or made plain for the
 ''' receipt printers, day and month limits, prices with and without VAT, images to bytes and back.
-''' The code calls several of them under more than one name.
 ''' </summary>
 Public NotInheritable Class DateFormatter
 
@@ -175,24 +174,12 @@ Public NotInheritable Class DateFormatter
         End Using
     End Function
 
-    Friend Shared Function ImageToByteArray(ByVal img As Image) As Byte()
-        Return ImageToBytes(img)
-    End Function
-
-    Friend Shared Function kkk(ByVal img As Image) As Byte()
-        Return ImageToBytes(img)
-    End Function
-
     ''' <summary>The image of the bytes; Nothing or no bytes give Nothing.</summary>
     Friend Shared Function BytesToImage(ByVal bytes As Byte()) As Image
         If bytes Is Nothing OrElse bytes.Length = 0 Then Return Nothing
         Using ms As New MemoryStream(bytes)
             Return New Bitmap(Image.FromStream(ms))
         End Using
-    End Function
-
-    Friend Shared Function kkl(ByVal bytes As Byte()) As Image
-        Return BytesToImage(bytes)
     End Function
 
 #End Region

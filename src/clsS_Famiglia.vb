@@ -50,12 +50,12 @@ Public Class clsS_Famiglia
             End If
             If System.IO.File.Exists(cImg) Then
                 Using bmp As New Bitmap(cImg)
-                    _image = DateFormatter.kkk(bmp)
+                    _image = DateFormatter.ImageToBytes(bmp)
                 End Using
             End If
         End If
 
-        _imgThumb = DateFormatter.kkk(w.imgThumb)
+        _imgThumb = DateFormatter.ImageToBytes(w.imgThumb)
         _imgFileName = w.imgFileName
         _CartonLength = w.CL
         _CartonHeight = w.CH
@@ -229,8 +229,8 @@ Public Class clsS_Famiglia
             _fam.genere = g
         End If
         _fam.webArticoliSingoli = _webArticoliSingoli
-        _fam.image = DateFormatter.kkl(_image)
-        _fam.imgThumb = DateFormatter.kkl(_imgThumb)
+        _fam.image = DateFormatter.BytesToImage(_image)
+        _fam.imgThumb = DateFormatter.BytesToImage(_imgThumb)
         _fam.imgFileName = _imgFileName
         _fam.CL = _CartonLength
         _fam.CH = _CartonHeight

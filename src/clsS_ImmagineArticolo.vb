@@ -24,13 +24,13 @@ Public Class clsS_ImmagineArticolo
             Dim cImg As String = Path.Combine(pre, w.gid.ToString & Path.GetExtension(w.flName))
             If File.Exists(cImg) Then
                 Using bmp As New Bitmap(cImg)
-                    _immagine = DateFormatter.kkk(bmp)
+                    _immagine = DateFormatter.ImageToBytes(bmp)
                 End Using
             Else
-                _immagine = DateFormatter.kkk(w.immagine) 'nel tab dovrebbe essére null
+                _immagine = DateFormatter.ImageToBytes(w.immagine) 'nel tab dovrebbe essére null
             End If
         Else
-            _immagine = DateFormatter.kkk(w.immagine)
+            _immagine = DateFormatter.ImageToBytes(w.immagine)
         End If
 
         _flName = w.flName
@@ -63,7 +63,7 @@ Public Class clsS_ImmagineArticolo
         _im.rid = _RecordId
         _im.descrizione = _descrizione
         _im.hash = _ContentHash
-        _im.immagine = DateFormatter.kkl(_immagine)
+        _im.immagine = DateFormatter.BytesToImage(_immagine)
         _im.flName = _flName
         _im.idWc = _WooCommerceId
         Return _im

@@ -484,7 +484,7 @@ Public Class clsS_Articolo
 
 
         Me.imgFileName = w.imgFileName
-        Me.tImg = DateFormatter.ImageToByteArray(w.tImg)
+        Me.tImg = DateFormatter.ImageToBytes(w.tImg)
 
         ' 2019
         If Not String.IsNullOrWhiteSpace(w.imgFileName) Then
@@ -500,7 +500,7 @@ Public Class clsS_Articolo
 
             If IO.File.Exists(dr) Then
                 Using bmp As New Bitmap(dr)
-                    Me.immagine = DateFormatter.ImageToByteArray(bmp)
+                    Me.immagine = DateFormatter.ImageToBytes(bmp)
                 End Using
             End If
 
