@@ -17,12 +17,8 @@ Public NotInheritable Class CouponLine
         Return _row
     End Function
 
-    Public Function qkl() As CaltevexCom.tmp.tmpDoc
-        Return _row
-    End Function
-
     ''' <summary>Sets the quantity, when the row's quantity changes.</summary>
-    Public Sub qkk(ByVal quantity As Integer)
+    Public Sub SetQuantity(ByVal quantity As Integer)
         _quantity = quantity
     End Sub
 

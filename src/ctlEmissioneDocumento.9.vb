@@ -12,8 +12,8 @@ Partial Public Class ctlEmissioneDocumento
         ' Every coupon line linked to this row gets the new quantity. CInt rounds fractions to the
         ' nearest integer, halves to even, so 2.5 becomes 2.
         For i As Integer = _couponLines.Count - 1 To 0 Step -1
-            If _couponLines(i).qkl().Oid = row.Oid Then
-                _couponLines(i).qkk(CInt(row.qta))
+            If _couponLines(i).GetDocument().Oid = row.Oid Then
+                _couponLines(i).SetQuantity(CInt(row.qta))
             End If
         Next
 
