@@ -96,7 +96,7 @@ Partial Public NotInheritable Class CustomerForm
         End If
 
         ' A null, empty or whitespace-only value hides the expiry column.
-        If String.IsNullOrWhiteSpace(EndpointProvider.rqx()) = True Then
+        If String.IsNullOrWhiteSpace(EndpointProvider.GetHost()) = True Then
             ExpiryColumn.Visible = False
         End If
     End Sub

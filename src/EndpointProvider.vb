@@ -96,10 +96,4 @@ Friend NotInheritable Class EndpointProvider
     Friend Shared Function GetEndpointUrl() As String
         Return GetHost()
     End Function
-    Friend Shared Function rqp() As String
-        Return GetHost()
-    End Function
-    Friend Shared Function rqx() As String
-        Return GetHost()
-    End Function
 End Class

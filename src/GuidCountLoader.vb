@@ -6,7 +6,7 @@ Public NotInheritable Class GuidCountLoader
     Friend Function LoadGuidCounts() As Dictionary(Of Guid, Integer)
         ServerAddress = ResourceStringResolver.GetString(358705919)
         HttpMethod = ResourceStringResolver.GetString(358705897)
-        BaseUrl = EndpointProvider.rqp() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
         ' Signing uses BaseUrl and HttpMethod, so both must be set first.
         Dim strCrypted As String = ServiceClientBase.BuildSignedQuery(BaseUrl, HttpMethod)
         Dim strDecrypted As String = SendRequestWithBody(strCrypted, String.Empty)

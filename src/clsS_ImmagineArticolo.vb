@@ -75,7 +75,7 @@ Public Class clsS_ImmagineArticolo
     Friend Function sendToServer() As String
         ServerAddress = "q/imm/"
         HttpMethod = ResourceStringResolver.GetString(358703607)
-        BaseUrl = EndpointProvider.rqp() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
         Dim aut As String = BuildSignedQuery(BaseUrl, HttpMethod)
         Dim postData As String = JsonConvert.SerializeObject(Me, CreateJsonSettings())
         Return SendRequestWithBody(aut, postData)

@@ -16,7 +16,7 @@ Public Class clsS_Impostazioni
     Friend Function sendToServer() As String
         ServerAddress = "/q/imp/"
         HttpMethod = ResourceStringResolver.GetString(358706530)
-        BaseUrl = EndpointProvider.rqp().TrimEnd("/"c) & ServerAddress
+        BaseUrl = EndpointProvider.GetHost().TrimEnd("/"c) & ServerAddress
         Dim aut As String = BuildSignedQuery(BaseUrl, HttpMethod)
         Dim postData As String = JsonConvert.SerializeObject(Me, CreateJsonSettings())
         Return SendRequestWithBody(aut, postData)

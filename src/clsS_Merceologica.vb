@@ -53,7 +53,7 @@ Public Class clsS_Merceologica
     Friend Function sendToServer() As String
         ServerAddress = "q/mrc/"
         HttpMethod = ResourceStringResolver.GetString(358703607)
-        BaseUrl = EndpointProvider.rqp() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
         Dim aut As String = BuildSignedQuery(BaseUrl, HttpMethod)
         Dim postData As String = JsonConvert.SerializeObject(Me, CreateJsonSettings())
         Return SendRequestWithBody(aut, postData)
