@@ -424,7 +424,7 @@ Partial Public NotInheritable Class CustomerMovementsForm
 
                             If targetDocMovimento Is Nothing Then
                                 targetDocMovimento = New movimento(Me.Session)
-                                DateRanges.ltm(targetDocMovimento)
+                                DateRanges.InitializeRecord(targetDocMovimento)
                             End If
 
                             targetDocMovimento.importoRicevuto += row("nrDisponibile")
@@ -493,7 +493,7 @@ Partial Public NotInheritable Class CustomerMovementsForm
 
                 If findedMovimento Is Nothing Then
                     findedMovimento = New movimento(selectedDocTes.Session)
-                    DateRanges.ltm(findedMovimento)
+                    DateRanges.InitializeRecord(findedMovimento)
                 End If
 
                 findedMovimento.dataMovimento = findParentMovimento.dataMovimento

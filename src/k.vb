@@ -58,10 +58,6 @@ Public NotInheritable Class DateRanges
         InitBase(base)
     End Sub
 
-    Friend Shared Sub ltm(ByVal base As BASE_ALL)
-        InitBase(base)
-    End Sub
-
     Friend Shared Function DefaultStart() As Date
         Return FirstDayOfCurrentMonth()
     End Function
