@@ -249,7 +249,7 @@ Partial Public NotInheritable Class ArticleManagementForm
                     selectedRows = MainView.GetSelectedRows
                     For Each rowHandleSelezionata As Integer In selectedRows
                         articolo = DirectCast(MainView.GetRow(rowHandleSelezionata), CALTEVEX.COM.dati.articolo)
-                        CreateOrderLine(articolo, fNewInserimDaLettore.vms())
+                        CreateOrderLine(articolo, fNewInserimDaLettore.GetQuantity())
                     Next
 
                     ' Focus goes to the last processed row and the selection is cleared, so the
@@ -278,10 +278,10 @@ Partial Public NotInheritable Class ArticleManagementForm
 
 
                     If fNewInserimDaLettore.ShowDialog(Startup.GetMainForm()) = Windows.Forms.DialogResult.OK Then
-                        Dim qtaOrdinata As Decimal = CreateOrderLine(articolo, fNewInserimDaLettore.vms())
+                        Dim qtaOrdinata As Decimal = CreateOrderLine(articolo, fNewInserimDaLettore.GetQuantity())
                         ' The user is warned when rounding to the minimum order size changed the
                         ' entered quantity.
-                        If fNewInserimDaLettore.vms() <> qtaOrdinata Then
+                        If fNewInserimDaLettore.GetQuantity() <> qtaOrdinata Then
                             Startup.GetMainForm().ShowAlert(ResourceStringResolver.GetString(359021510), ResourceStringResolver.GetString(359021348), False, Nothing)
                         End If
 

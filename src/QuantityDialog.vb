@@ -13,7 +13,7 @@ Public Class QuantityDialog
     End Sub
 
     ''' <summary>The quantity typed, 0 when it is not a number.</summary>
-    Friend Function vms() As Decimal
+    Friend Function GetQuantity() As Decimal
         Dim value As Decimal
         Return If(Decimal.TryParse(QuantityEdit.Text, value), value, 0D)
     End Function
