@@ -1,5 +1,5 @@
 ''' <summary>
-''' Lists the articles that match more than one supplier row; gbe returns the gids of the ticked
+''' Lists the articles that match more than one supplier row; GetCheckedGids returns the gids of the ticked
 ''' ones, which the caller leaves out of the update.
 ''' </summary>
 Public Class SelectionForm
@@ -17,7 +17,7 @@ Public Class SelectionForm
         ClientSize = New Size(480, 400)
     End Sub
 
-    Friend Function gbe() As List(Of String)
+    Friend Function GetCheckedGids() As List(Of String)
         Return ItemList.CheckedItems.OfType(Of CaltevexCom.memMaps.tooMuch)().Select(Function(i) i.gid.ToString()).ToList()
     End Function
 End Class

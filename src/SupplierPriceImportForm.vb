@@ -590,9 +590,9 @@ Public NotInheritable Class SupplierPriceImportForm
                 'ora apri una griglia di controllo con i prodotti che hanno una variazione maggiore del 50 % per controllo da parte dell'utente
                 Using selection As New SelectionForm(tooMuchItems)
                     selection.ShowDialog()
-                    If selection.gbe().Count > 0 Then
+                    If selection.GetCheckedGids().Count > 0 Then
                         'elimina le associazioni per l'utente che vengono scelti
-                        For Each selectedGid As String In selection.gbe()
+                        For Each selectedGid As String In selection.GetCheckedGids()
                             ' Only the "excel" entry gets gid set when it is created, and the
                             ' filter matches on that field.
                             modifiedArticles.Filter = CriteriaOperator.Parse("gid = ?", selectedGid)

@@ -139,7 +139,7 @@ Public Class OtherScreensTests
                 Dim list = Find(Of DevExpress.XtraEditors.CheckedListBoxControl)(f)
                 Assert.Equal(1, list.Items.Count)
                 list.SetItemChecked(0, True)
-                Assert.Equal({item.gid.ToString()}, f.gbe())
+                Assert.Equal({item.gid.ToString()}, f.GetCheckedGids())
             End Using
         End Using
     End Sub
