@@ -79,8 +79,8 @@ Public NotInheritable Class ReceiptPaymentForm
         Next
     End Sub
 
-    Private Sub agg(ByVal MT As DocumentBuilder.PaymentType, ByVal AMT As Decimal)
-        Me._ListPg.Add(New CaltevexCom.clsPagamentoScontrino(MT, AMT))
+    Private Sub AggiungiPagamento(ByVal tipoPagamento As DocumentBuilder.PaymentType, ByVal AMT As Decimal)
+        Me._ListPg.Add(New CaltevexCom.clsPagamentoScontrino(tipoPagamento, AMT))
         ' The running total is updated incrementally here. Edits and removals recompute it from
         ' the list with calcola_pay instead.
         Me._Pay += AMT
@@ -117,7 +117,7 @@ Public NotInheritable Class ReceiptPaymentForm
 
                     ' Zero or negative amounts add no row.
                     If fm.GetAmount > 0 Then
-                        Me.agg(DocumentBuilder.PaymentType.eCASH, fm.GetAmount)
+                        Me.AggiungiPagamento(DocumentBuilder.PaymentType.eCASH, fm.GetAmount)
                     End If
                 End If
             End Using
@@ -136,10 +136,10 @@ Public NotInheritable Class ReceiptPaymentForm
             ' With nothing paid yet the full total is added. Otherwise only the shortfall is
             ' added, and nothing is added once the total is covered.
             If Me._Pay = 0 Then
-                Me.agg(mmt, Me._Tot)
+                Me.AggiungiPagamento(mmt, Me._Tot)
             Else
                 If Me._Tot > Me._Pay Then
-                    Me.agg(mmt, Me._Tot - Me._Pay)
+                    Me.AggiungiPagamento(mmt, Me._Tot - Me._Pay)
                 End If
             End If
 
