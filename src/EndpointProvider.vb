@@ -71,29 +71,4 @@ Friend NotInheritable Class EndpointProvider
     Friend Shared Sub SetPath(ByVal value As String)
         AdvancedOptions.SetCalendarioAnno(value)
     End Sub
-
-    ''' <summary>The key and secret that sign the service requests.</summary>
-    Friend Shared Function GetApiKey() As String
-        Return GetKey()
-    End Function
-    Friend Shared Function GetSecretKey() As String
-        Return GetSecret()
-    End Function
-
-    ''' <summary>The host the service paths are appended to; empty when the service is not set up.</summary>
-    Friend Shared Function GetBaseAddress() As String
-        Return GetHost()
-    End Function
-    Friend Shared Function GetDefaultUrl() As String
-        Return GetHost()
-    End Function
-    Friend Shared Function GetHttpRoot() As String
-        Return GetHost()
-    End Function
-    Friend Shared Function GetServiceUrl() As String
-        Return GetHost()
-    End Function
-    Friend Shared Function GetEndpointUrl() As String
-        Return GetHost()
-    End Function
 End Class

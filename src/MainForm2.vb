@@ -107,7 +107,7 @@ Partial Public NotInheritable Class MainForm2
             ' A blank or whitespace-only endpoint URL counts as having no remote endpoint. In that
             ' case every queued rTblQ record is deleted and the rest of the constructor is
             ' skipped.
-            If String.IsNullOrWhiteSpace(EndpointProvider.GetEndpointUrl()) Then
+            If String.IsNullOrWhiteSpace(EndpointProvider.GetHost()) Then
                 ' The flag is cleared before the delete, so if deleting throws, the catch below
                 ' leaves it False.
                 Startup.SetIsLogWindowCreated(False)

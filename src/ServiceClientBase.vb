@@ -42,7 +42,7 @@ Public Class ServiceClientBase
         Dim jotaKap As String = CryptoUtil.UnixTimeStamp(True)
         Dim kap As String = CryptoUtil.UnixTimeStamp(False)
 
-        headers.Add(ResourceStringResolver.GetString(358705460), EndpointProvider.GetApiKey())
+        headers.Add(ResourceStringResolver.GetString(358705460), EndpointProvider.GetKey())
         headers.Add("token", CryptoUtil.Sha1Hex(jotaKap))
         headers.Add(ResourceStringResolver.GetString(358705435), ResourceStringResolver.GetString(358705532))
         headers.Add(ResourceStringResolver.GetString(358705514), kap)
@@ -107,7 +107,7 @@ Public Class ServiceClientBase
         queryString = ServiceClientBase.BuildQueryString(stringIsCrypted, urlEndPoint, headerAsString)
 
         mapHeader.Add(ResourceStringResolver.GetString(358705350),
-                      CryptoUtil.HmacSha256Base64(EndpointProvider.GetSecretKey(), queryString).Replace("+", "%2B").Replace("'", "%27").Replace("!", "%21").Replace(ResourceStringResolver.GetString(358618178), ResourceStringResolver.GetString(358705200)))
+                      CryptoUtil.HmacSha256Base64(EndpointProvider.GetSecret(), queryString).Replace("+", "%2B").Replace("'", "%27").Replace("!", "%21").Replace(ResourceStringResolver.GetString(358618178), ResourceStringResolver.GetString(358705200)))
 
         allParams = String.Empty
 

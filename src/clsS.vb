@@ -535,7 +535,7 @@ Public Class clsS_Cliente
         ' All five classes use this same method resource. Only the address resource differs from
         ' class to class.
         HttpMethod = ResourceStringResolver.GetString(358703607)
-        BaseUrl = EndpointProvider.GetBaseAddress() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
 
         Dim myUrl As String = ServiceClientBase.BuildSignedQuery(BaseUrl, HttpMethod)
         ' Me is serialized, so with these settings the public properties make up the request body.
@@ -680,7 +680,7 @@ Public Class clsS_CodiciIva
     Friend Function sendToServer() As String
         ServerAddress = ResourceStringResolver.GetString(358706331)
         HttpMethod = ResourceStringResolver.GetString(358703607)
-        BaseUrl = EndpointProvider.GetBaseAddress() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
 
         Dim myUrl As String = ServiceClientBase.BuildSignedQuery(BaseUrl, HttpMethod)
         Dim postJson As String = JsonConvert.SerializeObject(Me, CreateJsonSettings())
@@ -786,7 +786,7 @@ Public Class clsS_Colore
     Friend Function sendToServer() As String
         ServerAddress = ResourceStringResolver.GetString(358706431)
         HttpMethod = ResourceStringResolver.GetString(358703607)
-        BaseUrl = EndpointProvider.GetBaseAddress() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
 
         Dim myUrl As String = ServiceClientBase.BuildSignedQuery(BaseUrl, HttpMethod)
         Dim postJson As String = JsonConvert.SerializeObject(Me, CreateJsonSettings())
@@ -908,7 +908,7 @@ Public Class clsS_Coppa
     Friend Function sendToServer() As String
         ServerAddress = ResourceStringResolver.GetString(358706388)
         HttpMethod = ResourceStringResolver.GetString(358703607)
-        BaseUrl = EndpointProvider.GetBaseAddress() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
 
         Dim myUrl As String = ServiceClientBase.BuildSignedQuery(BaseUrl, HttpMethod)
         Dim postJson As String = JsonConvert.SerializeObject(Me, CreateJsonSettings())
@@ -1031,7 +1031,7 @@ Public Class clsS_Dipartimento
     Friend Function sendToServer() As String
         ServerAddress = ResourceStringResolver.GetString(358706380)
         HttpMethod = ResourceStringResolver.GetString(358703607)
-        BaseUrl = EndpointProvider.GetBaseAddress() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
 
         Dim myUrl As String = ServiceClientBase.BuildSignedQuery(BaseUrl, HttpMethod)
         Dim postJson As String = JsonConvert.SerializeObject(Me, CreateJsonSettings())

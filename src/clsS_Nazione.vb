@@ -115,7 +115,7 @@ Public Class clsS_Nazione
 	Friend Function sendToServer() As String
 		 ServerAddress = ResourceStringResolver.GetString(358705973)
 		 HttpMethod = ResourceStringResolver.GetString(358703607)
-		 BaseUrl = EndpointProvider.GetDefaultUrl() & ServerAddress
+		 BaseUrl = EndpointProvider.GetHost() & ServerAddress
 		 Dim auth As String = ServiceClientBase.BuildSignedQuery(BaseUrl, HttpMethod)
 
 		 ' The body is serialized after signing, and BuildSignedQuery is not given it.

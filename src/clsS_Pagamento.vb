@@ -278,7 +278,7 @@ Public Class clsS_Pagamento
    Friend Function sendToServer() As String
        ServerAddress = ResourceStringResolver.GetString(358705963)
        HttpMethod = ResourceStringResolver.GetString(358703607)
-       BaseUrl = EndpointProvider.GetDefaultUrl() & ServerAddress
+       BaseUrl = EndpointProvider.GetHost() & ServerAddress
        Dim auth As String = ServiceClientBase.BuildSignedQuery(BaseUrl, HttpMethod)
 
        ' The JSON carries the public properties, so idTipoPagamento is sent as a plain Guid

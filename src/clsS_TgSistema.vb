@@ -160,7 +160,7 @@ Public Class clsS_TgSistema
    Friend Function sendToServer() As String
 	 ServerAddress = ResourceStringResolver.GetString(358706009)
        HttpMethod = ResourceStringResolver.GetString(358703607)
-       BaseUrl = EndpointProvider.GetDefaultUrl() & ServerAddress
+       BaseUrl = EndpointProvider.GetHost() & ServerAddress
        Dim auth As String = ServiceClientBase.BuildSignedQuery(BaseUrl, HttpMethod)
 
        ' Serializing Me sends every public property, so a property added to this class is sent to

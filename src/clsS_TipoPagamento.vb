@@ -103,7 +103,7 @@ Public Class clsS_TipoPagamento
 	Friend Function sendToServer() As String
 		 ServerAddress = ResourceStringResolver.GetString(358705823)
 		 HttpMethod = ResourceStringResolver.GetString(358703607)
-		 BaseUrl = EndpointProvider.GetDefaultUrl() & ServerAddress
+		 BaseUrl = EndpointProvider.GetHost() & ServerAddress
 		 Dim auth As String = ServiceClientBase.BuildSignedQuery(BaseUrl, HttpMethod)
 
 		 Dim json As String = JsonConvert.SerializeObject(Me, CreateJsonSettings())

@@ -199,7 +199,7 @@ Public Class clsS_WebOrdine
         ' 630822816000000000.
         ServerAddress = ResourceStringResolver.GetString(358705786) & daData.Ticks
         HttpMethod = ResourceStringResolver.GetString(358705897)
-        BaseUrl = EndpointProvider.GetHttpRoot() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
         Dim query As String = BuildSignedQuery(BaseUrl, HttpMethod)
         Dim esito As String = SendRequest(query)
         ' The reply must be a JSON array of Guids. Any other content makes the deserializer throw.
@@ -213,7 +213,7 @@ Public Class clsS_WebOrdine
     Friend Function getOrdine(gid As Guid) As String
         ServerAddress = String.Format(ResourceStringResolver.GetString(358705745), gid)
         HttpMethod = ResourceStringResolver.GetString(358705897)
-        BaseUrl = EndpointProvider.GetHttpRoot() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
         Dim query As String = BuildSignedQuery(BaseUrl, HttpMethod)
         Dim esito As String = SendRequest(query)
         Return esito

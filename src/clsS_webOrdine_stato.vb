@@ -40,7 +40,7 @@ Public Class clsS_webOrdine_stato
         ' Uses the same path template as getOrdine, but with a different HTTP method.
         ServerAddress = String.Format(ResourceStringResolver.GetString(358705745), _gid)
         HttpMethod = ResourceStringResolver.GetString(358706530)
-        BaseUrl = EndpointProvider.GetHttpRoot() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
         Dim query As String = BuildSignedQuery(BaseUrl, HttpMethod)
         ' The JSON body is this object serialized with the shared settings, and the raw reply is
         ' returned.

@@ -137,7 +137,7 @@ Public Class clsS_CategoriaWeb
     Friend Function sendToServer() As String
         ServerAddress = ResourceStringResolver.GetString(358706496)
         HttpMethod = ResourceStringResolver.GetString(358703607)
-        BaseUrl = EndpointProvider.GetServiceUrl() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
         Dim ret = BuildSignedQuery(BaseUrl, HttpMethod)
         Dim post As String = JsonConvert.SerializeObject(Me, CreateJsonSettings())
         Return SendRequestWithBody(ret, post)
@@ -569,7 +569,7 @@ Public Class clsS_Articolo
             ServerAddress = ResourceStringResolver.GetString(358706479) & _idF
         End If
         HttpMethod = ResourceStringResolver.GetString(358703607)
-        BaseUrl = EndpointProvider.GetServiceUrl() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
 
         Dim ret = BuildSignedQuery(BaseUrl, HttpMethod)
         Dim json = JsonConvert.SerializeObject(Me, CreateJsonSettings())
@@ -632,7 +632,7 @@ Public Class clsS_Banca
     Friend Function sendToServer() As String
         ServerAddress = ResourceStringResolver.GetString(358706536)
         HttpMethod = ResourceStringResolver.GetString(358703607)
-        BaseUrl = EndpointProvider.GetServiceUrl() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
         Dim ret = BuildSignedQuery(BaseUrl, HttpMethod)
         Dim post As String = JsonConvert.SerializeObject(Me, CreateJsonSettings())
 
@@ -687,7 +687,7 @@ Public Class clsS_Articolo_MiniUpdate
         ServerAddress = ResourceStringResolver.GetString(358706433) & Me.gid.ToString
         ' This uses a different method string from the sendToServer calls, which all share one.
         HttpMethod = ResourceStringResolver.GetString(358706530)
-        BaseUrl = EndpointProvider.GetServiceUrl() & ServerAddress
+        BaseUrl = EndpointProvider.GetHost() & ServerAddress
 
         Dim ret = BuildSignedQuery(BaseUrl, HttpMethod)
         Dim json = JsonConvert.SerializeObject(Me, CreateJsonSettings())
