@@ -39,7 +39,7 @@ Partial Public NotInheritable Class ArticleListForm
                 ag = art.Session.FindObject(Of articoloGruppoStatistico)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358721982), gruppo, art.gid))
                 If ag Is Nothing Then
                     ag = New articoloGruppoStatistico(art.Session)
-                    DateRanges.ApplyDefaults(ag)
+                    DateRanges.InitializeRecord(ag)
                     ag.gidArticolo = art.gid
                     ag.gruppoStatistico = gruppo
                     ag.Save()

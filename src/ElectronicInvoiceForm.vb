@@ -142,7 +142,7 @@ Public NotInheritable Class ElectronicInvoiceForm
 
         If forn Is Nothing Then
             forn = New fornitore(DataSession)
-            DateRanges.AssignNewGid(forn)
+            DateRanges.InitializeRecord(forn)
             DirectCast(forn, BASE_ALL_DESC).descrizione = DateFormatter.Right(docToImport.azienda.denominazione, 100)
             forn.piva = docToImport.azienda.codice
             If docToImport.azienda.Sede IsNot Nothing Then
@@ -175,7 +175,7 @@ Public NotInheritable Class ElectronicInvoiceForm
 
 
         Dim doc As New documentoDiSpesa_Tes(DataSession)
-        DateRanges.AssignNewGid(doc)
+        DateRanges.InitializeRecord(doc)
         doc.idFornitore = forn
         doc.importoIvato = CDec(docToImport.datiGenerali.ImportoTotale)
         ' The net amount is the sum of the lines' prezzoTotale, so lines of 100 and 50.50 give
@@ -206,7 +206,7 @@ Public NotInheritable Class ElectronicInvoiceForm
 
         For Each riga In docToImport.righe
             Dim fr As New documentoDiSpesa_Rig(DataSession)
-            DateRanges.AssignNewGid(fr)
+            DateRanges.InitializeRecord(fr)
             ' CorrelationId holds the gid of the account chosen on the grid. A line left without
             ' an account gives Guid.Empty here.
             fr.contoAcquisto = DataSession.GetObjectByKey(Of contoAcquisto)(riga.CorrelationId)
@@ -233,7 +233,7 @@ Public NotInheritable Class ElectronicInvoiceForm
 
             If iva Is Nothing Then
                 iva = New codiciIVA(DataSession)
-                DateRanges.AssignNewGid(iva)
+                DateRanges.InitializeRecord(iva)
                 iva.Percentuale = riga.aliquotaIVA
                 If index > 0 Then
                     iva.natura = index
@@ -272,7 +272,7 @@ Public NotInheritable Class ElectronicInvoiceForm
             Dim count As Int32 = 1
             For Each scadenza In docToImport.scadenze
                 Dim docS As New documentoDiSpesa_Scadenza(DataSession)
-                DateRanges.AssignNewGid(docS)
+                DateRanges.InitializeRecord(docS)
                 docS.nScadenza = CShort(count)
                 count = count + 1
                 docS.importoIvato = scadenza.importoPagamento
@@ -294,7 +294,7 @@ Public NotInheritable Class ElectronicInvoiceForm
                         bank = DataSession.FindObject(Of banca)(CriteriaOperator.Parse("ABI=?", abi))
                         If bank Is Nothing Then
                             bank = New banca(DataSession)
-                            DateRanges.AssignNewGid(bank)
+                            DateRanges.InitializeRecord(bank)
                             bank.ABI = abi
                             DirectCast(bank, BASE_ALL_DESC).descrizione = scadenza.IstitutoFinanziario
                             bank.Save()

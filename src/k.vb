@@ -45,15 +45,7 @@ Public NotInheritable Class DateRanges
         base.dataUltimaModifica = DateTime.Now
     End Sub
 
-    ''' <summary>The names the callers give InitBase: a new record gets its gid and dates.</summary>
-    Friend Shared Sub ApplyDefaults(ByVal base As BASE_ALL)
-        InitBase(base)
-    End Sub
-
-    Friend Shared Sub AssignNewGid(ByVal base As BASE_ALL)
-        InitBase(base)
-    End Sub
-
+    ''' <summary>InitBase for callers that pass a record by value: a new record gets its gid and dates.</summary>
     Friend Shared Sub InitializeRecord(ByVal base As BASE_ALL)
         InitBase(base)
     End Sub
