@@ -19,8 +19,8 @@ Public NotInheritable Class ExpenseDeadlineControl
 
         ' EndDate is the field labelled "Data" and holds the start of the range; StartDate,
         ' labelled "A", holds the end.
-        EndDate.EditValue = DateRanges.DefaultStart()
-        StartDate.EditValue = DateRanges.DefaultEnd()
+        EndDate.EditValue = DateRanges.FirstDayOfCurrentMonth()
+        StartDate.EditValue = DateRanges.LastDayOfCurrentMonth()
 
         ricreaRicercaConFiltriAttivati()
     End Sub
@@ -43,7 +43,7 @@ Public NotInheritable Class ExpenseDeadlineControl
                 Session.DropIdentityMap()
             End If
 
-            Documents.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(359004900), DateRanges.RangeStart(CType(EndDate.EditValue, Date)), DateRanges.RangeEnd(CType(StartDate.EditValue, Date)))
+            Documents.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(359004900), DateRanges.StartOfDay(CType(EndDate.EditValue, Date)), DateRanges.EndOfDay(CType(StartDate.EditValue, Date)))
             Documents.Reload()
 
         Catch ex As Exception

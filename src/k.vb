@@ -50,20 +50,4 @@ Public NotInheritable Class DateRanges
         InitBase(base)
     End Sub
 
-    Friend Shared Function DefaultStart() As Date
-        Return FirstDayOfCurrentMonth()
-    End Function
-
-    Friend Shared Function DefaultEnd() As Date
-        Return LastDayOfCurrentMonth()
-    End Function
-
-    Friend Shared Function RangeStart(ByVal dat As DateTime) As DateTime
-        Return StartOfDay(dat)
-    End Function
-
-    Friend Shared Function RangeEnd(ByVal dat As DateTime) As DateTime
-        Return EndOfDay(dat)
-    End Function
-
 End Class
