@@ -48,8 +48,8 @@ Public NotInheritable Class DateFormatter
         Return ToPrintable(text).Trim()
     End Function
 
-    ''' <summary>The printable text without the NUL characters a printer line cannot carry.</summary>
-    Friend Shared Function PadZero(ByVal text As String) As String
+    ''' <summary>The text without its NUL characters, which a printer line cannot carry; Nothing gives an empty text.</summary>
+    Friend Shared Function RemoveNulls(ByVal text As String) As String
         Return If(text, String.Empty).Replace(ChrW(0), String.Empty)
     End Function
 

@@ -84,7 +84,7 @@ Public NotInheritable Class FiscalPrinter
 
                     ' A row without an article is a plain text line. It adds nothing to totScont.
                     If riga.idArticolo Is Nothing Then
-                        scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.PadZero(DateFormatter.ToPrintable(riga.desCassa))))
+                        scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.desCassa))))
                         Continue For
                     End If
 
@@ -106,7 +106,7 @@ Public NotInheritable Class FiscalPrinter
                                                      riga.idDipartimento.idDipartimento, _
                                                      riga.Qta.ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c), _
                                                      riga.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty), _
-                                                     DateFormatter.PadZero(DateFormatter.ToPrintable(riga.desCassa))))
+                                                     DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.desCassa))))
                         Me.scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713878),
                                                       ((riga.listinoNettoIvato - riga.listinoIvato) * riga.Qta).ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty)))
                     Else
@@ -117,7 +117,7 @@ Public NotInheritable Class FiscalPrinter
                                                  riga.idDipartimento.idDipartimento, _
                                                  Math.Abs(riga.Qta).ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c), _
                                                  riga.listinoIvato.ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c).Replace(ResourceStringResolver.GetString(358630430), String.Empty), _
-                                                 DateFormatter.PadZero(DateFormatter.ToPrintable(riga.desCassa)))
+                                                 DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.desCassa)))
                         If riga.Qta < 0 Then rig = ResourceStringResolver.GetString(358713883) + rig
                         scriviRiga(ser, rig)
                     End If
@@ -296,10 +296,10 @@ Public NotInheritable Class FiscalPrinter
 
                     Try
                         If riga.idArticolo Is Nothing Then
-                            scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.PadZero(DateFormatter.ToPrintable(riga.desCassa))))
+                            scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.desCassa))))
                             Exit Try
                         End If
-                        scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713631), DateFormatter.PadZero(DateFormatter.ToPrintable(riga.idArt)), DateFormatter.PadZero(DateFormatter.ToPrintable(riga.desCassa))))
+                        scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713631), DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.idArt)), DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.desCassa))))
                     Catch ex As Exception
                         Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
 
@@ -362,10 +362,10 @@ Public NotInheritable Class FiscalPrinter
 
                 Try
                     If riga.idArticolo Is Nothing Then
-                        scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.PadZero(DateFormatter.ToPrintable(riga.desCassa))))
+                        scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358714061), DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.desCassa))))
                         Continue For
                     End If
-                    scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713631), DateFormatter.PadZero(DateFormatter.ToPrintable(riga.idArt)), DateFormatter.PadZero(DateFormatter.ToPrintable(riga.desCassa))))
+                    scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713631), DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.idArt)), DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.desCassa))))
                 Catch ex As Exception
                     Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
 
