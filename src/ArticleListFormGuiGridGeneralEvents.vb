@@ -106,7 +106,7 @@ Partial Public NotInheritable Class ArticleListForm
                 Try
                     ' Only the net price is derived from the edited gross price, using the VAT
                     ' code's Percentuale. The row is then stamped and saved.
-                    art.listinoVendita = DateFormatter.NetFromGross(art.listinoVenditaIvato, ivs.Percentuale)
+                    art.listinoVendita = DateFormatter.RemoveVat(art.listinoVenditaIvato, ivs.Percentuale)
                     art.dataUltimaModifica = Date.Now
                     art.Save()
                 Catch
@@ -175,7 +175,7 @@ Partial Public NotInheritable Class ArticleListForm
                         art.listinoVenditaIvato = ViewHelpers.SumAmounts(art.listinoVendita, art.idCodiceIVA.Percentuale)
 
                     Else
-                        art.listinoVendita = DateFormatter.NetFromGross(art.listinoVenditaIvato, art.idCodiceIVA.Percentuale)
+                        art.listinoVendita = DateFormatter.RemoveVat(art.listinoVenditaIvato, art.idCodiceIVA.Percentuale)
 
                     End If
                     art.dataUltimaModifica = Date.Now

@@ -1,7 +1,6 @@
 ''' <summary>
 ''' Shared helpers for text, dates, prices and images: texts cut to a length or made plain for the
 ''' receipt printers, day and month limits, prices with and without VAT, images to bytes and back.
-''' The code calls several of them under more than one name.
 ''' </summary>
 Public NotInheritable Class DateFormatter
 
@@ -12,27 +11,6 @@ Public NotInheritable Class DateFormatter
         If text Is Nothing Then Return String.Empty
         If length < 0 Then length = 0
         Return If(text.Length > length, text.Substring(0, length), text)
-    End Function
-
-    Friend Shared Function TruncateText(ByVal text As String, ByVal length As Integer) As String
-        Return Truncate(text, length)
-    End Function
-
-    Friend Shared Function tronca(ByVal text As String, ByVal length As Integer) As String
-        Return Truncate(text, length)
-    End Function
-
-    Friend Shared Function LeftB(ByVal text As String, ByVal length As Integer) As String
-        Return Truncate(text, length)
-    End Function
-
-    Friend Shared Function kjr(ByVal text As String, ByVal length As Integer) As String
-        Return Truncate(text, length)
-    End Function
-
-    ''' <summary>Fills an empty field from the first one: its text cut to the length.</summary>
-    Friend Shared Function AddDays(ByVal text As String, ByVal length As Integer) As String
-        Return Truncate(text, length)
     End Function
 
     ''' <summary>The text trimmed and cut to the length, for the web service.</summary>
@@ -65,53 +43,13 @@ Public NotInheritable Class DateFormatter
         Return sb.ToString()
     End Function
 
-    Friend Shared Function ToAscii(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function Normalize(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function ElformaString(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function UserFriendlystring(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function Prepara_x_StampaScontrino(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function ToText(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function Format(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function FormatText(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function kjt(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
-    Friend Shared Function kjv(ByVal text As String) As String
-        Return ToPrintable(text)
-    End Function
-
     ''' <summary>The printable text without the blanks around it.</summary>
-    Friend Shared Function kjs(ByVal text As String) As String
+    Friend Shared Function ToPrintableTrimmed(ByVal text As String) As String
         Return ToPrintable(text).Trim()
     End Function
 
-    ''' <summary>The printable text without the NUL characters a printer line cannot carry.</summary>
-    Friend Shared Function PadZero(ByVal text As String) As String
+    ''' <summary>The text without its NUL characters, which a printer line cannot carry; Nothing gives an empty text.</summary>
+    Friend Shared Function RemoveNulls(ByVal text As String) As String
         Return If(text, String.Empty).Replace(ChrW(0), String.Empty)
     End Function
 
@@ -129,21 +67,9 @@ Public NotInheritable Class DateFormatter
         Return sb.ToString().TrimEnd("-"c)
     End Function
 
-    Friend Shared Function FormatKey(ByVal text As String) As String
-        Return GetSlug(text)
-    End Function
-
     ''' <summary>The text made safe for a URL query value.</summary>
     Friend Shared Function Encode(ByVal text As String) As String
         Return Uri.EscapeDataString(If(text, String.Empty))
-    End Function
-
-    ''' <summary>
-    ''' What the password box shows for a stored password: as many characters of the encrypted
-    ''' text as the password has, never the password itself.
-    ''' </summary>
-    Friend Shared Function DecodeText(ByVal encrypted As String, ByVal length As Integer) As String
-        Return Truncate(encrypted, length)
     End Function
 
 #End Region
@@ -155,21 +81,9 @@ Public NotInheritable Class DateFormatter
         Return value Is Nothing OrElse TypeOf value Is DBNull OrElse (TypeOf value Is String AndAlso CStr(value).Length = 0)
     End Function
 
-    Friend Shared Function kjy(ByVal value As Object) As Boolean
-        Return IsEmpty(value)
-    End Function
-
     ''' <summary>True when minimum &lt;= value &lt;= maximum.</summary>
     Friend Shared Function IsBetween(ByVal value As Decimal, ByVal minimum As Decimal, ByVal maximum As Decimal) As Boolean
         Return value >= minimum AndAlso value <= maximum
-    End Function
-
-    Friend Shared Function IsInRange(ByVal value As Decimal, ByVal minimum As Decimal, ByVal maximum As Decimal) As Boolean
-        Return IsBetween(value, minimum, maximum)
-    End Function
-
-    Friend Shared Function IntervalliSEGNO(ByVal value As Decimal, ByVal minimum As Decimal, ByVal maximum As Decimal) As Boolean
-        Return IsBetween(value, minimum, maximum)
     End Function
 
     ''' <summary>The item of a checked list whose value is the given one, or Nothing.</summary>
@@ -195,34 +109,18 @@ Public NotInheritable Class DateFormatter
         Return value.Date.AddDays(1).AddTicks(-1)
     End Function
 
-    Friend Shared Function FineGiornata(ByVal value As Date) As Date
-        Return GetEndOfDay(value)
-    End Function
-
-    Friend Shared Function getDataTimeEsteso(ByVal value As Date) As Date
-        Return GetEndOfDay(value)
-    End Function
-
-    Friend Shared Function jDateTime(ByVal value As Date) As Date
-        Return GetEndOfDay(value)
-    End Function
-
-    Friend Shared Function kkc(ByVal value As Date) As Date
-        Return GetEndOfDay(value)
-    End Function
-
     ''' <summary>The first day of the month of the date.</summary>
-    Friend Shared Function kka(ByVal value As Date) As Date
+    Friend Shared Function GetStartOfMonth(ByVal value As Date) As Date
         Return New Date(value.Year, value.Month, 1)
     End Function
 
     ''' <summary>The last moment of the month of the date.</summary>
-    Friend Shared Function kkb(ByVal value As Date) As Date
-        Return kka(value).AddMonths(1).AddTicks(-1)
+    Friend Shared Function GetEndOfMonth(ByVal value As Date) As Date
+        Return GetStartOfMonth(value).AddMonths(1).AddTicks(-1)
     End Function
 
     ''' <summary>True when the date is not later than today.</summary>
-    Friend Shared Function kkq(ByVal value As Date) As Boolean
+    Friend Shared Function IsNotAfterToday(ByVal value As Date) As Boolean
         Return value.Date <= Date.Today
     End Function
 
@@ -231,10 +129,6 @@ Public NotInheritable Class DateFormatter
         Dim result As Date
         If Date.TryParseExact(If(text, String.Empty).Trim(), "yyyy-MM-dd", CultureInfo.InvariantCulture, DateTimeStyles.None, result) Then Return result
         Return Date.Parse(text, CultureInfo.CurrentCulture)
-    End Function
-
-    Friend Shared Function kks(ByVal text As String) As Date
-        Return ParseDate(text)
     End Function
 
     ''' <summary>A date as the invoice service takes it (yyyy-MM-dd).</summary>
@@ -257,61 +151,9 @@ Public NotInheritable Class DateFormatter
         Return PriceMath.AddVat(net, vatPercent)
     End Function
 
-    Friend Shared Function calcolaPrezzo(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return AddVat(net, vatPercent)
-    End Function
-
-    Friend Shared Function getPrezzoIvato(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return AddVat(net, vatPercent)
-    End Function
-
-    Friend Shared Function netto2lordo(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return AddVat(net, vatPercent)
-    End Function
-
-    Friend Shared Function kko(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return AddVat(net, vatPercent)
-    End Function
-
     ''' <summary>The net price of a price with VAT.</summary>
     Friend Shared Function RemoveVat(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
         Return PriceMath.RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function calcolaPrezzoIvato(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function GetNetFromGross(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function GetNetPrice(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function NetFromGross(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function ScorporaIva(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function calcolaScorporoIVA(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function getPrezzoNetto(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function lordo2Netto(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
-    End Function
-
-    Friend Shared Function kkp(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return RemoveVat(gross, vatPercent)
     End Function
 
     ''' <summary>The price raised by the percentage.</summary>
@@ -332,24 +174,12 @@ Public NotInheritable Class DateFormatter
         End Using
     End Function
 
-    Friend Shared Function ImageToByteArray(ByVal img As Image) As Byte()
-        Return ImageToBytes(img)
-    End Function
-
-    Friend Shared Function kkk(ByVal img As Image) As Byte()
-        Return ImageToBytes(img)
-    End Function
-
     ''' <summary>The image of the bytes; Nothing or no bytes give Nothing.</summary>
     Friend Shared Function BytesToImage(ByVal bytes As Byte()) As Image
         If bytes Is Nothing OrElse bytes.Length = 0 Then Return Nothing
         Using ms As New MemoryStream(bytes)
             Return New Bitmap(Image.FromStream(ms))
         End Using
-    End Function
-
-    Friend Shared Function kkl(ByVal bytes As Byte()) As Image
-        Return BytesToImage(bytes)
     End Function
 
 #End Region

@@ -66,7 +66,7 @@ Partial Public NotInheritable Class PromotionEditForm
                                     End If
 
                                     'calcolo prezzo senza iva
-                                    promoArticolo.prezzo = DateFormatter.GetNetPrice(promoArticolo.prezzoIvato, objArticolo.idCodiceIVA.Percentuale)
+                                    promoArticolo.prezzo = DateFormatter.RemoveVat(promoArticolo.prezzoIvato, objArticolo.idCodiceIVA.Percentuale)
                                 End If
 
                                 ' Fidelity points and the group code are set for every added
@@ -197,7 +197,7 @@ Partial Public NotInheritable Class PromotionEditForm
         ' An end date already entered is kept. Only an empty one is derived from the title
         ' editor's text with the default label count.
         If (String.IsNullOrWhiteSpace(Me.GetEndDateEdit().Text)) Then
-            Me.GetEndDateEdit().Text = DateFormatter.AddDays(Me.GetTitleEdit().Text, ArticleStock.GetDefaultLabelCount())
+            Me.GetEndDateEdit().Text = DateFormatter.Truncate(Me.GetTitleEdit().Text, ArticleStock.GetDefaultLabelCount())
         End If
 
     End Sub

@@ -529,7 +529,7 @@ Public NotInheritable Class SupplierPriceImportForm
 
                         ' The stored net price is derived back from the rounded gross, so the two
                         ' prices saved below agree with each other rather than with netPrice.
-                        Dim roundedNetPrice As Decimal = DateFormatter.kkp(roundedGrossPrice, article.idCodiceIVA.Percentuale)
+                        Dim roundedNetPrice As Decimal = DateFormatter.RemoveVat(roundedGrossPrice, article.idCodiceIVA.Percentuale)
 
                         'carica i valori di listino dal file che si sta importando e imposta il prodotto in memoria
                         Dim fileArticle As modArt = New modArt(Session)
@@ -590,9 +590,9 @@ Public NotInheritable Class SupplierPriceImportForm
                 'ora apri una griglia di controllo con i prodotti che hanno una variazione maggiore del 50 % per controllo da parte dell'utente
                 Using selection As New SelectionForm(tooMuchItems)
                     selection.ShowDialog()
-                    If selection.gbe().Count > 0 Then
+                    If selection.GetCheckedGids().Count > 0 Then
                         'elimina le associazioni per l'utente che vengono scelti
-                        For Each selectedGid As String In selection.gbe()
+                        For Each selectedGid As String In selection.GetCheckedGids()
                             ' Only the "excel" entry gets gid set when it is created, and the
                             ' filter matches on that field.
                             modifiedArticles.Filter = CriteriaOperator.Parse("gid = ?", selectedGid)

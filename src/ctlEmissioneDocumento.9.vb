@@ -12,8 +12,8 @@ Partial Public Class ctlEmissioneDocumento
         ' Every coupon line linked to this row gets the new quantity. CInt rounds fractions to the
         ' nearest integer, halves to even, so 2.5 becomes 2.
         For i As Integer = _couponLines.Count - 1 To 0 Step -1
-            If _couponLines(i).qkl().Oid = row.Oid Then
-                _couponLines(i).qkk(CInt(row.qta))
+            If _couponLines(i).GetDocument().Oid = row.Oid Then
+                _couponLines(i).SetQuantity(CInt(row.qta))
             End If
         Next
 
@@ -375,7 +375,7 @@ Partial Public Class ctlEmissioneDocumento
             End If
 
             dbTmpObj.dataUltimaModifica = Date.Now
-            dbTmpObj.descrizione = DateFormatter.kjr(String.Format(ResourceStringResolver.GetString(358739490), _customer?.idCliente, _customer?.RagioneSociale), 50)
+            dbTmpObj.descrizione = DateFormatter.Truncate(String.Format(ResourceStringResolver.GetString(358739490), _customer?.idCliente, _customer?.RagioneSociale), 50)
 
             dbTmpObj.xmlData = xmlTesto
             dbTmpObj.postazione = xPostazione
@@ -468,7 +468,7 @@ Partial Public Class ctlEmissioneDocumento
                         If Not xB Is Nothing Then
                             ' Vouchers that fail this check are only shown to the user and are not
                             ' applied.
-                            If Not DateFormatter.kjy(xB.dataUtilizzo) Then
+                            If Not DateFormatter.IsEmpty(xB.dataUtilizzo) Then
                                 DevExpress.XtraEditors.XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358739241), xB.dataCreazione, xB.importo,
                                                                                          xB.dataUtilizzo, ResourceStringResolver.GetString(358635765)), ResourceStringResolver.GetString(358739088), MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Else
