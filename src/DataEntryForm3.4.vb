@@ -184,7 +184,7 @@ Partial Public NotInheritable Class DataEntryForm3
         Dim i As Integer
         Dim objDettagli As clsDettagliPagamento
         Dim decAcconto As Decimal = 0
-        Dim decTotale As Decimal = DocumentBuilder.yjz(Me._docItems)
+        Dim decTotale As Decimal = DocumentBuilder.GetTotalWithVat(Me._docItems)
         If Me.GetTextEdit13().Text = String.Empty Then
             decAcconto = 0
         Else

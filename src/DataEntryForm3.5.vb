@@ -255,8 +255,8 @@ continua:
             Me._savedDocument.dataDoc = CDate(GetDateEdit1().EditValue)
             ' Payment is always cleared when a saved delivery document is rewritten.
             Me._savedDocument.idPagamento = Nothing
-            Me._savedDocument.totDoc = DocumentBuilder.CalculateTotal(_docItems)
-            Me._savedDocument.totDocIvato = DocumentBuilder.CalculateTotalWithVat(_docItems)
+            Me._savedDocument.totDoc = DocumentBuilder.GetTotal(_docItems)
+            Me._savedDocument.totDocIvato = DocumentBuilder.GetTotalWithVat(_docItems)
             Me._savedDocument.idCliente = Me._customer
             Dim nDoc As Integer
             Try

@@ -100,7 +100,7 @@ Partial Public NotInheritable Class DataEntryForm3
 
         ' The gross amount comes only from the draft items loaded above. It is computed before any
         ' stored document is looked up and before FillFormFields runs.
-        Me._grossAmount = DocumentBuilder.yjy(Me._docItems)
+        Me._grossAmount = DocumentBuilder.GetTotalWithVat(Me._docItems)
 
         ' Only a non-empty key opens an existing document. Without idxDoc, both _document and
         ' _savedDocument stay Nothing.

@@ -82,22 +82,6 @@ Public NotInheritable Class DocumentBuilder
         Return rows.Sum(Function(r) r.totRigoIvato)
     End Function
 
-    Friend Shared Function CalculateTotal(ByVal rows As IEnumerable(Of tmpDoc)) As Decimal
-        Return GetTotal(rows)
-    End Function
-
-    Friend Shared Function CalculateTotalWithVat(ByVal rows As IEnumerable(Of tmpDoc)) As Decimal
-        Return GetTotalWithVat(rows)
-    End Function
-
-    Friend Shared Function yjy(ByVal rows As IEnumerable(Of tmpDoc)) As Decimal
-        Return GetTotalWithVat(rows)
-    End Function
-
-    Friend Shared Function yjz(ByVal rows As IEnumerable(Of tmpDoc)) As Decimal
-        Return GetTotalWithVat(rows)
-    End Function
-
 #End Region
 
 #Region "document types"
