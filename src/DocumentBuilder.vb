@@ -111,14 +111,8 @@ Public NotInheritable Class DocumentBuilder
         End Get
     End Property
 
-    Friend Shared ReadOnly Property yjj As List(Of String)
-        Get
-            Return UpdatableDocumentTypes
-        End Get
-    End Property
-
     ''' <summary>The document type of a type text; a text that names no type is an invoice.</summary>
-    Friend Shared Function yjm(ByVal tipoDoc As String) As eTipoDocumento
+    Friend Shared Function ParseTypeText(ByVal tipoDoc As String) As eTipoDocumento
         Dim result As eTipoDocumento
         For Each result In [Enum].GetValues(GetType(eTipoDocumento))
             If TypeText(result) = tipoDoc Then Return result
@@ -127,12 +121,8 @@ Public NotInheritable Class DocumentBuilder
         Return eTipoDocumento.FATTURA
     End Function
 
-    Friend Shared Function GetTipoDocumento(ByVal doc As Object) As eTipoDocumento
-        Return yjm(CStr(doc.tipoDoc))
-    End Function
-
     Friend Shared Function GetDocumentType(ByVal doc As Object) As eTipoDocumento
-        Return yjm(CStr(doc.tipoDoc))
+        Return ParseTypeText(CStr(doc.tipoDoc))
     End Function
 
     Friend Shared Function GetDocumentTypeDescription(ByVal tipoDoc As String) As String

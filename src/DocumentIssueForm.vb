@@ -50,7 +50,7 @@ Public NotInheritable Class DocumentIssueForm
     End Sub
 
     Public Sub New(ByVal doc As docTes)
-        Me.New(doc.gid, DocumentBuilder.GetTipoDocumento(doc), doc.idCliente.gid)
+        Me.New(doc.gid, DocumentBuilder.GetDocumentType(doc), doc.idCliente.gid)
     End Sub
 
 

@@ -515,8 +515,8 @@ Public NotInheritable Class DocumentsControl
             Return
         End If
 
-        ' Only types listed in yjj can be reissued. Invoiced documents are refused below.
-        If Not DocumentBuilder.yjj.Contains(curr_doc.tipoDoc) Then
+        ' Only types listed in UpdatableDocumentTypes can be reissued. Invoiced documents are refused below.
+        If Not DocumentBuilder.UpdatableDocumentTypes.Contains(curr_doc.tipoDoc) Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358753792), ResourceStringResolver.GetString(358753878), MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Return
         End If
@@ -530,7 +530,7 @@ Public NotInheritable Class DocumentsControl
         Startup.GetMainForm().sbi()
 
         Dim TmpFile As String = String.Empty
-        Using dlg As New DocumentIssueForm(curr_doc.gid, DocumentBuilder.yjm(curr_doc.tipoDoc), curr_doc.idCliente.gid)
+        Using dlg As New DocumentIssueForm(curr_doc.gid, DocumentBuilder.ParseTypeText(curr_doc.tipoDoc), curr_doc.idCliente.gid)
             ' Rows are copied into the dialog's own data layer. A row that fails is reported and
             ' the remaining rows are still copied.
             Using issueSession As New Session(dlg.GetDataLayer())
