@@ -146,18 +146,6 @@ Public NotInheritable Class DocumentBuilder
         Return code & ((10 - sum Mod 10) Mod 10).ToString()
     End Function
 
-    Friend Shared Function GetBarcode(ByVal doc As docTes) As String
-        Return GenerateEan(doc)
-    End Function
-
-    Friend Shared Function StampaBarCode(ByVal doc As docTes) As String
-        Return GenerateEan(doc)
-    End Function
-
-    Friend Shared Function ykl(ByVal doc As docTes) As String
-        Return GenerateEan(doc)
-    End Function
-
     ''' <summary>The documents of a receipt barcode, or of a document number.</summary>
     Friend Shared Function FindByNumber(ByVal text As String) As Guid()
         text = If(text, String.Empty).Trim()

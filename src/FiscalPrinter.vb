@@ -179,12 +179,12 @@ Public NotInheritable Class FiscalPrinter
                 scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetSenarySetting().PadRight(dgt), totbuono.GetCurrentBalance()))
             End If
 
-            ' If StampaBarCode throws, barCode is still empty, so the details carry no code. The
+            ' If GenerateEan throws, barCode is still empty, so the details carry no code. The
             ' receipt continues without a barcode.
             If ctlEmissioneDocumento.scontrino_StampaBarcode Then
                 Dim barCode As String = String.Empty
                 Try
-                    barCode = DocumentBuilder.StampaBarCode(tes)
+                    barCode = DocumentBuilder.GenerateEan(tes)
                     If Not String.IsNullOrWhiteSpace(barCode) Then scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713655), barCode))
                 Catch ex As Exception
                     Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358668710), ex, ResourceStringResolver.GetString(358668687))
@@ -313,7 +313,7 @@ Public NotInheritable Class FiscalPrinter
                         Try
                             ' The barcode comes from the whole document, so every per-article
                             ' receipt carries the same code.
-                            barCode = DocumentBuilder.StampaBarCode(tes)
+                            barCode = DocumentBuilder.GenerateEan(tes)
                             If Not String.IsNullOrWhiteSpace(barCode) Then scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713655), barCode))
                         Catch ex As Exception
                             Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
@@ -378,7 +378,7 @@ Public NotInheritable Class FiscalPrinter
             If ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode Then
                 Dim barCode As String = String.Empty
                 Try
-                    barCode = DocumentBuilder.StampaBarCode(tes)
+                    barCode = DocumentBuilder.GenerateEan(tes)
                     If Not String.IsNullOrWhiteSpace(barCode) Then scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713655), barCode))
                 Catch ex As Exception
                     Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))

@@ -165,7 +165,7 @@ exitImportoDefault:
             If barCode Then
                 codiceBarre = String.Empty
                 Try
-                    codiceBarre = DocumentBuilder.ykl(tes)
+                    codiceBarre = DocumentBuilder.GenerateEan(tes)
                     If Not String.IsNullOrWhiteSpace(codiceBarre) Then
                         keys.Add(String.Format(ResourceStringResolver.GetString(358707675), codiceBarre))
                     End If
@@ -311,7 +311,7 @@ exitImportoDefault:
                         Dim Barcode As String = String.Empty
                         Try
                             ' Every gift receipt carries the barcode of the whole document.
-                            Barcode = DocumentBuilder.ykl(tes)
+                            Barcode = DocumentBuilder.GenerateEan(tes)
                             If Not String.IsNullOrWhiteSpace(Barcode) Then
                                 keys.Add(String.Format(ResourceStringResolver.GetString(358707675), Barcode))
                             End If
@@ -370,7 +370,7 @@ exitImportoDefault:
                     'stampaBarcode
                     Dim Barcode As String = String.Empty
                     Try
-                        Barcode = DocumentBuilder.ykl(tes)
+                        Barcode = DocumentBuilder.GenerateEan(tes)
                         If Not String.IsNullOrWhiteSpace(Barcode) Then
                             keys.Add(String.Format(ResourceStringResolver.GetString(358707675), Barcode))
                         End If

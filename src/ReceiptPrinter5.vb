@@ -154,10 +154,10 @@ Friend NotInheritable Class ReceiptPrinter5
 
                 Dim cBarcode As String = String.Empty
                 ' cBarcode is declared outside the Try so the error details can show it; if
-                ' GetBarcode throws, it is still empty there. A barcode failure leaves the rest of
+                ' GenerateEan throws, it is still empty there. A barcode failure leaves the rest of
                 ' the receipt intact.
                 Try
-                    cBarcode = DocumentBuilder.GetBarcode(doc)
+                    cBarcode = DocumentBuilder.GenerateEan(doc)
                     If Not String.IsNullOrWhiteSpace(cBarcode) Then
                         ' The bracketed number is the barcode's length in characters.
                         sw.WriteLine(String.Format("BARCODE: {0} [{1}] ", cBarcode, cBarcode.Length)) ' CODICE + checksum
@@ -240,7 +240,7 @@ Friend NotInheritable Class ReceiptPrinter5
                         Try
                             ' The barcode comes from the document, not the row, so every
                             ' per-article receipt carries the same code.
-                            cBarcode = DocumentBuilder.GetBarcode(doc)
+                            cBarcode = DocumentBuilder.GenerateEan(doc)
                             If Not String.IsNullOrWhiteSpace(cBarcode) Then
                                 sw.WriteLine(String.Format("BARCODE: {0} [{1}] ", cBarcode, cBarcode.Length)) ' CODICE + checksum
                             End If
@@ -282,7 +282,7 @@ Friend NotInheritable Class ReceiptPrinter5
 
                     Dim cBarcode As String = String.Empty
                     Try
-                        cBarcode = DocumentBuilder.GetBarcode(doc)
+                        cBarcode = DocumentBuilder.GenerateEan(doc)
                         If Not String.IsNullOrWhiteSpace(cBarcode) Then
                             sw.WriteLine(String.Format("BARCODE: {0} [{1}] ", cBarcode, cBarcode.Length)) ' CODICE + checksum
                         End If

@@ -104,8 +104,8 @@ Public NotInheritable Class ReceiptPrinter6
 				Dim BarcodeCliente As String = String.Empty
 				Try
 					' A barcode failure is reported but does not stop the receipt; BarcodeCliente
-					' stays empty if ykl throws.
-					BarcodeCliente = DocumentBuilder.ykl(DocumentoFiscale)
+					' stays empty if GenerateEan throws.
+					BarcodeCliente = DocumentBuilder.GenerateEan(DocumentoFiscale)
 					If Not String.IsNullOrWhiteSpace(BarcodeCliente) Then
 						sw.WriteLine(ResourceStringResolver.GetString(358668905) & BarcodeCliente)
 					End If
@@ -229,7 +229,7 @@ Public NotInheritable Class ReceiptPrinter6
 						Try
 							' The barcode is taken from the whole document, so every per-article
 							' receipt carries the same one.
-							SCB = DocumentBuilder.ykl(DocumentoFiscale)
+							SCB = DocumentBuilder.GenerateEan(DocumentoFiscale)
 							If Not String.IsNullOrWhiteSpace(SCB) Then
 								sw.WriteLine(ResourceStringResolver.GetString(358668905) & SCB)
 							End If
@@ -271,7 +271,7 @@ Public NotInheritable Class ReceiptPrinter6
 				If ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode Then
 					Dim SCB As String = String.Empty
 					Try
-						SCB = DocumentBuilder.ykl(DocumentoFiscale)
+						SCB = DocumentBuilder.GenerateEan(DocumentoFiscale)
 						If Not String.IsNullOrWhiteSpace(SCB) Then
 							sw.WriteLine(ResourceStringResolver.GetString(358668905) & SCB)
 						End If

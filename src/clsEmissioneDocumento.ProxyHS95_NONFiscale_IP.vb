@@ -258,7 +258,7 @@ Friend NotInheritable Class ReceiptPrinter2
                     ' lines are still sent.
                     Try
 
-                        codiceBarCode = DocumentBuilder.ykl(doc)
+                        codiceBarCode = DocumentBuilder.GenerateEan(doc)
                         If Not String.IsNullOrWhiteSpace(codiceBarCode) Then
                             WriteData(n, String.Format(ResourceStringResolver.GetString(358713655), codiceBarCode))
                         End If
@@ -391,7 +391,7 @@ Friend NotInheritable Class ReceiptPrinter2
 
                             Try
 
-                                codiceBC = DocumentBuilder.ykl(doc)
+                                codiceBC = DocumentBuilder.GenerateEan(doc)
 
                                 If Not String.IsNullOrWhiteSpace(codiceBC) Then
                                     WriteData(n, String.Format(ResourceStringResolver.GetString(358713655), codiceBC))
@@ -459,7 +459,7 @@ Friend NotInheritable Class ReceiptPrinter2
 
                         Try
 
-                            codiceBC = DocumentBuilder.ykl(doc)
+                            codiceBC = DocumentBuilder.GenerateEan(doc)
 
                             If Not String.IsNullOrWhiteSpace(codiceBC) Then
                                 WriteData(n, String.Format(ResourceStringResolver.GetString(358713655), codiceBC))

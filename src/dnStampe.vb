@@ -257,9 +257,9 @@ Public NotInheritable Class ReceiptWriter
 
                 Try
 
-                    ' If GetBarcode throws, the error shows the barcode still empty and the
+                    ' If GenerateEan throws, the error shows the barcode still empty and the
                     ' receipt is finished without it.
-                    barcode = DocumentBuilder.GetBarcode(documento)
+                    barcode = DocumentBuilder.GenerateEan(documento)
                     If Not String.IsNullOrWhiteSpace(barcode) Then
                         writer.WriteLine(ResourceStringResolver.GetString(358714372) & barcode)
                     End If
@@ -379,7 +379,7 @@ Public NotInheritable Class ReceiptWriter
 
                                 ' Every gift receipt carries the barcode of the whole document,
                                 ' not of its own article.
-                                barcode = DocumentBuilder.GetBarcode(documento)
+                                barcode = DocumentBuilder.GenerateEan(documento)
                                 If Not String.IsNullOrWhiteSpace(barcode) Then
                                     writer.WriteLine(ResourceStringResolver.GetString(358714372) & barcode)
                                 End If
@@ -431,7 +431,7 @@ Public NotInheritable Class ReceiptWriter
 
                     Try
 
-                        barcode = DocumentBuilder.GetBarcode(documento)
+                        barcode = DocumentBuilder.GenerateEan(documento)
                         If Not String.IsNullOrWhiteSpace(barcode) Then
                             writer.WriteLine(ResourceStringResolver.GetString(358714372) & barcode)
                         End If
