@@ -280,14 +280,6 @@ Public NotInheritable Class DocumentBuilder
         Return doc
     End Function
 
-    Friend Function yjn(ByVal rows As IEnumerable(Of tmpDoc), ByVal paymentType As PaymentType, ByVal payments As List(Of clsPagamentoScontrino), ByVal tipoDoc As String, ByVal customer As cliente, ByVal linkedGid As Guid, ByVal cashDesk As Guid, ByVal fiscalCode As String, ByVal extra As Object, ByVal isNew As Boolean, ByVal inProgress As Boolean, ByVal previousDoc As Object) As docTes
-        Return IssueDocument(rows, paymentType, payments, tipoDoc, customer, linkedGid, cashDesk, fiscalCode, extra, isNew, inProgress, previousDoc)
-    End Function
-
-    Friend Function CreateFromTmpDoc(ByVal rows As IEnumerable(Of tmpDoc), ByVal paymentType As PaymentType, ByVal payments As List(Of clsPagamentoScontrino), ByVal tipoDoc As String, ByVal customer As cliente, ByVal linkedGid As Guid, ByVal cashDesk As Guid, ByVal fiscalCode As String, ByVal extra As Object, ByVal isNew As Boolean, ByVal inProgress As Boolean, ByVal previousDoc As Object) As docTes
-        Return IssueDocument(rows, paymentType, payments, tipoDoc, customer, linkedGid, cashDesk, fiscalCode, extra, isNew, inProgress, previousDoc)
-    End Function
-
     ''' <summary>
     ''' The till's sale: a receipt, or a non-fiscal document when paid as eNON_FISCALE, of the
     ''' type texts the other issuers (QuoteWorkflow, WebOrderDocumentService) write for them. The

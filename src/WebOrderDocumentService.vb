@@ -243,7 +243,7 @@ Public NotInheritable Class WebOrderDocumentService
 
             Dim rowId As Guid
 
-            Dim doc As docTes = docHandler.CreateFromTmpDoc(sel2SearchForDoc,
+            Dim doc As docTes = docHandler.IssueDocument(sel2SearchForDoc,
                                                             paymentMode,
                                                             pagamenti,
                                                             sTipoDoc,

@@ -665,7 +665,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
                 listaPagamenti = New List(Of clsPagamentoScontrino) From {New clsPagamentoScontrino(Mdvp, tot)}
             End If
 
-            tmpRit = doc.yjn(xpc1, Mdvp, listaPagamenti, descrizione, CurrentCustomer, Guid.Empty, Guid.Empty, String.Empty, Nothing, False, False, Nothing)
+            tmpRit = doc.IssueDocument(xpc1, Mdvp, listaPagamenti, descrizione, CurrentCustomer, Guid.Empty, Guid.Empty, String.Empty, Nothing, False, False, Nothing)
 
             'metto anche l'id della riparazione al doc
             If tmpRiparazione IsNot Nothing Then
@@ -696,7 +696,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
             End If
 
         Finally
-            ' Disposed in Finally, also when yjn or printing throws.
+            ' Disposed in Finally, also when IssueDocument or printing throws.
             xpc1.Dispose()
         End Try
 
