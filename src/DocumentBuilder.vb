@@ -1,10 +1,9 @@
 ''' <summary>
 ''' Builds the sale documents. The document being written is a set of tmpDoc rows in a scratch
-''' session: the shared Add/Create functions put rows there (a text row, an article, or a copy of a
+''' session: the shared AddTextRow and ToTmpDoc put rows there (a text row, an article, or a copy of a
 ''' row of a document, a saved document, a repair or a web order). An instance, on the session of
 ''' the database, turns the rows into an issued document (docTes with its docRig rows, number,
-''' totals and payments) or into a saved document (savedDocTes with savedDocRig rows). The code
-''' calls several functions under more than one name.
+''' totals and payments) or into a saved document (savedDocTes with savedDocRig rows).
 ''' </summary>
 Public NotInheritable Class DocumentBuilder
 
@@ -390,22 +389,6 @@ Public NotInheritable Class DocumentBuilder
         Return t
     End Function
 
-    Friend Shared Function ykg(ByVal text As String, ByVal session As Session) As tmpDoc
-        Return AddTextRow(text, session)
-    End Function
-
-    Friend Shared Function AddNote(ByVal text As String, ByVal session As Session) As tmpDoc
-        Return AddTextRow(text, session)
-    End Function
-
-    Friend Shared Function CreateDocument(ByVal text As String, ByVal session As Session) As tmpDoc
-        Return AddTextRow(text, session)
-    End Function
-
-    Friend Shared Function CreateDocRow(ByVal text As String, ByVal session As Session) As tmpDoc
-        Return AddTextRow(text, session)
-    End Function
-
     ''' <summary>
     ''' Adds a row to the scratch document: for an article, the article at its list price in the
     ''' quantity given; for a row of a document, saved document, repair or web order, a copy of it
@@ -466,46 +449,6 @@ Public NotInheritable Class DocumentBuilder
         t.totRigoIvato = If(t.sconto.GetValueOrDefault() = 0D, t.listinoNettoIvato, t.listinoIvato) * t.qta
         t.Save()
         Return t
-    End Function
-
-    Friend Shared Function CreateDocRow(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function AddArticleRow(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function AddArticle(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function AddRow(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function AddSavedRow(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function UpdateRowLocation(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function ykb(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function ykc(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function ykd(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function ykf(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
     End Function
 
     ''' <summary>The value of a public property of the object, or Nothing when it has none.</summary>

@@ -107,7 +107,7 @@ Public NotInheritable Class DocumentIssuer
                 If lDocRig.idArticolo Is Nothing Then
                     DocumentBuilder.AddTextRow(lDocRig.descrizione, Me.mTmpSession)
                 Else
-                    DocumentBuilder.AddArticleRow(lDocRig, Me.mTmpSession, Nothing)
+                    DocumentBuilder.ToTmpDoc(lDocRig, Me.mTmpSession, Nothing)
                 End If
             Next
 

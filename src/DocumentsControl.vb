@@ -303,17 +303,17 @@ Public NotInheritable Class DocumentsControl
 
             disablelist.Add(mydoc.gid)
 
-            ' The sort is added and the document reloaded before its rows are copied, so ykd
+            ' The sort is added and the document reloaded before its rows are copied, so ToTmpDoc
             ' receives them in ascending order of that property.
             mydoc.savedDocRigs.Sorting.Add(New SortProperty(ResourceStringResolver.GetString(358646766), SortingDirection.Ascending))
 
             mydoc.Reload()
             ' A header line with number and date is written into the temporary session before that
             ' document's rows.
-            DocumentBuilder.ykg(String.Format(ResourceStringResolver.GetString(358678008), mydoc.numDoc, mydoc.data), ss_local_session)
+            DocumentBuilder.AddTextRow(String.Format(ResourceStringResolver.GetString(358678008), mydoc.numDoc, mydoc.data), ss_local_session)
 
             For Each myRow As savedDocRig In mydoc.savedDocRigs
-                DocumentBuilder.ykd(myRow, ss_local_session, Nothing)
+                DocumentBuilder.ToTmpDoc(myRow, ss_local_session, Nothing)
             Next
         Next
 
@@ -538,7 +538,7 @@ Public NotInheritable Class DocumentsControl
 
                 For Each myRow As savedDocRig In curr_doc.savedDocRigs
                     Try
-                        DocumentBuilder.ykd(myRow, issueSession, Nothing)
+                        DocumentBuilder.ToTmpDoc(myRow, issueSession, Nothing)
                     Catch ex As Exception
                         Dim lf As New ErrorReporter(ResourceStringResolver.GetString(358745530), ex, ResourceStringResolver.GetString(358753737))
                         lf.ShowErrorDialog(True)

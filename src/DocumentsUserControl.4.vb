@@ -63,7 +63,7 @@ Partial Public NotInheritable Class DocumentsUserControl
             Using s As New Session(ifa.GetDataLayer())
                 pathFileLog = ifa.GetFilePath()
 
-                ' Rows are reloaded in ascending order so that UpdateRowLocation processes them in
+                ' Rows are reloaded in ascending order so that ToTmpDoc processes them in
                 ' that sequence.
                 sDoc.docRigs.Sorting.Add(New SortProperty(ResourceStringResolver.GetString(358646766), SortingDirection.Ascending))
                 sDoc.docRigs.Reload()
@@ -72,7 +72,7 @@ Partial Public NotInheritable Class DocumentsUserControl
                     ' A failing row is reported and the loop continues, so the edit dialog still
                     ' opens.
                     Try
-                        DocumentBuilder.UpdateRowLocation(c, s, Nothing)
+                        DocumentBuilder.ToTmpDoc(c, s, Nothing)
                     Catch ex As Exception
                         Dim log As New ErrorReporter(ResourceStringResolver.GetString(358745530), ex, ResourceStringResolver.GetString(358753737))
                         log.ShowErrorDialog(True)

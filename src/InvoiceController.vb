@@ -511,7 +511,7 @@ Public NotInheritable Class InvoiceController
                 missingReporter.ShowErrorDialog(True)
                 Return
             End If
-            DocumentBuilder.CreateDocument(String.Format(ResourceStringResolver.GetString(358678008), saved.numDoc, saved.data), tempSession)
+            DocumentBuilder.AddTextRow(String.Format(ResourceStringResolver.GetString(358678008), saved.numDoc, saved.data), tempSession)
 
             ' The rows are sorted ascending and reloaded so they are read back in that order, and
             ' the new document gets its rows in the draft's order.
@@ -520,7 +520,7 @@ Public NotInheritable Class InvoiceController
 
             For Each savedRow As savedDocRig In saved.savedDocRigs
 
-                DocumentBuilder.AddRow(savedRow, tempSession, Nothing)
+                DocumentBuilder.ToTmpDoc(savedRow, tempSession, Nothing)
 
             Next
 

@@ -121,9 +121,9 @@ Public Class InvoiceIssueForm
                 End If
             End If
 
-            DocumentBuilder.ykg(String.Format(ResourceStringResolver.GetString(358697230), ResourceStringResolver.GetString(358680068), doc.numDoc, doc.data), tempSession)
+            DocumentBuilder.AddTextRow(String.Format(ResourceStringResolver.GetString(358697230), ResourceStringResolver.GetString(358680068), doc.numDoc, doc.data), tempSession)
             For Each row As docRig In doc.docRigs
-                DocumentBuilder.ykc(row, tempSession, Nothing)
+                DocumentBuilder.ToTmpDoc(row, tempSession, Nothing)
             Next
         Next
 

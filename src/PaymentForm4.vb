@@ -238,11 +238,11 @@ Public NotInheritable Class PaymentForm4
                             Me.DialogResult = DialogResult.Abort
                             Exit Sub
                         End If
-                        DocumentBuilder.AddArticle(dip, s, 1D)
+                        DocumentBuilder.ToTmpDoc(dip, s, 1D)
                     Next
 
                     For Each Str As String In materiali
-                        DocumentBuilder.AddNote(Str, s)
+                        DocumentBuilder.AddTextRow(Str, s)
 
                     Next
 

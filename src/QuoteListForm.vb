@@ -133,7 +133,7 @@ Partial Class QuoteListForm
                     ' Each row is handled separately and its errors are swallowed, so one bad row
                     ' does not stop the others.
                     Try
-                        DocumentBuilder.ykd(riga, docSession, Nothing)
+                        DocumentBuilder.ToTmpDoc(riga, docSession, Nothing)
                     Catch
                     End Try
                 Next

@@ -444,7 +444,7 @@ Public NotInheritable Class QuoteWorkflow
         If row.idArticolo Is Nothing Then
             DocumentBuilder.AddTextRow(row.descrizione, tempSession)
         Else
-            DocumentBuilder.AddSavedRow(row, tempSession, Nothing)
+            DocumentBuilder.ToTmpDoc(row, tempSession, Nothing)
         End If
     End Sub
 
@@ -523,7 +523,7 @@ Public NotInheritable Class QuoteWorkflow
 
         article.descrizioneCassa = ResourceStringResolver.GetString(358708706) & quote.numDoc
         article.sconto = 0
-        DocumentBuilder.AddArticleRow(article, tempSession, 1D)
+        DocumentBuilder.ToTmpDoc(article, tempSession, 1D)
 
         If docType = DocumentBuilder.eTipoDocumento.FATTURA Then
             Startup.GetMainForm().CloseWaitForm()
@@ -661,7 +661,7 @@ Public NotInheritable Class QuoteWorkflow
                         advanceArticle.sconto = 0
                         ' Quantity -1 subtracts the down payment from the document. For example, a
                         ' 50.00 down payment becomes a -50.00 row.
-                        DocumentBuilder.AddArticleRow(advanceArticle, tempSession, -1D)
+                        DocumentBuilder.ToTmpDoc(advanceArticle, tempSession, -1D)
                     End If
                 Next
             End If

@@ -23,8 +23,8 @@ Public Class RepairDataContext
     ''' </summary>
     Protected Sub ProcessRepairRow(ByVal row As CALTEVEX.COM.dati.riparazioneRiga)
         Select Case row.idArticolo Is Nothing
-            Case True : DocumentBuilder.ykg(row.descrizione, ConnectedSession)
-            Case Else : DocumentBuilder.ykf(row, ConnectedSession, Nothing)
+            Case True : DocumentBuilder.AddTextRow(row.descrizione, ConnectedSession)
+            Case Else : DocumentBuilder.ToTmpDoc(row, ConnectedSession, Nothing)
         End Select
     End Sub
 

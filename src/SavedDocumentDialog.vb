@@ -29,12 +29,12 @@ Partial Public Class SavedDocumentDialog
                                 Exit Sub
                             End If
                         End If
-                        ' The sort is added before Reload so the lines are passed to ykd in that
+                        ' The sort is added before Reload so the lines are passed to ToTmpDoc in that
                         ' order.
                         ovv.savedDocRigs.Sorting.Add(New SortProperty(ResourceStringResolver.GetString(358646766), SortingDirection.Ascending))
                         ovv.Reload()
                         For Each r1 In ovv.savedDocRigs
-                            Call DocumentBuilder.ykd(r1, sess, Nothing)
+                            Call DocumentBuilder.ToTmpDoc(r1, sess, Nothing)
                         Next
                         ' Down payment handling runs only for a positive acconto; zero or negative
                         ' amounts add nothing.
@@ -48,12 +48,12 @@ Partial Public Class SavedDocumentDialog
                                     For Each r1 In docT.docRigs
                                         If r1.idArt = ResourceStringResolver.GetString(358641266) Then
                                             Dim prod As articolo = ArticleStock.CreateDefaultArticle(r1.idDipartimento, r1.idIVA, r1.listinoIvato)
-                                            Call DocumentBuilder.ykb(prod, sess, -1)
+                                            Call DocumentBuilder.ToTmpDoc(prod, sess, -1)
                                         End If
                                     Next
                                     ' This runs once per linked document, after all of its
                                     ' matching rows.
-                                    Call DocumentBuilder.ykg(String.Format(ResourceStringResolver.GetString(358765968), docT.numDoc, docT.data), sess)
+                                    Call DocumentBuilder.AddTextRow(String.Format(ResourceStringResolver.GetString(358765968), docT.numDoc, docT.data), sess)
                                 Else
                                     ' Without a linked document, one deposit article for the whole
                                     ' acconto is added.
@@ -91,7 +91,7 @@ Partial Public Class SavedDocumentDialog
             Exit Sub
         End If
         Dim prod As articolo = ArticleStock.CreateDefaultArticle(d1, v1, savedDoc.acconto)
-        Call DocumentBuilder.ykb(prod, targetSession, -1)
+        Call DocumentBuilder.ToTmpDoc(prod, targetSession, -1)
     End Sub
 
     Private Sub ClearButtonEdit_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles ClearButtonEdit.ButtonClick

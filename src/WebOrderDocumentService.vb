@@ -85,7 +85,7 @@ Public NotInheritable Class WebOrderDocumentService
             ' Only invoices get a leading text row describing the order.
             If documentType = DocumentBuilder.eTipoDocumento.FATTURA Then
 
-                DocumentBuilder.CreateDocRow(String.Format(ResourceStringResolver.GetString(358697230), ResourceStringResolver.GetString(358697301), m_order.id, m_order.dataCreazione),
+                DocumentBuilder.AddTextRow(String.Format(ResourceStringResolver.GetString(358697230), ResourceStringResolver.GetString(358697301), m_order.id, m_order.dataCreazione),
                               m_tempSession)
 
             End If
@@ -396,9 +396,9 @@ Public NotInheritable Class WebOrderDocumentService
 
         ' Rows without an article become text-only rows that carry just the description.
         If IsNothing(row.idArticolo) Then
-            DocumentBuilder.CreateDocRow(row.descrizione, m_tempSession)
+            DocumentBuilder.AddTextRow(row.descrizione, m_tempSession)
         Else
-            DocumentBuilder.CreateDocRow(row, m_tempSession, Nothing)
+            DocumentBuilder.ToTmpDoc(row, m_tempSession, Nothing)
         End If
 
     End Sub

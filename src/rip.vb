@@ -363,7 +363,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
         '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
         '■■■■■ inserisco la riga in documento
         '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
-        DocumentBuilder.ykb(tmpArt, ConnectedSession, 1D)
+        DocumentBuilder.ToTmpDoc(tmpArt, ConnectedSession, 1D)
 
         ' FATTURA goes through the invoice dialog. Every other type goes to CreateDocument, which
         ' prints and awards points only for SCONTRINO.
@@ -467,7 +467,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
             If tipoDoc = DocumentBuilder.eTipoDocumento.FATTURA Then
 
                 'devo inserire una riga con il totale degli acconti già versati in passato
-                DocumentBuilder.ykg(String.Format("Totale acconto preventivo: {0}", ResourceStringResolver.GetString(358705014), tmpRiparazione.codice, tmpRiparazione.dataIngresso), ConnectedSession)
+                DocumentBuilder.AddTextRow(String.Format("Totale acconto preventivo: {0}", ResourceStringResolver.GetString(358705014), tmpRiparazione.codice, tmpRiparazione.dataIngresso), ConnectedSession)
 
             End If
             '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
@@ -546,7 +546,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
                         '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
                         '■■■■■ inserisco la riga in documento
                         '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
-                        DocumentBuilder.ykb(tmpArt, ConnectedSession, -1D)
+                        DocumentBuilder.ToTmpDoc(tmpArt, ConnectedSession, -1D)
 
                     End If
                 Next

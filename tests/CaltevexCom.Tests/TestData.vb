@@ -33,7 +33,7 @@ Friend Module TestData
             Dim builder As New DocumentBuilder(uow)
             Dim issue = Function(lines As Object()(), receipt As Boolean)
                             Using rowsLayer As New SimpleDataLayer(New InMemoryDataStore(AutoCreateOption.DatabaseAndSchema)), rowsSession As New Session(rowsLayer)
-                                Dim rows = lines.Select(Function(l) DocumentBuilder.AddArticle(l(0), rowsSession, l(1))).ToList()
+                                Dim rows = lines.Select(Function(l) DocumentBuilder.ToTmpDoc(l(0), rowsSession, l(1))).ToList()
                                 Dim doc = If(receipt,
                                     builder.Save(rows, DocumentBuilder.PaymentType.eCASH, New List(Of clsPagamentoScontrino) From {New clsPagamentoScontrino(DocumentBuilder.PaymentType.eCASH, DocumentBuilder.GetTotalWithVat(rows))}, "", Nothing, Guid.Empty, Guid.Empty, String.Empty, Nothing, True, False, Guid.Empty),
                                     builder.IssueDocument(rows, DocumentBuilder.PaymentType.eFATTURATO, Nothing, DocumentBuilder.eTipoDocumento.FATTURA.ToString(), customer, Guid.Empty, Guid.Empty, String.Empty, Nothing, True, False, Nothing))
