@@ -263,7 +263,7 @@ Public NotInheritable Class CefPrinterDriver
 
             ' The loyalty block prints only for an enabled card. All its lines share the same
             ' prefix and Articoli code.
-            If carta IsNot Nothing AndAlso carta.IsEnabled() Then
+            If carta IsNot Nothing AndAlso carta.IsFidelityEnabled() Then
 
                 __TotaleScontrino = ResourceStringResolver.GetString(358646366)
                 Dim msTN As String = ResourceStringResolver.GetString(358647773)
@@ -277,35 +277,35 @@ Public NotInheritable Class CefPrinterDriver
 
                 Dim temp As String
 
-                temp = String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetSecondarySetting().PadRight(aiz), carta.GetDate())
+                temp = String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetSecondarySetting().PadRight(aiz), carta.GetPreviousBalance())
 
                 ' lTN is recomputed for each formatted line. Before this it holds the primary
                 ' setting's length.
                 lTN = temp.Length.ToString(ResourceStringResolver.GetString(358646738))
                 ris = VbCEFWrite(__TotaleScontrino & msTN & lTN & temp, handle)
 
-                temp = String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetTertiarySetting().PadRight(aiz), carta.GetTime())
+                temp = String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetTertiarySetting().PadRight(aiz), carta.GetEarnedPoints())
 
                 lTN = temp.Length.ToString(ResourceStringResolver.GetString(358646738))
                 ris = VbCEFWrite(__TotaleScontrino & msTN & lTN & temp, handle)
 
                 ' The points-earned and points-redeemed lines print only when above zero. The
                 ' balance line always prints.
-                If carta.GetPointsEarned() > 0 Then
-                    temp = String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetQuaternarySetting().PadRight(aiz), carta.GetPointsEarned())
+                If carta.GetRedeemedPoints() > 0 Then
+                    temp = String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetQuaternarySetting().PadRight(aiz), carta.GetRedeemedPoints())
 
                     lTN = temp.Length.ToString(ResourceStringResolver.GetString(358646738))
                     ris = VbCEFWrite(__TotaleScontrino & msTN & lTN & temp, handle)
                 End If
 
-                If carta.GetPointsRedeemed() > 0 Then
-                    temp = String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetQuinarySetting().PadRight(aiz), carta.GetPointsRedeemed())
+                If carta.GetCouponPoints() > 0 Then
+                    temp = String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetQuinarySetting().PadRight(aiz), carta.GetCouponPoints())
 
                     lTN = temp.Length.ToString(ResourceStringResolver.GetString(358646738))
                     ris = VbCEFWrite(__TotaleScontrino & msTN & lTN & temp, handle)
                 End If
 
-                temp = String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetSenarySetting().PadRight(aiz), carta.GetPointsBalance())
+                temp = String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetSenarySetting().PadRight(aiz), carta.GetCurrentBalance())
 
                 lTN = temp.Length.ToString(ResourceStringResolver.GetString(358646738))
                 ris = VbCEFWrite(__TotaleScontrino & msTN & lTN & temp, handle)

@@ -109,7 +109,7 @@ Partial Public NotInheritable Class DataEntryForm3
             ' A failure while building the loyalty summary is swallowed so that the invoice data
             ' is still committed.
             Try
-                If fidelity IsNot Nothing AndAlso fidelity.HasDetails() Then
+                If fidelity IsNot Nothing AndAlso fidelity.IsFidelityEnabled() Then
                     Dim summary As New StringBuilder
                     ' Every label is padded to the longest setting so the values line up. With
                     ' labels of 8 and 12 characters, both take 12 columns.
@@ -119,9 +119,9 @@ Partial Public NotInheritable Class DataEntryForm3
 
                     ' The incoming and used lines appear only when their value is above zero. The
                     ' previous and current balances are always listed.
-                    If fidelity.GetAvailableIncoming() > 0 Then summary.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetQuaternarySetting().PadRight(labelWidth), fidelity.GetAvailableIncoming()))
-                    If fidelity.GetUsedPoints() > 0 Then
-                        summary.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetQuinarySetting().PadRight(labelWidth), fidelity.GetUsedPoints()))
+                    If fidelity.GetRedeemedPoints() > 0 Then summary.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetQuaternarySetting().PadRight(labelWidth), fidelity.GetRedeemedPoints()))
+                    If fidelity.GetCouponPoints() > 0 Then
+                        summary.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetQuinarySetting().PadRight(labelWidth), fidelity.GetCouponPoints()))
 
                     End If
                     summary.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetSenarySetting().PadRight(labelWidth), fidelity.GetCurrentBalance()))
@@ -330,9 +330,9 @@ Partial Public NotInheritable Class DataEntryForm3
             If points.IsEligible() OrElse _discounts.Count > 0 Then
                 'il cliente dispone di una carta fidelity: recupero i punti aggiunti nella trattativa
                 Dim result = New clsDatiPagamento
-                result.SetFidelityCode(_fidelityCode)
+                result.SetPreviousBalance(_fidelityCode)
                 result.SetAssignedPoints(points.AssignPoints(documentGid))
-                result.SetArticlePoints(points.ProcessDocumentArticles(documentGid, _discounts))
+                result.SetDeductedPoints(points.ProcessDocumentArticles(documentGid, _discounts))
                 Return result
             End If
         End If

@@ -122,20 +122,20 @@ Public NotInheritable Class ExportPaths
                     objErr.ShowErrorDialog(True)
                 End Try
             Next
-            ' Department totals are written only when a department is given and HaDipartimento is
-            ' true. The two rate lines are written only for positive values.
-            If (iCurrentDipartimento IsNot Nothing AndAlso iCurrentDipartimento.HaDipartimento()) Then
+            ' Fidelity totals are written only when fidelity data is given and IsFidelityEnabled is
+            ' true. The redeemed and coupon points lines are written only for positive values.
+            If (iCurrentDipartimento IsNot Nothing AndAlso iCurrentDipartimento.IsFidelityEnabled()) Then
                 objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716260), DateFormatter.ToText(LoyaltyPoints.GetPrimarySetting())))
                 iSpaces = LoyaltyPoints.GetMaxSettingLength()
-                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetSecondarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetTotale()))
-                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetTertiarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetSemplice()))
-                If iCurrentDipartimento.GetAliquotaX() > 0 Then
-                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetQuaternarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetAliquotaX()))
+                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetSecondarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetPreviousBalance()))
+                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetTertiarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetEarnedPoints()))
+                If iCurrentDipartimento.GetRedeemedPoints() > 0 Then
+                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetQuaternarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetRedeemedPoints()))
                 End If
-                If iCurrentDipartimento.GetAliquotaA() > 0 Then
-                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetQuinarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetAliquotaA()))
+                If iCurrentDipartimento.GetCouponPoints() > 0 Then
+                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetQuinarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetCouponPoints()))
                 End If
-                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetSenarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetIva()))
+                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToText(LoyaltyPoints.GetSenarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetCurrentBalance()))
             End If
             ' The short form applies only with exactly one payment equal to the summed row total.
             ' Then only the payment type line is written, with no amount. Any other case lists

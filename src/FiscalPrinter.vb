@@ -165,7 +165,7 @@ Public NotInheritable Class FiscalPrinter
 
             ' Labels are padded to the longest label so the point values line up. Redeemed and
             ' bonus lines are printed only when above zero.
-            If totbuono IsNot Nothing AndAlso totbuono.HasData() Then
+            If totbuono IsNot Nothing AndAlso totbuono.IsFidelityEnabled() Then
                 scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358714061), LoyaltyPoints.GetPrimarySetting()))
                 Dim dgt As Integer = LoyaltyPoints.GetMaxSettingLength()
                 scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetSecondarySetting().PadRight(dgt), totbuono.GetPreviousBalance()))
@@ -173,8 +173,8 @@ Public NotInheritable Class FiscalPrinter
                 If totbuono.GetRedeemedPoints() > 0 Then
                     scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetQuaternarySetting().PadRight(dgt), totbuono.GetRedeemedPoints()))
                 End If
-                If totbuono.GetBonusPoints() > 0 Then
-                    scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetQuinarySetting().PadRight(dgt), totbuono.GetBonusPoints()))
+                If totbuono.GetCouponPoints() > 0 Then
+                    scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetQuinarySetting().PadRight(dgt), totbuono.GetCouponPoints()))
                 End If
                 scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetSenarySetting().PadRight(dgt), totbuono.GetCurrentBalance()))
             End If

@@ -809,17 +809,17 @@ Public NotInheritable Class QuoteWorkflow
         points = New LoyaltyPoints(customer.idCliente, customer.idTipoCliente.gid, customer.tessera)
         If points.IsEligible() Then
             Dim fnInsertedFidelity = New clsDatiPagamento()
-            fnInsertedFidelity.SetPointsValue(LoyaltyPoints.GetCustomerPoints(customer, referenceDate))
+            fnInsertedFidelity.SetPreviousBalance(LoyaltyPoints.GetCustomerPoints(customer, referenceDate))
 
             ' The current points are read into the result before AssignPoints runs. The total
             ' computed from them is then added for this document.
             Dim previousPoints = points.AssignPoints(docId)
-            fnInsertedFidelity.SetPreviousPoints(previousPoints)
+            fnInsertedFidelity.SetAssignedPoints(previousPoints)
             fnInsertedFidelity.SetDeductedPoints(0)
-            fnInsertedFidelity.SetCreditPoints(0)
+            fnInsertedFidelity.SetCouponPoints(0)
 
             'Accumulo punti seguendo regola
-            points.AddPoints(docId, fnInsertedFidelity.GetTotalPoints())
+            points.AddPoints(docId, fnInsertedFidelity.GetCurrentBalance())
 
             Return fnInsertedFidelity
         End If

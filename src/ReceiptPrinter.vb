@@ -104,23 +104,23 @@ Friend NotInheritable Class ReceiptPrinter
             End If
             report.Parameters(ResourceStringResolver.GetString(358660398)).Value = GetHeaderText()
             report.Parameters(ResourceStringResolver.GetString(358660370)).Value = GetFooterText()
-            If Not (soglieStrategiche Is Nothing) AndAlso soglieStrategiche.IsValid() Then
+            If Not (soglieStrategiche Is Nothing) AndAlso soglieStrategiche.IsFidelityEnabled() Then
                 Dim msg As New Text.StringBuilder
                 msg.AppendLine(LoyaltyPoints.GetPrimarySetting())
                 Dim m As Integer = LoyaltyPoints.GetMaxSettingLength()
                 ' Each label is padded to the longest label length so the values line up. For
                 ' example, with m = 12 a 5-character label gets 7 trailing spaces.
-                msg.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetSecondarySetting().PadRight(m), soglieStrategiche.GetSecondaryValue()))
-                msg.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetTertiarySetting().PadRight(m), soglieStrategiche.GetTertiaryValue()))
+                msg.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetSecondarySetting().PadRight(m), soglieStrategiche.GetPreviousBalance()))
+                msg.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetTertiarySetting().PadRight(m), soglieStrategiche.GetEarnedPoints()))
                 ' The fourth and fifth lines appear only for values above zero. The second, third
                 ' and sixth lines are always printed, even at zero.
-                If soglieStrategiche.GetQuaternaryValue() > 0 Then
-                    msg.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetQuaternarySetting().PadRight(m), soglieStrategiche.GetQuaternaryValue()))
+                If soglieStrategiche.GetRedeemedPoints() > 0 Then
+                    msg.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetQuaternarySetting().PadRight(m), soglieStrategiche.GetRedeemedPoints()))
                 End If
-                If soglieStrategiche.GetQuinaryValue() > 0 Then
-                    msg.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetQuinarySetting().PadRight(m), soglieStrategiche.GetQuinaryValue()))
+                If soglieStrategiche.GetCouponPoints() > 0 Then
+                    msg.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetQuinarySetting().PadRight(m), soglieStrategiche.GetCouponPoints()))
                 End If
-                msg.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetSenarySetting().PadRight(m), soglieStrategiche.GetSenaryValue()))
+                msg.AppendLine(String.Format(ResourceStringResolver.GetString(358646341), LoyaltyPoints.GetSenarySetting().PadRight(m), soglieStrategiche.GetCurrentBalance()))
                 report.Parameters(ResourceStringResolver.GetString(358660356)).Value = msg.ToString
             Else
                 report.Parameters(ResourceStringResolver.GetString(358660356)).Value = String.Empty

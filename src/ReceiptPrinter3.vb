@@ -199,32 +199,32 @@ exitImportoDefault:
     End Sub
 
     ''' <summary>
-    ''' Adds nothing when ds is Nothing or ylc() is false. Labels are padded to GetMaxSettingLength
+    ''' Adds nothing when ds is Nothing or IsFidelityEnabled() is false. Labels are padded to GetMaxSettingLength
     ''' so the values line up, with parentheses turned into spaces and slashes into hyphens.
     ''' </summary>
     Private Shared Sub AddTotals(ByVal ds As clsDatiPagamento,
                     ByVal keys As List(Of String),
                     ByVal barCode As Boolean,
                     ByVal stampaImportoTotaleScontrino As Boolean)
-        If ds Is Nothing OrElse Not ds.ylc() Then Return
+        If ds Is Nothing OrElse Not ds.IsFidelityEnabled() Then Return
 
         keys.Add(String.Format(ResourceStringResolver.GetString(358707485), DateFormatter.kjv(LoyaltyPoints.GetPrimarySetting())))
 
         Dim totale As Integer = LoyaltyPoints.GetMaxSettingLength()
-        keys.Add(String.Format(ResourceStringResolver.GetString(358707468), LoyaltyPoints.GetSecondarySetting().PadRight(totale).Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c), ds.yld()))
-        keys.Add(String.Format(ResourceStringResolver.GetString(358707468), LoyaltyPoints.GetTertiarySetting().PadRight(totale).Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c), ds.ylf()))
+        keys.Add(String.Format(ResourceStringResolver.GetString(358707468), LoyaltyPoints.GetSecondarySetting().PadRight(totale).Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c), ds.GetPreviousBalance()))
+        keys.Add(String.Format(ResourceStringResolver.GetString(358707468), LoyaltyPoints.GetTertiarySetting().PadRight(totale).Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c), ds.GetEarnedPoints()))
 
-        ' The ylj and ylh lines appear only when positive; the other totals lines are always
+        ' The GetRedeemedPoints and GetCouponPoints lines appear only when positive; the other totals lines are always
         ' written.
-        If ds.ylj() > 0 Then
-            keys.Add(String.Format(ResourceStringResolver.GetString(358707468), LoyaltyPoints.GetQuaternarySetting().PadRight(totale).Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c), ds.ylj()))
+        If ds.GetRedeemedPoints() > 0 Then
+            keys.Add(String.Format(ResourceStringResolver.GetString(358707468), LoyaltyPoints.GetQuaternarySetting().PadRight(totale).Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c), ds.GetRedeemedPoints()))
         End If
 
-        If ds.ylh() > 0 Then
-            keys.Add(String.Format(ResourceStringResolver.GetString(358707468), LoyaltyPoints.GetQuinarySetting().PadRight(totale).Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c), ds.ylh()))
+        If ds.GetCouponPoints() > 0 Then
+            keys.Add(String.Format(ResourceStringResolver.GetString(358707468), LoyaltyPoints.GetQuinarySetting().PadRight(totale).Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c), ds.GetCouponPoints()))
         End If
 
-        keys.Add(String.Format(ResourceStringResolver.GetString(358707468), LoyaltyPoints.GetSenarySetting().PadRight(totale).Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c), ds.ylb()))
+        keys.Add(String.Format(ResourceStringResolver.GetString(358707468), LoyaltyPoints.GetSenarySetting().PadRight(totale).Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c), ds.GetCurrentBalance()))
 
         ' When barCode is set, PrintReceipt adds this line after the barcode instead. When totals
         ' come first, it is not written at all.

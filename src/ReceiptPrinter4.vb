@@ -66,7 +66,7 @@ Friend NotInheritable Class ReceiptPrinter4
             Dim bonusAdded = False
 
 
-            If clienteFid IsNot Nothing AndAlso clienteFid.HasLoyaltyCard() Then
+            If clienteFid IsNot Nothing AndAlso clienteFid.IsFidelityEnabled() Then
                 sw.WriteLine(ac.str.scaricoCardFedeltà)
                 bonusAdded = True
             End If
@@ -118,17 +118,17 @@ Friend NotInheritable Class ReceiptPrinter4
                 ' Labels are padded to the longest setting length so the point values line up in
                 ' one column.
                 padR = LoyaltyPoints.GetMaxSettingLength()
-                sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetSecondarySetting()).PadRight(padR), clienteFid.GetReceiptPoints()))
-                sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetTertiarySetting()).PadRight(padR), clienteFid.GetSectorPoints()))
+                sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetSecondarySetting()).PadRight(padR), clienteFid.GetPreviousBalance()))
+                sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetTertiarySetting()).PadRight(padR), clienteFid.GetEarnedPoints()))
                 ' Bancomat and credit card points are printed only when above zero; receipt,
                 ' sector and total points are always printed.
-                If clienteFid.GetBancomatPoints() > 0 Then
-                    sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetQuaternarySetting()).PadRight(padR), clienteFid.GetBancomatPoints()))
+                If clienteFid.GetRedeemedPoints() > 0 Then
+                    sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetQuaternarySetting()).PadRight(padR), clienteFid.GetRedeemedPoints()))
                 End If
-                If clienteFid.GetCreditCardPoints() > 0 Then
-                    sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetQuinarySetting()).PadRight(padR), clienteFid.GetCreditCardPoints()))
+                If clienteFid.GetCouponPoints() > 0 Then
+                    sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetQuinarySetting()).PadRight(padR), clienteFid.GetCouponPoints()))
                 End If
-                sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetSenarySetting()).PadRight(padR), clienteFid.GetTotalPoints()))
+                sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.Format(LoyaltyPoints.GetSenarySetting()).PadRight(padR), clienteFid.GetCurrentBalance()))
 
                 sw.WriteLine("## DATI PROMOZIONALI DA RESTITUIRE")
 

@@ -132,7 +132,7 @@ Friend NotInheritable Class ReceiptPrinter5
 
             ' The summary prints only when a total-document discount exists; the extra discount
             ' and rounding lines appear only when above zero.
-            If ((Not result Is Nothing) AndAlso (result.HasTotalDiscount())) Then
+            If ((Not result Is Nothing) AndAlso (result.IsFidelityEnabled())) Then
                 ' ho fatto anche lo sconto sul TOTALE del documento
                 ' stampo i dati del risultato!
 
@@ -143,11 +143,11 @@ Friend NotInheritable Class ReceiptPrinter5
                 Dim kLength As Integer = LoyaltyPoints.GetMaxSettingLength()
                 ' These amounts use the current culture's default formatting, unlike the invariant
                 ' formatting of the item rows.
-                sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetSecondarySetting().PadRight(kLength), result.GetGrossTotal()))
-                sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetTertiarySetting().PadRight(kLength), result.GetDiscountAmount()))
-                If result.GetExtraDiscount() > 0 Then sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetQuaternarySetting().PadRight(kLength), result.GetExtraDiscount()))
-                If result.GetRoundingAmount() > 0 Then sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetQuinarySetting().PadRight(kLength), result.GetRoundingAmount()))
-                sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetSenarySetting().PadRight(kLength), result.GetNetTotal()))
+                sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetSecondarySetting().PadRight(kLength), result.GetPreviousBalance()))
+                sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetTertiarySetting().PadRight(kLength), result.GetEarnedPoints()))
+                If result.GetRedeemedPoints() > 0 Then sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetQuaternarySetting().PadRight(kLength), result.GetRedeemedPoints()))
+                If result.GetCouponPoints() > 0 Then sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetQuinarySetting().PadRight(kLength), result.GetCouponPoints()))
+                sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetSenarySetting().PadRight(kLength), result.GetCurrentBalance()))
             End If
 
             If CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode Then

@@ -82,21 +82,21 @@ Public NotInheritable Class ReceiptPrinter6
 			End If
 
 			' stampo eventuale sconto a pie di scontrino
-			If ScontoPrescontrino IsNot Nothing AndAlso ScontoPrescontrino.ylc() Then
+			If ScontoPrescontrino IsNot Nothing AndAlso ScontoPrescontrino.IsFidelityEnabled() Then
 				sw.WriteLine(ResourceStringResolver.GetString(358668995))
 				sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668834), LoyaltyPoints.GetPrimarySetting()))
 				' Labels are padded to the longest label length so the values line up.
 				Dim m As Integer = LoyaltyPoints.GetMaxSettingLength()
-				sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668800), LoyaltyPoints.GetSecondarySetting().PadRight(m), ScontoPrescontrino.yld()))
-				sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668800), LoyaltyPoints.GetTertiarySetting().PadRight(m), ScontoPrescontrino.ylf()))
+				sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668800), LoyaltyPoints.GetSecondarySetting().PadRight(m), ScontoPrescontrino.GetPreviousBalance()))
+				sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668800), LoyaltyPoints.GetTertiarySetting().PadRight(m), ScontoPrescontrino.GetEarnedPoints()))
 				' These two lines are written only for positive values; the others always appear.
-				If ScontoPrescontrino.ylj() > 0 Then
-					sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668800), LoyaltyPoints.GetQuaternarySetting().PadRight(m), ScontoPrescontrino.ylj()))
+				If ScontoPrescontrino.GetRedeemedPoints() > 0 Then
+					sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668800), LoyaltyPoints.GetQuaternarySetting().PadRight(m), ScontoPrescontrino.GetRedeemedPoints()))
 				End If
-				If ScontoPrescontrino.ylh() > 0 Then
-					sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668800), LoyaltyPoints.GetQuinarySetting().PadRight(m), ScontoPrescontrino.ylh()))
+				If ScontoPrescontrino.GetCouponPoints() > 0 Then
+					sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668800), LoyaltyPoints.GetQuinarySetting().PadRight(m), ScontoPrescontrino.GetCouponPoints()))
 				End If
-				sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668800), LoyaltyPoints.GetSenarySetting().PadRight(m), ScontoPrescontrino.ylb()))
+				sw.WriteLine(String.Format(ResourceStringResolver.GetString(358668800), LoyaltyPoints.GetSenarySetting().PadRight(m), ScontoPrescontrino.GetCurrentBalance()))
 			End If
 
 			' stampa barcode se richiesto

@@ -91,19 +91,19 @@ Friend NotInheritable Class ReceiptPrinter7
             End If
             ' This block runs only when condPaga is given and its check passes. The two middle
             ' amounts are printed only when they are above zero.
-            If Not condPaga Is Nothing AndAlso condPaga.CalcolaTOTdocPerEmailCondominiale() Then
+            If Not condPaga Is Nothing AndAlso condPaga.IsFidelityEnabled() Then
                 swFido.WriteLine(ResourceStringResolver.GetString(358697782))
                 swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697909), LoyaltyPoints.GetPrimarySetting()))
                 ' Labels are padded to the longest setting length so the amounts line up in one
                 ' column.
                 Dim intLenPad As Integer = LoyaltyPoints.GetMaxSettingLength()
-                swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697767), LoyaltyPoints.GetSecondarySetting().PadRight(intLenPad), condPaga.totPerEmailCondominiale()))
-                swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697767), LoyaltyPoints.GetTertiarySetting().PadRight(intLenPad), condPaga.totPerEmailCondominialeFisso()))
+                swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697767), LoyaltyPoints.GetSecondarySetting().PadRight(intLenPad), condPaga.GetPreviousBalance()))
+                swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697767), LoyaltyPoints.GetTertiarySetting().PadRight(intLenPad), condPaga.GetEarnedPoints()))
 
-                If condPaga.totPerEmailCondominialeVarVariabile() > 0 Then swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697767), LoyaltyPoints.GetQuaternarySetting().PadRight(intLenPad), condPaga.totPerEmailCondominialeVarVariabile()))
-                If condPaga.totPerEmailCondominialeVarFisso() > 0 Then swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697767), LoyaltyPoints.GetQuinarySetting().PadRight(intLenPad), condPaga.totPerEmailCondominialeVarFisso()))
+                If condPaga.GetRedeemedPoints() > 0 Then swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697767), LoyaltyPoints.GetQuaternarySetting().PadRight(intLenPad), condPaga.GetRedeemedPoints()))
+                If condPaga.GetCouponPoints() > 0 Then swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697767), LoyaltyPoints.GetQuinarySetting().PadRight(intLenPad), condPaga.GetCouponPoints()))
 
-                swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697767), LoyaltyPoints.GetSenarySetting().PadRight(intLenPad), condPaga.totUnaTantumPerEmailCondominiale()))
+                swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697767), LoyaltyPoints.GetSenarySetting().PadRight(intLenPad), condPaga.GetCurrentBalance()))
             End If
             ' When exactly one payment equals the summed total (exact Decimal equality), a single
             ' payment command is written without an amount. Otherwise each payment is written with

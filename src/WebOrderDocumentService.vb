@@ -328,14 +328,14 @@ Public NotInheritable Class WebOrderDocumentService
         If fid.IsEligible() Then
             Dim pt As New clsDatiPagamento
 
-            pt.descrizione = LoyaltyPoints.GetCustomerPoints(m_order.cliente, Nothing)
-            pt.transactionID = fid.AssignPoints(savedDocGid)
+            pt.SetPreviousBalance(LoyaltyPoints.GetCustomerPoints(m_order.cliente, Nothing))
+            pt.SetAssignedPoints(fid.AssignPoints(savedDocGid))
             ' The amount is 0, so AddPoints below is called with 0.
-            pt.importo = 0
-            pt.punti = 0
+            pt.SetDeductedPoints(0)
+            pt.SetCouponPoints(0)
 
 
-            fid.AddPoints(savedDocGid, pt.importo)
+            fid.AddPoints(savedDocGid, pt.GetRedeemedPoints())
 
             Return pt
 

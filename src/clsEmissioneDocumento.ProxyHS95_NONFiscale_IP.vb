@@ -226,27 +226,27 @@ Friend NotInheritable Class ReceiptPrinter2
                     WriteData(n, String.Format(ResourceStringResolver.GetString(358713835), pagamentoNome))
                 End If
 
-                ' The loyalty block is printed only when datiFiscali is present and ylc() is true.
+                ' The loyalty block is printed only when datiFiscali is present and IsFidelityEnabled() is true.
                 ' Labels are padded to GetMaxSettingLength so the values line up in one column.
-                If Not datiFiscali Is Nothing AndAlso datiFiscali.ylc() Then
+                If Not datiFiscali Is Nothing AndAlso datiFiscali.IsFidelityEnabled() Then
 
                     WriteData(n, String.Format(ResourceStringResolver.GetString(358714061), LoyaltyPoints.GetPrimarySetting()))
 
                     Dim numLen As Integer = LoyaltyPoints.GetMaxSettingLength()
 
-                    WriteData(n, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetSecondarySetting().PadRight(numLen), datiFiscali.yld()))
-                    WriteData(n, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetTertiarySetting().PadRight(numLen), datiFiscali.ylf()))
+                    WriteData(n, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetSecondarySetting().PadRight(numLen), datiFiscali.GetPreviousBalance()))
+                    WriteData(n, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetTertiarySetting().PadRight(numLen), datiFiscali.GetEarnedPoints()))
 
                     ' These two lines appear only for values above zero.
-                    If datiFiscali.ylj() > 0 Then
-                        WriteData(n, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetQuaternarySetting().PadRight(numLen), datiFiscali.ylj()))
+                    If datiFiscali.GetRedeemedPoints() > 0 Then
+                        WriteData(n, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetQuaternarySetting().PadRight(numLen), datiFiscali.GetRedeemedPoints()))
                     End If
 
-                    If datiFiscali.ylh() > 0 Then
-                        WriteData(n, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetQuinarySetting().PadRight(numLen), datiFiscali.ylh()))
+                    If datiFiscali.GetCouponPoints() > 0 Then
+                        WriteData(n, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetQuinarySetting().PadRight(numLen), datiFiscali.GetCouponPoints()))
                     End If
 
-                    WriteData(n, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetSenarySetting().PadRight(numLen), datiFiscali.ylb()))
+                    WriteData(n, String.Format(ResourceStringResolver.GetString(358713819), LoyaltyPoints.GetSenarySetting().PadRight(numLen), datiFiscali.GetCurrentBalance()))
 
                 End If
 

@@ -393,17 +393,17 @@ Partial Public Class ctlEmissioneDocumento
                 If _datiPagamento IsNot Nothing AndAlso _datiPagamento.IsFidelityEnabled() Then
                     txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669641), DateFormatter.FormatText(LoyaltyPoints.GetPrimarySetting())))
                     Dim larghezzaEtichetta As Integer = LoyaltyPoints.GetMaxSettingLength()
-                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetSecondarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetCardNumber()))
-                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetTertiarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPointsBefore()))
+                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetSecondarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPreviousBalance()))
+                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetTertiarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetEarnedPoints()))
                     ' Points earned and points used are printed only when greater than zero.
                     ' Labels are padded to the longest setting length so that the values line up.
-                    If _datiPagamento.GetPointsEarned() > 0 Then
-                        txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetQuaternarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPointsEarned()))
+                    If _datiPagamento.GetRedeemedPoints() > 0 Then
+                        txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetQuaternarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetRedeemedPoints()))
                     End If
-                    If _datiPagamento.GetPointsUsed() > 0 Then
-                        txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetQuinarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPointsUsed()))
+                    If _datiPagamento.GetCouponPoints() > 0 Then
+                        txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetQuinarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetCouponPoints()))
                     End If
-                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetSenarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetPointsTotal()))
+                    txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669472), DateFormatter.FormatText(LoyaltyPoints.GetSenarySetting()).PadRight(larghezzaEtichetta), _datiPagamento.GetCurrentBalance()))
                 End If
                 If stampaBarcode Then
                     Dim ean As String = String.Empty

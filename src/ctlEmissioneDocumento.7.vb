@@ -80,9 +80,9 @@ Partial Public Class ctlEmissioneDocumento
         ' An eligible card or any document or coupon line is enough to build a redemption.
         If punti.IsEligible() OrElse (_documentLines.Count > 0 Or _couponLines.Count > 0) Then
             Dim redemption As New clsDatiPagamento()
-            redemption.SetDocumentNumber(_documentNumber)
+            redemption.SetPreviousBalance(_documentNumber)
             redemption.SetAssignedPoints(punti.AssignPoints(documentGid))
-            redemption.SetArticlePoints(punti.ProcessDocumentArticles(documentGid, _documentLines))
+            redemption.SetDeductedPoints(punti.ProcessDocumentArticles(documentGid, _documentLines))
             ' Coupon points are the sum of GetIndex over the coupon lines, and they are credited
             ' to the card next.
             redemption.SetCouponPoints(_couponLines.Select(AddressOf GetIndex).Sum())

@@ -220,33 +220,33 @@ Public NotInheritable Class ReceiptWriter
             If pagamento IsNot Nothing Then
                 ' Customer lines are written only for a fiscal payment. A Nothing pagamento skips
                 ' them.
-                If pagamento.IsFiscal() Then
+                If pagamento.IsFidelityEnabled() Then
                     writer.WriteLine(String.Format(ResourceStringResolver.GetString(358714498), LoyaltyPoints.GetPrimarySetting))
 
                     ' Labels are padded to the longest setting name so the values line up in one
                     ' column.
                     Dim larghezza = LoyaltyPoints.GetMaxSettingLength
 
-                    writer.WriteLine(String.Format(ResourceStringResolver.GetString(358714622), LoyaltyPoints.GetSecondarySetting.PadRight(larghezza), pagamento.GetSecondaryValue))
-                    writer.WriteLine(String.Format(ResourceStringResolver.GetString(358714580), LoyaltyPoints.GetTertiarySetting.PadRight(larghezza), pagamento.GetTertiaryValue))
+                    writer.WriteLine(String.Format(ResourceStringResolver.GetString(358714622), LoyaltyPoints.GetSecondarySetting.PadRight(larghezza), pagamento.GetPreviousBalance))
+                    writer.WriteLine(String.Format(ResourceStringResolver.GetString(358714580), LoyaltyPoints.GetTertiarySetting.PadRight(larghezza), pagamento.GetEarnedPoints))
 
                     ' indice starts at 4 and rises by one after each optional line that is
                     ' printed. Example: with both optional values above zero, the quinary line
                     ' gets 5 and the senary line gets 6; with neither, the senary line gets 4.
                     Dim indice As Int32 = 4
-                    If pagamento.GetQuaternaryValue > 0 Then
-                        writer.WriteLine(String.Format(ResourceStringResolver.GetString(358714570), LoyaltyPoints.GetQuaternarySetting.PadRight(larghezza), pagamento.GetQuaternaryValue))
+                    If pagamento.GetRedeemedPoints > 0 Then
+                        writer.WriteLine(String.Format(ResourceStringResolver.GetString(358714570), LoyaltyPoints.GetQuaternarySetting.PadRight(larghezza), pagamento.GetRedeemedPoints))
                         indice = 5
                     End If
 
-                    If pagamento.GetQuinaryValue > 0 Then
+                    If pagamento.GetCouponPoints > 0 Then
                         ' This line shares its format string with the senary line, and only these
                         ' two take indice.
-                        writer.WriteLine(String.Format(ResourceStringResolver.GetString(358714400), LoyaltyPoints.GetQuinarySetting.PadRight(larghezza), pagamento.GetQuinaryValue, indice))
+                        writer.WriteLine(String.Format(ResourceStringResolver.GetString(358714400), LoyaltyPoints.GetQuinarySetting.PadRight(larghezza), pagamento.GetCouponPoints, indice))
                         indice += 1
                     End If
 
-                    writer.WriteLine(String.Format(ResourceStringResolver.GetString(358714400), LoyaltyPoints.GetSenarySetting.PadRight(larghezza), pagamento.GetSenaryValue, indice))
+                    writer.WriteLine(String.Format(ResourceStringResolver.GetString(358714400), LoyaltyPoints.GetSenarySetting.PadRight(larghezza), pagamento.GetCurrentBalance, indice))
 
                 End If
             End If

@@ -757,12 +757,12 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
             'devo assegnare i punti
             Dim skhj = New clsDatiPagamento
 
-            skhj.yle(LoyaltyPoints.GetCustomerPoints(CurrentCustomer, dateChanged))
-            skhj.ylg(_fid.AssignPoints(idDocumento))
-            skhj.yli(0)
-            skhj.ylk(0)
+            skhj.SetPreviousBalance(LoyaltyPoints.GetCustomerPoints(CurrentCustomer, dateChanged))
+            skhj.SetAssignedPoints(_fid.AssignPoints(idDocumento))
+            skhj.SetDeductedPoints(0)
+            skhj.SetCouponPoints(0)
 
-            _fid.AddPoints(idDocumento, skhj.ylj())
+            _fid.AddPoints(idDocumento, skhj.GetRedeemedPoints())
             Return skhj
 
         End If
