@@ -665,10 +665,10 @@ Public NotInheritable Class RepairsControl
                 invoicing = New RepairInvoicing(repair)
 
                 ' The dialog's choice decides between recording a payment and settling the repair.
-                If totalsDialog.uyv() = ResourceStringResolver.GetString(358647573) Then
-                    invoicing.AddRepairPayment(repair, totalsDialog.uyu(), totalsDialog.uyw(), totalsDialog.uyx(), totalsDialog.uyy(), totalsDialog.uyz(), totalsDialog.uza(), totalsDialog.uzb())
+                If totalsDialog.GetOperation() = ResourceStringResolver.GetString(358647573) Then
+                    invoicing.AddRepairPayment(repair, totalsDialog.GetAmount(), totalsDialog.GetDescription(), totalsDialog.GetVatCodeId(), totalsDialog.GetDepartmentId(), totalsDialog.GetDocumentType(), totalsDialog.GetPaymentType(), totalsDialog.GetPayments())
                 Else
-                    invoicing.SettleRepair(totalsDialog.uyz(), totalsDialog.uza(), totalsDialog.uzb())
+                    invoicing.SettleRepair(totalsDialog.GetDocumentType(), totalsDialog.GetPaymentType(), totalsDialog.GetPayments())
                 End If
 
             End If

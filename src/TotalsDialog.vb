@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Shows a repair's totals (documents, deposit paid, balance) and asks whether to record a
-''' payment (uyv is the first choice) or settle the repair, with amount, description, VAT code,
+''' payment (GetOperation is the first choice) or settle the repair, with amount, description, VAT code,
 ''' department, document type and payment type (what RepairInvoicing takes).
 ''' </summary>
 Public Class TotalsDialog
@@ -45,42 +45,42 @@ Public Class TotalsDialog
     End Sub
 
     ''' <summary>The chosen operation.</summary>
-    Friend Function uyv() As String
+    Friend Function GetOperation() As String
         Return CStr(OperationCombo.SelectedItem)
     End Function
 
     ''' <summary>The amount paid.</summary>
-    Friend Function uyu() As Decimal
+    Friend Function GetAmount() As Decimal
         Return CDec(If(AmountEdit.EditValue, 0D))
     End Function
 
     ''' <summary>The description of the payment.</summary>
-    Friend Function uyw() As String
+    Friend Function GetDescription() As String
         Return NoteEdit.Text
     End Function
 
     ''' <summary>The chosen VAT code's key (empty when none).</summary>
-    Friend Function uyx() As Guid
+    Friend Function GetVatCodeId() As Guid
         Return If(TypeOf VatLookUp.EditValue Is Guid, CType(VatLookUp.EditValue, Guid), Guid.Empty)
     End Function
 
     ''' <summary>The chosen department's key (empty when none).</summary>
-    Friend Function uyy() As Guid
+    Friend Function GetDepartmentId() As Guid
         Return If(TypeOf DepartmentLookUp.EditValue Is Guid, CType(DepartmentLookUp.EditValue, Guid), Guid.Empty)
     End Function
 
     ''' <summary>The document to issue.</summary>
-    Friend Function uyz() As DocumentBuilder.eTipoDocumento
+    Friend Function GetDocumentType() As DocumentBuilder.eTipoDocumento
         Return CType(DocTypeCombo.SelectedItem, DocumentBuilder.eTipoDocumento)
     End Function
 
     ''' <summary>How the payment is taken.</summary>
-    Friend Function uza() As DocumentBuilder.PaymentType
+    Friend Function GetPaymentType() As DocumentBuilder.PaymentType
         Return CType(PaymentTypeCombo.SelectedItem, DocumentBuilder.PaymentType)
     End Function
 
     ''' <summary>The payments: the whole amount in the chosen way.</summary>
-    Friend Function uzb() As List(Of clsPagamentoScontrino)
-        Return New List(Of clsPagamentoScontrino) From {New clsPagamentoScontrino(uza(), uyu())}
+    Friend Function GetPayments() As List(Of clsPagamentoScontrino)
+        Return New List(Of clsPagamentoScontrino) From {New clsPagamentoScontrino(GetPaymentType(), GetAmount())}
     End Function
 End Class
