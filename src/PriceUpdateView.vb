@@ -237,8 +237,8 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
             End If
             Using review As New UpdateReviewForm(updates)
                 If review.ShowDialog(ParentForm) = DialogResult.OK Then
-                    errors.AddRange(review.trd())
-                    updatedCount = review.tre()
+                    errors.AddRange(review.GetErrors())
+                    updatedCount = review.GetUpdatedCount()
                 Else
                     ' Cancelling the review skips the not-found export, the error list and the
                     ' summary; Finally still disposes the session.

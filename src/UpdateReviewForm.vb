@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Shows the price updates read from a price list for review; OK writes the new prices on the
-''' articles. trd gives the rows that failed, tre the number of articles updated.
+''' articles. GetErrors gives the rows that failed, GetUpdatedCount the number of articles updated.
 ''' </summary>
 Public Class UpdateReviewForm
     Inherits SimpleDialog
@@ -34,12 +34,12 @@ Public Class UpdateReviewForm
     End Sub
 
     ''' <summary>The rows that could not be updated.</summary>
-    Friend Function trd() As List(Of clsErrore)
+    Friend Function GetErrors() As List(Of clsErrore)
         Return _errors
     End Function
 
     ''' <summary>The number of articles updated.</summary>
-    Friend Function tre() As Integer
+    Friend Function GetUpdatedCount() As Integer
         Return _updatedCount
     End Function
 End Class
