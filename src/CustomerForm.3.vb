@@ -356,7 +356,7 @@ Partial Public NotInheritable Class CustomerForm
         p.usp(CStr(IIf(String.IsNullOrWhiteSpace(Customer.descrizione2), Customer.descrizione, Customer.descrizione2)))
         p.usn(numeroCellulare)
         Using f As New NotificationForm(False, False)
-            f.gsu(p)
+            f.SetMessage(p)
             f.ShowDialog(Me)
         End Using
 

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Writes and sends an SMS to a customer (for a repair, or from the customer's card): the
-''' recipient comes from the message set with gsu, OK sends the text through PostRequest, from the
+''' recipient comes from the message set with SetMessage, OK sends the text through PostRequest, from the
 ''' sender the configuration holds.
 ''' </summary>
 Public Class NotificationForm
@@ -21,16 +21,16 @@ Public Class NotificationForm
 
     Public Sub New(ByVal repair As CALTEVEX.COM.dati.riparazione)
         Me.New(False, False)
-        gtj(repair)
+        SetRepair(repair)
     End Sub
 
     ''' <summary>Sets the repair the message is about: its code and description start the text.</summary>
-    Friend Sub gtj(ByVal repair As CALTEVEX.COM.dati.riparazione)
+    Friend Sub SetRepair(ByVal repair As CALTEVEX.COM.dati.riparazione)
         If repair IsNot Nothing Then MessageEdit.Text = repair.codice & " " & repair.descrizione
     End Sub
 
     ''' <summary>Sets the message to send: its recipient is shown.</summary>
-    Friend Sub gsu(ByVal message As SmsMessage)
+    Friend Sub SetMessage(ByVal message As SmsMessage)
         _message = message
         RecipientEdit.Text = message.usl("NAME") & " " & message.uss
     End Sub

@@ -903,7 +903,7 @@ Public NotInheritable Class RepairsControl
 
     Friend Sub SendRepairNotification(ByVal repair As riparazione)
         Using notifyForm As NotificationForm = New NotificationForm(repair)
-            notifyForm.gtj(repair)
+            notifyForm.SetRepair(repair)
             Dim message As SmsMessage
             message = New SmsMessage
             ' Uses descrizione2 when it is not blank, otherwise descrizione. repair.cliente must
@@ -913,7 +913,7 @@ Public NotInheritable Class RepairsControl
             message.utb(repair.codice)
             message.utd(repair.descrizione)
 
-            notifyForm.gsu(message)
+            notifyForm.SetMessage(message)
 
             notifyForm.ShowDialog(Me.ParentForm)
         End Using
