@@ -1,10 +1,9 @@
 ''' <summary>
 ''' Builds the sale documents. The document being written is a set of tmpDoc rows in a scratch
-''' session: the shared Add/Create functions put rows there (a text row, an article, or a copy of a
+''' session: the shared AddTextRow and ToTmpDoc put rows there (a text row, an article, or a copy of a
 ''' row of a document, a saved document, a repair or a web order). An instance, on the session of
 ''' the database, turns the rows into an issued document (docTes with its docRig rows, number,
-''' totals and payments) or into a saved document (savedDocTes with savedDocRig rows). The code
-''' calls several functions under more than one name.
+''' totals and payments) or into a saved document (savedDocTes with savedDocRig rows).
 ''' </summary>
 Public NotInheritable Class DocumentBuilder
 
@@ -82,22 +81,6 @@ Public NotInheritable Class DocumentBuilder
         Return rows.Sum(Function(r) r.totRigoIvato)
     End Function
 
-    Friend Shared Function CalculateTotal(ByVal rows As IEnumerable(Of tmpDoc)) As Decimal
-        Return GetTotal(rows)
-    End Function
-
-    Friend Shared Function CalculateTotalWithVat(ByVal rows As IEnumerable(Of tmpDoc)) As Decimal
-        Return GetTotalWithVat(rows)
-    End Function
-
-    Friend Shared Function yjy(ByVal rows As IEnumerable(Of tmpDoc)) As Decimal
-        Return GetTotalWithVat(rows)
-    End Function
-
-    Friend Shared Function yjz(ByVal rows As IEnumerable(Of tmpDoc)) As Decimal
-        Return GetTotalWithVat(rows)
-    End Function
-
 #End Region
 
 #Region "document types"
@@ -127,14 +110,8 @@ Public NotInheritable Class DocumentBuilder
         End Get
     End Property
 
-    Friend Shared ReadOnly Property yjj As List(Of String)
-        Get
-            Return UpdatableDocumentTypes
-        End Get
-    End Property
-
     ''' <summary>The document type of a type text; a text that names no type is an invoice.</summary>
-    Friend Shared Function yjm(ByVal tipoDoc As String) As eTipoDocumento
+    Friend Shared Function ParseTypeText(ByVal tipoDoc As String) As eTipoDocumento
         Dim result As eTipoDocumento
         For Each result In [Enum].GetValues(GetType(eTipoDocumento))
             If TypeText(result) = tipoDoc Then Return result
@@ -143,12 +120,8 @@ Public NotInheritable Class DocumentBuilder
         Return eTipoDocumento.FATTURA
     End Function
 
-    Friend Shared Function GetTipoDocumento(ByVal doc As Object) As eTipoDocumento
-        Return yjm(CStr(doc.tipoDoc))
-    End Function
-
     Friend Shared Function GetDocumentType(ByVal doc As Object) As eTipoDocumento
-        Return yjm(CStr(doc.tipoDoc))
+        Return ParseTypeText(CStr(doc.tipoDoc))
     End Function
 
     Friend Shared Function GetDocumentTypeDescription(ByVal tipoDoc As String) As String
@@ -170,18 +143,6 @@ Public NotInheritable Class DocumentBuilder
             sum += CInt(code(i).ToString()) * If(i Mod 2 = 0, 1, 3)
         Next
         Return code & ((10 - sum Mod 10) Mod 10).ToString()
-    End Function
-
-    Friend Shared Function GetBarcode(ByVal doc As docTes) As String
-        Return GenerateEan(doc)
-    End Function
-
-    Friend Shared Function StampaBarCode(ByVal doc As docTes) As String
-        Return GenerateEan(doc)
-    End Function
-
-    Friend Shared Function ykl(ByVal doc As docTes) As String
-        Return GenerateEan(doc)
     End Function
 
     ''' <summary>The documents of a receipt barcode, or of a document number.</summary>
@@ -318,14 +279,6 @@ Public NotInheritable Class DocumentBuilder
         Return doc
     End Function
 
-    Friend Function yjn(ByVal rows As IEnumerable(Of tmpDoc), ByVal paymentType As PaymentType, ByVal payments As List(Of clsPagamentoScontrino), ByVal tipoDoc As String, ByVal customer As cliente, ByVal linkedGid As Guid, ByVal cashDesk As Guid, ByVal fiscalCode As String, ByVal extra As Object, ByVal isNew As Boolean, ByVal inProgress As Boolean, ByVal previousDoc As Object) As docTes
-        Return IssueDocument(rows, paymentType, payments, tipoDoc, customer, linkedGid, cashDesk, fiscalCode, extra, isNew, inProgress, previousDoc)
-    End Function
-
-    Friend Function CreateFromTmpDoc(ByVal rows As IEnumerable(Of tmpDoc), ByVal paymentType As PaymentType, ByVal payments As List(Of clsPagamentoScontrino), ByVal tipoDoc As String, ByVal customer As cliente, ByVal linkedGid As Guid, ByVal cashDesk As Guid, ByVal fiscalCode As String, ByVal extra As Object, ByVal isNew As Boolean, ByVal inProgress As Boolean, ByVal previousDoc As Object) As docTes
-        Return IssueDocument(rows, paymentType, payments, tipoDoc, customer, linkedGid, cashDesk, fiscalCode, extra, isNew, inProgress, previousDoc)
-    End Function
-
     ''' <summary>
     ''' The till's sale: a receipt, or a non-fiscal document when paid as eNON_FISCALE, of the
     ''' type texts the other issuers (QuoteWorkflow, WebOrderDocumentService) write for them. The
@@ -436,22 +389,6 @@ Public NotInheritable Class DocumentBuilder
         Return t
     End Function
 
-    Friend Shared Function ykg(ByVal text As String, ByVal session As Session) As tmpDoc
-        Return AddTextRow(text, session)
-    End Function
-
-    Friend Shared Function AddNote(ByVal text As String, ByVal session As Session) As tmpDoc
-        Return AddTextRow(text, session)
-    End Function
-
-    Friend Shared Function CreateDocument(ByVal text As String, ByVal session As Session) As tmpDoc
-        Return AddTextRow(text, session)
-    End Function
-
-    Friend Shared Function CreateDocRow(ByVal text As String, ByVal session As Session) As tmpDoc
-        Return AddTextRow(text, session)
-    End Function
-
     ''' <summary>
     ''' Adds a row to the scratch document: for an article, the article at its list price in the
     ''' quantity given; for a row of a document, saved document, repair or web order, a copy of it
@@ -512,46 +449,6 @@ Public NotInheritable Class DocumentBuilder
         t.totRigoIvato = If(t.sconto.GetValueOrDefault() = 0D, t.listinoNettoIvato, t.listinoIvato) * t.qta
         t.Save()
         Return t
-    End Function
-
-    Friend Shared Function CreateDocRow(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function AddArticleRow(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function AddArticle(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function AddRow(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function AddSavedRow(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function UpdateRowLocation(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function ykb(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function ykc(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function ykd(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
-    End Function
-
-    Friend Shared Function ykf(ByVal source As Object, ByVal session As Session, ByVal quantity As Object) As tmpDoc
-        Return ToTmpDoc(source, session, quantity)
     End Function
 
     ''' <summary>The value of a public property of the object, or Nothing when it has none.</summary>

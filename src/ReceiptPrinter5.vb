@@ -132,7 +132,7 @@ Friend NotInheritable Class ReceiptPrinter5
 
             ' The summary prints only when a total-document discount exists; the extra discount
             ' and rounding lines appear only when above zero.
-            If ((Not result Is Nothing) AndAlso (result.HasTotalDiscount())) Then
+            If ((Not result Is Nothing) AndAlso (result.IsFidelityEnabled())) Then
                 ' ho fatto anche lo sconto sul TOTALE del documento
                 ' stampo i dati del risultato!
 
@@ -143,21 +143,21 @@ Friend NotInheritable Class ReceiptPrinter5
                 Dim kLength As Integer = LoyaltyPoints.GetMaxSettingLength()
                 ' These amounts use the current culture's default formatting, unlike the invariant
                 ' formatting of the item rows.
-                sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetSecondarySetting().PadRight(kLength), result.GetGrossTotal()))
-                sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetTertiarySetting().PadRight(kLength), result.GetDiscountAmount()))
-                If result.GetExtraDiscount() > 0 Then sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetQuaternarySetting().PadRight(kLength), result.GetExtraDiscount()))
-                If result.GetRoundingAmount() > 0 Then sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetQuinarySetting().PadRight(kLength), result.GetRoundingAmount()))
-                sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetSenarySetting().PadRight(kLength), result.GetNetTotal()))
+                sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetSecondarySetting().PadRight(kLength), result.GetPreviousBalance()))
+                sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetTertiarySetting().PadRight(kLength), result.GetEarnedPoints()))
+                If result.GetRedeemedPoints() > 0 Then sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetQuaternarySetting().PadRight(kLength), result.GetRedeemedPoints()))
+                If result.GetCouponPoints() > 0 Then sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetQuinarySetting().PadRight(kLength), result.GetCouponPoints()))
+                sw.WriteLine(String.Format("{0}: € {1}", LoyaltyPoints.GetSenarySetting().PadRight(kLength), result.GetCurrentBalance()))
             End If
 
             If CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode Then
 
                 Dim cBarcode As String = String.Empty
                 ' cBarcode is declared outside the Try so the error details can show it; if
-                ' GetBarcode throws, it is still empty there. A barcode failure leaves the rest of
+                ' GenerateEan throws, it is still empty there. A barcode failure leaves the rest of
                 ' the receipt intact.
                 Try
-                    cBarcode = DocumentBuilder.GetBarcode(doc)
+                    cBarcode = DocumentBuilder.GenerateEan(doc)
                     If Not String.IsNullOrWhiteSpace(cBarcode) Then
                         ' The bracketed number is the barcode's length in characters.
                         sw.WriteLine(String.Format("BARCODE: {0} [{1}] ", cBarcode, cBarcode.Length)) ' CODICE + checksum
@@ -240,7 +240,7 @@ Friend NotInheritable Class ReceiptPrinter5
                         Try
                             ' The barcode comes from the document, not the row, so every
                             ' per-article receipt carries the same code.
-                            cBarcode = DocumentBuilder.GetBarcode(doc)
+                            cBarcode = DocumentBuilder.GenerateEan(doc)
                             If Not String.IsNullOrWhiteSpace(cBarcode) Then
                                 sw.WriteLine(String.Format("BARCODE: {0} [{1}] ", cBarcode, cBarcode.Length)) ' CODICE + checksum
                             End If
@@ -282,7 +282,7 @@ Friend NotInheritable Class ReceiptPrinter5
 
                     Dim cBarcode As String = String.Empty
                     Try
-                        cBarcode = DocumentBuilder.GetBarcode(doc)
+                        cBarcode = DocumentBuilder.GenerateEan(doc)
                         If Not String.IsNullOrWhiteSpace(cBarcode) Then
                             sw.WriteLine(String.Format("BARCODE: {0} [{1}] ", cBarcode, cBarcode.Length)) ' CODICE + checksum
                         End If

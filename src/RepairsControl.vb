@@ -665,10 +665,10 @@ Public NotInheritable Class RepairsControl
                 invoicing = New RepairInvoicing(repair)
 
                 ' The dialog's choice decides between recording a payment and settling the repair.
-                If totalsDialog.uyv() = ResourceStringResolver.GetString(358647573) Then
-                    invoicing.AddRepairPayment(repair, totalsDialog.uyu(), totalsDialog.uyw(), totalsDialog.uyx(), totalsDialog.uyy(), totalsDialog.uyz(), totalsDialog.uza(), totalsDialog.uzb())
+                If totalsDialog.GetOperation() = ResourceStringResolver.GetString(358647573) Then
+                    invoicing.AddRepairPayment(repair, totalsDialog.GetAmount(), totalsDialog.GetDescription(), totalsDialog.GetVatCodeId(), totalsDialog.GetDepartmentId(), totalsDialog.GetDocumentType(), totalsDialog.GetPaymentType(), totalsDialog.GetPayments())
                 Else
-                    invoicing.SettleRepair(totalsDialog.uyz(), totalsDialog.uza(), totalsDialog.uzb())
+                    invoicing.SettleRepair(totalsDialog.GetDocumentType(), totalsDialog.GetPaymentType(), totalsDialog.GetPayments())
                 End If
 
             End If
@@ -903,7 +903,7 @@ Public NotInheritable Class RepairsControl
 
     Friend Sub SendRepairNotification(ByVal repair As riparazione)
         Using notifyForm As NotificationForm = New NotificationForm(repair)
-            notifyForm.gtj(repair)
+            notifyForm.SetRepair(repair)
             Dim message As SmsMessage
             message = New SmsMessage
             ' Uses descrizione2 when it is not blank, otherwise descrizione. repair.cliente must
@@ -913,7 +913,7 @@ Public NotInheritable Class RepairsControl
             message.utb(repair.codice)
             message.utd(repair.descrizione)
 
-            notifyForm.gsu(message)
+            notifyForm.SetMessage(message)
 
             notifyForm.ShowDialog(Me.ParentForm)
         End Using

@@ -85,7 +85,7 @@ Public NotInheritable Class WebOrderDocumentService
             ' Only invoices get a leading text row describing the order.
             If documentType = DocumentBuilder.eTipoDocumento.FATTURA Then
 
-                DocumentBuilder.CreateDocRow(String.Format(ResourceStringResolver.GetString(358697230), ResourceStringResolver.GetString(358697301), m_order.id, m_order.dataCreazione),
+                DocumentBuilder.AddTextRow(String.Format(ResourceStringResolver.GetString(358697230), ResourceStringResolver.GetString(358697301), m_order.id, m_order.dataCreazione),
                               m_tempSession)
 
             End If
@@ -243,7 +243,7 @@ Public NotInheritable Class WebOrderDocumentService
 
             Dim rowId As Guid
 
-            Dim doc As docTes = docHandler.CreateFromTmpDoc(sel2SearchForDoc,
+            Dim doc As docTes = docHandler.IssueDocument(sel2SearchForDoc,
                                                             paymentMode,
                                                             pagamenti,
                                                             sTipoDoc,
@@ -328,14 +328,14 @@ Public NotInheritable Class WebOrderDocumentService
         If fid.IsEligible() Then
             Dim pt As New clsDatiPagamento
 
-            pt.descrizione = LoyaltyPoints.GetCustomerPoints(m_order.cliente, Nothing)
-            pt.transactionID = fid.AssignPoints(savedDocGid)
+            pt.SetPreviousBalance(LoyaltyPoints.GetCustomerPoints(m_order.cliente, Nothing))
+            pt.SetAssignedPoints(fid.AssignPoints(savedDocGid))
             ' The amount is 0, so AddPoints below is called with 0.
-            pt.importo = 0
-            pt.punti = 0
+            pt.SetDeductedPoints(0)
+            pt.SetCouponPoints(0)
 
 
-            fid.AddPoints(savedDocGid, pt.importo)
+            fid.AddPoints(savedDocGid, pt.GetRedeemedPoints())
 
             Return pt
 
@@ -396,9 +396,9 @@ Public NotInheritable Class WebOrderDocumentService
 
         ' Rows without an article become text-only rows that carry just the description.
         If IsNothing(row.idArticolo) Then
-            DocumentBuilder.CreateDocRow(row.descrizione, m_tempSession)
+            DocumentBuilder.AddTextRow(row.descrizione, m_tempSession)
         Else
-            DocumentBuilder.CreateDocRow(row, m_tempSession, Nothing)
+            DocumentBuilder.ToTmpDoc(row, m_tempSession, Nothing)
         End If
 
     End Sub

@@ -363,7 +363,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
         '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
         '■■■■■ inserisco la riga in documento
         '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
-        DocumentBuilder.ykb(tmpArt, ConnectedSession, 1D)
+        DocumentBuilder.ToTmpDoc(tmpArt, ConnectedSession, 1D)
 
         ' FATTURA goes through the invoice dialog. Every other type goes to CreateDocument, which
         ' prints and awards points only for SCONTRINO.
@@ -467,7 +467,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
             If tipoDoc = DocumentBuilder.eTipoDocumento.FATTURA Then
 
                 'devo inserire una riga con il totale degli acconti già versati in passato
-                DocumentBuilder.ykg(String.Format("Totale acconto preventivo: {0}", ResourceStringResolver.GetString(358705014), tmpRiparazione.codice, tmpRiparazione.dataIngresso), ConnectedSession)
+                DocumentBuilder.AddTextRow(String.Format("Totale acconto preventivo: {0}", ResourceStringResolver.GetString(358705014), tmpRiparazione.codice, tmpRiparazione.dataIngresso), ConnectedSession)
 
             End If
             '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
@@ -546,7 +546,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
                         '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
                         '■■■■■ inserisco la riga in documento
                         '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
-                        DocumentBuilder.ykb(tmpArt, ConnectedSession, -1D)
+                        DocumentBuilder.ToTmpDoc(tmpArt, ConnectedSession, -1D)
 
                     End If
                 Next
@@ -665,7 +665,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
                 listaPagamenti = New List(Of clsPagamentoScontrino) From {New clsPagamentoScontrino(Mdvp, tot)}
             End If
 
-            tmpRit = doc.yjn(xpc1, Mdvp, listaPagamenti, descrizione, CurrentCustomer, Guid.Empty, Guid.Empty, String.Empty, Nothing, False, False, Nothing)
+            tmpRit = doc.IssueDocument(xpc1, Mdvp, listaPagamenti, descrizione, CurrentCustomer, Guid.Empty, Guid.Empty, String.Empty, Nothing, False, False, Nothing)
 
             'metto anche l'id della riparazione al doc
             If tmpRiparazione IsNot Nothing Then
@@ -696,7 +696,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
             End If
 
         Finally
-            ' Disposed in Finally, also when yjn or printing throws.
+            ' Disposed in Finally, also when IssueDocument or printing throws.
             xpc1.Dispose()
         End Try
 
@@ -757,12 +757,12 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
             'devo assegnare i punti
             Dim skhj = New clsDatiPagamento
 
-            skhj.yle(LoyaltyPoints.GetCustomerPoints(CurrentCustomer, dateChanged))
-            skhj.ylg(_fid.AssignPoints(idDocumento))
-            skhj.yli(0)
-            skhj.ylk(0)
+            skhj.SetPreviousBalance(LoyaltyPoints.GetCustomerPoints(CurrentCustomer, dateChanged))
+            skhj.SetAssignedPoints(_fid.AssignPoints(idDocumento))
+            skhj.SetDeductedPoints(0)
+            skhj.SetCouponPoints(0)
 
-            _fid.AddPoints(idDocumento, skhj.ylj())
+            _fid.AddPoints(idDocumento, skhj.GetRedeemedPoints())
             Return skhj
 
         End If
