@@ -132,9 +132,9 @@ Partial Public NotInheritable Class AffiliateCommissions
         lp.SetFilterKey(String.Format(ReadEmailBodyTemplate(), tot))
 
         Dim lcc As New SmsMessage
-        lcc.usp(clieCr.RagioneSociale)
+        lcc.SetRecipientName(clieCr.RagioneSociale)
         ' The mobile number is normalized before it is queued.
-        lcc.usn(PostRequest.NormalizeNumber(clieCr.mobile))
+        lcc.SetMobileNumber(PostRequest.NormalizeNumber(clieCr.mobile))
         lp.AddItem(lcc)
     End Sub
 

@@ -353,8 +353,8 @@ Partial Public NotInheritable Class CustomerForm
             numeroCellulare = Mid(numeroCellulare, 3)
         End If
         Dim p As New SmsMessage()
-        p.usp(CStr(IIf(String.IsNullOrWhiteSpace(Customer.descrizione2), Customer.descrizione, Customer.descrizione2)))
-        p.usn(numeroCellulare)
+        p.SetRecipientName(CStr(IIf(String.IsNullOrWhiteSpace(Customer.descrizione2), Customer.descrizione, Customer.descrizione2)))
+        p.SetMobileNumber(numeroCellulare)
         Using f As New NotificationForm(False, False)
             f.gsu(p)
             f.ShowDialog(Me)

@@ -32,12 +32,12 @@ Public Class NotificationForm
     ''' <summary>Sets the message to send: its recipient is shown.</summary>
     Friend Sub gsu(ByVal message As SmsMessage)
         _message = message
-        RecipientEdit.Text = message.usl("NAME") & " " & message.uss
+        RecipientEdit.Text = message.GetField("NAME") & " " & message.Recipients
     End Sub
 
     Private Sub SendMessage(ByVal sender As Object, ByVal e As EventArgs)
         If _message Is Nothing OrElse String.IsNullOrWhiteSpace(MessageEdit.Text) Then Return
-        _message.usm = MessageEdit.Text
+        _message.Message = MessageEdit.Text
         Dim request As New PostRequest()
         request.SetFilterKey(PostRequest.LoadStoredCode())
         request.AddItem(_message)

@@ -119,30 +119,30 @@ Partial Public NotInheritable Class PostRequest
                 If i > 0 Then
                     sb.Append("&"c)
                 End If
-                sb.AppendFormat("MESSAGE[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.usm))
+                sb.AppendFormat("MESSAGE[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.Message))
                 ' In VB, Nothing compares equal to String.Empty, so a Nothing value is skipped
                 ' here as well.
-                If msg.uso <> String.Empty Then
-                    sb.AppendFormat("SENDINGDATE[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.uso))
+                If msg.SendingDate <> String.Empty Then
+                    sb.AppendFormat("SENDINGDATE[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.SendingDate))
                 End If
-                If msg.uss <> String.Empty Then
-                    sb.AppendFormat("RECIPIENTS[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.uss))
+                If msg.Recipients <> String.Empty Then
+                    sb.AppendFormat("RECIPIENTS[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.Recipients))
                 End If
                 ' IsNullOrWhiteSpace also leaves out values that hold only spaces.
-                If Not String.IsNullOrWhiteSpace(msg.usu) Then
-                    sb.AppendFormat("CHARSET[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.usu))
+                If Not String.IsNullOrWhiteSpace(msg.Charset) Then
+                    sb.AppendFormat("CHARSET[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.Charset))
                 End If
-                If Not String.IsNullOrWhiteSpace(msg.usw) Then
-                    sb.AppendFormat("DESTINATION_COUNTRY_PREFIX[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.usw))
+                If Not String.IsNullOrWhiteSpace(msg.DestinationCountryPrefix) Then
+                    sb.AppendFormat("DESTINATION_COUNTRY_PREFIX[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.DestinationCountryPrefix))
                 End If
-                If Not String.IsNullOrWhiteSpace(msg.usy) Then
-                    sb.AppendFormat("DELIVERY_NOTIFICATION_ADDRESS[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.usy))
+                If Not String.IsNullOrWhiteSpace(msg.DeliveryNotificationAddress) Then
+                    sb.AppendFormat("DELIVERY_NOTIFICATION_ADDRESS[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.DeliveryNotificationAddress))
                 End If
-                If Not String.IsNullOrWhiteSpace(msg.uta) Then
-                    sb.AppendFormat("SENDER_PID[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.uta))
+                If Not String.IsNullOrWhiteSpace(msg.SenderPid) Then
+                    sb.AppendFormat("SENDER_PID[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.SenderPid))
                 End If
-                If Not String.IsNullOrWhiteSpace(msg.utc) Then
-                    sb.AppendFormat("SENDER_DCS[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.utc))
+                If Not String.IsNullOrWhiteSpace(msg.SenderDcs) Then
+                    sb.AppendFormat("SENDER_DCS[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.SenderDcs))
                 End If
                 i += 1
             Next
@@ -174,14 +174,14 @@ Partial Public NotInheritable Class PostRequest
             If i > 0 Then
                 sb.Append("&"c)
             End If
-            sb.AppendFormat("MESSAGE[{0}]={1}&", i, msg.usm)
+            sb.AppendFormat("MESSAGE[{0}]={1}&", i, msg.Message)
             For Each fieldName As String In _itemFieldNames
                 ' This is a substring test, so any field name that appears anywhere in the filter
                 ' key is sent.
                 If _filterKey.Contains(fieldName) Then
                     ' "-INDEX2" is removed before "-INDEX". In the other order, "X-INDEX2" would
                     ' become "X2".
-                    sb.AppendFormat("{2}[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.usl(fieldName)), fieldName.Replace("-_-", String.Empty).Replace("-INDEX2", String.Empty).Replace("-INDEX", String.Empty))
+                    sb.AppendFormat("{2}[{0}]={1}&", i, System.Web.HttpUtility.UrlEncode(msg.GetField(fieldName)), fieldName.Replace("-_-", String.Empty).Replace("-INDEX2", String.Empty).Replace("-INDEX", String.Empty))
                 End If
             Next
             i += 1

@@ -908,10 +908,10 @@ Public NotInheritable Class RepairsControl
             message = New SmsMessage
             ' Uses descrizione2 when it is not blank, otherwise descrizione. repair.cliente must
             ' be set.
-            message.usp(IIf(String.IsNullOrWhiteSpace(repair.cliente.descrizione2), repair.cliente.descrizione, repair.cliente.descrizione2))
-            message.usn(PostRequest.NormalizeNumber(repair.cliente.mobile))
-            message.utb(repair.codice)
-            message.utd(repair.descrizione)
+            message.SetRecipientName(IIf(String.IsNullOrWhiteSpace(repair.cliente.descrizione2), repair.cliente.descrizione, repair.cliente.descrizione2))
+            message.SetMobileNumber(PostRequest.NormalizeNumber(repair.cliente.mobile))
+            message.SetCode(repair.codice)
+            message.SetDescription(repair.descrizione)
 
             notifyForm.gsu(message)
 

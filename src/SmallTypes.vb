@@ -18,31 +18,31 @@ Public NotInheritable Class SmsMessage
     End Property
 
     ''' <summary>The recipient's name.</summary>
-    Friend Sub usp(ByVal name As String)
+    Friend Sub SetRecipientName(ByVal name As String)
         Field("NAME") = name
     End Sub
 
     ''' <summary>The recipient's mobile number.</summary>
-    Friend Sub usn(ByVal number As String)
+    Friend Sub SetMobileNumber(ByVal number As String)
         Field("RECIPIENTS") = number
     End Sub
 
     ''' <summary>The repair code.</summary>
-    Friend Sub utb(ByVal code As String)
+    Friend Sub SetCode(ByVal code As String)
         Field("CODE") = code
     End Sub
 
     ''' <summary>The repair description.</summary>
-    Friend Sub utd(ByVal description As String)
+    Friend Sub SetDescription(ByVal description As String)
         Field("DESCRIPTION") = description
     End Sub
 
     ''' <summary>A field by the name PostRequest sends it under; empty when not set.</summary>
-    Friend Function usl(ByVal fieldName As String) As String
+    Friend Function GetField(ByVal fieldName As String) As String
         Return Field(fieldName)
     End Function
 
-    Friend Property usm As String
+    Friend Property Message As String
         Get
             Return Field("MESSAGE")
         End Get
@@ -51,43 +51,43 @@ Public NotInheritable Class SmsMessage
         End Set
     End Property
 
-    Friend ReadOnly Property uso As String
+    Friend ReadOnly Property SendingDate As String
         Get
             Return Field("SENDINGDATE")
         End Get
     End Property
 
-    Friend ReadOnly Property uss As String
+    Friend ReadOnly Property Recipients As String
         Get
             Return Field("RECIPIENTS")
         End Get
     End Property
 
-    Friend ReadOnly Property usu As String
+    Friend ReadOnly Property Charset As String
         Get
             Return Field("CHARSET")
         End Get
     End Property
 
-    Friend ReadOnly Property usw As String
+    Friend ReadOnly Property DestinationCountryPrefix As String
         Get
             Return Field("DESTINATION_COUNTRY_PREFIX")
         End Get
     End Property
 
-    Friend ReadOnly Property usy As String
+    Friend ReadOnly Property DeliveryNotificationAddress As String
         Get
             Return Field("DELIVERY_NOTIFICATION_ADDRESS")
         End Get
     End Property
 
-    Friend ReadOnly Property uta As String
+    Friend ReadOnly Property SenderPid As String
         Get
             Return Field("SENDER_PID")
         End Get
     End Property
 
-    Friend ReadOnly Property utc As String
+    Friend ReadOnly Property SenderDcs As String
         Get
             Return Field("SENDER_DCS")
         End Get
