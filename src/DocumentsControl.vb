@@ -712,7 +712,7 @@ Public NotInheritable Class DocumentsControl
 #End Region
 
     ''' <summary>
-    ''' One mail is composed per selected document, each to the address from AdvancedOptions.uzl.
+    ''' One mail is composed per selected document, each to the address from AdvancedOptions.GetMailRecipient.
     ''' The list is cleared after each send, so every mail carries one PDF.
     ''' </summary>
     Private Sub btn_print_temp(sender As Object, e As EventArgs) Handles btnMail.Click
@@ -751,7 +751,7 @@ Public NotInheritable Class DocumentsControl
             SavedDocumentService.ExportDocumentToPdf(curr_doc, TmpFolder, String.Empty)
             ListOfDocument.Add(TmpFolder)
 
-            MailDialogHelper2.ShowComposeAndSend(New String() {AdvancedOptions.uzl()}, TmpFile, ListOfDocument.ToArray())
+            MailDialogHelper2.ShowComposeAndSend(New String() {AdvancedOptions.GetMailRecipient()}, TmpFile, ListOfDocument.ToArray())
 
             ' Elimino tutti i file temporanei
             Try

@@ -15,12 +15,12 @@ Public NotInheritable Class EmailSender
         w.FromAddress = Startup.GetCurrentCompany().email
         ' Split on commas only when the value contains the resolved separator; otherwise the whole
         ' value is one address.
-        If AdvancedOptions.uzj().Contains(ResourceStringResolver.GetString(358693353)) Then
-          For Each recipient As String In AdvancedOptions.uzj().Split(","c)
+        If AdvancedOptions.GetReportRecipient().Contains(ResourceStringResolver.GetString(358693353)) Then
+          For Each recipient As String In AdvancedOptions.GetReportRecipient().Split(","c)
             w.AddTo(String.Empty, recipient)
           Next
         Else
-          w.AddTo(String.Empty, AdvancedOptions.uzj())
+          w.AddTo(String.Empty, AdvancedOptions.GetReportRecipient())
         End If
         w.AddPlainTextAlternativeBody(g)
         ' Only the HTML part gets the replacement; the plain-text part keeps g as given.

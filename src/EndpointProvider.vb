@@ -60,7 +60,7 @@ Friend NotInheritable Class EndpointProvider
         AdvancedOptions.SetReportRecipient(value)
     End Sub
     Friend Shared Function GetSecondEndpoint() As String
-        Return AdvancedOptions.uzl()
+        Return AdvancedOptions.GetMailRecipient()
     End Function
     Friend Shared Sub SetAddress(ByVal value As String)
         AdvancedOptions.SetMailRecipient(value)

@@ -253,12 +253,8 @@ Friend NotInheritable Class AdvancedOptions
         Write("ReportRecipient", value)
     End Sub
 
-    Friend Shared Function uzj() As String
-        Return GetReportRecipient()
-    End Function
-
     ''' <summary>The address the documents are mailed to.</summary>
-    Friend Shared Function uzl() As String
+    Friend Shared Function GetMailRecipient() As String
         Return CStr(Read("MailRecipient", String.Empty))
     End Function
 
