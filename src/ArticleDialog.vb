@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Shows the articles staged by the spreadsheet import and on OK creates them, copying each field
-''' that the staged row and the article share by name and type; uae gives the count imported.
+''' that the staged row and the article share by name and type; GetImportedCount gives the count imported.
 ''' </summary>
 Public Class ArticleDialog
     Inherits SimpleDialog
@@ -14,7 +14,7 @@ Public Class ArticleDialog
         OkButton.DialogResult = DialogResult.None
     End Sub
 
-    Friend Sub tzz(ByVal staged As XPCollection(Of CaltevexCom.memMaps.impArticolo))
+    Friend Sub BindArticles(ByVal staged As XPCollection(Of CaltevexCom.memMaps.impArticolo))
         articles = staged
         AddGrid(staged)
     End Sub
@@ -43,7 +43,7 @@ Public Class ArticleDialog
         DialogResult = If(failed, DialogResult.Abort, DialogResult.OK)
     End Sub
 
-    Friend Function uae() As Integer
+    Friend Function GetImportedCount() As Integer
         Return importedCount
     End Function
 End Class

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Shows the producers staged by the spreadsheet import, numbers them from the given start code,
-''' and on OK creates them; uhn gives the names not imported, uho the count imported.
+''' and on OK creates them; GetResultMessage gives the names not imported, GetImportedCount the count imported.
 ''' </summary>
 Public Class ProducerDialog
     Inherits SimpleDialog
@@ -17,7 +17,7 @@ Public Class ProducerDialog
         OkButton.DialogResult = DialogResult.None
     End Sub
 
-    Friend Sub uhk(ByVal staged As XPCollection(Of CaltevexCom.memMaps.impProduttori))
+    Friend Sub BindProducers(ByVal staged As XPCollection(Of CaltevexCom.memMaps.impProduttori))
         producers = staged
         If nextId > 0 Then
             For Each item In staged
@@ -55,11 +55,11 @@ Public Class ProducerDialog
         DialogResult = If(failed.Length > 0, DialogResult.Abort, DialogResult.OK)
     End Sub
 
-    Friend Function uhn() As String
+    Friend Function GetResultMessage() As String
         Return resultMessage
     End Function
 
-    Friend Function uho() As Integer
+    Friend Function GetImportedCount() As Integer
         Return importedCount
     End Function
 End Class

@@ -295,14 +295,14 @@ Public NotInheritable Class SpreadsheetImporter
         ' _IDvaluation is the starting ID for the dialog; it is -1 when none was computed.
         Using XDLG As New ProducerDialog(_IDvaluation)
 
-            XDLG.uhk(_ProdColl)
+            XDLG.BindProducers(_ProdColl)
 
             Dim dlgRes As DialogResult = XDLG.ShowDialog(_Owner)
             ' _ErrMex and _ErrProd take what the dialog reports; _ErrProd feeds the Produttori
             ' line of BuildSummary.
-            _ErrMex = XDLG.uhn()
+            _ErrMex = XDLG.GetResultMessage()
 
-            _ErrProd = XDLG.uho()
+            _ErrProd = XDLG.GetImportedCount()
             Return dlgRes
         End Using
 
@@ -1316,10 +1316,10 @@ Public NotInheritable Class SpreadsheetImporter
         ' message is not copied to _ErrMex.
         Using XDLG As New ArticleDialog()
 
-            XDLG.tzz(_ArtColl)
+            XDLG.BindArticles(_ArtColl)
             Dim dlgRes As DialogResult = XDLG.ShowDialog(_Owner)
 
-            _ErrArt = XDLG.uae()
+            _ErrArt = XDLG.GetImportedCount()
             Return dlgRes
         End Using
     End Function
