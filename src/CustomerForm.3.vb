@@ -495,13 +495,13 @@ Partial Public NotInheritable Class CustomerForm
         Dim oggetto As CALTEVEX.COM.dati.fidelityPunto
         Using fm As New LoyaltyPointsForm
 
-            fm.wnd(Customer.RagioneSociale)
+            fm.SetCustomerName(Customer.RagioneSociale)
             'Show dialog e aggiungi al documento
             If fm.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                 If Customer.gid = Guid.Empty Then
 
-                    Dim movi As New SessionTicket(fm.wne(), fm.wnf(), fm.wng())
+                    Dim movi As New SessionTicket(fm.GetPoints(), fm.GetDate(), fm.GetMovementKindId())
                     Affiliations.Add(movi)
                     XtraMessageBox.Show("Check-point aggiunti temporaneamente al cliente. Verranno salvati quanto verra salvato il documento.", "Check-point provvisorio", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -513,17 +513,17 @@ Partial Public NotInheritable Class CustomerForm
                         ' A fresh gid is set here because the saved point is looked up again by
                         ' this gid.
                         oggetto.gid = Guid.NewGuid
-                        oggetto.punti = fm.wne()
+                        oggetto.punti = fm.GetPoints()
                         oggetto.cliente = s.GetObjectByKey(Of dati.cliente)(Customer.gid)
                         oggetto.docTes = Nothing
-                        oggetto.dataCreazione = fm.wnf()
+                        oggetto.dataCreazione = fm.GetDate()
                         oggetto.dataUltimaModifica = DateTime.Now
 
                         Dim tm As dati.fidelityTipiMovimento = Nothing
                         ' Any error while fetching the movement type is swallowed. The point is
                         ' then saved with no type.
                         Try
-                            tm = s.GetObjectByKey(Of dati.fidelityTipiMovimento)(fm.wng())
+                            tm = s.GetObjectByKey(Of dati.fidelityTipiMovimento)(fm.GetMovementKindId())
                         Catch
                         End Try
                         oggetto.tipoMovimento = tm

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Adds fidelity points to a customer: points, date and kind of movement (wne, wnf, wng); wnd
+''' Adds fidelity points to a customer: points, date and kind of movement (GetPoints, GetDate, GetMovementKindId); SetCustomerName
 ''' shows the customer's name.
 ''' </summary>
 Public Class LoyaltyPointsForm
@@ -24,22 +24,22 @@ Public Class LoyaltyPointsForm
     End Sub
 
     ''' <summary>Shows the customer's name.</summary>
-    Friend Sub wnd(ByVal customerName As String)
+    Friend Sub SetCustomerName(ByVal customerName As String)
         CustomerLabel.Text = customerName
     End Sub
 
     ''' <summary>The points.</summary>
-    Friend Function wne() As Integer
+    Friend Function GetPoints() As Integer
         Return CInt(If(PointsEdit.EditValue, 0))
     End Function
 
     ''' <summary>The date.</summary>
-    Friend Function wnf() As Date
+    Friend Function GetDate() As Date
         Return CDate(DateEdit.EditValue)
     End Function
 
     ''' <summary>The gid of the kind of movement.</summary>
-    Friend Function wng() As Guid
+    Friend Function GetMovementKindId() As Guid
         Return If(TypeOf KindLookUp.EditValue Is Guid, CType(KindLookUp.EditValue, Guid), Guid.Empty)
     End Function
 End Class
