@@ -50,14 +50,4 @@ Public Class ArticleEditDialog2
     Public Function getNote() As String
         Return NoteEdit.Text
     End Function
-
-    ''' <summary>The chosen rental state.</summary>
-    Public Function jvl() As RentalHelper.RentalStatus
-        Return getStato()
-    End Function
-
-    ''' <summary>The notes.</summary>
-    Public Function jvp() As String
-        Return getNote()
-    End Function
 End Class

@@ -115,9 +115,9 @@ Public NotInheritable Class RentedItemsControl : Inherits DevExpress.XtraEditors
             If ((form.ShowDialog()) = System.Windows.Forms.DialogResult.OK) Then
                 ' The chosen state is narrowed to Short; a value outside -32768 to 32767 throws
                 ' OverflowException before anything is saved.
-                articoloInNoleggioNonNull.stato = CShort(form.jvl())
+                articoloInNoleggioNonNull.stato = CShort(form.getStato())
 
-                articoloInNoleggioNonNull.note = form.jvp()
+                articoloInNoleggioNonNull.note = form.getNote()
                 ' The timestamp is set before Save so it is written together with the new state
                 ' and notes.
                 articoloInNoleggioNonNull.dataUltimaModifica = DateTime.Now
