@@ -25,36 +25,12 @@ Public Class ArticleLotPicker
         ShowLots(article.Session, CriteriaOperator.Parse("idArticolo = ?", article))
     End Sub
 
-    Friend Sub SetItem(ByVal article As CALTEVEX.COM.dati.articolo)
-        SetArticle(article)
-    End Sub
-
-    Friend Sub caricaArticolo(ByVal article As CALTEVEX.COM.dati.articolo)
-        SetArticle(article)
-    End Sub
-
-    Friend Sub vgc(ByVal article As CALTEVEX.COM.dati.articolo)
-        SetArticle(article)
-    End Sub
-
     ''' <summary>With True, OK needs a lot to be chosen.</summary>
     Friend Sub SetLotRequired(ByVal required As Boolean)
         _lotRequired = required
     End Sub
 
-    Friend Sub vgf(ByVal required As Boolean)
-        SetLotRequired(required)
-    End Sub
-
     Friend Function GetSelectedLot() As CALTEVEX.COM.dati.lotto
-        Return lottoArticoloDaScegliere
-    End Function
-
-    Friend Function GetSelectedLotto() As CALTEVEX.COM.dati.lotto
-        Return lottoArticoloDaScegliere
-    End Function
-
-    Friend Function vgd() As CALTEVEX.COM.dati.lotto
         Return lottoArticoloDaScegliere
     End Function
 

@@ -408,19 +408,19 @@ Partial Public NotInheritable Class ArticleStock
 
                     Dim frm As New ArticleLotPicker(ResourceStringResolver.GetString(358640262) & CStr(idDipart))
                     Try
-                        frm.SetItem(allLetti.collegato)
+                        frm.SetArticle(allLetti.collegato)
 
                         If frm.ShowDialog(Startup.GetMainForm()) = DialogResult.OK Then
                             ' Confirming without a lot warns the user and still records the
                             ' movement against the component, without any lot.
-                            If frm.GetSelectedLotto() Is Nothing Then
+                            If frm.GetSelectedLot() Is Nothing Then
                                 XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358640374), allLetti.collegato.idArticolo, allLetti.collegato.descrizione), ResourceStringResolver.GetString(358640165), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                 MovementWriter.RecordMovement(ResourceStringResolver.GetString(358640141), qta * allLetti.qta, String.Format(ResourceStringResolver.GetString(358640245), logRifNote, idDipart), allLetti.collegato, Nothing)
                             Else
 
                                 ' The chosen lot is fetched again in the article's session, so the
                                 ' change happens in the same session as the article.
-                                Dim lCarico As lotto = art.Session.GetObjectByKey(Of lotto)(frm.GetSelectedLotto().gid)
+                                Dim lCarico As lotto = art.Session.GetObjectByKey(Of lotto)(frm.GetSelectedLot().gid)
                                 LotStockService.ApplyStockChange(lCarico, qta * allLetti.qta, segno, String.Format(ResourceStringResolver.GetString(358640209), logRifNote, idDipart), Nothing)
                             End If
                         End If

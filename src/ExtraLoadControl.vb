@@ -510,11 +510,11 @@ Public NotInheritable Class ExtraLoadControl
                     'apro la ricerca per lotto di magazzino
 
                     Using fTemp As New ArticleLotPicker("Cerca lotto")
-                        fTemp.vgc(articolotemp)
-                        fTemp.vgf(False)
+                        fTemp.SetArticle(articolotemp)
+                        fTemp.SetLotRequired(False)
 
                         If fTemp.ShowDialog(Startup.GetMainForm()) = DialogResult.OK Then
-                            Me.lottoSelezionato = Me.DataSession.GetObjectByKey(Of lotto)(fTemp.vgd().gid)
+                            Me.lottoSelezionato = Me.DataSession.GetObjectByKey(Of lotto)(fTemp.GetSelectedLot().gid)
 
                             If Me.lottoSelezionato Is Nothing Then
                                 XtraMessageBox.Show("Documento non trovato", "Ricerca documento fallita", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -303,7 +303,7 @@ Public NotInheritable Class OrderLotsForm
                 ' presenti doppio lotto, scelgo quello in ordine
                 Using sceltaLotto As New ArticleLotPicker(selectedCombinato.gidArticolo, CDate(e.Value), "Articolo presente in più lotti, scegliere quale caricare")
                     If sceltaLotto.ShowDialog(Startup.GetMainForm()) = Windows.Forms.DialogResult.OK Then
-                        xLotto = Me.LotSession.GetObjectByKey(Of lotto)(sceltaLotto.vgd().gid)
+                        xLotto = Me.LotSession.GetObjectByKey(Of lotto)(sceltaLotto.GetSelectedLot().gid)
 
                     Else
                         ' Refusing to pick rejects the edit and keeps the editor open.

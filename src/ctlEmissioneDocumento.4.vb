@@ -50,7 +50,7 @@ Partial Public Class ctlEmissioneDocumento
                 Else
 
                     Using frmLotto = New ArticleLotPicker(ResourceStringResolver.GetString(358740043))
-                        frmLotto.caricaArticolo(a)
+                        frmLotto.SetArticle(a)
                         ' Cancelling the picker adds no line but still returns True; only an
                         ' OK with no lot chosen returns False.
                         If frmLotto.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.OK Then
