@@ -46,8 +46,8 @@ Public NotInheritable Class ArticleCatalogControl
 
 
         ' Column 14 uses the size lookup and column 24 the cup lookup. Both are hidden, along with
-        ' column 17, when xme is false.
-        If Not TagliaService.xme Then
+        ' column 17, when IsSizeManagementEnabled is false.
+        If Not TagliaService.IsSizeManagementEnabled Then
             ArticleColumn14.Visible = False
             ArticleColumn17.Visible = False
             ArticleColumn24.Visible = False

@@ -153,7 +153,7 @@ Partial Public Class ArticleEditForm
             End Using
         End If
 
-        If Not TagliaService.IsEnabled() Then
+        If Not TagliaService.IsSizeManagementEnabled() Then
             ' OnlyInCustomization hides the group on the form but keeps it in layout
             ' customization.
             MainGroup.Visibility = LayoutVisibility.OnlyInCustomization

@@ -88,7 +88,7 @@ Public NotInheritable Class ArticleListControl
     Public Sub onActivate() Implements IActivatable.onActivate
 
         If Me.printForm Is Nothing Then Me.ReleasePrintSession()
-        If Not TagliaService.xme() Then
+        If Not TagliaService.IsSizeManagementEnabled() Then
             Me.SizeColumn.Visible = False
             Me.ColorColumn.Visible = False
             Me.GenderColumn.Visible = False

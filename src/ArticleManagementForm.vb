@@ -139,7 +139,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         GetOrderLines().Reload()
 
         'Imposto la visibilita' delle colonne.
-        If Not TagliaService.xme() Then
+        If Not TagliaService.IsSizeManagementEnabled() Then
             GetColumn28().Visible = False
             GetColumn29().Visible = False
             GetColumn32().Visible = False
@@ -147,7 +147,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         End If
 
         ' This check is independent of the one above, so both groups of columns can end up hidden.
-        If TagliaService.xmg() Then
+        If TagliaService.IsCupManagementEnabled() Then
             GetColumn33().Visible = False
             GetSupplierColumn().Visible = False
         End If

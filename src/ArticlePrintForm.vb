@@ -103,7 +103,7 @@ Public NotInheritable Class ArticlePrintForm
 
     Private Sub Stampa_Articoli_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        If (TagliaService.xme() = False) Then
+        If (TagliaService.IsSizeManagementEnabled() = False) Then
             TenthColumn.Visible = False
             EleventhColumn.Visible = False
         End If

@@ -21,9 +21,9 @@ Public NotInheritable Class ArticleSelectionForm2
         ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
         DirectCast(Me.DataCollection, DevExpress.Xpo.XPBaseCollection).Criteria = ArticleStock.ExcludedOrNotSoldCriteria()
         DirectCast(Me.DataCollection, DevExpress.Xpo.XPBaseCollection).Reload()
-        Me.QuantityColumn.Visible = TagliaService.IsSizeEnabled()
-        Me.LocationColumn.Visible = TagliaService.IsSizeEnabled()
-        Me.CategoryColumn.Visible = TagliaService.IsCategoryEnabled()
+        Me.QuantityColumn.Visible = TagliaService.IsSizeManagementEnabled()
+        Me.LocationColumn.Visible = TagliaService.IsSizeManagementEnabled()
+        Me.CategoryColumn.Visible = TagliaService.IsCupManagementEnabled()
 
     End Sub
     Public Sub New(ByVal collection As DevExpress.Xpo.XPCollection)
@@ -35,8 +35,8 @@ Public NotInheritable Class ArticleSelectionForm2
         'Sets data source for showing rather than criteria to be applied
         _sourceCollection = collection
         Me.GridControl.DataSource = _sourceCollection
-        Me.QuantityColumn.Visible = TagliaService.IsSizeEnabled()
-        Me.LocationColumn.Visible = TagliaService.IsSizeEnabled()
+        Me.QuantityColumn.Visible = TagliaService.IsSizeManagementEnabled()
+        Me.LocationColumn.Visible = TagliaService.IsSizeManagementEnabled()
 
     End Sub
     Public Sub New(ByVal collection As DevExpress.Xpo.XPCollection, ByVal searchText As String)

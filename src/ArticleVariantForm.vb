@@ -47,7 +47,7 @@ Public NotInheritable Class ArticleVariantForm
 
         ' With the cup group hidden the cup list stays empty, so every variant is created without
         ' a cup.
-        If Not TagliaService.IsCoppaEnabled() Then
+        If Not TagliaService.IsCupManagementEnabled() Then
             Me.RightGroup.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
         End If
 

@@ -331,8 +331,8 @@ Partial Public NotInheritable Class ConfigurationForm
 
         ' The value is converted to Short to match the image combo's item values.
         GetImageComboBox3.EditValue = CShort(ArticleStock.GetStockMode)
-        GetCheckBox08.Checked = TagliaService.GetFirstOption
-        GetCheckBox51.Checked = TagliaService.GetSecondOption
+        GetCheckBox08.Checked = TagliaService.IsSizeManagementEnabled
+        GetCheckBox51.Checked = TagliaService.IsCupManagementEnabled
         _currentProfile = SalesDiscounts.LoadDisplayMode
         ' The switch is on for every display mode except barcodeGS1.
         If Me._currentProfile = SalesDiscounts.DisplayMode.barcodeGS1 Then

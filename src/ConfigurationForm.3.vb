@@ -20,9 +20,9 @@ Partial Public NotInheritable Class ConfigurationForm
 
         End Select
 
-        TagliaService.SetPrimaryOption(GetCheckBox08().Checked)
+        TagliaService.SetSizeManagementEnabled(GetCheckBox08().Checked)
 
-        TagliaService.SetSecondaryOption(GetCheckBox51().Checked)
+        TagliaService.SetCupManagementEnabled(GetCheckBox51().Checked)
 
         ' Besides saving the mode, this relabels the first element of the main form's menu tile,
         ' so the menu matches without a restart.

@@ -35,11 +35,11 @@ Public NotInheritable Class InventoryValuationControl
 
         ' Without the first setting, size, colour and cup are hidden. With it but without the
         ' second, only cup is hidden.
-        If Not TagliaService.kAbilitatoRicaricoEScontoPromozionaleNCS_CAS() Then
+        If Not TagliaService.IsSizeManagementEnabled() Then
             Me.SizeColumn.Visible = False
             ColorColumn.Visible = False
             Me.CupColumn.Visible = False
-        ElseIf Not TagliaService.kAbilitatoVisioneColoreEPersonalizzaTTaglie() Then
+        ElseIf Not TagliaService.IsCupManagementEnabled() Then
             Me.CupColumn.Visible = False
         End If
 

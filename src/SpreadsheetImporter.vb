@@ -1492,11 +1492,11 @@ Public NotInheritable Class SpreadsheetImporter
     ''' <summary>
     ''' Stages sizes per size system. A size row needs both a size value and a resolvable size
     ''' system, and an empty or unknown system aborts the whole import. Returns Ignore when
-    ''' TagliaService.xme() is False or no size column is mapped.
+    ''' TagliaService.IsSizeManagementEnabled() is False or no size column is mapped.
     ''' </summary>
     Public Function ImportSizes() As DialogResult
         _ErrMex = String.Empty
-        If TagliaService.xme() = False Then
+        If TagliaService.IsSizeManagementEnabled() = False Then
             Return DialogResult.Ignore
         End If
 
@@ -1668,7 +1668,7 @@ Public NotInheritable Class SpreadsheetImporter
     ''' are skipped; nothing is coloured or collected.
     ''' </summary>
     Public Function ImportColors() As DialogResult
-        If TagliaService.xme() = False Then
+        If TagliaService.IsSizeManagementEnabled() = False Then
             Return DialogResult.Ignore
         End If
 
@@ -1763,10 +1763,10 @@ Public NotInheritable Class SpreadsheetImporter
 #Region "Coppa"
 
     ''' <summary>
-    ''' Same flow as ImportColors, for cups, gated on TagliaService.xmg().
+    ''' Same flow as ImportColors, for cups, gated on TagliaService.IsCupManagementEnabled().
     ''' </summary>
     Public Function ImportCoppe() As DialogResult
-        If TagliaService.xmg() = False Then
+        If TagliaService.IsCupManagementEnabled() = False Then
             Return DialogResult.Ignore
         End If
 

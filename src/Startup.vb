@@ -304,8 +304,8 @@ fnd:
 
                 AppPaths.SetStoredFolder(frm.GetTextValue)
 
-                TagliaService.SetAltFlag(frm.GetAltFlag())
-                TagliaService.SetOptionChecked(frm.IsOptionChecked())
+                TagliaService.SetSizeManagementEnabled(frm.GetAltFlag())
+                TagliaService.SetCupManagementEnabled(frm.IsOptionChecked())
 
                 licenseKind = frm.GetSelectedKind()
 

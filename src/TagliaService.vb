@@ -175,61 +175,19 @@ Public NotInheritable Class TagliaService
         Return ValueStore.LoadBool(key, defaultValue)
     End Function
     ' Size management: the first option of the configuration and of the setup wizard.
-    Friend Shared Function GetFirstOption() As Boolean
+    Friend Shared Function IsSizeManagementEnabled() As Boolean
         Return Flag("gestioneTaglie", False)
     End Function
-    Friend Shared Sub SetPrimaryOption(ByVal value As Boolean)
+    Friend Shared Sub SetSizeManagementEnabled(ByVal value As Boolean)
         ValueStore.SaveBool("gestioneTaglie", value)
     End Sub
-    Friend Shared Sub SetAltFlag(ByVal value As Boolean)
-        SetPrimaryOption(value)
-    End Sub
     ' Cup management: the second option.
-    Friend Shared Function GetSecondOption() As Boolean
+    Friend Shared Function IsCupManagementEnabled() As Boolean
         Return Flag("gestioneCoppe", False)
     End Function
-    Friend Shared Sub SetSecondaryOption(ByVal value As Boolean)
+    Friend Shared Sub SetCupManagementEnabled(ByVal value As Boolean)
         ValueStore.SaveBool("gestioneCoppe", value)
     End Sub
-    Friend Shared Sub SetOptionChecked(ByVal value As Boolean)
-        SetSecondaryOption(value)
-    End Sub
-    Friend Shared Function xme() As Boolean
-        Return GetFirstOption()
-    End Function
-    Friend Shared Function IsEnabled() As Boolean
-        Return GetFirstOption()
-    End Function
-    Friend Shared Function IsSizeEnabled() As Boolean
-        Return GetFirstOption()
-    End Function
-    Friend Shared Function IsSizeManagementEnabled() As Boolean
-        Return GetFirstOption()
-    End Function
-    Friend Shared Function IsAbbigliamento() As Boolean
-        Return GetFirstOption()
-    End Function
-    Friend Shared Function kAbilitatoRicaricoEScontoPromozionaleNCS_CAS() As Boolean
-        Return GetFirstOption()
-    End Function
-    Friend Shared Function xmg() As Boolean
-        Return GetSecondOption()
-    End Function
-    Friend Shared Function IsCupManagementEnabled() As Boolean
-        Return GetSecondOption()
-    End Function
-    Friend Shared Function IsCoppaEnabled() As Boolean
-        Return GetSecondOption()
-    End Function
-    Friend Shared Function IsCategoryEnabled() As Boolean
-        Return GetSecondOption()
-    End Function
-    Friend Shared Function IsVarianteNegozio() As Boolean
-        Return GetSecondOption()
-    End Function
-    Friend Shared Function kAbilitatoVisioneColoreEPersonalizzaTTaglie() As Boolean
-        Return GetSecondOption()
-    End Function
     Friend Shared Function GetShowHierarchy() As Boolean
         Return Flag("mostraGerarchiaTaglie", False)
     End Function

@@ -45,7 +45,7 @@ Public Class frmDashMovimentatoArticoli
                             .descrizione = item.idArticolo.descrizione
                             ' Size, colour, cup and gender are filled only for clothing shops, and
                             ' any missing reference stays unset.
-                            If TagliaService.IsAbbigliamento() Then
+                            If TagliaService.IsSizeManagementEnabled() Then
                                 If Not item.idArticolo.taglia Is Nothing Then
                                     .taglia = item.idArticolo.taglia.descrizione
                                 End If
@@ -110,8 +110,8 @@ Public Class frmDashMovimentatoArticoli
         ' The layout depends on the shop type; all three must stay embedded under these exact
         ' names.
         Dim fileName = "caltevex.com.reportistica.acquistatoMAN.xml"
-        If TagliaService.IsAbbigliamento() Then
-            If TagliaService.IsVarianteNegozio() Then
+        If TagliaService.IsSizeManagementEnabled() Then
+            If TagliaService.IsCupManagementEnabled() Then
                 fileName = "caltevex.com.reportistica.acquistatoMAN.shoppingWithMe.xml"
             Else
                 fileName = "caltevex.com.reportistica.acquistatoManZenvirio.xml"

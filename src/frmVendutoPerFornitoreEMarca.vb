@@ -20,9 +20,9 @@ Public Class frmVendutoPerFornitoreEMarca
         ' The default period runs from the first of January of this year to today.
         Me.StartDate.EditValue = New Date(Today.Year, 1, 1)
         Me.EndDate.EditValue = Today
-        Me.SixthDataColumn.Visible = Global.CaltevexCom.TagliaService.xme()
-        Me.FifthDataColumn.Visible = Global.CaltevexCom.TagliaService.xme()
-        Me.SeventhDataColumn.Visible = Global.CaltevexCom.TagliaService.xmg()
+        Me.SixthDataColumn.Visible = Global.CaltevexCom.TagliaService.IsSizeManagementEnabled()
+        Me.FifthDataColumn.Visible = Global.CaltevexCom.TagliaService.IsSizeManagementEnabled()
+        Me.SeventhDataColumn.Visible = Global.CaltevexCom.TagliaService.IsCupManagementEnabled()
         Me.resetSQL()
     End Sub
 
