@@ -1256,7 +1256,7 @@ Partial Public NotInheritable Class ArticleStock
 
         If art.taglia IsNot Nothing Then
             If art.taglia.rid = Guid.Empty Then
-                risCast = TagliaService.SyncTaglia(art.taglia)
+                risCast = TagliaService.syncTaglieOne(art.taglia)
                 If isforzaUpdate AndAlso risCast.idWC <= 0 Then
                     Startup.WriteLogWithResult(ResourceStringResolver.GetString(358653449), clsWLog.LogLevel.Warning)
                     Return risCast

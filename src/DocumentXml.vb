@@ -354,7 +354,7 @@ Public NotInheritable Class FamilyPublisher
                 End If
                 If article.taglia IsNot Nothing Then sizes.Add(article.taglia.descrizione)
                 If article.taglia IsNot Nothing AndAlso article.taglia.rid = Guid.Empty Then
-                    result = TagliaService.xmi(article.taglia)
+                    result = TagliaService.syncTaglieOne(article.taglia)
                     If requireWebId AndAlso result.idWC <= 0 Then
                         Startup.WriteLogWithResult("Ho appena creato un nuovo anagrafico sul server ma è necessaria una sincronizzazione per procedere", clsWLog.LogLevel.Errore)
                         Return result

@@ -284,7 +284,7 @@ Public Class SizeForm
             ' are reported and logged instead of being shown as a dialog.
             Startup.ShowLogWindow()
             Try
-                TagliaService.xmi(dato)
+                TagliaService.syncTaglieOne(dato)
                 ' The object is refreshed from the database after the reload.
                 dato.Session.Reload(dato)
             Catch ex As Exception

@@ -226,11 +226,5 @@ Public NotInheritable Class TagliaService
     Friend Shared Function GetNextSortOrder(ByVal sistema As Object) As Integer
         Return nextID(CType(sistema, Guid))
     End Function
-    Friend Shared Function xmi(ByVal curObj As taglia) As CaltevexCom.clsRisultatoOperazione
-        Return syncTaglieOne(curObj)
-    End Function
-    Friend Shared Function SyncTaglia(ByVal curObj As taglia) As CaltevexCom.clsRisultatoOperazione
-        Return syncTaglieOne(curObj)
-    End Function
 
 End Class
