@@ -20,7 +20,7 @@ Partial Public NotInheritable Class DocumentsUserControl
         ' The role check applies only when LoadFlag is set and the role is not noInstall.
         ' Otherwise deletion is not gated here.
         If LabelCatalog.LoadFlag() AndAlso Startup.GetCurrentDocument().GetRole() <> LabelCatalog.UserRole.noInstall Then
-            If Not LabelCatalog.CanUseLegacyMode(Startup.GetCurrentDocument().GetRoles()) Then
+            If Not LabelCatalog.CanUseLegacyMode(Startup.GetCurrentDocument().GetPermissions()) Then
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358760443), ResourceStringResolver.GetString(358760248), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If

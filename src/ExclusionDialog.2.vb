@@ -58,7 +58,7 @@ Partial Public NotInheritable Class ExclusionDialog
     ''' those matching an existing record are turned off.
     ''' </summary>
     Private Sub ResetToggles(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim records = _context.GetRecords()
+        Dim records = _context.GetPermissions()
         For Each record In records
             ' Only direct children of the layout control are searched, matched by Tag against the
             ' record's field name.

@@ -209,7 +209,8 @@ Public NotInheritable Class PermissionStore
 
    End Function
 
-   Friend Function GetPrimaryRecords() As List(Of ModuleMessage)
+   ''' <summary>The hidden tiles of the main window.</summary>
+   Friend Function GetHiddenTiles() As List(Of ModuleMessage)
 
       Dim result As List(Of ModuleMessage) = (From singola As ModuleMessage In Me.carte Where singola.GetSeverity() = ModuleMessage.Severity.Info).ToList
 
@@ -257,11 +258,7 @@ Public NotInheritable Class PermissionStore
       gid = value
    End Sub
 
-   Friend Function GetCategory() As LabelCatalog.UserRole
-      Return fnegTipo
-   End Function
-
-   Friend Sub SetCategory(ByVal value As LabelCatalog.UserRole)
+   Friend Sub SetRole(ByVal value As LabelCatalog.UserRole)
       fnegTipo = value
    End Sub
 
@@ -273,45 +270,12 @@ Public NotInheritable Class PermissionStore
       colore = value
    End Sub
 
-   Public Function GetRecords() As System.Collections.Generic.List(Of ModuleMessage)
-      Return carte
-   End Function
-
    ''' <summary>The denied items that the permission checks of LabelCatalog look through.</summary>
-   Friend Function GetRoles() As List(Of ModuleMessage)
-      Return carte
-   End Function
-
-   Friend Function GetLabelList() As List(Of ModuleMessage)
-      Return carte
-   End Function
-
-   Friend Function GetPermissionList() As List(Of ModuleMessage)
-      Return carte
-   End Function
-
    Friend Function GetPermissions() As List(Of ModuleMessage)
       Return carte
    End Function
 
-   Friend Function xln() As List(Of ModuleMessage)
-      Return carte
-   End Function
-
-   Friend Function DB_UID() As List(Of ModuleMessage)
-      Return carte
-   End Function
-
-   ''' <summary>The hidden tiles of the main window.</summary>
-   Friend Function xla() As List(Of ModuleMessage)
-      Return GetPrimaryRecords()
-   End Function
-
    Friend Function GetRole() As LabelCatalog.UserRole
-      Return fnegTipo
-   End Function
-
-   Friend Function xlj() As LabelCatalog.UserRole
       Return fnegTipo
    End Function
 

@@ -56,7 +56,7 @@ Public NotInheritable Class StaffListForm
         Me.StaffCollection.Reload()
         If Startup.GetCurrentDocument() Is Nothing = False Then
             If LabelCatalog.LoadFlag() Then
-                If Startup.GetCurrentDocument().GetCategory() <> LabelCatalog.UserRole.AMMINISTRAZIONE_SISTEMA Then
+                If Startup.GetCurrentDocument().GetRole() <> LabelCatalog.UserRole.AMMINISTRAZIONE_SISTEMA Then
                     ' For non-admin users, only rows whose gid differs from the current document's
                     ' owner id are kept, and three toolbar buttons are disabled.
                     Me.StaffCollection.Filter = dd.Filtering.CriteriaOperator.Parse("gid <> ?", Startup.GetCurrentDocument().GetOwnerId())
