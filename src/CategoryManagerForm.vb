@@ -193,7 +193,7 @@ Partial Public NotInheritable Class CategoryManagerForm
 
     End Sub
 
-    Private Sub lcl(ByVal v As Boolean) Handles TopPanel.CheckedChanged
+    Private Sub SetGridReadOnly(ByVal v As Boolean) Handles TopPanel.CheckedChanged
         MainView.OptionsBehavior.ReadOnly = v
     End Sub
 
@@ -201,7 +201,7 @@ Partial Public NotInheritable Class CategoryManagerForm
     ''' Runs when the column customization form closes. It rechecks the licence on every close
     ''' instead of using the state cached in the constructor.
     ''' </summary>
-    Private Sub rsv(ByVal s As Object, ByVal e As EventArgs)
+    Private Sub SaveGridLayoutOnHide(ByVal s As Object, ByVal e As EventArgs)
         Dim stato As LicenseStatus = LicenseStatus.Invalid
 
         Try
@@ -221,15 +221,15 @@ Partial Public NotInheritable Class CategoryManagerForm
 
         ' The handler is detached only after the layout is saved.
         MainView.SaveLayoutToRegistry(AppPaths.BuildTitle(_layoutKey))
-        RemoveHandler MainView.HideCustomizationForm, AddressOf rsv
+        RemoveHandler MainView.HideCustomizationForm, AddressOf SaveGridLayoutOnHide
     End Sub
 
 
     Private Sub step5dissect() Handles TopPanel.FlyoutCancelled
         MainView.ShowCustomization()
-        ' Attached after the form opens, so closing it triggers rsv.
-        RemoveHandler MainView.HideCustomizationForm, AddressOf rsv
-        AddHandler MainView.HideCustomizationForm, AddressOf rsv
+        ' Attached after the form opens, so closing it triggers SaveGridLayoutOnHide.
+        RemoveHandler MainView.HideCustomizationForm, AddressOf SaveGridLayoutOnHide
+        AddHandler MainView.HideCustomizationForm, AddressOf SaveGridLayoutOnHide
     End Sub
 
     ''' <summary>
