@@ -295,14 +295,14 @@ Public NotInheritable Class SpreadsheetImporter
         ' _IDvaluation is the starting ID for the dialog; it is -1 when none was computed.
         Using XDLG As New ProducerDialog(_IDvaluation)
 
-            XDLG.uhk(_ProdColl)
+            XDLG.BindProducers(_ProdColl)
 
             Dim dlgRes As DialogResult = XDLG.ShowDialog(_Owner)
             ' _ErrMex and _ErrProd take what the dialog reports; _ErrProd feeds the Produttori
             ' line of BuildSummary.
-            _ErrMex = XDLG.uhn()
+            _ErrMex = XDLG.GetResultMessage()
 
-            _ErrProd = XDLG.uho()
+            _ErrProd = XDLG.GetImportedCount()
             Return dlgRes
         End Using
 
@@ -1316,10 +1316,10 @@ Public NotInheritable Class SpreadsheetImporter
         ' message is not copied to _ErrMex.
         Using XDLG As New ArticleDialog()
 
-            XDLG.tzz(_ArtColl)
+            XDLG.BindArticles(_ArtColl)
             Dim dlgRes As DialogResult = XDLG.ShowDialog(_Owner)
 
-            _ErrArt = XDLG.uae()
+            _ErrArt = XDLG.GetImportedCount()
             Return dlgRes
         End Using
     End Function
@@ -1492,11 +1492,11 @@ Public NotInheritable Class SpreadsheetImporter
     ''' <summary>
     ''' Stages sizes per size system. A size row needs both a size value and a resolvable size
     ''' system, and an empty or unknown system aborts the whole import. Returns Ignore when
-    ''' TagliaService.xme() is False or no size column is mapped.
+    ''' TagliaService.IsSizeManagementEnabled() is False or no size column is mapped.
     ''' </summary>
     Public Function ImportSizes() As DialogResult
         _ErrMex = String.Empty
-        If TagliaService.xme() = False Then
+        If TagliaService.IsSizeManagementEnabled() = False Then
             Return DialogResult.Ignore
         End If
 
@@ -1668,7 +1668,7 @@ Public NotInheritable Class SpreadsheetImporter
     ''' are skipped; nothing is coloured or collected.
     ''' </summary>
     Public Function ImportColors() As DialogResult
-        If TagliaService.xme() = False Then
+        If TagliaService.IsSizeManagementEnabled() = False Then
             Return DialogResult.Ignore
         End If
 
@@ -1763,10 +1763,10 @@ Public NotInheritable Class SpreadsheetImporter
 #Region "Coppa"
 
     ''' <summary>
-    ''' Same flow as ImportColors, for cups, gated on TagliaService.xmg().
+    ''' Same flow as ImportColors, for cups, gated on TagliaService.IsCupManagementEnabled().
     ''' </summary>
     Public Function ImportCoppe() As DialogResult
-        If TagliaService.xmg() = False Then
+        If TagliaService.IsCupManagementEnabled() = False Then
             Return DialogResult.Ignore
         End If
 
