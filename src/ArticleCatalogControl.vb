@@ -91,7 +91,7 @@ Public NotInheritable Class ArticleCatalogControl
         Dim rows() As Integer = GridView.GetSelectedRows
         Dim lastIndex As Integer = GridView.SelectedRowsCount - 1
         ' Paired with the call in Finally, so it is undone even when an article fails.
-        Startup.GetMainForm().sbi()
+        Startup.GetMainForm().ShowWaitForm()
         Try
             Dim article As CALTEVEX.COM.dati.articolo
             ' An exception stops the loop. Articles already handled stay published, and the
@@ -115,7 +115,7 @@ Public NotInheritable Class ArticleCatalogControl
         End If
         Dim rows() As Integer = GridView.GetSelectedRows
         Dim lastIndex As Integer = GridView.SelectedRowsCount - 1
-        Startup.GetMainForm().sbi()
+        Startup.GetMainForm().ShowWaitForm()
         Try
             Dim article As CALTEVEX.COM.dati.articolo
             For i As Integer = 0 To lastIndex

@@ -119,7 +119,7 @@ Public NotInheritable Class ArticlePriceForm
 
         Dim MAXINDEX As Integer = Me.ArticleGridView.SelectedRowsCount - 1
 
-        Startup.GetMainForm().SplashScreenIniziale()
+        Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().SplashScreenSetCaption(ResourceStringResolver.GetString(358883869))
         Startup.GetMainForm().SplashScreenSetDescription(ResourceStringResolver.GetString(358883956))
         If Startup.GetCurrentPriceList() Is Nothing Then

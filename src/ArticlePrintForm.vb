@@ -282,7 +282,7 @@ Public NotInheritable Class ArticlePrintForm
             Using r As New ReportPrintTool(report)
 
                 report.PrintingSystem.ShowMarginsWarning = False
-                Startup.GetMainForm().sbi()
+                Startup.GetMainForm().ShowWaitForm()
 
 
                 'INIZIO DISEGNO
@@ -310,7 +310,7 @@ Public NotInheritable Class ArticlePrintForm
             report.ReportPrintOptions.BlankDetailCount = CInt(BlankCountEdit.EditValue)
 
             Using r As New ReportPrintTool(report)
-                Startup.GetMainForm().sbi()
+                Startup.GetMainForm().ShowWaitForm()
 
                 'INIZIO DISEGNO
                 AddHandler r.PreviewRibbonForm.Shown, AddressOf DrawInProgress_End

@@ -226,7 +226,7 @@ Public NotInheritable Class ArticleVariantForm
         Dim currentTaglia As taglia
 
         'preparo la barra dello stato
-        Startup.GetMainForm().BeginStatus()
+        Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().SetStatusTitle("inserimento articoli varianti")
 
         'isolo e inizializzo la sessione

@@ -266,7 +266,7 @@ Public NotInheritable Class BankListForm
             DevExpress.XtraEditors.XtraMessageBox.Show("selezione sul programma di fattura", "operazione non valida", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If
-        Startup.GetMainForm().ShowWaitPanel()
+        Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().SetWaitCaption("invio della banca al programma di fattura")
         Startup.GetMainForm().SetWaitDescription("Onorevole negoziante,<br/>" & _
                 "stiamo trasmettendo le informazioni della banca selezionata al nostro programma di fattura. Attendere e verificare gli esiti.<br/>" & _

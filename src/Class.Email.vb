@@ -102,7 +102,7 @@ Public NotInheritable Class MailDialogHelper2
 
                         Dim success As Boolean
 
-                        Startup.GetMainForm().BeginWait()
+                        Startup.GetMainForm().ShowWaitForm()
                         Startup.GetMainForm().SetWaitText(ResourceStringResolver.GetString(358661969))
                         Dim builder As New RichEditEmailBuilder([oF].getMemo(), emailMsg)
                         builder.BuildMessage()

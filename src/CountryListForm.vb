@@ -294,7 +294,7 @@ Public Class CountryListForm
         If objCorrente Is Nothing Then
             XtraMessageBox.Show("Selezionare un elemento della lista" & vbCrLf & "e premere nuovamente il pulsante", "Esportazione", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         Else
-            Startup.GetMainForm().sbi()
+            Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().sbk("Esportazione...")
             Startup.GetMainForm().sbl("Preparazione del comando da inviare...")
             Try
@@ -309,7 +309,7 @@ Public Class CountryListForm
                 log_ex.SetDetails(risultatoComando)
                 log_ex.ShowErrorDialog(True)
             Finally
-                ' This runs on success and on failure, after sbi was called at the start of the
+                ' This runs on success and on failure, after ShowWaitForm was called at the start of the
                 ' export.
                 Startup.GetMainForm().sbj()
             End Try

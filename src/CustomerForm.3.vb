@@ -420,7 +420,7 @@ Partial Public NotInheritable Class CustomerForm
             End Try
 
             Using pt As New ReportPrintTool(r)
-                Startup.GetMainForm().sbi()
+                Startup.GetMainForm().ShowWaitForm()
 
                 ' Attached to the preview's Shown event, with the main form as its target.
                 Dim xx As New CustomerForm.PreviewHandler

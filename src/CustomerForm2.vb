@@ -405,7 +405,7 @@ Public NotInheritable Class CustomerForm2
         If item Is Nothing Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358732121), ResourceStringResolver.GetString(358731920), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
-            Startup.GetMainForm().sbi()
+            Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358981952))
             Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358981806))
             Try

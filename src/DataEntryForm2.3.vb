@@ -305,7 +305,7 @@ Partial Public NotInheritable Class DataEntryForm2
             _headerData = DocumentBuilder.DialogAction.SaveAndPrint
         End If
 
-        Startup.GetMainForm().Busy()
+        Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().showInfo("Salvataggio in corso")
 
         Dim dep_Manager As New DocumentBuilder(Me.formSession)

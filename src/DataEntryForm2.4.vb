@@ -133,7 +133,7 @@ Partial Public NotInheritable Class DataEntryForm2
                     Me._documentType = paymentDialog.GetDocumentType()
                     Me._paymentType = paymentDialog.GetPaymentMethod()
                 Else
-                    Startup.GetMainForm().sbi()
+                    Startup.GetMainForm().ShowWaitForm()
                     Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358765314))
                     Dim workflow As New QuoteWorkflow
                     workflow.ConfirmQuote(Me._savedDocument, paymentDialog.GetAmount(), paymentDialog.GetVatCodeId(), paymentDialog.GetDepartmentId(), paymentDialog.GetDocumentType(), paymentDialog.GetPaymentMethod())

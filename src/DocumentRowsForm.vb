@@ -324,7 +324,7 @@ Public NotInheritable Class DocumentRowsForm
             oTool = New ReportPrintTool(oReport)
             Try
                 oReport.PrintingSystem.ShowMarginsWarning = False
-                Startup.GetMainForm().BeginModalPreview()
+                Startup.GetMainForm().ShowWaitForm()
                 ' Attach the handler before ShowRibbonPreviewDialog, because that call blocks
                 ' until the preview closes. The modal state begun above therefore ends when the
                 ' preview is shown, not when it closes.

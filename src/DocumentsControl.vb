@@ -526,8 +526,8 @@ Public NotInheritable Class DocumentsControl
             Return
         End If
 
-        ' sbi here is paired with sbj after both dialogs are disposed.
-        Startup.GetMainForm().sbi()
+        ' ShowWaitForm here is paired with sbj after both dialogs are disposed.
+        Startup.GetMainForm().ShowWaitForm()
 
         Dim TmpFile As String = String.Empty
         Using dlg As New DocumentIssueForm(curr_doc.gid, DocumentBuilder.yjm(curr_doc.tipoDoc), curr_doc.idCliente.gid)
@@ -655,7 +655,7 @@ Public NotInheritable Class DocumentsControl
             Return
         End If
 
-        Startup.GetMainForm().sbi()
+        Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().sbk(ResourceStringResolver.GetString(359000537))
 
         Dim nomeFile As String = String.Format(ResourceStringResolver.GetString(359000377), curr_doc.numDoc, curr_doc.dataDoc)

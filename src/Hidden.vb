@@ -122,7 +122,7 @@ Public NotInheritable Class AppHelpers
                     If AppPaths.IsDebugMode() Then Debugger.Break()
                 End Try
                 Using pt As New DevExpress.XtraReports.UI.ReportPrintTool(rpt)
-                    Startup.GetMainForm().sbi()
+                    Startup.GetMainForm().ShowWaitForm()
                     pt.Print(GetPrinterName())
                     Startup.GetMainForm().sbj()
                 End Using

@@ -396,30 +396,6 @@ Partial Public NotInheritable Class MainForm2
     End Function
 
     ' The other screens reach the wait form under these names.
-    Friend Sub sbi()
-        ShowWaitForm()
-    End Sub
-    Friend Sub ShowWaitPanel()
-        ShowWaitForm()
-    End Sub
-    Friend Sub BeginModalPreview()
-        ShowWaitForm()
-    End Sub
-    Friend Sub BeginStatus()
-        ShowWaitForm()
-    End Sub
-    Friend Sub BeginWait()
-        ShowWaitForm()
-    End Sub
-    Friend Sub SplashScreenIniziale()
-        ShowWaitForm()
-    End Sub
-    Friend Sub Busy()
-        ShowWaitForm()
-    End Sub
-    Friend Sub StartLongOperation()
-        ShowWaitForm()
-    End Sub
     Friend Sub CloseLogWindow()
         CloseWaitForm()
     End Sub

@@ -47,7 +47,7 @@ Public NotInheritable Class OrderManagerControl
 
     Private Sub btnScarica_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnScarica.Click
 
-        Startup.GetMainForm().sbi()
+        Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().sbk("Download e aggiorna ordini")
 
         Dim orderIDs As List(Of Guid)
@@ -88,7 +88,7 @@ Public NotInheritable Class OrderManagerControl
                         Startup.GetMainForm().sbj()
                         Dim l As New ErrorReporter("errore durante la decodifica dell'ordine ID: " & oid.ToString, ex, "errore durante la decodifica dell'ordine web")
                         l.ShowErrorDialog(True)
-                        Startup.GetMainForm().sbi()
+                        Startup.GetMainForm().ShowWaitForm()
                     End Try
                 Next
                 ' Orders are written through the separate session su, so the grid's collection
@@ -137,7 +137,7 @@ Public NotInheritable Class OrderManagerControl
             If XtraMessageBox.Show("impossibile segnare come 'PAGATO' un ordine che non è ancora completo." & vbNewLine & " completare l'ordine e riprovare.", "ordine non completo!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
         End If
 
-        Startup.GetMainForm().sbi()
+        Startup.GetMainForm().ShowWaitForm()
 
         Startup.GetMainForm().sbk("aggiorno ordine")
 

@@ -251,7 +251,7 @@ Public NotInheritable Class PaymentTypesForm
         If GridControl1.IsPrintingAvailable Then GridControl1.ShowRibbonPrintPreview()
     End Sub
     ''' <summary>
-    ''' Syncs the focused record. The status bar opened by sbi is always closed by sbj in Finally.
+    ''' Syncs the focused record. The status bar opened by ShowWaitForm is always closed by sbj in Finally.
     ''' The raw JSON goes into the error details and stays empty if the sync call itself failed.
     ''' </summary>
     Private Sub tstS() Handles TopPanel.SixthButtonClicked
@@ -261,7 +261,7 @@ Public NotInheritable Class PaymentTypesForm
             XtraMessageBox.Show(ResourceStringResolver.GetString(358732121), ResourceStringResolver.GetString(358731920), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
             Return
         Else
-            Startup.GetMainForm().sbi()
+            Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358981952))
             Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358981806))
             Dim risultato As CaltevexCom.clsRisultatoOperazione

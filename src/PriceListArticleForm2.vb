@@ -306,7 +306,7 @@ Public NotInheritable Class PriceListArticleForm2
 
             If XtraMessageBox.Show(message, "[ CONFIRM ]", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Return
 
-            Startup.GetMainForm().sbi()
+            Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().sbk("Removal in progress ...")
             ' Grid repainting stays suspended for the whole loop. The Finally always ends it and
             ' calls sbj, even when a delete throws.

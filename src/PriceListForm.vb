@@ -178,7 +178,7 @@ Public NotInheritable Class PriceListForm
                     ' The new list is already saved here, so a failure while copying articles
                     ' leaves that list in place.
                     Try
-                        Startup.GetMainForm().sbi()
+                        Startup.GetMainForm().ShowWaitForm()
                         Startup.GetMainForm().sbk("Attendere prego...aggiornamento listini in corso...")
                         For Each rc As listinoArticolo In a.listinoArticoli
                             i += 1
@@ -192,7 +192,7 @@ Public NotInheritable Class PriceListForm
                         Dim lt_ As New ErrorReporter("GME_DL", ex, "Errore")
                         lt_.ShowErrorDialog(True)
                     Finally
-                        ' sbj runs whether the copy succeeds or fails, matching the sbi call
+                        ' sbj runs whether the copy succeeds or fails, matching the ShowWaitForm call
                         ' before the loop.
                         Startup.GetMainForm().sbj()
                     End Try

@@ -136,7 +136,7 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
             rowCount = usedRange.RowCount()
             Dim ambiguousCount As Integer
             ambiguousCount = 0
-            Startup.GetMainForm().sbi()
+            Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358625656))
             ' Row 0 is the header row, so data starts at index 1; x stays the zero-based sheet row
             ' index used for every entry.

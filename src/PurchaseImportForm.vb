@@ -202,7 +202,7 @@ Public NotInheritable Class PurchaseImportForm
             Dim rc As DevExpress.Spreadsheet.Range = Spreadsheet.ActiveWorksheet.GetUsedRange()
             Dim rowc As Integer = rc.RowCount
 
-            Startup.GetMainForm().sbi()
+            Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().sbk("Caricamento giacenze")
 
             ' Starts at 1 because row 0 holds the headers that became the column choices.
@@ -359,7 +359,7 @@ Public NotInheritable Class PurchaseImportForm
             ' Totals are recomputed only when the lot feature is licensed, the same condition that
             ' shows the lot and expiry selectors.
             If LicenseManager.HasFeature1() Then
-                Startup.GetMainForm().sbi()
+                Startup.GetMainForm().ShowWaitForm()
                 Startup.GetMainForm().sbk("Controllo codici")
                 Try
                     RefreshArticleTotals()
@@ -559,7 +559,7 @@ Public NotInheritable Class PurchaseImportForm
         End Using
         If String.IsNullOrEmpty(xmlFileName) Then Return
         If XtraMessageBox.Show("Continuare? ", "Conferma", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Return
-        Startup.GetMainForm().sbi()
+        Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().sbk("CConferma ordine")
         Startup.GetMainForm().sbl("Lreview document")
         Dim doo As New System.Xml.XmlDocument()
@@ -568,7 +568,7 @@ Public NotInheritable Class PurchaseImportForm
         Try
             doo.Load(xmlFileName)
         Catch ex As Exception
-            ' sbj is called before returning so the sbi above is matched on this exit too.
+            ' sbj is called before returning so the ShowWaitForm above is matched on this exit too.
             Startup.GetMainForm().sbj()
             Dim cz As New ErrorReporter("Nome File", ex, "")
             cz.ShowErrorDialog(True)

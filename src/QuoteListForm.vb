@@ -122,7 +122,7 @@ Partial Class QuoteListForm
             XtraMessageBox.Show(ResourceStringResolver.GetString(359014026), ResourceStringResolver.GetString(359014083), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
-        Startup.GetMainForm().sbi()
+        Startup.GetMainForm().ShowWaitForm()
         filePath = String.Empty
         maschera = New DocumentIssueForm(preventivo.gid, DocumentBuilder.eTipoDocumento.PREVENTIVO, preventivo.idCliente.gid)
         Try

@@ -63,7 +63,7 @@ Public NotInheritable Class SetupWizardForm2
         ' The file is checked again here, and DialogResult becomes OK only if it still exists.
         If checValidFile() Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
-            Startup.GetMainForm().sbi()
+            Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().sbk("db_locazione_file_locazione_database_file_locazionexml")
         Else
             XtraMessageBox.Show("gui_errore_file_locazione_non_selezionato", "gui_errore_file_locazione_non_selezionato_titolo", MessageBoxButtons.OK, MessageBoxIcon.Error)

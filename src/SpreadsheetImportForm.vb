@@ -136,7 +136,7 @@ Public NotInheritable Class SpreadsheetImportForm
 		Next
 		Dim importatore As New ClientImporter(Me.Spreadsheet, Me.Maps, Me)
 		Try
-			Startup.GetMainForm().sbi()
+			Startup.GetMainForm().ShowWaitForm()
 			Startup.GetMainForm().sbk("Sto leggendo il file")
 			importatore.Import()
 		Catch ex As Exception

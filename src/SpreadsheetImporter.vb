@@ -540,7 +540,7 @@ Public NotInheritable Class SpreadsheetImporter
 
         ' The count includes the header row.
         If nRowTot > 200 Then
-            Startup.GetMainForm().sbi()
+            Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().sbk("Attenzione! Il file xls contiene un elevato numero di articoli e la procedura di import potrebbe richiedere molto molto tempo! Attendere prego!")
         End If
 
@@ -1124,7 +1124,7 @@ Public NotInheritable Class SpreadsheetImporter
                 If XtraMessageBox.Show(strrmex, "???", MessageBoxButtons.YesNo, MessageBoxIcon.Error) = DialogResult.No Then
                     Return DialogResult.Abort
                 End If
-                Startup.GetMainForm().sbi()
+                Startup.GetMainForm().ShowWaitForm()
                 '==========================================================================
             Else
                 ' Till department is optional; when not found the article keeps its defaults.

@@ -412,7 +412,7 @@ Public NotInheritable Class SupplierPriceImportForm
                 End If
             End If
 
-            Startup.GetMainForm().sbi()
+            Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358763785))
             '
             ' ciclo analizza codici presenti all'interno del file
@@ -475,7 +475,7 @@ Public NotInheritable Class SupplierPriceImportForm
                     'arriva subito al punto in cui deve correggere 
                     Startup.GetMainForm().sbj()
                     DevExpress.XtraEditors.XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358763710), supplierCode, ResourceStringResolver.GetString(358635765)), ResourceStringResolver.GetString(358763733), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    Startup.GetMainForm().sbi()
+                    Startup.GetMainForm().ShowWaitForm()
                     Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358763785))
                 Else
                     'ottiene l'articolo
@@ -647,7 +647,7 @@ Public NotInheritable Class SupplierPriceImportForm
                         'ora aggiungi le righe 
                         Dim targetIndex As Integer = 1
 
-                        Startup.GetMainForm().sbi()
+                        Startup.GetMainForm().ShowWaitForm()
                         Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358763455))
 
                         ' Unmatched rows are written one after another from row 1, in the order

@@ -21,7 +21,7 @@ Public Class frmReportIVAMensile
                 End If
                 ' Started only after the empty check, so the early exit never leaves it running.
                 ' pt_shw ends it once the preview window is shown.
-                Startup.GetMainForm().StartLongOperation()
+                Startup.GetMainForm().ShowWaitForm()
                 Using col1 = New DevExpress.Xpo.XPCollection(Of CALTEVEX.COM.dati.docRig)(ses)
                     ' Without this the collection would load every docRig row from the database;
                     ' it must hold only the rows added below.

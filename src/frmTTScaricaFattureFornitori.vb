@@ -66,7 +66,7 @@ Public Class frmTTScaricaFattureFornitori
         ' Estrae eventuali errori
         Dim err As String = String.Empty
         Try
-            Startup.GetMainForm().sbi()
+            Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().sbk("Scarico file....")
             Startup.GetMainForm().sbl("Scarico il file xml...")
             ' The returned text is the JSON payload, despite the variable name. Empty or
@@ -143,7 +143,7 @@ Public Class frmTTScaricaFattureFornitori
                         Dim lex As New ErrorReporter("Attenzione!", ex, "Nome file non valido")
                         lex.SetDetails($"{UpdateService.GetStoragePath()}\{sv3.GetFileName()}")
                         lex.ShowErrorDialog(True)
-                        Startup.GetMainForm().sbi()
+                        Startup.GetMainForm().ShowWaitForm()
                     End Try
 
                     'Controlla se è  da importare
@@ -168,7 +168,7 @@ Public Class frmTTScaricaFattureFornitori
                             If Not daniente Then lge.SetDetails(err)
                             daniente = True
                             lge.ShowErrorDialog(True)
-                            Startup.GetMainForm().sbi()
+                            Startup.GetMainForm().ShowWaitForm()
                         End If
 
                         FE.daRegistrare = True
@@ -183,7 +183,7 @@ Public Class frmTTScaricaFattureFornitori
                     Startup.GetMainForm().sbj()
                     Dim lfx As New ErrorReporter("Attenzione", exFa, "Elaborazione fattura non riuscita")
                     lfx.ShowErrorDialog(True)
-                    Startup.GetMainForm().sbi()
+                    Startup.GetMainForm().ShowWaitForm()
                   End Try
                 Next
             End If

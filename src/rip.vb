@@ -405,7 +405,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
                 frmDocR.Dispose()
             End Try
 
-            Startup.GetMainForm().sbi()
+            Startup.GetMainForm().ShowWaitForm()
         Else
 
             'emetto lo scontrino o documento non fiscale, qui non c'è problema
