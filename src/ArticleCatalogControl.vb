@@ -104,7 +104,7 @@ Public NotInheritable Class ArticleCatalogControl
             Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358982417), ex, ResourceStringResolver.GetString(358982517))
             reporter.ShowErrorDialog(1)
         Finally
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
         End Try
     End Sub
 
@@ -126,7 +126,7 @@ Public NotInheritable Class ArticleCatalogControl
             Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358982417), ex, ResourceStringResolver.GetString(358982517))
             reporter.ShowErrorDialog(1)
         Finally
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
         End Try
     End Sub
 

@@ -225,7 +225,7 @@ Partial Public NotInheritable Class ArticleListForm
                 lop.ShowErrorDialog(True)
             Finally
                 ' The log window opened above is closed whether publishing succeeds or fails.
-                Startup.GetMainForm().CloseLogWindow()
+                Startup.GetMainForm().CloseWaitForm()
             End Try
         End If
 

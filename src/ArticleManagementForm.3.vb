@@ -133,12 +133,12 @@ Partial Public NotInheritable Class ArticleManagementForm
 
         Catch ex As Exception
             XtraMessageBox.Show("Impossibile inserire l'ordine", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             Exit Sub
         Finally
             gn.Dispose()
             GetSecondaryView().EndDataUpdate()
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
         End Try
 
         XtraMessageBox.Show("L'ordine è stato salvato con successo", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)

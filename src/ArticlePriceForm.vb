@@ -123,7 +123,7 @@ Public NotInheritable Class ArticlePriceForm
         Startup.GetMainForm().SplashScreenSetCaption(ResourceStringResolver.GetString(358883869))
         Startup.GetMainForm().SplashScreenSetDescription(ResourceStringResolver.GetString(358883956))
         If Startup.GetCurrentPriceList() Is Nothing Then
-            Startup.GetMainForm().SplashScreenChiudi()
+            Startup.GetMainForm().CloseWaitForm()
             Dim mFRM As New ErrorReporter(ResourceStringResolver.GetString(358883944), Nothing, ResourceStringResolver.GetString(358883761))
             mFRM.ShowErrorDialog(True)
 
@@ -133,7 +133,7 @@ Public NotInheritable Class ArticlePriceForm
         ' objects from the same session as the collection.
         Dim listinoCorrente As listino = Me.DataSession.GetObjectByKey(Of listino)(Startup.GetCurrentPriceList().gid)
         If listinoCorrente Is Nothing Then
-            Startup.GetMainForm().SplashScreenChiudi()
+            Startup.GetMainForm().CloseWaitForm()
             Dim mFRM As New ErrorReporter(ResourceStringResolver.GetString(358883799), Nothing, ResourceStringResolver.GetString(358883646))
             mFRM.ShowErrorDialog(True)
 
@@ -207,7 +207,7 @@ Public NotInheritable Class ArticlePriceForm
                 mFRM.ShowErrorDialog(True)
             End If
         Next
-        Startup.GetMainForm().SplashScreenChiudi()
+        Startup.GetMainForm().CloseWaitForm()
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 

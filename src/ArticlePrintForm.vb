@@ -347,7 +347,7 @@ Public NotInheritable Class ArticlePrintForm
 
     ' ritorno da chiusura form di attesa
     Private Sub DrawInProgress_End(ByVal sender As Object, ByVal e As EventArgs)
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 
     Private Sub CustomizeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomizeButton.Click

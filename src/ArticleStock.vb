@@ -1385,7 +1385,7 @@ Partial Public NotInheritable Class ArticleStock
         ' missing, articles are seeded and Nothing is returned, so the caller must try again.
         Dim art As articolo = iva.Session.FindObject(Of articolo)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358650635), ResourceStringResolver.GetString(358641266)))
         If art Is Nothing Then
-            Startup.GetMainForm().HideProgress()
+            Startup.GetMainForm().CloseWaitForm()
             Startup.SeedArticles(iva.Session)
             XtraMessageBox.Show(ResourceStringResolver.GetString(358652888), ResourceStringResolver.GetString(358652703), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return Nothing

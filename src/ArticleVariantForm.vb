@@ -300,7 +300,7 @@ Public NotInheritable Class ArticleVariantForm
         Else
             msgResoconto = String.Format("inseriti {0} articoli", articoliGenerati)
         End If
-        Startup.GetMainForm().EndStatus()
+        Startup.GetMainForm().CloseWaitForm()
         XtraMessageBox.Show(msgResoconto, "articoli varianti", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         ' Setting DialogResult closes the dialog and reports success to the caller.

@@ -285,7 +285,7 @@ Public NotInheritable Class BankListForm
             lEx.ShowErrorDialog(True)
         Finally
             ' Closing the wait panel in Finally keeps it from staying open after an error.
-            Startup.GetMainForm().CloseWaitPanel()
+            Startup.GetMainForm().CloseWaitForm()
         End Try
 
     End Sub

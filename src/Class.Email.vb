@@ -155,8 +155,8 @@ Public NotInheritable Class MailDialogHelper2
                             Dim log As New ErrorReporter(ResourceStringResolver.GetString(358631374), ex, ResourceStringResolver.GetString(358634157))
                             log.ShowErrorDialog(True)
                         Finally
-                            ' EndWait runs even when SendEmail throws.
-                            Startup.GetMainForm().EndWait()
+                            ' CloseWaitForm runs even when SendEmail throws.
+                            Startup.GetMainForm().CloseWaitForm()
                         End Try
 
                         ' success stays False after an exception, so this dialog follows the

@@ -126,7 +126,7 @@ Partial Public NotInheritable Class ClientImportForm
                     Catch ex As DevExpress.Xpo.DB.Exceptions.ConstraintViolationException
                         ' The progress window is closed so the message box can be seen, then
                         ' reopened to continue.
-                        Startup.GetMainForm().CloseProgress()
+                        Startup.GetMainForm().CloseWaitForm()
                         DevExpress.XtraEditors.XtraMessageBox.Show("Il cliente " & cliOldRecord.descrizione & " è già presente.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Hand)
                         Startup.GetMainForm().ShowProgress()
                         strErrori.Append(cliOldRecord.descrizione & "; ")
@@ -175,7 +175,7 @@ Partial Public NotInheritable Class ClientImportForm
         'ricorda: questa form può essere usata anche come INSERIMENTO / VISUALIZZAZIONE!!!
         Try
             ' This closes any progress window the caller left open. A failure here is ignored.
-            Startup.GetMainForm().CloseProgress()
+            Startup.GetMainForm().CloseWaitForm()
         Catch
             'no messaggio
         End Try

@@ -372,12 +372,12 @@ Public NotInheritable Class ClientImporter
         ' When nothing was saved, the caller gets OK rather than Cancel and the imported count
         ' stays 0.
         If importedClients.Count = 0 Then
-            Startup.GetMainForm().CloseProgress()
+            Startup.GetMainForm().CloseWaitForm()
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358680834), ResourceStringResolver.GetString(358681207), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return System.Windows.Forms.DialogResult.OK
         End If
 
-        Startup.GetMainForm().CloseProgress()
+        Startup.GetMainForm().CloseWaitForm()
         Dim msgf As ClientImportForm = New ClientImportForm
         Using msgf
             msgf.BindClients(importedClients)

@@ -108,7 +108,7 @@ Public NotInheritable Class ColorImportForm
     End Function
 
     Private Sub FrmMasterShown(sender As Object, e As EventArgs) Handles MyBase.Shown
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 
 End Class

@@ -84,6 +84,6 @@ Partial Public NotInheritable Class CoppaImportForm
         Return resultMessage
     End Function
     Private Sub CoppaImportForm_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Shown
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 End Class

@@ -311,7 +311,7 @@ Public Class CountryListForm
             Finally
                 ' This runs on success and on failure, after ShowWaitForm was called at the start of the
                 ' export.
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
             End Try
         End If
     End Sub

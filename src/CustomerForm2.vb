@@ -420,7 +420,7 @@ Public NotInheritable Class CustomerForm2
                 errP.ShowErrorDialog(True)
             Finally
                 ' Runs on success and on failure alike.
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
             End Try
         End If
     End Sub

@@ -335,13 +335,13 @@ Partial Public NotInheritable Class DataEntryForm2
 
                 'Errore generico
             Catch ex As CupSyncException
-                Startup.GetMainForm().Done()
+                Startup.GetMainForm().CloseWaitForm()
                 XtraMessageBox.Show("Errore durante il salvataggio" & ex.Message, "Salvataggio terminato", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 Return
 
             Catch ex As Exception
-                Startup.GetMainForm().Done()
+                Startup.GetMainForm().CloseWaitForm()
                 Dim exx As New ErrorReporter("Errore durante il salvataggio", ex, "Err")
                 exx.ShowErrorDialog(True)
 
@@ -350,7 +350,7 @@ Partial Public NotInheritable Class DataEntryForm2
 
             'KeyId per le sotto funzioni
             If memx Is Nothing Then
-                Startup.GetMainForm().Done()
+                Startup.GetMainForm().CloseWaitForm()
                 Throw New Exception("Errore in salvataggio")
             End If
 

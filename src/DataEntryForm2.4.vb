@@ -144,7 +144,7 @@ Partial Public NotInheritable Class DataEntryForm2
                     ' The combo's item order must match the statoPreventivo values.
                     Me.cboQuoteStatus.SelectedIndex = CInt(Me._savedDocument.statoPreventivo)
                     FillTotals()
-                    Startup.GetMainForm().sbj()
+                    Startup.GetMainForm().CloseWaitForm()
                 End If
             End If
         End Using

@@ -337,7 +337,7 @@ Public NotInheritable Class DocumentRowsForm
     End Sub
 
     Private Sub PreviewForm_Shown(ByVal sender As Object, ByVal e As EventArgs)
-        Startup.GetMainForm().EndModalPreview()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 
     Private Sub SettingsButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SettingsButton.Click

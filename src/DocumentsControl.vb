@@ -526,7 +526,7 @@ Public NotInheritable Class DocumentsControl
             Return
         End If
 
-        ' ShowWaitForm here is paired with sbj after both dialogs are disposed.
+        ' ShowWaitForm here is paired with CloseWaitForm after both dialogs are disposed.
         Startup.GetMainForm().ShowWaitForm()
 
         Dim TmpFile As String = String.Empty
@@ -556,7 +556,7 @@ Public NotInheritable Class DocumentsControl
             End Using
         End Using
 
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
 
         ' The dialog's file is deleted only after the dialog is disposed. Errors during deletion
         ' are ignored.
@@ -704,7 +704,7 @@ Public NotInheritable Class DocumentsControl
             Dim lf As New ErrorReporter(ex.Message, ex, ResourceStringResolver.GetString(358634157))
             lf.ShowErrorDialog(True)
         Finally
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
         End Try
 
     End Sub

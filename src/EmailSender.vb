@@ -31,7 +31,7 @@ Public NotInheritable Class EmailSender
             ' A blank result from AddFileAttachment counts as failure and returns before anything
             ' is sent.
             If String.IsNullOrWhiteSpace(attachResult) Then
-              Startup.GetMainForm().sbj()
+              Startup.GetMainForm().CloseWaitForm()
               Dim result As ImportSettings = New ImportSettings
               result.SetIsEnabled(False)
               result.SetDefaultLabel(ResourceStringResolver.GetString(358693314))
@@ -44,7 +44,7 @@ Public NotInheritable Class EmailSender
         ' notice.
         s = r.SendEmail(w)
         If Not s Then
-          Startup.GetMainForm().sbj()
+          Startup.GetMainForm().CloseWaitForm()
           Dim title As String = ResourceStringResolver.GetString(358661711)
           Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358693212), Nothing, title)
           reporter.SetDetails(r.LastErrorText)
@@ -56,7 +56,7 @@ Public NotInheritable Class EmailSender
           failure.SetDefaultLabel(title)
           Return failure
         End If
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
         Dim success As ImportSettings = New ImportSettings
         success.SetIsEnabled(True)
         Return success
@@ -74,7 +74,7 @@ Public NotInheritable Class EmailSender
       Dim r As String
       r = e.AddFileAttachment(a)
       If String.IsNullOrWhiteSpace(r) Then
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
         Dim w As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358693028), Nothing, ResourceStringResolver.GetString(358693022))
         w.SetDetails(ResourceStringResolver.GetString(358693057) & a)
         w.ShowErrorDialog(True)
@@ -82,14 +82,14 @@ Public NotInheritable Class EmailSender
       End If
       s = g.SendEmail(e)
       If Not s Then
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
         Dim w As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358693212), Nothing, ResourceStringResolver.GetString(358661711))
         w.SetDetails(g.LastErrorText)
         w.SetDetails(w.GetDetails() & ResourceStringResolver.GetString(358635765) & Environment.StackTrace.ToString())
         w.ShowErrorDialog(True)
         Return False
       End If
-      Startup.GetMainForm().sbj()
+      Startup.GetMainForm().CloseWaitForm()
       Return True
     End Using
   End Function

@@ -555,7 +555,7 @@ Public NotInheritable Class ExpenseDocumentsForm
             Me.loadData()
         End If
         ' Runs whether or not anything was added.
-        Startup.GetMainForm().RimuoviModalProgressbar()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 
     Private Sub LoadXmlButton_Click(sender As Object, e As EventArgs)

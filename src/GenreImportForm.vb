@@ -149,7 +149,7 @@ Partial Public NotInheritable Class GenreImportForm
     End Function
 
     Private Sub GenreImportForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
 
     End Sub
 End Class

@@ -124,7 +124,7 @@ Public NotInheritable Class AppHelpers
                 Using pt As New DevExpress.XtraReports.UI.ReportPrintTool(rpt)
                     Startup.GetMainForm().ShowWaitForm()
                     pt.Print(GetPrinterName())
-                    Startup.GetMainForm().sbj()
+                    Startup.GetMainForm().CloseWaitForm()
                 End Using
             Finally
                 ' The report is disposed even if printing fails. The logo is disposed only after

@@ -102,7 +102,7 @@ Public NotInheritable Class ImportSupplierForm
         Me.importedCount = k
     End Sub
     Private Sub ImportSupplierForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
     Public Function GetResultMessage() As String
         Return Me.resultMessage

@@ -257,7 +257,7 @@ Public NotInheritable Class ItemPickerForm
                     lg.Add(CType(GridView.GetRow(GridView.GetSelectedRows(riga)), CALTEVEX.COM.dati.BASE_ALL).gid)
                 Next
                 selectedIds = lg.ToArray
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
 
             End If
         Else

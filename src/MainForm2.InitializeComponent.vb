@@ -396,45 +396,6 @@ Partial Public NotInheritable Class MainForm2
     End Function
 
     ' The other screens reach the wait form under these names.
-    Friend Sub CloseLogWindow()
-        CloseWaitForm()
-    End Sub
-    Friend Sub sbj()
-        CloseWaitForm()
-    End Sub
-    Friend Sub CloseWaitPanel()
-        CloseWaitForm()
-    End Sub
-    Friend Sub EndModalPreview()
-        CloseWaitForm()
-    End Sub
-    Friend Sub RimuoviModalProgressbar()
-        CloseWaitForm()
-    End Sub
-    Friend Sub EndStatus()
-        CloseWaitForm()
-    End Sub
-    Friend Sub EndWait()
-        CloseWaitForm()
-    End Sub
-    Friend Sub HideProgress()
-        CloseWaitForm()
-    End Sub
-    Friend Sub CloseProgress()
-        CloseWaitForm()
-    End Sub
-    Friend Sub SplashScreenChiudi()
-        CloseWaitForm()
-    End Sub
-    Friend Sub Done()
-        CloseWaitForm()
-    End Sub
-    Friend Sub onlyClose()
-        CloseWaitForm()
-    End Sub
-    Friend Sub EndLongOperation()
-        CloseWaitForm()
-    End Sub
     Friend Sub sbk(caption As String)
         SetWaitCaption(caption)
     End Sub
@@ -493,14 +454,6 @@ Partial Public NotInheritable Class MainForm2
     Friend Function sbx() As WindowsUIView
         Return _windowsUIView
     End Function
-
-    ' Closes the wait form before the caller's message or after its screen is set up.
-    Friend Sub ConfirmDocument()
-        CloseWaitForm()
-    End Sub
-    Friend Sub ClearFilter()
-        CloseWaitForm()
-    End Sub
 
     ' The main window comes back when the schedule window hides.
     Friend Sub sdh()

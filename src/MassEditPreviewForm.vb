@@ -202,7 +202,7 @@ Public NotInheritable Class MassEditPreviewForm
 
                 End Using
 
-                Startup.GetMainForm().HideProgress()
+                Startup.GetMainForm().CloseWaitForm()
 
                 If errorList.Count > 0 Then
                     Using dlgErrori As New MassEditErrorForm(errorList)

@@ -167,7 +167,7 @@ Public NotInheritable Class MerceologicheImportForm
 
     Private Sub MerceologicheImportForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
 
     End Sub
 End Class

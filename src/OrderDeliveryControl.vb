@@ -125,7 +125,7 @@ Public NotInheritable Class OrderDeliveryControl
                     End If
                 Next
                 If Not m_Host Is Nothing Then
-                    Startup.GetMainForm().CloseProgress()
+                    Startup.GetMainForm().CloseWaitForm()
                     ' A cancelled lot dialog leaves here before any article or order is changed.
                     If m_Host.ShowDialog <> Windows.Forms.DialogResult.OK Then
                         m_Host.Dispose()
@@ -158,7 +158,7 @@ Public NotInheritable Class OrderDeliveryControl
                         End If
                     End If
                 Next
-                Startup.GetMainForm().CloseProgress()
+                Startup.GetMainForm().CloseWaitForm()
                 ' The order is closed after the loop, whatever was actually delivered.
                 Dim ordineChiuso As ordineTes = Me.Session.GetObjectByKey(Of ordineTes)(gid_ordine_visualizza)
                 ordineChiuso.chiuso = True
@@ -167,7 +167,7 @@ Public NotInheritable Class OrderDeliveryControl
                 Me.LookUpEdit.EditValue = Nothing
                 Me.OrderRows.Reload()
                 Catch ex As Exception
-                    Startup.GetMainForm().CloseProgress()
+                    Startup.GetMainForm().CloseWaitForm()
                     Dim errore As New ErrorReporter("Errore durante l'aggiornamento delle risorse", ex, "Aggiornamento")
                     errore.ShowErrorDialog(True)
                 Finally

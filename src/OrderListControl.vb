@@ -326,7 +326,7 @@ Partial Public NotInheritable Class OrderListControl
 
                     ' Without a mailer nothing is sent, and the exported files stay on disk.
                     If mailman Is Nothing Then
-                        Startup.GetMainForm().HideProgress()
+                        Startup.GetMainForm().CloseWaitForm()
                         Return
                     End If
 
@@ -453,7 +453,7 @@ Partial Public NotInheritable Class OrderListControl
                             p.ShowErrorDialog(True)
 
                         Finally
-                            Startup.GetMainForm().HideProgress()
+                            Startup.GetMainForm().CloseWaitForm()
                         End Try
 
 
@@ -479,7 +479,7 @@ Partial Public NotInheritable Class OrderListControl
                     End Using
                 End Using
             Else
-                Startup.GetMainForm().HideProgress()
+                Startup.GetMainForm().CloseWaitForm()
                 ' When the compose dialog is cancelled, only a PDF exported by this run is removed here.
                 Try
                     If stampaAbortita = False Then IO.File.Delete(nomefile)

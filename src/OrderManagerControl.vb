@@ -61,7 +61,7 @@ Public NotInheritable Class OrderManagerControl
                 If webO.Count = 1 Then orderIDs = lastbs.getOrders(webO(0).dataCreazione) Else orderIDs = lastbs.getOrders()
             End Using
         Catch ex As System.Exception
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             Dim l As New ErrorReporter("errore durante la decodifica degli ordini web:", ex, "Impossibile effettuare la ricerca degli ordini web")
             l.ShowErrorDialog(True)
             Exit Sub
@@ -85,7 +85,7 @@ Public NotInheritable Class OrderManagerControl
                             num_nuovi += 1
                         End If
                     Catch ex As System.Exception
-                        Startup.GetMainForm().sbj()
+                        Startup.GetMainForm().CloseWaitForm()
                         Dim l As New ErrorReporter("errore durante la decodifica dell'ordine ID: " & oid.ToString, ex, "errore durante la decodifica dell'ordine web")
                         l.ShowErrorDialog(True)
                         Startup.GetMainForm().ShowWaitForm()
@@ -94,7 +94,7 @@ Public NotInheritable Class OrderManagerControl
                 ' Orders are written through the separate session su, so the grid's collection
                 ' must be reloaded to show them.
                 webOrdineXPCollection.Reload()
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
                 Dim msg As String = String.Empty
                 If num_nuovi > 1 Then msg = num_nuovi & " nuovi ordini scaricati." Else If num_nuovi = 1 Then msg = "Un nuovo ordine scaricato" Else msg = "non ci sono nuovi ordini."
                 XtraMessageBox.Show(msg, "Ordini scaricati", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -166,11 +166,11 @@ Public NotInheritable Class OrderManagerControl
                 ORDINE.Save()
             End If
         Catch ex As Exception
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             Dim l As New ErrorReporter("errore nell'aggiornameno dello stato dell'ordine", ex, "errore aggiornamento ordine")
             l.ShowErrorDialog(True)
         Finally
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
         End Try
 
     End Sub

@@ -251,7 +251,7 @@ Public NotInheritable Class PaymentTypesForm
         If GridControl1.IsPrintingAvailable Then GridControl1.ShowRibbonPrintPreview()
     End Sub
     ''' <summary>
-    ''' Syncs the focused record. The status bar opened by ShowWaitForm is always closed by sbj in Finally.
+    ''' Syncs the focused record. The status bar opened by ShowWaitForm is always closed by CloseWaitForm in Finally.
     ''' The raw JSON goes into the error details and stays empty if the sync call itself failed.
     ''' </summary>
     Private Sub tstS() Handles TopPanel.SixthButtonClicked
@@ -275,7 +275,7 @@ Public NotInheritable Class PaymentTypesForm
                 myException.SetDetails(goodJson)
                 myException.ShowErrorDialog(True)
             Finally
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
             End Try
         End If
     End Sub

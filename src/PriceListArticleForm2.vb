@@ -309,7 +309,7 @@ Public NotInheritable Class PriceListArticleForm2
             Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().sbk("Removal in progress ...")
             ' Grid repainting stays suspended for the whole loop. The Finally always ends it and
-            ' calls sbj, even when a delete throws.
+            ' calls CloseWaitForm, even when a delete throws.
             ArticleGrid.BeginUpdate()
 
             Try
@@ -340,7 +340,7 @@ Public NotInheritable Class PriceListArticleForm2
             Catch ex As Exception
                 DevExpress.XtraEditors.XtraMessageBox.Show("Error during Removal. Please try again.", ResourceStringResolver.GetString(358640676), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
                 ArticleGrid.EndUpdate()
             End Try
         End If

@@ -192,9 +192,9 @@ Public NotInheritable Class PriceListForm
                         Dim lt_ As New ErrorReporter("GME_DL", ex, "Errore")
                         lt_.ShowErrorDialog(True)
                     Finally
-                        ' sbj runs whether the copy succeeds or fails, matching the ShowWaitForm call
+                        ' CloseWaitForm runs whether the copy succeeds or fails, matching the ShowWaitForm call
                         ' before the loop.
-                        Startup.GetMainForm().sbj()
+                        Startup.GetMainForm().CloseWaitForm()
                     End Try
                 Catch ex As Exception
                     Dim lt_ As New ErrorReporter("GME_EL", ex, "Errore")

@@ -227,7 +227,7 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
                     errors.Add(New CaltevexCom.clsErrore(x, code, ResourceStringResolver.GetString(358989036)))
                 End Try
             Next
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             ' Ambiguous rows are shown before the review so they are known before confirming; the
             ' same list is shown again at the end with the review's errors appended.
             If ambiguousCount > 0 Then

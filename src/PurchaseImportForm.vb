@@ -305,7 +305,7 @@ Public NotInheritable Class PurchaseImportForm
                 CreateOrder(forn, listaOrdine, totNetto, totIvato, totListinoNetto, totListinoIvato, se)
             End If
 
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             If notFoundList.Count > 0 Then
                 Dim tempPath As String = System.IO.Path.Combine(FileUtilities.CreateTempDirectory(),
                                                                 Path.GetRandomFileName())
@@ -364,11 +364,11 @@ Public NotInheritable Class PurchaseImportForm
                 Try
                     RefreshArticleTotals()
                 Catch ex As Exception
-                    Startup.GetMainForm().sbj()
+                    Startup.GetMainForm().CloseWaitForm()
                     Dim cw As New ErrorReporter("caricoarticolo", ex, "saus")
                     cw.ShowErrorDialog(True)
                 Finally
-                    Startup.GetMainForm().sbj()
+                    Startup.GetMainForm().CloseWaitForm()
                 End Try
             End If
 
@@ -568,8 +568,8 @@ Public NotInheritable Class PurchaseImportForm
         Try
             doo.Load(xmlFileName)
         Catch ex As Exception
-            ' sbj is called before returning so the ShowWaitForm above is matched on this exit too.
-            Startup.GetMainForm().sbj()
+            ' CloseWaitForm is called before returning so the ShowWaitForm above is matched on this exit too.
+            Startup.GetMainForm().CloseWaitForm()
             Dim cz As New ErrorReporter("Nome File", ex, "")
             cz.ShowErrorDialog(True)
             Return
@@ -620,7 +620,7 @@ Public NotInheritable Class PurchaseImportForm
                 End Try
 
             Next
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             If errorList.Count > 0 Then
                 Using c3 As New ErrorListForm(errorList)
                     c3.ShowDialog(Me)

@@ -149,7 +149,7 @@ Partial Class QuoteListForm
         Finally
             maschera.Dispose()
         End Try
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
         ' The temporary file is deleted after the dialog is closed. Any failure to delete is
         ' ignored.
         Try

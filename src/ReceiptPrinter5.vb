@@ -56,7 +56,7 @@ Friend NotInheritable Class ReceiptPrinter5
     ''' </summary>
     Friend Sub ConfirmDocumentDispatch(ByVal doc As docTes)
 
-        Startup.GetMainForm().ConfirmDocument()
+        Startup.GetMainForm().CloseWaitForm()
         DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358698633), ResourceStringResolver.GetString(358698688))
     End Sub
 

@@ -106,7 +106,7 @@ Public NotInheritable Class SeasonImportForm
     End Function
 
     Private Sub CollezioniSelect_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 
 End Class

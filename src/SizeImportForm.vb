@@ -142,6 +142,6 @@ Public NotInheritable Class SizeImportForm
 #End Region
 
     Private Sub SizeImportForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 End Class

@@ -140,13 +140,13 @@ Public NotInheritable Class SpreadsheetImportForm
 			Startup.GetMainForm().sbk("Sto leggendo il file")
 			importatore.Import()
 		Catch ex As Exception
-			Startup.GetMainForm().sbj()
+			Startup.GetMainForm().CloseWaitForm()
 			Dim l As ErrorReporter = New ErrorReporter("Importazione da file non riuscita", ex, ResourceStringResolver.GetString(358634157))
 			l.ShowErrorDialog(True)
 			Return
 		End Try
 		Try
-			Startup.GetMainForm().sbj()
+			Startup.GetMainForm().CloseWaitForm()
 		Catch
 		End Try
 		' A count of zero skips the save offer and goes straight to the report.
@@ -192,7 +192,7 @@ Public NotInheritable Class SpreadsheetImportForm
 			End If
 		End If
 		Try
-			Startup.GetMainForm().sbj()
+			Startup.GetMainForm().CloseWaitForm()
 		Catch
 		End Try
 		XtraMessageBox.Show(importatore.BuildReport(), "report", MessageBoxButtons.OK, MessageBoxIcon.Asterisk, DevExpress.Utils.DefaultBoolean.True)
@@ -203,7 +203,7 @@ Public NotInheritable Class SpreadsheetImportForm
 	End Sub
 
 	Private Sub SpreadsheetImportForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-		Startup.GetMainForm().sbj()
+		Startup.GetMainForm().CloseWaitForm()
 	End Sub
 
 	Private Sub CloseButton_Click(sender As Object, e As EventArgs) Handles CloseButton.Click

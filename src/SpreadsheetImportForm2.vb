@@ -544,7 +544,7 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento produttori
         Try
-            Startup.GetMainForm().onlyClose()
+            Startup.GetMainForm().CloseWaitForm()
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358680700))
             ' An exception here or in the Merceologiche stage ends the import. From suppliers
             ' through collections, an exception is turned into Abort so the user decides.
@@ -571,7 +571,7 @@ Public Class SpreadsheetImportForm2
         'inizio inserimento merceologiche
         Try
             ' Errors while setting the header are ignored, so the Merceologiche stage still runs.
-            Startup.GetMainForm().onlyClose()
+            Startup.GetMainForm().CloseWaitForm()
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358692359))
 
         Catch
@@ -601,7 +601,7 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento fornitori
         Try
-            Startup.GetMainForm().onlyClose()
+            Startup.GetMainForm().CloseWaitForm()
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358691074))
             resul = SF.ImportSuppliers(dataFornitori)
         Catch ex As Exception
@@ -626,7 +626,7 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento taglie
         Try
-            Startup.GetMainForm().onlyClose()
+            Startup.GetMainForm().CloseWaitForm()
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358690850))
             resul = SF.ImportSizes()
         Catch ex As Exception
@@ -651,7 +651,7 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento colori
         Try
-            Startup.GetMainForm().onlyClose()
+            Startup.GetMainForm().CloseWaitForm()
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358694880))
             resul = SF.ImportColors()
         Catch ex As Exception
@@ -677,7 +677,7 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento coppe
         Try
-            Startup.GetMainForm().onlyClose()
+            Startup.GetMainForm().CloseWaitForm()
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358694720))
             resul = SF.ImportCoppe()
         Catch ex As Exception
@@ -703,7 +703,7 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento generi
         Try
-            Startup.GetMainForm().onlyClose()
+            Startup.GetMainForm().CloseWaitForm()
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358694528))
             resul = SF.ImportGenders()
         Catch ex As Exception
@@ -729,7 +729,7 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento collezioni
         Try
-            Startup.GetMainForm().onlyClose()
+            Startup.GetMainForm().CloseWaitForm()
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358878060))
             resul = SF.ImportCollections()
         Catch ex As Exception
@@ -754,7 +754,7 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento articoli
         Try
-            Startup.GetMainForm().onlyClose()
+            Startup.GetMainForm().CloseWaitForm()
             Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358691470))
             ' An exception in the article stage is only reported. Unmatched rows and the summary
             ' are still shown.

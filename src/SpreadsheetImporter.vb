@@ -164,7 +164,7 @@ Public NotInheritable Class SpreadsheetImporter
         ' is nothing to import here.
         If DEFAULT_PRODUTTORI.Source IsNot Nothing AndAlso DEFAULT_PRODUTTORI.Source.indice = -9 Then
 
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Per inserire un produttore generico usare l'apposita finestra di gestione produttori", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return DialogResult.OK
         End If
@@ -288,7 +288,7 @@ Public NotInheritable Class SpreadsheetImporter
         ' No new producers means no dialog, and OK lets the caller go on with the next step.
         ' _ErrProd keeps its earlier value.
         If _ProdColl.Count = 0 Then
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Per inserire un produttore generico usare l'apposita finestra di gestione produttori", "Info", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Return DialogResult.OK
         End If
@@ -345,7 +345,7 @@ Public NotInheritable Class SpreadsheetImporter
         ' imported here.
         If API_MERCE1.Source IsNot Nothing AndAlso API_MERCE1.Source.indice = -9 Then
 
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Per inserire una merceologia generica usare l'apposita finestra di gestione merceologia", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return DialogResult.OK
         End If
@@ -444,7 +444,7 @@ Public NotInheritable Class SpreadsheetImporter
         Next
         ' Nothing new means no dialog; OK lets the caller continue.
         If _MerceColl.Count = 0 Then
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Per inserire una merceologia generica usare l'apposita finestra di gestione merceologia", "Info", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Return DialogResult.OK
         End If
@@ -551,7 +551,7 @@ Public NotInheritable Class SpreadsheetImporter
             ' With the limit on, rows 1 to _RowLimit are processed; a limit of 50 stops before row
             ' 51.
             If _LimitEnabled AndAlso nRow > _RowLimit Then
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
                 XtraMessageBox.Show("Operazione annullata, articoli inseriti: ", "Attenzione! Il file xls contiene un elevato numero di articoli e la procedura di import potrebbe richiedere molto molto tempo! Attendere prego!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 Exit For
             End If
@@ -1120,7 +1120,7 @@ Public NotInheritable Class SpreadsheetImporter
                     strrmex = String.Format("Non è stata trovata nessuna percentuale per il codice IVA {0}. Selezionarne un'altra?", r(PercIVAArticolo.Source.indice).Value.NumericValue, ResourceStringResolver.GetString(358635765))
 
                 End If
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
                 If XtraMessageBox.Show(strrmex, "???", MessageBoxButtons.YesNo, MessageBoxIcon.Error) = DialogResult.No Then
                     Return DialogResult.Abort
                 End If
@@ -1308,7 +1308,7 @@ Public NotInheritable Class SpreadsheetImporter
         Next nRow
         ' No staged articles means no dialog; OK lets the caller continue.
         If _ArtColl.Count = 0 Then
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Non ci sono articoli da importare in questo file CSV!", " ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Return DialogResult.OK
         End If
@@ -1393,7 +1393,7 @@ Public NotInheritable Class SpreadsheetImporter
             ' With the limit on, the loop stops once rowStart + nRow exceeds 1. With rowStart 0
             ' only row 1 is processed; with rowStart 1 or more, none is.
             If _LimitEnabled AndAlso rowStart + nRow > 1 Then
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
                 XtraMessageBox.Show("Operazione annullata, fornitori inseriti: ", "Info", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 Exit For
             End If
@@ -1467,7 +1467,7 @@ Public NotInheritable Class SpreadsheetImporter
 
         ' Nothing new means OK without a dialog.
         If _ForColl.Count = 0 Then
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Attenzione! Non ci sono fornitori da importare in questo file XLS!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Return DialogResult.OK
         End If
@@ -1514,13 +1514,13 @@ Public NotInheritable Class SpreadsheetImporter
         ' Refused while the row limit is on or HasFeature16 is off.
         If _LimitEnabled Then
 
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("La configurazione supporta in multiutenza non è possibile condividere i dati in questa maniera, utilizzare lo script SQL messo a disposizione dal supporto tecnico!", "ERRORE", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return DialogResult.Abort
         End If
 
         If LicenseManager.HasFeature16() = False Then
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("La configurazione supporta in multiutenza non è possibile condividere i dati in questa maniera, utilizzare lo script SQL messo a disposizione dal supporto tecnico!", "ERRORE", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return DialogResult.Abort
         End If
@@ -1583,7 +1583,7 @@ Public NotInheritable Class SpreadsheetImporter
                     If String.IsNullOrWhiteSpace(strSist) Then
 
                         sist = Nothing
-                        Startup.GetMainForm().sbj()
+                        Startup.GetMainForm().CloseWaitForm()
                         XtraMessageBox.Show(String.Format("La cella {0} del sistema taglia risulta vuota!", r.Index), "Errore Excel", MessageBoxButtons.OK, MessageBoxIcon.[Stop])
 
                         l_NotFoundTaglie.Add(r)
@@ -1595,7 +1595,7 @@ Public NotInheritable Class SpreadsheetImporter
                         sist = _Session.GetObjectByKey(Of tgSistema)(_SistemiTaglia(strSist))
 
                         If sist Is Nothing Then
-                            Startup.GetMainForm().sbj()
+                            Startup.GetMainForm().CloseWaitForm()
                             XtraMessageBox.Show("Impossibile trovare il sistema taglia " & r.Index, "Err.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
                             l_NotFoundTaglie.Add(r)
@@ -1609,7 +1609,7 @@ Public NotInheritable Class SpreadsheetImporter
                         If sist IsNot Nothing Then
                             _SistemiTaglia.Add(strSist, sist.gid)
                         Else
-                            Startup.GetMainForm().sbj()
+                            Startup.GetMainForm().CloseWaitForm()
                             XtraMessageBox.Show("Impossibile trovare il sistema taglia " & r.Index, "Err.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
                             Return DialogResult.Abort
@@ -1644,7 +1644,7 @@ Public NotInheritable Class SpreadsheetImporter
         Next
 
         If _SistColl.Count = 0 Then
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Attenzione! Non ci sono Taglie da importare in questo file XLS!", "Err.", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Return DialogResult.OK
         End If
@@ -1742,7 +1742,7 @@ Public NotInheritable Class SpreadsheetImporter
         Next
 
         If _ColColl.Count = 0 Then
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Attenzione! Non ci sono colori da importare in questo file XLS!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Return DialogResult.OK
         End If
@@ -1832,7 +1832,7 @@ Public NotInheritable Class SpreadsheetImporter
         Next
 
         If _CoppColl.Count = 0 Then
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Attenzione! Non ci sono coppe da importare in questo file XLS!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Return DialogResult.OK
         End If
@@ -1912,7 +1912,7 @@ Public NotInheritable Class SpreadsheetImporter
         Next
 
         If _GenColl.Count = 0 Then
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Attenzione! Non ci sono generi da importare in questo file XLS!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Return DialogResult.OK
         End If
@@ -1996,7 +1996,7 @@ Public NotInheritable Class SpreadsheetImporter
         Next
 
         If _StagColl.Count = 0 Then
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Attenzione! Non ci sono collezioni da importare in questo file XLS!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Return DialogResult.OK
         End If

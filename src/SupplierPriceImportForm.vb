@@ -473,7 +473,7 @@ Public NotInheritable Class SupplierPriceImportForm
                 ' only reported. It gets no update and is not listed as unmatched.
                 If articleCount IsNot Nothing AndAlso CInt(articleCount) > 1 Then
                     'arriva subito al punto in cui deve correggere 
-                    Startup.GetMainForm().sbj()
+                    Startup.GetMainForm().CloseWaitForm()
                     DevExpress.XtraEditors.XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358763710), supplierCode, ResourceStringResolver.GetString(358635765)), ResourceStringResolver.GetString(358763733), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Startup.GetMainForm().ShowWaitForm()
                     Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358763785))
@@ -584,7 +584,7 @@ Public NotInheritable Class SupplierPriceImportForm
 
             'ora che si dispone della lista di articoli che sono da vedere con l'utente apre una finestra che mostra i risultati
             'e interagisce con l'utente
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
 
             If tooMuchItems.Count > 0 Then
                 'ora apri una griglia di controllo con i prodotti che hanno una variazione maggiore del 50 % per controllo da parte dell'utente
@@ -682,7 +682,7 @@ Public NotInheritable Class SupplierPriceImportForm
                         '
                         workbook.SaveDocument(outputPath)
 
-                        Startup.GetMainForm().sbj()
+                        Startup.GetMainForm().CloseWaitForm()
 
                     End Using
 
@@ -695,14 +695,14 @@ Public NotInheritable Class SupplierPriceImportForm
 
 #End Region
 
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
 
         'conclude l'operazione OK
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub Form_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 
     Private Sub MultiplierEdit_ParseEditValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ConvertEditValueEventArgs) Handles MultiplierEdit.ParseEditValue

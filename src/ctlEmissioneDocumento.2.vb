@@ -175,7 +175,7 @@ Partial Public Class ctlEmissioneDocumento
         ' format prefix; a setting of 2 appends "2".
         If t >= 0 Then GetValueColumn.DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & CStr(CInt(t))
 
-        Startup.GetMainForm().ClearFilter()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 
 End Class

@@ -50,6 +50,6 @@ Public Class frmReportIVAMensile
     End Sub
 
     Private Sub pt_shw(sender As Object, e As EventArgs)
-        Startup.GetMainForm().EndLongOperation()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 End Class

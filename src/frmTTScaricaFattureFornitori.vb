@@ -74,7 +74,7 @@ Public Class frmTTScaricaFattureFornitori
             err = C.ExportTextFormatted(True)
         Catch ex As FaultException
 
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             ' A FaultException is treated as "no request made yet, or the last one is too recent".
             If XtraMessageBox.Show("Prima di scaricare è necessario effettuare una richiesta!" & Environment.NewLine & "Devi attendere un po prima di poter effettuare una nuova richiesta" & Environment.NewLine & "Vuoi aprire il manuale?", "Attenzione!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 Process.Start("https://manuale.example/index.php/ciclo-attivo/fatture")
@@ -91,7 +91,7 @@ Public Class frmTTScaricaFattureFornitori
         Try
             export = Newtonsoft.Json.JsonConvert.DeserializeObject(Of clsExport)(err)
         Catch ex As Exception
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             Dim lex As New ErrorReporter("Errore", ex, "Errore durante la conversione del file")
             ' On a parse failure the raw payload is attached as details.
             lex.SetDetails(err)
@@ -139,7 +139,7 @@ Public Class frmTTScaricaFattureFornitori
                         ' added. Opening it later fails the File.Exists check.
                         FE.fullPath = sv3.ReadStoredTextFormatted(True)
                     Catch ex As SimpleException
-                        Startup.GetMainForm().sbj()
+                        Startup.GetMainForm().CloseWaitForm()
                         Dim lex As New ErrorReporter("Attenzione!", ex, "Nome file non valido")
                         lex.SetDetails($"{UpdateService.GetStoragePath()}\{sv3.GetFileName()}")
                         lex.ShowErrorDialog(True)
@@ -160,7 +160,7 @@ Public Class frmTTScaricaFattureFornitori
                     ' still added.
                     If TT_Doc_Start IsNot Nothing Then
                         If TT_Doc_Start.TT_Registrata Then
-                            Startup.GetMainForm().sbj()
+                            Startup.GetMainForm().CloseWaitForm()
                             Dim lge As New ErrorReporter("Attenzione!", Nothing, $"Uno o più fatture (es. {sv3.GetCategory()} del {sv3.GetStartDateValue().ToShortDateString}) sono già state registrate in TeamSystem, le fatture non verranno mostrate in elenco per evitare duplicazioni.")
                             ' Only the first warning carries the raw payload. Example: three
                             ' registered invoices give three dialogs, and only the first has
@@ -180,7 +180,7 @@ Public Class frmTTScaricaFattureFornitori
                     listaFatture.Add(FE)
 
                   Catch exFa As Exception
-                    Startup.GetMainForm().sbj()
+                    Startup.GetMainForm().CloseWaitForm()
                     Dim lfx As New ErrorReporter("Attenzione", exFa, "Elaborazione fattura non riuscita")
                     lfx.ShowErrorDialog(True)
                     Startup.GetMainForm().ShowWaitForm()
@@ -195,7 +195,7 @@ Public Class frmTTScaricaFattureFornitori
             GridView1.RefreshData()
             GridView1.EndDataUpdate()
         End Try
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 
     Private Sub frmTTScaricaFattureFornitori_Load(sender As Object, e As EventArgs) Handles MyBase.Load

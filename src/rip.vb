@@ -325,14 +325,14 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
         ' added to the document.
         If tmpArt Is Nothing Then
             'non esiste l'articolo "RACCONTO" che devo usare per inserire la riga con l'acconto
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Configurare l'articolo con codice ""RACCONTO"" sul quale verrà inserito l'importo dell'acconto", "Articoli", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
         End If
 
         If tmpIVA Is Nothing Then
             'importante che ci sia il codice IVA
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Non è associato un codice IVA al soggetto acconto riparazione" & vbNewLine & "Emissione non consentita.", "codice IVA", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
 
@@ -342,7 +342,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
         ' is still assigned to the article.
         If tmpDip Is Nothing And tipoDoc = DocumentBuilder.eTipoDocumento.SCONTRINO Then
             'importante che ci sia il dipartimento per definire come stornare
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             XtraMessageBox.Show("Non è associato un dipartimento al soggetto acconto riparazione" & vbNewLine & "Emissione non consentita.", "Dipartimento", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
 
@@ -371,7 +371,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
             '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
             '■■■■ emetto direttamente la fattura
             '■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■■
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             ' The invoice form starts with an empty entry list and shares ConnectedSession with
             ' the row added above.
             Dim frmDocR = New DataEntryForm3(CurrentCustomer, ConnectedSession, New List(Of DocumentEntry), 0, Guid.Empty, DocumentBuilder.eTipoDocumento.FATTURA, Nothing)
