@@ -31,7 +31,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         Dim info As String = String.Empty
         Dim tim As Integer = 1
         Startup.GetMainForm().ShowWaitForm()
-        Startup.GetMainForm().sbk("Salvataggio ordine ...")
+        Startup.GetMainForm().SetWaitCaption("Salvataggio ordine ...")
 
         Dim gn As New SequenceCounter(GetSession().DataLayer, StringLookup.FetchTextSeven(), StringLookup.FetchTextEight(), Guid.Empty)
         Try

@@ -120,7 +120,7 @@ Public NotInheritable Class ArticlePriceForm
         Dim MAXINDEX As Integer = Me.ArticleGridView.SelectedRowsCount - 1
 
         Startup.GetMainForm().ShowWaitForm()
-        Startup.GetMainForm().SplashScreenSetCaption(ResourceStringResolver.GetString(358883869))
+        Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358883869))
         Startup.GetMainForm().SplashScreenSetDescription(ResourceStringResolver.GetString(358883956))
         If Startup.GetCurrentPriceList() Is Nothing Then
             Startup.GetMainForm().CloseWaitForm()

@@ -227,7 +227,7 @@ Public NotInheritable Class ArticleVariantForm
 
         'preparo la barra dello stato
         Startup.GetMainForm().ShowWaitForm()
-        Startup.GetMainForm().SetStatusTitle("inserimento articoli varianti")
+        Startup.GetMainForm().SetWaitCaption("inserimento articoli varianti")
 
         'isolo e inizializzo la sessione
         Dim objSession As DevExpress.Xpo.XPCollection(Of listino)

@@ -82,7 +82,7 @@ Partial Public NotInheritable Class ClientImportForm
                 ' The progress window opens only above 100 rows.
                 If numeroArticoliDaImportare > 100 Then
                     Startup.GetMainForm().ShowProgress()
-                    Startup.GetMainForm().SetProgressTitle("CONVERSIONE DATI")
+                    Startup.GetMainForm().SetWaitCaption("CONVERSIONE DATI")
                 End If
                 ' The caption counts from 1, so 150 rows show "Converto 1 / 150" through "Converto
                 ' 150 / 150".
@@ -90,7 +90,7 @@ Partial Public NotInheritable Class ClientImportForm
                 Dim siglaPV As String = ReportCompanyData.GetSiglaPv()
 
                 For Each cliOldRecord As CaltevexCom.memMaps.impClienti In Me.ClientsGrid.DataSource
-                    Startup.GetMainForm().SetProgressCaption(String.Format("Converto {0} / {1}", ProssLIvelloID, numeroArticoliDaImportare))
+                    Startup.GetMainForm().SetWaitCaption(String.Format("Converto {0} / {1}", ProssLIvelloID, numeroArticoliDaImportare))
                     ProssLIvelloID += 1
 
                     Try

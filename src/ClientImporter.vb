@@ -84,7 +84,7 @@ Public NotInheritable Class ClientImporter
         ' The progress display is used only for sheets of more than 100 rows.
         If rc > 100 Then
             Startup.GetMainForm().ShowProgress()
-            Startup.GetMainForm().SetProgressCaption(ResourceStringResolver.GetString(358681207))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358681207))
         End If
 
         For r As Integer = 1 To rc - 1

@@ -20,7 +20,7 @@ Partial Public NotInheritable Class ColumnSetupForm
         Dim __numeroArticolo, __numeroArticoli As Integer
 
         Startup.GetMainForm().ShowWaitForm()
-        Startup.GetMainForm().SetWaitFormCaption(ResourceStringResolver.GetString(358896352))
+        Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358896352))
 
         __numeroArticoli = Me._articles.Count
         __numeroArticolo = 0

@@ -295,7 +295,7 @@ Public Class CountryListForm
             XtraMessageBox.Show("Selezionare un elemento della lista" & vbCrLf & "e premere nuovamente il pulsante", "Esportazione", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         Else
             Startup.GetMainForm().ShowWaitForm()
-            Startup.GetMainForm().sbk("Esportazione...")
+            Startup.GetMainForm().SetWaitCaption("Esportazione...")
             Startup.GetMainForm().sbl("Preparazione del comando da inviare...")
             Try
                 Startup.GetMainForm().sbl("Esecuzione del comando...")

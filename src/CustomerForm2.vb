@@ -406,7 +406,7 @@ Public NotInheritable Class CustomerForm2
             XtraMessageBox.Show(ResourceStringResolver.GetString(358732121), ResourceStringResolver.GetString(358731920), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             Startup.GetMainForm().ShowWaitForm()
-            Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358981952))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358981952))
             Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358981806))
             Try
                 Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358652164))

@@ -134,7 +134,7 @@ Partial Public NotInheritable Class DataEntryForm2
                     Me._paymentType = paymentDialog.GetPaymentMethod()
                 Else
                     Startup.GetMainForm().ShowWaitForm()
-                    Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358765314))
+                    Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358765314))
                     Dim workflow As New QuoteWorkflow
                     workflow.ConfirmQuote(Me._savedDocument, paymentDialog.GetAmount(), paymentDialog.GetVatCodeId(), paymentDialog.GetDepartmentId(), paymentDialog.GetDocumentType(), paymentDialog.GetPaymentMethod())
                     ' Both the details and the document are reloaded after confirmation so the

@@ -171,7 +171,7 @@ Partial Public NotInheritable Class DataEntryForm3
         End Try
 continua:
         Startup.GetMainForm().ShowWaitForm()
-        Startup.GetMainForm().SetWaitFormCaption(ResourceStringResolver.GetString(358865088))
+        Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358865088))
         If Me._documentType = DocumentBuilder.eTipoDocumento.FATTURA Then
 
             Dim mTes As docTes

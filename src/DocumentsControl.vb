@@ -656,7 +656,7 @@ Public NotInheritable Class DocumentsControl
         End If
 
         Startup.GetMainForm().ShowWaitForm()
-        Startup.GetMainForm().sbk(ResourceStringResolver.GetString(359000537))
+        Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(359000537))
 
         Dim nomeFile As String = String.Format(ResourceStringResolver.GetString(359000377), curr_doc.numDoc, curr_doc.dataDoc)
         Dim TmpFile As String = Path.Combine(AppPaths.GetLogFilePath(), nomeFile + ResourceStringResolver.GetString(358662941))

@@ -252,7 +252,7 @@ Public NotInheritable Class ItemPickerForm
                 Dim lg As New List(Of Guid)
 
                 Startup.GetMainForm().ShowWaitForm()
-                Startup.GetMainForm().sbk(GetType(CALTEVEX.COM.dati.articolo).Namespace)
+                Startup.GetMainForm().SetWaitCaption(GetType(CALTEVEX.COM.dati.articolo).Namespace)
                 For riga As Integer = 0 To GridView.SelectedRowsCount - 1
                     lg.Add(CType(GridView.GetRow(GridView.GetSelectedRows(riga)), CALTEVEX.COM.dati.BASE_ALL).gid)
                 Next

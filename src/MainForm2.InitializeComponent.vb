@@ -396,27 +396,6 @@ Partial Public NotInheritable Class MainForm2
     End Function
 
     ' The other screens reach the wait form under these names.
-    Friend Sub sbk(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub SetProgressCaption(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub SetProgressTitle(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub SetStatusTitle(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub SetWaitFormCaption(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub SplashScreenSetCaption(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub intestazione(caption As String)
-        SetWaitCaption(caption)
-    End Sub
     Friend Sub sbl(description As String)
         SetWaitDescription(description)
     End Sub

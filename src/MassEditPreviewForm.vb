@@ -90,7 +90,7 @@ Public NotInheritable Class MassEditPreviewForm
             If SalvataggioArticoloDescrizione.ShowDialog(Me) = DialogResult.OK Then
                 'Devo salvare i pezzi
                 Startup.GetMainForm().ShowProgress()
-                Startup.GetMainForm().SetProgressCaption("Aggiornamento prodotti...")
+                Startup.GetMainForm().SetWaitCaption("Aggiornamento prodotti...")
                 errorList = New List(Of CaltevexCom.clsMassEditErrorItem)
 
                 Using uow As New DevExpress.Xpo.Session

@@ -109,7 +109,7 @@ Public NotInheritable Class OrderDeliveryControl
                 Dim conservaUltimaRevisioneImpiegata As Boolean = Not mAdminMode
 
                 Startup.GetMainForm().ShowProgress()
-                Startup.GetMainForm().SetProgressCaption("Aggiornamento risorse in corso")
+                Startup.GetMainForm().SetWaitCaption("Aggiornamento risorse in corso")
                 Dim gid_ordine_visualizza As Guid = Me.LookUpEdit.EditValue
                 Dim contatore As Integer = 1
                 Dim toLoad As Integer = Me.OrderRows.Count

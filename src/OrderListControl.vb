@@ -255,7 +255,7 @@ Partial Public NotInheritable Class OrderListControl
 
         ' The progress display appears even when the export was declined.
         Startup.GetMainForm().ShowProgress()
-        Startup.GetMainForm().SetProgressCaption("preparazione stampa documento..")
+        Startup.GetMainForm().SetWaitCaption("preparazione stampa documento..")
         If stampaAbortita = False Then
             If Me.UsePreviewCheck.Checked Then
                 If TagliaService.UseThermalLayout() = True Then
@@ -304,7 +304,7 @@ Partial Public NotInheritable Class OrderListControl
             OrderManager.ExportOrderToXml(selezionato, nomefile_dati)
 
         End If
-        Startup.GetMainForm().SetProgressCaption("apertura e-mail...")
+        Startup.GetMainForm().SetWaitCaption("apertura e-mail...")
 
         Using invia As New EmailComposeForm
             invia.AddAttachment(nomefile)
@@ -445,7 +445,7 @@ Partial Public NotInheritable Class OrderListControl
 
                         Dim sendSuccess As Boolean
                         Try
-                            Startup.GetMainForm().SetProgressCaption("invio email in corso, attendere prego...")
+                            Startup.GetMainForm().SetWaitCaption("invio email in corso, attendere prego...")
                             sendSuccess = mailman.SendEmail(Email_Instance)
 
                         Catch ex As Exception

@@ -48,7 +48,7 @@ Public NotInheritable Class OrderManagerControl
     Private Sub btnScarica_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnScarica.Click
 
         Startup.GetMainForm().ShowWaitForm()
-        Startup.GetMainForm().sbk("Download e aggiorna ordini")
+        Startup.GetMainForm().SetWaitCaption("Download e aggiorna ordini")
 
         Dim orderIDs As List(Of Guid)
         Dim lastbs As New CaltevexCom.clsS_WebOrdine
@@ -139,7 +139,7 @@ Public NotInheritable Class OrderManagerControl
 
         Startup.GetMainForm().ShowWaitForm()
 
-        Startup.GetMainForm().sbk("aggiorno ordine")
+        Startup.GetMainForm().SetWaitCaption("aggiorno ordine")
 
         Try
             ' Reload before reading id/gid so the later Save starts from the stored values, not a

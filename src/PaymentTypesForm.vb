@@ -262,7 +262,7 @@ Public NotInheritable Class PaymentTypesForm
             Return
         Else
             Startup.GetMainForm().ShowWaitForm()
-            Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358981952))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358981952))
             Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358981806))
             Dim risultato As CaltevexCom.clsRisultatoOperazione
             Try

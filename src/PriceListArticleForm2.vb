@@ -307,7 +307,7 @@ Public NotInheritable Class PriceListArticleForm2
             If XtraMessageBox.Show(message, "[ CONFIRM ]", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Return
 
             Startup.GetMainForm().ShowWaitForm()
-            Startup.GetMainForm().sbk("Removal in progress ...")
+            Startup.GetMainForm().SetWaitCaption("Removal in progress ...")
             ' Grid repainting stays suspended for the whole loop. The Finally always ends it and
             ' calls CloseWaitForm, even when a delete throws.
             ArticleGrid.BeginUpdate()

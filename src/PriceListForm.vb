@@ -179,7 +179,7 @@ Public NotInheritable Class PriceListForm
                     ' leaves that list in place.
                     Try
                         Startup.GetMainForm().ShowWaitForm()
-                        Startup.GetMainForm().sbk("Attendere prego...aggiornamento listini in corso...")
+                        Startup.GetMainForm().SetWaitCaption("Attendere prego...aggiornamento listini in corso...")
                         For Each rc As listinoArticolo In a.listinoArticoli
                             i += 1
                             Startup.GetMainForm().sbl(String.Format("listino {0}/{1}", i, aggiornati))

@@ -137,7 +137,7 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
             Dim ambiguousCount As Integer
             ambiguousCount = 0
             Startup.GetMainForm().ShowWaitForm()
-            Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358625656))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358625656))
             ' Row 0 is the header row, so data starts at index 1; x stays the zero-based sheet row
             ' index used for every entry.
             For x = 1 To rowCount - 1

@@ -203,7 +203,7 @@ Public NotInheritable Class PurchaseImportForm
             Dim rowc As Integer = rc.RowCount
 
             Startup.GetMainForm().ShowWaitForm()
-            Startup.GetMainForm().sbk("Caricamento giacenze")
+            Startup.GetMainForm().SetWaitCaption("Caricamento giacenze")
 
             ' Starts at 1 because row 0 holds the headers that became the column choices.
             For ciclo1 As Integer = 1 To rowc - 1
@@ -300,7 +300,7 @@ Public NotInheritable Class PurchaseImportForm
                 End Try
             Next
             If CreateOrdersSwitch.IsOn Then
-                Startup.GetMainForm().sbk("Inserimento documento")
+                Startup.GetMainForm().SetWaitCaption("Inserimento documento")
                 Startup.GetMainForm().sbl("Conferma ordine")
                 CreateOrder(forn, listaOrdine, totNetto, totIvato, totListinoNetto, totListinoIvato, se)
             End If
@@ -360,7 +360,7 @@ Public NotInheritable Class PurchaseImportForm
             ' shows the lot and expiry selectors.
             If LicenseManager.HasFeature1() Then
                 Startup.GetMainForm().ShowWaitForm()
-                Startup.GetMainForm().sbk("Controllo codici")
+                Startup.GetMainForm().SetWaitCaption("Controllo codici")
                 Try
                     RefreshArticleTotals()
                 Catch ex As Exception
@@ -560,7 +560,7 @@ Public NotInheritable Class PurchaseImportForm
         If String.IsNullOrEmpty(xmlFileName) Then Return
         If XtraMessageBox.Show("Continuare? ", "Conferma", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Return
         Startup.GetMainForm().ShowWaitForm()
-        Startup.GetMainForm().sbk("CConferma ordine")
+        Startup.GetMainForm().SetWaitCaption("CConferma ordine")
         Startup.GetMainForm().sbl("Lreview document")
         Dim doo As New System.Xml.XmlDocument()
         ' With no resolver, no external resources are fetched while the file loads.

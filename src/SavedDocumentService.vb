@@ -134,11 +134,11 @@ Public NotInheritable Class SavedDocumentService
         End If
 
         Startup.GetMainForm().ShowWaitForm()
-        Startup.GetMainForm().SetWaitFormCaption(ResourceStringResolver.GetString(358658120))
+        Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358658120))
         ExportDocumentToPdf(objSavedDocTes, filePdfRichiesta, pathLayout)
 
         '*************************************
-        Startup.GetMainForm().SetWaitFormCaption(ResourceStringResolver.GetString(358662046))
+        Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358662046))
         Dim FormEmailer As New EmailComposeForm
         Try
             FormEmailer.SetAttachmentPath(filePdfRichiesta)
@@ -251,7 +251,7 @@ Public NotInheritable Class SavedDocumentService
                         ' success0 starts False, so an exception from SendEmail also leads to the
                         ' failure dialog below. The Finally closes the wait form in both cases.
                         Try
-                            Startup.GetMainForm().SetWaitFormCaption(ResourceStringResolver.GetString(358661736))
+                            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358661736))
                             success0 = sender.SendEmail(email)
                         Catch ex As Exception
                             Dim appExc As New ErrorReporter(ResourceStringResolver.GetString(358631374), ex, ResourceStringResolver.GetString(358634157))

@@ -64,7 +64,7 @@ Public NotInheritable Class SetupWizardForm2
         If checValidFile() Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Startup.GetMainForm().ShowWaitForm()
-            Startup.GetMainForm().sbk("db_locazione_file_locazione_database_file_locazionexml")
+            Startup.GetMainForm().SetWaitCaption("db_locazione_file_locazione_database_file_locazionexml")
         Else
             XtraMessageBox.Show("gui_errore_file_locazione_non_selezionato", "gui_errore_file_locazione_non_selezionato_titolo", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If

@@ -137,7 +137,7 @@ Public NotInheritable Class SpreadsheetImportForm
 		Dim importatore As New ClientImporter(Me.Spreadsheet, Me.Maps, Me)
 		Try
 			Startup.GetMainForm().ShowWaitForm()
-			Startup.GetMainForm().sbk("Sto leggendo il file")
+			Startup.GetMainForm().SetWaitCaption("Sto leggendo il file")
 			importatore.Import()
 		Catch ex As Exception
 			Startup.GetMainForm().CloseWaitForm()

@@ -545,7 +545,7 @@ Public Class SpreadsheetImportForm2
         'inizio inserimento produttori
         Try
             Startup.GetMainForm().CloseWaitForm()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358680700))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358680700))
             ' An exception here or in the Merceologiche stage ends the import. From suppliers
             ' through collections, an exception is turned into Abort so the user decides.
             resul = SF.ImportProducers()
@@ -572,7 +572,7 @@ Public Class SpreadsheetImportForm2
         Try
             ' Errors while setting the header are ignored, so the Merceologiche stage still runs.
             Startup.GetMainForm().CloseWaitForm()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358692359))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358692359))
 
         Catch
         End Try
@@ -602,7 +602,7 @@ Public Class SpreadsheetImportForm2
         'inizio inserimento fornitori
         Try
             Startup.GetMainForm().CloseWaitForm()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358691074))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358691074))
             resul = SF.ImportSuppliers(dataFornitori)
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
@@ -627,7 +627,7 @@ Public Class SpreadsheetImportForm2
         'inizio inserimento taglie
         Try
             Startup.GetMainForm().CloseWaitForm()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358690850))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358690850))
             resul = SF.ImportSizes()
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
@@ -652,7 +652,7 @@ Public Class SpreadsheetImportForm2
         'inizio inserimento colori
         Try
             Startup.GetMainForm().CloseWaitForm()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358694880))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358694880))
             resul = SF.ImportColors()
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
@@ -678,7 +678,7 @@ Public Class SpreadsheetImportForm2
         'inizio inserimento coppe
         Try
             Startup.GetMainForm().CloseWaitForm()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358694720))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358694720))
             resul = SF.ImportCoppe()
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
@@ -704,7 +704,7 @@ Public Class SpreadsheetImportForm2
         'inizio inserimento generi
         Try
             Startup.GetMainForm().CloseWaitForm()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358694528))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358694528))
             resul = SF.ImportGenders()
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
@@ -730,7 +730,7 @@ Public Class SpreadsheetImportForm2
         'inizio inserimento collezioni
         Try
             Startup.GetMainForm().CloseWaitForm()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358878060))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358878060))
             resul = SF.ImportCollections()
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
@@ -755,7 +755,7 @@ Public Class SpreadsheetImportForm2
         'inizio inserimento articoli
         Try
             Startup.GetMainForm().CloseWaitForm()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358691470))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358691470))
             ' An exception in the article stage is only reported. Unmatched rows and the summary
             ' are still shown.
             resul = SF.ImportArticles()

@@ -541,7 +541,7 @@ Public NotInheritable Class SpreadsheetImporter
         ' The count includes the header row.
         If nRowTot > 200 Then
             Startup.GetMainForm().ShowWaitForm()
-            Startup.GetMainForm().sbk("Attenzione! Il file xls contiene un elevato numero di articoli e la procedura di import potrebbe richiedere molto molto tempo! Attendere prego!")
+            Startup.GetMainForm().SetWaitCaption("Attenzione! Il file xls contiene un elevato numero di articoli e la procedura di import potrebbe richiedere molto molto tempo! Attendere prego!")
         End If
 
         For nRow As Integer = 1 To nRowTot - 1

@@ -413,7 +413,7 @@ Public NotInheritable Class SupplierPriceImportForm
             End If
 
             Startup.GetMainForm().ShowWaitForm()
-            Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358763785))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358763785))
             '
             ' ciclo analizza codici presenti all'interno del file
             '
@@ -476,7 +476,7 @@ Public NotInheritable Class SupplierPriceImportForm
                     Startup.GetMainForm().CloseWaitForm()
                     DevExpress.XtraEditors.XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358763710), supplierCode, ResourceStringResolver.GetString(358635765)), ResourceStringResolver.GetString(358763733), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Startup.GetMainForm().ShowWaitForm()
-                    Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358763785))
+                    Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358763785))
                 Else
                     'ottiene l'articolo
                     Dim article As articolo = dataSession.FindObject(Of articolo)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358763883), supplierCode, supplier))
@@ -648,7 +648,7 @@ Public NotInheritable Class SupplierPriceImportForm
                         Dim targetIndex As Integer = 1
 
                         Startup.GetMainForm().ShowWaitForm()
-                        Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358763455))
+                        Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358763455))
 
                         ' Unmatched rows are written one after another from row 1, in the order
                         ' they were found. Source rows 3, 7 and 12 land in rows 1, 2 and 3.

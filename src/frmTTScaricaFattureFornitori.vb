@@ -67,7 +67,7 @@ Public Class frmTTScaricaFattureFornitori
         Dim err As String = String.Empty
         Try
             Startup.GetMainForm().ShowWaitForm()
-            Startup.GetMainForm().sbk("Scarico file....")
+            Startup.GetMainForm().SetWaitCaption("Scarico file....")
             Startup.GetMainForm().sbl("Scarico il file xml...")
             ' The returned text is the JSON payload, despite the variable name. Empty or
             ' whitespace means there is nothing to list, and the method returns below.
