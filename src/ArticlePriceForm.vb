@@ -121,7 +121,7 @@ Public NotInheritable Class ArticlePriceForm
 
         Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358883869))
-        Startup.GetMainForm().SplashScreenSetDescription(ResourceStringResolver.GetString(358883956))
+        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358883956))
         If Startup.GetCurrentPriceList() Is Nothing Then
             Startup.GetMainForm().CloseWaitForm()
             Dim mFRM As New ErrorReporter(ResourceStringResolver.GetString(358883944), Nothing, ResourceStringResolver.GetString(358883761))
@@ -143,7 +143,7 @@ Public NotInheritable Class ArticlePriceForm
             ' Rows are ViewRecords because the grid is bound to an XPView through
             ' ArticleDataSource.
             Dim rowArt As ViewRecord = Me.ArticleGridView.GetRow(selRows(cnt))
-            Startup.GetMainForm().SplashScreenSetDescription(String.Format(ResourceStringResolver.GetString(358693516), cnt + 1, MAXINDEX + 1))
+            Startup.GetMainForm().SetWaitDescription(String.Format(ResourceStringResolver.GetString(358693516), cnt + 1, MAXINDEX + 1))
             articoloCorrente = Me.DataSession.GetObjectByKey(Of articolo)(rowArt.Item(ResourceStringResolver.GetString(358619135)))
             If articoloCorrente IsNot Nothing Then
                 'Aggiornare/inserire il prezzo dell'articolo nella tabella listino

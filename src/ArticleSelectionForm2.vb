@@ -183,7 +183,7 @@ Public NotInheritable Class ArticleSelectionForm2
             If Me.GridView.SelectedRowsCount > 0 Then
                 Dim ids As New List(Of System.Guid)
                 Startup.GetMainForm().ShowWaitForm()
-                Startup.GetMainForm().SetWaitFormDescription(ResourceStringResolver.GetString(358920394))
+                Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358920394))
                 For i As Integer = 0 To Me.GridView.SelectedRowsCount - 1
                     ids.Add(CType(Me.GridView.GetRow(Me.GridView.GetSelectedRows()(i)), CALTEVEX.COM.dati.articolo).gid)
                 Next

@@ -247,7 +247,7 @@ Public NotInheritable Class ArticleVariantForm
                 ' unset. With an empty colour list nothing is created for any size.
                 If Me._elencoCoppe.Count > 0 Then
                     For Each currentCoppa As coppa In Me._elencoCoppe
-                        Startup.GetMainForm().SetStatusMessage(String.Format("inizio inserimento variante per taglia {0} colore {1} coppa {2}", currentTaglia.descrizione, currentColore.descrizione, currentCoppa.descrizione))
+                        Startup.GetMainForm().SetWaitDescription(String.Format("inizio inserimento variante per taglia {0} colore {1} coppa {2}", currentTaglia.descrizione, currentColore.descrizione, currentCoppa.descrizione))
                         ' The combination equal to the source article is skipped so the source is
                         ' not duplicated. It is skipped only when the source has a colour, size
                         ' and cup that all match; a source without a cup is never skipped here.
@@ -270,7 +270,7 @@ Public NotInheritable Class ArticleVariantForm
                         End If
                     Next
                 Else 'nessuna coppa selezionata
-                    Startup.GetMainForm().SetStatusMessage(String.Format("inizio inserimento variante per taglia {0} colore {1}", currentTaglia.descrizione, currentColore.descrizione))
+                    Startup.GetMainForm().SetWaitDescription(String.Format("inizio inserimento variante per taglia {0} colore {1}", currentTaglia.descrizione, currentColore.descrizione))
                     If Not Me._articoloSorgente.colore Is Nothing AndAlso _
                             Not Me._articoloSorgente.taglia Is Nothing AndAlso _
                             Me._articoloSorgente.colore.gid = currentColore.gid AndAlso _

@@ -4,9 +4,9 @@ Public NotInheritable Class BankSyncService
         ' Reload so the payload reflects stored values, not stale in-memory state.
         dato.Session.Reload(dato)
         Dim x = New CaltevexCom.clsS_Banca(dato)
-        Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358652164))
+        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358652164))
         Dim r = x.sendToServer
-        Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358652283))
+        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358652283))
 
         Dim jr = Newtonsoft.Json.JsonConvert.DeserializeObject(Of CaltevexCom.clsRisultatoOperazione)(r)
         ' An empty rid saves nothing; the raw response is returned either way.
@@ -14,7 +14,7 @@ Public NotInheritable Class BankSyncService
             dato.Session.Reload(dato)
             Dim upow = New DevExpress.Xpo.UnitOfWork
             Try
-                Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358653433))
+                Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358653433))
                 ' Saved through a separate unit of work, found by gid.
                 Dim upo = upow.GetObjectByKey(Of CALTEVEX.COM.dati.banca)(dato.gid)
                 If upo IsNot Nothing Then

@@ -103,7 +103,7 @@ Public NotInheritable Class MailDialogHelper2
                         Dim success As Boolean
 
                         Startup.GetMainForm().ShowWaitForm()
-                        Startup.GetMainForm().SetWaitText(ResourceStringResolver.GetString(358661969))
+                        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358661969))
                         Dim builder As New RichEditEmailBuilder([oF].getMemo(), emailMsg)
                         builder.BuildMessage()
                         ' The subject is taken from the form's field after the body is built, so
@@ -148,7 +148,7 @@ Public NotInheritable Class MailDialogHelper2
                             MM.DsnNotify = ResourceStringResolver.GetString(358661748)
                         End If
                         Try
-                            Startup.GetMainForm().ShowWaitMessage(ResourceStringResolver.GetString(358661736))
+                            Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358661736))
                             AddHandler MM.OnPercentDone, AddressOf MM_OnPercentDone
                             success = MM.SendEmail(emailMsg)
                         Catch ex As Exception
@@ -177,7 +177,7 @@ Public NotInheritable Class MailDialogHelper2
     End Function
 
     Private Shared Sub MM_OnPercentDone(ByVal sender As Object, ByVal e As PercentDoneEventArgs)
-        Startup.GetMainForm().SetWaitText(String.Format(ResourceStringResolver.GetString(358663833), e.PercentDone))
+        Startup.GetMainForm().SetWaitDescription(String.Format(ResourceStringResolver.GetString(358663833), e.PercentDone))
     End Sub
 
 End Class

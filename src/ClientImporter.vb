@@ -90,7 +90,7 @@ Public NotInheritable Class ClientImporter
         For r As Integer = 1 To rc - 1
 
             If rc > 100 Then
-                Startup.GetMainForm().SetProgressDescription(String.Format(ResourceStringResolver.GetString(358681194), r, rc))
+                Startup.GetMainForm().SetWaitDescription(String.Format(ResourceStringResolver.GetString(358681194), r, rc))
             End If
 
             Dim rw As DevExpress.Spreadsheet.Row = sheetControl.ActiveWorksheet.Rows(r)

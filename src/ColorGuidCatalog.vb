@@ -104,9 +104,9 @@ Public NotInheritable Class ColorGuidCatalog
         Dim risultj As String
         Dim risultOp As CaltevexCom.clsRisultatoOperazione
 
-        Startup.GetMainForm().sbl("serializzazione e chiamata dell'hub in corso")
+        Startup.GetMainForm().SetWaitDescription("serializzazione e chiamata dell'hub in corso")
         risultj = u.sendToServer
-        Startup.GetMainForm().sbl("risposta ricevuta dall'hub")
+        Startup.GetMainForm().SetWaitDescription("risposta ricevuta dall'hub")
         ' There is no guard here: a body that is not valid JSON throws to the caller.
         risultOp = Newtonsoft.Json.JsonConvert.DeserializeObject(Of CaltevexCom.clsRisultatoOperazione)(risultj)
 
@@ -115,7 +115,7 @@ Public NotInheritable Class ColorGuidCatalog
             outima.Session.Reload(outima)
             Using wuow = New DevExpress.Xpo.UnitOfWork
 
-                Startup.GetMainForm().sbl("inizio update locale")
+                Startup.GetMainForm().SetWaitDescription("inizio update locale")
 
                 Dim annuncio = wuow.GetObjectByKey(Of CALTEVEX.COM.dati.tipoCliente)(outima.gid)
 

@@ -34,7 +34,7 @@ Partial Public NotInheritable Class ColumnSetupForm
             Else
                 __descr = String.Empty
                 __numeroArticolo += 1
-                Startup.GetMainForm().SetWaitFormDescription(String.Format(ResourceStringResolver.GetString(358693516), __numeroArticolo, __numeroArticoli))
+                Startup.GetMainForm().SetWaitDescription(String.Format(ResourceStringResolver.GetString(358693516), __numeroArticolo, __numeroArticoli))
 
                 ' Decimal.MinValue marks a price as not requested. Every later "> 0" test treats
                 ' it as unset, so an article with no requested or positive price ends up in the

@@ -296,9 +296,9 @@ Public Class CountryListForm
         Else
             Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().SetWaitCaption("Esportazione...")
-            Startup.GetMainForm().sbl("Preparazione del comando da inviare...")
+            Startup.GetMainForm().SetWaitDescription("Preparazione del comando da inviare...")
             Try
-                Startup.GetMainForm().sbl("Esecuzione del comando...")
+                Startup.GetMainForm().SetWaitDescription("Esecuzione del comando...")
                 risultatoComando = NazioneSyncHelper.SyncNazioneWithServer(objCorrente)
                 ' The parsed result is not kept. A reply that does not deserialize throws, and the
                 ' catch attaches the raw reply to the error report.

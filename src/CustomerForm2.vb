@@ -407,9 +407,9 @@ Public NotInheritable Class CustomerForm2
         Else
             Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358981952))
-            Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358981806))
+            Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358981806))
             Try
-                Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358652164))
+                Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358652164))
                 risposta = AppHelpers.SyncCustomer(item)
                 ' The reply is parsed only to check it. A reply that fails to parse shows the
                 ' error dialog with the raw text attached.

@@ -306,7 +306,7 @@ Partial Public NotInheritable Class DataEntryForm2
         End If
 
         Startup.GetMainForm().ShowWaitForm()
-        Startup.GetMainForm().showInfo("Salvataggio in corso")
+        Startup.GetMainForm().SetWaitDescription("Salvataggio in corso")
 
         Dim dep_Manager As New DocumentBuilder(Me.formSession)
         Dim memx As savedDocTes
@@ -360,7 +360,7 @@ Partial Public NotInheritable Class DataEntryForm2
 
             'If acconto richiesto
             If _amount > 0 Then
-                Startup.GetMainForm().showInfo("Salvataggio primo acconto")
+                Startup.GetMainForm().SetWaitDescription("Salvataggio primo acconto")
                 Dim gfa As New QuoteWorkflow
                 gfa.ConfirmQuote(memx, _amount, _bankId, _categoryId, _documentType, _paymentType)
             End If
@@ -376,7 +376,7 @@ Partial Public NotInheritable Class DataEntryForm2
             '-----------------------------------------------------
             If Me._savedDocument.statoPreventivo = 2 Then
                 'Scorro per le cancellazioni
-                Startup.GetMainForm().showInfo("Ripristino Magazzino ")
+                Startup.GetMainForm().SetWaitDescription("Ripristino Magazzino ")
                 ' When the stored status is 2, the quantities of the old rows go back to stock
                 ' before the rows are deleted below. The old status decides this; the new status
                 ' is passed separately to UpdateDocumentRows.

@@ -215,7 +215,7 @@ Public NotInheritable Class AppHelpers
     Friend Shared Function SyncCustomer(c As CALTEVEX.COM.dati.cliente) As String
         Dim ses As DevExpress.Xpo.Session = c.Session
         ses.Reload(c)
-        Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358648994))
+        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358648994))
         If c.idNazione IsNot Nothing AndAlso c.idNazione.rid = Guid.Empty Then
             NazioneSyncHelper.SyncNazioneWithServer(c.idNazione)
             c.idNazione.Reload()
@@ -249,9 +249,9 @@ Public NotInheritable Class AppHelpers
         End If
         Dim sirA As New CaltevexCom.clsS_Cliente(c)
         Dim resp As String
-        Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358652164))
+        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358652164))
         resp = sirA.sendToServer()
-        Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358652283))
+        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358652283))
         Dim r As CaltevexCom.clsRisultatoOperazione
         r = Newtonsoft.Json.JsonConvert.DeserializeObject(Of CaltevexCom.clsRisultatoOperazione)(resp)
         If r.rid <> Guid.Empty Then
@@ -262,7 +262,7 @@ Public NotInheritable Class AppHelpers
             uow = New DevExpress.Xpo.UnitOfWork
             Try
                 Dim cloc As CALTEVEX.COM.dati.cliente
-                Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358653433))
+                Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358653433))
                 cloc = uow.GetObjectByKey(Of CALTEVEX.COM.dati.cliente)(c.gid)
                 If cloc IsNot Nothing Then
                     cloc.rid = r.rid

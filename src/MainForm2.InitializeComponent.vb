@@ -396,33 +396,6 @@ Partial Public NotInheritable Class MainForm2
     End Function
 
     ' The other screens reach the wait form under these names.
-    Friend Sub sbl(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub SetProgressDescription(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub SetStatusMessage(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub SetWaitFormDescription(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub SetWaitText(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub ShowWaitMessage(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub SplashScreenSetDescription(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub showInfo(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub WriteLog(description As String)
-        SetWaitDescription(description)
-    End Sub
     Friend Sub ShowProgress(Optional caption As String = Nothing)
         ShowWaitForm()
         If caption IsNot Nothing Then SetWaitCaption(caption)

@@ -111,7 +111,7 @@ Public NotInheritable Class MassEditPreviewForm
                     For Each item In mvItemsToPreview
 
                         counter += 1
-                        Startup.GetMainForm().SetProgressDescription(String.Format("Aggiornamento prodotti {0}/{1}", counter, numberOfItems))
+                        Startup.GetMainForm().SetWaitDescription(String.Format("Aggiornamento prodotti {0}/{1}", counter, numberOfItems))
 
                         ' The product is re-read by gid in this session. If nothing comes back,
                         ' the product was deleted after the preview was built. It is listed as an

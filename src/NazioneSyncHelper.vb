@@ -19,9 +19,9 @@ Public NotInheritable Class NazioneSyncHelper
 
         Dim res As String
         Dim clsSC = New CaltevexCom.clsS_Nazione(obj)
-        Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358652164))
+        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358652164))
         res = clsSC.sendToServer()
-        Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358652283))
+        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358652283))
         Dim Rt As CaltevexCom.clsRisultatoOperazione = Newtonsoft.Json.JsonConvert.DeserializeObject(Of CaltevexCom.clsRisultatoOperazione)(res)
         ' The remote ID is written back only when the server returned a non-empty rid; otherwise
         ' the local record is left unchanged.
@@ -29,7 +29,7 @@ Public NotInheritable Class NazioneSyncHelper
             obj.Session.Reload(obj)
             Dim lUow = New DevExpress.Xpo.UnitOfWork()
             Try
-                Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358653433))
+                Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358653433))
                 ' The record is looked up again by its local gid in a separate unit of work, so
                 ' only rid is committed and obj's own session is not.
                 Dim lObj As nazione = lUow.GetObjectByKey(Of nazione)(CType(obj, BASE_ALL).gid)

@@ -142,7 +142,7 @@ Public NotInheritable Class OrderDeliveryControl
                     If cur.ordine.gid <> gid_ordine_visualizza Then
                         Throw New System.Exception("Fatal error")
                     Else
-                        Startup.GetMainForm().SetProgressDescription(String.Format("Elaborazione {0} di {1}", contatore, toLoad))
+                        Startup.GetMainForm().SetWaitDescription(String.Format("Elaborazione {0} di {1}", contatore, toLoad))
                         contatore += 1
                         Dim reloaded As articolo = Me.Session.GetObjectByKey(Of articolo)(cur.articolo.gid)
                         Me.Session.Reload(reloaded) 'Ricarico qui perchè la valuation di mag  fa un po di magheggi

@@ -393,7 +393,7 @@ Partial Public NotInheritable Class OrderListControl
                         End Try
 
                         Startup.GetMainForm().ShowProgress()
-                        Startup.GetMainForm().SetProgressDescription("preparazione e-mail (procedura di embedding del documento in memoria)...")
+                        Startup.GetMainForm().SetWaitDescription("preparazione e-mail (procedura di embedding del documento in memoria)...")
                         ' The message is built from the editor after the table is added, so the
                         ' table is part of the sent body.
                         Dim object_embedding As New RichEditEmailBuilder(invia.RichEditControl2, Email_Instance)

@@ -73,7 +73,7 @@ Public NotInheritable Class OrderManagerControl
             Dim num_nuovi As Integer = 0
             Using su As New Session
                 For Each oid As Guid In orderIDs
-                    Startup.GetMainForm().sbl("Scarico ordine " & orderIDs.IndexOf(oid) + 1 & " di " & n)
+                    Startup.GetMainForm().SetWaitDescription("Scarico ordine " & orderIDs.IndexOf(oid) + 1 & " di " & n)
                     ' Orders already stored under the same key are skipped, so repeated downloads
                     ' never duplicate an order and num_nuovi counts only new ones.
                     Dim xorder As webOrdine = su.GetObjectByKey(Of webOrdine)(oid)
@@ -150,9 +150,9 @@ Public NotInheritable Class OrderManagerControl
             sw.gid = ORDINE.gid
             sw.stato = statoOrdine.Pagato
 
-            Startup.GetMainForm().sbl("avviso che l'ordine è da leggere...")
+            Startup.GetMainForm().SetWaitDescription("avviso che l'ordine è da leggere...")
             Dim json As String = sw.sendToServer()
-            Startup.GetMainForm().sbl("aggiornamento stato completato")
+            Startup.GetMainForm().SetWaitDescription("aggiornamento stato completato")
             Dim risultato As clsRisultatoOperazione = JsonConvert.DeserializeObject(Of clsRisultatoOperazione)(json)
             ' Local state changes only when the server answers "ok". Any other answer leaves the
             ' order unchanged and shows no message.

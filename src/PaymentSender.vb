@@ -8,9 +8,9 @@ Public NotInheritable Class PaymentSender
         Dim d As New CaltevexCom.clsS_Pagamento(rec)
         Dim r As String
         Dim s As CaltevexCom.clsRisultatoOperazione
-        Startup.GetMainForm().sbl("invio pagamento al server...")
+        Startup.GetMainForm().SetWaitDescription("invio pagamento al server...")
         r = d.sendToServer()
-        Startup.GetMainForm().sbl("pagamento inviato al server")
+        Startup.GetMainForm().SetWaitDescription("pagamento inviato al server")
         s = JsonConvert.DeserializeObject(Of CaltevexCom.clsRisultatoOperazione)(r)
 
         ' Only a non-empty rid from the server is stored; otherwise nothing is saved and the raw
@@ -21,7 +21,7 @@ Public NotInheritable Class PaymentSender
             ' commits apart from rec's session; a missing row throws.
             Dim w As New UnitOfWork
             Try
-                Startup.GetMainForm().sbl("1) imposto rid dopo risposta server")
+                Startup.GetMainForm().SetWaitDescription("1) imposto rid dopo risposta server")
                 Dim rc = w.GetObjectByKey(Of CALTEVEX.COM.dati.pagamento)(rec.gid)
                 If Not rc Is Nothing Then
                     rc.rid = s.rid

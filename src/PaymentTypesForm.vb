@@ -263,10 +263,10 @@ Public NotInheritable Class PaymentTypesForm
         Else
             Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358981952))
-            Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358981806))
+            Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358981806))
             Dim risultato As CaltevexCom.clsRisultatoOperazione
             Try
-                Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358652164))
+                Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358652164))
                 goodJson = PaymentTypeSync.SyncPaymentType(objForUow)
                 risultato = Newtonsoft.Json.JsonConvert.DeserializeObject(Of CaltevexCom.clsRisultatoOperazione)(goodJson)
 

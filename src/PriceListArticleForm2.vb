@@ -331,7 +331,7 @@ Public NotInheritable Class PriceListArticleForm2
                     End If
 
 
-                    Startup.GetMainForm().sbl(String.Format("Removed {0} of {1}", items - (i + 1), items))
+                    Startup.GetMainForm().SetWaitDescription(String.Format("Removed {0} of {1}", items - (i + 1), items))
 
                 Next
 

@@ -182,7 +182,7 @@ Public NotInheritable Class PriceListForm
                         Startup.GetMainForm().SetWaitCaption("Attendere prego...aggiornamento listini in corso...")
                         For Each rc As listinoArticolo In a.listinoArticoli
                             i += 1
-                            Startup.GetMainForm().sbl(String.Format("listino {0}/{1}", i, aggiornati))
+                            Startup.GetMainForm().SetWaitDescription(String.Format("listino {0}/{1}", i, aggiornati))
 
                             PriceListArticleFactory.AddPriceListArticle(aggiornamento, rc.idArticolo, rc.ivato, rc.idIva, rc.idRepartoCassa)
 

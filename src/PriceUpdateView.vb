@@ -141,7 +141,7 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
             ' Row 0 is the header row, so data starts at index 1; x stays the zero-based sheet row
             ' index used for every entry.
             For x = 1 To rowCount - 1
-                Startup.GetMainForm().sbl(String.Format(ResourceStringResolver.GetString(358692827), x, rowCount))
+                Startup.GetMainForm().SetWaitDescription(String.Format(ResourceStringResolver.GetString(358692827), x, rowCount))
                 sheetRow = Spreadsheet.ActiveWorksheet.Rows(x)
                 Dim keyColumn As Integer = CInt(PrimaryLookup.EditValue)
                 code = sheetRow(keyColumn).Value.ToString().Trim

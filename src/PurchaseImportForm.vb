@@ -207,7 +207,7 @@ Public NotInheritable Class PurchaseImportForm
 
             ' Starts at 1 because row 0 holds the headers that became the column choices.
             For ciclo1 As Integer = 1 To rowc - 1
-                Startup.GetMainForm().sbl($"Elaborazione riga {ciclo1} su {rowc}")
+                Startup.GetMainForm().SetWaitDescription($"Elaborazione riga {ciclo1} su {rowc}")
                 r3 = Spreadsheet.ActiveWorksheet.Rows(ciclo1)
                 ' The lookup value is used directly as a 0-based cell index in the row.
                 con = CInt(CodeColumnLookUp.EditValue)
@@ -301,7 +301,7 @@ Public NotInheritable Class PurchaseImportForm
             Next
             If CreateOrdersSwitch.IsOn Then
                 Startup.GetMainForm().SetWaitCaption("Inserimento documento")
-                Startup.GetMainForm().sbl("Conferma ordine")
+                Startup.GetMainForm().SetWaitDescription("Conferma ordine")
                 CreateOrder(forn, listaOrdine, totNetto, totIvato, totListinoNetto, totListinoIvato, se)
             End If
 
@@ -465,7 +465,7 @@ Public NotInheritable Class PurchaseImportForm
             Dim tot As Int32 = lotArticleIds.Count
             Dim conta As Int32 = 1
             For Each uni In lotArticleIds
-                Startup.GetMainForm().sbl($"Calcolo giacenze articolo {conta} su {tot}")
+                Startup.GetMainForm().SetWaitDescription($"Calcolo giacenze articolo {conta} su {tot}")
                 n1 = se.GetObjectByKey(Of articolo)(uni)
                 If n1 IsNot Nothing Then
                     ' Zeroing first makes repeated ids in lotArticleIds harmless, because each
@@ -561,7 +561,7 @@ Public NotInheritable Class PurchaseImportForm
         If XtraMessageBox.Show("Continuare? ", "Conferma", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Return
         Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().SetWaitCaption("CConferma ordine")
-        Startup.GetMainForm().sbl("Lreview document")
+        Startup.GetMainForm().SetWaitDescription("Lreview document")
         Dim doo As New System.Xml.XmlDocument()
         ' With no resolver, no external resources are fetched while the file loads.
         doo.XmlResolver = Nothing
@@ -584,7 +584,7 @@ Public NotInheritable Class PurchaseImportForm
         Using se As New DevExpress.Xpo.Session
             For Each prom As XmlElement In proms
                 elems += 1
-                Startup.GetMainForm().sbl($"Elaborazione codice articolo {elems} su {totitms}")
+                Startup.GetMainForm().SetWaitDescription($"Elaborazione codice articolo {elems} su {totitms}")
                 Dim art As articolo = Nothing
 
                 Try

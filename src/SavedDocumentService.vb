@@ -204,7 +204,7 @@ Public NotInheritable Class SavedDocumentService
 
                         Startup.GetMainForm().ShowWaitForm()
 
-                        Startup.GetMainForm().SetWaitFormDescription(ResourceStringResolver.GetString(358661969))
+                        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358661969))
 
                         ' The body is converted after the block above was appended, so that block
                         ' becomes part of the sent message.
@@ -329,7 +329,7 @@ Public NotInheritable Class SavedDocumentService
                 cArt = cArt + 1
                 ' The counter includes rows skipped below, so a document with 10 rows always ends
                 ' at "10 ... 10".
-                Startup.GetMainForm().SetWaitFormDescription(ResourceStringResolver.GetString(358661438) + cArt.ToString() + ResourceStringResolver.GetString(358661422) + numTotArt.ToString())
+                Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358661438) + cArt.ToString() + ResourceStringResolver.GetString(358661422) + numTotArt.ToString())
                 If (scopeRiga.idArticolo Is Nothing) Then
                     Continue For
                 End If

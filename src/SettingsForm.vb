@@ -84,14 +84,14 @@ Public NotInheritable Class SettingsForm
     End Sub
 
     Private Sub SyncButton_Click(sender As Object, e As EventArgs) Handles SyncButton.Click
-        Startup.GetMainForm().WriteLog(ResourceStringResolver.GetString(358970127))
+        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358970127))
 
         Dim uWC As New GuidCountLoader
 
         ' Keys are local article Guids; values become each article's idWC.
         Dim x_aprArt As Dictionary(Of Guid, Integer) = uWC.LoadGuidCounts()
 
-        Startup.GetMainForm().WriteLog(ResourceStringResolver.GetString(358652283))
+        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358652283))
         Using xSes As New DevExpress.Xpo.Session
             ' Runs before any article is updated, on the same session.
             xSes.ExecuteNonQuery(ResourceStringResolver.GetString(358970222))

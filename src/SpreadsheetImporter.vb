@@ -196,7 +196,7 @@ Public NotInheritable Class SpreadsheetImporter
 
         Dim indice As Integer
         For nRow As Integer = 1 To nRowTot - 1
-            Startup.GetMainForm().sbl(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
+            Startup.GetMainForm().SetWaitDescription(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
             Dim prod As produttori = Nothing
             Dim r As Row = _SheetControl.ActiveWorksheet.Rows(nRow)
             Dim prodDescr As String = String.Empty
@@ -358,7 +358,7 @@ Public NotInheritable Class SpreadsheetImporter
         l_NotFoundMerceologia = New List(Of Row)()
         _MerceologicheById = New Dictionary(Of Integer, Guid)()
         For nRow As Integer = 1 To nRowTot - 1
-            Startup.GetMainForm().sbl(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
+            Startup.GetMainForm().SetWaitDescription(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
 
             Dim merce As Merceologiche = Nothing
             Dim r As Row = _SheetControl.ActiveWorksheet.Rows(nRow)
@@ -547,7 +547,7 @@ Public NotInheritable Class SpreadsheetImporter
         For nRow As Integer = 1 To nRowTot - 1
 
 
-            Startup.GetMainForm().sbl(String.Format("Elaborazione articoli: {0}/{1}", nRow, nRowTot))
+            Startup.GetMainForm().SetWaitDescription(String.Format("Elaborazione articoli: {0}/{1}", nRow, nRowTot))
             ' With the limit on, rows 1 to _RowLimit are processed; a limit of 50 stops before row
             ' 51.
             If _LimitEnabled AndAlso nRow > _RowLimit Then
@@ -1398,7 +1398,7 @@ Public NotInheritable Class SpreadsheetImporter
                 Exit For
             End If
 
-            Startup.GetMainForm().sbl(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
+            Startup.GetMainForm().SetWaitDescription(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
             Dim forn As fornitore = Nothing
             Dim r As Row = _SheetControl.ActiveWorksheet.Rows(nRow)
             Dim FornDescr As String = String.Empty
@@ -1535,7 +1535,7 @@ Public NotInheritable Class SpreadsheetImporter
         Dim ordinamento As Integer = 15
 
         For nRow As Integer = 1 To nRowTot - 1
-            Startup.GetMainForm().sbl(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
+            Startup.GetMainForm().SetWaitDescription(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
             Dim tg As taglia = Nothing
 
             Dim r As Row = _SheetControl.ActiveWorksheet.Rows(nRow)
@@ -1702,7 +1702,7 @@ Public NotInheritable Class SpreadsheetImporter
         ' these runs.
         l_NotFoundFornitori = New List(Of Row)()
         For nRow As Integer = 1 To nRowTot - 1
-            Startup.GetMainForm().sbl(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
+            Startup.GetMainForm().SetWaitDescription(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
             Dim col As colore = Nothing
             Dim r As Row = _SheetControl.ActiveWorksheet.Rows(nRow)
             Dim strDescr As String = String.Empty
@@ -1793,7 +1793,7 @@ Public NotInheritable Class SpreadsheetImporter
         _XPColl.Session.Delete(_CoppColl)
         l_NotFoundFornitori = New List(Of Row)()
         For nRow As Integer = 1 To nRowTot - 1
-            Startup.GetMainForm().sbl(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
+            Startup.GetMainForm().SetWaitDescription(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
             Dim cop As coppa = Nothing
             Dim r As Row = _SheetControl.ActiveWorksheet.Rows(nRow)
             Dim strDescr As String = String.Empty
@@ -1872,7 +1872,7 @@ Public NotInheritable Class SpreadsheetImporter
         _XPColl.Session.Delete(_GenColl)
         l_NotFoundFornitori = New List(Of Row)()
         For nRow As Integer = 1 To nRowTot - 1
-            Startup.GetMainForm().sbl(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
+            Startup.GetMainForm().SetWaitDescription(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
             Dim gdr As genere = Nothing
             Dim r As Row = _SheetControl.ActiveWorksheet.Rows(nRow)
             Dim strDescr As String = String.Empty
@@ -1951,7 +1951,7 @@ Public NotInheritable Class SpreadsheetImporter
         _XPColl.Session.Delete(_StagColl)
         l_NotFoundFornitori = New List(Of Row)()
         For nRow As Integer = 1 To nRowTot - 1
-            Startup.GetMainForm().sbl(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
+            Startup.GetMainForm().SetWaitDescription(String.Format("Elaborazione produttori: {0}/{1}", nRow, nRowTot))
             Dim stag As stagione = Nothing
             Dim r As Row = _SheetControl.ActiveWorksheet.Rows(nRow)
             Dim strDescr As String = String.Empty

@@ -418,7 +418,7 @@ Public NotInheritable Class SupplierPriceImportForm
             ' ciclo analizza codici presenti all'interno del file
             '
             For rowIndex As Integer = 1 To rowCount - 1
-                Startup.GetMainForm().sbl(rowIndex & ResourceStringResolver.GetString(358661422) & rowCount)
+                Startup.GetMainForm().SetWaitDescription(rowIndex & ResourceStringResolver.GetString(358661422) & rowCount)
                 Dim row As Row = Spreadsheet.ActiveWorksheet.Rows.Item(rowIndex)
 
                 Dim descriptionText As [String] = [String].Empty

@@ -68,7 +68,7 @@ Public Class frmTTScaricaFattureFornitori
         Try
             Startup.GetMainForm().ShowWaitForm()
             Startup.GetMainForm().SetWaitCaption("Scarico file....")
-            Startup.GetMainForm().sbl("Scarico il file xml...")
+            Startup.GetMainForm().SetWaitDescription("Scarico il file xml...")
             ' The returned text is the JSON payload, despite the variable name. Empty or
             ' whitespace means there is nothing to list, and the method returns below.
             err = C.ExportTextFormatted(True)
