@@ -117,7 +117,7 @@ Public NotInheritable Class ImportWizardForm
 
             ' ricarichiamo le impostazioni di configurazione.
             Startup.GetMainForm().ReloadConfiguration()
-            Startup.GetMainForm().RefreshData(ResourceStringResolver.GetString(358633515))
+            Startup.GetMainForm().ShowProgress(ResourceStringResolver.GetString(358633515))
 
         Else
 
