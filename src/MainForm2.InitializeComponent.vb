@@ -400,9 +400,6 @@ Partial Public NotInheritable Class MainForm2
         ShowWaitForm()
         If caption IsNot Nothing Then SetWaitCaption(caption)
     End Sub
-    Friend Function sbx() As WindowsUIView
-        Return _windowsUIView
-    End Function
 
     ' The main window comes back when the schedule window hides.
     Friend Sub sdh()

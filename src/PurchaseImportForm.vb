@@ -32,7 +32,7 @@ Public NotInheritable Class PurchaseImportForm
     Private lotArticleIds As List(Of Guid)
 
     Private Sub BackButton_Click(a As Object, e As EventArgs) Handles BackButton.Click
-        Startup.GetMainForm().sbx.Controller.Back()
+        Startup.GetMainForm().GetWindowsUIView.Controller.Back()
     End Sub
     Private Sub FileButtonEdit_ButtonClick(a As Object,
                                            e As ButtonPressedEventArgs) Handles FileButtonEdit.ButtonClick
