@@ -401,11 +401,6 @@ Partial Public NotInheritable Class MainForm2
         If caption IsNot Nothing Then SetWaitCaption(caption)
     End Sub
 
-    ' The main window comes back when the schedule window hides.
-    Friend Sub sdh()
-        Activate()
-    End Sub
-
     ' Applies the stored display mode to the menu tile again, as the constructor does.
     Friend Sub ReloadConfiguration()
         If SalesDiscounts.LoadDisplayMode() = SalesDiscounts.DisplayMode.Alternative Then Tile35.Elements(0).Text = ResourceStringResolver.GetString(358615579)

@@ -390,7 +390,7 @@ Public NotInheritable Class ScheduleForm
             Me.Scheduler.ActiveView.GotoTimeInterval(New DevExpress.XtraScheduler.TimeInterval(DateTime.Now, DateTime.Now))
             Me.setPrimi()
         Else
-            Startup.GetMainForm().sdh()
+            Startup.GetMainForm().Activate()
         End If
     End Sub
 
