@@ -132,11 +132,11 @@ Partial Class CashEntryForm
         If TrialPanel.GetItemCount() = 0 Then
             TabGroup.SelectedTabPage = ListPage
 
-            If Startup.GetMainForm().sck() AndAlso Startup.GetMainForm().scl().GetNoMoneyWarned() Then
+            If Startup.GetMainForm().IsDashboardOpen() AndAlso Startup.GetMainForm().GetDashboard().GetNoMoneyWarned() Then
                 Return
             End If
             ' Set before the question, so it holds whatever the answer.
-            Startup.GetMainForm().scl().SetNoMoneyWarned(True)
+            Startup.GetMainForm().GetDashboard().SetNoMoneyWarned(True)
             If DevExpress.XtraEditors.XtraMessageBox.Show("VUOI SCARICARE IL DB PRECARICATO?", "DB PRECARICATO", System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
 
                 Try

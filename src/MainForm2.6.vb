@@ -402,19 +402,19 @@ Partial Public NotInheritable Class MainForm2
     ''' of opening another.
     ''' </summary>
     Friend Sub ShowDashboard()
-        If GetExpiryTracker() Is Nothing Then
+        If GetDashboard() Is Nothing Then
             ShowWaitForm()
             SetWaitCaption(ResourceStringResolver.GetString(358637026))
-            SetExpiryTracker(New DocumentIssueForm())
-            AddHandler GetExpiryTracker().Shown, AddressOf OnFormShown
-            AddHandler GetExpiryTracker().FormClosed, AddressOf OnDashboardClosed
-            GetExpiryTracker().Show()
-            GetExpiryTracker().Activate()
+            SetDashboard(New DocumentIssueForm())
+            AddHandler GetDashboard().Shown, AddressOf OnFormShown
+            AddHandler GetDashboard().FormClosed, AddressOf OnDashboardClosed
+            GetDashboard().Show()
+            GetDashboard().Activate()
         Else
-            If GetExpiryTracker().WindowState = FormWindowState.Minimized Then
-                GetExpiryTracker().WindowState = FormWindowState.Normal
+            If GetDashboard().WindowState = FormWindowState.Minimized Then
+                GetDashboard().WindowState = FormWindowState.Normal
             End If
-            GetExpiryTracker().Activate()
+            GetDashboard().Activate()
         End If
     End Sub
 
@@ -424,18 +424,18 @@ Partial Public NotInheritable Class MainForm2
     ''' </summary>
     Private Sub OnDashboardClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
         Try
-            GetExpiryTracker().Dispose()
-            SetExpiryTracker(Nothing)
+            GetDashboard().Dispose()
+            SetDashboard(Nothing)
         Catch
         End Try
     End Sub
 
     Friend Function IsDashboardOpen() As Boolean
-        Return Not GetExpiryTracker() Is Nothing
+        Return Not GetDashboard() Is Nothing
     End Function
 
     Friend Function GetDashboard() As DocumentIssueForm
-        Return GetExpiryTracker()
+        Return _appState
     End Function
 
     Private Sub OnInventoryTileClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs)

@@ -352,27 +352,9 @@ Partial Public NotInheritable Class MainForm2
     Friend Sub SetNavigationHost(value As ScheduleForm)
         _navigationHost = value
     End Sub
-    Friend Function GetExpiryTracker() As DocumentIssueForm
-        Return _appState
-    End Function
-    Friend Sub SetExpiryTracker(value As DocumentIssueForm)
+    Friend Sub SetDashboard(value As DocumentIssueForm)
         _appState = value
     End Sub
-    Friend Function GetActiveIssueForm() As DocumentIssueForm
-        Return _appState
-    End Function
-    Friend Function GetConnection() As DocumentIssueForm
-        Return _appState
-    End Function
-    Friend Function scl() As DocumentIssueForm
-        Return _appState
-    End Function
-    Friend Function sck() As Boolean
-        Return IsDashboardOpen()
-    End Function
-    Friend Function HasDataLayer() As Boolean
-        Return _appState IsNot Nothing
-    End Function
     Friend Function GetAlerter07() As DevExpress.XtraBars.Alerter.AlertControl
         Return _alertControl1
     End Function

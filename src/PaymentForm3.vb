@@ -49,10 +49,10 @@ Public NotInheritable Class PaymentForm3
             BalanceLabel.Text = String.Format("Resto: {0:c2}", Math.Abs(importoMancante))
         End If
 
-        If Startup.GetMainForm().scl().GetProcessingAcconto() <> Guid.Empty Then
+        If Startup.GetMainForm().GetDashboard().GetProcessingAcconto() <> Guid.Empty Then
             ' When a saved document is found, it replaces both texts; the variation is saved minus
             ' current, e.g. 100.00 - 90.00 = 10.00.
-            Dim savedDoc As dati.savedDocTes = doc.Session.GetObjectByKey(Of dati.savedDocTes)(Startup.GetMainForm().scl().GetProcessingAcconto())
+            Dim savedDoc As dati.savedDocTes = doc.Session.GetObjectByKey(Of dati.savedDocTes)(Startup.GetMainForm().GetDashboard().GetProcessingAcconto())
             If Not (savedDoc Is Nothing) Then
                 TitleLabel.Text = String.Format("Totale fiscale: {0:c2}{1}modificato rispetto al documento iniziale ({2:c2})", doc.totDocIvato, vbCr, savedDoc.totDocIvato)
                 BalanceLabel.Text = String.Format("Variazione: {0:c2}", savedDoc.totDocIvato - doc.totDocIvato)

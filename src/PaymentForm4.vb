@@ -10,8 +10,8 @@ Public NotInheritable Class PaymentForm4
     Public Sub New(ByVal customer As CALTEVEX.COM.dati.cliente, ByVal balance As Decimal)
         InitializeComponent()
 
-        If (Startup.GetMainForm().HasDataLayer()) Then
-            m_xso = New DevExpress.Xpo.Session(Startup.GetMainForm().GetConnection().GetDataLayer())
+        If (Startup.GetMainForm().IsDashboardOpen()) Then
+            m_xso = New DevExpress.Xpo.Session(Startup.GetMainForm().GetDashboard().GetDataLayer())
         End If
 
         Me.BalanceEdit.EditValue = balance
@@ -100,7 +100,7 @@ Public NotInheritable Class PaymentForm4
                     m_MetodoPagamento = DocumentBuilder.PaymentType.eCCREDITO
             End Select
         End If
-        Using s As New DevExpress.Xpo.Session(Startup.GetMainForm().GetConnection().GetDataLayer())
+        Using s As New DevExpress.Xpo.Session(Startup.GetMainForm().GetDashboard().GetDataLayer())
             Dim prevDip As CALTEVEX.COM.dati.Dipartimenti = Nothing
             Dim prevIVA As CALTEVEX.COM.dati.codiciIVA = Nothing
 
@@ -140,7 +140,7 @@ Public NotInheritable Class PaymentForm4
                     sDoc.Save()
                     ' Marks the saved document as the connection's last document before the lines
                     ' are built.
-                    Startup.GetMainForm().GetConnection().SetAccontoScontrinoId(sDoc.gid)
+                    Startup.GetMainForm().GetDashboard().SetAccontoScontrinoId(sDoc.gid)
                     m_idDoc = sDoc.gid
 
                     Dim qb As BatchParameters

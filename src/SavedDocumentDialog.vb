@@ -11,9 +11,9 @@ Partial Public Class SavedDocumentDialog
 
     Private Sub OpenButtonEdit_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles OpenButtonEdit.ButtonClick
         Dim ovv As savedDocTes = CType(ViewHelpers.GetFocusedRow(Of savedDocTes)(DocumentsView), savedDocTes)
-        If Startup.GetMainForm().scl() IsNot Nothing Then
+        If Startup.GetMainForm().GetDashboard() IsNot Nothing Then
             If ovv IsNot Nothing Then
-                Using sess As New Session(Startup.GetMainForm().scl().GetDataLayer())
+                Using sess As New Session(Startup.GetMainForm().GetDashboard().GetDataLayer())
                     Using xpc1 As New XPCollection(Of tmpDoc)(sess)
                         If xpc1.Count > 0 Then
                             If XtraMessageBox.Show(ResourceStringResolver.GetString(358766118), ResourceStringResolver.GetString(358766010), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
@@ -67,7 +67,7 @@ Partial Public Class SavedDocumentDialog
                 End Using
                 ' This runs after both sessions are disposed, so every line is already written
                 ' when SetProcessingAcconto gets the key.
-                Startup.GetMainForm().scl().SetProcessingAcconto(ovv.gid)
+                Startup.GetMainForm().GetDashboard().SetProcessingAcconto(ovv.gid)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             End If
         Else

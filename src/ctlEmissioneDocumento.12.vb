@@ -225,8 +225,8 @@ Partial Public Class ctlEmissioneDocumento
             ' printed. It goes to the active issue form when one exists, otherwise to a message
             ' box.
             If _dirTes.docRigs.AsEnumerable().Count(AddressOf IsNotReceiptLine) = 0 Then
-                If Startup.GetMainForm().GetActiveIssueForm() IsNot Nothing Then
-                    Startup.GetMainForm().GetActiveIssueForm().ShowAlert(ResourceStringResolver.GetString(358751883), ResourceStringResolver.GetString(358751977), False, ImageResources.NoIcon)
+                If Startup.GetMainForm().GetDashboard() IsNot Nothing Then
+                    Startup.GetMainForm().GetDashboard().ShowAlert(ResourceStringResolver.GetString(358751883), ResourceStringResolver.GetString(358751977), False, ImageResources.NoIcon)
                 Else
                     XtraMessageBox.Show(ResourceStringResolver.GetString(358751977), ResourceStringResolver.GetString(358751883), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If

@@ -800,7 +800,7 @@ Public Class SalesTests
         UseFreshStore()
         Dim main As New MainForm2()
         Startup.SetMainForm(main)
-        main.SetExpiryTracker(New DocumentIssueForm())
+        main.SetDashboard(New DocumentIssueForm())
         Using uow As New UnitOfWork()
             Dim d As New docTes(uow) With {.gid = Guid.NewGuid(), .totDocIvato = 40D}
             Dim cash As New docTesPagamento(uow) With {.gid = Guid.NewGuid(), .docTes = d, .importo = 50D, .tipoPagamento = DocumentBuilder.PaymentType.eCASH}
@@ -823,12 +823,12 @@ Public Class SalesTests
         UseFreshStore()
         Dim main As New MainForm2()
         Startup.SetMainForm(main)
-        main.SetExpiryTracker(New DocumentIssueForm())
+        main.SetDashboard(New DocumentIssueForm())
         Using uow As New UnitOfWork()
             Dim saved As New savedDocTes(uow) With {.gid = Guid.NewGuid(), .totDocIvato = 100D}
             Dim d As New docTes(uow) With {.gid = Guid.NewGuid(), .totDocIvato = 90D}
             uow.CommitChanges()
-            main.scl().SetProcessingAcconto(saved.gid)
+            main.GetDashboard().SetProcessingAcconto(saved.gid)
             Using f As New PaymentForm3(d)
                 Assert.Equal(String.Format("Totale fiscale: {0:c2}{1}modificato rispetto al documento iniziale ({2:c2})", 90D, vbCr, 100D), f.TitleLabel.Text)
                 Assert.Equal(String.Format("Variazione: {0:c2}", 10D), f.BalanceLabel.Text)
