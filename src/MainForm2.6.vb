@@ -385,9 +385,9 @@ Partial Public NotInheritable Class MainForm2
         ' The alert appears only when at least one lot matches. The count itself is not put into
         ' the alert text.
         If count > 0 Then
-            GetAlerter07().AllowHtmlText = True
+            GetExpiringLotsAlerter().AllowHtmlText = True
             Dim info As New DevExpress.XtraBars.Alerter.AlertInfo(ResourceStringResolver.GetString(358636991), ResourceStringResolver.GetString(358636957), ImageResources.AlertIcon)
-            GetAlerter07().Show(Me, info)
+            GetExpiringLotsAlerter().Show(Me, info)
         End If
     End Sub
 

@@ -20,7 +20,7 @@ Partial Public NotInheritable Class MainForm2
             Dim dati_da_controllare As Integer = CInt(e.Result)
             If dati_da_controllare > 0 Then
                 ' HTML is enabled so the resource texts may carry markup.
-                GetAlerter45().AllowHtmlText = True
+                GetNotificationAlerter().AllowHtmlText = True
                 Dim _info As AlertInfo
                 Dim msg As String = String.Empty
 
@@ -31,7 +31,7 @@ Partial Public NotInheritable Class MainForm2
                     msg = String.Format(ResourceStringResolver.GetString(358636451), dati_da_controllare)
                 End If
                 _info = New AlertInfo(ResourceStringResolver.GetString(358636424), msg, ImageResources.alert)
-                GetAlerter45().Show(Me, _info)
+                GetNotificationAlerter().Show(Me, _info)
             End If
         Catch ex As Exception
 
@@ -46,23 +46,23 @@ Partial Public NotInheritable Class MainForm2
     ''' img is ByRef, so the default image is also written back to the caller's variable.
     ''' </summary>
     Friend Sub ShowAlert(ByRef brief As String, ByRef detail As String, show_on_mouse_click As Boolean, ByRef img As Image)
-        GetAlerter45().AllowHtmlText = True
+        GetNotificationAlerter().AllowHtmlText = True
         If img Is Nothing Then img = ImageResources.information
         Dim _info As AlertInfo = New AlertInfo(brief, detail, img)
         ' The handler is added for the next alert form only. OnAlertFormLoad2 removes it again
         ' after pinning.
         If show_on_mouse_click Then
-            AddHandler GetAlerter45().FormLoad, AddressOf OnAlertFormLoad2
+            AddHandler GetNotificationAlerter().FormLoad, AddressOf OnAlertFormLoad2
         End If
-        GetAlerter45().Buttons(0).Visible = False
-        GetAlerter45().Show(Me, _info)
+        GetNotificationAlerter().Buttons(0).Visible = False
+        GetNotificationAlerter().Show(Me, _info)
     End Sub
     Private Sub OnAlertFormLoad2(a As Object, e As AlertFormLoadEventArgs)
         ' This keeps the last pinned alert form so CloseAlert can close it. The pinned state stops
         ' it from closing by itself.
         Form1 = e.AlertForm
         e.Buttons.PinButton.SetDown(True)
-        RemoveHandler GetAlerter45().FormLoad, AddressOf OnAlertFormLoad2
+        RemoveHandler GetNotificationAlerter().FormLoad, AddressOf OnAlertFormLoad2
     End Sub
     Friend Sub CloseAlert()
         If Not (Form1 Is Nothing) Then

@@ -355,10 +355,10 @@ Partial Public NotInheritable Class MainForm2
     Friend Sub SetDashboard(value As DocumentIssueForm)
         _appState = value
     End Sub
-    Friend Function GetAlerter07() As DevExpress.XtraBars.Alerter.AlertControl
+    Friend Function GetExpiringLotsAlerter() As DevExpress.XtraBars.Alerter.AlertControl
         Return _alertControl1
     End Function
-    Friend Function GetAlerter45() As DevExpress.XtraBars.Alerter.AlertControl
+    Friend Function GetNotificationAlerter() As DevExpress.XtraBars.Alerter.AlertControl
         Return _alertControl2
     End Function
     Friend Function GetBackgroundWorker() As System.ComponentModel.BackgroundWorker
