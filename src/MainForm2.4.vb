@@ -55,13 +55,13 @@ Partial Public NotInheritable Class MainForm2
 
 
         ' RunWorkerAsync throws if the worker is already busy.
-        If Not Me.Worker06.IsBusy Then
-            Me.Worker06.RunWorkerAsync()
+        If Not Me.GetExpiringLotsWorker.IsBusy Then
+            Me.GetExpiringLotsWorker.RunWorkerAsync()
         End If
 
         ' Notifications worker starts only when notifications are enabled.
-        If Not Me.Worker46.IsBusy AndAlso AppHelpers.GetNotificationsEnabled() Then
-            Me.Worker46.RunWorkerAsync()
+        If Not Me.GetBirthdaysWorker.IsBusy AndAlso AppHelpers.GetNotificationsEnabled() Then
+            Me.GetBirthdaysWorker.RunWorkerAsync()
         End If
 
         If LabelCatalog.LoadFlag() Then

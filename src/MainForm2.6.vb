@@ -325,7 +325,7 @@ Partial Public NotInheritable Class MainForm2
 
     Private Sub OnMainFormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is refused while the background worker runs, so work in progress is not cut off.
-        If GetBackgroundWorker().IsBusy Then
+        If GetReportWorker().IsBusy Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358637544), ResourceStringResolver.GetString(358637191), MessageBoxButtons.OK, MessageBoxIcon.Information)
             e.Cancel = True
             Return

@@ -79,15 +79,15 @@ Partial Public NotInheritable Class MainForm2
             Dim _errorBox As New ErrorReporter(ResourceStringResolver.GetString(358636164), Nothing, ResourceStringResolver.GetString(358636264)) : _errorBox.ShowErrorDialog(True) : Return
         End If
         'Finché il lavoro non è finito, non fa partire nessun nuovo lavoro.
-        If GetBackgroundWorker1().IsBusy Then
+        If GetReportWorker().IsBusy Then
             'Non so che farmene qua
         Else
             ' If either date is missing, the worker runs with no argument and BuildReportWork
             ' falls back to today's documents.
             If Not dateFrom.HasValue Or Not dateTo.HasValue Then
-                GetBackgroundWorker1().RunWorkerAsync()
+                GetReportWorker().RunWorkerAsync()
             Else
-                GetBackgroundWorker1().RunWorkerAsync(New TimeRange(dateFrom, dateTo))
+                GetReportWorker().RunWorkerAsync(New TimeRange(dateFrom, dateTo))
             End If
         End If
         If parentControl IsNot Nothing Then

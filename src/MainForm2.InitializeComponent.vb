@@ -361,16 +361,13 @@ Partial Public NotInheritable Class MainForm2
     Friend Function GetNotificationAlerter() As DevExpress.XtraBars.Alerter.AlertControl
         Return _alertControl2
     End Function
-    Friend Function GetBackgroundWorker() As System.ComponentModel.BackgroundWorker
+    Friend Function GetReportWorker() As System.ComponentModel.BackgroundWorker
         Return _backgroundWorker1
     End Function
-    Friend Function GetBackgroundWorker1() As System.ComponentModel.BackgroundWorker
-        Return _backgroundWorker1
-    End Function
-    Friend Function Worker06() As System.ComponentModel.BackgroundWorker
+    Friend Function GetExpiringLotsWorker() As System.ComponentModel.BackgroundWorker
         Return _backgroundWorker2
     End Function
-    Friend Function Worker46() As System.ComponentModel.BackgroundWorker
+    Friend Function GetBirthdaysWorker() As System.ComponentModel.BackgroundWorker
         Return _backgroundWorker3
     End Function
     Friend Function GeneraFattureFornitoriDialog() As frmTTScaricaFattureFornitori

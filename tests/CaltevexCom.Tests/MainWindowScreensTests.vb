@@ -150,7 +150,7 @@ Public Class MainWindowScreensTests
                 main.Show()
                 Application.DoEvents()
                 main.RunReport(Nothing, Nothing, Nothing)
-                Assert.True(main.GetBackgroundWorker().IsBusy)
+                Assert.True(main.GetReportWorker().IsBusy)
                 tmr.Start()
                 main.Close()
                 Assert.True(main.Visible)
@@ -158,7 +158,7 @@ Public Class MainWindowScreensTests
             Finally
                 tmr.Dispose()
                 answer.Set()
-                While main.GetBackgroundWorker().IsBusy
+                While main.GetReportWorker().IsBusy
                     Application.DoEvents()
                 End While
                 main.Hide()
@@ -181,7 +181,7 @@ Public Class MainWindowScreensTests
         Dim main As New MainForm2()
         Try
             main.Show()
-            While main.Worker46().IsBusy
+            While main.GetBirthdaysWorker().IsBusy
                 Application.DoEvents()
             End While
             Application.DoEvents()

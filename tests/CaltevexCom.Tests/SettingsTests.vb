@@ -58,7 +58,7 @@ Public Class SettingsTests
                     report.Show()
                     report.ExportButton.PerformClick()
                     Dim until = Now.AddSeconds(20)
-                    While (mail.Messages.Count = 0 OrElse Startup.GetMainForm().GetBackgroundWorker().IsBusy) AndAlso Now < until
+                    While (mail.Messages.Count = 0 OrElse Startup.GetMainForm().GetReportWorker().IsBusy) AndAlso Now < until
                         Application.DoEvents()
                     End While
                     Dim sent = Assert.Single(mail.Messages)
