@@ -141,7 +141,7 @@ Partial Public NotInheritable Class MainForm2
 
     Private Sub OnAlertButtonClick(a As Object, e As DevExpress.XtraBars.Alerter.AlertButtonClickEventArgs) Handles _alertControl3.ButtonClick
         Me.WindowsUIView.ActivateContainer(Me.TileContainer03)
-        Me.WindowsUIView.ActivateDocument(Me.Document162)
+        Me.WindowsUIView.ActivateDocument(Me.GetContractsDocument)
 
         ' Null-conditional because Form2 stays Nothing if FormLoad never ran.
         Me.Form2?.Close()

@@ -457,7 +457,7 @@ Partial Public NotInheritable Class MainForm2
                         End If
                     End Using
                 End If
-                GetWindowsUIView().ActivateContainer(GetActivePage23())
+                GetWindowsUIView().ActivateContainer(GetInventoryPage())
             End Using
         End Using
     End Sub

@@ -328,10 +328,10 @@ Partial Public NotInheritable Class MainForm2
     Friend Function GetTileHost02() As TileContainer
         Return TileContainer8
     End Function
-    Friend Function GetActivePage23() As Page
+    Friend Function GetInventoryPage() As Page
         Return Page1
     End Function
-    Friend Function Document162() As Document
+    Friend Function GetContractsDocument() As Document
         Return Document48
     End Function
     Friend Function GetOrdersDocument() As Document
