@@ -543,7 +543,7 @@ Public NotInheritable Class ExpenseDocumentsForm
         End If
         ' Shown modeless. The grid is reloaded only from FormClosed, and only when an invoice was
         ' added.
-        Me.downloadForm = Startup.GetMainForm().GeneraFattureFornitoriDialog()
+        Me.downloadForm = Startup.GetMainForm().GetSupplierImportForm()
         AddHandler Me.downloadForm.FormClosed, AddressOf DownloadForm_FormClosed
         Me.downloadForm.Show()
     End Sub

@@ -370,9 +370,6 @@ Partial Public NotInheritable Class MainForm2
     Friend Function GetBirthdaysWorker() As System.ComponentModel.BackgroundWorker
         Return _backgroundWorker3
     End Function
-    Friend Function GeneraFattureFornitoriDialog() As frmTTScaricaFattureFornitori
-        Return GetSupplierImportForm()
-    End Function
 
     ' The other screens reach the wait form under these names.
     Friend Sub ShowProgress(Optional caption As String = Nothing)
