@@ -254,15 +254,15 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Friend Sub ShowChildForm()
-        If GetNavigationHost() IsNot Nothing Then
+        If GetScheduleForm() IsNot Nothing Then
             ' There is only one ScheduleForm at a time. A hidden one is shown again instead of
             ' creating another.
-            If Not GetNavigationHost().Visible Then GetNavigationHost().Visible = True
-            GetNavigationHost().Activate()
+            If Not GetScheduleForm().Visible Then GetScheduleForm().Visible = True
+            GetScheduleForm().Activate()
         Else
-            SetNavigationHost(New ScheduleForm)
-            AddHandler GetNavigationHost().FormClosed, AddressOf OnChildFormClosed2
-            GetNavigationHost().Show()
+            SetScheduleForm(New ScheduleForm)
+            AddHandler GetScheduleForm().FormClosed, AddressOf OnChildFormClosed2
+            GetScheduleForm().Show()
         End If
     End Sub
 
@@ -270,16 +270,13 @@ Partial Public NotInheritable Class MainForm2
         Try
             ' Finally clears the reference even if Dispose throws, so the next ShowChildForm
             ' creates a fresh form.
-            GetNavigationHost().Dispose()
+            GetScheduleForm().Dispose()
         Finally
-            SetNavigationHost(Nothing)
+            SetScheduleForm(Nothing)
         End Try
 
     End Sub
 
-    Friend Function GetChildForm() As ScheduleForm
-        Return GetNavigationHost()
-    End Function
     Friend Sub RefreshCheckedTiles(ByRef tileC As TileControl)
         If _checkedTiles IsNot Nothing Then
             _checkedTiles.Clear()

@@ -338,7 +338,7 @@ Partial Public NotInheritable Class MainForm2
         Return Document13
     End Function
     Friend Function GetActiveView() As DevExpress.XtraScheduler.SchedulerViewBase
-        Return GetNavigationHost()?.Scheduler.ActiveView
+        Return GetScheduleForm()?.Scheduler.ActiveView
     End Function
     Friend Function GetMenuTileItem() As Tile
         Return Tile35
@@ -346,10 +346,10 @@ Partial Public NotInheritable Class MainForm2
     Friend Function GetNavigationPanel() As WindowsUIButtonPanel
         Return _navigationPanel
     End Function
-    Friend Function GetNavigationHost() As ScheduleForm
+    Friend Function GetScheduleForm() As ScheduleForm
         Return _navigationHost
     End Function
-    Friend Sub SetNavigationHost(value As ScheduleForm)
+    Friend Sub SetScheduleForm(value As ScheduleForm)
         _navigationHost = value
     End Sub
     Friend Sub SetDashboard(value As DocumentIssueForm)

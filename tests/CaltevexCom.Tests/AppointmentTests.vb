@@ -70,12 +70,12 @@ Public Class AppointmentTests
                 DirectCast(Controls(cfg).Single(Function(c) c.Name = "OkButton"), IButtonControl).PerformClick()
             End Using
             Startup.GetMainForm().ShowChildForm()
-            Dim schedule = Startup.GetMainForm().GetChildForm().Scheduler
+            Dim schedule = Startup.GetMainForm().GetScheduleForm().Scheduler
             Dim monday = Today.AddDays(DayOfWeek.Monday - Today.DayOfWeek)
             Assert.Equal({False, True, False, False, False, True, False}, Enumerable.Range(0, 7).Select(Function(i) schedule.WorkDays.IsWorkDay(monday.AddDays(i))))
             Assert.Equal(New TimeSpan(8, 30, 0), schedule.DayView.VisibleTime.Start)
             Assert.Equal(New TimeSpan(19, 30, 0), schedule.DayView.VisibleTime.End)
-            Startup.GetMainForm().GetChildForm().Visible = False
+            Startup.GetMainForm().GetScheduleForm().Visible = False
         End Using
     End Sub
 
@@ -88,8 +88,8 @@ Public Class AppointmentTests
             window.Show()
             Application.DoEvents()
             Controls(window).OfType(Of Button)().Single(Function(b) b.Tag Is window.Tile94).PerformClick()
-            Assert.True(window.GetChildForm().Visible)
-            window.GetChildForm().Dispose()
+            Assert.True(window.GetScheduleForm().Visible)
+            window.GetScheduleForm().Dispose()
             window.Hide()
         End Using
     End Sub

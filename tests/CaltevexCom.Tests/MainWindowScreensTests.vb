@@ -31,8 +31,8 @@ Public Class MainWindowScreensTests
         Try
             main.Show()
             Application.DoEvents()
-            Assert.NotNull(main.GetNavigationHost())
-            Assert.False(main.GetNavigationHost().Visible)
+            Assert.NotNull(main.GetScheduleForm())
+            Assert.False(main.GetScheduleForm().Visible)
             Assert.Equal(ResourceStringResolver.GetString(358634610), main.Page02().Subtitle)
             ClickTile(main, main.Tile78)
             Assert.Same(main.GetTileContainer01(), main.GetWindowsUIView().ActiveContentContainer)

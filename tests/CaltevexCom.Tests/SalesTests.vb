@@ -131,7 +131,7 @@ Public Class SalesTests
         Dim main = Startup.GetMainForm()
         till.ParentForm.Hide()
         main.Hide()
-        main.GetNavigationHost()?.Dispose()
+        main.GetScheduleForm()?.Dispose()
         ' The actions flyout, once shown, sits in its drop-down, out of the till's window.
         till.GetFlyoutPanel2().Dispose()
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
