@@ -371,7 +371,7 @@ Partial Public NotInheritable Class MainForm2
         Return _backgroundWorker3
     End Function
 
-    ' The other screens reach the wait form under these names.
+    ' Shows the wait form, with the caption when one is given.
     Friend Sub ShowProgress(Optional caption As String = Nothing)
         ShowWaitForm()
         If caption IsNot Nothing Then SetWaitCaption(caption)
