@@ -401,7 +401,7 @@ Partial NotInheritable Class DataEntryForm3
     Friend Function GetClickPanel() As DataEntryForm3
         Return Me
     End Function
-    Friend Sub vxq(ByVal id As Guid)
+    Friend Sub SetCentreId(ByVal id As Guid)
         _centreId = id
     End Sub
 #End Region

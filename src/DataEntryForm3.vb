@@ -85,7 +85,7 @@ Partial Public NotInheritable Class DataEntryForm3
 
         Me._customer = oCliente
 
-        Me.GetClickPanel().vxq(idxCentro)
+        Me.GetClickPanel().SetCentreId(idxCentro)
 
         Me.LoadCollections()
 
