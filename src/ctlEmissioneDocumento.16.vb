@@ -459,7 +459,7 @@ Partial Public Class ctlEmissioneDocumento
     Friend Sub SetAssignee(ByVal value As CALTEVEX.COM.dati.staff)
         If value IsNot Nothing Then _assigneeId = value.gid
     End Sub
-    Friend Sub vxk(ByVal id As Guid)
+    Friend Sub SetAssigneeId(ByVal id As Guid)
         _assigneeId = id
     End Sub
 #End Region
