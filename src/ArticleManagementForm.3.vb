@@ -30,8 +30,8 @@ Partial Public NotInheritable Class ArticleManagementForm
 
         Dim info As String = String.Empty
         Dim tim As Integer = 1
-        Startup.GetMainForm().sbi()
-        Startup.GetMainForm().sbk("Salvataggio ordine ...")
+        Startup.GetMainForm().ShowWaitForm()
+        Startup.GetMainForm().SetWaitCaption("Salvataggio ordine ...")
 
         Dim gn As New SequenceCounter(GetSession().DataLayer, StringLookup.FetchTextSeven(), StringLookup.FetchTextEight(), Guid.Empty)
         Try
@@ -133,12 +133,12 @@ Partial Public NotInheritable Class ArticleManagementForm
 
         Catch ex As Exception
             XtraMessageBox.Show("Impossibile inserire l'ordine", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             Exit Sub
         Finally
             gn.Dispose()
             GetSecondaryView().EndDataUpdate()
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
         End Try
 
         XtraMessageBox.Show("L'ordine è stato salvato con successo", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -119,11 +119,11 @@ Public NotInheritable Class ArticlePriceForm
 
         Dim MAXINDEX As Integer = Me.ArticleGridView.SelectedRowsCount - 1
 
-        Startup.GetMainForm().SplashScreenIniziale()
-        Startup.GetMainForm().SplashScreenSetCaption(ResourceStringResolver.GetString(358883869))
-        Startup.GetMainForm().SplashScreenSetDescription(ResourceStringResolver.GetString(358883956))
+        Startup.GetMainForm().ShowWaitForm()
+        Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358883869))
+        Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358883956))
         If Startup.GetCurrentPriceList() Is Nothing Then
-            Startup.GetMainForm().SplashScreenChiudi()
+            Startup.GetMainForm().CloseWaitForm()
             Dim mFRM As New ErrorReporter(ResourceStringResolver.GetString(358883944), Nothing, ResourceStringResolver.GetString(358883761))
             mFRM.ShowErrorDialog(True)
 
@@ -133,7 +133,7 @@ Public NotInheritable Class ArticlePriceForm
         ' objects from the same session as the collection.
         Dim listinoCorrente As listino = Me.DataSession.GetObjectByKey(Of listino)(Startup.GetCurrentPriceList().gid)
         If listinoCorrente Is Nothing Then
-            Startup.GetMainForm().SplashScreenChiudi()
+            Startup.GetMainForm().CloseWaitForm()
             Dim mFRM As New ErrorReporter(ResourceStringResolver.GetString(358883799), Nothing, ResourceStringResolver.GetString(358883646))
             mFRM.ShowErrorDialog(True)
 
@@ -143,7 +143,7 @@ Public NotInheritable Class ArticlePriceForm
             ' Rows are ViewRecords because the grid is bound to an XPView through
             ' ArticleDataSource.
             Dim rowArt As ViewRecord = Me.ArticleGridView.GetRow(selRows(cnt))
-            Startup.GetMainForm().SplashScreenSetDescription(String.Format(ResourceStringResolver.GetString(358693516), cnt + 1, MAXINDEX + 1))
+            Startup.GetMainForm().SetWaitDescription(String.Format(ResourceStringResolver.GetString(358693516), cnt + 1, MAXINDEX + 1))
             articoloCorrente = Me.DataSession.GetObjectByKey(Of articolo)(rowArt.Item(ResourceStringResolver.GetString(358619135)))
             If articoloCorrente IsNot Nothing Then
                 'Aggiornare/inserire il prezzo dell'articolo nella tabella listino
@@ -207,7 +207,7 @@ Public NotInheritable Class ArticlePriceForm
                 mFRM.ShowErrorDialog(True)
             End If
         Next
-        Startup.GetMainForm().SplashScreenChiudi()
+        Startup.GetMainForm().CloseWaitForm()
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 

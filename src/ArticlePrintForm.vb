@@ -282,7 +282,7 @@ Public NotInheritable Class ArticlePrintForm
             Using r As New ReportPrintTool(report)
 
                 report.PrintingSystem.ShowMarginsWarning = False
-                Startup.GetMainForm().sbi()
+                Startup.GetMainForm().ShowWaitForm()
 
 
                 'INIZIO DISEGNO
@@ -310,7 +310,7 @@ Public NotInheritable Class ArticlePrintForm
             report.ReportPrintOptions.BlankDetailCount = CInt(BlankCountEdit.EditValue)
 
             Using r As New ReportPrintTool(report)
-                Startup.GetMainForm().sbi()
+                Startup.GetMainForm().ShowWaitForm()
 
                 'INIZIO DISEGNO
                 AddHandler r.PreviewRibbonForm.Shown, AddressOf DrawInProgress_End
@@ -347,7 +347,7 @@ Public NotInheritable Class ArticlePrintForm
 
     ' ritorno da chiusura form di attesa
     Private Sub DrawInProgress_End(ByVal sender As Object, ByVal e As EventArgs)
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 
     Private Sub CustomizeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomizeButton.Click

@@ -82,7 +82,7 @@ Partial Public NotInheritable Class ClientImportForm
                 ' The progress window opens only above 100 rows.
                 If numeroArticoliDaImportare > 100 Then
                     Startup.GetMainForm().ShowProgress()
-                    Startup.GetMainForm().SetProgressTitle("CONVERSIONE DATI")
+                    Startup.GetMainForm().SetWaitCaption("CONVERSIONE DATI")
                 End If
                 ' The caption counts from 1, so 150 rows show "Converto 1 / 150" through "Converto
                 ' 150 / 150".
@@ -90,7 +90,7 @@ Partial Public NotInheritable Class ClientImportForm
                 Dim siglaPV As String = ReportCompanyData.GetSiglaPv()
 
                 For Each cliOldRecord As CaltevexCom.memMaps.impClienti In Me.ClientsGrid.DataSource
-                    Startup.GetMainForm().SetProgressCaption(String.Format("Converto {0} / {1}", ProssLIvelloID, numeroArticoliDaImportare))
+                    Startup.GetMainForm().SetWaitCaption(String.Format("Converto {0} / {1}", ProssLIvelloID, numeroArticoliDaImportare))
                     ProssLIvelloID += 1
 
                     Try
@@ -126,7 +126,7 @@ Partial Public NotInheritable Class ClientImportForm
                     Catch ex As DevExpress.Xpo.DB.Exceptions.ConstraintViolationException
                         ' The progress window is closed so the message box can be seen, then
                         ' reopened to continue.
-                        Startup.GetMainForm().CloseProgress()
+                        Startup.GetMainForm().CloseWaitForm()
                         DevExpress.XtraEditors.XtraMessageBox.Show("Il cliente " & cliOldRecord.descrizione & " è già presente.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Hand)
                         Startup.GetMainForm().ShowProgress()
                         strErrori.Append(cliOldRecord.descrizione & "; ")
@@ -175,7 +175,7 @@ Partial Public NotInheritable Class ClientImportForm
         'ricorda: questa form può essere usata anche come INSERIMENTO / VISUALIZZAZIONE!!!
         Try
             ' This closes any progress window the caller left open. A failure here is ignored.
-            Startup.GetMainForm().CloseProgress()
+            Startup.GetMainForm().CloseWaitForm()
         Catch
             'no messaggio
         End Try

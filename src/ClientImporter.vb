@@ -84,13 +84,13 @@ Public NotInheritable Class ClientImporter
         ' The progress display is used only for sheets of more than 100 rows.
         If rc > 100 Then
             Startup.GetMainForm().ShowProgress()
-            Startup.GetMainForm().SetProgressCaption(ResourceStringResolver.GetString(358681207))
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358681207))
         End If
 
         For r As Integer = 1 To rc - 1
 
             If rc > 100 Then
-                Startup.GetMainForm().SetProgressDescription(String.Format(ResourceStringResolver.GetString(358681194), r, rc))
+                Startup.GetMainForm().SetWaitDescription(String.Format(ResourceStringResolver.GetString(358681194), r, rc))
             End If
 
             Dim rw As DevExpress.Spreadsheet.Row = sheetControl.ActiveWorksheet.Rows(r)
@@ -372,12 +372,12 @@ Public NotInheritable Class ClientImporter
         ' When nothing was saved, the caller gets OK rather than Cancel and the imported count
         ' stays 0.
         If importedClients.Count = 0 Then
-            Startup.GetMainForm().CloseProgress()
+            Startup.GetMainForm().CloseWaitForm()
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358680834), ResourceStringResolver.GetString(358681207), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return System.Windows.Forms.DialogResult.OK
         End If
 
-        Startup.GetMainForm().CloseProgress()
+        Startup.GetMainForm().CloseWaitForm()
         Dim msgf As ClientImportForm = New ClientImportForm
         Using msgf
             msgf.BindClients(importedClients)

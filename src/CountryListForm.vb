@@ -294,11 +294,11 @@ Public Class CountryListForm
         If objCorrente Is Nothing Then
             XtraMessageBox.Show("Selezionare un elemento della lista" & vbCrLf & "e premere nuovamente il pulsante", "Esportazione", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         Else
-            Startup.GetMainForm().sbi()
-            Startup.GetMainForm().sbk("Esportazione...")
-            Startup.GetMainForm().sbl("Preparazione del comando da inviare...")
+            Startup.GetMainForm().ShowWaitForm()
+            Startup.GetMainForm().SetWaitCaption("Esportazione...")
+            Startup.GetMainForm().SetWaitDescription("Preparazione del comando da inviare...")
             Try
-                Startup.GetMainForm().sbl("Esecuzione del comando...")
+                Startup.GetMainForm().SetWaitDescription("Esecuzione del comando...")
                 risultatoComando = NazioneSyncHelper.SyncNazioneWithServer(objCorrente)
                 ' The parsed result is not kept. A reply that does not deserialize throws, and the
                 ' catch attaches the raw reply to the error report.
@@ -309,9 +309,9 @@ Public Class CountryListForm
                 log_ex.SetDetails(risultatoComando)
                 log_ex.ShowErrorDialog(True)
             Finally
-                ' This runs on success and on failure, after sbi was called at the start of the
+                ' This runs on success and on failure, after ShowWaitForm was called at the start of the
                 ' export.
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
             End Try
         End If
     End Sub

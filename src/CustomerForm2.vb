@@ -405,11 +405,11 @@ Public NotInheritable Class CustomerForm2
         If item Is Nothing Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358732121), ResourceStringResolver.GetString(358731920), MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
-            Startup.GetMainForm().sbi()
-            Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358981952))
-            Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358981806))
+            Startup.GetMainForm().ShowWaitForm()
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358981952))
+            Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358981806))
             Try
-                Startup.GetMainForm().sbl(ResourceStringResolver.GetString(358652164))
+                Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358652164))
                 risposta = AppHelpers.SyncCustomer(item)
                 ' The reply is parsed only to check it. A reply that fails to parse shows the
                 ' error dialog with the raw text attached.
@@ -420,7 +420,7 @@ Public NotInheritable Class CustomerForm2
                 errP.ShowErrorDialog(True)
             Finally
                 ' Runs on success and on failure alike.
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
             End Try
         End If
     End Sub

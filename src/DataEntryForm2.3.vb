@@ -305,8 +305,8 @@ Partial Public NotInheritable Class DataEntryForm2
             _headerData = DocumentBuilder.DialogAction.SaveAndPrint
         End If
 
-        Startup.GetMainForm().Busy()
-        Startup.GetMainForm().showInfo("Salvataggio in corso")
+        Startup.GetMainForm().ShowWaitForm()
+        Startup.GetMainForm().SetWaitDescription("Salvataggio in corso")
 
         Dim dep_Manager As New DocumentBuilder(Me.formSession)
         Dim memx As savedDocTes
@@ -335,13 +335,13 @@ Partial Public NotInheritable Class DataEntryForm2
 
                 'Errore generico
             Catch ex As CupSyncException
-                Startup.GetMainForm().Done()
+                Startup.GetMainForm().CloseWaitForm()
                 XtraMessageBox.Show("Errore durante il salvataggio" & ex.Message, "Salvataggio terminato", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 Return
 
             Catch ex As Exception
-                Startup.GetMainForm().Done()
+                Startup.GetMainForm().CloseWaitForm()
                 Dim exx As New ErrorReporter("Errore durante il salvataggio", ex, "Err")
                 exx.ShowErrorDialog(True)
 
@@ -350,7 +350,7 @@ Partial Public NotInheritable Class DataEntryForm2
 
             'KeyId per le sotto funzioni
             If memx Is Nothing Then
-                Startup.GetMainForm().Done()
+                Startup.GetMainForm().CloseWaitForm()
                 Throw New Exception("Errore in salvataggio")
             End If
 
@@ -360,7 +360,7 @@ Partial Public NotInheritable Class DataEntryForm2
 
             'If acconto richiesto
             If _amount > 0 Then
-                Startup.GetMainForm().showInfo("Salvataggio primo acconto")
+                Startup.GetMainForm().SetWaitDescription("Salvataggio primo acconto")
                 Dim gfa As New QuoteWorkflow
                 gfa.ConfirmQuote(memx, _amount, _bankId, _categoryId, _documentType, _paymentType)
             End If
@@ -376,7 +376,7 @@ Partial Public NotInheritable Class DataEntryForm2
             '-----------------------------------------------------
             If Me._savedDocument.statoPreventivo = 2 Then
                 'Scorro per le cancellazioni
-                Startup.GetMainForm().showInfo("Ripristino Magazzino ")
+                Startup.GetMainForm().SetWaitDescription("Ripristino Magazzino ")
                 ' When the stored status is 2, the quantities of the old rows go back to stock
                 ' before the rows are deleted below. The old status decides this; the new status
                 ' is passed separately to UpdateDocumentRows.

@@ -133,8 +133,8 @@ Partial Public NotInheritable Class DataEntryForm2
                     Me._documentType = paymentDialog.GetDocumentType()
                     Me._paymentType = paymentDialog.GetPaymentMethod()
                 Else
-                    Startup.GetMainForm().sbi()
-                    Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358765314))
+                    Startup.GetMainForm().ShowWaitForm()
+                    Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358765314))
                     Dim workflow As New QuoteWorkflow
                     workflow.ConfirmQuote(Me._savedDocument, paymentDialog.GetAmount(), paymentDialog.GetVatCodeId(), paymentDialog.GetDepartmentId(), paymentDialog.GetDocumentType(), paymentDialog.GetPaymentMethod())
                     ' Both the details and the document are reloaded after confirmation so the
@@ -144,7 +144,7 @@ Partial Public NotInheritable Class DataEntryForm2
                     ' The combo's item order must match the statoPreventivo values.
                     Me.cboQuoteStatus.SelectedIndex = CInt(Me._savedDocument.statoPreventivo)
                     FillTotals()
-                    Startup.GetMainForm().sbj()
+                    Startup.GetMainForm().CloseWaitForm()
                 End If
             End If
         End Using

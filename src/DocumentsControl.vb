@@ -526,8 +526,8 @@ Public NotInheritable Class DocumentsControl
             Return
         End If
 
-        ' sbi here is paired with sbj after both dialogs are disposed.
-        Startup.GetMainForm().sbi()
+        ' ShowWaitForm here is paired with CloseWaitForm after both dialogs are disposed.
+        Startup.GetMainForm().ShowWaitForm()
 
         Dim TmpFile As String = String.Empty
         Using dlg As New DocumentIssueForm(curr_doc.gid, DocumentBuilder.ParseTypeText(curr_doc.tipoDoc), curr_doc.idCliente.gid)
@@ -556,7 +556,7 @@ Public NotInheritable Class DocumentsControl
             End Using
         End Using
 
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
 
         ' The dialog's file is deleted only after the dialog is disposed. Errors during deletion
         ' are ignored.
@@ -655,8 +655,8 @@ Public NotInheritable Class DocumentsControl
             Return
         End If
 
-        Startup.GetMainForm().sbi()
-        Startup.GetMainForm().sbk(ResourceStringResolver.GetString(359000537))
+        Startup.GetMainForm().ShowWaitForm()
+        Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(359000537))
 
         Dim nomeFile As String = String.Format(ResourceStringResolver.GetString(359000377), curr_doc.numDoc, curr_doc.dataDoc)
         Dim TmpFile As String = Path.Combine(AppPaths.GetLogFilePath(), nomeFile + ResourceStringResolver.GetString(358662941))
@@ -704,7 +704,7 @@ Public NotInheritable Class DocumentsControl
             Dim lf As New ErrorReporter(ex.Message, ex, ResourceStringResolver.GetString(358634157))
             lf.ShowErrorDialog(True)
         Finally
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
         End Try
 
     End Sub

@@ -55,13 +55,13 @@ Partial Public NotInheritable Class MainForm2
 
 
         ' RunWorkerAsync throws if the worker is already busy.
-        If Not Me.Worker06.IsBusy Then
-            Me.Worker06.RunWorkerAsync()
+        If Not Me.GetExpiringLotsWorker.IsBusy Then
+            Me.GetExpiringLotsWorker.RunWorkerAsync()
         End If
 
         ' Notifications worker starts only when notifications are enabled.
-        If Not Me.Worker46.IsBusy AndAlso AppHelpers.GetNotificationsEnabled() Then
-            Me.Worker46.RunWorkerAsync()
+        If Not Me.GetBirthdaysWorker.IsBusy AndAlso AppHelpers.GetNotificationsEnabled() Then
+            Me.GetBirthdaysWorker.RunWorkerAsync()
         End If
 
         If LabelCatalog.LoadFlag() Then
@@ -141,7 +141,7 @@ Partial Public NotInheritable Class MainForm2
 
     Private Sub OnAlertButtonClick(a As Object, e As DevExpress.XtraBars.Alerter.AlertButtonClickEventArgs) Handles _alertControl3.ButtonClick
         Me.WindowsUIView.ActivateContainer(Me.TileContainer03)
-        Me.WindowsUIView.ActivateDocument(Me.Document162)
+        Me.WindowsUIView.ActivateDocument(Me.GetContractsDocument)
 
         ' Null-conditional because Form2 stays Nothing if FormLoad never ran.
         Me.Form2?.Close()

@@ -20,7 +20,7 @@ Partial Public NotInheritable Class MainForm2
             Dim dati_da_controllare As Integer = CInt(e.Result)
             If dati_da_controllare > 0 Then
                 ' HTML is enabled so the resource texts may carry markup.
-                GetAlerter45().AllowHtmlText = True
+                GetNotificationAlerter().AllowHtmlText = True
                 Dim _info As AlertInfo
                 Dim msg As String = String.Empty
 
@@ -31,7 +31,7 @@ Partial Public NotInheritable Class MainForm2
                     msg = String.Format(ResourceStringResolver.GetString(358636451), dati_da_controllare)
                 End If
                 _info = New AlertInfo(ResourceStringResolver.GetString(358636424), msg, ImageResources.alert)
-                GetAlerter45().Show(Me, _info)
+                GetNotificationAlerter().Show(Me, _info)
             End If
         Catch ex As Exception
 
@@ -46,23 +46,23 @@ Partial Public NotInheritable Class MainForm2
     ''' img is ByRef, so the default image is also written back to the caller's variable.
     ''' </summary>
     Friend Sub ShowAlert(ByRef brief As String, ByRef detail As String, show_on_mouse_click As Boolean, ByRef img As Image)
-        GetAlerter45().AllowHtmlText = True
+        GetNotificationAlerter().AllowHtmlText = True
         If img Is Nothing Then img = ImageResources.information
         Dim _info As AlertInfo = New AlertInfo(brief, detail, img)
         ' The handler is added for the next alert form only. OnAlertFormLoad2 removes it again
         ' after pinning.
         If show_on_mouse_click Then
-            AddHandler GetAlerter45().FormLoad, AddressOf OnAlertFormLoad2
+            AddHandler GetNotificationAlerter().FormLoad, AddressOf OnAlertFormLoad2
         End If
-        GetAlerter45().Buttons(0).Visible = False
-        GetAlerter45().Show(Me, _info)
+        GetNotificationAlerter().Buttons(0).Visible = False
+        GetNotificationAlerter().Show(Me, _info)
     End Sub
     Private Sub OnAlertFormLoad2(a As Object, e As AlertFormLoadEventArgs)
         ' This keeps the last pinned alert form so CloseAlert can close it. The pinned state stops
         ' it from closing by itself.
         Form1 = e.AlertForm
         e.Buttons.PinButton.SetDown(True)
-        RemoveHandler GetAlerter45().FormLoad, AddressOf OnAlertFormLoad2
+        RemoveHandler GetNotificationAlerter().FormLoad, AddressOf OnAlertFormLoad2
     End Sub
     Friend Sub CloseAlert()
         If Not (Form1 Is Nothing) Then
@@ -79,15 +79,15 @@ Partial Public NotInheritable Class MainForm2
             Dim _errorBox As New ErrorReporter(ResourceStringResolver.GetString(358636164), Nothing, ResourceStringResolver.GetString(358636264)) : _errorBox.ShowErrorDialog(True) : Return
         End If
         'Finché il lavoro non è finito, non fa partire nessun nuovo lavoro.
-        If GetBackgroundWorker1().IsBusy Then
+        If GetReportWorker().IsBusy Then
             'Non so che farmene qua
         Else
             ' If either date is missing, the worker runs with no argument and BuildReportWork
             ' falls back to today's documents.
             If Not dateFrom.HasValue Or Not dateTo.HasValue Then
-                GetBackgroundWorker1().RunWorkerAsync()
+                GetReportWorker().RunWorkerAsync()
             Else
-                GetBackgroundWorker1().RunWorkerAsync(New TimeRange(dateFrom, dateTo))
+                GetReportWorker().RunWorkerAsync(New TimeRange(dateFrom, dateTo))
             End If
         End If
         If parentControl IsNot Nothing Then
@@ -254,15 +254,15 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Friend Sub ShowChildForm()
-        If GetNavigationHost() IsNot Nothing Then
+        If GetScheduleForm() IsNot Nothing Then
             ' There is only one ScheduleForm at a time. A hidden one is shown again instead of
             ' creating another.
-            If Not GetNavigationHost().Visible Then GetNavigationHost().Visible = True
-            GetNavigationHost().Activate()
+            If Not GetScheduleForm().Visible Then GetScheduleForm().Visible = True
+            GetScheduleForm().Activate()
         Else
-            SetNavigationHost(New ScheduleForm)
-            AddHandler GetNavigationHost().FormClosed, AddressOf OnChildFormClosed2
-            GetNavigationHost().Show()
+            SetScheduleForm(New ScheduleForm)
+            AddHandler GetScheduleForm().FormClosed, AddressOf OnChildFormClosed2
+            GetScheduleForm().Show()
         End If
     End Sub
 
@@ -270,16 +270,13 @@ Partial Public NotInheritable Class MainForm2
         Try
             ' Finally clears the reference even if Dispose throws, so the next ShowChildForm
             ' creates a fresh form.
-            GetNavigationHost().Dispose()
+            GetScheduleForm().Dispose()
         Finally
-            SetNavigationHost(Nothing)
+            SetScheduleForm(Nothing)
         End Try
 
     End Sub
 
-    Friend Function GetChildForm() As ScheduleForm
-        Return GetNavigationHost()
-    End Function
     Friend Sub RefreshCheckedTiles(ByRef tileC As TileControl)
         If _checkedTiles IsNot Nothing Then
             _checkedTiles.Clear()

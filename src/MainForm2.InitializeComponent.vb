@@ -328,17 +328,17 @@ Partial Public NotInheritable Class MainForm2
     Friend Function GetTileHost02() As TileContainer
         Return TileContainer8
     End Function
-    Friend Function GetActivePage23() As Page
+    Friend Function GetInventoryPage() As Page
         Return Page1
     End Function
-    Friend Function Document162() As Document
+    Friend Function GetContractsDocument() As Document
         Return Document48
     End Function
     Friend Function GetOrdersDocument() As Document
         Return Document13
     End Function
     Friend Function GetActiveView() As DevExpress.XtraScheduler.SchedulerViewBase
-        Return GetNavigationHost()?.Scheduler.ActiveView
+        Return GetScheduleForm()?.Scheduler.ActiveView
     End Function
     Friend Function GetMenuTileItem() As Tile
         Return Tile35
@@ -346,189 +346,35 @@ Partial Public NotInheritable Class MainForm2
     Friend Function GetNavigationPanel() As WindowsUIButtonPanel
         Return _navigationPanel
     End Function
-    Friend Function GetNavigationHost() As ScheduleForm
+    Friend Function GetScheduleForm() As ScheduleForm
         Return _navigationHost
     End Function
-    Friend Sub SetNavigationHost(value As ScheduleForm)
+    Friend Sub SetScheduleForm(value As ScheduleForm)
         _navigationHost = value
     End Sub
-    Friend Function GetExpiryTracker() As DocumentIssueForm
-        Return _appState
-    End Function
-    Friend Sub SetExpiryTracker(value As DocumentIssueForm)
+    Friend Sub SetDashboard(value As DocumentIssueForm)
         _appState = value
     End Sub
-    Friend Function GetActiveIssueForm() As DocumentIssueForm
-        Return _appState
-    End Function
-    Friend Function GetConnection() As DocumentIssueForm
-        Return _appState
-    End Function
-    Friend Function scl() As DocumentIssueForm
-        Return _appState
-    End Function
-    Friend Function sck() As Boolean
-        Return IsDashboardOpen()
-    End Function
-    Friend Function HasDataLayer() As Boolean
-        Return _appState IsNot Nothing
-    End Function
-    Friend Function GetAlerter07() As DevExpress.XtraBars.Alerter.AlertControl
+    Friend Function GetExpiringLotsAlerter() As DevExpress.XtraBars.Alerter.AlertControl
         Return _alertControl1
     End Function
-    Friend Function GetAlerter45() As DevExpress.XtraBars.Alerter.AlertControl
+    Friend Function GetNotificationAlerter() As DevExpress.XtraBars.Alerter.AlertControl
         Return _alertControl2
     End Function
-    Friend Function GetBackgroundWorker() As System.ComponentModel.BackgroundWorker
+    Friend Function GetReportWorker() As System.ComponentModel.BackgroundWorker
         Return _backgroundWorker1
     End Function
-    Friend Function GetBackgroundWorker1() As System.ComponentModel.BackgroundWorker
-        Return _backgroundWorker1
-    End Function
-    Friend Function Worker06() As System.ComponentModel.BackgroundWorker
+    Friend Function GetExpiringLotsWorker() As System.ComponentModel.BackgroundWorker
         Return _backgroundWorker2
     End Function
-    Friend Function Worker46() As System.ComponentModel.BackgroundWorker
+    Friend Function GetBirthdaysWorker() As System.ComponentModel.BackgroundWorker
         Return _backgroundWorker3
     End Function
-    Friend Function GeneraFattureFornitoriDialog() As frmTTScaricaFattureFornitori
-        Return GetSupplierImportForm()
-    End Function
 
-    ' The other screens reach the wait form under these names.
-    Friend Sub sbi()
-        ShowWaitForm()
-    End Sub
-    Friend Sub ShowWaitPanel()
-        ShowWaitForm()
-    End Sub
-    Friend Sub BeginModalPreview()
-        ShowWaitForm()
-    End Sub
-    Friend Sub BeginStatus()
-        ShowWaitForm()
-    End Sub
-    Friend Sub BeginWait()
-        ShowWaitForm()
-    End Sub
-    Friend Sub SplashScreenIniziale()
-        ShowWaitForm()
-    End Sub
-    Friend Sub Busy()
-        ShowWaitForm()
-    End Sub
-    Friend Sub StartLongOperation()
-        ShowWaitForm()
-    End Sub
-    Friend Sub CloseLogWindow()
-        CloseWaitForm()
-    End Sub
-    Friend Sub sbj()
-        CloseWaitForm()
-    End Sub
-    Friend Sub CloseWaitPanel()
-        CloseWaitForm()
-    End Sub
-    Friend Sub EndModalPreview()
-        CloseWaitForm()
-    End Sub
-    Friend Sub RimuoviModalProgressbar()
-        CloseWaitForm()
-    End Sub
-    Friend Sub EndStatus()
-        CloseWaitForm()
-    End Sub
-    Friend Sub EndWait()
-        CloseWaitForm()
-    End Sub
-    Friend Sub HideProgress()
-        CloseWaitForm()
-    End Sub
-    Friend Sub CloseProgress()
-        CloseWaitForm()
-    End Sub
-    Friend Sub SplashScreenChiudi()
-        CloseWaitForm()
-    End Sub
-    Friend Sub Done()
-        CloseWaitForm()
-    End Sub
-    Friend Sub onlyClose()
-        CloseWaitForm()
-    End Sub
-    Friend Sub EndLongOperation()
-        CloseWaitForm()
-    End Sub
-    Friend Sub sbk(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub SetProgressCaption(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub SetProgressTitle(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub SetStatusTitle(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub SetWaitFormCaption(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub SplashScreenSetCaption(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub intestazione(caption As String)
-        SetWaitCaption(caption)
-    End Sub
-    Friend Sub sbl(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub SetProgressDescription(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub SetStatusMessage(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub SetWaitFormDescription(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub SetWaitText(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub ShowWaitMessage(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub SplashScreenSetDescription(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub showInfo(description As String)
-        SetWaitDescription(description)
-    End Sub
-    Friend Sub WriteLog(description As String)
-        SetWaitDescription(description)
-    End Sub
+    ' Shows the wait form, with the caption when one is given.
     Friend Sub ShowProgress(Optional caption As String = Nothing)
         ShowWaitForm()
         If caption IsNot Nothing Then SetWaitCaption(caption)
-    End Sub
-    Friend Sub RefreshData(caption As String)
-        ShowProgress(caption)
-    End Sub
-    Friend Function sbx() As WindowsUIView
-        Return _windowsUIView
-    End Function
-
-    ' Closes the wait form before the caller's message or after its screen is set up.
-    Friend Sub ConfirmDocument()
-        CloseWaitForm()
-    End Sub
-    Friend Sub ClearFilter()
-        CloseWaitForm()
-    End Sub
-
-    ' The main window comes back when the schedule window hides.
-    Friend Sub sdh()
-        Activate()
     End Sub
 
     ' Applies the stored display mode to the menu tile again, as the constructor does.

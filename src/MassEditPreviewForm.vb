@@ -90,7 +90,7 @@ Public NotInheritable Class MassEditPreviewForm
             If SalvataggioArticoloDescrizione.ShowDialog(Me) = DialogResult.OK Then
                 'Devo salvare i pezzi
                 Startup.GetMainForm().ShowProgress()
-                Startup.GetMainForm().SetProgressCaption("Aggiornamento prodotti...")
+                Startup.GetMainForm().SetWaitCaption("Aggiornamento prodotti...")
                 errorList = New List(Of CaltevexCom.clsMassEditErrorItem)
 
                 Using uow As New DevExpress.Xpo.Session
@@ -111,7 +111,7 @@ Public NotInheritable Class MassEditPreviewForm
                     For Each item In mvItemsToPreview
 
                         counter += 1
-                        Startup.GetMainForm().SetProgressDescription(String.Format("Aggiornamento prodotti {0}/{1}", counter, numberOfItems))
+                        Startup.GetMainForm().SetWaitDescription(String.Format("Aggiornamento prodotti {0}/{1}", counter, numberOfItems))
 
                         ' The product is re-read by gid in this session. If nothing comes back,
                         ' the product was deleted after the preview was built. It is listed as an
@@ -202,7 +202,7 @@ Public NotInheritable Class MassEditPreviewForm
 
                 End Using
 
-                Startup.GetMainForm().HideProgress()
+                Startup.GetMainForm().CloseWaitForm()
 
                 If errorList.Count > 0 Then
                     Using dlgErrori As New MassEditErrorForm(errorList)

@@ -109,7 +109,7 @@ Public NotInheritable Class OrderDeliveryControl
                 Dim conservaUltimaRevisioneImpiegata As Boolean = Not mAdminMode
 
                 Startup.GetMainForm().ShowProgress()
-                Startup.GetMainForm().SetProgressCaption("Aggiornamento risorse in corso")
+                Startup.GetMainForm().SetWaitCaption("Aggiornamento risorse in corso")
                 Dim gid_ordine_visualizza As Guid = Me.LookUpEdit.EditValue
                 Dim contatore As Integer = 1
                 Dim toLoad As Integer = Me.OrderRows.Count
@@ -125,7 +125,7 @@ Public NotInheritable Class OrderDeliveryControl
                     End If
                 Next
                 If Not m_Host Is Nothing Then
-                    Startup.GetMainForm().CloseProgress()
+                    Startup.GetMainForm().CloseWaitForm()
                     ' A cancelled lot dialog leaves here before any article or order is changed.
                     If m_Host.ShowDialog <> Windows.Forms.DialogResult.OK Then
                         m_Host.Dispose()
@@ -142,7 +142,7 @@ Public NotInheritable Class OrderDeliveryControl
                     If cur.ordine.gid <> gid_ordine_visualizza Then
                         Throw New System.Exception("Fatal error")
                     Else
-                        Startup.GetMainForm().SetProgressDescription(String.Format("Elaborazione {0} di {1}", contatore, toLoad))
+                        Startup.GetMainForm().SetWaitDescription(String.Format("Elaborazione {0} di {1}", contatore, toLoad))
                         contatore += 1
                         Dim reloaded As articolo = Me.Session.GetObjectByKey(Of articolo)(cur.articolo.gid)
                         Me.Session.Reload(reloaded) 'Ricarico qui perchè la valuation di mag  fa un po di magheggi
@@ -158,7 +158,7 @@ Public NotInheritable Class OrderDeliveryControl
                         End If
                     End If
                 Next
-                Startup.GetMainForm().CloseProgress()
+                Startup.GetMainForm().CloseWaitForm()
                 ' The order is closed after the loop, whatever was actually delivered.
                 Dim ordineChiuso As ordineTes = Me.Session.GetObjectByKey(Of ordineTes)(gid_ordine_visualizza)
                 ordineChiuso.chiuso = True
@@ -167,7 +167,7 @@ Public NotInheritable Class OrderDeliveryControl
                 Me.LookUpEdit.EditValue = Nothing
                 Me.OrderRows.Reload()
                 Catch ex As Exception
-                    Startup.GetMainForm().CloseProgress()
+                    Startup.GetMainForm().CloseWaitForm()
                     Dim errore As New ErrorReporter("Errore durante l'aggiornamento delle risorse", ex, "Aggiornamento")
                     errore.ShowErrorDialog(True)
                 Finally

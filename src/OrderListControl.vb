@@ -255,7 +255,7 @@ Partial Public NotInheritable Class OrderListControl
 
         ' The progress display appears even when the export was declined.
         Startup.GetMainForm().ShowProgress()
-        Startup.GetMainForm().SetProgressCaption("preparazione stampa documento..")
+        Startup.GetMainForm().SetWaitCaption("preparazione stampa documento..")
         If stampaAbortita = False Then
             If Me.UsePreviewCheck.Checked Then
                 If TagliaService.UseThermalLayout() = True Then
@@ -304,7 +304,7 @@ Partial Public NotInheritable Class OrderListControl
             OrderManager.ExportOrderToXml(selezionato, nomefile_dati)
 
         End If
-        Startup.GetMainForm().SetProgressCaption("apertura e-mail...")
+        Startup.GetMainForm().SetWaitCaption("apertura e-mail...")
 
         Using invia As New EmailComposeForm
             invia.AddAttachment(nomefile)
@@ -326,7 +326,7 @@ Partial Public NotInheritable Class OrderListControl
 
                     ' Without a mailer nothing is sent, and the exported files stay on disk.
                     If mailman Is Nothing Then
-                        Startup.GetMainForm().HideProgress()
+                        Startup.GetMainForm().CloseWaitForm()
                         Return
                     End If
 
@@ -393,7 +393,7 @@ Partial Public NotInheritable Class OrderListControl
                         End Try
 
                         Startup.GetMainForm().ShowProgress()
-                        Startup.GetMainForm().SetProgressDescription("preparazione e-mail (procedura di embedding del documento in memoria)...")
+                        Startup.GetMainForm().SetWaitDescription("preparazione e-mail (procedura di embedding del documento in memoria)...")
                         ' The message is built from the editor after the table is added, so the
                         ' table is part of the sent body.
                         Dim object_embedding As New RichEditEmailBuilder(invia.RichEditControl2, Email_Instance)
@@ -445,7 +445,7 @@ Partial Public NotInheritable Class OrderListControl
 
                         Dim sendSuccess As Boolean
                         Try
-                            Startup.GetMainForm().SetProgressCaption("invio email in corso, attendere prego...")
+                            Startup.GetMainForm().SetWaitCaption("invio email in corso, attendere prego...")
                             sendSuccess = mailman.SendEmail(Email_Instance)
 
                         Catch ex As Exception
@@ -453,7 +453,7 @@ Partial Public NotInheritable Class OrderListControl
                             p.ShowErrorDialog(True)
 
                         Finally
-                            Startup.GetMainForm().HideProgress()
+                            Startup.GetMainForm().CloseWaitForm()
                         End Try
 
 
@@ -479,7 +479,7 @@ Partial Public NotInheritable Class OrderListControl
                     End Using
                 End Using
             Else
-                Startup.GetMainForm().HideProgress()
+                Startup.GetMainForm().CloseWaitForm()
                 ' When the compose dialog is cancelled, only a PDF exported by this run is removed here.
                 Try
                     If stampaAbortita = False Then IO.File.Delete(nomefile)

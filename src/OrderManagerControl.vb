@@ -47,8 +47,8 @@ Public NotInheritable Class OrderManagerControl
 
     Private Sub btnScarica_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnScarica.Click
 
-        Startup.GetMainForm().sbi()
-        Startup.GetMainForm().sbk("Download e aggiorna ordini")
+        Startup.GetMainForm().ShowWaitForm()
+        Startup.GetMainForm().SetWaitCaption("Download e aggiorna ordini")
 
         Dim orderIDs As List(Of Guid)
         Dim lastbs As New CaltevexCom.clsS_WebOrdine
@@ -61,7 +61,7 @@ Public NotInheritable Class OrderManagerControl
                 If webO.Count = 1 Then orderIDs = lastbs.getOrders(webO(0).dataCreazione) Else orderIDs = lastbs.getOrders()
             End Using
         Catch ex As System.Exception
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             Dim l As New ErrorReporter("errore durante la decodifica degli ordini web:", ex, "Impossibile effettuare la ricerca degli ordini web")
             l.ShowErrorDialog(True)
             Exit Sub
@@ -73,7 +73,7 @@ Public NotInheritable Class OrderManagerControl
             Dim num_nuovi As Integer = 0
             Using su As New Session
                 For Each oid As Guid In orderIDs
-                    Startup.GetMainForm().sbl("Scarico ordine " & orderIDs.IndexOf(oid) + 1 & " di " & n)
+                    Startup.GetMainForm().SetWaitDescription("Scarico ordine " & orderIDs.IndexOf(oid) + 1 & " di " & n)
                     ' Orders already stored under the same key are skipped, so repeated downloads
                     ' never duplicate an order and num_nuovi counts only new ones.
                     Dim xorder As webOrdine = su.GetObjectByKey(Of webOrdine)(oid)
@@ -85,16 +85,16 @@ Public NotInheritable Class OrderManagerControl
                             num_nuovi += 1
                         End If
                     Catch ex As System.Exception
-                        Startup.GetMainForm().sbj()
+                        Startup.GetMainForm().CloseWaitForm()
                         Dim l As New ErrorReporter("errore durante la decodifica dell'ordine ID: " & oid.ToString, ex, "errore durante la decodifica dell'ordine web")
                         l.ShowErrorDialog(True)
-                        Startup.GetMainForm().sbi()
+                        Startup.GetMainForm().ShowWaitForm()
                     End Try
                 Next
                 ' Orders are written through the separate session su, so the grid's collection
                 ' must be reloaded to show them.
                 webOrdineXPCollection.Reload()
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
                 Dim msg As String = String.Empty
                 If num_nuovi > 1 Then msg = num_nuovi & " nuovi ordini scaricati." Else If num_nuovi = 1 Then msg = "Un nuovo ordine scaricato" Else msg = "non ci sono nuovi ordini."
                 XtraMessageBox.Show(msg, "Ordini scaricati", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -137,9 +137,9 @@ Public NotInheritable Class OrderManagerControl
             If XtraMessageBox.Show("impossibile segnare come 'PAGATO' un ordine che non è ancora completo." & vbNewLine & " completare l'ordine e riprovare.", "ordine non completo!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
         End If
 
-        Startup.GetMainForm().sbi()
+        Startup.GetMainForm().ShowWaitForm()
 
-        Startup.GetMainForm().sbk("aggiorno ordine")
+        Startup.GetMainForm().SetWaitCaption("aggiorno ordine")
 
         Try
             ' Reload before reading id/gid so the later Save starts from the stored values, not a
@@ -150,9 +150,9 @@ Public NotInheritable Class OrderManagerControl
             sw.gid = ORDINE.gid
             sw.stato = statoOrdine.Pagato
 
-            Startup.GetMainForm().sbl("avviso che l'ordine è da leggere...")
+            Startup.GetMainForm().SetWaitDescription("avviso che l'ordine è da leggere...")
             Dim json As String = sw.sendToServer()
-            Startup.GetMainForm().sbl("aggiornamento stato completato")
+            Startup.GetMainForm().SetWaitDescription("aggiornamento stato completato")
             Dim risultato As clsRisultatoOperazione = JsonConvert.DeserializeObject(Of clsRisultatoOperazione)(json)
             ' Local state changes only when the server answers "ok". Any other answer leaves the
             ' order unchanged and shows no message.
@@ -166,11 +166,11 @@ Public NotInheritable Class OrderManagerControl
                 ORDINE.Save()
             End If
         Catch ex As Exception
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             Dim l As New ErrorReporter("errore nell'aggiornameno dello stato dell'ordine", ex, "errore aggiornamento ordine")
             l.ShowErrorDialog(True)
         Finally
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
         End Try
 
     End Sub

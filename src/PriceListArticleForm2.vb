@@ -306,10 +306,10 @@ Public NotInheritable Class PriceListArticleForm2
 
             If XtraMessageBox.Show(message, "[ CONFIRM ]", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Return
 
-            Startup.GetMainForm().sbi()
-            Startup.GetMainForm().sbk("Removal in progress ...")
+            Startup.GetMainForm().ShowWaitForm()
+            Startup.GetMainForm().SetWaitCaption("Removal in progress ...")
             ' Grid repainting stays suspended for the whole loop. The Finally always ends it and
-            ' calls sbj, even when a delete throws.
+            ' calls CloseWaitForm, even when a delete throws.
             ArticleGrid.BeginUpdate()
 
             Try
@@ -331,7 +331,7 @@ Public NotInheritable Class PriceListArticleForm2
                     End If
 
 
-                    Startup.GetMainForm().sbl(String.Format("Removed {0} of {1}", items - (i + 1), items))
+                    Startup.GetMainForm().SetWaitDescription(String.Format("Removed {0} of {1}", items - (i + 1), items))
 
                 Next
 
@@ -340,7 +340,7 @@ Public NotInheritable Class PriceListArticleForm2
             Catch ex As Exception
                 DevExpress.XtraEditors.XtraMessageBox.Show("Error during Removal. Please try again.", ResourceStringResolver.GetString(358640676), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
-                Startup.GetMainForm().sbj()
+                Startup.GetMainForm().CloseWaitForm()
                 ArticleGrid.EndUpdate()
             End Try
         End If

@@ -178,11 +178,11 @@ Public NotInheritable Class PriceListForm
                     ' The new list is already saved here, so a failure while copying articles
                     ' leaves that list in place.
                     Try
-                        Startup.GetMainForm().sbi()
-                        Startup.GetMainForm().sbk("Attendere prego...aggiornamento listini in corso...")
+                        Startup.GetMainForm().ShowWaitForm()
+                        Startup.GetMainForm().SetWaitCaption("Attendere prego...aggiornamento listini in corso...")
                         For Each rc As listinoArticolo In a.listinoArticoli
                             i += 1
-                            Startup.GetMainForm().sbl(String.Format("listino {0}/{1}", i, aggiornati))
+                            Startup.GetMainForm().SetWaitDescription(String.Format("listino {0}/{1}", i, aggiornati))
 
                             PriceListArticleFactory.AddPriceListArticle(aggiornamento, rc.idArticolo, rc.ivato, rc.idIva, rc.idRepartoCassa)
 
@@ -192,9 +192,9 @@ Public NotInheritable Class PriceListForm
                         Dim lt_ As New ErrorReporter("GME_DL", ex, "Errore")
                         lt_.ShowErrorDialog(True)
                     Finally
-                        ' sbj runs whether the copy succeeds or fails, matching the sbi call
+                        ' CloseWaitForm runs whether the copy succeeds or fails, matching the ShowWaitForm call
                         ' before the loop.
-                        Startup.GetMainForm().sbj()
+                        Startup.GetMainForm().CloseWaitForm()
                     End Try
                 Catch ex As Exception
                     Dim lt_ As New ErrorReporter("GME_EL", ex, "Errore")

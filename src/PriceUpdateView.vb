@@ -136,12 +136,12 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
             rowCount = usedRange.RowCount()
             Dim ambiguousCount As Integer
             ambiguousCount = 0
-            Startup.GetMainForm().sbi()
-            Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358625656))
+            Startup.GetMainForm().ShowWaitForm()
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358625656))
             ' Row 0 is the header row, so data starts at index 1; x stays the zero-based sheet row
             ' index used for every entry.
             For x = 1 To rowCount - 1
-                Startup.GetMainForm().sbl(String.Format(ResourceStringResolver.GetString(358692827), x, rowCount))
+                Startup.GetMainForm().SetWaitDescription(String.Format(ResourceStringResolver.GetString(358692827), x, rowCount))
                 sheetRow = Spreadsheet.ActiveWorksheet.Rows(x)
                 Dim keyColumn As Integer = CInt(PrimaryLookup.EditValue)
                 code = sheetRow(keyColumn).Value.ToString().Trim
@@ -227,7 +227,7 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
                     errors.Add(New CaltevexCom.clsErrore(x, code, ResourceStringResolver.GetString(358989036)))
                 End Try
             Next
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             ' Ambiguous rows are shown before the review so they are known before confirming; the
             ' same list is shown again at the end with the review's errors appended.
             If ambiguousCount > 0 Then

@@ -32,7 +32,7 @@ Public NotInheritable Class PurchaseImportForm
     Private lotArticleIds As List(Of Guid)
 
     Private Sub BackButton_Click(a As Object, e As EventArgs) Handles BackButton.Click
-        Startup.GetMainForm().sbx.Controller.Back()
+        Startup.GetMainForm().GetWindowsUIView.Controller.Back()
     End Sub
     Private Sub FileButtonEdit_ButtonClick(a As Object,
                                            e As ButtonPressedEventArgs) Handles FileButtonEdit.ButtonClick
@@ -202,12 +202,12 @@ Public NotInheritable Class PurchaseImportForm
             Dim rc As DevExpress.Spreadsheet.Range = Spreadsheet.ActiveWorksheet.GetUsedRange()
             Dim rowc As Integer = rc.RowCount
 
-            Startup.GetMainForm().sbi()
-            Startup.GetMainForm().sbk("Caricamento giacenze")
+            Startup.GetMainForm().ShowWaitForm()
+            Startup.GetMainForm().SetWaitCaption("Caricamento giacenze")
 
             ' Starts at 1 because row 0 holds the headers that became the column choices.
             For ciclo1 As Integer = 1 To rowc - 1
-                Startup.GetMainForm().sbl($"Elaborazione riga {ciclo1} su {rowc}")
+                Startup.GetMainForm().SetWaitDescription($"Elaborazione riga {ciclo1} su {rowc}")
                 r3 = Spreadsheet.ActiveWorksheet.Rows(ciclo1)
                 ' The lookup value is used directly as a 0-based cell index in the row.
                 con = CInt(CodeColumnLookUp.EditValue)
@@ -300,12 +300,12 @@ Public NotInheritable Class PurchaseImportForm
                 End Try
             Next
             If CreateOrdersSwitch.IsOn Then
-                Startup.GetMainForm().sbk("Inserimento documento")
-                Startup.GetMainForm().sbl("Conferma ordine")
+                Startup.GetMainForm().SetWaitCaption("Inserimento documento")
+                Startup.GetMainForm().SetWaitDescription("Conferma ordine")
                 CreateOrder(forn, listaOrdine, totNetto, totIvato, totListinoNetto, totListinoIvato, se)
             End If
 
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             If notFoundList.Count > 0 Then
                 Dim tempPath As String = System.IO.Path.Combine(FileUtilities.CreateTempDirectory(),
                                                                 Path.GetRandomFileName())
@@ -359,16 +359,16 @@ Public NotInheritable Class PurchaseImportForm
             ' Totals are recomputed only when the lot feature is licensed, the same condition that
             ' shows the lot and expiry selectors.
             If LicenseManager.HasFeature1() Then
-                Startup.GetMainForm().sbi()
-                Startup.GetMainForm().sbk("Controllo codici")
+                Startup.GetMainForm().ShowWaitForm()
+                Startup.GetMainForm().SetWaitCaption("Controllo codici")
                 Try
                     RefreshArticleTotals()
                 Catch ex As Exception
-                    Startup.GetMainForm().sbj()
+                    Startup.GetMainForm().CloseWaitForm()
                     Dim cw As New ErrorReporter("caricoarticolo", ex, "saus")
                     cw.ShowErrorDialog(True)
                 Finally
-                    Startup.GetMainForm().sbj()
+                    Startup.GetMainForm().CloseWaitForm()
                 End Try
             End If
 
@@ -465,7 +465,7 @@ Public NotInheritable Class PurchaseImportForm
             Dim tot As Int32 = lotArticleIds.Count
             Dim conta As Int32 = 1
             For Each uni In lotArticleIds
-                Startup.GetMainForm().sbl($"Calcolo giacenze articolo {conta} su {tot}")
+                Startup.GetMainForm().SetWaitDescription($"Calcolo giacenze articolo {conta} su {tot}")
                 n1 = se.GetObjectByKey(Of articolo)(uni)
                 If n1 IsNot Nothing Then
                     ' Zeroing first makes repeated ids in lotArticleIds harmless, because each
@@ -559,17 +559,17 @@ Public NotInheritable Class PurchaseImportForm
         End Using
         If String.IsNullOrEmpty(xmlFileName) Then Return
         If XtraMessageBox.Show("Continuare? ", "Conferma", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Return
-        Startup.GetMainForm().sbi()
-        Startup.GetMainForm().sbk("CConferma ordine")
-        Startup.GetMainForm().sbl("Lreview document")
+        Startup.GetMainForm().ShowWaitForm()
+        Startup.GetMainForm().SetWaitCaption("CConferma ordine")
+        Startup.GetMainForm().SetWaitDescription("Lreview document")
         Dim doo As New System.Xml.XmlDocument()
         ' With no resolver, no external resources are fetched while the file loads.
         doo.XmlResolver = Nothing
         Try
             doo.Load(xmlFileName)
         Catch ex As Exception
-            ' sbj is called before returning so the sbi above is matched on this exit too.
-            Startup.GetMainForm().sbj()
+            ' CloseWaitForm is called before returning so the ShowWaitForm above is matched on this exit too.
+            Startup.GetMainForm().CloseWaitForm()
             Dim cz As New ErrorReporter("Nome File", ex, "")
             cz.ShowErrorDialog(True)
             Return
@@ -584,7 +584,7 @@ Public NotInheritable Class PurchaseImportForm
         Using se As New DevExpress.Xpo.Session
             For Each prom As XmlElement In proms
                 elems += 1
-                Startup.GetMainForm().sbl($"Elaborazione codice articolo {elems} su {totitms}")
+                Startup.GetMainForm().SetWaitDescription($"Elaborazione codice articolo {elems} su {totitms}")
                 Dim art As articolo = Nothing
 
                 Try
@@ -620,7 +620,7 @@ Public NotInheritable Class PurchaseImportForm
                 End Try
 
             Next
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
             If errorList.Count > 0 Then
                 Using c3 As New ErrorListForm(errorList)
                     c3.ShowDialog(Me)

@@ -544,8 +544,8 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento produttori
         Try
-            Startup.GetMainForm().onlyClose()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358680700))
+            Startup.GetMainForm().CloseWaitForm()
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358680700))
             ' An exception here or in the Merceologiche stage ends the import. From suppliers
             ' through collections, an exception is turned into Abort so the user decides.
             resul = SF.ImportProducers()
@@ -571,8 +571,8 @@ Public Class SpreadsheetImportForm2
         'inizio inserimento merceologiche
         Try
             ' Errors while setting the header are ignored, so the Merceologiche stage still runs.
-            Startup.GetMainForm().onlyClose()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358692359))
+            Startup.GetMainForm().CloseWaitForm()
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358692359))
 
         Catch
         End Try
@@ -601,8 +601,8 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento fornitori
         Try
-            Startup.GetMainForm().onlyClose()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358691074))
+            Startup.GetMainForm().CloseWaitForm()
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358691074))
             resul = SF.ImportSuppliers(dataFornitori)
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
@@ -626,8 +626,8 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento taglie
         Try
-            Startup.GetMainForm().onlyClose()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358690850))
+            Startup.GetMainForm().CloseWaitForm()
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358690850))
             resul = SF.ImportSizes()
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
@@ -651,8 +651,8 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento colori
         Try
-            Startup.GetMainForm().onlyClose()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358694880))
+            Startup.GetMainForm().CloseWaitForm()
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358694880))
             resul = SF.ImportColors()
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
@@ -677,8 +677,8 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento coppe
         Try
-            Startup.GetMainForm().onlyClose()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358694720))
+            Startup.GetMainForm().CloseWaitForm()
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358694720))
             resul = SF.ImportCoppe()
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
@@ -703,8 +703,8 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento generi
         Try
-            Startup.GetMainForm().onlyClose()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358694528))
+            Startup.GetMainForm().CloseWaitForm()
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358694528))
             resul = SF.ImportGenders()
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
@@ -729,8 +729,8 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento collezioni
         Try
-            Startup.GetMainForm().onlyClose()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358878060))
+            Startup.GetMainForm().CloseWaitForm()
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358878060))
             resul = SF.ImportCollections()
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
@@ -754,8 +754,8 @@ Public Class SpreadsheetImportForm2
 
         'inizio inserimento articoli
         Try
-            Startup.GetMainForm().onlyClose()
-            Startup.GetMainForm().intestazione(ResourceStringResolver.GetString(358691470))
+            Startup.GetMainForm().CloseWaitForm()
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358691470))
             ' An exception in the article stage is only reported. Unmatched rows and the summary
             ' are still shown.
             resul = SF.ImportArticles()

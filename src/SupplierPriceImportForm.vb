@@ -412,13 +412,13 @@ Public NotInheritable Class SupplierPriceImportForm
                 End If
             End If
 
-            Startup.GetMainForm().sbi()
-            Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358763785))
+            Startup.GetMainForm().ShowWaitForm()
+            Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358763785))
             '
             ' ciclo analizza codici presenti all'interno del file
             '
             For rowIndex As Integer = 1 To rowCount - 1
-                Startup.GetMainForm().sbl(rowIndex & ResourceStringResolver.GetString(358661422) & rowCount)
+                Startup.GetMainForm().SetWaitDescription(rowIndex & ResourceStringResolver.GetString(358661422) & rowCount)
                 Dim row As Row = Spreadsheet.ActiveWorksheet.Rows.Item(rowIndex)
 
                 Dim descriptionText As [String] = [String].Empty
@@ -473,10 +473,10 @@ Public NotInheritable Class SupplierPriceImportForm
                 ' only reported. It gets no update and is not listed as unmatched.
                 If articleCount IsNot Nothing AndAlso CInt(articleCount) > 1 Then
                     'arriva subito al punto in cui deve correggere 
-                    Startup.GetMainForm().sbj()
+                    Startup.GetMainForm().CloseWaitForm()
                     DevExpress.XtraEditors.XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358763710), supplierCode, ResourceStringResolver.GetString(358635765)), ResourceStringResolver.GetString(358763733), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    Startup.GetMainForm().sbi()
-                    Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358763785))
+                    Startup.GetMainForm().ShowWaitForm()
+                    Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358763785))
                 Else
                     'ottiene l'articolo
                     Dim article As articolo = dataSession.FindObject(Of articolo)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358763883), supplierCode, supplier))
@@ -584,7 +584,7 @@ Public NotInheritable Class SupplierPriceImportForm
 
             'ora che si dispone della lista di articoli che sono da vedere con l'utente apre una finestra che mostra i risultati
             'e interagisce con l'utente
-            Startup.GetMainForm().sbj()
+            Startup.GetMainForm().CloseWaitForm()
 
             If tooMuchItems.Count > 0 Then
                 'ora apri una griglia di controllo con i prodotti che hanno una variazione maggiore del 50 % per controllo da parte dell'utente
@@ -647,8 +647,8 @@ Public NotInheritable Class SupplierPriceImportForm
                         'ora aggiungi le righe 
                         Dim targetIndex As Integer = 1
 
-                        Startup.GetMainForm().sbi()
-                        Startup.GetMainForm().sbk(ResourceStringResolver.GetString(358763455))
+                        Startup.GetMainForm().ShowWaitForm()
+                        Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358763455))
 
                         ' Unmatched rows are written one after another from row 1, in the order
                         ' they were found. Source rows 3, 7 and 12 land in rows 1, 2 and 3.
@@ -682,7 +682,7 @@ Public NotInheritable Class SupplierPriceImportForm
                         '
                         workbook.SaveDocument(outputPath)
 
-                        Startup.GetMainForm().sbj()
+                        Startup.GetMainForm().CloseWaitForm()
 
                     End Using
 
@@ -695,14 +695,14 @@ Public NotInheritable Class SupplierPriceImportForm
 
 #End Region
 
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
 
         'conclude l'operazione OK
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub Form_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        Startup.GetMainForm().sbj()
+        Startup.GetMainForm().CloseWaitForm()
     End Sub
 
     Private Sub MultiplierEdit_ParseEditValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ConvertEditValueEventArgs) Handles MultiplierEdit.ParseEditValue
