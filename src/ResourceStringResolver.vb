@@ -95,7 +95,7 @@ Friend NotInheritable Class ResourceStringResolver
     ''' </summary>
     Private Const RowFilterId As Integer = 358956197
     ''' <summary>
-    ''' Read by Integer.ToString as a numeric format: "0", the number's own digits. ConfigurationForm.5's
+    ''' Read by Integer.ToString as a numeric format: "0", the number's own digits. ConfigurationForm's
     ''' CreateInvoiceSeries formats the new series' number with it into its counter's key, so each series has its own.
     ''' </summary>
     Private Const NumberFormatId As Integer = 358954555
