@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Public NotInheritable Class SalesReport
-    Inherits bk
+    Inherits SalesReportBase
 
     Public Sub New()
         InitializeComponent()

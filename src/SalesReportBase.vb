@@ -3,7 +3,7 @@
 ''' XrLabel30) and the report's closing totals in the report footer (XrLabel3: XrLabel4, XrLabel7,
 ''' XrLabel13 and XrLabel16); the derived report binds their values.
 ''' </summary>
-Public Class bk
+Public Class SalesReportBase
     Inherits XtraReport
 
     Friend WithEvents XrLabel18 As New GroupFooterBand
