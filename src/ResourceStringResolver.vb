@@ -10,7 +10,7 @@ Friend NotInheritable Class ResourceStringResolver
     ''' Read by New Guid: a Guid whose last group is the id's digits. AppHelpers.DefaultGuid and
     ''' GetReservedGuids (Hidden.vb), AppPaths.GetAppGuid, ColorGuidCatalog.GetAllGuids' two extra
     ''' types, the fidelity movement types (FidelityMovementSeeder.vb), Startup's default staff and
-    ''' the repair status that RepairEditForm.2 looks up.
+    ''' the repair status that RepairEditForm.Lookups looks up.
     ''' </summary>
     Private Shared ReadOnly GuidIds As Integer() = {
         358645964, 358645779, 358645860, 358645833, 358649754, 358649839, 358649648, 358649605, 358649686, 358649531,
