@@ -49,8 +49,8 @@ Friend NotInheritable Class ResourceStringResolver
     ''' <summary>
     ''' Used as XML element or attribute names: the id behind an underscore, a valid XML name. The
     ''' electronic invoice (ElectronicInvoiceExporter), XmlSettings' file (MailParameters.vb, read
-    ''' back at every start), the receipt file (ctlEmissioneDocumento.13), the parked receipt's root
-    ''' (ctlEmissioneDocumento.9, read back by ImportXmlDocument), the saved document's export
+    ''' back at every start), the receipt file (ctlEmissioneDocumento.CustomerAndOptions), the parked receipt's root
+    ''' (ctlEmissioneDocumento.ReceiptActions, read back by ImportXmlDocument), the saved document's export
     ''' (SavedDocumentService.ExportDocumentToXml, read back by the till's file import), and the
     ''' purchase import's element names.
     ''' </summary>
