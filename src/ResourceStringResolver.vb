@@ -10,7 +10,7 @@ Friend NotInheritable Class ResourceStringResolver
     ''' Read by New Guid: a Guid whose last group is the id's digits. AppHelpers.DefaultGuid and
     ''' GetReservedGuids (Hidden.vb), AppPaths.GetAppGuid, ColorGuidCatalog.GetAllGuids' two extra
     ''' types, the fidelity movement types (FidelityMovementSeeder.vb), Startup's default staff and
-    ''' the repair status that RepairEditForm.2 looks up.
+    ''' the repair status that RepairEditForm.Lookups looks up.
     ''' </summary>
     Private Shared ReadOnly GuidIds As Integer() = {
         358645964, 358645779, 358645860, 358645833, 358649754, 358649839, 358649648, 358649605, 358649686, 358649531,
@@ -49,8 +49,8 @@ Friend NotInheritable Class ResourceStringResolver
     ''' <summary>
     ''' Used as XML element or attribute names: the id behind an underscore, a valid XML name. The
     ''' electronic invoice (ElectronicInvoiceExporter), XmlSettings' file (MailParameters.vb, read
-    ''' back at every start), the receipt file (ctlEmissioneDocumento.13), the parked receipt's root
-    ''' (ctlEmissioneDocumento.9, read back by ImportXmlDocument), the saved document's export
+    ''' back at every start), the receipt file (ctlEmissioneDocumento.CustomerAndOptions), the parked receipt's root
+    ''' (ctlEmissioneDocumento.ReceiptActions, read back by ImportXmlDocument), the saved document's export
     ''' (SavedDocumentService.ExportDocumentToXml, read back by the till's file import), and the
     ''' purchase import's element names.
     ''' </summary>
