@@ -104,7 +104,7 @@ Partial Public NotInheritable Class ArticleEditForm
 
             CancelButton().Enabled = False
 
-            If LabelCatalog.LoadFlag() AndAlso Not LabelCatalog.CanUseAlternateCache(Startup.GetCurrentDocument().GetPermissions()) Then
+            If LabelCatalog.LoadFlag() AndAlso Not LabelCatalog.CanUseAlternateCache(Startup.GetCurrentOperator().GetPermissions()) Then
                 GetFilterPanel().GetActionButton().Enabled = False
                 DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358794495), ResourceStringResolver.GetString(358760248), MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
@@ -134,7 +134,7 @@ Partial Public NotInheritable Class ArticleEditForm
         Else
             GetArticleCodeEdit().Enabled = False
 
-            If LabelCatalog.LoadFlag() AndAlso Not LabelCatalog.CanUseAlternateCache(Startup.GetCurrentDocument().GetPermissions()) Then
+            If LabelCatalog.LoadFlag() AndAlso Not LabelCatalog.CanUseAlternateCache(Startup.GetCurrentOperator().GetPermissions()) Then
                 GetFilterPanel().GetActionButton().Enabled = False
                 DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358794495), ResourceStringResolver.GetString(358760248), MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If

@@ -73,14 +73,14 @@ Partial Public NotInheritable Class ArticleListForm
         If LabelCatalog.LoadFlag() Then
             ' Without alternate-cache permission, the first, second and fifth buttons are
             ' disabled. The second and fifth stay visible but cannot be used.
-            If Not LabelCatalog.CanUseAlternateCache(Startup.GetCurrentDocument().GetPermissions()) Then
+            If Not LabelCatalog.CanUseAlternateCache(Startup.GetCurrentOperator().GetPermissions()) Then
                 GetTopPanel().DisableFirstButton()
                 GetTopPanel().DisableSecondButton()
                 GetTopPanel().DisableFifthButton()
             End If
             ' This check is independent of the one above. A user may lose either group of buttons,
             ' both, or neither.
-            If Not LabelCatalog.CanUseStandardCache(Startup.GetCurrentDocument().GetPermissions()) Then
+            If Not LabelCatalog.CanUseStandardCache(Startup.GetCurrentOperator().GetPermissions()) Then
                 GetTopPanel().DisableThirdButton()
                 GetTopPanel().DisableCheckButton()
             End If

@@ -229,7 +229,7 @@ Partial Public NotInheritable Class CustomerForm
         End If
         ' The action button is disabled only when the flag is loaded and none of the current
         ' user's roles may skip validation.
-        If LabelCatalog.LoadFlag() AndAlso Not LabelCatalog.CanSkipValidation(Startup.GetCurrentDocument().GetPermissions()) Then
+        If LabelCatalog.LoadFlag() AndAlso Not LabelCatalog.CanSkipValidation(Startup.GetCurrentOperator().GetPermissions()) Then
 
             GetFilterPanel().GetActionButton().Enabled = False
         End If

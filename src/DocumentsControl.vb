@@ -452,7 +452,7 @@ Public NotInheritable Class DocumentsControl
     Private Sub DelSelectedDoc(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancellaRiemetti.Click
         '
         ' Permessi sui documenti fiscali
-        If LabelCatalog.LoadFlag() AndAlso Startup.GetCurrentDocument().GetRole() <> LabelCatalog.UserRole.nessuno AndAlso Not LabelCatalog.CanUseLegacyMode(Startup.GetCurrentDocument().GetPermissions()) Then
+        If LabelCatalog.LoadFlag() AndAlso Startup.GetCurrentOperator().GetRole() <> LabelCatalog.UserRole.nessuno AndAlso Not LabelCatalog.CanUseLegacyMode(Startup.GetCurrentOperator().GetPermissions()) Then
             ' Reached when the flag is loaded, the current user has a role other than none, and
             ' that role fails CanUseLegacyMode.
             XtraMessageBox.Show(ResourceStringResolver.GetString(358760443), ResourceStringResolver.GetString(358760248), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -504,7 +504,7 @@ Public NotInheritable Class DocumentsControl
     ' Riemissione del documento selezionato
     Private Sub btn_showdetail_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_showdetail.Click
         ' This uses the same role gate as deletion, but checked with CanUseFastPath.
-        If LabelCatalog.LoadFlag() AndAlso Startup.GetCurrentDocument().GetRole() <> LabelCatalog.UserRole.nessuno AndAlso Not LabelCatalog.CanUseFastPath(Startup.GetCurrentDocument().GetPermissions()) Then
+        If LabelCatalog.LoadFlag() AndAlso Startup.GetCurrentOperator().GetRole() <> LabelCatalog.UserRole.nessuno AndAlso Not LabelCatalog.CanUseFastPath(Startup.GetCurrentOperator().GetPermissions()) Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358754033), ResourceStringResolver.GetString(358760248), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If

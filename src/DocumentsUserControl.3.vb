@@ -19,8 +19,8 @@ Partial Public NotInheritable Class DocumentsUserControl
     Private Sub DeleteDocument(sender As Object, e As EventArgs)
         ' The role check applies only when LoadFlag is set and the role is not noInstall.
         ' Otherwise deletion is not gated here.
-        If LabelCatalog.LoadFlag() AndAlso Startup.GetCurrentDocument().GetRole() <> LabelCatalog.UserRole.noInstall Then
-            If Not LabelCatalog.CanUseLegacyMode(Startup.GetCurrentDocument().GetPermissions()) Then
+        If LabelCatalog.LoadFlag() AndAlso Startup.GetCurrentOperator().GetRole() <> LabelCatalog.UserRole.noInstall Then
+            If Not LabelCatalog.CanUseLegacyMode(Startup.GetCurrentOperator().GetPermissions()) Then
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358760443), ResourceStringResolver.GetString(358760248), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If

@@ -36,7 +36,7 @@ Partial Public NotInheritable Class DocumentsUserControl
     Private Sub EditSelectedDocument(a As Object, e As EventArgs)
         ' The permission check applies only when LoadFlag is set; otherwise every user may edit.
         If LabelCatalog.LoadFlag() Then
-            If (Startup.GetCurrentDocument().GetRole() <> LabelCatalog.UserRole.ins_vel_fatt) AndAlso Not LabelCatalog.CanUseFastPath(Startup.GetCurrentDocument().GetPermissions()) Then
+            If (Startup.GetCurrentOperator().GetRole() <> LabelCatalog.UserRole.ins_vel_fatt) AndAlso Not LabelCatalog.CanUseFastPath(Startup.GetCurrentOperator().GetPermissions()) Then
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358754033), ResourceStringResolver.GetString(358760248), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return
             End If
@@ -127,8 +127,8 @@ Partial Public NotInheritable Class DocumentsUserControl
     Private Sub ToggleReadOnlyMode(a As Object, e As EventArgs)
         ' This uses the same permission rule as EditSelectedDocument, but also skips the check
         ' when there is no current document.
-        If Startup.GetCurrentDocument() IsNot Nothing AndAlso LabelCatalog.LoadFlag() Then
-            If (Startup.GetCurrentDocument().GetRole() <> LabelCatalog.UserRole.ins_vel_fatt) AndAlso Not LabelCatalog.CanUseFastPath(Startup.GetCurrentDocument().GetPermissions()) Then
+        If Startup.GetCurrentOperator() IsNot Nothing AndAlso LabelCatalog.LoadFlag() Then
+            If (Startup.GetCurrentOperator().GetRole() <> LabelCatalog.UserRole.ins_vel_fatt) AndAlso Not LabelCatalog.CanUseFastPath(Startup.GetCurrentOperator().GetPermissions()) Then
                 Return
             End If
         End If

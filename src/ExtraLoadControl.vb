@@ -76,7 +76,7 @@ Public NotInheritable Class ExtraLoadControl
         Me.ArticleLookUp.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
         Me.ArticleLookUp.Properties.Mask.EditMask = "<\d{13}>"
 
-        If LabelCatalog.LoadFlag() AndAlso LabelCatalog.CanUseStandardCache(Startup.GetCurrentDocument().GetPermissions()) = False Then
+        If LabelCatalog.LoadFlag() AndAlso LabelCatalog.CanUseStandardCache(Startup.GetCurrentOperator().GetPermissions()) = False Then
             Me.PriceEdit.Enabled = False
         End If
 

@@ -14,7 +14,7 @@ Public NotInheritable Class LoginForm
         Dim cs As CALTEVEX.COM.dati.staff = CType(UserLookUp.GetSelectedDataRow, CALTEVEX.COM.dati.staff)
         If Not cs Is Nothing Then
             If cs.passWord = CryptoHelper.ComputeTextHash(CStr(PasswordEdit.EditValue)) Then
-                Startup.SetCurrentDocument(New PermissionStore(cs.gid, cs.nome, cs.descrizione, CType(cs.ruolo, LabelCatalog.UserRole), cs.colore))
+                Startup.SetCurrentOperator(New PermissionStore(cs.gid, cs.nome, cs.descrizione, CType(cs.ruolo, LabelCatalog.UserRole), cs.colore))
 
                 If Not cs.attivo Then
                     DevExpress.XtraEditors.XtraMessageBox.Show("Operatore Disabilitato", "ERRORE", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -65,7 +65,7 @@ Partial Public NotInheritable Class MainForm2
         End If
 
         If LabelCatalog.LoadFlag() Then
-            For Each unTile In Startup.GetCurrentDocument().GetHiddenTiles()
+            For Each unTile In Startup.GetCurrentOperator().GetHiddenTiles()
                 ' Each returned field name must match a tile key in WindowsUIView.Tiles.
                 Me.WindowsUIView.Tiles(unTile.GetFieldName()).Visible = False
             Next

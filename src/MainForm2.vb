@@ -85,7 +85,7 @@ Partial Public NotInheritable Class MainForm2
         End If
         ' The form is hidden only when the flag is set and there is also no current document.
         ' Otherwise visibility is left as the designer set it.
-        If LabelCatalog.LoadFlag() AndAlso Startup.GetCurrentDocument() Is Nothing Then
+        If LabelCatalog.LoadFlag() AndAlso Startup.GetCurrentOperator() Is Nothing Then
             Me.Visible = False
         End If
         If SalesDiscounts.LoadDisplayMode() = SalesDiscounts.DisplayMode.Alternative Then

@@ -57,8 +57,8 @@ Friend NotInheritable Class MovementWriter
     nm.qta = qta
     nm.tipo = tipo
     ' Without a current document the user field stays unset.
-    If Startup.GetCurrentDocument() IsNot Nothing Then
-      nm.utente = ses.GetObjectByKey(Of staff)(Startup.GetCurrentDocument().GetGid())
+    If Startup.GetCurrentOperator() IsNot Nothing Then
+      nm.utente = ses.GetObjectByKey(Of staff)(Startup.GetCurrentOperator().GetGid())
     End If
     ' The stored application id must be in GUID format, otherwise the Guid constructor throws.
     nm.postazione = ses.GetObjectByKey(Of postazioni)(New Guid(AppPaths.LoadStoredAppId()))

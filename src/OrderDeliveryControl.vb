@@ -194,7 +194,7 @@ Public NotInheritable Class OrderDeliveryControl
     Private Sub ArticleLinkEdit_OpenLink(sender As Object, e As DevExpress.XtraEditors.Controls.OpenLinkEventArgs) Handles ArticleLinkEdit.OpenLink
         ' With the flag set, only users who pass the cache check may open the article editor.
         If LabelCatalog.LoadFlag() Then
-            If Not LabelCatalog.CanUseStandardCache(Startup.GetCurrentDocument().GetPermissions()) Then
+            If Not LabelCatalog.CanUseStandardCache(Startup.GetCurrentOperator().GetPermissions()) Then
                 DevExpress.XtraEditors.XtraMessageBox.Show("Solo un utente con diritti amministrativi può aggiornare le risorse durante la gestione dell'archivio.", "informazione", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If

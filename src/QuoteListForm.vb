@@ -309,7 +309,7 @@ Partial Class QuoteListForm
 
     Private Sub DeleteButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DeleteButton.Click
         ' The permission check runs before any unit of work is opened.
-        If LabelCatalog.LoadFlag() AndAlso Startup.GetCurrentDocument().GetRole() <> LabelCatalog.UserRole.AMMINISTRATORE AndAlso Not LabelCatalog.CanUseLegacyMode(Startup.GetCurrentDocument().GetPermissions()) Then
+        If LabelCatalog.LoadFlag() AndAlso Startup.GetCurrentOperator().GetRole() <> LabelCatalog.UserRole.AMMINISTRATORE AndAlso Not LabelCatalog.CanUseLegacyMode(Startup.GetCurrentOperator().GetPermissions()) Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358760443), ResourceStringResolver.GetString(358760248), MessageBoxButtons.OK, MessageBoxIcon.Stop)
             Exit Sub
         End If

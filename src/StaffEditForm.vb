@@ -46,7 +46,7 @@ Public NotInheritable Class StaffEditForm
 
         End If
         ' In this state role, permissions and name stay locked for every record.
-        If LabelCatalog.LoadFlag AndAlso Startup.GetCurrentDocument.GetRole <> 0 Then
+        If LabelCatalog.LoadFlag AndAlso Startup.GetCurrentOperator.GetRole <> 0 Then
             PermissionsButton.Enabled = False
             MandatoryEdit.Enabled = False
             RoleComboBox.Enabled = False

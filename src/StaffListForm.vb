@@ -54,12 +54,12 @@ Public NotInheritable Class StaffListForm
         ' returning objects already cached in the session.
         Me.DataSession.DropIdentityMap()
         Me.StaffCollection.Reload()
-        If Startup.GetCurrentDocument() Is Nothing = False Then
+        If Startup.GetCurrentOperator() Is Nothing = False Then
             If LabelCatalog.LoadFlag() Then
-                If Startup.GetCurrentDocument().GetRole() <> LabelCatalog.UserRole.AMMINISTRAZIONE_SISTEMA Then
+                If Startup.GetCurrentOperator().GetRole() <> LabelCatalog.UserRole.AMMINISTRAZIONE_SISTEMA Then
                     ' For non-admin users, only rows whose gid differs from the current document's
                     ' owner id are kept, and three toolbar buttons are disabled.
-                    Me.StaffCollection.Filter = dd.Filtering.CriteriaOperator.Parse("gid <> ?", Startup.GetCurrentDocument().GetOwnerId())
+                    Me.StaffCollection.Filter = dd.Filtering.CriteriaOperator.Parse("gid <> ?", Startup.GetCurrentOperator().GetOwnerId())
                     Me.TopPanel.SetCheckButtonEnabled(False)
                     Me.TopPanel.SetFirstButtonEnabled(False)
                     Me.TopPanel.SetSeventhButtonEnabled(False)

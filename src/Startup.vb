@@ -20,7 +20,7 @@ Friend NotInheritable Class Startup
 
     Private Shared isLogWindowCreated As Boolean = False
     Private Shared currentPriceList As listino = Nothing
-    Private Shared currentDocument As PermissionStore = Nothing
+    Private Shared currentOperator As PermissionStore = Nothing
     Private Shared currentAppointment As dati.appuntamento = Nothing
     Private Shared logWindow As LogForm = Nothing
     Private Shared mainWindow As MainForm2
@@ -1095,12 +1095,12 @@ fnd:
         Startup.currentCompany = value
     End Sub
 
-    Friend Shared Function GetCurrentDocument() As PermissionStore
-        Return Startup.currentDocument
+    Friend Shared Function GetCurrentOperator() As PermissionStore
+        Return Startup.currentOperator
     End Function
 
-    Friend Shared Sub SetCurrentDocument(ByVal value As PermissionStore)
-        Startup.currentDocument = value
+    Friend Shared Sub SetCurrentOperator(ByVal value As PermissionStore)
+        Startup.currentOperator = value
     End Sub
 
     Public Shared Function GetLogFileName() As String

@@ -165,7 +165,7 @@ Partial Public Class ctlEmissioneDocumento
         _alternatePromotions.Load()
 
         If LabelCatalog.LoadFlag() Then
-            terminalLink.ShowDocument(Startup.GetCurrentDocument())
+            terminalLink.ShowDocument(Startup.GetCurrentOperator())
         Else
             terminalLink.HideDocument()
         End If

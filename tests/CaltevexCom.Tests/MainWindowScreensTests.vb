@@ -92,18 +92,18 @@ Public Class MainWindowScreensTests
             Next
             uow.CommitChanges()
         End Using
-        Startup.SetCurrentDocument(Nothing)
+        Startup.SetCurrentOperator(Nothing)
         Using login As New LoginForm()
             login.Show()
             login.UserLookUp.EditValue = ids(1)
             login.OkButton.PerformClick()
-            Assert.Null(Startup.GetCurrentDocument())
+            Assert.Null(Startup.GetCurrentOperator())
             login.PasswordEdit.EditValue = "pwluigi"
             login.OkButton.PerformClick()
-            Assert.Equal(ids(1), Startup.GetCurrentDocument().GetOwnerId())
+            Assert.Equal(ids(1), Startup.GetCurrentOperator().GetOwnerId())
             Assert.Equal(DialogResult.OK, login.DialogResult)
         End Using
-        Startup.SetCurrentDocument(Nothing)
+        Startup.SetCurrentOperator(Nothing)
     End Sub
 
     ' Job: exit is refused, with a message, while the day's report is being mailed in the background (to a mail server on
