@@ -303,13 +303,13 @@ Partial Public NotInheritable Class ConfigurationForm
 
         ' As with the print mode, the value is converted to Short so it matches the radio group's
         ' item values.
-        GetRadioBox59.EditValue = CShort(AdvancedOptions.GetSelectionMode())
-        GetTextBox58.EditValue = AdvancedOptions.GetTextSetting()
+        GetRadioBox59.EditValue = CShort(AdvancedOptions.GetLaunchMode())
+        GetTextBox58.EditValue = AdvancedOptions.GetLaunchPath()
         GetCheckEdit2.Checked = OrderManager.GetFlagSetting
         GetEndpointEdit1.EditValue = EndpointProvider.GetFirstEndpoint()
         GetEndpointEdit2.EditValue = EndpointProvider.GetSecondEndpoint
         GetEndpointEdit3.EditValue = EndpointProvider.GetThirdEndpoint
-        _summaryCodeTextEdit.EditValue = AdvancedOptions.GetSummaryCode()
+        _summaryCodeTextEdit.EditValue = AdvancedOptions.GetLaunchArguments()
 
     End Sub
 

@@ -220,7 +220,7 @@ Friend NotInheritable Class AdvancedOptions
         SettingsProvider.GetSettings().setValue(key, value, Section)
     End Sub
 
-    Friend Shared Function GetSelectionMode() As Short
+    Friend Shared Function GetLaunchMode() As Short
         Return CShort(Read("LaunchMode", 0S))
     End Function
 
@@ -228,7 +228,7 @@ Friend NotInheritable Class AdvancedOptions
         Write("LaunchMode", value)
     End Sub
 
-    Friend Shared Function GetTextSetting() As String
+    Friend Shared Function GetLaunchPath() As String
         Return CStr(Read("LaunchPath", String.Empty))
     End Function
 
@@ -236,7 +236,7 @@ Friend NotInheritable Class AdvancedOptions
         Write("LaunchPath", value)
     End Sub
 
-    Friend Shared Function GetSummaryCode() As String
+    Friend Shared Function GetLaunchArguments() As String
         Return CStr(Read("LaunchArguments", String.Empty))
     End Function
 
