@@ -66,7 +66,7 @@ Public NotInheritable Class ExportPaths
         End Try
         ExportPaths.StartViewer()
     End Sub
-    Friend Sub ExportReceipt(ByVal objPrintedReceipt As CALTEVEX.COM.dati.docTes, ByVal strCustomerDescription As String, ByVal ePayMode As DocumentBuilder.PaymentType, ByVal iCurrentDipartimento As clsDatiPagamento, ByVal ePagamentoScontrino As List(Of CaltevexCom.clsPagamentoScontrino))
+    Friend Sub ExportReceipt(ByVal objPrintedReceipt As CALTEVEX.COM.dati.docTes, ByVal strCustomerDescription As String, ByVal ePayMode As DocumentBuilder.PaymentType, ByVal objDatiPagamento As clsDatiPagamento, ByVal ePagamentoScontrino As List(Of CaltevexCom.clsPagamentoScontrino))
         Dim objRig As CALTEVEX.COM.dati.docRig
         Dim objSw As StreamWriter = New StreamWriter(GetOutputPath(), False)
 
@@ -124,18 +124,18 @@ Public NotInheritable Class ExportPaths
             Next
             ' Fidelity totals are written only when fidelity data is given and IsFidelityEnabled is
             ' true. The redeemed and coupon points lines are written only for positive values.
-            If (iCurrentDipartimento IsNot Nothing AndAlso iCurrentDipartimento.IsFidelityEnabled()) Then
+            If (objDatiPagamento IsNot Nothing AndAlso objDatiPagamento.IsFidelityEnabled()) Then
                 objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716260), DateFormatter.ToPrintable(LoyaltyPoints.GetPrimarySetting())))
                 iSpaces = LoyaltyPoints.GetMaxSettingLength()
-                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetSecondarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetPreviousBalance()))
-                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetTertiarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetEarnedPoints()))
-                If iCurrentDipartimento.GetRedeemedPoints() > 0 Then
-                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetQuaternarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetRedeemedPoints()))
+                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetSecondarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), objDatiPagamento.GetPreviousBalance()))
+                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetTertiarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), objDatiPagamento.GetEarnedPoints()))
+                If objDatiPagamento.GetRedeemedPoints() > 0 Then
+                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetQuaternarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), objDatiPagamento.GetRedeemedPoints()))
                 End If
-                If iCurrentDipartimento.GetCouponPoints() > 0 Then
-                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetQuinarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetCouponPoints()))
+                If objDatiPagamento.GetCouponPoints() > 0 Then
+                    objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetQuinarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), objDatiPagamento.GetCouponPoints()))
                 End If
-                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetSenarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), iCurrentDipartimento.GetCurrentBalance()))
+                objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358715948), DateFormatter.ToPrintable(LoyaltyPoints.GetSenarySetting()) & ResourceStringResolver.GetString(358715929).PadRight(iSpaces), objDatiPagamento.GetCurrentBalance()))
             End If
             ' The short form applies only with exactly one payment equal to the summed row total.
             ' Then only the payment type line is written, with no amount. Any other case lists
