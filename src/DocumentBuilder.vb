@@ -328,7 +328,7 @@ Public NotInheritable Class DocumentBuilder
     End Function
 
     ''' <summary>Saves the rows as a new saved document of the type; the caller completes and saves it.</summary>
-    Friend Function asDiveries(ByVal rows As IEnumerable(Of tmpDoc), ByVal customer As cliente, ByRef docId As Guid, ByVal withRows As Boolean, ByVal extra As Object, ByVal tipoDoc As String) As savedDocTes
+    Friend Function SaveAsNewDocument(ByVal rows As IEnumerable(Of tmpDoc), ByVal customer As cliente, ByRef docId As Guid, ByVal withRows As Boolean, ByVal extra As Object, ByVal tipoDoc As String) As savedDocTes
         Dim doc As savedDocTes = NewSavedDocument(rows, customer, tipoDoc, Date.Now)
         doc.Save()
         If withRows Then SaveRows(doc, rows, True, True)

@@ -134,7 +134,7 @@ Public NotInheritable Class PaymentForm4
 
                     ' The customer is reloaded in uow so the document refers to an object of its
                     ' own session.
-                    sDoc = x.asDiveries(cUDoc, uow.GetObjectByKey(Of CALTEVEX.COM.dati.cliente)(m_DateCliente.gid), idDoc, True, Nothing, ResourceStringResolver.GetString(358667619))
+                    sDoc = x.SaveAsNewDocument(cUDoc, uow.GetObjectByKey(Of CALTEVEX.COM.dati.cliente)(m_DateCliente.gid), idDoc, True, Nothing, ResourceStringResolver.GetString(358667619))
                     sDoc.acconto = accontoK
                     sDoc.dataDoc = Date.Now
                     sDoc.Save()
