@@ -51,7 +51,7 @@ Partial Public NotInheritable Class CategoryManagerForm
 
 
     ''' <summary>
-    ''' Passed to the edit form as its save callback. It commits through uoW if step2dissect set
+    ''' Passed to the edit form as its save callback. It commits through uoW if EditCategory set
     ''' one, otherwise through a new nested unit of work. isValid stays False on any failure.
     ''' </summary>
     Friend Sub SaveEntity(ByRef x As BASE_ALL, ByRef isValid As Boolean)
@@ -100,7 +100,7 @@ Partial Public NotInheritable Class CategoryManagerForm
 
     End Sub
 
-    Private Sub step1dissect() Handles TopPanel.FirstButtonClicked
+    Private Sub AddCategory() Handles TopPanel.FirstButtonClicked
 
         Dim x As New categoriaWeb(DataSession)
         Using s As New CategoryEditForm2(x, AddressOf SaveEntity)
@@ -123,7 +123,7 @@ Partial Public NotInheritable Class CategoryManagerForm
 
     End Sub
 
-    Private Sub step2dissect() Handles TopPanel.ThirdButtonClicked
+    Private Sub EditCategory() Handles TopPanel.ThirdButtonClicked
 
         Dim et As categoriaWeb = ViewHelpers.GetFocusedRow(Of categoriaWeb)(MainView)
 
@@ -156,7 +156,7 @@ Partial Public NotInheritable Class CategoryManagerForm
 
     End Sub
 
-    Private Sub step3dissect() Handles TopPanel.FourthButtonClicked
+    Private Sub DeleteCategory() Handles TopPanel.FourthButtonClicked
         Dim et As categoriaWeb = ViewHelpers.GetFocusedRow(Of categoriaWeb)(MainView)
 
         If et Is Nothing Then Exit Sub
@@ -172,7 +172,7 @@ Partial Public NotInheritable Class CategoryManagerForm
         End If
     End Sub
 
-    Private Sub step4dissect() Handles TopPanel.FlyoutConfirmed
+    Private Sub ShowFilterDialog() Handles TopPanel.FlyoutConfirmed
         Dim f As New FilterDialog()
 
         Try
@@ -225,7 +225,7 @@ Partial Public NotInheritable Class CategoryManagerForm
     End Sub
 
 
-    Private Sub step5dissect() Handles TopPanel.FlyoutCancelled
+    Private Sub ShowColumnCustomization() Handles TopPanel.FlyoutCancelled
         MainView.ShowCustomization()
         ' Attached after the form opens, so closing it triggers SaveGridLayoutOnHide.
         RemoveHandler MainView.HideCustomizationForm, AddressOf SaveGridLayoutOnHide
@@ -242,13 +242,13 @@ Partial Public NotInheritable Class CategoryManagerForm
 
     End Sub
 
-    Private Sub step5dissect_bis() Handles TopPanel.FlyoutReset
+    Private Sub ShowPrintPreview() Handles TopPanel.FlyoutReset
         If GridControl.IsPrintingAvailable Then
             GridControl.ShowRibbonPrintPreview()
         End If
     End Sub
 
-    Private Sub step6dissect() Handles TopPanel.SixthButtonClicked
+    Private Sub SyncCategory() Handles TopPanel.SixthButtonClicked
         Dim et As categoriaWeb = ViewHelpers.GetFocusedRow(Of categoriaWeb)(MainView)
         Dim dettagli As String = String.Empty
 
