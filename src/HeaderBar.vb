@@ -46,7 +46,7 @@ Public Class ClickablePanel
         AddHandler _label.Click, Sub(s, e) OnClick(e)
     End Sub
 
-    Friend Sub ShowDocument(ByVal operatorData As PermissionStore)
+    Friend Sub ShowOperator(ByVal operatorData As PermissionStore)
         If operatorData IsNot Nothing Then
             _label.Text = operatorData.GetSubjectName()
             If operatorData.GetHighlightColor() <> Color.Empty Then BackColor = operatorData.GetHighlightColor()
@@ -54,7 +54,7 @@ Public Class ClickablePanel
         Visible = True
     End Sub
 
-    Friend Sub HideDocument()
+    Friend Sub HideOperator()
         Visible = False
     End Sub
 End Class

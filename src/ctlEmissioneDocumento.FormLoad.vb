@@ -165,9 +165,9 @@ Partial Public Class ctlEmissioneDocumento
         _alternatePromotions.Load()
 
         If LabelCatalog.LoadFlag() Then
-            terminalLink.ShowDocument(Startup.GetCurrentOperator())
+            terminalLink.ShowOperator(Startup.GetCurrentOperator())
         Else
-            terminalLink.HideDocument()
+            terminalLink.HideOperator()
         End If
 
         Dim t As Short = ArticleStock.GetMinimumStockSetting()
