@@ -23,14 +23,14 @@ Public NotInheritable Class MailDialogHelper2
         Using [oF] As New EmailComposeForm
 
             For Each tbody In txtBody
-                [oF].addMessage(tbody)
+                [oF].AddAttachment(tbody)
             Next
 
             For Each tHtml In HTMLList
-                [oF].addHtml(tHtml)
+                [oF].AddRecipient(tHtml)
             Next
 
-            [oF].setSubj(subj)
+            [oF].SetSubject(subj)
 
             ' Nothing is sent unless the dialog closes with OK; every other result falls through
             ' to the final Return False.

@@ -56,12 +56,8 @@ Public Class EmailComposeForm
         InputTokenEdit1.AddToken(address)
     End Sub
 
-    Friend Sub SetRecipient(ByVal address As String)
-        InputTokenEdit1.Text = address
-    End Sub
-
     Friend Sub SetRecipientAddress(ByVal address As String)
-        SetRecipient(address)
+        InputTokenEdit1.Text = address
     End Sub
 
     Friend Sub AddAttachment(ByVal path As String)
@@ -72,26 +68,8 @@ Public Class EmailComposeForm
         TokenEdit1.Text = path
     End Sub
 
-    Friend Sub SetAttachment(ByVal path As String)
-        SetAttachmentPath(path)
-    End Sub
-
     Friend Sub SetSubject(ByVal subject As String)
         SubjectTextEdit.Text = subject
-    End Sub
-
-    Friend Sub setSubj(ByVal subject As String)
-        SetSubject(subject)
-    End Sub
-
-    ''' <summary>The mail helper hands its files here (MailDialogHelper2.ShowComposeAndSend's third list).</summary>
-    Friend Sub addMessage(ByVal path As String)
-        AddAttachment(path)
-    End Sub
-
-    ''' <summary>The mail helper hands its recipients here (ShowComposeAndSend's first list).</summary>
-    Friend Sub addHtml(ByVal address As String)
-        AddRecipient(address)
     End Sub
 
     Friend Function GetBodyEditor() As DevExpress.XtraRichEdit.RichEditControl

@@ -208,7 +208,7 @@ Public NotInheritable Class InvoiceController
         Using composeForm As New EmailComposeForm
             composeForm.SetAttachmentPath(pdfPath)
             If recipientAddress IsNot Nothing Then
-                composeForm.SetRecipient(recipientAddress.Address.ToString)
+                composeForm.SetRecipientAddress(recipientAddress.Address.ToString)
             End If
             composeForm.SetSubject(System.IO.Path.GetFileNameWithoutExtension(pdfPath))
 

@@ -212,10 +212,10 @@ Public NotInheritable Class QuoteWorkflow
 
 
                 Using dlg As New EmailComposeForm
-                    dlg.SetAttachment(pdfPath)
+                    dlg.SetAttachmentPath(pdfPath)
 
                     If (recipientAddress IsNot Nothing) Then
-                        dlg.SetRecipient(recipientAddress.Address.ToString())
+                        dlg.SetRecipientAddress(recipientAddress.Address.ToString())
                     End If
 
                     dlg.SetSubject(Path.GetFileNameWithoutExtension(pdfPath))
