@@ -74,7 +74,7 @@ Public NotInheritable Class MailDialogHelper2
                         Try
 
                             If useTableCSS Then
-                                With [oF].getMemo().Document
+                                With [oF].GetBodyEditor().Document
                                     .BeginUpdate()
                                     .AppendParagraph()
 
@@ -104,11 +104,11 @@ Public NotInheritable Class MailDialogHelper2
 
                         Startup.GetMainForm().ShowWaitForm()
                         Startup.GetMainForm().SetWaitDescription(ResourceStringResolver.GetString(358661969))
-                        Dim builder As New RichEditEmailBuilder([oF].getMemo(), emailMsg)
+                        Dim builder As New RichEditEmailBuilder([oF].GetBodyEditor(), emailMsg)
                         builder.BuildMessage()
                         ' The subject is taken from the form's field after the body is built, so
                         ' edits made in the dialog are used.
-                        emailMsg.Subject = [oF].getSubject().Text
+                        emailMsg.Subject = [oF].GetSubjectEditor().Text
                         ' If the sender cannot be read, an error is shown but sending still goes
                         ' ahead.
                         Try
@@ -120,19 +120,19 @@ Public NotInheritable Class MailDialogHelper2
                         End Try
 
                         ' Recipients are added with an empty display name, one per token.
-                        For Each item As TokenEditToken In [oF].eToList().GetTokenList()
+                        For Each item As TokenEditToken In [oF].GetToTokenEdit().GetTokenList()
                             emailMsg.AddTo(String.Empty, item.Value.ToString)
                         Next
                         ' CC
-                        For Each item As TokenEditToken In [oF].eToListCC().GetTokenList()
+                        For Each item As TokenEditToken In [oF].GetCcTokenEdit().GetTokenList()
                             emailMsg.AddCC(String.Empty, item.Value.ToString)
                         Next
                         ' BCC
-                        For Each item As TokenEditToken In [oF].eToListCCC().GetTokenList()
+                        For Each item As TokenEditToken In [oF].GetBccTokenEdit().GetTokenList()
                             emailMsg.AddBcc(String.Empty, item.Value.ToString)
                         Next
                         ' Allegati
-                        For Each item As TokenEditToken In [oF].eToAttach().GetTokenList()
+                        For Each item As TokenEditToken In [oF].GetAttachmentsTokenEdit().GetTokenList()
                             ' A file that fails to attach is reported with Chilkat's
                             ' LastErrorText, and the loop moves on. The message is still sent
                             ' without that file.
@@ -141,10 +141,10 @@ Public NotInheritable Class MailDialogHelper2
                                 XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358661693), ResourceStringResolver.GetString(358635765), emailMsg.LastErrorText), ResourceStringResolver.GetString(358640676), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End If
                         Next
-                        emailMsg.ReturnReceipt = [oF].checkReturnReceipt()
+                        emailMsg.ReturnReceipt = [oF].GetReturnReceipt()
                         ' DsnNotify is set only when the option is checked; otherwise the mailer's
                         ' setting stays as it was.
-                        If [oF].checkConfirmRecive() Then
+                        If [oF].GetDeliveryNotification() Then
                             MM.DsnNotify = ResourceStringResolver.GetString(358661748)
                         End If
                         Try

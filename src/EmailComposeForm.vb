@@ -40,18 +40,6 @@ Public Class EmailComposeForm
         ClientSize = New Size(640, 520)
     End Sub
 
-    Friend ReadOnly Property receipt As Boolean
-        Get
-            Return ReceiptCheck.Checked
-        End Get
-    End Property
-
-    Friend ReadOnly Property dsn As Boolean
-        Get
-            Return DsnCheck.Checked
-        End Get
-    End Property
-
     Friend Sub AddRecipient(ByVal address As String)
         InputTokenEdit1.AddToken(address)
     End Sub
@@ -76,115 +64,31 @@ Public Class EmailComposeForm
         Return RichEditControl2
     End Function
 
-    Friend Function GetRichEditControl() As DevExpress.XtraRichEdit.RichEditControl
-        Return RichEditControl2
-    End Function
-
-    Friend Function getMemo() As DevExpress.XtraRichEdit.RichEditControl
-        Return RichEditControl2
-    End Function
-
     Friend Function GetSubjectEditor() As TextEdit
         Return SubjectTextEdit
-    End Function
-
-    Friend Function GetSubjectEdit() As TextEdit
-        Return SubjectTextEdit
-    End Function
-
-    Friend Function GetSubjectTextBox() As TextEdit
-        Return SubjectTextEdit
-    End Function
-
-    Friend Function getSubject() As TextEdit
-        Return SubjectTextEdit
-    End Function
-
-    Friend Function GetToTokens() As TokenBox
-        Return InputTokenEdit1
-    End Function
-
-    Friend Function GetToEdit() As TokenBox
-        Return InputTokenEdit1
     End Function
 
     Friend Function GetToTokenEdit() As TokenBox
         Return InputTokenEdit1
     End Function
 
-    Friend Function eToList() As TokenBox
-        Return InputTokenEdit1
-    End Function
-
-    Friend Function GetCcTokens() As TokenBox
-        Return InputTokenEdit2
-    End Function
-
-    Friend Function GetCcEdit() As TokenBox
-        Return InputTokenEdit2
-    End Function
-
     Friend Function GetCcTokenEdit() As TokenBox
         Return InputTokenEdit2
-    End Function
-
-    Friend Function eToListCC() As TokenBox
-        Return InputTokenEdit2
-    End Function
-
-    Friend Function GetBccTokens() As TokenBox
-        Return InputTokenEdit3
-    End Function
-
-    Friend Function GetBccEdit() As TokenBox
-        Return InputTokenEdit3
     End Function
 
     Friend Function GetBccTokenEdit() As TokenBox
         Return InputTokenEdit3
     End Function
 
-    Friend Function eToListCCC() As TokenBox
-        Return InputTokenEdit3
-    End Function
-
-    Friend Function GetAttachmentTokens() As TokenBox
-        Return TokenEdit1
-    End Function
-
-    Friend Function GetAttachmentsEdit() As TokenBox
-        Return TokenEdit1
-    End Function
-
     Friend Function GetAttachmentsTokenEdit() As TokenBox
         Return TokenEdit1
     End Function
 
-    Friend Function eToAttach() As TokenBox
-        Return TokenEdit1
-    End Function
-
     Friend Function GetReturnReceipt() As Boolean
-        Return receipt
-    End Function
-
-    Friend Function checkReturnReceipt() As Boolean
-        Return receipt
+        Return ReceiptCheck.Checked
     End Function
 
     Friend Function GetDeliveryNotification() As Boolean
-        Return dsn
-    End Function
-
-    Friend Function GetDeliveryNotify() As Boolean
-        Return dsn
-    End Function
-
-    Friend Function GetNotify() As Boolean
-        Return dsn
-    End Function
-
-    Friend Function checkConfirmRecive() As Boolean
-        Return dsn
+        Return DsnCheck.Checked
     End Function
 End Class

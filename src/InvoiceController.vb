@@ -254,7 +254,7 @@ Public NotInheritable Class InvoiceController
                         Dim editorDocument As DevExpress.XtraRichEdit.API.Native.Document
                         Try
                             If abilitaAnteprimaPdfMail = True Then
-                                editorDocument = composeForm.GetRichEditControl().Document
+                                editorDocument = composeForm.GetBodyEditor().Document
                                 editorDocument.BeginUpdate()
                                 editorDocument.AppendParagraph()
                                 ' The notice goes at the end of the body after a new paragraph, in
@@ -281,9 +281,9 @@ Public NotInheritable Class InvoiceController
 
                         ' The message body is built after the notice is appended, so the notice is
                         ' included in what is sent.
-                        Dim builder As New RichEditEmailBuilder(composeForm.GetRichEditControl(), email)
+                        Dim builder As New RichEditEmailBuilder(composeForm.GetBodyEditor(), email)
                         builder.BuildMessage()
-                        email.Subject = composeForm.GetSubjectTextBox().Text
+                        email.Subject = composeForm.GetSubjectEditor().Text
 
                         ' If the company or its email is missing, the error is shown and sending
                         ' continues with whatever From values were set.
@@ -323,7 +323,7 @@ Public NotInheritable Class InvoiceController
                         Next
 
                         email.ReturnReceipt = composeForm.GetReturnReceipt()
-                        If composeForm.GetNotify() Then
+                        If composeForm.GetDeliveryNotification() Then
                             ' DsnNotify is set on the mailer, so it applies to this send.
                             mailer.DsnNotify = ResourceStringResolver.GetString(358661748)
                         End If

@@ -434,10 +434,10 @@ Partial Public NotInheritable Class OrderListControl
 
                         Next
 
-                        Email_Instance.ReturnReceipt = invia.receipt
+                        Email_Instance.ReturnReceipt = invia.GetReturnReceipt()
 
 
-                        If invia.dsn Then
+                        If invia.GetDeliveryNotification() Then
                             ' Delivery status notifications are requested only when the dialog
                             ' asks for them.
                             mailman.DsnNotify = "SUCCESS,FAILURE,DELAY"

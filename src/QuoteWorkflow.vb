@@ -279,7 +279,7 @@ Public NotInheritable Class QuoteWorkflow
 
                                 builder.BuildMessage()
 
-                                message.Subject = dlg.GetSubjectEdit().Text
+                                message.Subject = dlg.GetSubjectEditor().Text
                                 Try
                                     message.FromName = quote.idAzienda.descrizione
                                     message.FromAddress = quote.idAzienda.email
@@ -290,20 +290,20 @@ Public NotInheritable Class QuoteWorkflow
 
                                 ' Recipients are read from the dialog tokens. recipientAddress
                                 ' only seeds the dialog. Display names are left empty.
-                                For Each l As DevExpress.XtraEditors.TokenEditToken In dlg.GetToEdit().GetTokenList()
+                                For Each l As DevExpress.XtraEditors.TokenEditToken In dlg.GetToTokenEdit().GetTokenList()
                                     message.AddTo(String.Empty, l.Value.ToString)
                                 Next
 
-                                For Each l As DevExpress.XtraEditors.TokenEditToken In dlg.GetCcEdit().GetTokenList()
+                                For Each l As DevExpress.XtraEditors.TokenEditToken In dlg.GetCcTokenEdit().GetTokenList()
                                     message.AddCC(String.Empty, l.Value.ToString)
                                 Next
 
-                                For Each l As DevExpress.XtraEditors.TokenEditToken In dlg.GetBccEdit().GetTokenList()
+                                For Each l As DevExpress.XtraEditors.TokenEditToken In dlg.GetBccTokenEdit().GetTokenList()
                                     message.AddBcc(String.Empty, l.Value.ToString)
                                 Next
 
 
-                                For Each l As DevExpress.XtraEditors.TokenEditToken In dlg.GetAttachmentsEdit().GetTokenList()
+                                For Each l As DevExpress.XtraEditors.TokenEditToken In dlg.GetAttachmentsTokenEdit().GetTokenList()
                                     Dim attachmentResult As String = message.AddFileAttachment(l.Value.ToString)
 
                                     ' A Nothing result means the attachment failed. The error is
@@ -315,7 +315,7 @@ Public NotInheritable Class QuoteWorkflow
                                 Next
 
                                 message.ReturnReceipt = dlg.GetReturnReceipt()
-                                If dlg.GetDeliveryNotify() Then
+                                If dlg.GetDeliveryNotification() Then
                                     mailer.DsnNotify = ResourceStringResolver.GetString(358661748)
                                 End If
                                 ' If SendEmail throws, didSend stays False, so the failure dialog

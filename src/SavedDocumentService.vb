@@ -223,17 +223,17 @@ Public NotInheritable Class SavedDocumentService
                             appExc.ShowErrorDialog(True)
                         End Try
 
-                        For Each mm As DevExpress.XtraEditors.TokenEditToken In FormEmailer.GetToTokens().GetTokenList
+                        For Each mm As DevExpress.XtraEditors.TokenEditToken In FormEmailer.GetToTokenEdit().GetTokenList
                             email.AddTo(String.Empty, mm.Value.ToString())
                         Next
-                        For Each ccAdd As DevExpress.XtraEditors.TokenEditToken In FormEmailer.GetCcTokens().GetTokenList
+                        For Each ccAdd As DevExpress.XtraEditors.TokenEditToken In FormEmailer.GetCcTokenEdit().GetTokenList
                             email.AddCC(String.Empty, ccAdd.Value.ToString())
                         Next
-                        For Each bccAdd As DevExpress.XtraEditors.TokenEditToken In FormEmailer.GetBccTokens().GetTokenList
+                        For Each bccAdd As DevExpress.XtraEditors.TokenEditToken In FormEmailer.GetBccTokenEdit().GetTokenList
                             email.AddBcc(String.Empty, bccAdd.Value.ToString())
                         Next
                         'attachment
-                        For Each Attachment As DevExpress.XtraEditors.TokenEditToken In FormEmailer.GetAttachmentTokens().GetTokenList
+                        For Each Attachment As DevExpress.XtraEditors.TokenEditToken In FormEmailer.GetAttachmentsTokenEdit().GetTokenList
                             Dim success As String = email.AddFileAttachment(Attachment.Value.ToString())
                             ' A Nothing result counts as a failed attachment. The error is shown
                             ' and the remaining attachments are still added.
