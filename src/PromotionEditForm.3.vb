@@ -170,7 +170,7 @@ Partial Public NotInheritable Class PromotionEditForm
         ' With no focused row the edit triggers no recalculation.
         If (promoArticolo IsNot Nothing) Then
             ' This follows the focused column, not the edited one. An edit in the GetColumnOwner
-            ' column recomputes the discount from the entered price. An edit in the sale price
+            ' column recomputes the discount from the entered price. An edit in the GetAmountColumn
             ' column recomputes the price from the discount. Both round to 2 places away from
             ' zero, so 12.345 becomes 12.35.
             Select Case Me.GetOrderGridView().FocusedColumn.Name
@@ -178,7 +178,7 @@ Partial Public NotInheritable Class PromotionEditForm
                     'aggiorna lo sconto
                     promoArticolo.sconto = Math.Round(PriceMath.ComputeDiscountPercent(promoArticolo.idArticolo.listinoVenditaIvato, promoArticolo.prezzoIvato), 2, MidpointRounding.AwayFromZero)
 
-                Case Me.GetSalePriceColumn().Name
+                Case Me.GetAmountColumn().Name
                     'aggiorna il prezzo
                     promoArticolo.prezzoIvato = Math.Round(PriceMath.SubtractPercent(promoArticolo.idArticolo.listinoVenditaIvato, promoArticolo.sconto), 2, MidpointRounding.AwayFromZero)
             End Select
@@ -218,20 +218,20 @@ Partial Public NotInheritable Class PromotionEditForm
     End Sub
 
     Private Sub SetControlsEnabled(enabled As Boolean)
-        Me.GetHalfPriceCheck().Enabled = enabled
+        Me.GetPercentOption().Enabled = enabled
         Me.GetFlagCheck().Enabled = enabled
-        Me.GetConsiderationCheck().Enabled = enabled
+        Me.GetActiveCheckBox().Enabled = enabled
         Me.GetLevelSpinEdit().Enabled = enabled
         Me.GetWeightSpinEdit().Enabled = enabled
     End Sub
 
     Private Sub SetSubTypeFromSelection(sender As Object, e As EventArgs) Handles _archivedCheck.CheckedChanged, _flagCheck.CheckedChanged, _approvedCheck.CheckedChanged
 
-        ' The grid group is hidden first, so it shows only for sub-type 2. The half-price check
+        ' The grid group is hidden first, so it shows only for sub-type 2. The percent option
         ' takes precedence if both checks are set.
         Me.GetGridGroup().Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 
-        If Me.GetHalfPriceCheck().Checked Then
+        If Me.GetPercentOption().Checked Then
             Me.CurrentPromotion.subTipo = 0
         ElseIf Me.GetFlagCheck().Checked Then
             Me.CurrentPromotion.subTipo = 1

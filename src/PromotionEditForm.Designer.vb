@@ -23,25 +23,25 @@ Partial Class PromotionEditForm
         SetStartDateEdit(New DevExpress.XtraEditors.DateEdit())
         SetRecords(New DevExpress.Xpo.XPCollection(Me._components))
         SetLayoutControl(New DevExpress.XtraDataLayout.DataLayoutControl())
-        SetResetButton2(New DevExpress.XtraEditors.SimpleButton())
+        SetDeleteButton(New DevExpress.XtraEditors.SimpleButton())
         SetSaveButton2(New DevExpress.XtraEditors.SimpleButton())
         SetCloseButton(New DevExpress.XtraEditors.SimpleButton())
         SetPromotionGrid(New DevExpress.XtraGrid.GridControl())
         SetPromotionList(New DevExpress.Xpo.XPCollection(Me._components))
-        SetPromotionGridView(New DevExpress.XtraGrid.Views.Grid.GridView())
+        SetPrizeGridView(New DevExpress.XtraGrid.Views.Grid.GridView())
         SetNameColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         SetCodeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         SetActiveCheckBox(New DevExpress.XtraEditors.CheckEdit())
         SetWeightSpinEdit(New DevExpress.XtraEditors.SpinEdit())
-        SetApprovedCheck(New DevExpress.XtraEditors.CheckEdit())
+        SetGiftOption(New DevExpress.XtraEditors.CheckEdit())
         SetLevelSpinEdit(New DevExpress.XtraEditors.SpinEdit())
         SetFlagCheck(New DevExpress.XtraEditors.CheckEdit())
-        SetArchivedCheck(New DevExpress.XtraEditors.CheckEdit())
+        SetPercentOption(New DevExpress.XtraEditors.CheckEdit())
         SetActiveCheck(New DevExpress.XtraEditors.CheckEdit())
-        SetChoiceRadio(New DevExpress.XtraEditors.RadioGroup())
+        SetModeRadioGroup(New DevExpress.XtraEditors.RadioGroup())
         SetResetButton(New DevExpress.XtraEditors.SimpleButton())
         SetCancelButton(New DevExpress.XtraEditors.SimpleButton())
-        SetSearchEdit(New DevExpress.XtraEditors.TextEdit())
+        SetCodeEdit(New DevExpress.XtraEditors.TextEdit())
         SetOrderGrid(New DevExpress.XtraGrid.GridControl())
         SetItemSources(New DevExpress.Xpo.XPCollection(Me._components))
         SetOrderGridView(New DevExpress.XtraGrid.Views.Grid.GridView())
@@ -55,7 +55,7 @@ Partial Class PromotionEditForm
         SetColumnCreated(New DevExpress.XtraGrid.Columns.GridColumn())
         SetColumnModified(New DevExpress.XtraGrid.Columns.GridColumn())
         SetValueRepository(New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit())
-        SetColumnNotes(New DevExpress.XtraGrid.Columns.GridColumn())
+        SetAmountColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         SetColumnKey(New DevExpress.XtraGrid.Columns.GridColumn())
         SetStartDateColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         SetEndDateColumn(New DevExpress.XtraGrid.Columns.GridColumn())
@@ -132,16 +132,16 @@ Partial Class PromotionEditForm
         GetLayoutControl().SuspendLayout()
         CType(GetPromotionGrid(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetPromotionList(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(GetPromotionGridView(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(GetPrizeGridView(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetActiveCheckBox().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetWeightSpinEdit().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(GetApprovedCheck().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(GetGiftOption().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetLevelSpinEdit().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetFlagCheck().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(GetArchivedCheck().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(GetPercentOption().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetActiveCheck().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(GetChoiceRadio().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(GetSearchEdit().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(GetModeRadioGroup().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(GetCodeEdit().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetOrderGrid(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetItemSources(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetOrderGridView(), System.ComponentModel.ISupportInitialize).BeginInit()
@@ -226,21 +226,21 @@ Partial Class PromotionEditForm
         GetRecords().LoadingEnabled = False
         GetRecords().ObjectType = GetType(CALTEVEX.COM.dati.promozione)
         GetRecords().Session = GetSession()
-        GetLayoutControl().Controls.Add(GetResetButton2())
+        GetLayoutControl().Controls.Add(GetDeleteButton())
         GetLayoutControl().Controls.Add(GetSaveButton())
         GetLayoutControl().Controls.Add(GetCloseButton())
         GetLayoutControl().Controls.Add(GetPromotionGrid())
         GetLayoutControl().Controls.Add(GetActiveCheckBox())
         GetLayoutControl().Controls.Add(GetWeightSpinEdit())
-        GetLayoutControl().Controls.Add(GetApprovedCheck())
+        GetLayoutControl().Controls.Add(GetGiftOption())
         GetLayoutControl().Controls.Add(GetLevelSpinEdit())
         GetLayoutControl().Controls.Add(GetFlagCheck())
-        GetLayoutControl().Controls.Add(GetArchivedCheck())
+        GetLayoutControl().Controls.Add(GetPercentOption())
         GetLayoutControl().Controls.Add(GetActiveCheck())
-        GetLayoutControl().Controls.Add(GetChoiceRadio())
+        GetLayoutControl().Controls.Add(GetModeRadioGroup())
         GetLayoutControl().Controls.Add(GetResetButton())
         GetLayoutControl().Controls.Add(GetCancelButton())
-        GetLayoutControl().Controls.Add(GetSearchEdit())
+        GetLayoutControl().Controls.Add(GetCodeEdit())
         GetLayoutControl().Controls.Add(GetOrderGrid())
         GetLayoutControl().Controls.Add(GetSaveButton2())
         GetLayoutControl().Controls.Add(GetDiscountSpinEdit())
@@ -262,20 +262,20 @@ Partial Class PromotionEditForm
         GetLayoutControl().Size = New System.Drawing.Size(810, 516)
         GetLayoutControl().TabIndex = 5
         GetLayoutControl().Text = ResourceStringResolver.GetString(358793918)
-        GetResetButton2().Image = ImageResources.preferiti16
-        GetResetButton2().ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
-        GetResetButton2().Location = New System.Drawing.Point(741, 46)
-        GetResetButton2().Name = ResourceStringResolver.GetString(358728440)
-        GetResetButton2().Size = New System.Drawing.Size(45, 38)
-        GetResetButton2().StyleController = GetLayoutControl()
+        GetDeleteButton().Image = ImageResources.preferiti16
+        GetDeleteButton().ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
+        GetDeleteButton().Location = New System.Drawing.Point(741, 46)
+        GetDeleteButton().Name = ResourceStringResolver.GetString(358728440)
+        GetDeleteButton().Size = New System.Drawing.Size(45, 38)
+        GetDeleteButton().StyleController = GetLayoutControl()
         ToolTipTitleItem1.Text = ResourceStringResolver.GetString(358915355)
         ToolTipItem1.LeftIndent = 6
         ToolTipItem1.Text = ResourceStringResolver.GetString(358915454)
         SuperToolTip1.Items.Add(ToolTipTitleItem1)
         SuperToolTip1.Items.Add(ToolTipItem1)
-        GetResetButton2().SuperTip = SuperToolTip1
-        GetResetButton2().TabIndex = 30
-        GetResetButton2().Text = ResourceStringResolver.GetString(358728440)
+        GetDeleteButton().SuperTip = SuperToolTip1
+        GetDeleteButton().TabIndex = 30
+        GetDeleteButton().Text = ResourceStringResolver.GetString(358728440)
         GetSaveButton().Image = ImageResources.apri16
         GetSaveButton().Location = New System.Drawing.Point(222, 46)
         GetSaveButton().Name = ResourceStringResolver.GetString(358915255)
@@ -293,21 +293,21 @@ Partial Class PromotionEditForm
         GetPromotionGrid().Cursor = System.Windows.Forms.Cursors.Default
         GetPromotionGrid().DataSource = GetPromotionList()
         GetPromotionGrid().Location = New System.Drawing.Point(24, 88)
-        GetPromotionGrid().MainView = GetPromotionGridView()
+        GetPromotionGrid().MainView = GetPrizeGridView()
         GetPromotionGrid().MenuManager = GetBarManager()
         GetPromotionGrid().Name = ResourceStringResolver.GetString(358807290)
         GetPromotionGrid().Size = New System.Drawing.Size(762, 370)
         GetPromotionGrid().TabIndex = 27
-        GetPromotionGrid().ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {GetPromotionGridView()})
+        GetPromotionGrid().ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {GetPrizeGridView()})
         GetPromotionList().LoadingEnabled = False
         GetPromotionList().ObjectType = GetType(CALTEVEX.COM.dati.promozioneArticolo)
         GetPromotionList().Session = GetSession()
-        GetPromotionGridView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {GetNameColumn(), GetCodeColumn()})
-        GetPromotionGridView().GridControl = GetPromotionGrid()
-        GetPromotionGridView().Name = ResourceStringResolver.GetString(358915281)
-        GetPromotionGridView().OptionsBehavior.ReadOnly = True
-        GetPromotionGridView().OptionsDetail.EnableMasterViewMode = False
-        GetPromotionGridView().OptionsView.ShowGroupPanel = False
+        GetPrizeGridView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {GetNameColumn(), GetCodeColumn()})
+        GetPrizeGridView().GridControl = GetPromotionGrid()
+        GetPrizeGridView().Name = ResourceStringResolver.GetString(358915281)
+        GetPrizeGridView().OptionsBehavior.ReadOnly = True
+        GetPrizeGridView().OptionsDetail.EnableMasterViewMode = False
+        GetPrizeGridView().OptionsView.ShowGroupPanel = False
         GetNameColumn().Caption = ResourceStringResolver.GetString(358735668)
         GetNameColumn().FieldName = ResourceStringResolver.GetString(358735803)
         GetNameColumn().Name = ResourceStringResolver.GetString(358735814)
@@ -340,16 +340,16 @@ Partial Class PromotionEditForm
         GetWeightSpinEdit().Size = New System.Drawing.Size(50, 20)
         GetWeightSpinEdit().StyleController = GetLayoutControl()
         GetWeightSpinEdit().TabIndex = 25
-        GetApprovedCheck().Location = New System.Drawing.Point(36, 387)
-        GetApprovedCheck().MenuManager = GetBarManager()
-        GetApprovedCheck().Name = ResourceStringResolver.GetString(358915165)
-        GetApprovedCheck().Properties.Caption = ResourceStringResolver.GetString(358915146)
-        GetApprovedCheck().Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
-        GetApprovedCheck().Properties.RadioGroupIndex = 1
-        GetApprovedCheck().Size = New System.Drawing.Size(169, 19)
-        GetApprovedCheck().StyleController = GetLayoutControl()
-        GetApprovedCheck().TabIndex = 23
-        GetApprovedCheck().TabStop = False
+        GetGiftOption().Location = New System.Drawing.Point(36, 387)
+        GetGiftOption().MenuManager = GetBarManager()
+        GetGiftOption().Name = ResourceStringResolver.GetString(358915165)
+        GetGiftOption().Properties.Caption = ResourceStringResolver.GetString(358915146)
+        GetGiftOption().Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        GetGiftOption().Properties.RadioGroupIndex = 1
+        GetGiftOption().Size = New System.Drawing.Size(169, 19)
+        GetGiftOption().StyleController = GetLayoutControl()
+        GetGiftOption().TabIndex = 23
+        GetGiftOption().TabStop = False
         GetLevelSpinEdit().DataBindings.Add(New System.Windows.Forms.Binding(ResourceStringResolver.GetString(358793286), GetRecords(), ResourceStringResolver.GetString(358914991), True))
         GetLevelSpinEdit().EditValue = New Decimal(New Integer() {0, 0, 0, 0})
         GetLevelSpinEdit().Location = New System.Drawing.Point(209, 363)
@@ -373,16 +373,16 @@ Partial Class PromotionEditForm
         GetFlagCheck().StyleController = GetLayoutControl()
         GetFlagCheck().TabIndex = 23
         GetFlagCheck().TabStop = False
-        GetArchivedCheck().EditValue = True
-        GetArchivedCheck().Location = New System.Drawing.Point(36, 340)
-        GetArchivedCheck().MenuManager = GetBarManager()
-        GetArchivedCheck().Name = ResourceStringResolver.GetString(358915011)
-        GetArchivedCheck().Properties.Caption = ResourceStringResolver.GetString(358914867)
-        GetArchivedCheck().Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
-        GetArchivedCheck().Properties.RadioGroupIndex = 1
-        GetArchivedCheck().Size = New System.Drawing.Size(447, 19)
-        GetArchivedCheck().StyleController = GetLayoutControl()
-        GetArchivedCheck().TabIndex = 22
+        GetPercentOption().EditValue = True
+        GetPercentOption().Location = New System.Drawing.Point(36, 340)
+        GetPercentOption().MenuManager = GetBarManager()
+        GetPercentOption().Name = ResourceStringResolver.GetString(358915011)
+        GetPercentOption().Properties.Caption = ResourceStringResolver.GetString(358914867)
+        GetPercentOption().Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        GetPercentOption().Properties.RadioGroupIndex = 1
+        GetPercentOption().Size = New System.Drawing.Size(447, 19)
+        GetPercentOption().StyleController = GetLayoutControl()
+        GetPercentOption().TabIndex = 22
         GetActiveCheck().Location = New System.Drawing.Point(511, 382)
         GetActiveCheck().MenuManager = GetBarManager()
         GetActiveCheck().Name = ResourceStringResolver.GetString(358914823)
@@ -390,15 +390,15 @@ Partial Class PromotionEditForm
         GetActiveCheck().Size = New System.Drawing.Size(263, 19)
         GetActiveCheck().StyleController = GetLayoutControl()
         GetActiveCheck().TabIndex = 21
-        GetChoiceRadio().DataBindings.Add(New System.Windows.Forms.Binding(ResourceStringResolver.GetString(358793286), GetRecords(), ResourceStringResolver.GetString(358914897), True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        GetChoiceRadio().Location = New System.Drawing.Point(554, 244)
-        GetChoiceRadio().MenuManager = GetBarManager()
-        GetChoiceRadio().Name = ResourceStringResolver.GetString(358763171)
-        GetChoiceRadio().Properties.Columns = 2
-        GetChoiceRadio().Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(0, Short), ResourceStringResolver.GetString(358914894)), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Short), ResourceStringResolver.GetString(358914742))})
-        GetChoiceRadio().Size = New System.Drawing.Size(220, 25)
-        GetChoiceRadio().StyleController = GetLayoutControl()
-        GetChoiceRadio().TabIndex = 20
+        GetModeRadioGroup().DataBindings.Add(New System.Windows.Forms.Binding(ResourceStringResolver.GetString(358793286), GetRecords(), ResourceStringResolver.GetString(358914897), True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        GetModeRadioGroup().Location = New System.Drawing.Point(554, 244)
+        GetModeRadioGroup().MenuManager = GetBarManager()
+        GetModeRadioGroup().Name = ResourceStringResolver.GetString(358763171)
+        GetModeRadioGroup().Properties.Columns = 2
+        GetModeRadioGroup().Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(0, Short), ResourceStringResolver.GetString(358914894)), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Short), ResourceStringResolver.GetString(358914742))})
+        GetModeRadioGroup().Size = New System.Drawing.Size(220, 25)
+        GetModeRadioGroup().StyleController = GetLayoutControl()
+        GetModeRadioGroup().TabIndex = 20
         GetResetButton().Image = ImageResources.apri16
         GetResetButton().Location = New System.Drawing.Point(200, 46)
         GetResetButton().Name = ResourceStringResolver.GetString(358757652)
@@ -413,16 +413,16 @@ Partial Class PromotionEditForm
         GetCancelButton().StyleController = GetLayoutControl()
         GetCancelButton().TabIndex = 18
         GetCancelButton().Text = ResourceStringResolver.GetString(358806319)
-        GetSearchEdit().DataBindings.Add(New System.Windows.Forms.Binding(ResourceStringResolver.GetString(358793286), GetRecords(), ResourceStringResolver.GetString(358692258), True))
-        GetSearchEdit().Location = New System.Drawing.Point(86, 70)
-        GetSearchEdit().MenuManager = GetBarManager()
-        GetSearchEdit().Name = ResourceStringResolver.GetString(358859276)
-        GetSearchEdit().Size = New System.Drawing.Size(700, 20)
-        GetSearchEdit().StyleController = GetLayoutControl()
-        GetSearchEdit().TabIndex = 17
+        GetCodeEdit().DataBindings.Add(New System.Windows.Forms.Binding(ResourceStringResolver.GetString(358793286), GetRecords(), ResourceStringResolver.GetString(358692258), True))
+        GetCodeEdit().Location = New System.Drawing.Point(86, 70)
+        GetCodeEdit().MenuManager = GetBarManager()
+        GetCodeEdit().Name = ResourceStringResolver.GetString(358859276)
+        GetCodeEdit().Size = New System.Drawing.Size(700, 20)
+        GetCodeEdit().StyleController = GetLayoutControl()
+        GetCodeEdit().TabIndex = 17
         ConditionValidationRule2.ConditionOperator = DevExpress.XtraEditors.DXErrorProvider.ConditionOperator.IsNotBlank
         ConditionValidationRule2.ErrorText = ResourceStringResolver.GetString(358914718)
-        GetValidator().SetValidationRule(GetSearchEdit(), ConditionValidationRule2)
+        GetValidator().SetValidationRule(GetCodeEdit(), ConditionValidationRule2)
         GetOrderGrid().Cursor = System.Windows.Forms.Cursors.Default
         GetOrderGrid().DataSource = GetItemSources()
         GetOrderGrid().Location = New System.Drawing.Point(24, 88)
@@ -436,7 +436,7 @@ Partial Class PromotionEditForm
         GetOrderGrid().ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {GetOrderGridView()})
         GetItemSources().ObjectType = GetType(CALTEVEX.COM.dati.promozioneArticolo)
         GetItemSources().Session = GetSession()
-        GetOrderGridView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {GetColumnCode(), GetColumnName(), GetColumnDate(), GetColumnTotal(), GetColumnStatus(), GetColumnOwner(), GetColumnCreated(), GetColumnModified(), GetColumnNotes(), GetColumnKey(), GetStartDateColumn(), GetEndDateColumn(), GetTypeColumn(), GetValueColumn(), GetStatusColumn()})
+        GetOrderGridView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {GetColumnCode(), GetColumnName(), GetColumnDate(), GetColumnTotal(), GetColumnStatus(), GetColumnOwner(), GetColumnCreated(), GetColumnModified(), GetAmountColumn(), GetColumnKey(), GetStartDateColumn(), GetEndDateColumn(), GetTypeColumn(), GetValueColumn(), GetStatusColumn()})
         GetOrderGridView().GridControl = GetOrderGrid()
         GetOrderGridView().Name = ResourceStringResolver.GetString(358725451)
         GetOrderGridView().OptionsSelection.MultiSelect = True
@@ -487,8 +487,8 @@ Partial Class PromotionEditForm
         GetColumnModified().Width = 105
         GetValueRepository().AutoHeight = False
         GetValueRepository().Name = ResourceStringResolver.GetString(358730488)
-        GetColumnNotes().FieldName = ResourceStringResolver.GetString(358914578)
-        GetColumnNotes().Name = ResourceStringResolver.GetString(358914573)
+        GetAmountColumn().FieldName = ResourceStringResolver.GetString(358914578)
+        GetAmountColumn().Name = ResourceStringResolver.GetString(358914573)
         GetColumnKey().Caption = ResourceStringResolver.GetString(358741207)
         GetColumnKey().FieldName = ResourceStringResolver.GetString(358914659)
         GetColumnKey().Name = ResourceStringResolver.GetString(358914655)
@@ -674,7 +674,7 @@ Partial Class PromotionEditForm
         GetResetItem().TextSize = New System.Drawing.Size(0, 0)
         GetResetItem().TextToControlDistance = 0
         GetResetItem().TextVisible = False
-        GetFavoritesItem().Control = GetResetButton2()
+        GetFavoritesItem().Control = GetDeleteButton()
         GetFavoritesItem().CustomizationFormText = ResourceStringResolver.GetString(358639145)
         GetFavoritesItem().Location = New System.Drawing.Point(717, 0)
         GetFavoritesItem().Name = ResourceStringResolver.GetString(358639145)
@@ -733,7 +733,7 @@ Partial Class PromotionEditForm
         GetFaxItem().Size = New System.Drawing.Size(106, 29)
         GetFaxItem().Text = ResourceStringResolver.GetString(358705618)
         GetFaxItem().TextSize = New System.Drawing.Size(32, 13)
-        GetChoiceItem().Control = GetChoiceRadio()
+        GetChoiceItem().Control = GetModeRadioGroup()
         GetChoiceItem().CustomizationFormText = ResourceStringResolver.GetString(358686388)
         GetChoiceItem().Location = New System.Drawing.Point(106, 0)
         GetChoiceItem().Name = ResourceStringResolver.GetString(358644039)
@@ -783,7 +783,7 @@ Partial Class PromotionEditForm
         GetOptionsGroup().Name = ResourceStringResolver.GetString(358909673)
         GetOptionsGroup().Size = New System.Drawing.Size(475, 153)
         GetOptionsGroup().Text = ResourceStringResolver.GetString(358909686)
-        GetClosingItem().Control = GetArchivedCheck()
+        GetClosingItem().Control = GetPercentOption()
         GetClosingItem().CustomizationFormText = ResourceStringResolver.GetString(358643852)
         GetClosingItem().Location = New System.Drawing.Point(0, 0)
         GetClosingItem().Name = ResourceStringResolver.GetString(358643852)
@@ -807,7 +807,7 @@ Partial Class PromotionEditForm
         GetMinValueItem().Text = ResourceStringResolver.GetString(358909488)
         GetMinValueItem().TextLocation = DevExpress.Utils.Locations.Left
         GetMinValueItem().TextSize = New System.Drawing.Size(120, 13)
-        GetMaxValueItem().Control = GetApprovedCheck()
+        GetMaxValueItem().Control = GetGiftOption()
         GetMaxValueItem().CustomizationFormText = ResourceStringResolver.GetString(358644826)
         GetMaxValueItem().Location = New System.Drawing.Point(0, 0)
         GetMaxValueItem().Name = ResourceStringResolver.GetString(358644826)
@@ -887,7 +887,7 @@ Partial Class PromotionEditForm
         GetContactItem().Size = New System.Drawing.Size(766, 24)
         GetContactItem().Text = ResourceStringResolver.GetString(358618943)
         GetContactItem().TextSize = New System.Drawing.Size(59, 13)
-        GetSearchItem().Control = GetSearchEdit()
+        GetSearchItem().Control = GetCodeEdit()
         GetSearchItem().CustomizationFormText = ResourceStringResolver.GetString(358858900)
         GetSearchItem().Location = New System.Drawing.Point(0, 24)
         GetSearchItem().Name = ResourceStringResolver.GetString(358644934)
@@ -1000,7 +1000,7 @@ Partial Class PromotionEditForm
         GetMinSpacerItem().Size = New System.Drawing.Size(10, 24)
         GetMinSpacerItem().Text = ResourceStringResolver.GetString(358631622)
         GetMinSpacerItem().TextSize = New System.Drawing.Size(0, 0)
-        GetTypeSelectItem().Control = GetArchivedCheck()
+        GetTypeSelectItem().Control = GetPercentOption()
         GetTypeSelectItem().CustomizationFormText = ResourceStringResolver.GetString(358643852)
         GetTypeSelectItem().Location = New System.Drawing.Point(0, 0)
         GetTypeSelectItem().Name = ResourceStringResolver.GetString(358643938)
@@ -1026,16 +1026,16 @@ Partial Class PromotionEditForm
         GetLayoutControl().ResumeLayout(False)
         CType(GetPromotionGrid(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetPromotionList(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(GetPromotionGridView(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(GetPrizeGridView(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetActiveCheckBox().Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetWeightSpinEdit().Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(GetApprovedCheck().Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(GetGiftOption().Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetLevelSpinEdit().Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetFlagCheck().Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(GetArchivedCheck().Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(GetPercentOption().Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetActiveCheck().Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(GetChoiceRadio().Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(GetSearchEdit().Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(GetModeRadioGroup().Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(GetCodeEdit().Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetOrderGrid(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetItemSources(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetOrderGridView(), System.ComponentModel.ISupportInitialize).EndInit()

@@ -195,10 +195,10 @@ Partial Class PromotionEditForm
     Friend Sub SetLayoutControl(ByVal value As DevExpress.XtraDataLayout.DataLayoutControl)
         _layoutControl = value
     End Sub
-    Friend Function GetResetButton2() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetDeleteButton() As DevExpress.XtraEditors.SimpleButton
         Return _resetButton2
     End Function
-    Friend Sub SetResetButton2(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetDeleteButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _resetButton2 = value
     End Sub
     Friend Function GetSaveButton2() As DevExpress.XtraEditors.SimpleButton
@@ -219,10 +219,10 @@ Partial Class PromotionEditForm
     Friend Sub SetPromotionGrid(ByVal value As DevExpress.XtraGrid.GridControl)
         PromotionGrid = value
     End Sub
-    Friend Function GetPromotionGridView() As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend Function GetPrizeGridView() As DevExpress.XtraGrid.Views.Grid.GridView
         Return PromotionGridView
     End Function
-    Friend Sub SetPromotionGridView(ByVal value As DevExpress.XtraGrid.Views.Grid.GridView)
+    Friend Sub SetPrizeGridView(ByVal value As DevExpress.XtraGrid.Views.Grid.GridView)
         PromotionGridView = value
     End Sub
     Friend Function GetNameColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -243,22 +243,22 @@ Partial Class PromotionEditForm
     Friend Sub SetActiveCheckBox(ByVal value As DevExpress.XtraEditors.CheckEdit)
         ActiveCheckBox = value
     End Sub
-    Friend Function GetApprovedCheck() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetGiftOption() As DevExpress.XtraEditors.CheckEdit
         Return _approvedCheck
     End Function
-    Friend Sub SetApprovedCheck(ByVal value As DevExpress.XtraEditors.CheckEdit)
+    Friend Sub SetGiftOption(ByVal value As DevExpress.XtraEditors.CheckEdit)
         _approvedCheck = value
     End Sub
-    Friend Function GetArchivedCheck() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetPercentOption() As DevExpress.XtraEditors.CheckEdit
         Return _archivedCheck
     End Function
-    Friend Sub SetArchivedCheck(ByVal value As DevExpress.XtraEditors.CheckEdit)
+    Friend Sub SetPercentOption(ByVal value As DevExpress.XtraEditors.CheckEdit)
         _archivedCheck = value
     End Sub
-    Friend Function GetChoiceRadio() As DevExpress.XtraEditors.RadioGroup
+    Friend Function GetModeRadioGroup() As DevExpress.XtraEditors.RadioGroup
         Return _choiceRadio
     End Function
-    Friend Sub SetChoiceRadio(ByVal value As DevExpress.XtraEditors.RadioGroup)
+    Friend Sub SetModeRadioGroup(ByVal value As DevExpress.XtraEditors.RadioGroup)
         _choiceRadio = value
     End Sub
     Friend Function GetResetButton() As DevExpress.XtraEditors.SimpleButton
@@ -267,10 +267,10 @@ Partial Class PromotionEditForm
     Friend Sub SetResetButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         ResetButton = value
     End Sub
-    Friend Function GetSearchEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetCodeEdit() As DevExpress.XtraEditors.TextEdit
         Return _searchEdit
     End Function
-    Friend Sub SetSearchEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
+    Friend Sub SetCodeEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
         _searchEdit = value
     End Sub
     Friend Function GetOrderGrid() As DevExpress.XtraGrid.GridControl
@@ -321,10 +321,10 @@ Partial Class PromotionEditForm
     Friend Sub SetValueRepository(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit)
         _valueRepository = value
     End Sub
-    Friend Function GetColumnNotes() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetAmountColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnNotes
     End Function
-    Friend Sub SetColumnNotes(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetAmountColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _columnNotes = value
     End Sub
     Friend Function GetColumnKey() As DevExpress.XtraGrid.Columns.GridColumn
@@ -698,41 +698,5 @@ Partial Class PromotionEditForm
     End Function
     Friend Function GetBarManager() As DevExpress.XtraBars.BarManager
         Return _barManager
-    End Function
-    Friend Function GetColumnRemaining() As DevExpress.XtraGrid.Columns.GridColumn
-        Return _columnCreated
-    End Function
-    Friend Function GetDeleteButton() As DevExpress.XtraEditors.SimpleButton
-        Return _resetButton2
-    End Function
-    Friend Function GetCodeEdit() As DevExpress.XtraEditors.TextEdit
-        Return _searchEdit
-    End Function
-    Friend Function GetAdvancedItem() As DevExpress.XtraEditors.ToggleSwitch
-        Return _statusSwitch
-    End Function
-    Friend Function GetHalfPriceCheck() As DevExpress.XtraEditors.CheckEdit
-        Return _archivedCheck
-    End Function
-    Friend Function GetConsiderationCheck() As DevExpress.XtraEditors.CheckEdit
-        Return ActiveCheckBox
-    End Function
-    Friend Function GetPrizeGridView() As DevExpress.XtraGrid.Views.Grid.GridView
-        Return PromotionGridView
-    End Function
-    Friend Function GetPercentOption() As DevExpress.XtraEditors.CheckEdit
-        Return _archivedCheck
-    End Function
-    Friend Function GetGiftOption() As DevExpress.XtraEditors.CheckEdit
-        Return _approvedCheck
-    End Function
-    Friend Function GetModeRadioGroup() As DevExpress.XtraEditors.RadioGroup
-        Return _choiceRadio
-    End Function
-    Friend Function GetAmountColumn() As DevExpress.XtraGrid.Columns.GridColumn
-        Return _columnNotes
-    End Function
-    Friend Function GetSalePriceColumn() As DevExpress.XtraGrid.Columns.GridColumn
-        Return _columnNotes
     End Function
 End Class

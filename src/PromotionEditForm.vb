@@ -69,17 +69,17 @@ Partial Public NotInheritable Class PromotionEditForm
                 Me.Icon = DevExpress.Utils.ResourceImageHelper.CreateIconFromResourcesEx(ResourceStringResolver.GetString(358832512), GetType(ToolbarForm).Assembly)
 
                 Me.GetActionsGroup().Enabled = True
-                ' Only promotions with tipo 1 show the remaining and owner columns, placed at
+                ' Only promotions with tipo 1 show the created and owner columns, placed at
                 ' indexes 2 and 3 after total and status. All other types hide both columns.
                 If CurrentPromotion.tipo = 1 Then
-                    Me.GetColumnRemaining().Visible = True
+                    Me.GetColumnCreated().Visible = True
                     Me.GetColumnOwner().Visible = True
                     Me.GetColumnTotal().VisibleIndex = 0
                     Me.GetColumnStatus().VisibleIndex = 1
-                    Me.GetColumnRemaining().VisibleIndex = 2
+                    Me.GetColumnCreated().VisibleIndex = 2
                     Me.GetColumnOwner().VisibleIndex = 3
                 Else
-                    Me.GetColumnRemaining().Visible = False
+                    Me.GetColumnCreated().Visible = False
                     Me.GetColumnOwner().Visible = False
                 End If
 
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class PromotionEditForm
         ' Reordering these two lines would make the type column follow a stale value.
         Me.GetTypeColumn().Visible = Me.GetEndDateColumn().Visible
 
-        Me.GetAdvancedItem().Visible = TagliaService.IsAdvancedMode()
+        Me.GetStatusSwitch().Visible = TagliaService.IsAdvancedMode()
 
         ' The extra grid setup runs only when a licence is present.
         If LicenseManager.IsLicensed() Then

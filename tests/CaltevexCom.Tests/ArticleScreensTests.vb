@@ -31,7 +31,7 @@ Public Class ArticleScreensTests
             Using f As New PromotionEditForm(promotion, Sub(ByRef r As BASE_ALL, ByRef ok As Boolean) ok = True)
                 f.Show()
                 Application.DoEvents()
-                Assert.True(f.GetArchivedCheck().Checked AndAlso f.GetArchivedCheck().Visible)
+                Assert.True(f.GetPercentOption().Checked AndAlso f.GetPercentOption().Visible)
                 f.GetPercentOption().Checked = False
                 Assert.Equal(2, CInt(promotion.subTipo))
                 f.GetPercentOption().Checked = True
