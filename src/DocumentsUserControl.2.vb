@@ -23,7 +23,7 @@ Partial Public NotInheritable Class DocumentsUserControl
 
     Private Sub HandleLoad(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         EndDateEdit.EditValue = Today
-        ToDateEdit.EditValue = Today
+        GetDateToEdit.EditValue = Today
         'Legge l'annotazione
         If LicenseManager.HasFeature32() = False Then
             AnnotationItem.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
@@ -103,7 +103,7 @@ Partial Public NotInheritable Class DocumentsUserControl
             Session.DropIdentityMap()
             Lookups.Reload()
 
-            Dim BetweenOperatorData As CriteriaOperator = New BetweenOperator(ResourceStringResolver.GetString(358659900), EndDateEdit.EditValue, ToDateEdit.EditValue)
+            Dim BetweenOperatorData As CriteriaOperator = New BetweenOperator(ResourceStringResolver.GetString(358659900), EndDateEdit.EditValue, GetDateToEdit.EditValue)
 
             Dim criteriaTipoFattura As InOperator = Nothing
 
@@ -120,8 +120,8 @@ Partial Public NotInheritable Class DocumentsUserControl
 
             Dim crit As CriteriaOperator = Nothing
 
-            If DocumentTypeEdit.EditValue IsNot Nothing Then
-                Dim Tipi As CriteriaOperator = New BinaryOperator(ResourceStringResolver.GetString(358618925), DocumentTypeEdit.EditValue)
+            If GetAccountFilterEdit.EditValue IsNot Nothing Then
+                Dim Tipi As CriteriaOperator = New BinaryOperator(ResourceStringResolver.GetString(358618925), GetAccountFilterEdit.EditValue)
                 crit = CriteriaOperator.And(BetweenOperatorData, Tipi, criteriaTipoFattura)
             Else
                 crit = CriteriaOperator.And(BetweenOperatorData, criteriaTipoFattura)
@@ -143,7 +143,7 @@ Partial Public NotInheritable Class DocumentsUserControl
         Catch ex As System.Exception
             Dim app As ErrorReporter
             app = New ErrorReporter(ResourceStringResolver.GetString(358757333), ex, ResourceStringResolver.GetString(358757159))
-            app.SetDetails(String.Format(ResourceStringResolver.GetString(358757206), Records.Count, ResourceStringResolver.GetString(358635765), EndDateEdit.EditValue, ToDateEdit.EditValue))
+            app.SetDetails(String.Format(ResourceStringResolver.GetString(358757206), Records.Count, ResourceStringResolver.GetString(358635765), EndDateEdit.EditValue, GetDateToEdit.EditValue))
             app.ShowErrorDialog(True)
         Finally
             ' Each grid's updates are ended in every case, matching the BeginUpdate calls at the
@@ -155,23 +155,23 @@ Partial Public NotInheritable Class DocumentsUserControl
 
     Private Sub LoadDocumentView()
         Dim paramNames() As String = {ResourceStringResolver.GetString(358635524), ResourceStringResolver.GetString(358635529)}
-        Dim paramCrit() As Object = {EndDateEdit.EditValue, DateFormatter.GetEndOfDay(CDate(ToDateEdit.EditValue))}
+        Dim paramCrit() As Object = {EndDateEdit.EditValue, DateFormatter.GetEndOfDay(CDate(GetDateToEdit.EditValue))}
         Dim sql As String = ReceiptTexts.BuildGiftReceiptDetailed()
 
         ' With a register chosen, the register becomes the first of three parameters and the
         ' compact query is used. Names and values must keep the same length and order.
         If RegisterEdit.EditValue IsNot Nothing Then
             paramNames = New String() {ResourceStringResolver.GetString(358635543), ResourceStringResolver.GetString(358635524), ResourceStringResolver.GetString(358635529)}
-            paramCrit = New Object() {RegisterEdit.EditValue, EndDateEdit.EditValue, DateFormatter.GetEndOfDay(CDate(ToDateEdit.EditValue))}
+            paramCrit = New Object() {RegisterEdit.EditValue, EndDateEdit.EditValue, DateFormatter.GetEndOfDay(CDate(GetDateToEdit.EditValue))}
             sql = ReceiptTexts.BuildGiftReceiptCompact()
         End If
 
         Try
-            DocumentGrid.BeginUpdate()
+            GetSummaryGrid.BeginUpdate()
 
             ' Each load builds a new view. The previous one is disposed before it is replaced.
             If DocumentView IsNot Nothing Then
-                DocumentGrid.DataSource = Nothing
+                GetSummaryGrid.DataSource = Nothing
                 DocumentView.Dispose()
                 DocumentView = Nothing
             End If
@@ -180,22 +180,22 @@ Partial Public NotInheritable Class DocumentsUserControl
             DocumentView.PopulateProperties(Session.GetClassInfo(Of xpCassa)())
 
             DocumentView.LoadData(Session.ExecuteQuery(sql, paramNames, paramCrit))
-            DocumentGrid.DataSource = DocumentView
+            GetSummaryGrid.DataSource = DocumentView
 
         Catch ex As System.Exception
             Dim app As ErrorReporter
             app = New ErrorReporter(ResourceStringResolver.GetString(358705887), ex, ResourceStringResolver.GetString(358757053))
             app.ShowErrorDialog(True)
         Finally
-            DocumentGrid.EndUpdate()
+            GetSummaryGrid.EndUpdate()
         End Try
 
     End Sub
 
     Private Function GetSelectedRangeLabel() As String
-        ' Which query runs depends on whether a document type is chosen. Its parameters must match
+        ' Which query runs depends on whether an account is chosen. Its parameters must match
         ' the two or three names built in LoadPaymentView.
-        If DocumentTypeEdit.EditValue Is Nothing Then
+        If GetAccountFilterEdit.EditValue Is Nothing Then
             Return ResourceStringResolver.GetString(358757086)
         End If
         Return ResourceStringResolver.GetString(358756732)
@@ -206,17 +206,17 @@ Partial Public NotInheritable Class DocumentsUserControl
         Dim paramCrit() As Object
         Dim result As SelectedData
         Dim fineGiorno As Date
-        Dim dataFine As Date = CDate(ToDateEdit.EditValue)
+        Dim dataFine As Date = CDate(GetDateToEdit.EditValue)
         ' The time is pushed to 23:59:59 so documents from any hour of the last chosen day fall
         ' inside the range. For example, 10 March 00:00 becomes 10 March 23:59:59.
         fineGiorno = New Date(dataFine.Year, dataFine.Month, dataFine.Day, 23, 59, 59)
 
-        If DocumentTypeEdit.EditValue Is Nothing Then
+        If GetAccountFilterEdit.EditValue Is Nothing Then
             paramNames = New String() {ResourceStringResolver.GetString(358635524), ResourceStringResolver.GetString(358635529)}
             paramCrit = New Object() {EndDateEdit.EditValue, fineGiorno}
         Else
             paramNames = New String() {ResourceStringResolver.GetString(358635524), ResourceStringResolver.GetString(358635529), ResourceStringResolver.GetString(358760329)}
-            paramCrit = New Object() {EndDateEdit.EditValue, fineGiorno, DocumentTypeEdit.EditValue}
+            paramCrit = New Object() {EndDateEdit.EditValue, fineGiorno, GetAccountFilterEdit.EditValue}
         End If
 
         result = Session.ExecuteQueryWithMetadata(GetSelectedRangeLabel(), paramNames, paramCrit)

@@ -374,7 +374,7 @@ Partial Public NotInheritable Class DocumentsUserControl
 
     Private Sub ClearEditValueOnButton(sender As Object, e As ButtonPressedEventArgs)
         If e.Button.Kind = ButtonPredefines.Delete Then
-            GetClearableEdit().EditValue = Nothing
+            GetAccountFilterEdit().EditValue = Nothing
         End If
     End Sub
 

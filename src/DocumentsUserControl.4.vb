@@ -159,8 +159,8 @@ Partial Public NotInheritable Class DocumentsUserControl
     End Sub
 
     Private Sub PrintDetailPreview(a As Object, e As EventArgs)
-        If Me.GetDetailGrid().IsPrintingAvailable Then
-            Me.GetDetailGrid().ShowRibbonPrintPreview()
+        If Me.GetRecordGrid().IsPrintingAvailable Then
+            Me.GetRecordGrid().ShowRibbonPrintPreview()
         End If
     End Sub
 
@@ -185,7 +185,7 @@ Partial Public NotInheritable Class DocumentsUserControl
         Me.GetDateRangeFlyout().HideBeakForm()
 
         Me.GetEndDateEdit().EditValue = a
-        Me.GetSecondDateEdit().EditValue = e
+        Me.GetDateToEdit().EditValue = e
         Me.GetConfirmButton().PerformClick()
     End Sub
 
@@ -225,9 +225,9 @@ Partial Public NotInheritable Class DocumentsUserControl
                 ' When a modified date is set, the criteria takes it as a third parameter after
                 ' the date range.
                 If Me.GetModifiedDateEdit().EditValue IsNot Nothing Then
-                    c.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358753322), Me.GetEndDateEdit().EditValue, Me.GetSecondDateEdit().EditValue, Me.GetModifiedDateEdit().EditValue)
+                    c.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358753322), Me.GetEndDateEdit().EditValue, Me.GetDateToEdit().EditValue, Me.GetModifiedDateEdit().EditValue)
                 Else
-                    c.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358753360), Me.GetEndDateEdit().EditValue, Me.GetSecondDateEdit().EditValue)
+                    c.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358753360), Me.GetEndDateEdit().EditValue, Me.GetDateToEdit().EditValue)
                 End If
                 ' With no matches the method returns before the wait form is shown, so nothing is
                 ' left open.
@@ -258,7 +258,7 @@ Partial Public NotInheritable Class DocumentsUserControl
         ' Related documents are those whose collection contains the loaded header id, restricted
         ' to the current date range.
         Dim abcdefghij As New ContainsOperator(ResourceStringResolver.GetString(358744652), New BinaryOperator(ResourceStringResolver.GetString(358735803), idTesCaricata))
-        Dim abcdefghilk As New BetweenOperator(ResourceStringResolver.GetString(358659900), Me.GetEndDateEdit().EditValue, Me.GetSecondDateEdit().EditValue)
+        Dim abcdefghilk As New BetweenOperator(ResourceStringResolver.GetString(358659900), Me.GetEndDateEdit().EditValue, Me.GetDateToEdit().EditValue)
         Using pollo As New XPCollection(Of docTes)(Me.GetSession(), New GroupOperator(GroupOperatorType.And, New CriteriaOperator() {abcdefghij, abcdefghilk}))
             pollo.Sorting.Add(New SortProperty(ResourceStringResolver.GetString(358744549), SortingDirection.Ascending))
 
@@ -291,7 +291,7 @@ Partial Public NotInheritable Class DocumentsUserControl
     End Sub
 
     Private Sub SendElectronicInvoice(a As Object, e As EventArgs)
-        Me.GetSendPopupButton().HidePopup()
+        Me.GetPopupMenu().HidePopup()
 
         Dim view As GridView = GetRecordView()
         Dim sDoc As docTes = ViewHelpers.GetFocusedRow(Of docTes)(view)
@@ -332,15 +332,15 @@ Partial Public NotInheritable Class DocumentsUserControl
     Private Sub ActivateFirstSwitch(a As Object, e As EventArgs)
         ' At least one of the two switches always stays on: turning this one off while the other
         ' is off switches the other on.
-        If Not Me.GetFirstSwitch().IsOn AndAlso Not Me.GetSecondSwitch().IsOn Then
-            Me.GetSecondSwitch().IsOn = True
+        If Not Me.InvoicesSwitch().IsOn AndAlso Not Me.CreditNotesSwitch().IsOn Then
+            Me.CreditNotesSwitch().IsOn = True
         End If
     End Sub
 
     Private Sub ActivateSecondSwitch(a As Object, e As EventArgs)
         ' This mirrors ActivateFirstSwitch, so both switches can never be off together.
-        If Not Me.GetSecondSwitch().IsOn AndAlso Not Me.GetFirstSwitch().IsOn Then
-            Me.GetFirstSwitch().IsOn = True
+        If Not Me.CreditNotesSwitch().IsOn AndAlso Not Me.InvoicesSwitch().IsOn Then
+            Me.InvoicesSwitch().IsOn = True
         End If
     End Sub
 

@@ -144,9 +144,6 @@ Partial Class DocumentsUserControl
     Friend Function GetClearButton() As DevExpress.XtraEditors.SimpleButton
         Return ClearButton
     End Function
-    Friend Function GetCompactViewSwitch() As DevExpress.XtraEditors.ToggleSwitch
-        Return RightToggle
-    End Function
     Friend Function GetConfirmButton() As DevExpress.XtraEditors.SimpleButton
         Return ConfirmButton
     End Function
@@ -158,9 +155,6 @@ Partial Class DocumentsUserControl
     End Function
     Friend Function GetExportColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return ExportColumn
-    End Function
-    Friend Function GetLiveUpdateSwitch() As DevExpress.XtraEditors.ToggleSwitch
-        Return LeftToggle
     End Function
     Friend Function GetLookups() As DevExpress.Xpo.XPCollection
         Return Lookups
@@ -204,9 +198,6 @@ Partial Class DocumentsUserControl
     Friend Sub SetSession(value As DevExpress.Xpo.Session)
         Session = value
     End Sub
-    Friend Function GetStartDateEdit() As DevExpress.XtraEditors.DateEdit
-        Return StartDateEdit
-    End Function
     Friend Function GetSummaryGrid() As DevExpress.XtraGrid.GridControl
         Return SummaryGrid
     End Function
@@ -218,34 +209,16 @@ Partial Class DocumentsUserControl
     End Function
 
     ' The same controls under the names the code uses.
-    Friend Function ToDateEdit() As DevExpress.XtraEditors.DateEdit
-        Return StartDateEdit
-    End Function
     Friend Function GetDateToEdit() As DevExpress.XtraEditors.DateEdit
-        Return StartDateEdit
-    End Function
-    Friend Function GetSecondDateEdit() As DevExpress.XtraEditors.DateEdit
         Return StartDateEdit
     End Function
     Friend Function InvoicesSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return LeftToggle
     End Function
-    Friend Function GetFirstSwitch() As DevExpress.XtraEditors.ToggleSwitch
-        Return LeftToggle
-    End Function
     Friend Function CreditNotesSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return RightToggle
     End Function
-    Friend Function GetSecondSwitch() As DevExpress.XtraEditors.ToggleSwitch
-        Return RightToggle
-    End Function
-    Friend Function DocumentTypeEdit() As DevExpress.XtraEditors.GridLookUpEdit
-        Return CategoryLookup
-    End Function
     Friend Function GetAccountFilterEdit() As DevExpress.XtraEditors.GridLookUpEdit
-        Return CategoryLookup
-    End Function
-    Friend Function GetClearableEdit() As DevExpress.XtraEditors.GridLookUpEdit
         Return CategoryLookup
     End Function
     Friend Function RegisterEdit() As DevExpress.XtraEditors.LookUpEdit
@@ -253,12 +226,6 @@ Partial Class DocumentsUserControl
     End Function
     Friend Function GetModifiedDateEdit() As DevExpress.XtraEditors.LookUpEdit
         Return PivotStationLookup
-    End Function
-    Friend Function DocumentGrid() As DevExpress.XtraGrid.GridControl
-        Return SummaryGrid
-    End Function
-    Friend Function GetDetailGrid() As DevExpress.XtraGrid.GridControl
-        Return RecordGrid
     End Function
     Friend Function AnnotationCollection() As DevExpress.Xpo.XPCollection
         Return StaffRecords
@@ -288,9 +255,6 @@ Partial Class DocumentsUserControl
         Return SummaryCheckButton
     End Function
     Friend Function GetPopupMenu() As DevExpress.XtraBars.PopupControlContainer
-        Return PopupContainer
-    End Function
-    Friend Function GetSendPopupButton() As DevExpress.XtraBars.PopupControlContainer
         Return PopupContainer
     End Function
     Friend Function GetSecondDataField() As DevExpress.XtraPivotGrid.PivotGridField

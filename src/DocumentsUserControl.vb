@@ -108,10 +108,10 @@ Partial Public NotInheritable Class DocumentsUserControl
 
         ' Add any initialization after the InitializeComponent() call.
         GetEndDateEdit().EditValue = Today
-        GetStartDateEdit().EditValue = Today
+        GetDateToEdit().EditValue = Today
 
-        GetLiveUpdateSwitch().IsOn = True
-        GetCompactViewSwitch().IsOn = True
+        InvoicesSwitch().IsOn = True
+        CreditNotesSwitch().IsOn = True
 
 
         Try
