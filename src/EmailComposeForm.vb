@@ -40,28 +40,12 @@ Public Class EmailComposeForm
         ClientSize = New Size(640, 520)
     End Sub
 
-    Friend ReadOnly Property receipt As Boolean
-        Get
-            Return ReceiptCheck.Checked
-        End Get
-    End Property
-
-    Friend ReadOnly Property dsn As Boolean
-        Get
-            Return DsnCheck.Checked
-        End Get
-    End Property
-
     Friend Sub AddRecipient(ByVal address As String)
         InputTokenEdit1.AddToken(address)
     End Sub
 
-    Friend Sub SetRecipient(ByVal address As String)
-        InputTokenEdit1.Text = address
-    End Sub
-
     Friend Sub SetRecipientAddress(ByVal address As String)
-        SetRecipient(address)
+        InputTokenEdit1.Text = address
     End Sub
 
     Friend Sub AddAttachment(ByVal path As String)
@@ -72,37 +56,11 @@ Public Class EmailComposeForm
         TokenEdit1.Text = path
     End Sub
 
-    Friend Sub SetAttachment(ByVal path As String)
-        SetAttachmentPath(path)
-    End Sub
-
     Friend Sub SetSubject(ByVal subject As String)
         SubjectTextEdit.Text = subject
     End Sub
 
-    Friend Sub setSubj(ByVal subject As String)
-        SetSubject(subject)
-    End Sub
-
-    ''' <summary>The mail helper hands its files here (MailDialogHelper2.ShowComposeAndSend's third list).</summary>
-    Friend Sub addMessage(ByVal path As String)
-        AddAttachment(path)
-    End Sub
-
-    ''' <summary>The mail helper hands its recipients here (ShowComposeAndSend's first list).</summary>
-    Friend Sub addHtml(ByVal address As String)
-        AddRecipient(address)
-    End Sub
-
     Friend Function GetBodyEditor() As DevExpress.XtraRichEdit.RichEditControl
-        Return RichEditControl2
-    End Function
-
-    Friend Function GetRichEditControl() As DevExpress.XtraRichEdit.RichEditControl
-        Return RichEditControl2
-    End Function
-
-    Friend Function getMemo() As DevExpress.XtraRichEdit.RichEditControl
         Return RichEditControl2
     End Function
 
@@ -110,103 +68,27 @@ Public Class EmailComposeForm
         Return SubjectTextEdit
     End Function
 
-    Friend Function GetSubjectEdit() As TextEdit
-        Return SubjectTextEdit
-    End Function
-
-    Friend Function GetSubjectTextBox() As TextEdit
-        Return SubjectTextEdit
-    End Function
-
-    Friend Function getSubject() As TextEdit
-        Return SubjectTextEdit
-    End Function
-
-    Friend Function GetToTokens() As TokenBox
-        Return InputTokenEdit1
-    End Function
-
-    Friend Function GetToEdit() As TokenBox
-        Return InputTokenEdit1
-    End Function
-
     Friend Function GetToTokenEdit() As TokenBox
         Return InputTokenEdit1
-    End Function
-
-    Friend Function eToList() As TokenBox
-        Return InputTokenEdit1
-    End Function
-
-    Friend Function GetCcTokens() As TokenBox
-        Return InputTokenEdit2
-    End Function
-
-    Friend Function GetCcEdit() As TokenBox
-        Return InputTokenEdit2
     End Function
 
     Friend Function GetCcTokenEdit() As TokenBox
         Return InputTokenEdit2
     End Function
 
-    Friend Function eToListCC() As TokenBox
-        Return InputTokenEdit2
-    End Function
-
-    Friend Function GetBccTokens() As TokenBox
-        Return InputTokenEdit3
-    End Function
-
-    Friend Function GetBccEdit() As TokenBox
-        Return InputTokenEdit3
-    End Function
-
     Friend Function GetBccTokenEdit() As TokenBox
         Return InputTokenEdit3
-    End Function
-
-    Friend Function eToListCCC() As TokenBox
-        Return InputTokenEdit3
-    End Function
-
-    Friend Function GetAttachmentTokens() As TokenBox
-        Return TokenEdit1
-    End Function
-
-    Friend Function GetAttachmentsEdit() As TokenBox
-        Return TokenEdit1
     End Function
 
     Friend Function GetAttachmentsTokenEdit() As TokenBox
         Return TokenEdit1
     End Function
 
-    Friend Function eToAttach() As TokenBox
-        Return TokenEdit1
-    End Function
-
     Friend Function GetReturnReceipt() As Boolean
-        Return receipt
-    End Function
-
-    Friend Function checkReturnReceipt() As Boolean
-        Return receipt
+        Return ReceiptCheck.Checked
     End Function
 
     Friend Function GetDeliveryNotification() As Boolean
-        Return dsn
-    End Function
-
-    Friend Function GetDeliveryNotify() As Boolean
-        Return dsn
-    End Function
-
-    Friend Function GetNotify() As Boolean
-        Return dsn
-    End Function
-
-    Friend Function checkConfirmRecive() As Boolean
-        Return dsn
+        Return DsnCheck.Checked
     End Function
 End Class
