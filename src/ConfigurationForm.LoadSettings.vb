@@ -61,18 +61,18 @@ Partial Public NotInheritable Class ConfigurationForm
 
         Try
 
-            GetSmtpHostEdit.EditValue = MailSettings.GetSmtpHost()
-            GetSmtpPortEdit.EditValue = MailSettings.GetSmtpPort()
+            GetSmtpHostTextEdit.EditValue = MailSettings.GetSmtpHost()
+            GetSmtpPortSpinEdit.EditValue = MailSettings.GetSmtpPort()
 
             Try
                 ' Items(index) throws when the stored mode is outside the list. The failure is
                 ' reported, and the combo falls back to its first entry.
-                GetSecurityModeCombo.EditValue = GetSecurityModeCombo.Properties.Items(MailSettings.GetSecurityMode)
+                GetSecurityModeComboBox.EditValue = GetSecurityModeComboBox.Properties.Items(MailSettings.GetSecurityMode)
             Catch ex As Exception
                 Dim log = New ErrorReporter(ResourceStringResolver.GetString(358942177), ex, ResourceStringResolver.GetString(358942153))
                 log.SetDetails(ResourceStringResolver.GetString(358941983) & MailSettings.GetSecurityMode)
                 log.SendReport()
-                GetSecurityModeCombo.SelectedIndex = 0
+                GetSecurityModeComboBox.SelectedIndex = 0
             End Try
 
             Try
@@ -85,8 +85,8 @@ Partial Public NotInheritable Class ConfigurationForm
                 log.SendReport()
             End Try
 
-            GetSmtpUserEdit.EditValue = MailSettings.GetUsername()
-            GetSmtpPasswordEdit.EditValue = MailSettings.GetPassword()
+            GetSmtpUserTextEdit.EditValue = MailSettings.GetUsername()
+            GetSmtpPasswordTextEdit.EditValue = MailSettings.GetPassword()
         Catch ex As Exception
             ' In read-only mode, a failure in the outer block is dropped without a dialog.
             If _isReadOnly Then Return
@@ -259,11 +259,11 @@ Partial Public NotInheritable Class ConfigurationForm
         GetProgressiveNumberEdit.EditValue = ElectronicInvoiceExporter.GetNextProgressiveNumber()
 
         If LicenseManager.HasFeature4096() Then
-            GetLoginEdit.EditValue = ConfigClient.GetLogin()
-            GetPasswordEdit.Tag = ConfigClient.GetPassword()
+            GetLoginTextEdit.EditValue = ConfigClient.GetLogin()
+            GetPasswordTextEdit.Tag = ConfigClient.GetPassword()
             ' The password is decoded with an integer read by late binding from the object just
             ' stored in Tag. The member name comes from the resource table.
-            GetPasswordEdit.Text = DateFormatter.Truncate(ConfigClient.GetEncryptedPassword, CInt(CallByName(GetPasswordEdit.Tag, ResourceStringResolver.GetString(358941763), CallType.Get)))
+            GetPasswordTextEdit.Text = DateFormatter.Truncate(ConfigClient.GetEncryptedPassword, CInt(CallByName(GetPasswordTextEdit.Tag, ResourceStringResolver.GetString(358941763), CallType.Get)))
             _autoPrintCheck.Checked = ConfigClient.GetDebugMode()
             _codeTextEdit.Text = ConfigClient.GetLogPath()
         End If
@@ -274,9 +274,9 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadFooterSettings()
 
-        GetClientCodeEdit.Text = PostRequest.LoadClientCode()
-        GetAccessTokenEdit.Text = PostRequest.LoadAccessToken()
-        GetStoredCodeEdit.Text = PostRequest.LoadStoredCode()
+        GetClientCodeTextEdit.Text = PostRequest.LoadClientCode()
+        GetAccessTokenTextEdit.Text = PostRequest.LoadAccessToken()
+        GetStoredCodeTextEdit.Text = PostRequest.LoadStoredCode()
 
     End Sub
 
@@ -284,7 +284,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         GetCheckBox25.Checked = AffiliateCommissions.ReadBoolSetting()
         GetSpinBox26.EditValue = AffiliateCommissions.ReadDecimalSetting()
-        GetEmailSubjectEdit.Text = AffiliateCommissions.ReadEmailSubject()
+        GetEmailSubjectTextEdit.Text = AffiliateCommissions.ReadEmailSubject()
         GetMemoBox31.Text = AffiliateCommissions.ReadEmailBodyTemplate
         GetComboBox35.SelectedIndex = AffiliateCommissions.ReadNotificationMode
         GetLookUpBox39.EditValue = AffiliateCommissions.ReadIntSetting()
@@ -306,9 +306,9 @@ Partial Public NotInheritable Class ConfigurationForm
         GetRadioBox59.EditValue = CShort(AdvancedOptions.GetSelectionMode())
         GetTextBox58.EditValue = AdvancedOptions.GetTextSetting()
         GetCheckEdit2.Checked = OrderManager.GetFlagSetting
-        GetEndpointEdit1.EditValue = EndpointProvider.GetFirstEndpoint()
-        GetEndpointEdit2.EditValue = EndpointProvider.GetSecondEndpoint
-        GetEndpointEdit3.EditValue = EndpointProvider.GetThirdEndpoint
+        GetReportRecipientTextEdit.EditValue = EndpointProvider.GetFirstEndpoint()
+        GetMailRecipientTextEdit.EditValue = EndpointProvider.GetSecondEndpoint
+        GetCalendarYearTextEdit.EditValue = EndpointProvider.GetThirdEndpoint
         _summaryCodeTextEdit.EditValue = AdvancedOptions.GetSummaryCode()
 
     End Sub

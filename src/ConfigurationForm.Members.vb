@@ -198,9 +198,6 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
 
     Private _accessTokenEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetAccessTokenEdit() As DevExpress.XtraEditors.TextEdit
-        Return _accessTokenEdit
-    End Function
     Friend Function GetAccessTokenTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _accessTokenEdit
     End Function
@@ -213,9 +210,6 @@ Partial Public NotInheritable Class ConfigurationForm
     End Function
     Private _authMethodCombo As DevExpress.XtraEditors.ComboBoxEdit
     Friend Function GetAuthMethodCombo() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _authMethodCombo
-    End Function
-    Friend Function GetAuthTypeComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _authMethodCombo
     End Function
     Friend Function GetAutoPrintCheck() As DevExpress.XtraEditors.CheckEdit
@@ -300,9 +294,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _checkEdit3
     End Function
     Private _clientCodeEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetClientCodeEdit() As DevExpress.XtraEditors.TextEdit
-        Return _clientCodeEdit
-    End Function
     Friend Function GetClientCodeTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _clientCodeEdit
     End Function
@@ -347,31 +338,19 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _discountSwitch
     End Function
     Private _emailSubjectEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetEmailSubjectEdit() As DevExpress.XtraEditors.TextEdit
-        Return _emailSubjectEdit
-    End Function
     Friend Function GetEmailSubjectTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _emailSubjectEdit
     End Function
     Private _endpointAddressTextEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetEndpointAddressTextEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetMailRecipientTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _endpointAddressTextEdit
-    End Function
-    Friend Function GetEndpointEdit1() As DevExpress.XtraEditors.TextEdit
-        Return _endpointUserTextEdit
-    End Function
-    Friend Function GetEndpointEdit2() As DevExpress.XtraEditors.TextEdit
-        Return _endpointAddressTextEdit
-    End Function
-    Friend Function GetEndpointEdit3() As DevExpress.XtraEditors.TextEdit
-        Return _endpointPathTextEdit
     End Function
     Private _endpointPathTextEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetEndpointPathTextEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetCalendarYearTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _endpointPathTextEdit
     End Function
     Private _endpointUserTextEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetEndpointUserTextEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetReportRecipientTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _endpointUserTextEdit
     End Function
     Private _flagACheck As DevExpress.XtraEditors.CheckEdit
@@ -465,9 +444,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _codeTextEdit
     End Function
     Private _loginEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetLoginEdit() As DevExpress.XtraEditors.TextEdit
-        Return _loginEdit
-    End Function
     Friend Function GetLoginTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _loginEdit
     End Function
@@ -557,9 +533,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _outputFileTextEdit
     End Function
     Private _passwordEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetPasswordEdit() As DevExpress.XtraEditors.TextEdit
-        Return _passwordEdit
-    End Function
     Friend Function GetPasswordTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _passwordEdit
     End Function
@@ -641,9 +614,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _secondaryButtonEdit
     End Function
     Private _securityModeCombo As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetSecurityModeCombo() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _securityModeCombo
-    End Function
     Friend Function GetSecurityModeComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _securityModeCombo
     End Function
@@ -671,30 +641,18 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _singlePaymentButtonEdit
     End Function
     Private _smtpHostEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetSmtpHostEdit() As DevExpress.XtraEditors.TextEdit
-        Return _smtpHostEdit
-    End Function
     Friend Function GetSmtpHostTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _smtpHostEdit
     End Function
     Private _smtpPasswordEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetSmtpPasswordEdit() As DevExpress.XtraEditors.TextEdit
-        Return _smtpPasswordEdit
-    End Function
     Friend Function GetSmtpPasswordTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _smtpPasswordEdit
     End Function
     Private _smtpPortEdit As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSmtpPortEdit() As DevExpress.XtraEditors.SpinEdit
-        Return _smtpPortEdit
-    End Function
     Friend Function GetSmtpPortSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _smtpPortEdit
     End Function
     Private _smtpUserEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetSmtpUserEdit() As DevExpress.XtraEditors.TextEdit
-        Return _smtpUserEdit
-    End Function
     Friend Function GetSmtpUserTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _smtpUserEdit
     End Function
@@ -773,9 +731,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _startOffsetCombo
     End Function
     Private _storedCodeEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetStoredCodeEdit() As DevExpress.XtraEditors.TextEdit
-        Return _storedCodeEdit
-    End Function
     Friend Function GetStoredCodeTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _storedCodeEdit
     End Function

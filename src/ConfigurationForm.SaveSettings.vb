@@ -68,9 +68,9 @@ Partial Public NotInheritable Class ConfigurationForm
         AdvancedOptions.SetLaunchPath(GetTextBox58().EditValue)
         OrderManager.SetFlagSetting(GetCheckEdit2().Checked)
 
-        EndpointProvider.SetUserName(GetEndpointUserTextEdit().EditValue.ToString)
-        EndpointProvider.SetAddress(GetEndpointAddressTextEdit().EditValue.ToString)
-        EndpointProvider.SetPath(GetEndpointPathTextEdit().EditValue.ToString)
+        EndpointProvider.SetUserName(GetReportRecipientTextEdit().EditValue.ToString)
+        EndpointProvider.SetAddress(GetMailRecipientTextEdit().EditValue.ToString)
+        EndpointProvider.SetPath(GetCalendarYearTextEdit().EditValue.ToString)
 
         AdvancedOptions.SetLaunchArguments(GetValueTextEdit().EditValue)
 
@@ -117,7 +117,7 @@ Partial Public NotInheritable Class ConfigurationForm
         ' The stored value is the position of the selected item in the combo list, or -1 when it
         ' is not in the list. Reordering the items changes what stored numbers mean.
         MailSettings.SetSecurityMode(GetSecurityModeComboBox().Properties.Items.IndexOf(GetSecurityModeComboBox().EditValue))
-        MailSettings.SetAuthMethod(GetAuthTypeComboBox().Properties.Items.IndexOf(GetAuthTypeComboBox().EditValue))
+        MailSettings.SetAuthMethod(GetAuthMethodCombo().Properties.Items.IndexOf(GetAuthMethodCombo().EditValue))
 
         MailSettings.SetUsername(GetSmtpUserTextEdit().Text)
         MailSettings.SetPassword(GetSmtpPasswordTextEdit().Text)

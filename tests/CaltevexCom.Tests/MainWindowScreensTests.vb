@@ -330,9 +330,9 @@ Public Class MainWindowScreensTests
                 Application.DoEvents()
                 Dim result As DialogResult
                 OnDialog(Of ConfigurationForm)(Sub(f)
-                                                   f.GetSmtpHostEdit().EditValue = "mail.negozio.test"
-                                                   f.GetEndpointUserTextEdit().EditValue = "negozio7"
-                                                   f.GetAccessTokenEdit().EditValue = "tok-42"
+                                                   f.GetSmtpHostTextEdit().EditValue = "mail.negozio.test"
+                                                   f.GetReportRecipientTextEdit().EditValue = "negozio7"
+                                                   f.GetAccessTokenTextEdit().EditValue = "tok-42"
                                                    f.GetWorkDayStartEdit().EditValue = New TimeSpan(8, 30, 0)
                                                    f.GetLookUpBox39().EditValue = 30
                                                    DirectCast(AllControls(f).Single(Function(c) c.Name = "OkButton"), IButtonControl).PerformClick()
@@ -343,7 +343,7 @@ Public Class MainWindowScreensTests
                 Assert.Equal(DialogResult.OK, result)
                 Dim shown As Object() = Nothing
                 OnDialog(Of ConfigurationForm)(Sub(f)
-                                                   shown = {f.GetSmtpHostEdit().EditValue, f.GetEndpointUserTextEdit().EditValue, f.GetAccessTokenEdit().EditValue, f.GetWorkDayStartEdit().EditValue, f.GetLookUpBox39().EditValue}
+                                                   shown = {f.GetSmtpHostTextEdit().EditValue, f.GetReportRecipientTextEdit().EditValue, f.GetAccessTokenTextEdit().EditValue, f.GetWorkDayStartEdit().EditValue, f.GetLookUpBox39().EditValue}
                                                    f.Close()
                                                End Sub)
                 ClickTile(main, main.Tile69)

@@ -40,11 +40,11 @@ Public Class SettingsTests
     Private Shared Sub ConfigureRecipients(cfg As ConfigurationForm, mail As LocalMailServer)
         Startup.SetCurrentCompany(New Company(New Session()) With {.gid = Guid.NewGuid(), .descrizione = "Negozio", .email = "negozio@test.example"})
         Startup.GetCurrentCompany().Save()
-        cfg.GetSmtpHostEdit().EditValue = "127.0.0.1"
-        cfg.GetSmtpPortEdit().EditValue = mail.Port
-        cfg.GetEndpointEdit1().EditValue = "titolare@test.example"
-        cfg.GetEndpointEdit2().EditValue = "commercialista@test.example"
-        cfg.GetEndpointEdit3().EditValue = "2025"
+        cfg.GetSmtpHostTextEdit().EditValue = "127.0.0.1"
+        cfg.GetSmtpPortSpinEdit().EditValue = mail.Port
+        cfg.GetReportRecipientTextEdit().EditValue = "titolare@test.example"
+        cfg.GetMailRecipientTextEdit().EditValue = "commercialista@test.example"
+        cfg.GetCalendarYearTextEdit().EditValue = "2025"
         Press(cfg, "OkButton")
     End Sub
 
