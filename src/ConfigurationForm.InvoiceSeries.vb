@@ -9,7 +9,7 @@ Partial Public NotInheritable Class ConfigurationForm
     ''' time of day is passed on: a Date of 01/01/1900 08:30:15 becomes "08:30:15".
     ''' </summary>
     Private Sub ApplySchedule()
-        ScheduleForm.SetWorkWeekDays(CInt(GetWeekDaysEdit().WeekDays))
+        ScheduleForm.SetWorkWeekDays(CInt(GetWorkDaysEdit().WeekDays))
 
         Dim trn As TimeSpan
         Dim t2 As Date
@@ -36,20 +36,20 @@ Partial Public NotInheritable Class ConfigurationForm
 
         ScheduleForm.SetCustomWorkTimeEnabled(CBool(GetCustomWorkTimeCheck().EditValue))
 
-        If GetLunchStartEdit().EditValue.GetType Is GetType(TimeSpan) Then
-            trn = DirectCast(GetLunchStartEdit().EditValue, TimeSpan)
+        If GetLunchStartTimeEdit().EditValue.GetType Is GetType(TimeSpan) Then
+            trn = DirectCast(GetLunchStartTimeEdit().EditValue, TimeSpan)
             ScheduleForm.SetLunchStart(trn.ToString)
         Else
-            t2 = CDate(GetLunchStartEdit().EditValue)
+            t2 = CDate(GetLunchStartTimeEdit().EditValue)
             trn = New TimeSpan(t2.Hour, t2.Minute, t2.Second)
             ScheduleForm.SetLunchStart(trn.ToString)
         End If
 
-        If GetLunchEndEdit().EditValue.GetType Is GetType(TimeSpan) Then
-            trn = DirectCast(GetLunchEndEdit().EditValue, TimeSpan)
+        If GetLunchEndTimeEdit().EditValue.GetType Is GetType(TimeSpan) Then
+            trn = DirectCast(GetLunchEndTimeEdit().EditValue, TimeSpan)
             ScheduleForm.SetLunchEnd(trn.ToString)
         Else
-            t2 = CDate(GetLunchEndEdit().EditValue)
+            t2 = CDate(GetLunchEndTimeEdit().EditValue)
             trn = New TimeSpan(t2.Hour, t2.Minute, t2.Second)
             ScheduleForm.SetLunchEnd(trn.ToString)
         End If
@@ -62,8 +62,8 @@ Partial Public NotInheritable Class ConfigurationForm
     ''' </summary>
     Private Sub ToggleTimeEditorsEnabled(sender As Object, e As EventArgs)
         Dim isCustomWorkTime As Boolean = CBool(GetCustomWorkTimeCheck().EditValue)
-        GetLunchStartEdit().Enabled = Not isCustomWorkTime
-        GetLunchEndEdit().Enabled = Not isCustomWorkTime
+        GetLunchStartTimeEdit().Enabled = Not isCustomWorkTime
+        GetLunchEndTimeEdit().Enabled = Not isCustomWorkTime
     End Sub
 
     Private Sub EditTextValueDialog(sender As Object, e As ButtonPressedEventArgs)

@@ -327,9 +327,6 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetCustomVisibleTimeCheck() As DevExpress.XtraEditors.CheckEdit
         Return _customVisibleTimeCheck
     End Function
-    Friend Function GetVisibleTimeCheckBox() As DevExpress.XtraEditors.CheckEdit
-        Return _customVisibleTimeCheck
-    End Function
     Private _dataSession41 As DevExpress.Xpo.Session
     Friend Function GetDataSession41() As DevExpress.Xpo.Session
         Return _dataSession41
@@ -467,20 +464,11 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetCustomWorkTimeCheck() As DevExpress.XtraEditors.ToggleSwitch
         Return _customWorkTimeCheck
     End Function
-    Friend Function GetLunchBreakToggle() As DevExpress.XtraEditors.ToggleSwitch
-        Return _customWorkTimeCheck
-    End Function
     Private _lunchEndEdit As DevExpress.XtraEditors.TimeEdit
-    Friend Function GetLunchEndEdit() As DevExpress.XtraEditors.TimeEdit
-        Return _lunchEndEdit
-    End Function
     Friend Function GetLunchEndTimeEdit() As DevExpress.XtraEditors.TimeEdit
         Return _lunchEndEdit
     End Function
     Private _lunchStartEdit As DevExpress.XtraEditors.TimeEdit
-    Friend Function GetLunchStartEdit() As DevExpress.XtraEditors.TimeEdit
-        Return _lunchStartEdit
-    End Function
     Friend Function GetLunchStartTimeEdit() As DevExpress.XtraEditors.TimeEdit
         Return _lunchStartEdit
     End Function
@@ -784,23 +772,14 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _summaryCodeTextEdit
     End Function
     Private _weekDaysEdit As DevExpress.XtraScheduler.UI.WeekDaysCheckEdit
-    Friend Function GetWeekDaysEdit() As DevExpress.XtraScheduler.UI.WeekDaysCheckEdit
-        Return _weekDaysEdit
-    End Function
     Friend Function GetWorkDaysEdit() As DevExpress.XtraScheduler.UI.WeekDaysCheckEdit
         Return _weekDaysEdit
     End Function
     Private _dayEndTimeEdit As DevExpress.XtraEditors.TimeEdit
-    Friend Function GetDayEndTimeEdit() As DevExpress.XtraEditors.TimeEdit
-        Return _dayEndTimeEdit
-    End Function
     Friend Function GetWorkDayEndEdit() As DevExpress.XtraEditors.TimeEdit
         Return _dayEndTimeEdit
     End Function
     Private _dayStartTimeEdit As DevExpress.XtraEditors.TimeEdit
-    Friend Function GetDayStartTimeEdit() As DevExpress.XtraEditors.TimeEdit
-        Return _dayStartTimeEdit
-    End Function
     Friend Function GetWorkDayStartEdit() As DevExpress.XtraEditors.TimeEdit
         Return _dayStartTimeEdit
     End Function

@@ -404,15 +404,15 @@ Partial Public NotInheritable Class ConfigurationForm
 	    GetWorkDaysEdit().WeekDays = CType(ScheduleForm.GetWorkWeekDays(), WeekDays)
 	    ' TimeSpan.Parse throws FormatException on text that is not a time. For example, "08:30"
 	    ' becomes 8 hours 30 minutes.
-	    GetDayStartTimeEdit().EditValue = System.TimeSpan.Parse(ScheduleForm.GetWorkDayStart())
-	    GetDayEndTimeEdit().EditValue = System.TimeSpan.Parse(ScheduleForm.GetWorkDayEnd())
+	    GetWorkDayStartEdit().EditValue = System.TimeSpan.Parse(ScheduleForm.GetWorkDayStart())
+	    GetWorkDayEndEdit().EditValue = System.TimeSpan.Parse(ScheduleForm.GetWorkDayEnd())
 	    Dim isLunchBreakHoursEnabled As Boolean = ScheduleForm.GetCustomWorkTimeEnabled()
-	    GetLunchBreakToggle().EditValue = isLunchBreakHoursEnabled
+	    GetCustomWorkTimeCheck().EditValue = isLunchBreakHoursEnabled
 	    ' The lunch time editors are enabled only while the custom work time flag is false.
 	    GetLunchStartTimeEdit().Enabled = Not isLunchBreakHoursEnabled
 	    GetLunchEndTimeEdit().Enabled = Not isLunchBreakHoursEnabled
 	    GetLunchStartTimeEdit().EditValue = System.TimeSpan.Parse(ScheduleForm.GetLunchStart())
 	    GetLunchEndTimeEdit().EditValue = System.TimeSpan.Parse(ScheduleForm.GetLunchEnd())
-	    GetVisibleTimeCheckBox().Checked = ScheduleForm.GetCustomVisibleTime()
+	    GetCustomVisibleTimeCheck().Checked = ScheduleForm.GetCustomVisibleTime()
 	End Sub
 End Class

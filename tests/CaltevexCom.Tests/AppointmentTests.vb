@@ -61,7 +61,7 @@ Public Class AppointmentTests
             Using cfg As New ConfigurationForm()
                 cfg.Show()
                 Application.DoEvents()
-                For Each box In cfg.GetWeekDaysEdit().Controls.OfType(Of CheckBox)()
+                For Each box In cfg.GetWorkDaysEdit().Controls.OfType(Of CheckBox)()
                     box.Checked = (CInt(box.Tag) And (DevExpress.XtraScheduler.WeekDays.Tuesday Or DevExpress.XtraScheduler.WeekDays.Saturday)) <> 0
                 Next
                 cfg.GetWorkDayStartEdit().EditValue = New TimeSpan(9, 0, 0)
