@@ -102,10 +102,10 @@ Partial Public NotInheritable Class ConfigurationForm
         GetStoredFolderEdit.EditValue = AppPaths.GetStoredFolder()
 
         GetCheckBox14.Checked = AppPaths.IsFlagEnabled
-        GetFocusTargetCombo.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadFocusTarget
-        GetTalkingReceiptCombo.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.scontrinoParlante
-        GetLabelCountEdit.EditValue = ArticleStock.GetDefaultLabelCount()
-        GetPrintFormatCombo.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat
+        GetFocusTargetComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadFocusTarget
+        GetSpokenReceiptComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.scontrinoParlante
+        GetLabelCountSpinEdit.EditValue = ArticleStock.GetDefaultLabelCount()
+        GetPrinterTypeComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat
 
         Try
 
@@ -113,7 +113,7 @@ Partial Public NotInheritable Class ConfigurationForm
                 ' The stored port name loses its first three characters and the rest is read as a
                 ' 1-based number, so "COM3" gives index 2. A short or non-numeric name throws and
                 ' ends up in the error dialog below.
-                GetPortCombo.SelectedIndex = Integer.Parse(FiscalPrinter.LoadPortName().Substring(3)) - 1
+                GetPrinterPortComboBox.SelectedIndex = Integer.Parse(FiscalPrinter.LoadPortName().Substring(3)) - 1
                 GetSpinEdit2.EditValue = FiscalPrinter.LoadCreditCardCode
                 GetSpinEdit3.EditValue = FiscalPrinter.LoadBancomatCode
                 GetSpinEdit7.EditValue = FiscalPrinter.LoadChequeCode
@@ -145,7 +145,7 @@ Partial Public NotInheritable Class ConfigurationForm
                 End If
             Else
                 ' The stored index is 1-based, while the combo is 0-based.
-                GetPortCombo.SelectedIndex = ReceiptWriter.GetStoredIndex - 1
+                GetPrinterPortComboBox.SelectedIndex = ReceiptWriter.GetStoredIndex - 1
             End If
 
             ' Only this format shows the printer status, and it is read after the port has been
@@ -161,14 +161,14 @@ Partial Public NotInheritable Class ConfigurationForm
         ' This check runs outside the try block, so the receipt path is still filled when the
         ' printer settings above fail. Entries 4 and 5 read their path from different printers,
         ' and any other format leaves the editor unchanged.
-        If GetPrintFormatCombo.SelectedIndex = 4 Then
-            GetReceiptPathEdit.EditValue = ReceiptPrinter6.ReadReceiptPath()
-        ElseIf GetPrintFormatCombo.SelectedIndex = 5 Then
-            GetReceiptPathEdit.EditValue = ReceiptPrinter7.GetOutputFileName()
+        If GetPrinterTypeComboBox.SelectedIndex = 4 Then
+            GetOutputFileTextEdit.EditValue = ReceiptPrinter6.ReadReceiptPath()
+        ElseIf GetPrinterTypeComboBox.SelectedIndex = 5 Then
+            GetOutputFileTextEdit.EditValue = ReceiptPrinter7.GetOutputFileName()
         End If
 
         GetReceiptTextEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadReceiptText
-        GetPrintCfReceiptEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.leggiCFeStampaScontrino
+        GetReadTaxCodeCheckEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.leggiCFeStampaScontrino
         GetComboBox03.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadReceiptStyle
 
         If LicenseManager.HasFeature32() Then
@@ -215,8 +215,8 @@ Partial Public NotInheritable Class ConfigurationForm
         GetReceiptBarcodeSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode
         GetCheckBox22.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagB
         GetToggleSwitch2.IsOn = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagC
-        GetSinglePaymentButtonEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico
-        GetRowHeightEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.altezzaRighe
+        GetSinglePaymentCheckEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico
+        GetRowHeightSpinEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.altezzaRighe
         _discountSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.verificaScontoMassimo
         _paymentRadioGroup.EditValue = CaltevexCom.ctlEmissioneDocumento.stampaBuonoSeScontrinoNegativo
 
@@ -224,9 +224,9 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadDiscountSettings()
 
-        GetCopyCountSpin.Value = InvoiceController.LoadCopyCount()
+        GetCopyCountSpinEdit.Value = InvoiceController.LoadCopyCount()
         GetSpinEdit1.Value = SavedDocumentService.GetPrintCopiesSetting()
-        GetNextNumberSpin.Value = InvoiceController.LoadNextNumber
+        GetNextNumberSpinEdit.Value = InvoiceController.LoadNextNumber
         GetSpinBox05.Value = SavedDocumentService.GetDocumentCounter
         GetStoredPrinterEdit.EditValue = InvoiceController.LoadStoredPrinter()
         _roundingCheck.Checked = InvoiceController.LoadSendFlag()

@@ -317,9 +317,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _comboBoxEdit1
     End Function
     Private _copyCountSpin As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetCopyCountSpin() As DevExpress.XtraEditors.SpinEdit
-        Return _copyCountSpin
-    End Function
     Friend Function GetCopyCountSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _copyCountSpin
     End Function
@@ -358,16 +355,10 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _flagACheck
     End Function
     Private _focusTargetCombo As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetFocusTargetCombo() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _focusTargetCombo
-    End Function
     Friend Function GetFocusTargetComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _focusTargetCombo
     End Function
     Private _folderButtonEdit As DevExpress.XtraEditors.ButtonEdit
-    Friend Function GetFolderButtonEdit() As DevExpress.XtraEditors.ButtonEdit
-        Return _folderButtonEdit
-    End Function
     Friend Function GetStoredFolderEdit() As DevExpress.XtraEditors.ButtonEdit
         Return _folderButtonEdit
     End Function
@@ -387,9 +378,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _invoiceFolderButtonEdit
     End Function
     Private _labelCountEdit As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetLabelCountEdit() As DevExpress.XtraEditors.SpinEdit
-        Return _labelCountEdit
-    End Function
     Friend Function GetLabelCountSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _labelCountEdit
     End Function
@@ -492,9 +480,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _modeLayoutItem3
     End Function
     Private _nextNumberSpin As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetNextNumberSpin() As DevExpress.XtraEditors.SpinEdit
-        Return _nextNumberSpin
-    End Function
     Friend Function GetNextNumberSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _nextNumberSpin
     End Function
@@ -517,9 +502,6 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetOutputFileTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _outputFileTextEdit
     End Function
-    Friend Function GetReceiptPathEdit() As DevExpress.XtraEditors.TextEdit
-        Return _outputFileTextEdit
-    End Function
     Private _passwordEdit As DevExpress.XtraEditors.TextEdit
     Friend Function GetPasswordTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _passwordEdit
@@ -531,9 +513,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _invoiceFolderButtonEdit
     End Function
     Private _portCombo As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetPortCombo() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _portCombo
-    End Function
     Friend Function GetPrinterPortComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _portCombo
     End Function
@@ -545,24 +524,15 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _printBarcodesSwitch
     End Function
     Private _printCfReceiptEdit As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetPrintCfReceiptEdit() As DevExpress.XtraEditors.CheckEdit
-        Return _printCfReceiptEdit
-    End Function
     Friend Function GetReadTaxCodeCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _printCfReceiptEdit
     End Function
     Private _printFormatCombo As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetPrintFormatCombo() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _printFormatCombo
-    End Function
     Friend Function GetPrinterTypeComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _printFormatCombo
     End Function
     Private _printerStatusEdit As DevExpress.XtraEditors.TextEdit
     Friend Function GetPrinterStatusEdit() As DevExpress.XtraEditors.TextEdit
-        Return _printerStatusEdit
-    End Function
-    Friend Function GetStatusTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _printerStatusEdit
     End Function
     Private _programToggle As DevExpress.XtraEditors.ToggleSwitch
@@ -592,9 +562,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _roundingCheck
     End Function
     Private _rowHeightEdit As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetRowHeightEdit() As DevExpress.XtraEditors.SpinEdit
-        Return _rowHeightEdit
-    End Function
     Friend Function GetRowHeightSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _rowHeightEdit
     End Function
@@ -622,9 +589,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _simpleButton1
     End Function
     Private _singlePaymentButtonEdit As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetSinglePaymentButtonEdit() As DevExpress.XtraEditors.CheckEdit
-        Return _singlePaymentButtonEdit
-    End Function
     Friend Function GetSinglePaymentCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _singlePaymentButtonEdit
     End Function
@@ -708,9 +672,6 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetSpokenReceiptComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _spokenReceiptComboBox
     End Function
-    Friend Function GetTalkingReceiptCombo() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _spokenReceiptComboBox
-    End Function
     Private _startOffsetCombo As DevExpress.XtraEditors.ComboBoxEdit
     Friend Function GetStartOffsetCombo() As DevExpress.XtraEditors.ComboBoxEdit
         Return _startOffsetCombo
@@ -724,9 +685,6 @@ Partial Public NotInheritable Class ConfigurationForm
     End Function
     Private _storedPrinterEdit As DevExpress.XtraEditors.ButtonEdit
     Friend Function GetStoredPrinterEdit() As DevExpress.XtraEditors.ButtonEdit
-        Return _storedPrinterEdit
-    End Function
-    Friend Function GetStoredPrinterTextEdit() As DevExpress.XtraEditors.ButtonEdit
         Return _storedPrinterEdit
     End Function
     Private _storedVersionEdit As DevExpress.XtraEditors.SpinEdit

@@ -127,7 +127,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         SettingsProvider.GetSettings()
 
-        AppPaths.SetStoredFolder(GetFolderButtonEdit().EditValue)
+        AppPaths.SetStoredFolder(GetStoredFolderEdit().EditValue)
 
         AppPaths.SetFlagEnabled(GetCheckBox14().Checked)
 
@@ -146,7 +146,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
             ' The resolved resource text is stripped from the port value before it is stored.
             ReceiptWriter.SetStoredIndex(GetPrinterPortComboBox().EditValue.ToString.Replace(ResourceStringResolver.GetString(358941636), String.Empty))
-            ReceiptWriter.SetStatusText(GetStatusTextEdit().Text)
+            ReceiptWriter.SetStatusText(GetPrinterStatusEdit().Text)
 
         ElseIf GetPrinterTypeComboBox().SelectedIndex = 2 Then
 
@@ -410,7 +410,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         SavedDocumentService.SetPrintCopiesSetting(GetSpinEdit1().EditValue)
         InvoiceController.SaveNextNumber(GetNextNumberSpinEdit().EditValue)
-        InvoiceController.SaveStoredPrinter(GetStoredPrinterTextEdit().EditValue)
+        InvoiceController.SaveStoredPrinter(GetStoredPrinterEdit().EditValue)
         InvoiceController.SaveSendFlag(GetRoundingCheck().Checked)
         ' With this box checked, the two printer settings are not written and keep their previous
         ' values.
@@ -588,10 +588,10 @@ Partial Public NotInheritable Class ConfigurationForm
 
         Try
             ' EditValue must not be Nothing, or ToString throws before the dialog opens.
-            folderDialog.SelectedPath = GetFolderButtonEdit().EditValue.ToString()
+            folderDialog.SelectedPath = GetStoredFolderEdit().EditValue.ToString()
 
             If folderDialog.ShowDialog() = DialogResult.OK Then
-                GetFolderButtonEdit().EditValue = folderDialog.SelectedPath
+                GetStoredFolderEdit().EditValue = folderDialog.SelectedPath
             End If
         Finally
             If folderDialog IsNot Nothing Then folderDialog.Dispose()
