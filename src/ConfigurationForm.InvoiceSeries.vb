@@ -264,13 +264,13 @@ Partial Public NotInheritable Class ConfigurationForm
     Private Sub BrowseFolder(sender As Object, e As ButtonPressedEventArgs)
 
         Using oDlg As New FolderBrowserDialog
-            oDlg.SelectedPath = GetPdfFolderEdit().EditValue.ToString
+            oDlg.SelectedPath = GetInvoiceFolderButtonEdit().EditValue.ToString
             If oDlg.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 
                 ' Only a writable folder is accepted. Otherwise a message is shown and the editor
                 ' keeps its old path.
                 If FileUtilities.IsDirectoryWritable(oDlg.SelectedPath) Then
-                    GetPdfFolderEdit().EditValue = oDlg.SelectedPath
+                    GetInvoiceFolderButtonEdit().EditValue = oDlg.SelectedPath
                 Else
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358954279), ResourceStringResolver.GetString(358954308), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Asterisk)
                 End If

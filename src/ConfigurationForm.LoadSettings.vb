@@ -255,7 +255,7 @@ Partial Public NotInheritable Class ConfigurationForm
         If idListinoPrincipale <> Guid.Empty Then GetLookUpEdit2.EditValue = idListinoPrincipale
 
         GetAutoSendSwitch.IsOn = ElectronicInvoiceExporter.IsAutoSendEnabled()
-        GetInvoiceFolderEdit.EditValue = ElectronicInvoiceExporter.GetInvoiceOutputFolder()
+        GetInvoiceFolderButtonEdit.EditValue = ElectronicInvoiceExporter.GetInvoiceOutputFolder()
         GetProgressiveNumberEdit.EditValue = ElectronicInvoiceExporter.GetNextProgressiveNumber()
 
         If LicenseManager.HasFeature4096() Then
@@ -320,9 +320,9 @@ Partial Public NotInheritable Class ConfigurationForm
         GetSpinBox77.EditValue = ContractService.GetPrintCopies
         ' A version of zero or less shows an empty editor instead of the number.
         If TempDocumentRegistry.GetStoredVersion > 0 Then
-            GetStoredVersionEdit.EditValue = TempDocumentRegistry.GetStoredVersion
+            GetStoredVersionSpinEdit.EditValue = TempDocumentRegistry.GetStoredVersion
         Else
-            GetStoredVersionEdit.EditValue = Nothing
+            GetStoredVersionSpinEdit.EditValue = Nothing
         End If
 
     End Sub
@@ -379,7 +379,7 @@ Partial Public NotInheritable Class ConfigurationForm
         End If
 
         GetPrintBarcodesSwitch.IsOn = ArticleStock.GetPrintBarcodesSetting
-        GetSettingEnabledSwitch.IsOn = OrderManager.GetSettingEnabled
+        GetOrderSettingSwitch.IsOn = OrderManager.GetSettingEnabled
 
     End Sub
 

@@ -243,9 +243,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _buttonEdit1
     End Function
     Private _categoryLookUpEdit As DevExpress.XtraEditors.LookUpEdit
-    Friend Function GetCategoryLookUpEdit() As DevExpress.XtraEditors.LookUpEdit
-        Return _categoryLookUpEdit
-    End Function
     Friend Function GetDefaultCategoryEdit() As DevExpress.XtraEditors.LookUpEdit
         Return _categoryLookUpEdit
     End Function
@@ -299,9 +296,6 @@ Partial Public NotInheritable Class ConfigurationForm
     End Function
     Private _codeSeparatorTextEdit As DevExpress.XtraEditors.TextEdit
     Friend Function GetCodeSeparatorTextEdit() As DevExpress.XtraEditors.TextEdit
-        Return _codeSeparatorTextEdit
-    End Function
-    Friend Function GetSeparatorEdit() As DevExpress.XtraEditors.TextEdit
         Return _codeSeparatorTextEdit
     End Function
     Private _comboBox03 As DevExpress.XtraEditors.ComboBoxEdit
@@ -372,9 +366,6 @@ Partial Public NotInheritable Class ConfigurationForm
     End Function
     Private _invoiceFolderButtonEdit As DevExpress.XtraEditors.ButtonEdit
     Friend Function GetInvoiceFolderButtonEdit() As DevExpress.XtraEditors.ButtonEdit
-        Return _invoiceFolderButtonEdit
-    End Function
-    Friend Function GetInvoiceFolderEdit() As DevExpress.XtraEditors.ButtonEdit
         Return _invoiceFolderButtonEdit
     End Function
     Private _labelCountEdit As DevExpress.XtraEditors.SpinEdit
@@ -495,9 +486,6 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetOrderSettingSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _orderSettingSwitch
     End Function
-    Friend Function GetSettingEnabledSwitch() As DevExpress.XtraEditors.ToggleSwitch
-        Return _orderSettingSwitch
-    End Function
     Private _outputFileTextEdit As DevExpress.XtraEditors.TextEdit
     Friend Function GetOutputFileTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _outputFileTextEdit
@@ -508,9 +496,6 @@ Partial Public NotInheritable Class ConfigurationForm
     End Function
     Friend Function GetPaymentRadioGroup() As DevExpress.XtraEditors.RadioGroup
         Return _paymentRadioGroup
-    End Function
-    Friend Function GetPdfFolderEdit() As DevExpress.XtraEditors.ButtonEdit
-        Return _invoiceFolderButtonEdit
     End Function
     Private _portCombo As DevExpress.XtraEditors.ComboBoxEdit
     Friend Function GetPrinterPortComboBox() As DevExpress.XtraEditors.ComboBoxEdit
@@ -541,9 +526,6 @@ Partial Public NotInheritable Class ConfigurationForm
     End Function
     Private _progressiveNumberEdit As DevExpress.XtraEditors.SpinEdit
     Friend Function GetProgressiveNumberEdit() As DevExpress.XtraEditors.SpinEdit
-        Return _progressiveNumberEdit
-    End Function
-    Friend Function GetProgressiveSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _progressiveNumberEdit
     End Function
     Private _radioBox59 As DevExpress.XtraEditors.RadioGroup
@@ -676,9 +658,6 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetStartOffsetCombo() As DevExpress.XtraEditors.ComboBoxEdit
         Return _startOffsetCombo
     End Function
-    Friend Function GetStartOffsetSpinEdit() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _startOffsetCombo
-    End Function
     Private _storedCodeEdit As DevExpress.XtraEditors.TextEdit
     Friend Function GetStoredCodeTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _storedCodeEdit
@@ -688,9 +667,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _storedPrinterEdit
     End Function
     Private _storedVersionEdit As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetStoredVersionEdit() As DevExpress.XtraEditors.SpinEdit
-        Return _storedVersionEdit
-    End Function
     Friend Function GetStoredVersionSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _storedVersionEdit
     End Function

@@ -384,7 +384,7 @@ Partial Public NotInheritable Class ConfigurationForm
 	            GetLayoutGroup6().Visibility = LayoutVisibility.Always
 	            GetLayoutGroup7().Visibility = LayoutVisibility.Never
 
-	            GetSeparatorEdit().Text = ArticleStock.GetCodeSeparator()
+	            GetCodeSeparatorTextEdit().Text = ArticleStock.GetCodeSeparator()
 	            GetSpinEdit8().Text = CStr(ArticleStock.GetCodeDigits())
 	        Case 1
 	            GetLayoutGroup7().Visibility = LayoutVisibility.Always

@@ -54,7 +54,7 @@ Partial Public NotInheritable Class ConfigurationForm
             ArticleStock.SetMinimumStockSetting(-1)
         End If
 
-        ArticleStock.SetStartOffset(GetStartOffsetSpinEdit().EditValue)
+        ArticleStock.SetStartOffset(GetStartOffsetCombo().EditValue)
         ArticleStock.SetShowDiscountsSetting(GetImageComboBox2().EditValue)
 
         ArticleStock.SetPrintBarcodesSetting(GetPrintBarcodesSwitch().IsOn)
@@ -373,7 +373,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Try
             ' A value that is not a Guid throws and is ignored, keeping the previous category. An
             ' empty lookup converts to Guid.Empty and is saved.
-            AppHelpers.SetDefaultCategoryId(CType(GetCategoryLookUpEdit().EditValue, Guid))
+            AppHelpers.SetDefaultCategoryId(CType(GetDefaultCategoryEdit().EditValue, Guid))
         Catch
 
         End Try
@@ -435,7 +435,7 @@ Partial Public NotInheritable Class ConfigurationForm
         ElectronicInvoiceExporter.SetAutoSendEnabled(GetAutoSendSwitch().IsOn)
 
         ElectronicInvoiceExporter.SetInvoiceOutputFolder(GetInvoiceFolderButtonEdit().EditValue)
-        ElectronicInvoiceExporter.SetProgressiveNumber(GetProgressiveSpinEdit().EditValue)
+        ElectronicInvoiceExporter.SetProgressiveNumber(GetProgressiveNumberEdit().EditValue)
 
 
 
