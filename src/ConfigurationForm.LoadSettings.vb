@@ -207,7 +207,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadDisplaySettings()
 
-        GetFlagACheck.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA
+        GetPrintDiscountLineCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA
         ' The stored limit is divided by 1000 for display, so 2500 shows as 2.5.
         GetSpinBox20.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadDefaultLimit / 1000
         GetCheckEdit1.Checked = CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode
@@ -268,7 +268,7 @@ Partial Public NotInheritable Class ConfigurationForm
             _codeTextEdit.Text = ConfigClient.GetLogPath()
         End If
 
-        GetBoolFlagSwitch.IsOn = InvoiceController.LoadBoolFlag()
+        GetElectronicInvoiceSwitch.IsOn = InvoiceController.LoadBoolFlag()
 
     End Sub
 

@@ -220,10 +220,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _autoSendSwitch
     End Function
     Private _boolFlagSwitch As DevExpress.XtraEditors.ToggleSwitch
-    Friend Function GetBoolFlagSwitch() As DevExpress.XtraEditors.ToggleSwitch
-        Return _boolFlagSwitch
-    End Function
-    Friend Function GetDoubleReceiptSwitch() As DevExpress.XtraEditors.ToggleSwitch
+    Friend Function GetElectronicInvoiceSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _boolFlagSwitch
     End Function
     Private _button09 As DevExpress.XtraEditors.TextEdit
@@ -342,10 +339,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _endpointUserTextEdit
     End Function
     Private _flagACheck As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetFlagACheck() As DevExpress.XtraEditors.CheckEdit
-        Return _flagACheck
-    End Function
-    Friend Function GetGiftReceiptCheckEdit() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetPrintDiscountLineCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _flagACheck
     End Function
     Private _focusTargetCombo As DevExpress.XtraEditors.ComboBoxEdit

@@ -383,7 +383,7 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
     Private Sub ApplyReceiptOptions()
 
-        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagA(GetGiftReceiptCheckEdit().Checked)
+        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagA(GetPrintDiscountLineCheckEdit().Checked)
         ' Stored as thousandths in an Integer, for example 2.5 becomes 2500. CInt rounds to even
         ' at the half, so 0.0005 becomes 0. Values above about 2147483.647 overflow.
         CaltevexCom.ctlEmissioneDocumento.SaveDefaultLimit(CInt(CDec(GetSpinBox20().EditValue) * 1000))
@@ -456,7 +456,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         End If
 
-        InvoiceController.SaveBoolFlag(GetDoubleReceiptSwitch().IsOn)
+        InvoiceController.SaveBoolFlag(GetElectronicInvoiceSwitch().IsOn)
 
     End Sub
     Private Sub ApplyHeaderTexts()
