@@ -94,7 +94,7 @@ Partial Class ArticleManagementForm
         Me.SetPriceColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetVatColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetCupColumn(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetGenderColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetLineTotalColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetOrderedColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetLookup(New DevExpress.XtraEditors.LookUpEdit())
         Me.SetFilteredRecords(New DevExpress.Xpo.XPCollection(Me._components))
@@ -683,7 +683,7 @@ Partial Class ArticleManagementForm
         '
         'SecondaryView
         '
-        Me.GetSecondaryView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn21(), Me.GetColumn22(), Me.GetColumn23(), Me.GetColumn24(), Me.GetColumn25(), Me.GetColumn26(), Me.GetColumn31(), Me.GetColumn32(), Me.GetColumn27(), Me.GetSupplierColumn(), Me.GetCodeColumn(), Me.GetDescriptionColumn(), Me.GetQuantityColumn(), Me.GetPriceColumn(), Me.GetVatColumn(), Me.GetCupColumn(), Me.GetGenderColumn(), Me.GetOrderedColumn()})
+        Me.GetSecondaryView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn21(), Me.GetColumn22(), Me.GetColumn23(), Me.GetColumn24(), Me.GetColumn25(), Me.GetColumn26(), Me.GetColumn31(), Me.GetColumn32(), Me.GetColumn27(), Me.GetSupplierColumn(), Me.GetCodeColumn(), Me.GetDescriptionColumn(), Me.GetQuantityColumn(), Me.GetPriceColumn(), Me.GetVatColumn(), Me.GetCupColumn(), Me.GetLineTotalColumn(), Me.GetOrderedColumn()})
         Me.GetSecondaryView().GridControl = Me.GetSecondaryGrid()
         Me.GetSecondaryView().Name = ResourceStringResolver.GetString(359022387)
         Me.GetSecondaryView().OptionsNavigation.AutoFocusNewRow = True
@@ -816,14 +816,14 @@ Partial Class ArticleManagementForm
         '
         'GenderColumn
         '
-        Me.GetGenderColumn().Caption = ResourceStringResolver.GetString(358922036)
-        Me.GetGenderColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
-        Me.GetGenderColumn().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.GetGenderColumn().FieldName = ResourceStringResolver.GetString(358977315)
-        Me.GetGenderColumn().Name = ResourceStringResolver.GetString(359022093)
-        Me.GetGenderColumn().Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, ResourceStringResolver.GetString(358977315), ResourceStringResolver.GetString(358744324))})
-        Me.GetGenderColumn().Visible = True
-        Me.GetGenderColumn().VisibleIndex = 7
+        Me.GetLineTotalColumn().Caption = ResourceStringResolver.GetString(358922036)
+        Me.GetLineTotalColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
+        Me.GetLineTotalColumn().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GetLineTotalColumn().FieldName = ResourceStringResolver.GetString(358977315)
+        Me.GetLineTotalColumn().Name = ResourceStringResolver.GetString(359022093)
+        Me.GetLineTotalColumn().Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, ResourceStringResolver.GetString(358977315), ResourceStringResolver.GetString(358744324))})
+        Me.GetLineTotalColumn().Visible = True
+        Me.GetLineTotalColumn().VisibleIndex = 7
         '
         'OrderedColumn
         '

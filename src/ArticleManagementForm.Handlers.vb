@@ -413,8 +413,8 @@ Partial Public NotInheritable Class ArticleManagementForm
     End Sub
 
     Private Sub RecalculateOrderLine(ByVal a As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles vistaAnagrafiche.CellValueChanged
-        ' Recalculates only when the edited cell belongs to the inserted-quantity column.
-        If GetSecondaryView().FocusedColumn Is GetInsertedQuantityColumn() Then
+        ' Recalculates only when the edited cell belongs to the quantity column.
+        If GetSecondaryView().FocusedColumn Is GetQuantityColumn() Then
             Dim view As GridView = GetSecondaryView()
             Dim o As ordine = ViewHelpers.GetFocusedRow(Of ordine)(view)
             SetSecondaryView(view)

@@ -109,9 +109,6 @@ Partial Class ArticleManagementForm
     Friend Sub SetFlyoutPanel(ByVal value As DevExpress.Utils.FlyoutPanel)
         FlyoutPanel = value
     End Sub
-    Friend Function GetInsertedQuantityColumn() As DevExpress.XtraGrid.Columns.GridColumn
-        Return QuantityColumn
-    End Function
     Friend Function GetColumn01() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column1
     End Function
@@ -496,10 +493,10 @@ Partial Class ArticleManagementForm
     Friend Sub SetCupColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         CupColumn = value
     End Sub
-    Friend Function GetGenderColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetLineTotalColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return GenderColumn
     End Function
-    Friend Sub SetGenderColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetLineTotalColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         GenderColumn = value
     End Sub
     Friend Function GetOrderedColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -694,13 +691,4 @@ Partial Class ArticleManagementForm
     Friend Sub SetReorderItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         ReorderItem = value
     End Sub
-    Friend Function GetOrderGridControl() As DevExpress.XtraGrid.GridControl
-        Return _secondaryGrid
-    End Function
-    Friend Function GetRequestedPriceColumn() As DevExpress.XtraGrid.Columns.GridColumn
-        Return PriceColumn
-    End Function
-    Friend Function GetLineTotalColumn() As DevExpress.XtraGrid.Columns.GridColumn
-        Return GenderColumn
-    End Function
 End Class

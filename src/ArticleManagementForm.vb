@@ -134,7 +134,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         GetOrderLines().DeleteObjectOnRemove = True
 
         'Associazione della collezione al datasource della griglia.
-        GetOrderGridControl().DataSource = GetOrderLines()
+        GetSecondaryGrid().DataSource = GetOrderLines()
         ' The collection is reloaded after binding, so the grid shows the rows already stored.
         GetOrderLines().Reload()
 
@@ -179,8 +179,8 @@ Partial Public NotInheritable Class ArticleManagementForm
             GetColumn16().DisplayFormat.FormatType = FormatType.Numeric
             GetColumn16().DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & CStr(ncd)
 
-            GetRequestedPriceColumn().DisplayFormat.FormatType = FormatType.Numeric
-            GetRequestedPriceColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & CStr(ncd)
+            GetPriceColumn().DisplayFormat.FormatType = FormatType.Numeric
+            GetPriceColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & CStr(ncd)
 
             GetColumn19().DisplayFormat.FormatType = FormatType.Numeric
             GetColumn19().DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & CStr(ncd)
