@@ -196,10 +196,10 @@ Partial Class RepairEditForm
     Friend Sub SetOpenLinkButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _openLinkButton = value
     End Sub
-    Friend Function GetHistoryGrid() As DevExpress.XtraGrid.GridControl
+    Friend Function GetFilesGrid() As DevExpress.XtraGrid.GridControl
         Return _historyGrid
     End Function
-    Friend Sub SetHistoryGrid(ByVal value As DevExpress.XtraGrid.GridControl)
+    Friend Sub SetFilesGrid(ByVal value As DevExpress.XtraGrid.GridControl)
         _historyGrid = value
     End Sub
     Friend Function GetHistoryIdColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -328,10 +328,10 @@ Partial Class RepairEditForm
     Friend Sub SetNameEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
         _nameEdit = value
     End Sub
-    Friend Function GetRegionLookup() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetProducerLookup() As DevExpress.XtraEditors.LookUpEdit
         Return _regionLookup
     End Function
-    Friend Sub SetRegionLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetProducerLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         _regionLookup = value
     End Sub
     Friend Function GetPhoneEdit() As DevExpress.XtraEditors.TextEdit
@@ -607,19 +607,16 @@ Partial Class RepairEditForm
     Friend Function GetBarManager() As DevExpress.XtraBars.BarManager
         Return _barManager
     End Function
-    Friend Function GetProducerLookup() As DevExpress.XtraEditors.LookUpEdit
-        Return _regionLookup
-    End Function
     Friend Function GetDetailLayout() As DevExpress.XtraDataLayout.DataLayoutControl
         Return LayoutControl1
     End Function
     Friend Sub SetDetailLayout(ByVal value As DevExpress.XtraDataLayout.DataLayoutControl)
         LayoutControl1 = value
     End Sub
-    Friend Function GetHistoryGridView() As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend Function GetFilesGridView() As DevExpress.XtraGrid.Views.Grid.GridView
         Return grdFileView
     End Function
-    Friend Sub SetHistoryGridView(ByVal value As DevExpress.XtraGrid.Views.Grid.GridView)
+    Friend Sub SetFilesGridView(ByVal value As DevExpress.XtraGrid.Views.Grid.GridView)
         grdFileView = value
     End Sub
     Friend Function GetQuickEntryEdit() As DevExpress.XtraEditors.TextEdit
@@ -628,10 +625,4 @@ Partial Class RepairEditForm
     Friend Sub SetQuickEntryEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
         cmpCodiceABarre = value
     End Sub
-    Friend Function GetFilesGridView() As DevExpress.XtraGrid.Views.Grid.GridView
-        Return grdFileView
-    End Function
-    Friend Function GetFilesGrid() As DevExpress.XtraGrid.GridControl
-        Return _historyGrid
-    End Function
 End Class
