@@ -61,18 +61,18 @@ Partial Public NotInheritable Class ConfigurationForm
 
         Try
 
-            GetSmtpHostEdit.EditValue = MailSettings.GetSmtpHost()
-            GetSmtpPortEdit.EditValue = MailSettings.GetSmtpPort()
+            GetSmtpHostTextEdit.EditValue = MailSettings.GetSmtpHost()
+            GetSmtpPortSpinEdit.EditValue = MailSettings.GetSmtpPort()
 
             Try
                 ' Items(index) throws when the stored mode is outside the list. The failure is
                 ' reported, and the combo falls back to its first entry.
-                GetSecurityModeCombo.EditValue = GetSecurityModeCombo.Properties.Items(MailSettings.GetSecurityMode)
+                GetSecurityModeComboBox.EditValue = GetSecurityModeComboBox.Properties.Items(MailSettings.GetSecurityMode)
             Catch ex As Exception
                 Dim log = New ErrorReporter(ResourceStringResolver.GetString(358942177), ex, ResourceStringResolver.GetString(358942153))
                 log.SetDetails(ResourceStringResolver.GetString(358941983) & MailSettings.GetSecurityMode)
                 log.SendReport()
-                GetSecurityModeCombo.SelectedIndex = 0
+                GetSecurityModeComboBox.SelectedIndex = 0
             End Try
 
             Try
@@ -85,8 +85,8 @@ Partial Public NotInheritable Class ConfigurationForm
                 log.SendReport()
             End Try
 
-            GetSmtpUserEdit.EditValue = MailSettings.GetUsername()
-            GetSmtpPasswordEdit.EditValue = MailSettings.GetPassword()
+            GetSmtpUserTextEdit.EditValue = MailSettings.GetUsername()
+            GetSmtpPasswordTextEdit.EditValue = MailSettings.GetPassword()
         Catch ex As Exception
             ' In read-only mode, a failure in the outer block is dropped without a dialog.
             If _isReadOnly Then Return
@@ -102,10 +102,10 @@ Partial Public NotInheritable Class ConfigurationForm
         GetStoredFolderEdit.EditValue = AppPaths.GetStoredFolder()
 
         GetCheckBox14.Checked = AppPaths.IsFlagEnabled
-        GetFocusTargetCombo.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadFocusTarget
-        GetTalkingReceiptCombo.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.scontrinoParlante
-        GetLabelCountEdit.EditValue = ArticleStock.GetDefaultLabelCount()
-        GetPrintFormatCombo.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat
+        GetFocusTargetComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadFocusTarget
+        GetSpokenReceiptComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.scontrinoParlante
+        GetLabelCountSpinEdit.EditValue = ArticleStock.GetDefaultLabelCount()
+        GetPrinterTypeComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat
 
         Try
 
@@ -113,7 +113,7 @@ Partial Public NotInheritable Class ConfigurationForm
                 ' The stored port name loses its first three characters and the rest is read as a
                 ' 1-based number, so "COM3" gives index 2. A short or non-numeric name throws and
                 ' ends up in the error dialog below.
-                GetPortCombo.SelectedIndex = Integer.Parse(FiscalPrinter.LoadPortName().Substring(3)) - 1
+                GetPrinterPortComboBox.SelectedIndex = Integer.Parse(FiscalPrinter.LoadPortName().Substring(3)) - 1
                 GetSpinEdit2.EditValue = FiscalPrinter.LoadCreditCardCode
                 GetSpinEdit3.EditValue = FiscalPrinter.LoadBancomatCode
                 GetSpinEdit7.EditValue = FiscalPrinter.LoadChequeCode
@@ -145,7 +145,7 @@ Partial Public NotInheritable Class ConfigurationForm
                 End If
             Else
                 ' The stored index is 1-based, while the combo is 0-based.
-                GetPortCombo.SelectedIndex = ReceiptWriter.GetStoredIndex - 1
+                GetPrinterPortComboBox.SelectedIndex = ReceiptWriter.GetStoredIndex - 1
             End If
 
             ' Only this format shows the printer status, and it is read after the port has been
@@ -161,14 +161,14 @@ Partial Public NotInheritable Class ConfigurationForm
         ' This check runs outside the try block, so the receipt path is still filled when the
         ' printer settings above fail. Entries 4 and 5 read their path from different printers,
         ' and any other format leaves the editor unchanged.
-        If GetPrintFormatCombo.SelectedIndex = 4 Then
-            GetReceiptPathEdit.EditValue = ReceiptPrinter6.ReadReceiptPath()
-        ElseIf GetPrintFormatCombo.SelectedIndex = 5 Then
-            GetReceiptPathEdit.EditValue = ReceiptPrinter7.GetOutputFileName()
+        If GetPrinterTypeComboBox.SelectedIndex = 4 Then
+            GetOutputFileTextEdit.EditValue = ReceiptPrinter6.ReadReceiptPath()
+        ElseIf GetPrinterTypeComboBox.SelectedIndex = 5 Then
+            GetOutputFileTextEdit.EditValue = ReceiptPrinter7.GetOutputFileName()
         End If
 
         GetReceiptTextEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadReceiptText
-        GetPrintCfReceiptEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.leggiCFeStampaScontrino
+        GetReadTaxCodeCheckEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.leggiCFeStampaScontrino
         GetComboBox03.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadReceiptStyle
 
         If LicenseManager.HasFeature32() Then
@@ -207,7 +207,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadDisplaySettings()
 
-        GetFlagACheck.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA
+        GetPrintDiscountLineCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA
         ' The stored limit is divided by 1000 for display, so 2500 shows as 2.5.
         GetSpinBox20.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadDefaultLimit / 1000
         GetCheckEdit1.Checked = CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode
@@ -215,8 +215,8 @@ Partial Public NotInheritable Class ConfigurationForm
         GetReceiptBarcodeSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode
         GetCheckBox22.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagB
         GetToggleSwitch2.IsOn = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagC
-        GetSinglePaymentButtonEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico
-        GetRowHeightEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.altezzaRighe
+        GetSinglePaymentCheckEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico
+        GetRowHeightSpinEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.altezzaRighe
         _discountSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.verificaScontoMassimo
         _paymentRadioGroup.EditValue = CaltevexCom.ctlEmissioneDocumento.stampaBuonoSeScontrinoNegativo
 
@@ -224,9 +224,9 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadDiscountSettings()
 
-        GetCopyCountSpin.Value = InvoiceController.LoadCopyCount()
+        GetCopyCountSpinEdit.Value = InvoiceController.LoadCopyCount()
         GetSpinEdit1.Value = SavedDocumentService.GetPrintCopiesSetting()
-        GetNextNumberSpin.Value = InvoiceController.LoadNextNumber
+        GetNextNumberSpinEdit.Value = InvoiceController.LoadNextNumber
         GetSpinBox05.Value = SavedDocumentService.GetDocumentCounter
         GetStoredPrinterEdit.EditValue = InvoiceController.LoadStoredPrinter()
         _roundingCheck.Checked = InvoiceController.LoadSendFlag()
@@ -255,28 +255,28 @@ Partial Public NotInheritable Class ConfigurationForm
         If idListinoPrincipale <> Guid.Empty Then GetLookUpEdit2.EditValue = idListinoPrincipale
 
         GetAutoSendSwitch.IsOn = ElectronicInvoiceExporter.IsAutoSendEnabled()
-        GetInvoiceFolderEdit.EditValue = ElectronicInvoiceExporter.GetInvoiceOutputFolder()
+        GetInvoiceFolderButtonEdit.EditValue = ElectronicInvoiceExporter.GetInvoiceOutputFolder()
         GetProgressiveNumberEdit.EditValue = ElectronicInvoiceExporter.GetNextProgressiveNumber()
 
         If LicenseManager.HasFeature4096() Then
-            GetLoginEdit.EditValue = ConfigClient.GetLogin()
-            GetPasswordEdit.Tag = ConfigClient.GetPassword()
+            GetLoginTextEdit.EditValue = ConfigClient.GetLogin()
+            GetPasswordTextEdit.Tag = ConfigClient.GetPassword()
             ' The password is decoded with an integer read by late binding from the object just
             ' stored in Tag. The member name comes from the resource table.
-            GetPasswordEdit.Text = DateFormatter.Truncate(ConfigClient.GetEncryptedPassword, CInt(CallByName(GetPasswordEdit.Tag, ResourceStringResolver.GetString(358941763), CallType.Get)))
+            GetPasswordTextEdit.Text = DateFormatter.Truncate(ConfigClient.GetEncryptedPassword, CInt(CallByName(GetPasswordTextEdit.Tag, ResourceStringResolver.GetString(358941763), CallType.Get)))
             _autoPrintCheck.Checked = ConfigClient.GetDebugMode()
             _codeTextEdit.Text = ConfigClient.GetLogPath()
         End If
 
-        GetBoolFlagSwitch.IsOn = InvoiceController.LoadBoolFlag()
+        GetElectronicInvoiceSwitch.IsOn = InvoiceController.LoadBoolFlag()
 
     End Sub
 
     Private Sub LoadFooterSettings()
 
-        GetClientCodeEdit.Text = PostRequest.LoadClientCode()
-        GetAccessTokenEdit.Text = PostRequest.LoadAccessToken()
-        GetStoredCodeEdit.Text = PostRequest.LoadStoredCode()
+        GetClientCodeTextEdit.Text = PostRequest.LoadClientCode()
+        GetAccessTokenTextEdit.Text = PostRequest.LoadAccessToken()
+        GetStoredCodeTextEdit.Text = PostRequest.LoadStoredCode()
 
     End Sub
 
@@ -284,7 +284,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         GetCheckBox25.Checked = AffiliateCommissions.ReadBoolSetting()
         GetSpinBox26.EditValue = AffiliateCommissions.ReadDecimalSetting()
-        GetEmailSubjectEdit.Text = AffiliateCommissions.ReadEmailSubject()
+        GetEmailSubjectTextEdit.Text = AffiliateCommissions.ReadEmailSubject()
         GetMemoBox31.Text = AffiliateCommissions.ReadEmailBodyTemplate
         GetComboBox35.SelectedIndex = AffiliateCommissions.ReadNotificationMode
         GetLookUpBox39.EditValue = AffiliateCommissions.ReadIntSetting()
@@ -306,9 +306,9 @@ Partial Public NotInheritable Class ConfigurationForm
         GetRadioBox59.EditValue = CShort(AdvancedOptions.GetLaunchMode())
         GetTextBox58.EditValue = AdvancedOptions.GetLaunchPath()
         GetCheckEdit2.Checked = OrderManager.GetFlagSetting
-        GetEndpointEdit1.EditValue = EndpointProvider.GetFirstEndpoint()
-        GetEndpointEdit2.EditValue = EndpointProvider.GetSecondEndpoint
-        GetEndpointEdit3.EditValue = EndpointProvider.GetThirdEndpoint
+        GetReportRecipientTextEdit.EditValue = EndpointProvider.GetFirstEndpoint()
+        GetMailRecipientTextEdit.EditValue = EndpointProvider.GetSecondEndpoint
+        GetCalendarYearTextEdit.EditValue = EndpointProvider.GetThirdEndpoint
         _summaryCodeTextEdit.EditValue = AdvancedOptions.GetLaunchArguments()
 
     End Sub
@@ -320,9 +320,9 @@ Partial Public NotInheritable Class ConfigurationForm
         GetSpinBox77.EditValue = ContractService.GetPrintCopies
         ' A version of zero or less shows an empty editor instead of the number.
         If TempDocumentRegistry.GetStoredVersion > 0 Then
-            GetStoredVersionEdit.EditValue = TempDocumentRegistry.GetStoredVersion
+            GetStoredVersionSpinEdit.EditValue = TempDocumentRegistry.GetStoredVersion
         Else
-            GetStoredVersionEdit.EditValue = Nothing
+            GetStoredVersionSpinEdit.EditValue = Nothing
         End If
 
     End Sub
@@ -379,7 +379,7 @@ Partial Public NotInheritable Class ConfigurationForm
         End If
 
         GetPrintBarcodesSwitch.IsOn = ArticleStock.GetPrintBarcodesSetting
-        GetSettingEnabledSwitch.IsOn = OrderManager.GetSettingEnabled
+        GetOrderSettingSwitch.IsOn = OrderManager.GetSettingEnabled
 
     End Sub
 

@@ -198,9 +198,6 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
 
     Private _accessTokenEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetAccessTokenEdit() As DevExpress.XtraEditors.TextEdit
-        Return _accessTokenEdit
-    End Function
     Friend Function GetAccessTokenTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _accessTokenEdit
     End Function
@@ -215,9 +212,6 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetAuthMethodCombo() As DevExpress.XtraEditors.ComboBoxEdit
         Return _authMethodCombo
     End Function
-    Friend Function GetAuthTypeComboBox() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _authMethodCombo
-    End Function
     Friend Function GetAutoPrintCheck() As DevExpress.XtraEditors.CheckEdit
         Return _autoPrintCheck
     End Function
@@ -226,10 +220,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _autoSendSwitch
     End Function
     Private _boolFlagSwitch As DevExpress.XtraEditors.ToggleSwitch
-    Friend Function GetBoolFlagSwitch() As DevExpress.XtraEditors.ToggleSwitch
-        Return _boolFlagSwitch
-    End Function
-    Friend Function GetDoubleReceiptSwitch() As DevExpress.XtraEditors.ToggleSwitch
+    Friend Function GetElectronicInvoiceSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _boolFlagSwitch
     End Function
     Private _button09 As DevExpress.XtraEditors.TextEdit
@@ -249,9 +240,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _buttonEdit1
     End Function
     Private _categoryLookUpEdit As DevExpress.XtraEditors.LookUpEdit
-    Friend Function GetCategoryLookUpEdit() As DevExpress.XtraEditors.LookUpEdit
-        Return _categoryLookUpEdit
-    End Function
     Friend Function GetDefaultCategoryEdit() As DevExpress.XtraEditors.LookUpEdit
         Return _categoryLookUpEdit
     End Function
@@ -300,17 +288,11 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _checkEdit3
     End Function
     Private _clientCodeEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetClientCodeEdit() As DevExpress.XtraEditors.TextEdit
-        Return _clientCodeEdit
-    End Function
     Friend Function GetClientCodeTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _clientCodeEdit
     End Function
     Private _codeSeparatorTextEdit As DevExpress.XtraEditors.TextEdit
     Friend Function GetCodeSeparatorTextEdit() As DevExpress.XtraEditors.TextEdit
-        Return _codeSeparatorTextEdit
-    End Function
-    Friend Function GetSeparatorEdit() As DevExpress.XtraEditors.TextEdit
         Return _codeSeparatorTextEdit
     End Function
     Private _comboBox03 As DevExpress.XtraEditors.ComboBoxEdit
@@ -326,17 +308,11 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _comboBoxEdit1
     End Function
     Private _copyCountSpin As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetCopyCountSpin() As DevExpress.XtraEditors.SpinEdit
-        Return _copyCountSpin
-    End Function
     Friend Function GetCopyCountSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _copyCountSpin
     End Function
     Private _customVisibleTimeCheck As DevExpress.XtraEditors.CheckEdit
     Friend Function GetCustomVisibleTimeCheck() As DevExpress.XtraEditors.CheckEdit
-        Return _customVisibleTimeCheck
-    End Function
-    Friend Function GetVisibleTimeCheckBox() As DevExpress.XtraEditors.CheckEdit
         Return _customVisibleTimeCheck
     End Function
     Private _dataSession41 As DevExpress.Xpo.Session
@@ -347,51 +323,30 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _discountSwitch
     End Function
     Private _emailSubjectEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetEmailSubjectEdit() As DevExpress.XtraEditors.TextEdit
-        Return _emailSubjectEdit
-    End Function
     Friend Function GetEmailSubjectTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _emailSubjectEdit
     End Function
     Private _endpointAddressTextEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetEndpointAddressTextEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetMailRecipientTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _endpointAddressTextEdit
-    End Function
-    Friend Function GetEndpointEdit1() As DevExpress.XtraEditors.TextEdit
-        Return _endpointUserTextEdit
-    End Function
-    Friend Function GetEndpointEdit2() As DevExpress.XtraEditors.TextEdit
-        Return _endpointAddressTextEdit
-    End Function
-    Friend Function GetEndpointEdit3() As DevExpress.XtraEditors.TextEdit
-        Return _endpointPathTextEdit
     End Function
     Private _endpointPathTextEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetEndpointPathTextEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetCalendarYearTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _endpointPathTextEdit
     End Function
     Private _endpointUserTextEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetEndpointUserTextEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetReportRecipientTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _endpointUserTextEdit
     End Function
     Private _flagACheck As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetFlagACheck() As DevExpress.XtraEditors.CheckEdit
-        Return _flagACheck
-    End Function
-    Friend Function GetGiftReceiptCheckEdit() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetPrintDiscountLineCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _flagACheck
     End Function
     Private _focusTargetCombo As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetFocusTargetCombo() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _focusTargetCombo
-    End Function
     Friend Function GetFocusTargetComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _focusTargetCombo
     End Function
     Private _folderButtonEdit As DevExpress.XtraEditors.ButtonEdit
-    Friend Function GetFolderButtonEdit() As DevExpress.XtraEditors.ButtonEdit
-        Return _folderButtonEdit
-    End Function
     Friend Function GetStoredFolderEdit() As DevExpress.XtraEditors.ButtonEdit
         Return _folderButtonEdit
     End Function
@@ -407,13 +362,7 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetInvoiceFolderButtonEdit() As DevExpress.XtraEditors.ButtonEdit
         Return _invoiceFolderButtonEdit
     End Function
-    Friend Function GetInvoiceFolderEdit() As DevExpress.XtraEditors.ButtonEdit
-        Return _invoiceFolderButtonEdit
-    End Function
     Private _labelCountEdit As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetLabelCountEdit() As DevExpress.XtraEditors.SpinEdit
-        Return _labelCountEdit
-    End Function
     Friend Function GetLabelCountSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _labelCountEdit
     End Function
@@ -465,9 +414,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _codeTextEdit
     End Function
     Private _loginEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetLoginEdit() As DevExpress.XtraEditors.TextEdit
-        Return _loginEdit
-    End Function
     Friend Function GetLoginTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _loginEdit
     End Function
@@ -491,20 +437,11 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetCustomWorkTimeCheck() As DevExpress.XtraEditors.ToggleSwitch
         Return _customWorkTimeCheck
     End Function
-    Friend Function GetLunchBreakToggle() As DevExpress.XtraEditors.ToggleSwitch
-        Return _customWorkTimeCheck
-    End Function
     Private _lunchEndEdit As DevExpress.XtraEditors.TimeEdit
-    Friend Function GetLunchEndEdit() As DevExpress.XtraEditors.TimeEdit
-        Return _lunchEndEdit
-    End Function
     Friend Function GetLunchEndTimeEdit() As DevExpress.XtraEditors.TimeEdit
         Return _lunchEndEdit
     End Function
     Private _lunchStartEdit As DevExpress.XtraEditors.TimeEdit
-    Friend Function GetLunchStartEdit() As DevExpress.XtraEditors.TimeEdit
-        Return _lunchStartEdit
-    End Function
     Friend Function GetLunchStartTimeEdit() As DevExpress.XtraEditors.TimeEdit
         Return _lunchStartEdit
     End Function
@@ -528,9 +465,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _modeLayoutItem3
     End Function
     Private _nextNumberSpin As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetNextNumberSpin() As DevExpress.XtraEditors.SpinEdit
-        Return _nextNumberSpin
-    End Function
     Friend Function GetNextNumberSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _nextNumberSpin
     End Function
@@ -546,33 +480,18 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetOrderSettingSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _orderSettingSwitch
     End Function
-    Friend Function GetSettingEnabledSwitch() As DevExpress.XtraEditors.ToggleSwitch
-        Return _orderSettingSwitch
-    End Function
     Private _outputFileTextEdit As DevExpress.XtraEditors.TextEdit
     Friend Function GetOutputFileTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _outputFileTextEdit
     End Function
-    Friend Function GetReceiptPathEdit() As DevExpress.XtraEditors.TextEdit
-        Return _outputFileTextEdit
-    End Function
     Private _passwordEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetPasswordEdit() As DevExpress.XtraEditors.TextEdit
-        Return _passwordEdit
-    End Function
     Friend Function GetPasswordTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _passwordEdit
     End Function
     Friend Function GetPaymentRadioGroup() As DevExpress.XtraEditors.RadioGroup
         Return _paymentRadioGroup
     End Function
-    Friend Function GetPdfFolderEdit() As DevExpress.XtraEditors.ButtonEdit
-        Return _invoiceFolderButtonEdit
-    End Function
     Private _portCombo As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetPortCombo() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _portCombo
-    End Function
     Friend Function GetPrinterPortComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _portCombo
     End Function
@@ -584,24 +503,15 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _printBarcodesSwitch
     End Function
     Private _printCfReceiptEdit As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetPrintCfReceiptEdit() As DevExpress.XtraEditors.CheckEdit
-        Return _printCfReceiptEdit
-    End Function
     Friend Function GetReadTaxCodeCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _printCfReceiptEdit
     End Function
     Private _printFormatCombo As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetPrintFormatCombo() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _printFormatCombo
-    End Function
     Friend Function GetPrinterTypeComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _printFormatCombo
     End Function
     Private _printerStatusEdit As DevExpress.XtraEditors.TextEdit
     Friend Function GetPrinterStatusEdit() As DevExpress.XtraEditors.TextEdit
-        Return _printerStatusEdit
-    End Function
-    Friend Function GetStatusTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _printerStatusEdit
     End Function
     Private _programToggle As DevExpress.XtraEditors.ToggleSwitch
@@ -610,9 +520,6 @@ Partial Public NotInheritable Class ConfigurationForm
     End Function
     Private _progressiveNumberEdit As DevExpress.XtraEditors.SpinEdit
     Friend Function GetProgressiveNumberEdit() As DevExpress.XtraEditors.SpinEdit
-        Return _progressiveNumberEdit
-    End Function
-    Friend Function GetProgressiveSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _progressiveNumberEdit
     End Function
     Private _radioBox59 As DevExpress.XtraEditors.RadioGroup
@@ -631,9 +538,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _roundingCheck
     End Function
     Private _rowHeightEdit As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetRowHeightEdit() As DevExpress.XtraEditors.SpinEdit
-        Return _rowHeightEdit
-    End Function
     Friend Function GetRowHeightSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _rowHeightEdit
     End Function
@@ -641,9 +545,6 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _secondaryButtonEdit
     End Function
     Private _securityModeCombo As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetSecurityModeCombo() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _securityModeCombo
-    End Function
     Friend Function GetSecurityModeComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _securityModeCombo
     End Function
@@ -664,37 +565,22 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _simpleButton1
     End Function
     Private _singlePaymentButtonEdit As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetSinglePaymentButtonEdit() As DevExpress.XtraEditors.CheckEdit
-        Return _singlePaymentButtonEdit
-    End Function
     Friend Function GetSinglePaymentCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _singlePaymentButtonEdit
     End Function
     Private _smtpHostEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetSmtpHostEdit() As DevExpress.XtraEditors.TextEdit
-        Return _smtpHostEdit
-    End Function
     Friend Function GetSmtpHostTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _smtpHostEdit
     End Function
     Private _smtpPasswordEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetSmtpPasswordEdit() As DevExpress.XtraEditors.TextEdit
-        Return _smtpPasswordEdit
-    End Function
     Friend Function GetSmtpPasswordTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _smtpPasswordEdit
     End Function
     Private _smtpPortEdit As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSmtpPortEdit() As DevExpress.XtraEditors.SpinEdit
-        Return _smtpPortEdit
-    End Function
     Friend Function GetSmtpPortSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _smtpPortEdit
     End Function
     Private _smtpUserEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetSmtpUserEdit() As DevExpress.XtraEditors.TextEdit
-        Return _smtpUserEdit
-    End Function
     Friend Function GetSmtpUserTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _smtpUserEdit
     End Function
@@ -762,20 +648,11 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetSpokenReceiptComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _spokenReceiptComboBox
     End Function
-    Friend Function GetTalkingReceiptCombo() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _spokenReceiptComboBox
-    End Function
     Private _startOffsetCombo As DevExpress.XtraEditors.ComboBoxEdit
     Friend Function GetStartOffsetCombo() As DevExpress.XtraEditors.ComboBoxEdit
         Return _startOffsetCombo
     End Function
-    Friend Function GetStartOffsetSpinEdit() As DevExpress.XtraEditors.ComboBoxEdit
-        Return _startOffsetCombo
-    End Function
     Private _storedCodeEdit As DevExpress.XtraEditors.TextEdit
-    Friend Function GetStoredCodeEdit() As DevExpress.XtraEditors.TextEdit
-        Return _storedCodeEdit
-    End Function
     Friend Function GetStoredCodeTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _storedCodeEdit
     End Function
@@ -783,13 +660,7 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetStoredPrinterEdit() As DevExpress.XtraEditors.ButtonEdit
         Return _storedPrinterEdit
     End Function
-    Friend Function GetStoredPrinterTextEdit() As DevExpress.XtraEditors.ButtonEdit
-        Return _storedPrinterEdit
-    End Function
     Private _storedVersionEdit As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetStoredVersionEdit() As DevExpress.XtraEditors.SpinEdit
-        Return _storedVersionEdit
-    End Function
     Friend Function GetStoredVersionSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _storedVersionEdit
     End Function
@@ -829,23 +700,14 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _summaryCodeTextEdit
     End Function
     Private _weekDaysEdit As DevExpress.XtraScheduler.UI.WeekDaysCheckEdit
-    Friend Function GetWeekDaysEdit() As DevExpress.XtraScheduler.UI.WeekDaysCheckEdit
-        Return _weekDaysEdit
-    End Function
     Friend Function GetWorkDaysEdit() As DevExpress.XtraScheduler.UI.WeekDaysCheckEdit
         Return _weekDaysEdit
     End Function
     Private _dayEndTimeEdit As DevExpress.XtraEditors.TimeEdit
-    Friend Function GetDayEndTimeEdit() As DevExpress.XtraEditors.TimeEdit
-        Return _dayEndTimeEdit
-    End Function
     Friend Function GetWorkDayEndEdit() As DevExpress.XtraEditors.TimeEdit
         Return _dayEndTimeEdit
     End Function
     Private _dayStartTimeEdit As DevExpress.XtraEditors.TimeEdit
-    Friend Function GetDayStartTimeEdit() As DevExpress.XtraEditors.TimeEdit
-        Return _dayStartTimeEdit
-    End Function
     Friend Function GetWorkDayStartEdit() As DevExpress.XtraEditors.TimeEdit
         Return _dayStartTimeEdit
     End Function

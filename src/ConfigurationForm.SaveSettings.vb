@@ -54,7 +54,7 @@ Partial Public NotInheritable Class ConfigurationForm
             ArticleStock.SetMinimumStockSetting(-1)
         End If
 
-        ArticleStock.SetStartOffset(GetStartOffsetSpinEdit().EditValue)
+        ArticleStock.SetStartOffset(GetStartOffsetCombo().EditValue)
         ArticleStock.SetShowDiscountsSetting(GetImageComboBox2().EditValue)
 
         ArticleStock.SetPrintBarcodesSetting(GetPrintBarcodesSwitch().IsOn)
@@ -68,9 +68,9 @@ Partial Public NotInheritable Class ConfigurationForm
         AdvancedOptions.SetLaunchPath(GetTextBox58().EditValue)
         OrderManager.SetFlagSetting(GetCheckEdit2().Checked)
 
-        EndpointProvider.SetUserName(GetEndpointUserTextEdit().EditValue.ToString)
-        EndpointProvider.SetAddress(GetEndpointAddressTextEdit().EditValue.ToString)
-        EndpointProvider.SetPath(GetEndpointPathTextEdit().EditValue.ToString)
+        EndpointProvider.SetUserName(GetReportRecipientTextEdit().EditValue.ToString)
+        EndpointProvider.SetAddress(GetMailRecipientTextEdit().EditValue.ToString)
+        EndpointProvider.SetPath(GetCalendarYearTextEdit().EditValue.ToString)
 
         AdvancedOptions.SetLaunchArguments(GetValueTextEdit().EditValue)
 
@@ -117,7 +117,7 @@ Partial Public NotInheritable Class ConfigurationForm
         ' The stored value is the position of the selected item in the combo list, or -1 when it
         ' is not in the list. Reordering the items changes what stored numbers mean.
         MailSettings.SetSecurityMode(GetSecurityModeComboBox().Properties.Items.IndexOf(GetSecurityModeComboBox().EditValue))
-        MailSettings.SetAuthMethod(GetAuthTypeComboBox().Properties.Items.IndexOf(GetAuthTypeComboBox().EditValue))
+        MailSettings.SetAuthMethod(GetAuthMethodCombo().Properties.Items.IndexOf(GetAuthMethodCombo().EditValue))
 
         MailSettings.SetUsername(GetSmtpUserTextEdit().Text)
         MailSettings.SetPassword(GetSmtpPasswordTextEdit().Text)
@@ -127,7 +127,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         SettingsProvider.GetSettings()
 
-        AppPaths.SetStoredFolder(GetFolderButtonEdit().EditValue)
+        AppPaths.SetStoredFolder(GetStoredFolderEdit().EditValue)
 
         AppPaths.SetFlagEnabled(GetCheckBox14().Checked)
 
@@ -146,7 +146,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
             ' The resolved resource text is stripped from the port value before it is stored.
             ReceiptWriter.SetStoredIndex(GetPrinterPortComboBox().EditValue.ToString.Replace(ResourceStringResolver.GetString(358941636), String.Empty))
-            ReceiptWriter.SetStatusText(GetStatusTextEdit().Text)
+            ReceiptWriter.SetStatusText(GetPrinterStatusEdit().Text)
 
         ElseIf GetPrinterTypeComboBox().SelectedIndex = 2 Then
 
@@ -373,7 +373,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Try
             ' A value that is not a Guid throws and is ignored, keeping the previous category. An
             ' empty lookup converts to Guid.Empty and is saved.
-            AppHelpers.SetDefaultCategoryId(CType(GetCategoryLookUpEdit().EditValue, Guid))
+            AppHelpers.SetDefaultCategoryId(CType(GetDefaultCategoryEdit().EditValue, Guid))
         Catch
 
         End Try
@@ -383,7 +383,7 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
     Private Sub ApplyReceiptOptions()
 
-        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagA(GetGiftReceiptCheckEdit().Checked)
+        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagA(GetPrintDiscountLineCheckEdit().Checked)
         ' Stored as thousandths in an Integer, for example 2.5 becomes 2500. CInt rounds to even
         ' at the half, so 0.0005 becomes 0. Values above about 2147483.647 overflow.
         CaltevexCom.ctlEmissioneDocumento.SaveDefaultLimit(CInt(CDec(GetSpinBox20().EditValue) * 1000))
@@ -410,7 +410,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         SavedDocumentService.SetPrintCopiesSetting(GetSpinEdit1().EditValue)
         InvoiceController.SaveNextNumber(GetNextNumberSpinEdit().EditValue)
-        InvoiceController.SaveStoredPrinter(GetStoredPrinterTextEdit().EditValue)
+        InvoiceController.SaveStoredPrinter(GetStoredPrinterEdit().EditValue)
         InvoiceController.SaveSendFlag(GetRoundingCheck().Checked)
         ' With this box checked, the two printer settings are not written and keep their previous
         ' values.
@@ -435,7 +435,7 @@ Partial Public NotInheritable Class ConfigurationForm
         ElectronicInvoiceExporter.SetAutoSendEnabled(GetAutoSendSwitch().IsOn)
 
         ElectronicInvoiceExporter.SetInvoiceOutputFolder(GetInvoiceFolderButtonEdit().EditValue)
-        ElectronicInvoiceExporter.SetProgressiveNumber(GetProgressiveSpinEdit().EditValue)
+        ElectronicInvoiceExporter.SetProgressiveNumber(GetProgressiveNumberEdit().EditValue)
 
 
 
@@ -456,7 +456,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         End If
 
-        InvoiceController.SaveBoolFlag(GetDoubleReceiptSwitch().IsOn)
+        InvoiceController.SaveBoolFlag(GetElectronicInvoiceSwitch().IsOn)
 
     End Sub
     Private Sub ApplyHeaderTexts()
@@ -588,10 +588,10 @@ Partial Public NotInheritable Class ConfigurationForm
 
         Try
             ' EditValue must not be Nothing, or ToString throws before the dialog opens.
-            folderDialog.SelectedPath = GetFolderButtonEdit().EditValue.ToString()
+            folderDialog.SelectedPath = GetStoredFolderEdit().EditValue.ToString()
 
             If folderDialog.ShowDialog() = DialogResult.OK Then
-                GetFolderButtonEdit().EditValue = folderDialog.SelectedPath
+                GetStoredFolderEdit().EditValue = folderDialog.SelectedPath
             End If
         Finally
             If folderDialog IsNot Nothing Then folderDialog.Dispose()
