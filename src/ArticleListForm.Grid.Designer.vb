@@ -68,7 +68,7 @@ Partial Class ArticleListForm
     Friend WithEvents ColumnSlot28 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents ColumnSlot29 As DevExpress.XtraGrid.Columns.GridColumn
 
-    Friend Function GetArticleCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetCupCollection() As DevExpress.Xpo.XPCollection
         Return ArticleCollection
     End Function
     Friend Function GetCollectionSlot01() As DevExpress.Xpo.XPCollection
@@ -128,7 +128,7 @@ Partial Class ArticleListForm
     Friend Function GetStockColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return ColumnSlot30
     End Function
-    Friend Function GetSupplierCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetUnitCollection() As DevExpress.Xpo.XPCollection
         Return SupplierCollection
     End Function
     Friend Function GetTotalItem() As DevExpress.XtraBars.BarStaticItem

@@ -27,8 +27,8 @@ Partial Public NotInheritable Class ArticleListForm
             GetCollectionSlot09().Reload()
             GetCollectionSlot10().Reload()
             GetCollectionSlot11().Reload()
-            GetArticleCollection().Reload()
-            GetSupplierCollection().Reload()
+            GetCupCollection().Reload()
+            GetUnitCollection().Reload()
 
             ' The cap applies only once the list reaches 100 rows. When IsStateAllowed is true and
             ' IsClockExpired is false, TopReturnedObjects 0 lifts any earlier cap, because XPO
