@@ -578,7 +578,7 @@ Partial Public NotInheritable Class ArticleListForm
                 _sizeCollection.Dispose()
                 _sizeCollection = Nothing
             End If
-            GetLookUpEditSlot07().DataSource = GetCollectionSlot07()
+            GetSizeLookup().DataSource = GetSizeCollection()
         End If
     End Sub
 #End Region

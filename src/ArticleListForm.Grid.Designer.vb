@@ -71,43 +71,43 @@ Partial Class ArticleListForm
     Friend Function GetCupCollection() As DevExpress.Xpo.XPCollection
         Return ArticleCollection
     End Function
-    Friend Function GetCollectionSlot01() As DevExpress.Xpo.XPCollection
+    Friend Function GetProducerCollection() As DevExpress.Xpo.XPCollection
         Return CollectionSlot01
     End Function
-    Friend Function GetCollectionSlot02() As DevExpress.Xpo.XPCollection
+    Friend Function GetVatCodeCollection() As DevExpress.Xpo.XPCollection
         Return CollectionSlot02
     End Function
-    Friend Function GetCollectionSlot03() As DevExpress.Xpo.XPCollection
+    Friend Function GetDepartmentCollection() As DevExpress.Xpo.XPCollection
         Return CollectionSlot03
     End Function
-    Friend Function GetCollectionSlot04() As DevExpress.Xpo.XPCollection
+    Friend Function GetCategoryCollection() As DevExpress.Xpo.XPCollection
         Return CollectionSlot04
     End Function
-    Friend Function GetCollectionSlot05() As DevExpress.Xpo.XPCollection
+    Friend Function GetSupplierCollection() As DevExpress.Xpo.XPCollection
         Return CollectionSlot05
     End Function
-    Friend Function GetCollectionSlot06() As DevExpress.Xpo.XPCollection
+    Friend Function GetSizeSystemCollection() As DevExpress.Xpo.XPCollection
         Return CollectionSlot06
     End Function
-    Friend Function GetCollectionSlot07() As DevExpress.Xpo.XPCollection
+    Friend Function GetSizeCollection() As DevExpress.Xpo.XPCollection
         Return CollectionSlot07
     End Function
-    Friend Function GetCollectionSlot08() As DevExpress.Xpo.XPCollection
+    Friend Function GetColorCollection() As DevExpress.Xpo.XPCollection
         Return CollectionSlot08
     End Function
-    Friend Function GetCollectionSlot09() As DevExpress.Xpo.XPCollection
+    Friend Function GetFamilyCollection() As DevExpress.Xpo.XPCollection
         Return CollectionSlot09
     End Function
-    Friend Function GetCollectionSlot10() As DevExpress.Xpo.XPCollection
+    Friend Function GetSeasonCollection() As DevExpress.Xpo.XPCollection
         Return CollectionSlot10
     End Function
-    Friend Function GetCollectionSlot11() As DevExpress.Xpo.XPCollection
+    Friend Function GetGenderCollection() As DevExpress.Xpo.XPCollection
         Return CollectionSlot11
     End Function
     Friend Function GetDataSession() As DevExpress.Xpo.Session
         Return DataSession
     End Function
-    Friend Function GetLookUpEditSlot07() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetSizeLookup() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return LookUpEditSlot07
     End Function
     Friend Function GetMainGridControl() As DevExpress.XtraGrid.GridControl

@@ -8,11 +8,11 @@ Partial Public NotInheritable Class ArticleListForm
         ' reload throws.
         GetMainGridView().BeginUpdate()
         Try
-            GetCollectionSlot01().Reload()
-            GetCollectionSlot04().Reload()
-            GetCollectionSlot02().Reload()
-            GetCollectionSlot03().Reload()
-            GetCollectionSlot05().Reload()
+            GetProducerCollection().Reload()
+            GetCategoryCollection().Reload()
+            GetVatCodeCollection().Reload()
+            GetDepartmentCollection().Reload()
+            GetSupplierCollection().Reload()
             ' The criteria must be set before the Reload below, because Reload applies whatever
             ' criteria the collection holds at that moment.
             If ArticleStock.GetFlagSetting() Then
@@ -21,12 +21,12 @@ Partial Public NotInheritable Class ArticleListForm
                 GetPrimaryCollection().Criteria = ArticleStock.ExcludedOrNotSoldCriteria()
             End If
             GetPrimaryCollection().Reload()
-            GetCollectionSlot06().Reload()
-            GetCollectionSlot07().Reload()
-            GetCollectionSlot08().Reload()
-            GetCollectionSlot09().Reload()
-            GetCollectionSlot10().Reload()
-            GetCollectionSlot11().Reload()
+            GetSizeSystemCollection().Reload()
+            GetSizeCollection().Reload()
+            GetColorCollection().Reload()
+            GetFamilyCollection().Reload()
+            GetSeasonCollection().Reload()
+            GetGenderCollection().Reload()
             GetCupCollection().Reload()
             GetUnitCollection().Reload()
 
