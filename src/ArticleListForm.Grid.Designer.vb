@@ -140,13 +140,13 @@ Partial Class ArticleListForm
     Friend Function GetDescriptionColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return DescriptionColumn
     End Function
-    Friend Function GetColumnSlot11() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetSalePriceColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return ColumnSlot11
     End Function
     Friend Function GetGrossPriceColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return GrossColumn
     End Function
-    Friend Function GetColumnSlot13() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetPurchasePriceColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return ColumnSlot13
     End Function
     Friend Function GetUnitColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -158,10 +158,10 @@ Partial Class ArticleListForm
     Friend Function GetBarcodeColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return BarcodeColumn
     End Function
-    Friend Function GetColumnSlot08() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetVatCodeColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return ColumnSlot08
     End Function
-    Friend Function GetColumnSlot17() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetMinimumStockColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return ColumnSlot17
     End Function
 End Class

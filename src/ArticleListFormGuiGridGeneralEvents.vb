@@ -93,7 +93,7 @@ Partial Public NotInheritable Class ArticleListForm
                 ' This makes the next SaveEditedRow call skip saving once; see the flag handling
                 ' there.
                 _isInitialized = True
-            Case GetColumnSlot11().Name
+            Case GetSalePriceColumn().Name
                 If art IsNot Nothing Then
                     RecalculateSalePrice(art)
                 End If
@@ -113,7 +113,7 @@ Partial Public NotInheritable Class ArticleListForm
 
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358720154), ResourceStringResolver.GetString(358640676), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 End Try
-            Case GetColumnSlot13().Name
+            Case GetPurchasePriceColumn().Name
                 If art IsNot Nothing Then
                     Dim ivs As dati.codiciIVA = art.idCodiceIVA
                     If ivs Is Nothing Then
@@ -163,7 +163,7 @@ Partial Public NotInheritable Class ArticleListForm
                     art.listinoNoleggioIvato = ViewHelpers.SumAmounts(art.listinoNoleggio, art.idCodiceIVA.Percentuale)
                 End If
 
-            Case GetColumnSlot08().Name
+            Case GetVatCodeColumn().Name
 
 
                 If art.idCodiceIVA IsNot Nothing Then
@@ -183,7 +183,7 @@ Partial Public NotInheritable Class ArticleListForm
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358723485), ResourceStringResolver.GetString(358723548), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
                 End If
 
-            Case GetColumnSlot17().Name
+            Case GetMinimumStockColumn().Name
                 ' When the access level is DESCRITTIVO or _canEdit is set, a nonzero scortaMinima
                 ' is reset to 0 and saved. Return then skips all further handling.
                 If _accessLevel = LicenseStatus.DESCRITTIVO OrElse _canEdit Then
