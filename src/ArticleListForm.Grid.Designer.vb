@@ -149,13 +149,13 @@ Partial Class ArticleListForm
     Friend Function GetPurchasePriceColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return ColumnSlot13
     End Function
-    Friend Function GetUnitColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetGrossPurchasePriceColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return UnitColumn
     End Function
-    Friend Function GetSerialColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetGrossRentalPriceColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return SerialColumn
     End Function
-    Friend Function GetBarcodeColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetRentalPriceColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return BarcodeColumn
     End Function
     Friend Function GetVatCodeColumn() As DevExpress.XtraGrid.Columns.GridColumn

@@ -125,7 +125,7 @@ Partial Public NotInheritable Class ArticleListForm
                     ' Save, unlike the gross-price branch.
                     art.prezzoAcquistoIvato = ViewHelpers.SumAmounts(art.prezzoAcquisto, art.idCodiceIVA.Percentuale)
                 End If
-            Case GetUnitColumn().Name
+            Case GetGrossPurchasePriceColumn().Name
                 Dim imp As dati.codiciIVA = art.idCodiceIVA
                 If imp Is Nothing Then
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358720111), ResourceStringResolver.GetString(358720189), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
@@ -138,7 +138,7 @@ Partial Public NotInheritable Class ArticleListForm
                 Catch
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358720154), ResourceStringResolver.GetString(358640676), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 End Try
-            Case GetSerialColumn().Name
+            Case GetGrossRentalPriceColumn().Name
                 Dim ivs As dati.codiciIVA = art.idCodiceIVA
                 If ivs Is Nothing Then
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358719873), ResourceStringResolver.GetString(358720189), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
@@ -152,7 +152,7 @@ Partial Public NotInheritable Class ArticleListForm
                 Catch
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358719776), ResourceStringResolver.GetString(358640676), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 End Try
-            Case GetBarcodeColumn().Name
+            Case GetRentalPriceColumn().Name
                 If art IsNot Nothing Then
                     Dim imp As dati.codiciIVA = art.idCodiceIVA
                     If imp Is Nothing Then
