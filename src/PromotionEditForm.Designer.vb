@@ -24,7 +24,7 @@ Partial Class PromotionEditForm
         SetRecords(New DevExpress.Xpo.XPCollection(Me._components))
         SetLayoutControl(New DevExpress.XtraDataLayout.DataLayoutControl())
         SetDeleteButton(New DevExpress.XtraEditors.SimpleButton())
-        SetSaveButton2(New DevExpress.XtraEditors.SimpleButton())
+        SetAddArticlesButton(New DevExpress.XtraEditors.SimpleButton())
         SetCloseButton(New DevExpress.XtraEditors.SimpleButton())
         SetPromotionGrid(New DevExpress.XtraGrid.GridControl())
         SetPromotionList(New DevExpress.Xpo.XPCollection(Me._components))
@@ -189,8 +189,8 @@ Partial Class PromotionEditForm
         CType(GetWarningItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetInfoItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetButtonSpacerItem(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(GetActiveItem2(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(GetDetailsGroup2(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(GetActiveCheckBoxItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(GetHeaderGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetContactItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetSearchItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(GetEmailItem(), System.ComponentModel.ISupportInitialize).BeginInit()
@@ -242,7 +242,7 @@ Partial Class PromotionEditForm
         GetLayoutControl().Controls.Add(GetCancelButton())
         GetLayoutControl().Controls.Add(GetCodeEdit())
         GetLayoutControl().Controls.Add(GetOrderGrid())
-        GetLayoutControl().Controls.Add(GetSaveButton2())
+        GetLayoutControl().Controls.Add(GetAddArticlesButton())
         GetLayoutControl().Controls.Add(GetDiscountSpinEdit())
         GetLayoutControl().Controls.Add(GetTaxSpinEdit())
         GetLayoutControl().Controls.Add(GetTitleEdit())
@@ -515,13 +515,13 @@ Partial Class PromotionEditForm
         GetStatusColumn().Name = ResourceStringResolver.GetString(358727297)
         GetStatusColumn().Visible = True
         GetStatusColumn().VisibleIndex = 4
-        GetSaveButton2().Image = ImageResources.lookup16
-        GetSaveButton2().Location = New System.Drawing.Point(24, 46)
-        GetSaveButton2().Name = ResourceStringResolver.GetString(358914429)
-        GetSaveButton2().Size = New System.Drawing.Size(172, 38)
-        GetSaveButton2().StyleController = GetLayoutControl()
-        GetSaveButton2().TabIndex = 14
-        GetSaveButton2().Text = ResourceStringResolver.GetString(358914409)
+        GetAddArticlesButton().Image = ImageResources.lookup16
+        GetAddArticlesButton().Location = New System.Drawing.Point(24, 46)
+        GetAddArticlesButton().Name = ResourceStringResolver.GetString(358914429)
+        GetAddArticlesButton().Size = New System.Drawing.Size(172, 38)
+        GetAddArticlesButton().StyleController = GetLayoutControl()
+        GetAddArticlesButton().TabIndex = 14
+        GetAddArticlesButton().Text = ResourceStringResolver.GetString(358914409)
         GetDiscountSpinEdit().DataBindings.Add(New System.Windows.Forms.Binding(ResourceStringResolver.GetString(358793286), GetRecords(), ResourceStringResolver.GetString(358914369), True))
         GetDiscountSpinEdit().EditValue = New Decimal(New Integer() {0, 0, 0, 0})
         GetDiscountSpinEdit().Location = New System.Drawing.Point(251, 244)
@@ -647,7 +647,7 @@ Partial Class PromotionEditForm
         GetActionsGroup().Name = ResourceStringResolver.GetString(358757413)
         GetActionsGroup().Size = New System.Drawing.Size(766, 416)
         GetActionsGroup().Text = ResourceStringResolver.GetString(358914131)
-        GetReferenceItem().Control = GetSaveButton2()
+        GetReferenceItem().Control = GetAddArticlesButton()
         GetReferenceItem().CustomizationFormText = ResourceStringResolver.GetString(358644883)
         GetReferenceItem().Location = New System.Drawing.Point(0, 0)
         GetReferenceItem().Name = ResourceStringResolver.GetString(358644883)
@@ -693,7 +693,7 @@ Partial Class PromotionEditForm
         GetDetailsGroup().AllowDrawBackground = False
         GetDetailsGroup().CustomizationFormText = ResourceStringResolver.GetString(358809122)
         GetDetailsGroup().GroupBordersVisible = False
-        GetDetailsGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {GetPostalGroup(), GetExtrasGroup(), GetRootItem(), GetSearchGroup(), GetBottomSpacer(), GetOptionsGroup(), GetActiveItem2(), GetDetailsGroup2(), GetScopeGroup()})
+        GetDetailsGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {GetPostalGroup(), GetExtrasGroup(), GetRootItem(), GetSearchGroup(), GetBottomSpacer(), GetOptionsGroup(), GetActiveCheckBoxItem(), GetHeaderGroup(), GetScopeGroup()})
         GetDetailsGroup().Location = New System.Drawing.Point(0, 0)
         GetDetailsGroup().Name = ResourceStringResolver.GetString(358809122)
         GetDetailsGroup().Size = New System.Drawing.Size(766, 416)
@@ -863,23 +863,23 @@ Partial Class PromotionEditForm
         GetButtonSpacerItem().Size = New System.Drawing.Size(193, 24)
         GetButtonSpacerItem().Text = ResourceStringResolver.GetString(358643689)
         GetButtonSpacerItem().TextSize = New System.Drawing.Size(0, 0)
-        GetActiveItem2().Control = GetActiveCheckBox()
-        GetActiveItem2().CustomizationFormText = ResourceStringResolver.GetString(358644630)
-        GetActiveItem2().Location = New System.Drawing.Point(333, 239)
-        GetActiveItem2().Name = ResourceStringResolver.GetString(358644630)
-        GetActiveItem2().Size = New System.Drawing.Size(433, 24)
-        GetActiveItem2().Text = ResourceStringResolver.GetString(358644630)
-        GetActiveItem2().TextSize = New System.Drawing.Size(0, 0)
-        GetActiveItem2().TextToControlDistance = 0
-        GetActiveItem2().TextVisible = False
-        GetDetailsGroup2().CustomizationFormText = ResourceStringResolver.GetString(358639155)
-        GetDetailsGroup2().GroupBordersVisible = False
-        GetDetailsGroup2().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {GetContactItem(), GetSearchItem(), GetEmailItem(), GetAddressItem(), GetPhoneItem()})
-        GetDetailsGroup2().Location = New System.Drawing.Point(0, 0)
-        GetDetailsGroup2().Name = ResourceStringResolver.GetString(358639155)
-        GetDetailsGroup2().OptionsItemText.TextAlignMode = DevExpress.XtraLayout.TextAlignModeGroup.AlignLocal
-        GetDetailsGroup2().Size = New System.Drawing.Size(766, 96)
-        GetDetailsGroup2().Text = ResourceStringResolver.GetString(358639155)
+        GetActiveCheckBoxItem().Control = GetActiveCheckBox()
+        GetActiveCheckBoxItem().CustomizationFormText = ResourceStringResolver.GetString(358644630)
+        GetActiveCheckBoxItem().Location = New System.Drawing.Point(333, 239)
+        GetActiveCheckBoxItem().Name = ResourceStringResolver.GetString(358644630)
+        GetActiveCheckBoxItem().Size = New System.Drawing.Size(433, 24)
+        GetActiveCheckBoxItem().Text = ResourceStringResolver.GetString(358644630)
+        GetActiveCheckBoxItem().TextSize = New System.Drawing.Size(0, 0)
+        GetActiveCheckBoxItem().TextToControlDistance = 0
+        GetActiveCheckBoxItem().TextVisible = False
+        GetHeaderGroup().CustomizationFormText = ResourceStringResolver.GetString(358639155)
+        GetHeaderGroup().GroupBordersVisible = False
+        GetHeaderGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {GetContactItem(), GetSearchItem(), GetEmailItem(), GetAddressItem(), GetPhoneItem()})
+        GetHeaderGroup().Location = New System.Drawing.Point(0, 0)
+        GetHeaderGroup().Name = ResourceStringResolver.GetString(358639155)
+        GetHeaderGroup().OptionsItemText.TextAlignMode = DevExpress.XtraLayout.TextAlignModeGroup.AlignLocal
+        GetHeaderGroup().Size = New System.Drawing.Size(766, 96)
+        GetHeaderGroup().Text = ResourceStringResolver.GetString(358639155)
         GetContactItem().Control = GetTitleEdit()
         GetContactItem().CustomizationFormText = ResourceStringResolver.GetString(358618943)
         GetContactItem().Location = New System.Drawing.Point(0, 0)
@@ -1083,8 +1083,8 @@ Partial Class PromotionEditForm
         CType(GetWarningItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetInfoItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetButtonSpacerItem(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(GetActiveItem2(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(GetDetailsGroup2(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(GetActiveCheckBoxItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(GetHeaderGroup(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetContactItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetSearchItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(GetEmailItem(), System.ComponentModel.ISupportInitialize).EndInit()

@@ -201,10 +201,10 @@ Partial Class PromotionEditForm
     Friend Sub SetDeleteButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _resetButton2 = value
     End Sub
-    Friend Function GetSaveButton2() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetAddArticlesButton() As DevExpress.XtraEditors.SimpleButton
         Return _saveButton2
     End Function
-    Friend Sub SetSaveButton2(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetAddArticlesButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _saveButton2 = value
     End Sub
     Friend Function GetCloseButton() As DevExpress.XtraEditors.SimpleButton
@@ -690,10 +690,10 @@ Partial Class PromotionEditForm
     Friend Function GetClosingItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _closingItem
     End Function
-    Friend Function GetActiveItem2() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetActiveCheckBoxItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _activeItem2
     End Function
-    Friend Function GetDetailsGroup2() As DevExpress.XtraLayout.LayoutControlGroup
+    Friend Function GetHeaderGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return _detailsGroup2
     End Function
     Friend Function GetBarManager() As DevExpress.XtraBars.BarManager

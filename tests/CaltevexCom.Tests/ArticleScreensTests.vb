@@ -101,7 +101,7 @@ Public Class ArticleScreensTests
                                                        If promotion = id Then pick.GridView.SelectRow(1)
                                                        pick.OkButton.PerformClick()
                                                    End Sub)
-                f.GetSaveButton2().PerformClick()
+                f.GetAddArticlesButton().PerformClick()
             End Using
         Next
         Using uow As New UnitOfWork()
