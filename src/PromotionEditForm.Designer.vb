@@ -25,7 +25,7 @@ Partial Class PromotionEditForm
         SetLayoutControl(New DevExpress.XtraDataLayout.DataLayoutControl())
         SetDeleteButton(New DevExpress.XtraEditors.SimpleButton())
         SetAddArticlesButton(New DevExpress.XtraEditors.SimpleButton())
-        SetCloseButton(New DevExpress.XtraEditors.SimpleButton())
+        SetAddPrizeArticlesButton(New DevExpress.XtraEditors.SimpleButton())
         SetPromotionGrid(New DevExpress.XtraGrid.GridControl())
         SetPromotionList(New DevExpress.Xpo.XPCollection(Me._components))
         SetPrizeGridView(New DevExpress.XtraGrid.Views.Grid.GridView())
@@ -39,8 +39,8 @@ Partial Class PromotionEditForm
         SetPercentOption(New DevExpress.XtraEditors.CheckEdit())
         SetActiveCheck(New DevExpress.XtraEditors.CheckEdit())
         SetModeRadioGroup(New DevExpress.XtraEditors.RadioGroup())
-        SetResetButton(New DevExpress.XtraEditors.SimpleButton())
-        SetCancelButton(New DevExpress.XtraEditors.SimpleButton())
+        SetCustomizeGridButton(New DevExpress.XtraEditors.SimpleButton())
+        SetPrintButton(New DevExpress.XtraEditors.SimpleButton())
         SetCodeEdit(New DevExpress.XtraEditors.TextEdit())
         SetOrderGrid(New DevExpress.XtraGrid.GridControl())
         SetItemSources(New DevExpress.Xpo.XPCollection(Me._components))
@@ -62,7 +62,7 @@ Partial Class PromotionEditForm
         SetTypeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         SetValueColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         SetStatusColumn(New DevExpress.XtraGrid.Columns.GridColumn())
-        SetSaveButton(New DevExpress.XtraEditors.SimpleButton())
+        SetRemovePrizeArticlesButton(New DevExpress.XtraEditors.SimpleButton())
         SetDiscountSpinEdit(New DevExpress.XtraEditors.SpinEdit())
         SetTaxSpinEdit(New DevExpress.XtraEditors.SpinEdit())
         SetTitleEdit(New DevExpress.XtraEditors.TextEdit())
@@ -227,8 +227,8 @@ Partial Class PromotionEditForm
         GetRecords().ObjectType = GetType(CALTEVEX.COM.dati.promozione)
         GetRecords().Session = GetSession()
         GetLayoutControl().Controls.Add(GetDeleteButton())
-        GetLayoutControl().Controls.Add(GetSaveButton())
-        GetLayoutControl().Controls.Add(GetCloseButton())
+        GetLayoutControl().Controls.Add(GetRemovePrizeArticlesButton())
+        GetLayoutControl().Controls.Add(GetAddPrizeArticlesButton())
         GetLayoutControl().Controls.Add(GetPromotionGrid())
         GetLayoutControl().Controls.Add(GetActiveCheckBox())
         GetLayoutControl().Controls.Add(GetWeightSpinEdit())
@@ -238,8 +238,8 @@ Partial Class PromotionEditForm
         GetLayoutControl().Controls.Add(GetPercentOption())
         GetLayoutControl().Controls.Add(GetActiveCheck())
         GetLayoutControl().Controls.Add(GetModeRadioGroup())
-        GetLayoutControl().Controls.Add(GetResetButton())
-        GetLayoutControl().Controls.Add(GetCancelButton())
+        GetLayoutControl().Controls.Add(GetCustomizeGridButton())
+        GetLayoutControl().Controls.Add(GetPrintButton())
         GetLayoutControl().Controls.Add(GetCodeEdit())
         GetLayoutControl().Controls.Add(GetOrderGrid())
         GetLayoutControl().Controls.Add(GetAddArticlesButton())
@@ -276,20 +276,20 @@ Partial Class PromotionEditForm
         GetDeleteButton().SuperTip = SuperToolTip1
         GetDeleteButton().TabIndex = 30
         GetDeleteButton().Text = ResourceStringResolver.GetString(358728440)
-        GetSaveButton().Image = ImageResources.apri16
-        GetSaveButton().Location = New System.Drawing.Point(222, 46)
-        GetSaveButton().Name = ResourceStringResolver.GetString(358915255)
-        GetSaveButton().Size = New System.Drawing.Size(193, 38)
-        GetSaveButton().StyleController = GetLayoutControl()
-        GetSaveButton().TabIndex = 29
-        GetSaveButton().Text = ResourceStringResolver.GetString(358915247)
-        GetCloseButton().Image = ImageResources.lookup16
-        GetCloseButton().Location = New System.Drawing.Point(24, 46)
-        GetCloseButton().Name = ResourceStringResolver.GetString(358915205)
-        GetCloseButton().Size = New System.Drawing.Size(194, 38)
-        GetCloseButton().StyleController = GetLayoutControl()
-        GetCloseButton().TabIndex = 28
-        GetCloseButton().Text = ResourceStringResolver.GetString(358915313)
+        GetRemovePrizeArticlesButton().Image = ImageResources.apri16
+        GetRemovePrizeArticlesButton().Location = New System.Drawing.Point(222, 46)
+        GetRemovePrizeArticlesButton().Name = ResourceStringResolver.GetString(358915255)
+        GetRemovePrizeArticlesButton().Size = New System.Drawing.Size(193, 38)
+        GetRemovePrizeArticlesButton().StyleController = GetLayoutControl()
+        GetRemovePrizeArticlesButton().TabIndex = 29
+        GetRemovePrizeArticlesButton().Text = ResourceStringResolver.GetString(358915247)
+        GetAddPrizeArticlesButton().Image = ImageResources.lookup16
+        GetAddPrizeArticlesButton().Location = New System.Drawing.Point(24, 46)
+        GetAddPrizeArticlesButton().Name = ResourceStringResolver.GetString(358915205)
+        GetAddPrizeArticlesButton().Size = New System.Drawing.Size(194, 38)
+        GetAddPrizeArticlesButton().StyleController = GetLayoutControl()
+        GetAddPrizeArticlesButton().TabIndex = 28
+        GetAddPrizeArticlesButton().Text = ResourceStringResolver.GetString(358915313)
         GetPromotionGrid().Cursor = System.Windows.Forms.Cursors.Default
         GetPromotionGrid().DataSource = GetPromotionList()
         GetPromotionGrid().Location = New System.Drawing.Point(24, 88)
@@ -399,20 +399,20 @@ Partial Class PromotionEditForm
         GetModeRadioGroup().Size = New System.Drawing.Size(220, 25)
         GetModeRadioGroup().StyleController = GetLayoutControl()
         GetModeRadioGroup().TabIndex = 20
-        GetResetButton().Image = ImageResources.apri16
-        GetResetButton().Location = New System.Drawing.Point(200, 46)
-        GetResetButton().Name = ResourceStringResolver.GetString(358757652)
-        GetResetButton().Size = New System.Drawing.Size(170, 38)
-        GetResetButton().StyleController = GetLayoutControl()
-        GetResetButton().TabIndex = 19
-        GetResetButton().Text = ResourceStringResolver.GetString(358915247)
-        GetCancelButton().Image = ImageResources.remove
-        GetCancelButton().Location = New System.Drawing.Point(511, 340)
-        GetCancelButton().Name = ResourceStringResolver.GetString(358914745)
-        GetCancelButton().Size = New System.Drawing.Size(263, 38)
-        GetCancelButton().StyleController = GetLayoutControl()
-        GetCancelButton().TabIndex = 18
-        GetCancelButton().Text = ResourceStringResolver.GetString(358806319)
+        GetCustomizeGridButton().Image = ImageResources.apri16
+        GetCustomizeGridButton().Location = New System.Drawing.Point(200, 46)
+        GetCustomizeGridButton().Name = ResourceStringResolver.GetString(358757652)
+        GetCustomizeGridButton().Size = New System.Drawing.Size(170, 38)
+        GetCustomizeGridButton().StyleController = GetLayoutControl()
+        GetCustomizeGridButton().TabIndex = 19
+        GetCustomizeGridButton().Text = ResourceStringResolver.GetString(358915247)
+        GetPrintButton().Image = ImageResources.remove
+        GetPrintButton().Location = New System.Drawing.Point(511, 340)
+        GetPrintButton().Name = ResourceStringResolver.GetString(358914745)
+        GetPrintButton().Size = New System.Drawing.Size(263, 38)
+        GetPrintButton().StyleController = GetLayoutControl()
+        GetPrintButton().TabIndex = 18
+        GetPrintButton().Text = ResourceStringResolver.GetString(358806319)
         GetCodeEdit().DataBindings.Add(New System.Windows.Forms.Binding(ResourceStringResolver.GetString(358793286), GetRecords(), ResourceStringResolver.GetString(358692258), True))
         GetCodeEdit().Location = New System.Drawing.Point(86, 70)
         GetCodeEdit().MenuManager = GetBarManager()
@@ -665,7 +665,7 @@ Partial Class PromotionEditForm
         GetNoteItem().TextSize = New System.Drawing.Size(0, 0)
         GetNoteItem().TextToControlDistance = 0
         GetNoteItem().TextVisible = False
-        GetResetItem().Control = GetResetButton()
+        GetResetItem().Control = GetCustomizeGridButton()
         GetResetItem().CustomizationFormText = ResourceStringResolver.GetString(358644872)
         GetResetItem().Location = New System.Drawing.Point(176, 0)
         GetResetItem().Name = ResourceStringResolver.GetString(358644872)
@@ -930,7 +930,7 @@ Partial Class PromotionEditForm
         GetActiveItem().TextSize = New System.Drawing.Size(0, 0)
         GetActiveItem().TextToControlDistance = 0
         GetActiveItem().TextVisible = False
-        GetCancelItem().Control = GetCancelButton()
+        GetCancelItem().Control = GetPrintButton()
         GetCancelItem().CustomizationFormText = ResourceStringResolver.GetString(358644799)
         GetCancelItem().Location = New System.Drawing.Point(0, 0)
         GetCancelItem().Name = ResourceStringResolver.GetString(358644799)
@@ -961,7 +961,7 @@ Partial Class PromotionEditForm
         GetGridItem().TextSize = New System.Drawing.Size(0, 0)
         GetGridItem().TextToControlDistance = 0
         GetGridItem().TextVisible = False
-        GetFirstOptionItem().Control = GetCloseButton()
+        GetFirstOptionItem().Control = GetAddPrizeArticlesButton()
         GetFirstOptionItem().CustomizationFormText = ResourceStringResolver.GetString(358644706)
         GetFirstOptionItem().Location = New System.Drawing.Point(0, 0)
         GetFirstOptionItem().Name = ResourceStringResolver.GetString(358644706)
@@ -970,7 +970,7 @@ Partial Class PromotionEditForm
         GetFirstOptionItem().TextSize = New System.Drawing.Size(0, 0)
         GetFirstOptionItem().TextToControlDistance = 0
         GetFirstOptionItem().TextVisible = False
-        GetSecondOptionItem().Control = GetSaveButton()
+        GetSecondOptionItem().Control = GetRemovePrizeArticlesButton()
         GetSecondOptionItem().CustomizationFormText = ResourceStringResolver.GetString(358644696)
         GetSecondOptionItem().Location = New System.Drawing.Point(198, 0)
         GetSecondOptionItem().Name = ResourceStringResolver.GetString(358644696)

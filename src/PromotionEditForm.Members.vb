@@ -105,10 +105,10 @@ Partial Class PromotionEditForm
     Friend Sub SetGridGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         GridGroup = value
     End Sub
-    Friend Function GetCancelButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetPrintButton() As DevExpress.XtraEditors.SimpleButton
         Return _cancelButton
     End Function
-    Friend Sub SetCancelButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetPrintButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _cancelButton = value
     End Sub
     Friend Function GetColumnOwner() As DevExpress.XtraGrid.Columns.GridColumn
@@ -207,10 +207,10 @@ Partial Class PromotionEditForm
     Friend Sub SetAddArticlesButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _saveButton2 = value
     End Sub
-    Friend Function GetCloseButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetAddPrizeArticlesButton() As DevExpress.XtraEditors.SimpleButton
         Return CloseButton
     End Function
-    Friend Sub SetCloseButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetAddPrizeArticlesButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         CloseButton = value
     End Sub
     Friend Function GetPromotionGrid() As DevExpress.XtraGrid.GridControl
@@ -261,10 +261,10 @@ Partial Class PromotionEditForm
     Friend Sub SetModeRadioGroup(ByVal value As DevExpress.XtraEditors.RadioGroup)
         _choiceRadio = value
     End Sub
-    Friend Function GetResetButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetCustomizeGridButton() As DevExpress.XtraEditors.SimpleButton
         Return ResetButton
     End Function
-    Friend Sub SetResetButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetCustomizeGridButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         ResetButton = value
     End Sub
     Friend Function GetCodeEdit() As DevExpress.XtraEditors.TextEdit
@@ -351,10 +351,10 @@ Partial Class PromotionEditForm
     Friend Sub SetStatusColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         StatusColumn = value
     End Sub
-    Friend Function GetSaveButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetRemovePrizeArticlesButton() As DevExpress.XtraEditors.SimpleButton
         Return SaveButton
     End Function
-    Friend Sub SetSaveButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetRemovePrizeArticlesButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         SaveButton = value
     End Sub
     Friend Function GetDiscountSpinEdit() As DevExpress.XtraEditors.SpinEdit

@@ -58,11 +58,11 @@ Partial Public NotInheritable Class PromotionEditForm
                 SetDateCaptions(DateTime.Now, DateTime.Now)
                 Me.Icon = DevExpress.Utils.ResourceImageHelper.CreateIconFromResourcesEx(ResourceStringResolver.GetString(358832719), GetType(ToolbarForm).Assembly)
 
-                ' For a new promotion the actions, the grid and the cancel button stay disabled
+                ' For a new promotion the actions, the grid and the print button stay disabled
                 ' until the record exists.
                 Me.GetActionsGroup().Enabled = False
                 Me.GetGridGroup().Enabled = False
-                Me.GetCancelButton().Enabled = False
+                Me.GetPrintButton().Enabled = False
             Case Else
                 Me.Text = ResourceStringResolver.GetString(358915567)
                 SetDateCaptions(paOggettoSelezionato.dataCreazione, paOggettoSelezionato.dataUltimaModifica)
