@@ -208,7 +208,7 @@ Partial Public NotInheritable Class PromotionEditForm
         If (Me.CurrentPromotion.articoli.Count > 0) Then
 
             Dim stampa As New PromotionPrinter()
-            stampa.PrintPromotion(Me.CurrentPromotion, Me.GetActiveCheck().Checked, Me)
+            stampa.PrintPromotion(Me.CurrentPromotion, Me.GetZeroStockCheck().Checked, Me)
 
         Else
 

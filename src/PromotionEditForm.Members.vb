@@ -159,10 +159,10 @@ Partial Class PromotionEditForm
     Friend Sub SetEndDateEdit(ByVal value As DevExpress.XtraEditors.DateEdit)
         _endDateEdit = value
     End Sub
-    Friend Function GetActiveCheck() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetZeroStockCheck() As DevExpress.XtraEditors.CheckEdit
         Return _activeCheck
     End Function
-    Friend Sub SetActiveCheck(ByVal value As DevExpress.XtraEditors.CheckEdit)
+    Friend Sub SetZeroStockCheck(ByVal value As DevExpress.XtraEditors.CheckEdit)
         _activeCheck = value
     End Sub
     Friend Function GetFlagCheck() As DevExpress.XtraEditors.CheckEdit
@@ -573,10 +573,10 @@ Partial Class PromotionEditForm
     Friend Sub SetButtonSpacerItem(ByVal value As DevExpress.XtraLayout.EmptySpaceItem)
         ButtonSpacerItem = value
     End Sub
-    Friend Function GetActiveItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetZeroStockItem() As DevExpress.XtraLayout.LayoutControlItem
         Return ActiveItem
     End Function
-    Friend Sub SetActiveItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetZeroStockItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         ActiveItem = value
     End Sub
     Friend Function GetDetailsGroup() As DevExpress.XtraLayout.LayoutControlGroup
@@ -624,10 +624,10 @@ Partial Class PromotionEditForm
     Friend Sub SetActiveFlagItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _activeFlagItem = value
     End Sub
-    Friend Function GetCancelItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetPrintItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _cancelItem
     End Function
-    Friend Sub SetCancelItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetPrintItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _cancelItem = value
     End Sub
     Friend Function GetScopeSpacerItem() As DevExpress.XtraLayout.EmptySpaceItem
