@@ -250,7 +250,7 @@ Public NotInheritable Class DocumentRowsForm
                 m_selectedRows.Add(CType(RowsView.GetRow(idxRow), docRig))
             Next
             ' Yes, not OK, tells the caller that rows were picked and can be read through
-            ' GetSelectedRows2.
+            ' GetSelectedRows.
             Me.DialogResult = System.Windows.Forms.DialogResult.Yes
         End If
     End Sub
@@ -258,7 +258,7 @@ Public NotInheritable Class DocumentRowsForm
     ''' <summary>
     ''' Returns Nothing unless SelectRowsButton closed the dialog with a selection.
     ''' </summary>
-    Public Function GetSelectedRows2() As List(Of docRig)
+    Public Function GetSelectedRows() As List(Of docRig)
         Return m_selectedRows
     End Function
 

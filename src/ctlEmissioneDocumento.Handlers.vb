@@ -450,14 +450,14 @@ Partial Public Class ctlEmissioneDocumento
             If res = Windows.Forms.DialogResult.Yes Then
                 GetMainGridView().BeginDataUpdate()
                 Try
-                    If frm.GetSelectedRows2() Is Nothing Then
+                    If frm.GetSelectedRows() Is Nothing Then
                         DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358734557), ResourceStringResolver.GetString(358745677) _
                                        , MessageBoxButtons.OK, MessageBoxIcon.Information)
                         ' Even on this early exit, the Finally still reloads the rows and closes
                         ' BeginDataUpdate.
                         Exit Sub
                     End If
-                    For Each rig As docRig In frm.GetSelectedRows2()
+                    For Each rig As docRig In frm.GetSelectedRows()
                         Dim t As tmpDoc = DocumentBuilder.ToTmpDoc(rig, GetSecondarySession(), Nothing)
                         t.qta = -rig.Qta
                         RefreshDocumentRow(t)
