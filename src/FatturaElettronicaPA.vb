@@ -279,11 +279,11 @@ Public NotInheritable Class UpdateService
 
     End Function
 
-    Public Function GetDescription2() As String
+    Public Function GetSupplierName() As String
         Return _description2
     End Function
 
-    Public Sub SetDescription2(ByVal value As String)
+    Public Sub SetSupplierName(ByVal value As String)
         _description2 = value
     End Sub
 

@@ -128,7 +128,7 @@ Public Class frmTTScaricaFattureFornitori
                     Dim FE As New clsFE_Da_Importare
                     FE.dataEmissione = sv3.GetStartDateValue()
                     FE.FileName = sv3.GetFileName()
-                    FE.fornitore = sv3.GetDescription2()
+                    FE.fornitore = sv3.GetSupplierName()
                     FE.numFat = sv3.GetCategory()
                     FE.SDI_ID = sv3.GetDescription()
 
