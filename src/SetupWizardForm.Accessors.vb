@@ -339,10 +339,10 @@ Partial Public NotInheritable Class SetupWizardForm
     Friend Sub SetModeItem(value As DevExpress.XtraLayout.LayoutControlItem)
         _modeItem = value
     End Sub
-    Friend Function GetModeItem2() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetDescriptionItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _modeItem2
     End Function
-    Friend Sub SetModeItem2(value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetDescriptionItem(value As DevExpress.XtraLayout.LayoutControlItem)
         _modeItem2 = value
     End Sub
     Friend Function GetModeSelector() As DevExpress.XtraEditors.RadioGroup

@@ -49,7 +49,7 @@ Partial Public NotInheritable Class SetupWizardForm
         Me.SetPathItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetHelpItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetBrowseItem(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetModeItem2(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetDescriptionItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetModeDetailItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetReleaseItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetDocsItem(New DevExpress.XtraLayout.LayoutControlItem())
@@ -127,7 +127,7 @@ Partial Public NotInheritable Class SetupWizardForm
         CType(Me.GetPathItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetHelpItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetBrowseItem(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetModeItem2(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetDescriptionItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetModeDetailItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetReleaseItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetDocsItem(), System.ComponentModel.ISupportInitialize).BeginInit()
@@ -610,7 +610,7 @@ Partial Public NotInheritable Class SetupWizardForm
         Me.GetRootGroup().CustomizationFormText = ResourceStringResolver.GetString(358645110)
         Me.GetRootGroup().EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
         Me.GetRootGroup().GroupBordersVisible = False
-        Me.GetRootGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetTitleItem(), Me.GetPathItem(), Me.GetHelpItem(), Me.GetBrowseItem(), Me.GetModeItem2(), Me.GetModeDetailItem(), Me.GetReleaseItem(), Me.GetDocsItem(), Me.GetTopSpacer(), Me.GetLicenseItem(), Me.GetLicenseTextItem(), Me.GetLicenseNoteItem(), Me.GetLicenseFooterItem(), Me.GetPrivacyItem(), Me.GetPrivacyNoteItem(), Me.GetSupportItem(), Me.GetSupportNoteItem()})
+        Me.GetRootGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetTitleItem(), Me.GetPathItem(), Me.GetHelpItem(), Me.GetBrowseItem(), Me.GetDescriptionItem(), Me.GetModeDetailItem(), Me.GetReleaseItem(), Me.GetDocsItem(), Me.GetTopSpacer(), Me.GetLicenseItem(), Me.GetLicenseTextItem(), Me.GetLicenseNoteItem(), Me.GetLicenseFooterItem(), Me.GetPrivacyItem(), Me.GetPrivacyNoteItem(), Me.GetSupportItem(), Me.GetSupportNoteItem()})
         Me.GetRootGroup().Location = New System.Drawing.Point(0, 0)
         Me.GetRootGroup().Name = ResourceStringResolver.GetString(358631559)
         Me.GetRootGroup().Size = New System.Drawing.Size(609, 371)
@@ -665,17 +665,17 @@ Partial Public NotInheritable Class SetupWizardForm
         Me.GetBrowseItem().TextToControlDistance = 0
         Me.GetBrowseItem().TextVisible = False
         '
-        'GetModeItem2()
+        'GetDescriptionItem()
         '
-        Me.GetModeItem2().Control = Me.GetDescriptionLabel()
-        Me.GetModeItem2().CustomizationFormText = ResourceStringResolver.GetString(358644872)
-        Me.GetModeItem2().Location = New System.Drawing.Point(0, 95)
-        Me.GetModeItem2().Name = ResourceStringResolver.GetString(358644872)
-        Me.GetModeItem2().Size = New System.Drawing.Size(589, 17)
-        Me.GetModeItem2().Text = ResourceStringResolver.GetString(358644872)
-        Me.GetModeItem2().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetModeItem2().TextToControlDistance = 0
-        Me.GetModeItem2().TextVisible = False
+        Me.GetDescriptionItem().Control = Me.GetDescriptionLabel()
+        Me.GetDescriptionItem().CustomizationFormText = ResourceStringResolver.GetString(358644872)
+        Me.GetDescriptionItem().Location = New System.Drawing.Point(0, 95)
+        Me.GetDescriptionItem().Name = ResourceStringResolver.GetString(358644872)
+        Me.GetDescriptionItem().Size = New System.Drawing.Size(589, 17)
+        Me.GetDescriptionItem().Text = ResourceStringResolver.GetString(358644872)
+        Me.GetDescriptionItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetDescriptionItem().TextToControlDistance = 0
+        Me.GetDescriptionItem().TextVisible = False
         '
         'GetModeDetailItem()
         '
@@ -1173,7 +1173,7 @@ Partial Public NotInheritable Class SetupWizardForm
         CType(Me.GetPathItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetHelpItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetBrowseItem(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetModeItem2(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetDescriptionItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetModeDetailItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetReleaseItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetDocsItem(), System.ComponentModel.ISupportInitialize).EndInit()
