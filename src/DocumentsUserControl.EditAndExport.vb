@@ -117,7 +117,7 @@ Partial Public NotInheritable Class DocumentsUserControl
             Return
         End If
 
-        If (GetRecordView().FocusedColumn.Name = Me.GetRecordColumn6().Name) Or GetRecordView().FocusedColumn Is Me.GetRecordColumn11() Then
+        If (GetRecordView().FocusedColumn.Name = Me.GetDocumentNumberColumn().Name) Or GetRecordView().FocusedColumn Is Me.GetRecordColumn11() Then
             'istruzioni se true
             e.Cancel = False
         End If
@@ -314,7 +314,7 @@ Partial Public NotInheritable Class DocumentsUserControl
 
     Private Sub UpdateDocumentNumber(a As Object, e As CellValueChangedEventArgs)
         ' Only edits in this column rebuild the document number.
-        If e.Column.Name = Me.GetRecordColumn6().Name Then
+        If e.Column.Name = Me.GetDocumentNumberColumn().Name Then
             Dim view As GridView = GetRecordView()
             Dim sDoc As docTes = ViewHelpers.GetFocusedRow(Of docTes)(view)
             SetRecordView(view)

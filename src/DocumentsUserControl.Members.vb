@@ -174,7 +174,7 @@ Partial Class DocumentsUserControl
     Friend Function GetRecordColumn11() As DevExpress.XtraGrid.Columns.GridColumn
         Return RecordColumn11
     End Function
-    Friend Function GetRecordColumn6() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetDocumentNumberColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return RecordColumn6
     End Function
     Friend Function GetRecordGrid() As DevExpress.XtraGrid.GridControl
