@@ -477,10 +477,10 @@ Partial Public NotInheritable Class SetupWizardForm
     Friend Function GetInputRootGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return _rootGroup
     End Function
-    Friend Sub SetRootGroup(value As DevExpress.XtraLayout.LayoutControlGroup)
+    Friend Sub SetInputRootGroup(value As DevExpress.XtraLayout.LayoutControlGroup)
         _rootGroup = value
     End Sub
-    Friend Sub SetRootGroup2(value As DevExpress.XtraLayout.LayoutControlGroup)
+    Friend Sub SetRootGroup(value As DevExpress.XtraLayout.LayoutControlGroup)
         _rootGroup2 = value
     End Sub
     Friend Function GetSecondItem() As DevExpress.XtraLayout.LayoutControlItem
