@@ -16,9 +16,9 @@ Partial Public NotInheritable Class CustomerForm
     ''' </summary>
     Private Sub DeleteFidelityPoint(sender As Object, e As EventArgs)
 
-        Dim wGrid As GridView = GetGridView55()
+        Dim wGrid As GridView = GetLoyaltyPointsView()
         Dim wKey As fidelityPunto = ViewHelpers.GetFocusedRow(Of fidelityPunto)(wGrid)
-        SetGridView55(wGrid)
+        SetLoyaltyPointsView(wGrid)
 
         If wKey Is Nothing Then Return
 
@@ -32,9 +32,9 @@ Partial Public NotInheritable Class CustomerForm
                     ' Takes the row out of the bound collection before deleting it, then reloads
                     ' the collection and recalculates so the grid and the total match the
                     ' database.
-                    GetXpoCollection63().Remove(wKey)
+                    GetLoyaltyPointsCollection().Remove(wKey)
                     wFinding.Delete()
-                    GetXpoCollection63().Reload()
+                    GetLoyaltyPointsCollection().Reload()
                     RecalculatePoints()
                 End If
             Finally
@@ -79,7 +79,7 @@ Partial Public NotInheritable Class CustomerForm
                 ElseIf Me.DataSession.GetType() Is GetType(UnitOfWork) Then
                     CType(Me.DataSession, UnitOfWork).CommitChanges()
                 End If
-                GetContractsSource().Add(wClienteConto)
+                GetAccountsSource().Add(wClienteConto)
                 UpdateBalanceDisplay()
                 ' Reloads after the commit so the customer shows the balance as stored rather than
                 ' the cached values.
@@ -97,15 +97,15 @@ Partial Public NotInheritable Class CustomerForm
     ''' whole batch.
     ''' </summary>
     Private Sub DeleteSelectedAccounts(sender As Object, e As EventArgs)
-        If GetContractView().SelectedRowsCount < 1 Then
+        If GetAccountsView().SelectedRowsCount < 1 Then
             XtraMessageBox.Show("nessun record selezionato", "attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return
         End If
         If XtraMessageBox.Show("Vuoi eliminare i record selezionati?", "cancella", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             ' Runs from the last selection to the first so that rows leaving the view do not shift
             ' the selected handles still to be visited.
-            For u As Integer = GetContractView().SelectedRowsCount - 1 To 0 Step -1
-                CType(GetContractView().GetRow(GetContractView().GetSelectedRows()(u)), clienteConto).Delete()
+            For u As Integer = GetAccountsView().SelectedRowsCount - 1 To 0 Step -1
+                CType(GetAccountsView().GetRow(GetAccountsView().GetSelectedRows()(u)), clienteConto).Delete()
             Next
             AppHelpers.UpdateCustomerBalance(Customer, DataSession)
             If DataSession.GetType() Is GetType(NestedUnitOfWork) Then
@@ -113,7 +113,7 @@ Partial Public NotInheritable Class CustomerForm
             ElseIf DataSession.GetType() Is GetType(UnitOfWork) Then
                 CType(DataSession, UnitOfWork).CommitChanges()
             End If
-            GetContractsSource().Reload()
+            GetAccountsSource().Reload()
             UpdateBalanceDisplay()
             DataSession.Reload(Customer)
         End If
@@ -129,7 +129,7 @@ Partial Public NotInheritable Class CustomerForm
                 ' A non-zero value asks whether to keep, and "No" aborts. Zero asks whether to
                 ' erase the history. A value that CDec cannot convert, such as an empty edit,
                 ' throws and gets the history question.
-                If CDec(GetPhoneEdit().EditValue) <> 0 Then
+                If CDec(GetBalanceEdit().EditValue) <> 0 Then
                     If XtraMessageBox.Show("Vuoi mantenere ?", "attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                         Return
                     End If
@@ -144,8 +144,8 @@ Partial Public NotInheritable Class CustomerForm
 
 
             ' Deletes all entries currently in the source, not only the selected ones.
-            Me.DataSession.Delete(GetContractsSource())
-            Me.DataSession.Save(GetContractsSource())
+            Me.DataSession.Delete(GetAccountsSource())
+            Me.DataSession.Save(GetAccountsSource())
             Customer.sospesoQuick = 0
             Customer.Save()
             If Me.DataSession.GetType() Is GetType(NestedUnitOfWork) Then
@@ -159,8 +159,8 @@ Partial Public NotInheritable Class CustomerForm
     End Sub
 
     Private Sub ShowRibbonPrintPreview2(sender As Object, e As EventArgs)
-        If GetRelationsGrid().IsPrintingAvailable Then
-            GetRelationsGrid().ShowRibbonPrintPreview()
+        If GetAccountsGrid().IsPrintingAvailable Then
+            GetAccountsGrid().ShowRibbonPrintPreview()
         End If
     End Sub
 

@@ -23,9 +23,9 @@ Partial Public NotInheritable Class CustomerForm
     ''' </summary>
     Private Function ValidateCustomer() As Boolean
 
-        If Not GetValidationProvider11.Validate() Then
+        If Not GetValidationProvider.Validate() Then
             XtraMessageBox.Show("Inserimento dati fiscali non completato.", ResourceStringResolver.GetString(358825410), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            GetValidationProvider11.GetInvalidControls()
+            GetValidationProvider.GetInvalidControls()
             Return False
         End If
 
@@ -72,17 +72,17 @@ Partial Public NotInheritable Class CustomerForm
             If cd <> 6 AndAlso cd <> 7 Then
                 XtraMessageBox.Show("Il codice destinatario fatturazione elettronica deve essere di 6 o 7 caratteri.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 TabsGroup.SelectedTabPageIndex = 0
-                GetTaxCodeEdit.Focus()
+                GetRecipientCodeEdit.Focus()
                 Return False
             End If
         End If
 
         ' The old error is cleared first so a corrected date does not keep it. A DBNull value
         ' means no date was entered and passes.
-        GetDateEdit12.ErrorText = String.Empty
-        If GetDateEdit12.EditValue IsNot DBNull.Value AndAlso Not DateFormatter.IsNotAfterToday(CDate(GetDateEdit12.EditValue)) Then
-            GetDateEdit12.Focus()
-            GetDateEdit12.ErrorText = "La data deve essere antecedente o coincidente con la data di sistema"
+        GetLastPurchaseDateEdit.ErrorText = String.Empty
+        If GetLastPurchaseDateEdit.EditValue IsNot DBNull.Value AndAlso Not DateFormatter.IsNotAfterToday(CDate(GetLastPurchaseDateEdit.EditValue)) Then
+            GetLastPurchaseDateEdit.Focus()
+            GetLastPurchaseDateEdit.ErrorText = "La data deve essere antecedente o coincidente con la data di sistema"
             XtraMessageBox.Show("Data ultimo acquisto errata.", ResourceStringResolver.GetString(358825410), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
         End If
@@ -262,7 +262,7 @@ Partial Public NotInheritable Class CustomerForm
             xpcSedi.Criteria = CriteriaOperator.Parse("idCliente=?", Customer)
             xpcSedi.LoadingEnabled = True
             xpcSedi.Reload()
-        ElseIf TabsGroup.SelectedTabPage.Name = GetLayoutGroup22.Name Then
+        ElseIf TabsGroup.SelectedTabPage.Name = GetAffiliationsGroup.Name Then
         End If
     End Sub
 
@@ -445,7 +445,7 @@ Partial Public NotInheritable Class CustomerForm
 
         Using f As New CustomerPickerForm2
             If f.ShowDialog(Me.ParentForm) = System.Windows.Forms.DialogResult.OK Then
-                GetLookUpEdit36.EditValue = f.GetSelectedGuid()
+                GetReferrerLookUp.EditValue = f.GetSelectedGuid()
             End If
         End Using
 
@@ -472,7 +472,7 @@ Partial Public NotInheritable Class CustomerForm
         ' "Totale: 120".
         Dim totAcc As Integer = 0
         Dim totDare As Integer = 0
-        For Each ft As CALTEVEX.COM.dati.fidelityPunto In GetXpoCollection63
+        For Each ft As CALTEVEX.COM.dati.fidelityPunto In GetLoyaltyPointsCollection
             If ft.punti < 0 Then
                 totDare = totDare + ft.punti
             Else
@@ -480,7 +480,7 @@ Partial Public NotInheritable Class CustomerForm
             End If
         Next
 
-        GetLabelControl70.Text = String.Format("A: {0}" & vbNewLine & "{1}" & vbNewLine & "Totale: {2}", totAcc, Abs(totDare), totAcc + totDare)
+        GetPointsSummaryLabel.Text = String.Format("A: {0}" & vbNewLine & "{1}" & vbNewLine & "Totale: {2}", totAcc, Abs(totDare), totAcc + totDare)
 
         Return Nothing
 
@@ -535,8 +535,8 @@ Partial Public NotInheritable Class CustomerForm
                         ' Fetched again through DataSession so the grid collection receives an
                         ' object from its own session.
                         Dim z = DataSession.FindObject(Of dati.fidelityPunto)(CriteriaOperator.Parse("gid=?", oggetto.gid))
-                        GetXpoCollection63.Add(z)
-                        GetXpoCollection63.Reload()
+                        GetLoyaltyPointsCollection.Add(z)
+                        GetLoyaltyPointsCollection.Reload()
 
                         RecalculatePoints()
 

@@ -91,8 +91,8 @@ Partial Public NotInheritable Class CustomerForm
         ' A negative setting leaves the column's existing format; otherwise the digit count is
         ' appended to the format prefix, so a setting of 2 ends the format string with "2".
         If NumeroCifreVisualizzazione >= 0 Then
-            GetGridColumn31.DisplayFormat.FormatType = FormatType.Numeric
-            GetGridColumn31.DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & NumeroCifreVisualizzazione
+            GetDebitColumn.DisplayFormat.FormatType = FormatType.Numeric
+            GetDebitColumn.DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & NumeroCifreVisualizzazione
         End If
 
         ' A null, empty or whitespace-only value hides the expiry column.

@@ -175,67 +175,67 @@ Partial Public NotInheritable Class CustomerForm
     End Function
 
 #Region "Accessors"
-    Friend Function GetXpoCollection15() As DevExpress.Xpo.XPCollection
+    Friend Function GetDocumentsCollection() As DevExpress.Xpo.XPCollection
         Return HistoryCollection
     End Function
 
-    Friend Function GetAddressesSource() As DevExpress.Xpo.XPCollection
+    Friend Function GetServicesSource() As DevExpress.Xpo.XPCollection
         Return AddressesSource
     End Function
 
-    Friend Function GetContractsSource() As DevExpress.Xpo.XPCollection
+    Friend Function GetAccountsSource() As DevExpress.Xpo.XPCollection
         Return LogCollection
     End Function
 
-    Friend Function GetContractView() As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend Function GetAccountsView() As DevExpress.XtraGrid.Views.Grid.GridView
         Return LogView
     End Function
 
-    Friend Function GetContractsLookUpProperties() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetAccountsLookUpProperties() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return StatusRepository
     End Function
 
-    Friend Function GetContractDetailItem() As LayoutControlItem
+    Friend Function GetBalanceItem() As LayoutControlItem
         Return LogDetailItem
     End Function
 
-    Friend Function GetRootGroup() As LayoutControlGroup
+    Friend Function GetAccountsGroup() As LayoutControlGroup
         Return SummaryGroup
     End Function
 
-    Friend Function GetXpoCollection63() As DevExpress.Xpo.XPCollection
+    Friend Function GetLoyaltyPointsCollection() As DevExpress.Xpo.XPCollection
         Return PaymentsCollection2
     End Function
 
-    Friend Function GetGridView55() As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend Function GetLoyaltyPointsView() As DevExpress.XtraGrid.Views.Grid.GridView
         Return PaymentsView
     End Function
 
-    Friend Sub SetGridView55(ByVal value As DevExpress.XtraGrid.Views.Grid.GridView)
+    Friend Sub SetLoyaltyPointsView(ByVal value As DevExpress.XtraGrid.Views.Grid.GridView)
         PaymentsView = value
     End Sub
 
-    Friend Function GetLabelControl70() As DevExpress.XtraEditors.LabelControl
+    Friend Function GetPointsSummaryLabel() As DevExpress.XtraEditors.LabelControl
         Return HeaderLabel
     End Function
 
-    Friend Function GetXpoCollection38() As DevExpress.Xpo.XPCollection
+    Friend Function GetContractsCollection() As DevExpress.Xpo.XPCollection
         Return CurrencyCollection
     End Function
 
-    Friend Function GetLayoutGroup40() As LayoutControlGroup
+    Friend Function GetAffiliatesGroup() As LayoutControlGroup
         Return AffiliatesGroup
     End Function
 
-    Friend Function GetGridControl41() As DevExpress.XtraGrid.GridControl
+    Friend Function GetAffiliatesGrid() As DevExpress.XtraGrid.GridControl
         Return AffiliatesGrid
     End Function
 
-    Friend Function GetRelationsGrid() As DevExpress.XtraGrid.GridControl
+    Friend Function GetAccountsGrid() As DevExpress.XtraGrid.GridControl
         Return LogGrid
     End Function
 
-    Friend Function GetLayoutGroup22() As LayoutControlGroup
+    Friend Function GetAffiliationsGroup() As LayoutControlGroup
         Return NotesGroup
     End Function
 
@@ -251,15 +251,15 @@ Partial Public NotInheritable Class CustomerForm
         Return EndDateEdit
     End Function
 
-    Friend Function GetLockedControl() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetCustomerCodeEdit() As DevExpress.XtraEditors.TextEdit
         Return CodeEdit
     End Function
 
-    Friend Function GetLookUpEdit8() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetCustomerTypeLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return StatusLookUp
     End Function
 
-    Friend Function GetLookUpEdit36() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetReferrerLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return RegionLookUp
     End Function
 
@@ -267,23 +267,23 @@ Partial Public NotInheritable Class CustomerForm
         Return _pnl_corpo
     End Function
 
-    Friend Function GetValidationProvider11() As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider
+    Friend Function GetValidationProvider() As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider
         Return ValidationProvider
     End Function
 
-    Friend Function GetTaxCodeEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetRecipientCodeEdit() As DevExpress.XtraEditors.TextEdit
         Return TaxCodeEdit
     End Function
 
-    Friend Function GetDateEdit12() As DevExpress.XtraEditors.DateEdit
+    Friend Function GetLastPurchaseDateEdit() As DevExpress.XtraEditors.DateEdit
         Return ExpiryDateEdit
     End Function
 
-    Friend Function GetGridColumn31() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetDebitColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return LogUserColumn
     End Function
 
-    Friend Function GetPhoneEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetBalanceEdit() As DevExpress.XtraEditors.TextEdit
         Return InternalCodeEdit
     End Function
 #End Region

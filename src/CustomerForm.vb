@@ -120,51 +120,51 @@ Partial Public NotInheritable Class CustomerForm
         PaymentsCollection().Reload()
         InvoicesCollection().Session = DataSession
         InvoicesCollection().Reload()
-        GetXpoCollection15().Session = DataSession
+        GetDocumentsCollection().Session = DataSession
 
         ' The row count is capped at GetMaxRecords and loaded asynchronously, so the constructor
         ' does not wait for this list.
-        GetXpoCollection15().Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358751419), Customer)
-        GetXpoCollection15().TopReturnedObjects = AppHelpers.GetMaxRecords()
-        GetXpoCollection15().LoadAsync()
+        GetDocumentsCollection().Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358751419), Customer)
+        GetDocumentsCollection().TopReturnedObjects = AppHelpers.GetMaxRecords()
+        GetDocumentsCollection().LoadAsync()
 
-        GetAddressesSource().Session = DataSession
-        GetAddressesSource().Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358824008), Customer)
-        GetAddressesSource().Reload()
-        ' When startup sync is off, the root group and contract detail are hidden and contracts
+        GetServicesSource().Session = DataSession
+        GetServicesSource().Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358824008), Customer)
+        GetServicesSource().Reload()
+        ' When startup sync is off, the accounts tab and the balance are hidden and account entries
         ' are never queried. UpdateBalanceDisplay then does not run either.
         If Not AppHelpers.GetSyncOnStartup() Then
-            GetRootGroup().Visibility = LayoutVisibility.Never
-            GetContractDetailItem().Visibility = LayoutVisibility.Never
+            GetAccountsGroup().Visibility = LayoutVisibility.Never
+            GetBalanceItem().Visibility = LayoutVisibility.Never
         Else
-            GetContractsSource().Session = cliente.Session
-            ' The contract criteria reuses the address criteria string, with the customer as its
+            GetAccountsSource().Session = cliente.Session
+            ' The account criteria reuses the services criteria string, with the customer as its
             ' parameter.
-            GetContractsSource().Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358824008), cliente)
-            GetContractsSource().LoadingEnabled = True
-            GetContractsSource().Reload()
+            GetAccountsSource().Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358824008), cliente)
+            GetAccountsSource().LoadingEnabled = True
+            GetAccountsSource().Reload()
             ' The lookup is bound only after the collection has a session and criteria, so its
             ' first load is already filtered.
-            GetContractsLookUpProperties().DataSource = GetContractsSource()
+            GetAccountsLookUpProperties().DataSource = GetAccountsSource()
             UpdateBalanceDisplay()
         End If
-        GetXpoCollection63().Session = DataSession
-        GetXpoCollection63().Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358824008), Customer)
-        GetXpoCollection63().LoadAsync(RecalculatePoints())
+        GetLoyaltyPointsCollection().Session = DataSession
+        GetLoyaltyPointsCollection().Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358824008), Customer)
+        GetLoyaltyPointsCollection().LoadAsync(RecalculatePoints())
 
-        GetXpoCollection38().Session = DataSession
+        GetContractsCollection().Session = DataSession
         ' Unlike the other criteria, this one is parameterised with the customer's gid, not the
         ' customer object.
-        GetXpoCollection38().Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358819768), Customer.gid)
-        GetXpoCollection38().Reload()
+        GetContractsCollection().Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358819768), Customer.gid)
+        GetContractsCollection().Reload()
 
 
         ' The affiliates panel is shown only when the setting is on. The grid is then bound
         ' straight to the customer's affiliati list, so grid edits act on that list.
         If Not AffiliateCommissions.ReadBoolSetting() Then
-            GetLayoutGroup40().Visibility = LayoutVisibility.Never
+            GetAffiliatesGroup().Visibility = LayoutVisibility.Never
         Else
-            GetGridControl41().DataSource = Customer.affiliati
+            GetAffiliatesGrid().DataSource = Customer.affiliati
 
 
             ReloadFilteredData()
@@ -173,7 +173,7 @@ Partial Public NotInheritable Class CustomerForm
         ' The customer is added last, after every related collection has its session and criteria.
         MainCollection().Add(cliente)
         ' This control is always disabled, for new and existing customers alike.
-        GetLockedControl().Enabled = False
+        GetCustomerCodeEdit().Enabled = False
 
 
         TabsGroup().SelectedTabPageIndex = 0
@@ -213,10 +213,10 @@ Partial Public NotInheritable Class CustomerForm
                 ' A default category is applied only when one is configured. Any exception here is
                 ' swallowed, so the type stays unset and the form still opens.
                 If AppHelpers.GetDefaultCategoryId() <> Guid.Empty Then
-                    GetLookUpEdit8().EditValue = AppHelpers.GetDefaultCategoryId()
+                    GetCustomerTypeLookUp().EditValue = AppHelpers.GetDefaultCategoryId()
                     ' The lookup value and the customer's type are set together, so the editor and
                     ' the bound object agree before any user edit.
-                    Customer.idTipoCliente = DataSession.GetObjectByKey(Of tipoCliente)(GetLookUpEdit8().EditValue)
+                    Customer.idTipoCliente = DataSession.GetObjectByKey(Of tipoCliente)(GetCustomerTypeLookUp().EditValue)
                 End If
             Catch
             End Try
