@@ -105,7 +105,7 @@ Partial Public NotInheritable Class ArticleEditForm
             CancelButton().Enabled = False
 
             If LabelCatalog.LoadFlag() AndAlso Not LabelCatalog.CanUseAlternateCache(Startup.GetCurrentOperator().GetPermissions()) Then
-                GetFilterPanel().GetActionButton().Enabled = False
+                GetHeaderBar().GetActionButton().Enabled = False
                 DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358794495), ResourceStringResolver.GetString(358760248), MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
@@ -135,7 +135,7 @@ Partial Public NotInheritable Class ArticleEditForm
             GetArticleCodeEdit().Enabled = False
 
             If LabelCatalog.LoadFlag() AndAlso Not LabelCatalog.CanUseAlternateCache(Startup.GetCurrentOperator().GetPermissions()) Then
-                GetFilterPanel().GetActionButton().Enabled = False
+                GetHeaderBar().GetActionButton().Enabled = False
                 DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358794495), ResourceStringResolver.GetString(358760248), MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 

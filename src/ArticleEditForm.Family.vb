@@ -356,7 +356,7 @@ Partial Public NotInheritable Class ArticleEditForm
         _isDirty = True
         ArticleStock.RemoveStockMovement(art, CDec(quantity), ResourceStringResolver.GetString(358817317))
         ArticleStock.ApplyStockMovement(art.articoloSingolo, art.pzPerConfezione * CDec(quantity), True, ResourceStringResolver.GetString(358817394))
-        GetFilterPanel.RefreshButton.PerformClick()
+        GetHeaderBar.RefreshButton.PerformClick()
     End Sub
 
     Private Sub OnSingleArticleButtonPressed(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)

@@ -288,7 +288,7 @@ Partial Class ArticleEditForm
     Friend Function GetArticleMovements() As DevExpress.Xpo.XPCollection
         Return _articleMovements
     End Function
-    Friend Function GetFilterPanel() As HeaderBar
+    Friend Function GetHeaderBar() As HeaderBar
         Return _pnl_corpo
     End Function
     Friend Function GetDataLayout() As DevExpress.XtraDataLayout.DataLayoutControl

@@ -152,7 +152,7 @@ Public NotInheritable Class ContractsPanel
                 Dim cli As cliente = sess.GetObjectByKey(Of cliente)(ctr.gidCliente)
                 If cli IsNot Nothing Then
                     Using f As New CustomerForm(cli, Nothing)
-                        f.GetFilterPanel().GetPanelControl().Enabled = False
+                        f.GetHeaderBar().GetPanelControl().Enabled = False
                         f.ShowDialog(Me.ParentForm)
                     End Using
                 End If

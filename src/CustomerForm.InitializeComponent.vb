@@ -263,7 +263,7 @@ Partial Public NotInheritable Class CustomerForm
         Return RegionLookUp
     End Function
 
-    Friend Function GetFilterPanel() As HeaderBar
+    Friend Function GetHeaderBar() As HeaderBar
         Return _pnl_corpo
     End Function
 

@@ -231,7 +231,7 @@ Partial Public NotInheritable Class CustomerForm
         ' user's roles may skip validation.
         If LabelCatalog.LoadFlag() AndAlso Not LabelCatalog.CanSkipValidation(Startup.GetCurrentOperator().GetPermissions()) Then
 
-            GetFilterPanel().GetActionButton().Enabled = False
+            GetHeaderBar().GetActionButton().Enabled = False
         End If
 
         Try
