@@ -124,71 +124,71 @@ Partial Public NotInheritable Class ColumnSetupForm
         Return _gridControl
     End Function
 
-    Friend Function GetImageCombo1() As ImageComboBoxEdit
+    Friend Function GetSalePriceModeCombo() As ImageComboBoxEdit
         Return ImageCombo1
     End Function
 
-    Friend Function GetImageCombo2() As ImageComboBoxEdit
+    Friend Function GetPurchasePriceModeCombo() As ImageComboBoxEdit
         Return ImageCombo2
     End Function
 
-    Friend Function GetImageCombo3() As ImageComboBoxEdit
+    Friend Function GetWebPriceModeCombo() As ImageComboBoxEdit
         Return _imageComboThird
     End Function
 
-    Friend Function GetSpin1() As SpinEdit
+    Friend Function GetPurchasePriceSpinEdit() As SpinEdit
         Return Spin1
     End Function
 
-    Friend Function GetSpin2() As SpinEdit
+    Friend Function GetSalePriceSpinEdit() As SpinEdit
         Return Spin2
     End Function
 
-    Friend Function GetSpin3() As SpinEdit
+    Friend Function GetWebPriceSpinEdit() As SpinEdit
         Return _spinThird
     End Function
 
-    Friend Function GetCheck3() As CheckEdit
+    Friend Function GetPurchasePriceVatCheckBox() As CheckEdit
         Return _checkFirst
     End Function
 
-    Friend Function GetCheck4() As CheckEdit
+    Friend Function GetSalePriceVatCheckBox() As CheckEdit
         Return _checkSecond
     End Function
 
-    Friend Function GetCheck5() As CheckEdit
+    Friend Function GetWebPriceVatCheckBox() As CheckEdit
         Return _checkThird
     End Function
 
-    Friend Function GetCombo1() As ComboBoxEdit
+    Friend Function GetSalePriceRoundingComboBox() As ComboBoxEdit
         Return Combo1
     End Function
 
-    Friend Function GetCombo2() As ComboBoxEdit
+    Friend Function GetWebPriceRoundingComboBox() As ComboBoxEdit
         Return _comboSecond
     End Function
 
-    Friend Function GetLookUp() As LookUpEdit
+    Friend Function GetVatCodeLookUp() As LookUpEdit
         Return _lookUpFirst
     End Function
 
-    Friend Function GetRadioGroup() As RadioGroup
+    Friend Function GetPriceTypeRadioGroup() As RadioGroup
         Return _radioGroupFirst
     End Function
 
-    Friend Function GetSortComboBox() As ComboBoxEdit
+    Friend Function GetVatRoundingComboBox() As ComboBoxEdit
         Return comboThird
     End Function
 
-    Friend Function GetCategoryLookUp() As LookUpEdit
+    Friend Function GetDepartmentLookUp() As LookUpEdit
         Return categoryLookUp
     End Function
 
-    Friend Function GetEnableCheckBox() As CheckEdit
+    Friend Function GetOutOfAssortmentCheckBox() As CheckEdit
         Return checkSeventh
     End Function
 
-    Friend Function GetCustomerLookUp() As LookUpEdit
+    Friend Function GetSeasonLookUp() As LookUpEdit
         Return customerLookUp
     End Function
 

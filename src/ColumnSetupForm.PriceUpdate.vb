@@ -52,65 +52,65 @@ Partial Public NotInheritable Class ColumnSetupForm
                 ' fixed amount, and the checkbox decides whether it is taken as the VAT-inclusive
                 ' or the net figure. Cases 2 and 4 apply the percentage to the purchase price or
                 ' to the current list price.
-                If CShort(Me.GetImageCombo2().EditValue) > 0 Then
-                    Select Case CInt(Me.GetImageCombo2().EditValue)
+                If CShort(Me.GetPurchasePriceModeCombo().EditValue) > 0 Then
+                    Select Case CInt(Me.GetPurchasePriceModeCombo().EditValue)
                         Case 1
-                            __descr = String.Format(ResourceStringResolver.GetString(358896156), Me.GetSpin1().EditValue)
+                            __descr = String.Format(ResourceStringResolver.GetString(358896156), Me.GetPurchasePriceSpinEdit().EditValue)
 
-                            If Me.GetCheck3().Checked = True Then
+                            If Me.GetPurchasePriceVatCheckBox().Checked = True Then
                                 __descr = __descr + ResourceStringResolver.GetString(358896208)
-                                __prezzoLVI = CDec(Me.GetSpin1().EditValue)
+                                __prezzoLVI = CDec(Me.GetPurchasePriceSpinEdit().EditValue)
                                 __prezzoLV = ViewHelpers.SumAmountsCurrency(__prezzoLVI, __iva)
                             Else
-                                __prezzoLV = CDec(Me.GetSpin1().EditValue)
+                                __prezzoLV = CDec(Me.GetPurchasePriceSpinEdit().EditValue)
                                 __prezzoLVI = ViewHelpers.SumAmounts(__prezzoLV, __iva)
                                 DateFormatter.AddVat(__prezzoLV, __iva)
                                 __descr = __descr + ResourceStringResolver.GetString(358896195)
                             End If
 
                         Case 2
-                            __descr = String.Format(ResourceStringResolver.GetString(358896050), Me.GetSpin1().EditValue, ResourceStringResolver.GetString(358635765))
-                            __prezzoLV = DateFormatter.ApplyPercentage(__articolo.prezzoAcquisto, CDec(Me.GetSpin1().EditValue))
+                            __descr = String.Format(ResourceStringResolver.GetString(358896050), Me.GetPurchasePriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
+                            __prezzoLV = DateFormatter.ApplyPercentage(__articolo.prezzoAcquisto, CDec(Me.GetPurchasePriceSpinEdit().EditValue))
                             __prezzoLVI = DateFormatter.AddVat(__prezzoLV, __iva)
 
                         Case 4
-                            __descr = String.Format(ResourceStringResolver.GetString(358896125), Me.GetSpin1().EditValue, ResourceStringResolver.GetString(358635765))
-                            __prezzoLV = DateFormatter.ApplyPercentage(__articolo.listinoVendita, CDec(Me.GetSpin1().EditValue))
+                            __descr = String.Format(ResourceStringResolver.GetString(358896125), Me.GetPurchasePriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
+                            __prezzoLV = DateFormatter.ApplyPercentage(__articolo.listinoVendita, CDec(Me.GetPurchasePriceSpinEdit().EditValue))
                             __prezzoLVI = DateFormatter.AddVat(__prezzoLV, __iva)
 
                     End Select
                 End If
 
-                If CShort(Me.GetImageCombo1().EditValue) > 0 Then
-                    Select Case CInt(Me.GetImageCombo1().EditValue)
+                If CShort(Me.GetSalePriceModeCombo().EditValue) > 0 Then
+                    Select Case CInt(Me.GetSalePriceModeCombo().EditValue)
                         Case 1
-                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358895916), Me.GetSpin2().EditValue)
+                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358895916), Me.GetSalePriceSpinEdit().EditValue)
 
-                            If Me.GetCheck4().Checked = True Then
+                            If Me.GetSalePriceVatCheckBox().Checked = True Then
                                 __descr = __descr + ResourceStringResolver.GetString(358896208)
-                                __prezzoNVI = CDec(Me.GetSpin2().EditValue)
+                                __prezzoNVI = CDec(Me.GetSalePriceSpinEdit().EditValue)
                                 __prezzoNV = DateFormatter.RemoveVat(__prezzoNVI, __iva)
                             Else
-                                __prezzoNV = CDec(Me.GetSpin2().EditValue)
+                                __prezzoNV = CDec(Me.GetSalePriceSpinEdit().EditValue)
                                 __prezzoNVI = DateFormatter.AddVat(__prezzoNV, __iva)
                                 __descr = __descr + ResourceStringResolver.GetString(358896195)
                             End If
 
                         Case 2
-                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358895971), Me.GetSpin2().EditValue, ResourceStringResolver.GetString(358635765))
-                            __prezzoNVI = DateFormatter.ApplyPercentage(__articolo.listinoVenditaIvato, CDec(Me.GetSpin2().EditValue))
+                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358895971), Me.GetSalePriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
+                            __prezzoNVI = DateFormatter.ApplyPercentage(__articolo.listinoVenditaIvato, CDec(Me.GetSalePriceSpinEdit().EditValue))
                             __prezzoNV = DateFormatter.RemoveVat(__prezzoNVI, __iva)
 
                         Case 3
-                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358895789), Me.GetSpin2().EditValue, ResourceStringResolver.GetString(358635765))
+                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358895789), Me.GetSalePriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
                             ' This reads the list price computed earlier in this same pass, so the
                             ' list price block must stay above this one. When no list price was
                             ' requested, the sentinel fails the test and the article's purchase
                             ' price with VAT is used instead.
                             If __prezzoLV > 0 Then
-                                __prezzoNVI = DateFormatter.ApplyPercentage(__prezzoLVI, CDec(Me.GetSpin2().EditValue))
+                                __prezzoNVI = DateFormatter.ApplyPercentage(__prezzoLVI, CDec(Me.GetSalePriceSpinEdit().EditValue))
                             Else
-                                __prezzoNVI = DateFormatter.ApplyPercentage(__articolo.prezzoAcquistoIvato, CDec(Me.GetSpin2().EditValue))
+                                __prezzoNVI = DateFormatter.ApplyPercentage(__articolo.prezzoAcquistoIvato, CDec(Me.GetSalePriceSpinEdit().EditValue))
                             End If
                             __prezzoNV = DateFormatter.RemoveVat(__prezzoNVI, __iva)
                     End Select
@@ -120,51 +120,51 @@ Partial Public NotInheritable Class ColumnSetupForm
                     ' lands on the rounding step. Index 0 means no rounding. Any other index is
                     ' cast straight to PriceMath.RoundingMode, so the combo items must stay in the
                     ' enum's order.
-                    If Me.GetCombo1().SelectedIndex > 0 Then
-                        __descr = __descr + String.Format(ResourceStringResolver.GetString(358895835), CType(Me.GetCombo1().SelectedIndex, PriceMath.RoundingMode), ResourceStringResolver.GetString(358635765))
-                        __prezzoNVI = PriceMath.RoundToStep(__prezzoNVI, CType(Me.GetCombo1().SelectedIndex, PriceMath.RoundingMode))
+                    If Me.GetSalePriceRoundingComboBox().SelectedIndex > 0 Then
+                        __descr = __descr + String.Format(ResourceStringResolver.GetString(358895835), CType(Me.GetSalePriceRoundingComboBox().SelectedIndex, PriceMath.RoundingMode), ResourceStringResolver.GetString(358635765))
+                        __prezzoNVI = PriceMath.RoundToStep(__prezzoNVI, CType(Me.GetSalePriceRoundingComboBox().SelectedIndex, PriceMath.RoundingMode))
                         __prezzoNV = DateFormatter.RemoveVat(__prezzoNVI, __iva)
                     End If
                 End If
 
-                If CShort(Me.GetImageCombo3().EditValue) > 0 Then
-                    Select Case CInt(Me.GetImageCombo3().EditValue)
+                If CShort(Me.GetWebPriceModeCombo().EditValue) > 0 Then
+                    Select Case CInt(Me.GetWebPriceModeCombo().EditValue)
                         Case 1
-                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358895635), Me.GetSpin3().EditValue)
+                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358895635), Me.GetWebPriceSpinEdit().EditValue)
 
-                            If Me.GetCheck5().Checked = True Then
+                            If Me.GetWebPriceVatCheckBox().Checked = True Then
                                 __descr = __descr + ResourceStringResolver.GetString(358896208)
-                                __prezzoCVI = CDec(Me.GetSpin3().EditValue)
+                                __prezzoCVI = CDec(Me.GetWebPriceSpinEdit().EditValue)
                                 __prezzoCV = DateFormatter.RemoveVat(__prezzoCVI, __iva)
                             Else
                                 __descr = __descr + ResourceStringResolver.GetString(358896195)
-                                __prezzoCV = CDec(Me.GetSpin3().EditValue)
+                                __prezzoCV = CDec(Me.GetWebPriceSpinEdit().EditValue)
                                 __prezzoCVI = DateFormatter.AddVat(__prezzoCV, __iva)
                             End If
 
                         Case 2
-                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358895722), Me.GetSpin3().EditValue, ResourceStringResolver.GetString(358635765))
-                            __prezzoCVI = DateFormatter.ApplyPercentage(__articolo.listinoWebIvato, CDec(Me.GetSpin3().EditValue))
+                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358895722), Me.GetWebPriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
+                            __prezzoCVI = DateFormatter.ApplyPercentage(__articolo.listinoWebIvato, CDec(Me.GetWebPriceSpinEdit().EditValue))
                             __prezzoCV = DateFormatter.RemoveVat(__prezzoCVI, __iva)
 
                         Case 3
-                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358899624), Me.GetSpin3().EditValue, ResourceStringResolver.GetString(358635765))
+                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358899624), Me.GetWebPriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
                             If __prezzoLV > 0 Then
-                                __prezzoCVI = DateFormatter.ApplyPercentage(__prezzoLVI, CDec(Me.GetSpin3().EditValue))
+                                __prezzoCVI = DateFormatter.ApplyPercentage(__prezzoLVI, CDec(Me.GetWebPriceSpinEdit().EditValue))
                             Else
-                                __prezzoCVI = DateFormatter.ApplyPercentage(__articolo.prezzoAcquistoIvato, CDec(Me.GetSpin3().EditValue))
+                                __prezzoCVI = DateFormatter.ApplyPercentage(__articolo.prezzoAcquistoIvato, CDec(Me.GetWebPriceSpinEdit().EditValue))
                             End If
                             __prezzoCV = DateFormatter.RemoveVat(__prezzoCVI, __iva)
 
                         Case 4
-                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358899624), Me.GetSpin3().EditValue, ResourceStringResolver.GetString(358635765))
+                            __descr = __descr + String.Format(ResourceStringResolver.GetString(358899624), Me.GetWebPriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
                             ' This reads the new-list price computed just above, so the new-list
                             ' block must run before the web block. Otherwise it falls back to the
                             ' article's stored list price with VAT.
                             If __prezzoNV > 0 Then
-                                __prezzoCVI = DateFormatter.ApplyPercentage(__prezzoNVI, CDec(Me.GetSpin3().EditValue))
+                                __prezzoCVI = DateFormatter.ApplyPercentage(__prezzoNVI, CDec(Me.GetWebPriceSpinEdit().EditValue))
                             Else
-                                __prezzoCVI = DateFormatter.ApplyPercentage(__articolo.listinoVenditaIvato, CDec(Me.GetSpin3().EditValue))
+                                __prezzoCVI = DateFormatter.ApplyPercentage(__articolo.listinoVenditaIvato, CDec(Me.GetWebPriceSpinEdit().EditValue))
                             End If
                             __prezzoCV = DateFormatter.RemoveVat(__prezzoCVI, __iva)
 
@@ -172,8 +172,8 @@ Partial Public NotInheritable Class ColumnSetupForm
 
                     ' Same rule as for the new-list price: round the gross, then derive the net
                     ' from it. The combo order must match PriceMath.RoundingMode.
-                    If Me.GetCombo2().SelectedIndex > 0 Then
-                        __prezzoCVI = PriceMath.RoundToStep(__prezzoCVI, CType(Me.GetCombo2().SelectedIndex, PriceMath.RoundingMode))
+                    If Me.GetWebPriceRoundingComboBox().SelectedIndex > 0 Then
+                        __prezzoCVI = PriceMath.RoundToStep(__prezzoCVI, CType(Me.GetWebPriceRoundingComboBox().SelectedIndex, PriceMath.RoundingMode))
                         __prezzoCV = DateFormatter.RemoveVat(__prezzoCVI, __iva)
                     End If
                 End If
@@ -215,7 +215,7 @@ Partial Public NotInheritable Class ColumnSetupForm
         If __lista.Count > 0 Then
             ' These flags tell the preview which of the three price groups the user asked to
             ' change.
-            Using __dlg As New MassEditPreviewForm(__lista, Me.GetImageCombo2().EditValue > 0, Me.GetImageCombo1().EditValue > 0, Me.GetImageCombo3().EditValue > 0)
+            Using __dlg As New MassEditPreviewForm(__lista, Me.GetPurchasePriceModeCombo().EditValue > 0, Me.GetSalePriceModeCombo().EditValue > 0, Me.GetWebPriceModeCombo().EditValue > 0)
 
                 ' __descr is rebuilt for each article but only from control values, so the text
                 ' left by the last processed article describes the whole run.
@@ -241,9 +241,9 @@ Partial Public NotInheritable Class ColumnSetupForm
 
     Private Sub ApplySelectedUpdate(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' A VAT code is required. Without one the lookup gets focus back and nothing is changed.
-        If Me.GetLookUp().EditValue Is Nothing Then
+        If Me.GetVatCodeLookUp().EditValue Is Nothing Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358899446), ResourceStringResolver.GetString(358720189), MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Me.GetLookUp().Focus()
+            Me.GetVatCodeLookUp().Focus()
             Exit Sub
         End If
 
@@ -253,7 +253,7 @@ Partial Public NotInheritable Class ColumnSetupForm
 
         ' The combo index is cast directly to PriceMath.RoundingMode, so the item order must match
         ' the enum.
-        Dim __cont As Integer = ArticleBatchOperations.ApplyVatCode(Me._articles, CType(Me.GetLookUp().EditValue, Guid), Me.GetRadioGroup().EditValue.ToString, CType(Me.GetSortComboBox().SelectedIndex, PriceMath.RoundingMode))
+        Dim __cont As Integer = ArticleBatchOperations.ApplyVatCode(Me._articles, CType(Me.GetVatCodeLookUp().EditValue, Guid), Me.GetPriceTypeRadioGroup().EditValue.ToString, CType(Me.GetVatRoundingComboBox().SelectedIndex, PriceMath.RoundingMode))
 
         If XtraMessageBox.Show(ResourceStringResolver.GetString(358899200), ResourceStringResolver.GetString(358899283), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             If __cont > 0 Then
@@ -269,7 +269,7 @@ Partial Public NotInheritable Class ColumnSetupForm
     Private Sub UpdateControlEnabledState(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The rounding combo is enabled for every radio choice except the one compared here. The
         ' comparison is done on the value as text.
-        Me.GetSortComboBox().Enabled = Not Me.GetRadioGroup().EditValue.ToString = ResourceStringResolver.GetString(358647653)
+        Me.GetVatRoundingComboBox().Enabled = Not Me.GetPriceTypeRadioGroup().EditValue.ToString = ResourceStringResolver.GetString(358647653)
     End Sub
 
     Private Sub RemoveSelectedItem(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -277,14 +277,14 @@ Partial Public NotInheritable Class ColumnSetupForm
             Exit Sub
         End If
 
-        If Me.GetCategoryLookUp().EditValue Is Nothing Then
+        If Me.GetDepartmentLookUp().EditValue Is Nothing Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358899088), ResourceStringResolver.GetString(358899157), MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Me.GetCategoryLookUp().Focus()
+            Me.GetDepartmentLookUp().Focus()
             Exit Sub
         End If
 
         ' This runs only after the user confirmed and a department was chosen.
-        Dim __cont As Integer = ArticleBatchOperations.AssignDepartment(Me._articles, CType(Me.GetCategoryLookUp().EditValue, Guid))
+        Dim __cont As Integer = ArticleBatchOperations.AssignDepartment(Me._articles, CType(Me.GetDepartmentLookUp().EditValue, Guid))
 
         If XtraMessageBox.Show(ResourceStringResolver.GetString(358899200), ResourceStringResolver.GetString(358899283), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             If __cont > 0 Then
@@ -303,7 +303,7 @@ Partial Public NotInheritable Class ColumnSetupForm
         End If
 
         ' The checkbox state is applied to every article, whether checked or not.
-        Dim __cont As Integer = ArticleBatchOperations.SetOutOfAssortment(Me._articles, Me.GetEnableCheckBox().Checked)
+        Dim __cont As Integer = ArticleBatchOperations.SetOutOfAssortment(Me._articles, Me.GetOutOfAssortmentCheckBox().Checked)
 
         If XtraMessageBox.Show(ResourceStringResolver.GetString(358899200), ResourceStringResolver.GetString(358899283), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             If __cont > 0 Then
@@ -318,7 +318,7 @@ Partial Public NotInheritable Class ColumnSetupForm
     Private Sub DeleteByGuid(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' An empty season is allowed once the user confirms it. CType(Nothing, Guid) then yields
         ' Guid.Empty, which is what AssignSeason receives.
-        If Me.GetCustomerLookUp().EditValue Is Nothing Then
+        If Me.GetSeasonLookUp().EditValue Is Nothing Then
             If XtraMessageBox.Show(ResourceStringResolver.GetString(358898949), ResourceStringResolver.GetString(358899011), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
                 Exit Sub
             End If
@@ -329,7 +329,7 @@ Partial Public NotInheritable Class ColumnSetupForm
             Exit Sub
         End If
 
-        Dim __cont As Integer = ArticleBatchOperations.AssignSeason(Me._articles, CType(Me.GetCustomerLookUp().EditValue, Guid))
+        Dim __cont As Integer = ArticleBatchOperations.AssignSeason(Me._articles, CType(Me.GetSeasonLookUp().EditValue, Guid))
 
         If XtraMessageBox.Show(ResourceStringResolver.GetString(358899200), ResourceStringResolver.GetString(358899283), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             If __cont > 0 Then
