@@ -181,7 +181,7 @@ Partial Public NotInheritable Class ArticleWebEditor
     Private Sub OnSeasonNewValue(sender As Object, e As DevExpress.XtraEditors.Controls.ProcessNewValueEventArgs)
 
         If e.DisplayValue.ToString = String.Empty Then
-            Me.GetLookUpEdit01.EditValue = Nothing
+            Me.GetSeasonLookup.EditValue = Nothing
             Exit Sub
         End If
         If DevExpress.XtraEditors.XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358853833), e.DisplayValue.ToString),
@@ -197,7 +197,7 @@ Partial Public NotInheritable Class ArticleWebEditor
                         Merc.Save()
                         Me.GetXPCollection01.Add(Merc)
                         Me.GetXPCollection01.Reload()
-                        Me.GetLookUpEdit01.Text = Merc.descrizione
+                        Me.GetSeasonLookup.Text = Merc.descrizione
                         _family.stagione = Merc
                     Catch ex As Exception
                         Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358853739),
@@ -337,13 +337,13 @@ Partial Public NotInheritable Class ArticleWebEditor
     End Sub
 
     Private Sub OnWebPriceVatLeave(sender As Object, e As System.EventArgs)
-        If Me.GetTextEdit13.Text = String.Empty Then
+        If Me.GetWebPriceVatEdit.Text = String.Empty Then
             Exit Sub
         Else
             Try
                 ' The web price follows the same rules as the list price: empty or zero input is
                 ' skipped, and text that fails to parse is reported by the block below.
-                If CType(Me.GetTextEdit13.Text, Decimal) = 0 Then
+                If CType(Me.GetWebPriceVatEdit.Text, Decimal) = 0 Then
                     Exit Sub
                 End If
             Catch ex As Exception
@@ -358,8 +358,8 @@ Partial Public NotInheritable Class ArticleWebEditor
             If Iva Is Nothing Then
                 Exit Sub
             End If
-            Me.GetTextEdit12.Text = ViewHelpers.SumAmounts(Decimal.Parse(Me.GetTextEdit13.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-            _family.listinoWebIvato = ViewHelpers.SumAmounts(Decimal.Parse(Me.GetTextEdit13.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
+            Me.GetWebPriceEdit.Text = ViewHelpers.SumAmounts(Decimal.Parse(Me.GetWebPriceVatEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+            _family.listinoWebIvato = ViewHelpers.SumAmounts(Decimal.Parse(Me.GetWebPriceVatEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
         Catch ex As Exception
             Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358853537),
                                         ex,
@@ -373,7 +373,7 @@ Partial Public NotInheritable Class ArticleWebEditor
     End Sub
 
     Private Sub OnWebPriceLeave(sender As Object, e As System.EventArgs)
-        If Me.GetTextEdit12.Text = String.Empty Then
+        If Me.GetWebPriceEdit.Text = String.Empty Then
             Exit Sub
         End If
         Try
@@ -381,9 +381,9 @@ Partial Public NotInheritable Class ArticleWebEditor
             If Iva Is Nothing Then
                 Exit Sub
             End If
-            Me.GetTextEdit13.Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.GetTextEdit12.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-            Me.GetTextEdit13.EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.GetTextEdit12.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
-            _family.listinoWeb = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.GetTextEdit12.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
+            Me.GetWebPriceVatEdit.Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.GetWebPriceEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+            Me.GetWebPriceVatEdit.EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.GetWebPriceEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
+            _family.listinoWeb = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.GetWebPriceEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
         Catch ex As Exception
             Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358815658),
                                         ex,
@@ -649,11 +649,11 @@ Partial Public NotInheritable Class ArticleWebEditor
                 item.Tag = Img.immagine.gid
                 ' Assumes the gallery already has at least one group. Items are only appended, so
                 ' loading twice shows duplicates.
-                Me.GetGalleryControl01.Gallery.Groups(0).Items.Add(item)
+                Me.GetImageGallery.Gallery.Groups(0).Items.Add(item)
             Next
 
         Else
-            Me.GetGalleryControl01.Gallery.Groups(0).Caption = ResourceStringResolver.GetString(358811510)
+            Me.GetImageGallery.Gallery.Groups(0).Caption = ResourceStringResolver.GetString(358811510)
         End If
 
     End Sub

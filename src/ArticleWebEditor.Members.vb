@@ -35,51 +35,51 @@ Partial Class ArticleWebEditor
     Friend WithEvents articoliMerceologicheWebGridControl As DevExpress.XtraGrid.GridControl
     Friend WithEvents articoliMerceologicheWebGridView As DevExpress.XtraGrid.Views.Grid.GridView
 
-    Friend Function GetLayoutControl01() As DevExpress.XtraDataLayout.DataLayoutControl
+    Friend Function GetMainLayoutControl() As DevExpress.XtraDataLayout.DataLayoutControl
         Return mainLayoutControl
     End Function
-    Friend Function GetGridControl01() As DevExpress.XtraGrid.GridControl
+    Friend Function GetAttributesGrid() As DevExpress.XtraGrid.GridControl
         Return _attributesGridControl
     End Function
-    Friend Function GetGalleryControl01() As DevExpress.XtraBars.Ribbon.GalleryControl
+    Friend Function GetImageGallery() As DevExpress.XtraBars.Ribbon.GalleryControl
         Return GalleryControl01
     End Function
-    Friend Function GetLookUpEdit01() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetSeasonLookup() As DevExpress.XtraEditors.LookUpEdit
         Return _seasonLookup
     End Function
-    Friend Function GetTextEdit12() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetWebPriceEdit() As DevExpress.XtraEditors.TextEdit
         Return _webPriceEdit
     End Function
-    Friend Function GetTextEdit13() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetWebPriceVatEdit() As DevExpress.XtraEditors.TextEdit
         Return _webPriceVatEdit
     End Function
     Friend Function GetXPCollection01() As DevExpress.Xpo.XPCollection
         Return _seasons
     End Function
-    Friend Function GetXPCollection02() As DevExpress.Xpo.XPCollection
+    Friend Function GetFamilyCollection() As DevExpress.Xpo.XPCollection
         Return _familyCollection
     End Function
-    Friend Function GetXPCollection03() As DevExpress.Xpo.XPCollection
+    Friend Function GetSuppliersCollection() As DevExpress.Xpo.XPCollection
         Return FornitoreCollection
     End Function
-    Friend Function GetXPCollection04() As DevExpress.Xpo.XPCollection
+    Friend Function GetProductCategoriesCollection() As DevExpress.Xpo.XPCollection
         Return MerceologicheCollection
     End Function
-    Friend Function GetXPCollection05() As DevExpress.Xpo.XPCollection
+    Friend Function GetProducersCollection() As DevExpress.Xpo.XPCollection
         Return ProduttoriCollection
     End Function
-    Friend Function GetXPCollection06() As DevExpress.Xpo.XPCollection
+    Friend Function GetSizeSystemsCollection() As DevExpress.Xpo.XPCollection
         Return TgSistemaCollection
     End Function
-    Friend Function GetXPCollection07() As DevExpress.Xpo.XPCollection
+    Friend Function GetVatCodesCollection() As DevExpress.Xpo.XPCollection
         Return _vatCodes
     End Function
-    Friend Function GetXPCollection08() As DevExpress.Xpo.XPCollection
+    Friend Function GetDepartmentsCollection() As DevExpress.Xpo.XPCollection
         Return _departments
     End Function
 
     ' The layout of the family editor: its data, prices, web categories, attributes and images, bound to
-    ' GetXPCollection02(), the collection the constructor adds the family to.
+    ' GetFamilyCollection(), the collection the constructor adds the family to.
     Private Shadows Sub InitializeComponent()
         _components = New System.ComponentModel.Container()
         mainLayoutControl = New DevExpress.XtraDataLayout.DataLayoutControl With {.Name = "mainLayoutControl", .Dock = DockStyle.Fill}

@@ -82,15 +82,15 @@ Partial Public NotInheritable Class ArticleWebEditor
         End If
         ' Every lookup collection shares the family's session. XPO does not let a property on one
         ' session's object point to an object loaded through another session.
-        GetXPCollection02().Session = family.Session
-        GetXPCollection03().Session = family.Session
-        GetXPCollection04().Session = family.Session
-        GetXPCollection05().Session = family.Session
+        GetFamilyCollection().Session = family.Session
+        GetSuppliersCollection().Session = family.Session
+        GetProductCategoriesCollection().Session = family.Session
+        GetProducersCollection().Session = family.Session
         GetXPCollection01().Session = family.Session
-        GetXPCollection06().Session = family.Session
-        GetXPCollection05().Session = family.Session
-        GetXPCollection07().Session = family.Session
-        GetXPCollection08().Session = family.Session
+        GetSizeSystemsCollection().Session = family.Session
+        GetProducersCollection().Session = family.Session
+        GetVatCodesCollection().Session = family.Session
+        GetDepartmentsCollection().Session = family.Session
         ' _family is ReadOnly, so it can only be assigned in this constructor. Later code relies
         ' on it being the same object whose session the collections use.
         _family = family
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class ArticleWebEditor
         Validator = check
         ' The family itself is added to the collection the layout binds to. This way a new,
         ' unsaved family is edited in the same way as a stored one.
-        GetXPCollection02().Add(family)
+        GetFamilyCollection().Add(family)
         ' An empty gid marks a family that has not been saved yet. It gets the "new" title, and
         ' both date captions show the current time.
         If family.gid = Guid.Empty Then
@@ -127,10 +127,10 @@ Partial Public NotInheritable Class ArticleWebEditor
         SetPrintVisible(True)
         ' Users who customise the layout at runtime also get the property grid in the
         ' customisation window.
-        GetLayoutControl01().OptionsCustomizationForm.ShowPropertyGrid = True
+        GetMainLayoutControl().OptionsCustomizationForm.ShowPropertyGrid = True
         ' The grid is bound to this exact list instance, so row edits change _attributeItems
         ' directly. Every branch above must assign the list before this line runs.
-        GetGridControl01().DataSource = _attributeItems
+        GetAttributesGrid().DataSource = _attributeItems
     End Sub
 
 End Class
