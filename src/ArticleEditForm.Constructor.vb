@@ -66,11 +66,11 @@ Partial Public NotInheritable Class ArticleEditForm
 
         'ASSEGNO LA SESSIONE
         GetContacts().Session = article.Session
-        GetRoles().Session = article.Session
-        GetAddresses().Session = article.Session
-        GetPhones().Session = article.Session
+        GetProducersCollection().Session = article.Session
+        GetVatCodesCollection().Session = article.Session
+        GetDepartmentsCollection().Session = article.Session
         GetOrders().Session = article.Session
-        GetTags().Session = article.Session
+        GetProductCategoriesCollection().Session = article.Session
         GetDocuments().Session = article.Session
         Categories().Session = article.Session
         Regions().Session = article.Session
@@ -119,7 +119,7 @@ Partial Public NotInheritable Class ArticleEditForm
             ' A new article has no saved key to filter by, so the grids are bound to plain
             ' in-memory lists.
             _linkedArticles = New List(Of CaltevexCom.clsArticoliCollegati)
-            GetGridControl60().DataSource = _linkedArticles
+            GetLinkedArticlesGrid().DataSource = _linkedArticles
 
             GetDisplayColumn().FieldName = ResourceStringResolver.GetString(358618943)
             GetFirstColumn().FieldName = ResourceStringResolver.GetString(358619109)
@@ -150,7 +150,7 @@ Partial Public NotInheritable Class ArticleEditForm
             ' The criteria take the article as a parameter, and DataSession is the article's own
             ' session.
             _articleLinkCollection = New XPCollection(Of CALTEVEX.COM.dati.articoliCollegati)(DataSession, CriteriaOperator.Parse(ResourceStringResolver.GetString(358794274), _article))
-            GetGridControl60().DataSource = _articleLinkCollection
+            GetLinkedArticlesGrid().DataSource = _articleLinkCollection
 
             'INSERISCO LE LISTE PER ARTICOLI UPSELL
             _upsellArticles = New XPCollection(Of CALTEVEX.COM.dati.articoloUpsell)(DataSession, CriteriaOperator.Parse(ResourceStringResolver.GetString(358794259), _article))
@@ -197,7 +197,7 @@ Partial Public NotInheritable Class ArticleEditForm
             End If
 
             If _article.tipo = 4 Then
-                GetCodeEdit().Enabled = False
+                GetStockEdit().Enabled = False
             End If
 
         End If
@@ -217,7 +217,7 @@ Partial Public NotInheritable Class ArticleEditForm
             GetNameEdit().Properties.Mask.EndUpdate()
         End If
 
-        GetPhoneEdit().Properties.MaxLength = ArticleStock.GetDefaultLabelCount()
+        GetTillDescriptionEdit().Properties.MaxLength = ArticleStock.GetDefaultLabelCount()
 
         SetPrintVisible(False)
         'OPZIONI LAYOUT
@@ -237,9 +237,9 @@ Partial Public NotInheritable Class ArticleEditForm
         Lookups().Load()
 
         ' ZoomInside scales each picture to fit the 150 by 150 cell and keeps its proportions.
-        GetGalleryControl17().Gallery.ItemImageLayout = DevExpress.Utils.Drawing.ImageLayoutMode.ZoomInside
-        GetGalleryControl17().Gallery.ImageSize = New Size(150, 150)
-        GetGalleryControl17().Gallery.ShowItemText = True
+        GetImageGallery().Gallery.ItemImageLayout = DevExpress.Utils.Drawing.ImageLayoutMode.ZoomInside
+        GetImageGallery().Gallery.ImageSize = New Size(150, 150)
+        GetImageGallery().Gallery.ShowItemText = True
 
         LoadWebCategories()
 

@@ -41,14 +41,14 @@ Partial Public NotInheritable Class ArticleEditForm
             Else
                 ' Without a category and producer the code cannot be built, so nothing is assigned
                 ' and no focus moves.
-                If GetCityLookUp.EditValue Is DBNull.Value Then Exit Sub
-                If GetTitleLookUp.EditValue Is Nothing Then Exit Sub
-                If GetTitleLookUp.EditValue Is DBNull.Value Then Exit Sub
+                If GetProductCategoryLookUp.EditValue Is DBNull.Value Then Exit Sub
+                If GetProducerLookUp.EditValue Is Nothing Then Exit Sub
+                If GetProducerLookUp.EditValue Is DBNull.Value Then Exit Sub
                 Try
                     Dim pr As produttori
-                    pr = GetTitleLookUp.Properties.GetDataSourceRowByKeyValue(GetTitleLookUp.EditValue)
+                    pr = GetProducerLookUp.Properties.GetDataSourceRowByKeyValue(GetProducerLookUp.EditValue)
                     Dim Merc As Merceologiche
-                    Merc = GetCityLookUp.Properties.GetDataSourceRowByKeyValue(GetCityLookUp.EditValue)
+                    Merc = GetProductCategoryLookUp.Properties.GetDataSourceRowByKeyValue(GetProductCategoryLookUp.EditValue)
                     GetNameEdit.EditValue = ArticleStock.GenerateArticleCode(pr, Merc, GetSession)
                     _article.idArticolo = GetNameEdit.EditValue
                 Catch ee As Exception
@@ -61,8 +61,8 @@ Partial Public NotInheritable Class ArticleEditForm
             End If
             ' Moves the user on to the next field only when it is still empty. The posted call
             ' runs after the focus change above.
-            If GetEmailEdit.Text = String.Empty Then
-                GetEmailEdit.Focus()
+            If GetDescriptionEdit.Text = String.Empty Then
+                GetDescriptionEdit.Focus()
                 Me.BeginInvoke(New MethodInvoker(AddressOf FocusDetailsElement))
             End If
         End If
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class ArticleEditForm
                 ' of showing the validation error.
                 e.ErrorText = String.Empty
                 e.ExceptionMode = ExceptionMode.NoAction
-                GetEmailEdit.Focus()
+                GetDescriptionEdit.Focus()
             End If
         End If
 
@@ -158,13 +158,13 @@ Partial Public NotInheritable Class ArticleEditForm
                     ' part-way. Fields assigned before the failure keep the family's values, and
                     ' the prices below are not copied.
                     Try
-                        GetTitleLookUp.EditValue = fam.idProduttore.gid
+                        GetProducerLookUp.EditValue = fam.idProduttore.gid
                         _article.idProduttore = fam.idProduttore
                         VatCodeLookup.EditValue = fam.idCodiceIVA.gid
                         _article.idCodiceIVA = fam.idCodiceIVA
-                        GetStateLookUp.EditValue = fam.idDipartimento.gid
+                        GetDepartmentLookUp.EditValue = fam.idDipartimento.gid
                         _article.idDipartimento = fam.idDipartimento
-                        GetCityLookUp.EditValue = fam.idMerceologica.gid
+                        GetProductCategoryLookUp.EditValue = fam.idMerceologica.gid
                         _article.idMerceologica = fam.idMerceologica
                     Catch ex As Exception
                         Dim reporter As ErrorReporter
@@ -172,32 +172,32 @@ Partial Public NotInheritable Class ArticleEditForm
                         reporter.ShowErrorDialog(True)
                         Exit Sub
                     End Try
-                    GetZipEdit.Text = CStr(fam.listinoVendita)
+                    GetSalePriceEdit.Text = CStr(fam.listinoVendita)
                     _article.listinoVendita = fam.listinoVendita
-                    GetAmountEdit.Text = CStr(fam.listinoVenditaIvato)
+                    GetSalePriceVatEdit.Text = CStr(fam.listinoVenditaIvato)
                     _article.listinoVenditaIvato = fam.listinoVenditaIvato
-                    GetTotalEdit.Text = CStr(fam.prezzoAcquisto)
+                    GetPurchasePriceEdit.Text = CStr(fam.prezzoAcquisto)
                     _article.prezzoAcquisto = fam.prezzoAcquisto
                     PurchasePriceVatEdit.Text = CStr(fam.prezzoAcquistoIvato)
                     _article.prezzoAcquistoIvato = fam.prezzoAcquistoIvato
                     _article.listinoWeb = fam.listinoWeb
-                    GetTextEdit40.Text = CStr(fam.listinoWeb)
+                    GetWebPriceEdit.Text = CStr(fam.listinoWeb)
                     _article.listinoWebIvato = fam.listinoWebIvato
-                    GetTextEdit39.Text = CStr(fam.listinoWebIvato)
+                    GetWebPriceVatEdit.Text = CStr(fam.listinoWebIvato)
                     _article.desEstesa = fam.desEstesa
-                    GetMemoEdit11.Text = fam.desEstesa
+                    GetExtendedDescriptionMemo.Text = fam.desEstesa
                     ' Supplier, category and type are optional on the family. A missing one clears
                     ' both the editor and the article field rather than keeping the old value.
                     If fam.fornitore IsNot Nothing Then
-                        GetOwnerLookUp.EditValue = fam.fornitore.gid
+                        GetSupplierLookUp.EditValue = fam.fornitore.gid
                         _article.fornitore = fam.fornitore
                     Else
-                        GetOwnerLookUp.EditValue = Nothing
+                        GetSupplierLookUp.EditValue = Nothing
                         _article.fornitore = Nothing
                     End If
-                    GetShippingSwitch.EditValue = fam.ivaSuListino
+                    GetVatOnListPriceSwitch.EditValue = fam.ivaSuListino
                     _article.ivaSuListino = fam.ivaSuListino
-                    GetPublishSwitch.EditValue = fam.scade
+                    GetExpiresSwitch.EditValue = fam.scade
                     _article.scade = fam.scade
                     If fam.tgSistema Is Nothing Then
                         CategoryLookup.EditValue = Nothing
@@ -219,8 +219,8 @@ Partial Public NotInheritable Class ArticleEditForm
                         SyncArticleCode()
                     End If
                     ShowFamilyDetails(fam)
-                    If String.IsNullOrWhiteSpace(GetEmailEdit.Text) Then
-                        GetEmailEdit.Focus()
+                    If String.IsNullOrWhiteSpace(GetDescriptionEdit.Text) Then
+                        GetDescriptionEdit.Focus()
                     End If
                 End If
             End If

@@ -84,9 +84,9 @@ Partial Public Class ArticleEditForm
         End If
 
         If _article.scade Then
-            GetCodeEdit.ReadOnly = True
+            GetStockEdit.ReadOnly = True
         Else
-            GetCodeEdit.ReadOnly = False
+            GetStockEdit.ReadOnly = False
         End If
 
         ' Recreated on every load. It holds the statistical group ids linked when the form opened,
@@ -111,7 +111,7 @@ Partial Public Class ArticleEditForm
             Try
                 If _article.idDipartimento Is Nothing Then
                     Dim department As Dipartimenti = CType(DataSession.FindObject(GetType(Dipartimenti), CriteriaOperator.Parse(ResourceStringResolver.GetString(358661195), True)), Dipartimenti)
-                    GetStateLookUp.EditValue = department.gid
+                    GetDepartmentLookUp.EditValue = department.gid
                     _article.idDipartimento = department
                 End If
             Catch ex As Exception
@@ -124,7 +124,7 @@ Partial Public Class ArticleEditForm
             ' types the code.
             If ArticleStock.GetStockMode() = ArticleStock.StockMode.AutomaticCode Then
                 SyncArticleCode()
-                GetEmailEdit.Focus()
+                GetDescriptionEdit.Focus()
             End If
         Else
             ' The criteria must be set before loading is enabled, so the async load queries only

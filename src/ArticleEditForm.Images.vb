@@ -331,10 +331,10 @@ Partial Public NotInheritable Class ArticleEditForm
             For Each link As articoloImmagine In _article.immagini
                 Dim eGalleryItem As GalleryItem = New GalleryItem(link.immagine.immagine, link.immagine.descrizione, String.Empty)
                 eGalleryItem.Tag = link.immagine.gid
-                GetGalleryControl17.Gallery.Groups(0).Items.Add(eGalleryItem)
+                GetImageGallery.Gallery.Groups(0).Items.Add(eGalleryItem)
             Next
         Else
-            GetGalleryControl17.Gallery.Groups(0).Caption = "Le immagini addizionali sono visualizzabili solo su computer client"
+            GetImageGallery.Gallery.Groups(0).Caption = "Le immagini addizionali sono visualizzabili solo su computer client"
         End If
     End Sub
 
@@ -392,18 +392,18 @@ Partial Public NotInheritable Class ArticleEditForm
                         ' salvo relazione
                         ArticleListForm.LinkArticleImage(_article, articleImage)
 
-                        GetGalleryControl17.Gallery.Groups(0).Items.Add(New GalleryItem(articleImage.immagine, articleImage.descrizione, String.Empty) With {.Tag = articleImage.gid})
+                        GetImageGallery.Gallery.Groups(0).Items.Add(New GalleryItem(articleImage.immagine, articleImage.descrizione, String.Empty) With {.Tag = articleImage.gid})
                     Else
                         ' immagine di archivio già salvata su db
                         ' salvo relazione
                         If ArticleListForm.LinkArticleImage(_article, articleImage) > 0 Then
-                            GetGalleryControl17.Gallery.Groups(0).Items.Add(New GalleryItem(articleImage.immagine, articleImage.descrizione, String.Empty) With {.Tag = articleImage.gid})
+                            GetImageGallery.Gallery.Groups(0).Items.Add(New GalleryItem(articleImage.immagine, articleImage.descrizione, String.Empty) With {.Tag = articleImage.gid})
                         End If
                     End If
                 Else
                     ' nuovo inserimento (immagine su db viene inserita al salvataggio)
                     _itemRecords.Add(New StringTriple(selectionForm.GetFilePath, selectionForm.GetTitle, selectionForm.GetDescription))
-                    GetGalleryControl17.Gallery.Groups(0).Items.Add(New GalleryItem(selectionForm.GetSelectedImage, selectionForm.GetTitle, String.Empty) With {.Tag = selectionForm.GetFilePath})
+                    GetImageGallery.Gallery.Groups(0).Items.Add(New GalleryItem(selectionForm.GetSelectedImage, selectionForm.GetTitle, String.Empty) With {.Tag = selectionForm.GetFilePath})
                 End If
             End If
         End Using
@@ -411,7 +411,7 @@ Partial Public NotInheritable Class ArticleEditForm
 
     ' elimina immagine da gallery (rimozione da collection del form considerando differenziazioni per inserimento, modifica e creazione)
     Private Sub RemoveImage(ByVal sender As Object, ByVal e As EventArgs)
-        Dim checkedItem As GalleryItem = GetGalleryControl17.Gallery.GetCheckedItem
+        Dim checkedItem As GalleryItem = GetImageGallery.Gallery.GetCheckedItem
 
         ' Only items with a Tag are handled; untagged items are left in the gallery.
         If Not checkedItem Is Nothing AndAlso Not checkedItem.Tag Is Nothing Then
@@ -425,7 +425,7 @@ Partial Public NotInheritable Class ArticleEditForm
                     ' InvalidOperationException.
                     If record.GetFirstValue = checkedItem.Tag.ToString Then
                         _itemRecords.Remove(record)
-                        GetGalleryControl17.Gallery.Groups(0).Items.Remove(checkedItem)
+                        GetImageGallery.Gallery.Groups(0).Items.Remove(checkedItem)
                         Exit For
                     End If
                 Next
@@ -449,7 +449,7 @@ Partial Public NotInheritable Class ArticleEditForm
                     Catch
                     End Try
 
-                    GetGalleryControl17.Gallery.Groups(0).Items.Remove(checkedItem)
+                    GetImageGallery.Gallery.Groups(0).Items.Remove(checkedItem)
                 End If
             End If
         End If
@@ -500,8 +500,8 @@ Partial Public NotInheritable Class ArticleEditForm
             _merchandiseWebTemps.Add(New clsArticoloMerceologicaWebTmp(link.categoriaWeb))
         Next
 
-        GetGridControl29.DataSource = _merchandiseWebTemps
-        GetGridControl29.RefreshDataSource()
+        GetWebCategoriesGrid.DataSource = _merchandiseWebTemps
+        GetWebCategoriesGrid.RefreshDataSource()
     End Sub
 
     Private Sub AddWebCategory(ByVal sender As Object, ByVal e As EventArgs)
@@ -525,14 +525,14 @@ Partial Public NotInheritable Class ArticleEditForm
                         End If
 
                         _merchandiseWebTemps.Add(New clsArticoloMerceologicaWebTmp(relation.categoriaWeb))
-                        GetGridControl29.RefreshDataSource()
+                        GetWebCategoriesGrid.RefreshDataSource()
 
                     Else
                         ' For a new article the gid is collected and read back through
                         ' GetAddedCategoryGuids at save time.
                         _addedCategoryGuids.Add(category.gid)
                         _merchandiseWebTemps.Add(New clsArticoloMerceologicaWebTmp(category))
-                        GetGridControl29.RefreshDataSource()
+                        GetWebCategoriesGrid.RefreshDataSource()
                     End If
                 End If
             End If
@@ -540,13 +540,13 @@ Partial Public NotInheritable Class ArticleEditForm
     End Sub
 
     Private Sub RemoveWebCategory(ByVal sender As Object, ByVal e As EventArgs)
-        Dim selectedCategory As clsArticoloMerceologicaWebTmp = ViewHelpers.GetFocusedRow(Of clsArticoloMerceologicaWebTmp)(GetGridView30)
+        Dim selectedCategory As clsArticoloMerceologicaWebTmp = ViewHelpers.GetFocusedRow(Of clsArticoloMerceologicaWebTmp)(GetWebCategoriesView)
         If selectedCategory Is Nothing Then Return
 
         If _article.gid = Guid.Empty Then
             _addedCategoryGuids.Remove(selectedCategory.gid)
             _merchandiseWebTemps.Remove(selectedCategory)
-            GetGridControl29.RefreshDataSource()
+            GetWebCategoriesGrid.RefreshDataSource()
             Return
         End If
 
@@ -562,7 +562,7 @@ Partial Public NotInheritable Class ArticleEditForm
             XtraMessageBox.Show("Relazione non trovata, impossibile effettuare la stessa", "impossibile effettuare la rimozione richiesta", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
 
-        GetGridControl29.RefreshDataSource()
+        GetWebCategoriesGrid.RefreshDataSource()
     End Sub
 
     Public Function GetAddedCategoryGuids() As List(Of Guid)
@@ -579,7 +579,7 @@ Partial Public NotInheritable Class ArticleEditForm
 
                 ' calcolo ricarico in funzione guadagno percentuale
                 _article.listinoVendita = _article.prezzoAcquisto + (_article.prezzoAcquisto * percentage)
-                GetZipEdit.EditValue = _article.listinoVendita
+                GetSalePriceEdit.EditValue = _article.listinoVendita
 
                 ApplyVatToSalePrice()
 
@@ -592,9 +592,9 @@ Partial Public NotInheritable Class ArticleEditForm
     Private Sub RefreshPriceFields(ByVal updateMarkup As Boolean)
         ' Both prices must be above zero; otherwise the derived fields keep their current values.
         If _article.prezzoAcquisto > 0 AndAlso _article.listinoVendita > 0 Then
-            GetTextEdit45.EditValue = _article.guadagno
-            GetTextEdit48.EditValue = _article.margine
-            If updateMarkup Then GetTextEdit46.EditValue = _article.ricarico
+            GetProfitEdit.EditValue = _article.guadagno
+            GetMarginEdit.EditValue = _article.margine
+            If updateMarkup Then GetMarkupEdit.EditValue = _article.ricarico
         End If
     End Sub
 End Class

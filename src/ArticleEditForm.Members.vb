@@ -72,16 +72,16 @@ Partial Class ArticleEditForm
     Friend Function GetContacts() As DevExpress.Xpo.XPCollection
         Return _contacts
     End Function
-    Friend Function GetRoles() As DevExpress.Xpo.XPCollection
+    Friend Function GetProducersCollection() As DevExpress.Xpo.XPCollection
         Return _roles
     End Function
-    Friend Function GetAddresses() As DevExpress.Xpo.XPCollection
+    Friend Function GetVatCodesCollection() As DevExpress.Xpo.XPCollection
         Return _addresses
     End Function
-    Friend Function GetPhones() As DevExpress.Xpo.XPCollection
+    Friend Function GetDepartmentsCollection() As DevExpress.Xpo.XPCollection
         Return _phones
     End Function
-    Friend Function GetTags() As DevExpress.Xpo.XPCollection
+    Friend Function GetProductCategoriesCollection() As DevExpress.Xpo.XPCollection
         Return _tags
     End Function
     Friend Function GetDocuments() As DevExpress.Xpo.XPCollection
@@ -96,7 +96,7 @@ Partial Class ArticleEditForm
     Friend Function GetStatisticalGroups() As DevExpress.Xpo.XPCollection
         Return statisticalGroups
     End Function
-    Friend Function GetGridControl60() As DevExpress.XtraGrid.GridControl
+    Friend Function GetLinkedArticlesGrid() As DevExpress.XtraGrid.GridControl
         Return _gridControl60
     End Function
     Friend Function GetDisplayColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -117,13 +117,13 @@ Partial Class ArticleEditForm
     Friend Function GetLeftGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return leftGroup
     End Function
-    Friend Function GetCodeEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetStockEdit() As DevExpress.XtraEditors.TextEdit
         Return _codeEdit
     End Function
     Friend Function GetNameEdit() As DevExpress.XtraEditors.TextEdit
         Return _nameEdit
     End Function
-    Friend Function GetPhoneEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetTillDescriptionEdit() As DevExpress.XtraEditors.TextEdit
         Return _phoneEdit
     End Function
     Friend Function GetSecondGrid() As DevExpress.XtraGrid.GridControl
@@ -156,73 +156,70 @@ Partial Class ArticleEditForm
     Friend Function GetTextEditor() As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
         Return _textEditor
     End Function
-    Friend Function GetGridView61() As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend Function GetLinkedArticlesView() As DevExpress.XtraGrid.Views.Grid.GridView
         Return _gridView61
     End Function
-    Friend Sub SetGridView61(ByVal value As DevExpress.XtraGrid.Views.Grid.GridView)
+    Friend Sub SetLinkedArticlesView(ByVal value As DevExpress.XtraGrid.Views.Grid.GridView)
         _gridView61 = value
     End Sub
-    Friend Function GetOwnerLookUp() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetSupplierLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return _ownerLookUp
     End Function
-    Friend Function GetCityLookUp() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetProductCategoryLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return _cityLookUp
     End Function
-    Friend Function GetTitleLookUp() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetProducerLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return _titleLookUp
     End Function
-    Friend Function GetGridControl29() As DevExpress.XtraGrid.GridControl
+    Friend Function GetWebCategoriesGrid() As DevExpress.XtraGrid.GridControl
         Return _gridControl29
     End Function
-    Friend Function GetGridView30() As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend Function GetWebCategoriesView() As DevExpress.XtraGrid.Views.Grid.GridView
         Return _gridView30
     End Function
-    Friend Function GetZipEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetSalePriceEdit() As DevExpress.XtraEditors.TextEdit
         Return _zipEdit
     End Function
-    Friend Function GetTextEdit45() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetProfitEdit() As DevExpress.XtraEditors.TextEdit
         Return _textEdit45
     End Function
-    Friend Function GetTextEdit48() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetMarginEdit() As DevExpress.XtraEditors.TextEdit
         Return _textEdit48
     End Function
-    Friend Function GetTextEdit46() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetMarkupEdit() As DevExpress.XtraEditors.TextEdit
         Return _textEdit46
     End Function
-    Friend Function GetVatLookup() As DevExpress.XtraEditors.LookUpEdit
-        Return VatCodeLookup
-    End Function
-    Friend Function GetAmountEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetSalePriceVatEdit() As DevExpress.XtraEditors.TextEdit
         Return _amountEdit
     End Function
-    Friend Function GetTotalEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetPurchasePriceEdit() As DevExpress.XtraEditors.TextEdit
         Return _totalEdit
     End Function
     Friend Function GetRentalGridView() As DevExpress.XtraGrid.Views.Grid.GridView
         Return _rentalGridView
     End Function
-    Friend Sub SetThirdGridView(ByVal value As DevExpress.XtraGrid.Views.Grid.GridView)
+    Friend Sub SetRentalGridView(ByVal value As DevExpress.XtraGrid.Views.Grid.GridView)
         _rentalGridView = value
     End Sub
-    Friend Function GetTextEdit39() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetWebPriceVatEdit() As DevExpress.XtraEditors.TextEdit
         Return _textEdit39
     End Function
-    Friend Function GetTextEdit40() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetWebPriceEdit() As DevExpress.XtraEditors.TextEdit
         Return _textEdit40
     End Function
     Friend Function GetSession() As DevExpress.Xpo.Session
         Return _session
     End Function
-    Friend Function GetEmailEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetDescriptionEdit() As DevExpress.XtraEditors.TextEdit
         Return _emailEdit
     End Function
-    Friend Function GetMemoEdit11() As DevExpress.XtraEditors.MemoEdit
+    Friend Function GetExtendedDescriptionMemo() As DevExpress.XtraEditors.MemoEdit
         Return _memoEdit11
     End Function
-    Friend Function GetShippingSwitch() As DevExpress.XtraEditors.ToggleSwitch
+    Friend Function GetVatOnListPriceSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _shippingSwitch
     End Function
-    Friend Function GetPublishSwitch() As DevExpress.XtraEditors.ToggleSwitch
+    Friend Function GetExpiresSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _publishSwitch
     End Function
     Friend Function GetTypeEdit() As DevExpress.XtraEditors.ImageComboBoxEdit
@@ -267,10 +264,10 @@ Partial Class ArticleEditForm
     Friend Function GetPrintLabelsButton() As DevExpress.XtraEditors.SimpleButton
         Return _printLabelsButton
     End Function
-    Friend Function GetSaveButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetAddLotButton() As DevExpress.XtraEditors.SimpleButton
         Return _saveButton
     End Function
-    Friend Function GetCancelButton2() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetDeleteLotButton() As DevExpress.XtraEditors.SimpleButton
         Return _cancelButton2
     End Function
     Friend Function GetLinesGrid() As DevExpress.XtraGrid.GridControl
@@ -297,13 +294,13 @@ Partial Class ArticleEditForm
     Friend Function GetMainTabs() As DevExpress.XtraLayout.TabbedControlGroup
         Return _detailTabs
     End Function
-    Friend Function GetGalleryControl17() As DevExpress.XtraBars.Ribbon.GalleryControl
+    Friend Function GetImageGallery() As DevExpress.XtraBars.Ribbon.GalleryControl
         Return _galleryControl
     End Function
     Friend Function GetPurchaseVatEdit() As DevExpress.XtraEditors.TextEdit
         Return PurchasePriceVatEdit
     End Function
-    Friend Function GetStateLookUp() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetDepartmentLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return DepartmentLookup
     End Function
     Friend Function GetValidator() As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider

@@ -12,12 +12,12 @@ Partial Public NotInheritable Class ArticleEditForm
         Dim r As Short = ArticleStock.GetMinimumStockSetting()
         If r >= 0 Then
 
-            Me.GetCodeEdit().Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+            Me.GetStockEdit().Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
             ' Display and edit formats use two different prefixes, but both take the same digit
             ' count.
-            Me.GetCodeEdit().Properties.DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & CInt(r)
-            Me.GetCodeEdit().Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            Me.GetCodeEdit().Properties.EditFormat.FormatString = ResourceStringResolver.GetString(358725758) & CInt(r)
+            Me.GetStockEdit().Properties.DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & CInt(r)
+            Me.GetStockEdit().Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+            Me.GetStockEdit().Properties.EditFormat.FormatString = ResourceStringResolver.GetString(358725758) & CInt(r)
 
             Me.SortOrderSpin().Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
             Me.SortOrderSpin().Properties.DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & CInt(r)
@@ -89,11 +89,11 @@ Partial Public NotInheritable Class ArticleEditForm
 
         ' The columns are added only after their field names and formats are set, and then the
         ' view is bound to the grid control.
-        DirectCast(Me.GetGridView61(), DevExpress.XtraGrid.Views.Base.ColumnView).Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumnOne(), Me.GetColumnTwo(), _
+        DirectCast(Me.GetLinkedArticlesView(), DevExpress.XtraGrid.Views.Base.ColumnView).Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumnOne(), Me.GetColumnTwo(), _
                                                                   Me.GetColumnThree()})
-        DirectCast(Me.GetGridView61(), DevExpress.XtraGrid.Views.Base.BaseView).GridControl = Me.GetGridControl60()
-        DirectCast(Me.GetGridView61(), DevExpress.XtraGrid.Views.Base.BaseView).Name = ResourceStringResolver.GetString(358796705)
-        Me.GetGridView61().OptionsView.ShowGroupPanel = False
+        DirectCast(Me.GetLinkedArticlesView(), DevExpress.XtraGrid.Views.Base.BaseView).GridControl = Me.GetLinkedArticlesGrid()
+        DirectCast(Me.GetLinkedArticlesView(), DevExpress.XtraGrid.Views.Base.BaseView).Name = ResourceStringResolver.GetString(358796705)
+        Me.GetLinkedArticlesView().OptionsView.ShowGroupPanel = False
 
     End Sub
 
@@ -167,14 +167,14 @@ Partial Public NotInheritable Class ArticleEditForm
                                 ' lookup value is set, so the lookup can find the new entry.
                                 GetOrders().Add(objSave)
                                 GetOrders().Reload()
-                                Me.GetOwnerLookUp().EditValue = objSave.gid
-                                Me.GetOwnerLookUp().Text = objSave.descrizione
+                                Me.GetSupplierLookUp().EditValue = objSave.gid
+                                Me.GetSupplierLookUp().Text = objSave.descrizione
                                 _article.fornitore = objSave
                             Else
                                 GetOrders().Add(risMerc)
                                 GetOrders().Reload()
-                                Me.GetOwnerLookUp().EditValue = risMerc.gid
-                                Me.GetOwnerLookUp().Text = risMerc.descrizione
+                                Me.GetSupplierLookUp().EditValue = risMerc.gid
+                                Me.GetSupplierLookUp().Text = risMerc.descrizione
 
                                 _article.fornitore = risMerc
                             End If
@@ -197,7 +197,7 @@ Partial Public NotInheritable Class ArticleEditForm
 
             End If
         Else
-            Me.GetOwnerLookUp().EditValue = Nothing
+            Me.GetSupplierLookUp().EditValue = Nothing
         End If
     End Sub
 
@@ -205,7 +205,7 @@ Partial Public NotInheritable Class ArticleEditForm
         ' Empty text clears the category lookup. The producer, size system, size, colour and
         ' season handlers simply return and keep the current value.
         If e.DisplayValue.ToString = String.Empty Then
-            Me.GetCityLookUp().EditValue = Nothing
+            Me.GetProductCategoryLookUp().EditValue = Nothing
 
         Else
             If DevExpress.XtraEditors.XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358805099), e.DisplayValue.ToString), ResourceStringResolver.GetString(358804890), MessageBoxButtons.YesNo, MessageBoxIcon.Question) _
@@ -232,16 +232,16 @@ Partial Public NotInheritable Class ArticleEditForm
                             risMerc.Save()
                             If sessNew IsNot Nothing Then
                                 Dim objSave As CALTEVEX.COM.dati.Merceologiche = DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.Merceologiche)(risMerc.gid)
-                                GetTags().Add(objSave)
-                                GetTags().Reload()
+                                GetProductCategoriesCollection().Add(objSave)
+                                GetProductCategoriesCollection().Reload()
                                 ' Only the lookup's Text is set here, not its EditValue. The
                                 ' article reference is assigned directly.
-                                Me.GetCityLookUp().Text = risMerc.descrizione
+                                Me.GetProductCategoryLookUp().Text = risMerc.descrizione
                                 _article.idMerceologica = objSave
                             Else
-                                GetTags().Add(risMerc)
-                                GetTags().Reload()
-                                Me.GetCityLookUp().Text = risMerc.descrizione
+                                GetProductCategoriesCollection().Add(risMerc)
+                                GetProductCategoriesCollection().Reload()
+                                Me.GetProductCategoryLookUp().Text = risMerc.descrizione
                                 _article.idMerceologica = risMerc
                             End If
 
@@ -290,14 +290,14 @@ Partial Public NotInheritable Class ArticleEditForm
                             risprodutt.Save()
                             If sessNew IsNot Nothing Then
                                 Dim objSave As CALTEVEX.COM.dati.produttori = DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.produttori)(risprodutt.gid)
-                                GetRoles().Add(objSave)
-                                GetRoles().Reload()
-                                Me.GetTitleLookUp().Text = CType(objSave, CALTEVEX.COM.dati.BASE_ALL_DESC).descrizione
+                                GetProducersCollection().Add(objSave)
+                                GetProducersCollection().Reload()
+                                Me.GetProducerLookUp().Text = CType(objSave, CALTEVEX.COM.dati.BASE_ALL_DESC).descrizione
                                 _article.idProduttore = objSave
                             Else
-                                GetRoles().Add(risprodutt)
-                                GetRoles().Reload()
-                                Me.GetTitleLookUp().Text = CType(risprodutt, CALTEVEX.COM.dati.BASE_ALL_DESC).descrizione
+                                GetProducersCollection().Add(risprodutt)
+                                GetProducersCollection().Reload()
+                                Me.GetProducerLookUp().Text = CType(risprodutt, CALTEVEX.COM.dati.BASE_ALL_DESC).descrizione
                                 _article.idProduttore = risprodutt
                             End If
 

@@ -165,27 +165,27 @@ Partial Public NotInheritable Class ArticleEditForm
     ''' selected VAT row leave both fields untouched.
     ''' </summary>
     Private Sub ApplyVatToSalePrice()
-        If GetZipEdit().Text <> String.Empty Then
+        If GetSalePriceEdit().Text <> String.Empty Then
             Try
                 ' Text that is not numeric throws here, and the error is swallowed. Decimal.Parse
                 ' below then fails again and reports through the error dialog.
-                If CDec(GetZipEdit().Text) = 0 Then
+                If CDec(GetSalePriceEdit().Text) = 0 Then
                     Exit Sub
                 End If
             Catch
             End Try
             Try
-                Dim iva As codiciIVA = Me.GetVatLookup().GetSelectedDataRow
+                Dim iva As codiciIVA = Me.GetVatCodeLookUp().GetSelectedDataRow
                 If iva Is Nothing Then
                     Exit Sub
                 End If
                 ' The flag is True only while the fields are written. Finally clears it, even when
                 ' parsing fails.
                 _isCalculatingPrices = True
-                GetAmountEdit().Text = ViewHelpers.SumAmounts(Decimal.Parse(GetZipEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+                GetSalePriceVatEdit().Text = ViewHelpers.SumAmounts(Decimal.Parse(GetSalePriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
                 ' The result goes through the same format string and is read back, so the article
                 ' stores the value exactly as the field shows it.
-                _article.listinoVenditaIvato = CDec(ViewHelpers.SumAmounts(Decimal.Parse(GetZipEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677)))
+                _article.listinoVenditaIvato = CDec(ViewHelpers.SumAmounts(Decimal.Parse(GetSalePriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677)))
             Catch ex As Exception
                 Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803734), ex, ResourceStringResolver.GetString(358803828))
                 ilang.ShowErrorDialog(True)
@@ -196,19 +196,19 @@ Partial Public NotInheritable Class ArticleEditForm
     End Sub
 
     Private Sub OnSalePriceWithVatLeave(sender As System.Object, e As System.EventArgs)
-        If GetAmountEdit().Text = String.Empty Then
+        If GetSalePriceVatEdit().Text = String.Empty Then
             Exit Sub
         End If
         Try
-            Dim iva As codiciIVA = Me.GetVatLookup().GetSelectedDataRow
+            Dim iva As codiciIVA = Me.GetVatCodeLookUp().GetSelectedDataRow
             If iva Is Nothing Then
                 Exit Sub
             End If
             ' EditValue is assigned after Text, so the editor ends up holding the unformatted
             ' decimal.
-            GetZipEdit().Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetAmountEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-            GetZipEdit().EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetAmountEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
-            _article.listinoVendita = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetAmountEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+            GetSalePriceEdit().Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetSalePriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+            GetSalePriceEdit().EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetSalePriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+            _article.listinoVendita = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetSalePriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
         Catch ex As Exception
             Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803784), ex, ResourceStringResolver.GetString(358803828))
             ilang.ShowErrorDialog(True)
@@ -227,29 +227,29 @@ Partial Public NotInheritable Class ArticleEditForm
     ''' non-numeric text.
     ''' </summary>
     Private Sub ApplyVatToPurchasePrice()
-        If GetTotalEdit().Text <> String.Empty Then
+        If GetPurchasePriceEdit().Text <> String.Empty Then
             Try
-                If CDec(GetTotalEdit().Text) = 0 Then
+                If CDec(GetPurchasePriceEdit().Text) = 0 Then
                     Exit Sub
                 End If
             Catch
             End Try
             Try
-                Dim iva As codiciIVA = Me.GetVatLookup().GetSelectedDataRow
+                Dim iva As codiciIVA = Me.GetVatCodeLookUp().GetSelectedDataRow
                 If iva Is Nothing Then
                     Exit Sub
                 End If
                 _isCalculatingPrices = True
-                Dim b As Decimal = ViewHelpers.SumAmounts(Decimal.Parse(GetTotalEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+                Dim b As Decimal = ViewHelpers.SumAmounts(Decimal.Parse(GetPurchasePriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
                 GetPurchaseVatEdit().Text = b.ToString(ResourceStringResolver.GetString(358634584))
                 _article.prezzoAcquistoIvato = b
                 RefreshPriceFields(True)
                 ' With no sale price yet, focus moves to the sale entry. The call queued with
                 ' BeginInvoke runs only after the current Leave handling ends.
                 If _article.listinoVendita = 0 Then
-                    GetTextEdit46().TabStop = True
+                    GetMarkupEdit().TabStop = True
                     BeginInvoke(New MethodInvoker(AddressOf FocusPrimaryElement))
-                    GetTextEdit46().Focus()
+                    GetMarkupEdit().Focus()
                 End If
             Catch ex As Exception
                 Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803602), ex, ResourceStringResolver.GetString(358803828))
@@ -265,12 +265,12 @@ Partial Public NotInheritable Class ArticleEditForm
             Exit Sub
         End If
         Try
-            Dim iva As codiciIVA = Me.GetVatLookup().GetSelectedDataRow
+            Dim iva As codiciIVA = Me.GetVatCodeLookUp().GetSelectedDataRow
             If iva Is Nothing Then
                 Exit Sub
             End If
-            GetTotalEdit().Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-            GetTotalEdit().EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+            GetPurchasePriceEdit().Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+            GetPurchasePriceEdit().EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
             _article.prezzoAcquisto = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
         Catch ex As Exception
             Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803705), ex, ResourceStringResolver.GetString(358803828))
@@ -279,9 +279,9 @@ Partial Public NotInheritable Class ArticleEditForm
         RefreshPriceFields(True)
         ' This check also runs when the conversion above failed, because it sits outside the Try.
         If _article.listinoVendita = 0 Then
-            GetTextEdit46().TabStop = True
+            GetMarkupEdit().TabStop = True
             BeginInvoke(New MethodInvoker(AddressOf FocusSecondaryElement))
-            GetTextEdit46().Focus()
+            GetMarkupEdit().Focus()
         End If
     End Sub
 
@@ -316,7 +316,7 @@ Partial Public NotInheritable Class ArticleEditForm
     Private Sub RemoveRentalOption(sender As System.Object, e As System.EventArgs)
         Dim view As GridView = GetRentalGridView()
         Dim idx As clsArticoloOpzioniNoleggio = ViewHelpers.GetFocusedRow(Of clsArticoloOpzioniNoleggio)(view)
-        SetThirdGridView(view)
+        SetRentalGridView(view)
         ' If no row is focused, nothing happens.
         If Not idx Is Nothing Then
             ' Removal works on _rentalOptions while AddRentalOption adds through
@@ -339,13 +339,13 @@ Partial Public NotInheritable Class ArticleEditForm
             Catch
             End Try
             Try
-                Dim iva As codiciIVA = Me.GetVatLookup().GetSelectedDataRow
+                Dim iva As codiciIVA = Me.GetVatCodeLookUp().GetSelectedDataRow
                 If iva Is Nothing Then
                     Exit Sub
                 End If
                 _isCalculatingPrices = True
-                GetTextEdit39().Text = ViewHelpers.SumAmounts(Decimal.Parse(GetTextEdit40().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-                _article.listinoWebIvato = CDec(ViewHelpers.SumAmounts(Decimal.Parse(GetTextEdit40().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677)))
+                GetWebPriceVatEdit().Text = ViewHelpers.SumAmounts(Decimal.Parse(GetWebPriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+                _article.listinoWebIvato = CDec(ViewHelpers.SumAmounts(Decimal.Parse(GetWebPriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677)))
             Catch ex As Exception
                 Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803523), ex, ResourceStringResolver.GetString(358803828))
                 ilang.ShowErrorDialog(True)
@@ -357,17 +357,17 @@ Partial Public NotInheritable Class ArticleEditForm
 
     Private Sub OnWebPriceWithVatLeave(sender As System.Object, e As System.EventArgs)
         ' Unlike the sale and purchase handlers, this one does not call RefreshPriceFields.
-        If GetTextEdit39().Text = String.Empty Then
+        If GetWebPriceVatEdit().Text = String.Empty Then
             Exit Sub
         End If
         Try
-            Dim iva As codiciIVA = Me.GetVatLookup().GetSelectedDataRow
+            Dim iva As codiciIVA = Me.GetVatCodeLookUp().GetSelectedDataRow
             If iva Is Nothing Then
                 Exit Sub
             End If
-            GetTextEdit40().Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetTextEdit39().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-            GetTextEdit40().EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetTextEdit39().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
-            _article.listinoWeb = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetTextEdit39().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+            GetWebPriceEdit().Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetWebPriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+            GetWebPriceEdit().EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetWebPriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+            _article.listinoWeb = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetWebPriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
         Catch ex As Exception
             Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358815658), ex, ResourceStringResolver.GetString(358803828))
             ilang.ShowErrorDialog(True)
@@ -395,17 +395,17 @@ Partial Public NotInheritable Class ArticleEditForm
                 ' The rate comes from the article's own idCodiceIVA, not from the lookup's
                 ' selected row.
                 _article.listinoVenditaIvato = ViewHelpers.SumAmounts(_article.listinoVendita, _article.idCodiceIVA.Percentuale)
-                GetAmountEdit().EditValue = _article.listinoVenditaIvato
+                GetSalePriceVatEdit().EditValue = _article.listinoVenditaIvato
 
                 _article.prezzoAcquistoIvato = ViewHelpers.SumAmounts(_article.prezzoAcquisto, _article.idCodiceIVA.Percentuale)
                 GetPurchaseVatEdit().EditValue = _article.prezzoAcquistoIvato
 
             Else
                 _article.listinoVendita = ViewHelpers.SumAmountsCurrency(_article.listinoVenditaIvato, _article.idCodiceIVA.Percentuale)
-                GetZipEdit().EditValue = _article.listinoVendita
+                GetSalePriceEdit().EditValue = _article.listinoVendita
 
                 _article.prezzoAcquisto = ViewHelpers.SumAmountsCurrency(_article.prezzoAcquistoIvato, _article.idCodiceIVA.Percentuale)
-                GetTotalEdit().EditValue = _article.prezzoAcquisto
+                GetPurchasePriceEdit().EditValue = _article.prezzoAcquisto
 
             End If
         Else

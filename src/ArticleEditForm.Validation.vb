@@ -113,7 +113,7 @@ Partial Public NotInheritable Class ArticleEditForm
         Dim decprova As Decimal
         ' The price is taken from the code editor's text only when it parses in the current
         ' culture. Otherwise _basePrice keeps its previous value.
-        If Decimal.TryParse(GetCodeEdit().Text, NumberStyles.AllowLeadingWhite Or NumberStyles.AllowLeadingSign Or NumberStyles.AllowDecimalPoint Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, decprova) = True Then
+        If Decimal.TryParse(GetStockEdit().Text, NumberStyles.AllowLeadingWhite Or NumberStyles.AllowLeadingSign Or NumberStyles.AllowDecimalPoint Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, decprova) = True Then
             _basePrice = decprova
         End If
         If GetValidator().Validate Then
@@ -206,7 +206,7 @@ Partial Public NotInheritable Class ArticleEditForm
                         ' A producer that isn't found leaves Nothing here, and reading its gid
                         ' throws. The catch turns that into a message showing the code.
                         _article.idProduttore = CType(DataSession.FindObject(GetType(produttori), CriteriaOperator.Parse(ResourceStringResolver.GetString(358708565), CodiceProduttore)), produttori)
-                        GetTitleLookUp().EditValue = _article.idProduttore.gid
+                        GetProducerLookUp().EditValue = _article.idProduttore.gid
                     Catch
                         MessageBox.Show(ResourceStringResolver.GetString(358814508) & CodiceProduttore, ResourceStringResolver.GetString(358708337), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
@@ -220,7 +220,7 @@ Partial Public NotInheritable Class ArticleEditForm
                     If GetNameEdit().Text.Length < 2 + LunghezzaMerceologia OrElse Not Integer.TryParse(GetNameEdit().Text.Substring(2, LunghezzaMerceologia), CodiceMerceologiaLegacy) Then Return
                     Try
                         _article.idMerceologica = CType(DataSession.FindObject(GetType(Merceologiche), CriteriaOperator.Parse(ResourceStringResolver.GetString(358692452), CodiceMerceologiaLegacy)), Merceologiche)
-                        GetCityLookUp().EditValue = _article.idMerceologica.gid
+                        GetProductCategoryLookUp().EditValue = _article.idMerceologica.gid
                     Catch
                         MessageBox.Show(ResourceStringResolver.GetString(358814565) & CodiceMerceologiaLegacy, ResourceStringResolver.GetString(358814374), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
@@ -343,12 +343,12 @@ Partial Public NotInheritable Class ArticleEditForm
         ElseIf _article.gid = Guid.Empty Then
             GetContentGroup().Enabled = False
         Else
-            If GetPublishSwitch().IsOn Then
+            If GetExpiresSwitch().IsOn Then
                 GetContentGroup().Enabled = True
-                GetCodeEdit().ReadOnly = True
+                GetStockEdit().ReadOnly = True
             Else
                 GetContentGroup().Enabled = False
-                GetCodeEdit().ReadOnly = False
+                GetStockEdit().ReadOnly = False
             End If
         End If
     End Sub
@@ -365,8 +365,8 @@ Partial Public NotInheritable Class ArticleEditForm
             ' again.
             If _article.scade Then
                 GetPrintLabelsButton().Enabled = True
-                GetSaveButton().Enabled = True
-                GetCancelButton2().Enabled = True
+                GetAddLotButton().Enabled = True
+                GetDeleteLotButton().Enabled = True
                 SubmitButton().Enabled = True
                 GetLinesGrid().Enabled = True
             End If
@@ -522,13 +522,13 @@ Partial Public NotInheritable Class ArticleEditForm
         End If
     End Sub
     Private Sub CopyNameToDescription(sender As Object, e As EventArgs)
-        If String.IsNullOrWhiteSpace(GetEmailEdit().Text) Then Return
+        If String.IsNullOrWhiteSpace(GetDescriptionEdit().Text) Then Return
         ' The name is copied into the cash description only when that field is empty, so existing
         ' text is never overwritten. The copy goes through Truncate with the limit from
         ' GetDefaultLabelCount.
-        If String.IsNullOrWhiteSpace(GetPhoneEdit().Text) Then
-            GetPhoneEdit().Text = DateFormatter.Truncate(GetEmailEdit().Text, ArticleStock.GetDefaultLabelCount())
-            _article.descrizioneCassa = GetPhoneEdit().Text
+        If String.IsNullOrWhiteSpace(GetTillDescriptionEdit().Text) Then
+            GetTillDescriptionEdit().Text = DateFormatter.Truncate(GetDescriptionEdit().Text, ArticleStock.GetDefaultLabelCount())
+            _article.descrizioneCassa = GetTillDescriptionEdit().Text
         End If
     End Sub
 End Class

@@ -84,7 +84,7 @@ Partial Public NotInheritable Class ArticleEditForm
                         Next
                     End If
                 End If
-                GetGridView61().RefreshData()
+                GetLinkedArticlesView().RefreshData()
             End If
         End Using
     End Sub
@@ -93,17 +93,17 @@ Partial Public NotInheritable Class ArticleEditForm
 
     Private Sub RemoveRelatedProduct(ByVal sender As Object, ByVal e As EventArgs)
         If _article.gid = Guid.Empty Then
-            Dim view As GridView = GetGridView61()
+            Dim view As GridView = GetLinkedArticlesView()
             Dim selObj As clsArticoliCollegati = ViewHelpers.GetFocusedRow(Of clsArticoliCollegati)(view)
-            SetGridView61(view)
+            SetLinkedArticlesView(view)
             If selObj IsNot Nothing Then
                 _linkedArticles.Remove(selObj)
-                GetGridView61().RefreshData()
+                GetLinkedArticlesView().RefreshData()
             End If
         Else
-            Dim view As GridView = GetGridView61()
+            Dim view As GridView = GetLinkedArticlesView()
             Dim selObj As articoliCollegati = ViewHelpers.GetFocusedRow(Of articoliCollegati)(view)
-            SetGridView61(view)
+            SetLinkedArticlesView(view)
             ' The saved link is taken out of the bound collection as well as deleted, so the grid
             ' stops showing it.
             If selObj IsNot Nothing Then
@@ -140,7 +140,7 @@ Partial Public NotInheritable Class ArticleEditForm
         ' purchase price as it is. A positive total is applied only if the user answers Yes.
         If (nw > 0) AndAlso (XtraMessageBox.Show(String.Format(ResourceStringResolver.GetString(358811107), ResourceStringResolver.GetString(358635765), _article.prezzoAcquisto, nw), ResourceStringResolver.GetString(358810889), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes) Then
             _article.prezzoAcquisto = nw
-            GetTotalEdit().Text = nw.ToString(ResourceStringResolver.GetString(358634584))
+            GetPurchasePriceEdit().Text = nw.ToString(ResourceStringResolver.GetString(358634584))
             ApplyVatToPurchasePrice()
         End If
     End Sub
@@ -225,11 +225,11 @@ Partial Public NotInheritable Class ArticleEditForm
 #End Region
 
     Private Sub FocusPrimaryElement()
-        GetDataLayout().FocusHelper.FocusElement(GetTextEdit46(), True)
+        GetDataLayout().FocusHelper.FocusElement(GetMarkupEdit(), True)
     End Sub
 
     Private Sub FocusSecondaryElement()
-        GetDataLayout().FocusHelper.FocusElement(GetTextEdit46(), True)
+        GetDataLayout().FocusHelper.FocusElement(GetMarkupEdit(), True)
     End Sub
 
     Private Sub FocusAttributeElement()

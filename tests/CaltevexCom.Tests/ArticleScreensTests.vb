@@ -159,15 +159,15 @@ Public Class ArticleScreensTests
             Application.DoEvents()
             OnDialog(Of ArticleEditForm)(Sub(f)
                                                                    EditWindowFieldsTests.Typed(f.GetNameEdit(), "ART-001")
-                                                                   EditWindowFieldsTests.Typed(f.GetEmailEdit(), "Maglia blu")
-                                                                   EditWindowFieldsTests.Typed(f.GetPhoneEdit(), "MAGLIA")
+                                                                   EditWindowFieldsTests.Typed(f.GetDescriptionEdit(), "Maglia blu")
+                                                                   EditWindowFieldsTests.Typed(f.GetTillDescriptionEdit(), "MAGLIA")
                                                                    EditWindowFieldsTests.Typed(f.NameTextEdit, "8001234567897")
                                                                    f.GetVatCodeLookUp().ItemIndex = 0
                                                                    f.GetVatCodeLookUp().DoValidate()
                                                                    f.GetMainTabs().SelectedTabPage = f.GetFeaturesGroup()
                                                                    Application.DoEvents()
-                                                                   EditWindowFieldsTests.Typed(f.GetZipEdit(), 12.5D)
-                                                                   EditWindowFieldsTests.Typed(f.GetTotalEdit(), 6D)
+                                                                   EditWindowFieldsTests.Typed(f.GetSalePriceEdit(), 12.5D)
+                                                                   EditWindowFieldsTests.Typed(f.GetPurchasePriceEdit(), 6D)
                                                                    f.ConfirmDialog()
                                                                End Sub)
             page.GetTopPanel().navigatoreDbAggiungi.PerformClick()
@@ -230,8 +230,8 @@ Public Class ArticleScreensTests
         Dim asked As New List(Of String), shownStock As String = Nothing
         OnArticleList(Sub(page, view)
                           OnDialog(Of ArticleEditForm)(Sub(f)
-                                                                                 shownStock = f.GetCodeEdit().Text
-                                                                                 EditWindowFieldsTests.Typed(f.GetEmailEdit(), "Maglia rossa")
+                                                                                 shownStock = f.GetStockEdit().Text
+                                                                                 EditWindowFieldsTests.Typed(f.GetDescriptionEdit(), "Maglia rossa")
                                                                                  f.ConfirmDialog()
                                                                              End Sub)
                           page.GetTopPanel().ThirdButton.PerformClick()
@@ -258,7 +258,7 @@ Public Class ArticleScreensTests
         Dim asked As New List(Of String)
         OnArticleList(Sub(page, view)
                           OnDialog(Of ArticleEditForm)(Sub(f)
-                                                           EditWindowFieldsTests.Typed(f.GetPublishSwitch(), True)
+                                                           EditWindowFieldsTests.Typed(f.GetExpiresSwitch(), True)
                                                            f.ConfirmDialog()
                                                        End Sub)
                           page.GetTopPanel().ThirdButton.PerformClick()
@@ -287,7 +287,7 @@ Public Class ArticleScreensTests
             f.Show()
             Application.DoEvents()
             f.GetMainTabs().SelectedTabPage = f.GetContentGroup()
-            refused = DialogsDuring(Sub() f.GetSaveButton().PerformClick())
+            refused = DialogsDuring(Sub() f.GetAddLotButton().PerformClick())
         End Using
         Assert.Contains(ResourceStringResolver.GetString(358814120), Assert.Single(refused))
         Using uow As New UnitOfWork()

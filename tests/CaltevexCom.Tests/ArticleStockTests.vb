@@ -44,7 +44,7 @@ Public Class ArticleStockTests
                                                   view.FocusedRowHandle = Enumerable.Range(0, view.RowCount).First(Function(i) CType(view.GetRow(i), articolo).idArticolo = "KIT01")
                                                   OnDialog(Of ArticleEditForm)(Sub(f)
                                                                                    OnDialog(Of LayoutDialog)(Sub(d) d.CreateTile.PerformItemClick())
-                                                                                   EditWindowFieldsTests.Typed(f.GetCodeEdit(), "3")
+                                                                                   EditWindowFieldsTests.Typed(f.GetStockEdit(), "3")
                                                                                    f.ConfirmDialog()
                                                                                End Sub)
                                                   page.GetTopPanel().ThirdButton.PerformClick()
