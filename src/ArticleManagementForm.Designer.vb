@@ -68,11 +68,11 @@ Partial Class ArticleManagementForm
         Me.SetStockColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetLayout(New DevExpress.XtraLayout.LayoutControl())
         Me.SetApplyButton(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetButton05(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetButton03(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetButton04(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetButton01(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetButton02(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetCustomizeOrderGridButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetEnterQuantityButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetFilterButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetSaveOrderButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetClearOrderButton(New DevExpress.XtraEditors.SimpleButton())
         Me.SetSearch(New DevExpress.XtraEditors.SearchControl())
         Me.SetSecondaryGrid(New DevExpress.XtraGrid.GridControl())
         Me.SetSecondaryRecords(New DevExpress.Xpo.XPCollection(Me._components))
@@ -106,14 +106,14 @@ Partial Class ArticleManagementForm
         Me.SetItem03(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetItem04(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetSpacer(New DevExpress.XtraLayout.EmptySpaceItem())
-        Me.SetItem07(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetItem08(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetItem09(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetFilterItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetEnterQuantityItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetCustomizeOrderGridItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetApplyItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetSpacerItem(New DevExpress.XtraLayout.EmptySpaceItem())
         Me.SetSplitter(New DevExpress.XtraLayout.SplitterItem())
-        Me.SetItem05(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetItem06(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetClearOrderItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetSaveOrderItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetBarManager(New DevExpress.XtraBars.BarManager(Me._components))
         Me.SetToolBar(New DevExpress.XtraBars.Bar())
         Me.SetReorderButtonItem(New DevExpress.XtraBars.BarButtonItem())
@@ -162,14 +162,14 @@ Partial Class ArticleManagementForm
         CType(Me.GetItem03(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetItem04(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSpacer(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem07(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem08(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem09(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetFilterItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetEnterQuantityItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetCustomizeOrderGridItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetApplyItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSpacerItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSplitter(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem05(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem06(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetClearOrderItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSaveOrderItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetBarManager(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetFlyoutPanel(), System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GetFlyoutPanel().SuspendLayout()
@@ -550,11 +550,11 @@ Partial Class ArticleManagementForm
         'Layout
         '
         Me.GetLayout().Controls.Add(Me.GetApplyButton())
-        Me.GetLayout().Controls.Add(Me.GetButton05())
-        Me.GetLayout().Controls.Add(Me.GetButton03())
-        Me.GetLayout().Controls.Add(Me.GetButton04())
-        Me.GetLayout().Controls.Add(Me.GetButton01())
-        Me.GetLayout().Controls.Add(Me.GetButton02())
+        Me.GetLayout().Controls.Add(Me.GetCustomizeOrderGridButton())
+        Me.GetLayout().Controls.Add(Me.GetEnterQuantityButton())
+        Me.GetLayout().Controls.Add(Me.GetFilterButton())
+        Me.GetLayout().Controls.Add(Me.GetSaveOrderButton())
+        Me.GetLayout().Controls.Add(Me.GetClearOrderButton())
         Me.GetLayout().Controls.Add(Me.GetSearch())
         Me.GetLayout().Controls.Add(Me.GetMainGrid())
         Me.GetLayout().Controls.Add(Me.GetSecondaryGrid())
@@ -584,39 +584,39 @@ Partial Class ArticleManagementForm
         Me.GetApplyButton().TabIndex = 12
         Me.GetApplyButton().Text = ResourceStringResolver.GetString(358800169)
         '
-        'Button05
+        'CustomizeOrderGridButton
         '
-        Me.GetButton05().Image = ImageResources.aabk
-        Me.GetButton05().Location = New System.Drawing.Point(409, 266)
-        Me.GetButton05().Name = ResourceStringResolver.GetString(358885136)
-        Me.GetButton05().Size = New System.Drawing.Size(94, 22)
-        Me.GetButton05().StyleController = Me.GetLayout()
-        Me.GetButton05().TabIndex = 11
-        Me.GetButton05().Text = ResourceStringResolver.GetString(359018857)
+        Me.GetCustomizeOrderGridButton().Image = ImageResources.aabk
+        Me.GetCustomizeOrderGridButton().Location = New System.Drawing.Point(409, 266)
+        Me.GetCustomizeOrderGridButton().Name = ResourceStringResolver.GetString(358885136)
+        Me.GetCustomizeOrderGridButton().Size = New System.Drawing.Size(94, 22)
+        Me.GetCustomizeOrderGridButton().StyleController = Me.GetLayout()
+        Me.GetCustomizeOrderGridButton().TabIndex = 11
+        Me.GetCustomizeOrderGridButton().Text = ResourceStringResolver.GetString(359018857)
         '
-        'Button03
+        'EnterQuantityButton
         '
-        Me.GetButton03().Image = ImageResources.aadf
-        Me.GetButton03().Location = New System.Drawing.Point(97, 266)
-        Me.GetButton03().Name = ResourceStringResolver.GetString(359018842)
-        Me.GetButton03().Size = New System.Drawing.Size(78, 22)
-        Me.GetButton03().StyleController = Me.GetLayout()
+        Me.GetEnterQuantityButton().Image = ImageResources.aadf
+        Me.GetEnterQuantityButton().Location = New System.Drawing.Point(97, 266)
+        Me.GetEnterQuantityButton().Name = ResourceStringResolver.GetString(359018842)
+        Me.GetEnterQuantityButton().Size = New System.Drawing.Size(78, 22)
+        Me.GetEnterQuantityButton().StyleController = Me.GetLayout()
         ToolTipTitleItem2.Text = ResourceStringResolver.GetString(359018826)
         ToolTipItem2.LeftIndent = 6
         ToolTipItem2.Text = ResourceStringResolver.GetString(359018656)
         SuperToolTip2.Items.Add(ToolTipTitleItem2)
         SuperToolTip2.Items.Add(ToolTipItem2)
-        Me.GetButton03().SuperTip = SuperToolTip2
-        Me.GetButton03().TabIndex = 10
-        Me.GetButton03().Text = ResourceStringResolver.GetString(359018700)
+        Me.GetEnterQuantityButton().SuperTip = SuperToolTip2
+        Me.GetEnterQuantityButton().TabIndex = 10
+        Me.GetEnterQuantityButton().Text = ResourceStringResolver.GetString(359018700)
         '
-        'Button04
+        'FilterButton
         '
-        Me.GetButton04().Image = ImageResources.aadf
-        Me.GetButton04().Location = New System.Drawing.Point(17, 266)
-        Me.GetButton04().Name = ResourceStringResolver.GetString(359018546)
-        Me.GetButton04().Size = New System.Drawing.Size(76, 22)
-        Me.GetButton04().StyleController = Me.GetLayout()
+        Me.GetFilterButton().Image = ImageResources.aadf
+        Me.GetFilterButton().Location = New System.Drawing.Point(17, 266)
+        Me.GetFilterButton().Name = ResourceStringResolver.GetString(359018546)
+        Me.GetFilterButton().Size = New System.Drawing.Size(76, 22)
+        Me.GetFilterButton().StyleController = Me.GetLayout()
         ToolTipTitleItem3.Text = ResourceStringResolver.GetString(359018826)
         ToolTipItem3.LeftIndent = 6
         ToolTipItem3.Text = ResourceStringResolver.GetString(359018516)
@@ -625,28 +625,28 @@ Partial Class ArticleManagementForm
         SuperToolTip3.Items.Add(ToolTipTitleItem3)
         SuperToolTip3.Items.Add(ToolTipItem3)
         SuperToolTip3.Items.Add(ToolTipTitleItem4)
-        Me.GetButton04().SuperTip = SuperToolTip3
-        Me.GetButton04().TabIndex = 9
+        Me.GetFilterButton().SuperTip = SuperToolTip3
+        Me.GetFilterButton().TabIndex = 9
         '
-        'Button01
+        'SaveOrderButton
         '
-        Me.GetButton01().Image = CType(resources.GetObject(ResourceStringResolver.GetString(358741833)), System.Drawing.Image)
-        Me.GetButton01().Location = New System.Drawing.Point(5, 445)
-        Me.GetButton01().Name = ResourceStringResolver.GetString(358741664)
-        Me.GetButton01().Size = New System.Drawing.Size(386, 38)
-        Me.GetButton01().StyleController = Me.GetLayout()
-        Me.GetButton01().TabIndex = 8
-        Me.GetButton01().Text = ResourceStringResolver.GetString(358757637)
+        Me.GetSaveOrderButton().Image = CType(resources.GetObject(ResourceStringResolver.GetString(358741833)), System.Drawing.Image)
+        Me.GetSaveOrderButton().Location = New System.Drawing.Point(5, 445)
+        Me.GetSaveOrderButton().Name = ResourceStringResolver.GetString(358741664)
+        Me.GetSaveOrderButton().Size = New System.Drawing.Size(386, 38)
+        Me.GetSaveOrderButton().StyleController = Me.GetLayout()
+        Me.GetSaveOrderButton().TabIndex = 8
+        Me.GetSaveOrderButton().Text = ResourceStringResolver.GetString(358757637)
         '
-        'Button02
+        'ClearOrderButton
         '
-        Me.GetButton02().Image = CType(resources.GetObject(ResourceStringResolver.GetString(359022481)), System.Drawing.Image)
-        Me.GetButton02().Location = New System.Drawing.Point(395, 445)
-        Me.GetButton02().Name = ResourceStringResolver.GetString(359022579)
-        Me.GetButton02().Size = New System.Drawing.Size(386, 38)
-        Me.GetButton02().StyleController = Me.GetLayout()
-        Me.GetButton02().TabIndex = 7
-        Me.GetButton02().Text = ResourceStringResolver.GetString(358810362)
+        Me.GetClearOrderButton().Image = CType(resources.GetObject(ResourceStringResolver.GetString(359022481)), System.Drawing.Image)
+        Me.GetClearOrderButton().Location = New System.Drawing.Point(395, 445)
+        Me.GetClearOrderButton().Name = ResourceStringResolver.GetString(359022579)
+        Me.GetClearOrderButton().Size = New System.Drawing.Size(386, 38)
+        Me.GetClearOrderButton().StyleController = Me.GetLayout()
+        Me.GetClearOrderButton().TabIndex = 7
+        Me.GetClearOrderButton().Text = ResourceStringResolver.GetString(358810362)
         '
         'Search
         '
@@ -856,7 +856,7 @@ Partial Class ArticleManagementForm
         Me.GetRootGroup2().CustomizationFormText = ResourceStringResolver.GetString(358631559)
         Me.GetRootGroup2().EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
         Me.GetRootGroup2().GroupBordersVisible = False
-        Me.GetRootGroup2().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem01(), Me.GetGroup01(), Me.GetGroup02(), Me.GetSplitter(), Me.GetItem05(), Me.GetItem06()})
+        Me.GetRootGroup2().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem01(), Me.GetGroup01(), Me.GetGroup02(), Me.GetSplitter(), Me.GetClearOrderItem(), Me.GetSaveOrderItem()})
         Me.GetRootGroup2().Location = New System.Drawing.Point(0, 0)
         Me.GetRootGroup2().Name = ResourceStringResolver.GetString(358631559)
         Me.GetRootGroup2().Padding = New DevExpress.XtraLayout.Utils.Padding(3, 3, 3, 3)
@@ -899,7 +899,7 @@ Partial Class ArticleManagementForm
         'Group02
         '
         Me.GetGroup02().CustomizationFormText = ResourceStringResolver.GetString(358617094)
-        Me.GetGroup02().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem03(), Me.GetItem04(), Me.GetSpacer(), Me.GetItem07(), Me.GetItem08(), Me.GetItem09(), Me.GetApplyItem(), Me.GetSpacerItem()})
+        Me.GetGroup02().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem03(), Me.GetItem04(), Me.GetSpacer(), Me.GetFilterItem(), Me.GetEnterQuantityItem(), Me.GetCustomizeOrderGridItem(), Me.GetApplyItem(), Me.GetSpacerItem()})
         Me.GetGroup02().Location = New System.Drawing.Point(0, 235)
         Me.GetGroup02().Name = ResourceStringResolver.GetString(359021997)
         Me.GetGroup02().Padding = New DevExpress.XtraLayout.Utils.Padding(9, 9, 4, 4)
@@ -940,41 +940,41 @@ Partial Class ArticleManagementForm
         Me.GetSpacer().Text = ResourceStringResolver.GetString(358644756)
         Me.GetSpacer().TextSize = New System.Drawing.Size(0, 0)
         '
-        'Item07
+        'FilterItem
         '
-        Me.GetItem07().Control = Me.GetButton04()
-        Me.GetItem07().CustomizationFormText = ResourceStringResolver.GetString(358644922)
-        Me.GetItem07().Location = New System.Drawing.Point(0, 0)
-        Me.GetItem07().Name = ResourceStringResolver.GetString(358644922)
-        Me.GetItem07().Size = New System.Drawing.Size(80, 26)
-        Me.GetItem07().Text = ResourceStringResolver.GetString(358644922)
-        Me.GetItem07().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem07().TextToControlDistance = 0
-        Me.GetItem07().TextVisible = False
+        Me.GetFilterItem().Control = Me.GetFilterButton()
+        Me.GetFilterItem().CustomizationFormText = ResourceStringResolver.GetString(358644922)
+        Me.GetFilterItem().Location = New System.Drawing.Point(0, 0)
+        Me.GetFilterItem().Name = ResourceStringResolver.GetString(358644922)
+        Me.GetFilterItem().Size = New System.Drawing.Size(80, 26)
+        Me.GetFilterItem().Text = ResourceStringResolver.GetString(358644922)
+        Me.GetFilterItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetFilterItem().TextToControlDistance = 0
+        Me.GetFilterItem().TextVisible = False
         '
-        'Item08
+        'EnterQuantityItem
         '
-        Me.GetItem08().Control = Me.GetButton03()
-        Me.GetItem08().CustomizationFormText = ResourceStringResolver.GetString(358644883)
-        Me.GetItem08().Location = New System.Drawing.Point(80, 0)
-        Me.GetItem08().Name = ResourceStringResolver.GetString(358644883)
-        Me.GetItem08().Size = New System.Drawing.Size(82, 26)
-        Me.GetItem08().Text = ResourceStringResolver.GetString(358644883)
-        Me.GetItem08().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem08().TextToControlDistance = 0
-        Me.GetItem08().TextVisible = False
+        Me.GetEnterQuantityItem().Control = Me.GetEnterQuantityButton()
+        Me.GetEnterQuantityItem().CustomizationFormText = ResourceStringResolver.GetString(358644883)
+        Me.GetEnterQuantityItem().Location = New System.Drawing.Point(80, 0)
+        Me.GetEnterQuantityItem().Name = ResourceStringResolver.GetString(358644883)
+        Me.GetEnterQuantityItem().Size = New System.Drawing.Size(82, 26)
+        Me.GetEnterQuantityItem().Text = ResourceStringResolver.GetString(358644883)
+        Me.GetEnterQuantityItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetEnterQuantityItem().TextToControlDistance = 0
+        Me.GetEnterQuantityItem().TextVisible = False
         '
-        'Item09
+        'CustomizeOrderGridItem
         '
-        Me.GetItem09().Control = Me.GetButton05()
-        Me.GetItem09().CustomizationFormText = ResourceStringResolver.GetString(358644872)
-        Me.GetItem09().Location = New System.Drawing.Point(392, 0)
-        Me.GetItem09().Name = ResourceStringResolver.GetString(358644872)
-        Me.GetItem09().Size = New System.Drawing.Size(98, 26)
-        Me.GetItem09().Text = ResourceStringResolver.GetString(358644872)
-        Me.GetItem09().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem09().TextToControlDistance = 0
-        Me.GetItem09().TextVisible = False
+        Me.GetCustomizeOrderGridItem().Control = Me.GetCustomizeOrderGridButton()
+        Me.GetCustomizeOrderGridItem().CustomizationFormText = ResourceStringResolver.GetString(358644872)
+        Me.GetCustomizeOrderGridItem().Location = New System.Drawing.Point(392, 0)
+        Me.GetCustomizeOrderGridItem().Name = ResourceStringResolver.GetString(358644872)
+        Me.GetCustomizeOrderGridItem().Size = New System.Drawing.Size(98, 26)
+        Me.GetCustomizeOrderGridItem().Text = ResourceStringResolver.GetString(358644872)
+        Me.GetCustomizeOrderGridItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetCustomizeOrderGridItem().TextToControlDistance = 0
+        Me.GetCustomizeOrderGridItem().TextVisible = False
         '
         'ApplyItem
         '
@@ -1006,29 +1006,29 @@ Partial Class ArticleManagementForm
         Me.GetSplitter().Name = ResourceStringResolver.GetString(358761997)
         Me.GetSplitter().Size = New System.Drawing.Size(780, 5)
         '
-        'Item05
+        'ClearOrderItem
         '
-        Me.GetItem05().Control = Me.GetButton02()
-        Me.GetItem05().CustomizationFormText = ResourceStringResolver.GetString(358645100)
-        Me.GetItem05().Location = New System.Drawing.Point(390, 440)
-        Me.GetItem05().Name = ResourceStringResolver.GetString(358645100)
-        Me.GetItem05().Size = New System.Drawing.Size(390, 42)
-        Me.GetItem05().Text = ResourceStringResolver.GetString(358645100)
-        Me.GetItem05().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem05().TextToControlDistance = 0
-        Me.GetItem05().TextVisible = False
+        Me.GetClearOrderItem().Control = Me.GetClearOrderButton()
+        Me.GetClearOrderItem().CustomizationFormText = ResourceStringResolver.GetString(358645100)
+        Me.GetClearOrderItem().Location = New System.Drawing.Point(390, 440)
+        Me.GetClearOrderItem().Name = ResourceStringResolver.GetString(358645100)
+        Me.GetClearOrderItem().Size = New System.Drawing.Size(390, 42)
+        Me.GetClearOrderItem().Text = ResourceStringResolver.GetString(358645100)
+        Me.GetClearOrderItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetClearOrderItem().TextToControlDistance = 0
+        Me.GetClearOrderItem().TextVisible = False
         '
-        'Item06
+        'SaveOrderItem
         '
-        Me.GetItem06().Control = Me.GetButton01()
-        Me.GetItem06().CustomizationFormText = ResourceStringResolver.GetString(358645061)
-        Me.GetItem06().Location = New System.Drawing.Point(0, 440)
-        Me.GetItem06().Name = ResourceStringResolver.GetString(358645061)
-        Me.GetItem06().Size = New System.Drawing.Size(390, 42)
-        Me.GetItem06().Text = ResourceStringResolver.GetString(358645061)
-        Me.GetItem06().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem06().TextToControlDistance = 0
-        Me.GetItem06().TextVisible = False
+        Me.GetSaveOrderItem().Control = Me.GetSaveOrderButton()
+        Me.GetSaveOrderItem().CustomizationFormText = ResourceStringResolver.GetString(358645061)
+        Me.GetSaveOrderItem().Location = New System.Drawing.Point(0, 440)
+        Me.GetSaveOrderItem().Name = ResourceStringResolver.GetString(358645061)
+        Me.GetSaveOrderItem().Size = New System.Drawing.Size(390, 42)
+        Me.GetSaveOrderItem().Text = ResourceStringResolver.GetString(358645061)
+        Me.GetSaveOrderItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetSaveOrderItem().TextToControlDistance = 0
+        Me.GetSaveOrderItem().TextVisible = False
         '
         'BarManager
         '
@@ -1236,14 +1236,14 @@ Partial Class ArticleManagementForm
         CType(Me.GetItem03(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetItem04(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSpacer(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem07(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem08(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem09(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetFilterItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetEnterQuantityItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetCustomizeOrderGridItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetApplyItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSpacerItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSplitter(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem05(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem06(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetClearOrderItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSaveOrderItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetBarManager(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetFlyoutPanel(), System.ComponentModel.ISupportInitialize).EndInit()
         Me.GetFlyoutPanel().ResumeLayout(False)

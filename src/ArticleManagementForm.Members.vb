@@ -355,34 +355,34 @@ Partial Class ArticleManagementForm
     Friend Sub SetApplyButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         ApplyButton = value
     End Sub
-    Friend Function GetButton05() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetCustomizeOrderGridButton() As DevExpress.XtraEditors.SimpleButton
         Return _button05
     End Function
-    Friend Sub SetButton05(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetCustomizeOrderGridButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _button05 = value
     End Sub
-    Friend Function GetButton03() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetEnterQuantityButton() As DevExpress.XtraEditors.SimpleButton
         Return _button03
     End Function
-    Friend Sub SetButton03(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetEnterQuantityButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _button03 = value
     End Sub
-    Friend Function GetButton04() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetFilterButton() As DevExpress.XtraEditors.SimpleButton
         Return _button04
     End Function
-    Friend Sub SetButton04(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetFilterButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _button04 = value
     End Sub
-    Friend Function GetButton01() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetSaveOrderButton() As DevExpress.XtraEditors.SimpleButton
         Return _button01
     End Function
-    Friend Sub SetButton01(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetSaveOrderButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _button01 = value
     End Sub
-    Friend Function GetButton02() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetClearOrderButton() As DevExpress.XtraEditors.SimpleButton
         Return _button02
     End Function
-    Friend Sub SetButton02(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetClearOrderButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _button02 = value
     End Sub
     Friend Function GetSecondaryGrid() As DevExpress.XtraGrid.GridControl
@@ -559,22 +559,22 @@ Partial Class ArticleManagementForm
     Friend Sub SetSpacer(ByVal value As DevExpress.XtraLayout.EmptySpaceItem)
         _spacer = value
     End Sub
-    Friend Function GetItem07() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetFilterItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item07
     End Function
-    Friend Sub SetItem07(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetFilterItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item07 = value
     End Sub
-    Friend Function GetItem08() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetEnterQuantityItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item08
     End Function
-    Friend Sub SetItem08(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetEnterQuantityItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item08 = value
     End Sub
-    Friend Function GetItem09() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCustomizeOrderGridItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item09
     End Function
-    Friend Sub SetItem09(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCustomizeOrderGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item09 = value
     End Sub
     Friend Function GetApplyItem() As DevExpress.XtraLayout.LayoutControlItem
@@ -595,16 +595,16 @@ Partial Class ArticleManagementForm
     Friend Sub SetSplitter(ByVal value As DevExpress.XtraLayout.SplitterItem)
         _splitter = value
     End Sub
-    Friend Function GetItem05() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetClearOrderItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item05
     End Function
-    Friend Sub SetItem05(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetClearOrderItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item05 = value
     End Sub
-    Friend Function GetItem06() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetSaveOrderItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item06
     End Function
-    Friend Sub SetItem06(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetSaveOrderItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item06 = value
     End Sub
     Friend Function GetBarManager() As DevExpress.XtraBars.BarManager

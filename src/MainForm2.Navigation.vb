@@ -259,7 +259,7 @@ Partial Public NotInheritable Class MainForm2
         ' "fv" check.
         If e.Control And e.KeyCode = Keys.Up AndAlso GetWindowsUIView().ActiveDocument.ControlName = "fv" Then
             Dim f As ArticleManagementForm = GetWindowsUIView().ActiveDocument.Control
-            f.GetButton04().PerformClick()
+            f.GetFilterButton().PerformClick()
             e.Handled = True
         End If
     End Sub
