@@ -98,13 +98,13 @@ Partial Class ArticleManagementForm
         Me.SetOrderedColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetLookup(New DevExpress.XtraEditors.LookUpEdit())
         Me.SetFilteredRecords(New DevExpress.Xpo.XPCollection(Me._components))
-        Me.SetRootGroup2(New DevExpress.XtraLayout.LayoutControlGroup())
-        Me.SetItem01(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetGroup01(New DevExpress.XtraLayout.LayoutControlGroup())
-        Me.SetItem02(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetGroup02(New DevExpress.XtraLayout.LayoutControlGroup())
-        Me.SetItem03(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetItem04(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetLayoutRootGroup(New DevExpress.XtraLayout.LayoutControlGroup())
+        Me.SetSupplierFilterItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetOrderGroup(New DevExpress.XtraLayout.LayoutControlGroup())
+        Me.SetOrderGridItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetArticleGroup(New DevExpress.XtraLayout.LayoutControlGroup())
+        Me.SetSearchItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetMainGridItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetSpacer(New DevExpress.XtraLayout.EmptySpaceItem())
         Me.SetFilterItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetEnterQuantityItem(New DevExpress.XtraLayout.LayoutControlItem())
@@ -154,13 +154,13 @@ Partial Class ArticleManagementForm
         CType(Me.GetSecondaryView(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetLookup().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetFilteredRecords(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRootGroup2(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem01(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetGroup01(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem02(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetGroup02(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem03(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem04(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetLayoutRootGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSupplierFilterItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetOrderGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetOrderGridItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetArticleGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSearchItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetMainGridItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSpacer(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetFilterItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetEnterQuantityItem(), System.ComponentModel.ISupportInitialize).BeginInit()
@@ -563,7 +563,7 @@ Partial Class ArticleManagementForm
         Me.GetLayout().Location = New System.Drawing.Point(0, 0)
         Me.GetLayout().Name = ResourceStringResolver.GetString(358643298)
         Me.GetLayout().OptionsCustomizationForm.DesignTimeCustomizationFormPositionAndSize = New System.Drawing.Rectangle(1134, 216, 250, 350)
-        Me.GetLayout().Root = Me.GetRootGroup2()
+        Me.GetLayout().Root = Me.GetLayoutRootGroup()
         Me.GetLayout().Size = New System.Drawing.Size(786, 488)
         Me.GetLayout().TabIndex = 1
         Me.GetLayout().Text = ResourceStringResolver.GetString(358643298)
@@ -851,84 +851,84 @@ Partial Class ArticleManagementForm
         Me.GetFilteredRecords().ObjectType = GetType(CALTEVEX.COM.dati.fornitore)
         Me.GetFilteredRecords().Session = Me.GetSession()
         '
-        'RootGroup2
+        'LayoutRootGroup
         '
-        Me.GetRootGroup2().CustomizationFormText = ResourceStringResolver.GetString(358631559)
-        Me.GetRootGroup2().EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
-        Me.GetRootGroup2().GroupBordersVisible = False
-        Me.GetRootGroup2().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem01(), Me.GetGroup01(), Me.GetGroup02(), Me.GetSplitter(), Me.GetClearOrderItem(), Me.GetSaveOrderItem()})
-        Me.GetRootGroup2().Location = New System.Drawing.Point(0, 0)
-        Me.GetRootGroup2().Name = ResourceStringResolver.GetString(358631559)
-        Me.GetRootGroup2().Padding = New DevExpress.XtraLayout.Utils.Padding(3, 3, 3, 3)
-        Me.GetRootGroup2().Size = New System.Drawing.Size(786, 488)
-        Me.GetRootGroup2().Text = ResourceStringResolver.GetString(358631559)
-        Me.GetRootGroup2().TextVisible = False
+        Me.GetLayoutRootGroup().CustomizationFormText = ResourceStringResolver.GetString(358631559)
+        Me.GetLayoutRootGroup().EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GetLayoutRootGroup().GroupBordersVisible = False
+        Me.GetLayoutRootGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetSupplierFilterItem(), Me.GetOrderGroup(), Me.GetArticleGroup(), Me.GetSplitter(), Me.GetClearOrderItem(), Me.GetSaveOrderItem()})
+        Me.GetLayoutRootGroup().Location = New System.Drawing.Point(0, 0)
+        Me.GetLayoutRootGroup().Name = ResourceStringResolver.GetString(358631559)
+        Me.GetLayoutRootGroup().Padding = New DevExpress.XtraLayout.Utils.Padding(3, 3, 3, 3)
+        Me.GetLayoutRootGroup().Size = New System.Drawing.Size(786, 488)
+        Me.GetLayoutRootGroup().Text = ResourceStringResolver.GetString(358631559)
+        Me.GetLayoutRootGroup().TextVisible = False
         '
-        'Item01
+        'SupplierFilterItem
         '
-        Me.GetItem01().Control = Me.GetLookup()
-        Me.GetItem01().CustomizationFormText = ResourceStringResolver.GetString(358724340)
-        Me.GetItem01().Location = New System.Drawing.Point(0, 0)
-        Me.GetItem01().Name = ResourceStringResolver.GetString(358808180)
-        Me.GetItem01().Size = New System.Drawing.Size(780, 24)
-        Me.GetItem01().Text = ResourceStringResolver.GetString(358724340)
-        Me.GetItem01().TextSize = New System.Drawing.Size(44, 13)
+        Me.GetSupplierFilterItem().Control = Me.GetLookup()
+        Me.GetSupplierFilterItem().CustomizationFormText = ResourceStringResolver.GetString(358724340)
+        Me.GetSupplierFilterItem().Location = New System.Drawing.Point(0, 0)
+        Me.GetSupplierFilterItem().Name = ResourceStringResolver.GetString(358808180)
+        Me.GetSupplierFilterItem().Size = New System.Drawing.Size(780, 24)
+        Me.GetSupplierFilterItem().Text = ResourceStringResolver.GetString(358724340)
+        Me.GetSupplierFilterItem().TextSize = New System.Drawing.Size(44, 13)
         '
-        'Group01
+        'OrderGroup
         '
-        Me.GetGroup01().CustomizationFormText = ResourceStringResolver.GetString(358945033)
-        Me.GetGroup01().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem02()})
-        Me.GetGroup01().Location = New System.Drawing.Point(0, 24)
-        Me.GetGroup01().Name = ResourceStringResolver.GetString(359022156)
-        Me.GetGroup01().Padding = New DevExpress.XtraLayout.Utils.Padding(9, 9, 4, 4)
-        Me.GetGroup01().Size = New System.Drawing.Size(780, 206)
-        Me.GetGroup01().Text = ResourceStringResolver.GetString(358945033)
+        Me.GetOrderGroup().CustomizationFormText = ResourceStringResolver.GetString(358945033)
+        Me.GetOrderGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetOrderGridItem()})
+        Me.GetOrderGroup().Location = New System.Drawing.Point(0, 24)
+        Me.GetOrderGroup().Name = ResourceStringResolver.GetString(359022156)
+        Me.GetOrderGroup().Padding = New DevExpress.XtraLayout.Utils.Padding(9, 9, 4, 4)
+        Me.GetOrderGroup().Size = New System.Drawing.Size(780, 206)
+        Me.GetOrderGroup().Text = ResourceStringResolver.GetString(358945033)
         '
-        'Item02
+        'OrderGridItem
         '
-        Me.GetItem02().Control = Me.GetSecondaryGrid()
-        Me.GetItem02().CustomizationFormText = ResourceStringResolver.GetString(359022013)
-        Me.GetItem02().Location = New System.Drawing.Point(0, 0)
-        Me.GetItem02().Name = ResourceStringResolver.GetString(359022013)
-        Me.GetItem02().Size = New System.Drawing.Size(756, 173)
-        Me.GetItem02().Text = ResourceStringResolver.GetString(359022013)
-        Me.GetItem02().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem02().TextToControlDistance = 0
-        Me.GetItem02().TextVisible = False
+        Me.GetOrderGridItem().Control = Me.GetSecondaryGrid()
+        Me.GetOrderGridItem().CustomizationFormText = ResourceStringResolver.GetString(359022013)
+        Me.GetOrderGridItem().Location = New System.Drawing.Point(0, 0)
+        Me.GetOrderGridItem().Name = ResourceStringResolver.GetString(359022013)
+        Me.GetOrderGridItem().Size = New System.Drawing.Size(756, 173)
+        Me.GetOrderGridItem().Text = ResourceStringResolver.GetString(359022013)
+        Me.GetOrderGridItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetOrderGridItem().TextToControlDistance = 0
+        Me.GetOrderGridItem().TextVisible = False
         '
-        'Group02
+        'ArticleGroup
         '
-        Me.GetGroup02().CustomizationFormText = ResourceStringResolver.GetString(358617094)
-        Me.GetGroup02().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem03(), Me.GetItem04(), Me.GetSpacer(), Me.GetFilterItem(), Me.GetEnterQuantityItem(), Me.GetCustomizeOrderGridItem(), Me.GetApplyItem(), Me.GetSpacerItem()})
-        Me.GetGroup02().Location = New System.Drawing.Point(0, 235)
-        Me.GetGroup02().Name = ResourceStringResolver.GetString(359021997)
-        Me.GetGroup02().Padding = New DevExpress.XtraLayout.Utils.Padding(9, 9, 4, 4)
-        Me.GetGroup02().Size = New System.Drawing.Size(780, 205)
-        Me.GetGroup02().Text = ResourceStringResolver.GetString(358617094)
+        Me.GetArticleGroup().CustomizationFormText = ResourceStringResolver.GetString(358617094)
+        Me.GetArticleGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetSearchItem(), Me.GetMainGridItem(), Me.GetSpacer(), Me.GetFilterItem(), Me.GetEnterQuantityItem(), Me.GetCustomizeOrderGridItem(), Me.GetApplyItem(), Me.GetSpacerItem()})
+        Me.GetArticleGroup().Location = New System.Drawing.Point(0, 235)
+        Me.GetArticleGroup().Name = ResourceStringResolver.GetString(359021997)
+        Me.GetArticleGroup().Padding = New DevExpress.XtraLayout.Utils.Padding(9, 9, 4, 4)
+        Me.GetArticleGroup().Size = New System.Drawing.Size(780, 205)
+        Me.GetArticleGroup().Text = ResourceStringResolver.GetString(358617094)
         '
-        'Item03
+        'SearchItem
         '
-        Me.GetItem03().Control = Me.GetSearch()
-        Me.GetItem03().CustomizationFormText = ResourceStringResolver.GetString(359021979)
-        Me.GetItem03().Location = New System.Drawing.Point(490, 0)
-        Me.GetItem03().Name = ResourceStringResolver.GetString(359021979)
-        Me.GetItem03().Size = New System.Drawing.Size(266, 26)
-        Me.GetItem03().Text = ResourceStringResolver.GetString(359021979)
-        Me.GetItem03().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem03().TextToControlDistance = 0
-        Me.GetItem03().TextVisible = False
+        Me.GetSearchItem().Control = Me.GetSearch()
+        Me.GetSearchItem().CustomizationFormText = ResourceStringResolver.GetString(359021979)
+        Me.GetSearchItem().Location = New System.Drawing.Point(490, 0)
+        Me.GetSearchItem().Name = ResourceStringResolver.GetString(359021979)
+        Me.GetSearchItem().Size = New System.Drawing.Size(266, 26)
+        Me.GetSearchItem().Text = ResourceStringResolver.GetString(359021979)
+        Me.GetSearchItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetSearchItem().TextToControlDistance = 0
+        Me.GetSearchItem().TextVisible = False
         '
-        'Item04
+        'MainGridItem
         '
-        Me.GetItem04().Control = Me.GetMainGrid()
-        Me.GetItem04().CustomizationFormText = ResourceStringResolver.GetString(359022067)
-        Me.GetItem04().Location = New System.Drawing.Point(0, 26)
-        Me.GetItem04().Name = ResourceStringResolver.GetString(359022067)
-        Me.GetItem04().Size = New System.Drawing.Size(756, 146)
-        Me.GetItem04().Text = ResourceStringResolver.GetString(359022067)
-        Me.GetItem04().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem04().TextToControlDistance = 0
-        Me.GetItem04().TextVisible = False
+        Me.GetMainGridItem().Control = Me.GetMainGrid()
+        Me.GetMainGridItem().CustomizationFormText = ResourceStringResolver.GetString(359022067)
+        Me.GetMainGridItem().Location = New System.Drawing.Point(0, 26)
+        Me.GetMainGridItem().Name = ResourceStringResolver.GetString(359022067)
+        Me.GetMainGridItem().Size = New System.Drawing.Size(756, 146)
+        Me.GetMainGridItem().Text = ResourceStringResolver.GetString(359022067)
+        Me.GetMainGridItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetMainGridItem().TextToControlDistance = 0
+        Me.GetMainGridItem().TextVisible = False
         '
         'Spacer
         '
@@ -1228,13 +1228,13 @@ Partial Class ArticleManagementForm
         CType(Me.GetSecondaryView(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetLookup().Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetFilteredRecords(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRootGroup2(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem01(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetGroup01(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem02(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetGroup02(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem03(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem04(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetLayoutRootGroup(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSupplierFilterItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetOrderGroup(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetOrderGridItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetArticleGroup(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSearchItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetMainGridItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSpacer(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetFilterItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetEnterQuantityItem(), System.ComponentModel.ISupportInitialize).EndInit()

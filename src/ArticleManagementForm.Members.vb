@@ -511,46 +511,46 @@ Partial Class ArticleManagementForm
     Friend Sub SetFilteredRecords(ByVal value As DevExpress.Xpo.XPCollection)
         FilteredRecords = value
     End Sub
-    Friend Function GetRootGroup2() As DevExpress.XtraLayout.LayoutControlGroup
+    Friend Function GetLayoutRootGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return _rootGroup2
     End Function
-    Friend Sub SetRootGroup2(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
+    Friend Sub SetLayoutRootGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _rootGroup2 = value
     End Sub
-    Friend Function GetItem01() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetSupplierFilterItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item01
     End Function
-    Friend Sub SetItem01(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetSupplierFilterItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item01 = value
     End Sub
-    Friend Function GetGroup01() As DevExpress.XtraLayout.LayoutControlGroup
+    Friend Function GetOrderGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return _group01
     End Function
-    Friend Sub SetGroup01(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
+    Friend Sub SetOrderGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _group01 = value
     End Sub
-    Friend Function GetItem02() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetOrderGridItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item02
     End Function
-    Friend Sub SetItem02(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetOrderGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item02 = value
     End Sub
-    Friend Function GetGroup02() As DevExpress.XtraLayout.LayoutControlGroup
+    Friend Function GetArticleGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return _group02
     End Function
-    Friend Sub SetGroup02(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
+    Friend Sub SetArticleGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _group02 = value
     End Sub
-    Friend Function GetItem03() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetSearchItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item03
     End Function
-    Friend Sub SetItem03(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetSearchItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item03 = value
     End Sub
-    Friend Function GetItem04() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetMainGridItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item04
     End Function
-    Friend Sub SetItem04(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetMainGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item04 = value
     End Sub
     Friend Function GetSpacer() As DevExpress.XtraLayout.EmptySpaceItem
