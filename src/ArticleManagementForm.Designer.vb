@@ -49,15 +49,15 @@ Partial Class ArticleManagementForm
         Me.SetColumn19(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetSizeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn20(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetColumn28(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetRepositoryLookup01(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
-        Me.SetRecords3(New DevExpress.Xpo.XPCollection(Me._components))
-        Me.SetColumn29(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetRepositoryLookup02(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
-        Me.SetRecords4(New DevExpress.Xpo.XPCollection(Me._components))
-        Me.SetColumn30(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetRepositoryLookup03(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
-        Me.SetRecords5(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetArticleSizeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetSizeLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetSizeCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetArticleColorColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColorLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetColorCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetSizeSystemColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetSizeSystemLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetSizeSystemCollection(New DevExpress.Xpo.XPCollection(Me._components))
         Me.SetColumn33(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetSupplierLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
         Me.SetStockCollection(New DevExpress.Xpo.XPCollection(Me._components))
@@ -135,12 +135,12 @@ Partial Class ArticleManagementForm
         CType(Me.GetMainView(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetArticleLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetOrdersCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRepositoryLookup01(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRecords3(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRepositoryLookup02(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRecords4(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRepositoryLookup03(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRecords5(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSizeLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSizeCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetColorLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetColorCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSizeSystemLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSizeSystemCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSupplierLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetStockCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetProviderLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
@@ -195,7 +195,7 @@ Partial Class ArticleManagementForm
         Me.GetMainGrid().Location = New System.Drawing.Point(17, 292)
         Me.GetMainGrid().MainView = Me.GetMainView()
         Me.GetMainGrid().Name = ResourceStringResolver.GetString(358627301)
-        Me.GetMainGrid().RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.GetRepositoryLookup01(), Me.GetRepositoryLookup02(), Me.GetRepositoryLookup03(), Me.GetSupplierLookUp(), Me.GetArticleLookUp(), Me.GetProviderLookUp()})
+        Me.GetMainGrid().RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.GetSizeLookUp(), Me.GetColorLookUp(), Me.GetSizeSystemLookUp(), Me.GetSupplierLookUp(), Me.GetArticleLookUp(), Me.GetProviderLookUp()})
         Me.GetMainGrid().Size = New System.Drawing.Size(752, 142)
         Me.GetMainGrid().TabIndex = 0
         Me.GetMainGrid().ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GetMainView()})
@@ -208,7 +208,7 @@ Partial Class ArticleManagementForm
         '
         'MainView
         '
-        Me.GetMainView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn01(), Me.GetColumn02(), Me.GetColumn03(), Me.GetColumn04(), Me.GetColumn05(), Me.GetColumn06(), Me.GetColumn07(), Me.GetColumn08(), Me.GetColumn09(), Me.GetColumn10(), Me.GetColumn11(), Me.GetColumn12(), Me.GetColorColumn(), Me.GetColumn13(), Me.GetColumn14(), Me.GetColumn15(), Me.GetColumn16(), Me.GetColumn17(), Me.GetColumn18(), Me.GetColumn19(), Me.GetSizeColumn(), Me.GetColumn20(), Me.GetColumn28(), Me.GetColumn29(), Me.GetColumn30(), Me.GetColumn33(), Me.GetArticleColumn(), Me.GetTotalColumn(), Me.GetStockColumn()})
+        Me.GetMainView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn01(), Me.GetColumn02(), Me.GetColumn03(), Me.GetColumn04(), Me.GetColumn05(), Me.GetColumn06(), Me.GetColumn07(), Me.GetColumn08(), Me.GetColumn09(), Me.GetColumn10(), Me.GetColumn11(), Me.GetColumn12(), Me.GetColorColumn(), Me.GetColumn13(), Me.GetColumn14(), Me.GetColumn15(), Me.GetColumn16(), Me.GetColumn17(), Me.GetColumn18(), Me.GetColumn19(), Me.GetSizeColumn(), Me.GetColumn20(), Me.GetArticleSizeColumn(), Me.GetArticleColorColumn(), Me.GetSizeSystemColumn(), Me.GetColumn33(), Me.GetArticleColumn(), Me.GetTotalColumn(), Me.GetStockColumn()})
         Me.GetMainView().GridControl = Me.GetMainGrid()
         Me.GetMainView().Name = ResourceStringResolver.GetString(359010837)
         Me.GetMainView().OptionsBehavior.AllowAddRows = DevExpress.Utils.DefaultBoolean.[False]
@@ -413,82 +413,82 @@ Partial Class ArticleManagementForm
         Me.GetColumn20().VisibleIndex = 7
         Me.GetColumn20().Width = 44
         '
-        'Column28
+        'ArticleSizeColumn
         '
-        Me.GetColumn28().Caption = ResourceStringResolver.GetString(358691982)
-        Me.GetColumn28().ColumnEdit = Me.GetRepositoryLookup01()
-        Me.GetColumn28().FieldName = ResourceStringResolver.GetString(358723599)
-        Me.GetColumn28().Name = ResourceStringResolver.GetString(358723708)
-        Me.GetColumn28().OptionsColumn.AllowEdit = False
-        Me.GetColumn28().OptionsColumn.ReadOnly = True
-        Me.GetColumn28().Visible = True
-        Me.GetColumn28().VisibleIndex = 3
-        Me.GetColumn28().Width = 47
+        Me.GetArticleSizeColumn().Caption = ResourceStringResolver.GetString(358691982)
+        Me.GetArticleSizeColumn().ColumnEdit = Me.GetSizeLookUp()
+        Me.GetArticleSizeColumn().FieldName = ResourceStringResolver.GetString(358723599)
+        Me.GetArticleSizeColumn().Name = ResourceStringResolver.GetString(358723708)
+        Me.GetArticleSizeColumn().OptionsColumn.AllowEdit = False
+        Me.GetArticleSizeColumn().OptionsColumn.ReadOnly = True
+        Me.GetArticleSizeColumn().Visible = True
+        Me.GetArticleSizeColumn().VisibleIndex = 3
+        Me.GetArticleSizeColumn().Width = 47
         '
-        'RepositoryLookup01
+        'SizeLookUp
         '
-        Me.GetRepositoryLookup01().AutoHeight = False
-        Me.GetRepositoryLookup01().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GetRepositoryLookup01().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358723692), ResourceStringResolver.GetString(358723692), 70, DevExpress.Utils.FormatType.Numeric, "", False, DevExpress.Utils.HorzAlignment.Far, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358723674), ResourceStringResolver.GetString(358723658), 61, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
-        Me.GetRepositoryLookup01().DataSource = Me.GetRecords3()
-        Me.GetRepositoryLookup01().DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetRepositoryLookup01().Name = ResourceStringResolver.GetString(358727608)
-        Me.GetRepositoryLookup01().ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetSizeLookUp().AutoHeight = False
+        Me.GetSizeLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetSizeLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358723692), ResourceStringResolver.GetString(358723692), 70, DevExpress.Utils.FormatType.Numeric, "", False, DevExpress.Utils.HorzAlignment.Far, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358723674), ResourceStringResolver.GetString(358723658), 61, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetSizeLookUp().DataSource = Me.GetSizeCollection()
+        Me.GetSizeLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetSizeLookUp().Name = ResourceStringResolver.GetString(358727608)
+        Me.GetSizeLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
         '
-        'Records3
+        'SizeCollection
         '
-        Me.GetRecords3().ObjectType = GetType(CALTEVEX.COM.dati.taglia)
-        Me.GetRecords3().Session = Me.GetSession()
+        Me.GetSizeCollection().ObjectType = GetType(CALTEVEX.COM.dati.taglia)
+        Me.GetSizeCollection().Session = Me.GetSession()
         '
-        'Column29
+        'ArticleColorColumn
         '
-        Me.GetColumn29().Caption = ResourceStringResolver.GetString(358691896)
-        Me.GetColumn29().ColumnEdit = Me.GetRepositoryLookup02()
-        Me.GetColumn29().FieldName = ResourceStringResolver.GetString(358727643)
-        Me.GetColumn29().Name = ResourceStringResolver.GetString(358727624)
-        Me.GetColumn29().OptionsColumn.AllowEdit = False
-        Me.GetColumn29().OptionsColumn.ReadOnly = True
-        Me.GetColumn29().Visible = True
-        Me.GetColumn29().VisibleIndex = 4
-        Me.GetColumn29().Width = 47
+        Me.GetArticleColorColumn().Caption = ResourceStringResolver.GetString(358691896)
+        Me.GetArticleColorColumn().ColumnEdit = Me.GetColorLookUp()
+        Me.GetArticleColorColumn().FieldName = ResourceStringResolver.GetString(358727643)
+        Me.GetArticleColorColumn().Name = ResourceStringResolver.GetString(358727624)
+        Me.GetArticleColorColumn().OptionsColumn.AllowEdit = False
+        Me.GetArticleColorColumn().OptionsColumn.ReadOnly = True
+        Me.GetArticleColorColumn().Visible = True
+        Me.GetArticleColorColumn().VisibleIndex = 4
+        Me.GetArticleColorColumn().Width = 47
         '
-        'RepositoryLookup02
+        'ColorLookUp
         '
-        Me.GetRepositoryLookup02().AutoHeight = False
-        Me.GetRepositoryLookup02().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GetRepositoryLookup02().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near, DevExpress.Data.ColumnSortOrder.Ascending)})
-        Me.GetRepositoryLookup02().DataSource = Me.GetRecords4()
-        Me.GetRepositoryLookup02().DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetRepositoryLookup02().Name = ResourceStringResolver.GetString(358727480)
-        Me.GetRepositoryLookup02().ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetColorLookUp().AutoHeight = False
+        Me.GetColorLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetColorLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near, DevExpress.Data.ColumnSortOrder.Ascending)})
+        Me.GetColorLookUp().DataSource = Me.GetColorCollection()
+        Me.GetColorLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetColorLookUp().Name = ResourceStringResolver.GetString(358727480)
+        Me.GetColorLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
         '
-        'Records4
+        'ColorCollection
         '
-        Me.GetRecords4().ObjectType = GetType(CALTEVEX.COM.dati.colore)
-        Me.GetRecords4().Session = Me.GetSession()
+        Me.GetColorCollection().ObjectType = GetType(CALTEVEX.COM.dati.colore)
+        Me.GetColorCollection().Session = Me.GetSession()
         '
-        'Column30
+        'SizeSystemColumn
         '
-        Me.GetColumn30().ColumnEdit = Me.GetRepositoryLookup03()
-        Me.GetColumn30().FieldName = ResourceStringResolver.GetString(358723796)
-        Me.GetColumn30().Name = ResourceStringResolver.GetString(359018908)
-        Me.GetColumn30().OptionsColumn.AllowEdit = False
-        Me.GetColumn30().OptionsColumn.ReadOnly = True
+        Me.GetSizeSystemColumn().ColumnEdit = Me.GetSizeSystemLookUp()
+        Me.GetSizeSystemColumn().FieldName = ResourceStringResolver.GetString(358723796)
+        Me.GetSizeSystemColumn().Name = ResourceStringResolver.GetString(359018908)
+        Me.GetSizeSystemColumn().OptionsColumn.AllowEdit = False
+        Me.GetSizeSystemColumn().OptionsColumn.ReadOnly = True
         '
-        'RepositoryLookup03
+        'SizeSystemLookUp
         '
-        Me.GetRepositoryLookup03().AutoHeight = False
-        Me.GetRepositoryLookup03().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GetRepositoryLookup03().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358684836), ResourceStringResolver.GetString(358684836), 31, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
-        Me.GetRepositoryLookup03().DataSource = Me.GetRecords5()
-        Me.GetRepositoryLookup03().DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetRepositoryLookup03().Name = ResourceStringResolver.GetString(358874663)
-        Me.GetRepositoryLookup03().ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetSizeSystemLookUp().AutoHeight = False
+        Me.GetSizeSystemLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetSizeSystemLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358684836), ResourceStringResolver.GetString(358684836), 31, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetSizeSystemLookUp().DataSource = Me.GetSizeSystemCollection()
+        Me.GetSizeSystemLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetSizeSystemLookUp().Name = ResourceStringResolver.GetString(358874663)
+        Me.GetSizeSystemLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
         '
-        'Records5
+        'SizeSystemCollection
         '
-        Me.GetRecords5().ObjectType = GetType(CALTEVEX.COM.dati.tgSistema)
-        Me.GetRecords5().Session = Me.GetSession()
+        Me.GetSizeSystemCollection().ObjectType = GetType(CALTEVEX.COM.dati.tgSistema)
+        Me.GetSizeSystemCollection().Session = Me.GetSession()
         '
         'Column33
         '
@@ -1209,12 +1209,12 @@ Partial Class ArticleManagementForm
         CType(Me.GetMainView(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetArticleLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetOrdersCollection(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRepositoryLookup01(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRecords3(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRepositoryLookup02(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRecords4(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRepositoryLookup03(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRecords5(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSizeLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSizeCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetColorLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetColorCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSizeSystemLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSizeSystemCollection(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSupplierLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetStockCollection(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetProviderLookUp(), System.ComponentModel.ISupportInitialize).EndInit()

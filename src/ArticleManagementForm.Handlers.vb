@@ -244,12 +244,12 @@ Partial Public NotInheritable Class ArticleManagementForm
     Private Sub LoadSizeLookupSource(ByVal a As DevExpress.XtraEditors.FilterControl, ByVal e As DevExpress.XtraEditors.Filtering.ShowValueEditorEventArgs)
         ' The size lookup is filled only for this column, and only when the filter already holds a
         ' value for the size-system column.
-        If e.CurrentNode.FirstOperand.PropertyName = GetColumn28().FieldName Then
+        If e.CurrentNode.FirstOperand.PropertyName = GetArticleSizeColumn().FieldName Then
             Dim crit As CriteriaOperator = a.FilterCriteria
             Dim dict As Dictionary(Of String, Object) = CriteriaValueExtractor.ExtractPropertyValues(crit)
-            If dict.ContainsKey(GetColumn30().FieldName) Then
+            If dict.ContainsKey(GetSizeSystemColumn().FieldName) Then
                 Dim lu As LookUpEdit = CType(e.Editor, LookUpEdit)
-                Dim t As tgSistema = GetSession().GetObjectByKey(Of tgSistema)(dict(GetColumn30().FieldName))
+                Dim t As tgSistema = GetSession().GetObjectByKey(Of tgSistema)(dict(GetSizeSystemColumn().FieldName))
 
                 If t IsNot Nothing Then
                     ' The collection is kept in a field so it can be disposed after the filter

@@ -79,16 +79,16 @@ Partial Class ArticleManagementForm
     Friend Sub SetRecords(ByVal value As DevExpress.Xpo.XPCollection)
         Records = value
     End Sub
-    Friend Function GetColumn28() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetArticleSizeColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column28
     End Function
-    Friend Sub SetColumn28(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetArticleSizeColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column28 = value
     End Sub
-    Friend Function GetColumn30() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetSizeSystemColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column30
     End Function
-    Friend Sub SetColumn30(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetSizeSystemColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column30 = value
     End Sub
     Friend Function GetMainGrid() As DevExpress.XtraGrid.GridControl
@@ -253,46 +253,46 @@ Partial Class ArticleManagementForm
     Friend Sub SetColumn20(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column20 = value
     End Sub
-    Friend Function GetRepositoryLookup01() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetSizeLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return _repositoryLookup01
     End Function
-    Friend Sub SetRepositoryLookup01(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+    Friend Sub SetSizeLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         _repositoryLookup01 = value
     End Sub
-    Friend Function GetRecords3() As DevExpress.Xpo.XPCollection
+    Friend Function GetSizeCollection() As DevExpress.Xpo.XPCollection
         Return XpoAgenti
     End Function
-    Friend Sub SetRecords3(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetSizeCollection(ByVal value As DevExpress.Xpo.XPCollection)
         XpoAgenti = value
     End Sub
-    Friend Function GetColumn29() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetArticleColorColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column29
     End Function
-    Friend Sub SetColumn29(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetArticleColorColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column29 = value
     End Sub
-    Friend Function GetRepositoryLookup02() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetColorLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return _repositoryLookup02
     End Function
-    Friend Sub SetRepositoryLookup02(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+    Friend Sub SetColorLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         _repositoryLookup02 = value
     End Sub
-    Friend Function GetRecords4() As DevExpress.Xpo.XPCollection
+    Friend Function GetColorCollection() As DevExpress.Xpo.XPCollection
         Return Records4
     End Function
-    Friend Sub SetRecords4(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetColorCollection(ByVal value As DevExpress.Xpo.XPCollection)
         Records4 = value
     End Sub
-    Friend Function GetRepositoryLookup03() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetSizeSystemLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return _repositoryLookup03
     End Function
-    Friend Sub SetRepositoryLookup03(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+    Friend Sub SetSizeSystemLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         _repositoryLookup03 = value
     End Sub
-    Friend Function GetRecords5() As DevExpress.Xpo.XPCollection
+    Friend Function GetSizeSystemCollection() As DevExpress.Xpo.XPCollection
         Return Records5
     End Function
-    Friend Sub SetRecords5(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetSizeSystemCollection(ByVal value As DevExpress.Xpo.XPCollection)
         Records5 = value
     End Sub
     Friend Function GetColumn33() As DevExpress.XtraGrid.Columns.GridColumn

@@ -140,8 +140,8 @@ Partial Public NotInheritable Class ArticleManagementForm
 
         'Imposto la visibilita' delle colonne.
         If Not TagliaService.IsSizeManagementEnabled() Then
-            GetColumn28().Visible = False
-            GetColumn29().Visible = False
+            GetArticleSizeColumn().Visible = False
+            GetArticleColorColumn().Visible = False
             GetColumn32().Visible = False
             GetColumn31().Visible = False
         End If
