@@ -30,9 +30,9 @@ Partial Class ArticleManagementForm
         Me.SetColumn03(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn04(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn05(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetColumn06(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetArticleLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
-        Me.SetOrdersCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetProducerColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetProducerLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetProducerCollection(New DevExpress.Xpo.XPCollection(Me._components))
         Me.SetColumn07(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn08(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn09(New DevExpress.XtraGrid.Columns.GridColumn())
@@ -58,13 +58,13 @@ Partial Class ArticleManagementForm
         Me.SetSizeSystemColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetSizeSystemLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
         Me.SetSizeSystemCollection(New DevExpress.Xpo.XPCollection(Me._components))
-        Me.SetColumn33(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetSupplierLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
-        Me.SetStockCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetArticleCupColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetCupLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetCupCollection(New DevExpress.Xpo.XPCollection(Me._components))
         Me.SetArticleColumn(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetTotalColumn(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetProviderLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
-        Me.SetItemsCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetArticleGenderColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetGenderLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetGenderCollection(New DevExpress.Xpo.XPCollection(Me._components))
         Me.SetStockColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetLayout(New DevExpress.XtraLayout.LayoutControl())
         Me.SetApplyButton(New DevExpress.XtraEditors.SimpleButton())
@@ -133,18 +133,18 @@ Partial Class ArticleManagementForm
         CType(Me.GetMainGrid(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetRecords(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetMainView(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetArticleLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetOrdersCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetProducerLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetProducerCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSizeLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSizeCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetColorLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetColorCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSizeSystemLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSizeSystemCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetSupplierLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetStockCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetProviderLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItemsCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetCupLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetCupCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetGenderLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetGenderCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetLayout(), System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GetLayout().SuspendLayout()
         CType(Me.GetSearch().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -195,7 +195,7 @@ Partial Class ArticleManagementForm
         Me.GetMainGrid().Location = New System.Drawing.Point(17, 292)
         Me.GetMainGrid().MainView = Me.GetMainView()
         Me.GetMainGrid().Name = ResourceStringResolver.GetString(358627301)
-        Me.GetMainGrid().RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.GetSizeLookUp(), Me.GetColorLookUp(), Me.GetSizeSystemLookUp(), Me.GetSupplierLookUp(), Me.GetArticleLookUp(), Me.GetProviderLookUp()})
+        Me.GetMainGrid().RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.GetSizeLookUp(), Me.GetColorLookUp(), Me.GetSizeSystemLookUp(), Me.GetCupLookUp(), Me.GetProducerLookUp(), Me.GetGenderLookUp()})
         Me.GetMainGrid().Size = New System.Drawing.Size(752, 142)
         Me.GetMainGrid().TabIndex = 0
         Me.GetMainGrid().ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GetMainView()})
@@ -208,7 +208,7 @@ Partial Class ArticleManagementForm
         '
         'MainView
         '
-        Me.GetMainView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn01(), Me.GetColumn02(), Me.GetColumn03(), Me.GetColumn04(), Me.GetColumn05(), Me.GetColumn06(), Me.GetColumn07(), Me.GetColumn08(), Me.GetColumn09(), Me.GetColumn10(), Me.GetColumn11(), Me.GetColumn12(), Me.GetColorColumn(), Me.GetColumn13(), Me.GetColumn14(), Me.GetColumn15(), Me.GetColumn16(), Me.GetColumn17(), Me.GetColumn18(), Me.GetColumn19(), Me.GetSizeColumn(), Me.GetColumn20(), Me.GetArticleSizeColumn(), Me.GetArticleColorColumn(), Me.GetSizeSystemColumn(), Me.GetColumn33(), Me.GetArticleColumn(), Me.GetTotalColumn(), Me.GetStockColumn()})
+        Me.GetMainView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn01(), Me.GetColumn02(), Me.GetColumn03(), Me.GetColumn04(), Me.GetColumn05(), Me.GetProducerColumn(), Me.GetColumn07(), Me.GetColumn08(), Me.GetColumn09(), Me.GetColumn10(), Me.GetColumn11(), Me.GetColumn12(), Me.GetColorColumn(), Me.GetColumn13(), Me.GetColumn14(), Me.GetColumn15(), Me.GetColumn16(), Me.GetColumn17(), Me.GetColumn18(), Me.GetColumn19(), Me.GetSizeColumn(), Me.GetColumn20(), Me.GetArticleSizeColumn(), Me.GetArticleColorColumn(), Me.GetSizeSystemColumn(), Me.GetArticleCupColumn(), Me.GetArticleColumn(), Me.GetArticleGenderColumn(), Me.GetStockColumn()})
         Me.GetMainView().GridControl = Me.GetMainGrid()
         Me.GetMainView().Name = ResourceStringResolver.GetString(359010837)
         Me.GetMainView().OptionsBehavior.AllowAddRows = DevExpress.Utils.DefaultBoolean.[False]
@@ -258,27 +258,27 @@ Partial Class ArticleManagementForm
         Me.GetColumn05().VisibleIndex = 1
         Me.GetColumn05().Width = 62
         '
-        'Column06
+        'ProducerColumn
         '
-        Me.GetColumn06().ColumnEdit = Me.GetArticleLookUp()
-        Me.GetColumn06().FieldName = ResourceStringResolver.GetString(358725143)
-        Me.GetColumn06().Name = ResourceStringResolver.GetString(358755214)
-        Me.GetColumn06().OptionsColumn.ReadOnly = True
+        Me.GetProducerColumn().ColumnEdit = Me.GetProducerLookUp()
+        Me.GetProducerColumn().FieldName = ResourceStringResolver.GetString(358725143)
+        Me.GetProducerColumn().Name = ResourceStringResolver.GetString(358755214)
+        Me.GetProducerColumn().OptionsColumn.ReadOnly = True
         '
         'ArticleLookUp
         '
-        Me.GetArticleLookUp().AutoHeight = False
-        Me.GetArticleLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GetArticleLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632942), ResourceStringResolver.GetString(358725242), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358725206), ResourceStringResolver.GetString(358725191), 62, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
-        Me.GetArticleLookUp().DataSource = Me.GetOrdersCollection()
-        Me.GetArticleLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetArticleLookUp().Name = ResourceStringResolver.GetString(358983131)
-        Me.GetArticleLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetProducerLookUp().AutoHeight = False
+        Me.GetProducerLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetProducerLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632942), ResourceStringResolver.GetString(358725242), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358725206), ResourceStringResolver.GetString(358725191), 62, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetProducerLookUp().DataSource = Me.GetProducerCollection()
+        Me.GetProducerLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetProducerLookUp().Name = ResourceStringResolver.GetString(358983131)
+        Me.GetProducerLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
         '
         'OrdersCollection
         '
-        Me.GetOrdersCollection().ObjectType = GetType(CALTEVEX.COM.dati.produttori)
-        Me.GetOrdersCollection().Session = Me.GetSession()
+        Me.GetProducerCollection().ObjectType = GetType(CALTEVEX.COM.dati.produttori)
+        Me.GetProducerCollection().Session = Me.GetSession()
         '
         'Column07
         '
@@ -490,30 +490,30 @@ Partial Class ArticleManagementForm
         Me.GetSizeSystemCollection().ObjectType = GetType(CALTEVEX.COM.dati.tgSistema)
         Me.GetSizeSystemCollection().Session = Me.GetSession()
         '
-        'Column33
+        'ArticleCupColumn
         '
-        Me.GetColumn33().Caption = ResourceStringResolver.GetString(358691842)
-        Me.GetColumn33().ColumnEdit = Me.GetSupplierLookUp()
-        Me.GetColumn33().FieldName = ResourceStringResolver.GetString(358727313)
-        Me.GetColumn33().Name = ResourceStringResolver.GetString(358727297)
-        Me.GetColumn33().Visible = True
-        Me.GetColumn33().VisibleIndex = 5
-        Me.GetColumn33().Width = 47
+        Me.GetArticleCupColumn().Caption = ResourceStringResolver.GetString(358691842)
+        Me.GetArticleCupColumn().ColumnEdit = Me.GetCupLookUp()
+        Me.GetArticleCupColumn().FieldName = ResourceStringResolver.GetString(358727313)
+        Me.GetArticleCupColumn().Name = ResourceStringResolver.GetString(358727297)
+        Me.GetArticleCupColumn().Visible = True
+        Me.GetArticleCupColumn().VisibleIndex = 5
+        Me.GetArticleCupColumn().Width = 47
         '
         'SupplierLookUp
         '
-        Me.GetSupplierLookUp().AutoHeight = False
-        Me.GetSupplierLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GetSupplierLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358691842), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
-        Me.GetSupplierLookUp().DataSource = Me.GetStockCollection()
-        Me.GetSupplierLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetSupplierLookUp().Name = ResourceStringResolver.GetString(358727408)
-        Me.GetSupplierLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetCupLookUp().AutoHeight = False
+        Me.GetCupLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetCupLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358691842), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetCupLookUp().DataSource = Me.GetCupCollection()
+        Me.GetCupLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetCupLookUp().Name = ResourceStringResolver.GetString(358727408)
+        Me.GetCupLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
         '
         'StockCollection
         '
-        Me.GetStockCollection().ObjectType = GetType(CALTEVEX.COM.dati.coppa)
-        Me.GetStockCollection().Session = Me.GetSession()
+        Me.GetCupCollection().ObjectType = GetType(CALTEVEX.COM.dati.coppa)
+        Me.GetCupCollection().Session = Me.GetSession()
         '
         'ArticleColumn
         '
@@ -522,24 +522,24 @@ Partial Class ArticleManagementForm
         '
         'TotalColumn
         '
-        Me.GetTotalColumn().ColumnEdit = Me.GetProviderLookUp()
-        Me.GetTotalColumn().FieldName = ResourceStringResolver.GetString(358727508)
-        Me.GetTotalColumn().Name = ResourceStringResolver.GetString(359018999)
+        Me.GetArticleGenderColumn().ColumnEdit = Me.GetGenderLookUp()
+        Me.GetArticleGenderColumn().FieldName = ResourceStringResolver.GetString(358727508)
+        Me.GetArticleGenderColumn().Name = ResourceStringResolver.GetString(359018999)
         '
         'ProviderLookUp
         '
-        Me.GetProviderLookUp().AutoHeight = False
-        Me.GetProviderLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GetProviderLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358614614), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
-        Me.GetProviderLookUp().DataSource = Me.GetItemsCollection()
-        Me.GetProviderLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetProviderLookUp().Name = ResourceStringResolver.GetString(359018980)
-        Me.GetProviderLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetGenderLookUp().AutoHeight = False
+        Me.GetGenderLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetGenderLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358614614), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetGenderLookUp().DataSource = Me.GetGenderCollection()
+        Me.GetGenderLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetGenderLookUp().Name = ResourceStringResolver.GetString(359018980)
+        Me.GetGenderLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
         '
         'ItemsCollection
         '
-        Me.GetItemsCollection().ObjectType = GetType(CALTEVEX.COM.dati.genere)
-        Me.GetItemsCollection().Session = Me.GetSession()
+        Me.GetGenderCollection().ObjectType = GetType(CALTEVEX.COM.dati.genere)
+        Me.GetGenderCollection().Session = Me.GetSession()
         '
         'StockColumn
         '
@@ -1207,18 +1207,18 @@ Partial Class ArticleManagementForm
         CType(Me.GetMainGrid(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetRecords(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetMainView(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetArticleLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetOrdersCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetProducerLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetProducerCollection(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSizeLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSizeCollection(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetColorLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetColorCollection(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSizeSystemLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSizeSystemCollection(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetSupplierLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetStockCollection(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetProviderLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItemsCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetCupLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetCupCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetGenderLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetGenderCollection(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetLayout(), System.ComponentModel.ISupportInitialize).EndInit()
         Me.GetLayout().ResumeLayout(False)
         CType(Me.GetSearch().Properties, System.ComponentModel.ISupportInitialize).EndInit()

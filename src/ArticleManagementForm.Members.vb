@@ -139,22 +139,22 @@ Partial Class ArticleManagementForm
     Friend Sub SetColumn05(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column5 = value
     End Sub
-    Friend Function GetColumn06() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetProducerColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column6
     End Function
-    Friend Sub SetColumn06(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetProducerColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column6 = value
     End Sub
-    Friend Function GetArticleLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetProducerLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return ArticleLookUp
     End Function
-    Friend Sub SetArticleLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+    Friend Sub SetProducerLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         ArticleLookUp = value
     End Sub
-    Friend Function GetOrdersCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetProducerCollection() As DevExpress.Xpo.XPCollection
         Return OrdersCollection
     End Function
-    Friend Sub SetOrdersCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetProducerCollection(ByVal value As DevExpress.Xpo.XPCollection)
         OrdersCollection = value
     End Sub
     Friend Function GetColumn07() As DevExpress.XtraGrid.Columns.GridColumn
@@ -295,22 +295,22 @@ Partial Class ArticleManagementForm
     Friend Sub SetSizeSystemCollection(ByVal value As DevExpress.Xpo.XPCollection)
         Records5 = value
     End Sub
-    Friend Function GetColumn33() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetArticleCupColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column33
     End Function
-    Friend Sub SetColumn33(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetArticleCupColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column33 = value
     End Sub
-    Friend Function GetSupplierLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetCupLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return SupplierLookUp
     End Function
-    Friend Sub SetSupplierLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+    Friend Sub SetCupLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         SupplierLookUp = value
     End Sub
-    Friend Function GetStockCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetCupCollection() As DevExpress.Xpo.XPCollection
         Return StockCollection
     End Function
-    Friend Sub SetStockCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetCupCollection(ByVal value As DevExpress.Xpo.XPCollection)
         StockCollection = value
     End Sub
     Friend Function GetArticleColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -319,22 +319,22 @@ Partial Class ArticleManagementForm
     Friend Sub SetArticleColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         ArticleColumn = value
     End Sub
-    Friend Function GetTotalColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetArticleGenderColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return TotalColumn
     End Function
-    Friend Sub SetTotalColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetArticleGenderColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         TotalColumn = value
     End Sub
-    Friend Function GetProviderLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetGenderLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return ProviderLookUp
     End Function
-    Friend Sub SetProviderLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+    Friend Sub SetGenderLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         ProviderLookUp = value
     End Sub
-    Friend Function GetItemsCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetGenderCollection() As DevExpress.Xpo.XPCollection
         Return ItemsCollection
     End Function
-    Friend Sub SetItemsCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetGenderCollection(ByVal value As DevExpress.Xpo.XPCollection)
         ItemsCollection = value
     End Sub
     Friend Function GetStockColumn() As DevExpress.XtraGrid.Columns.GridColumn

@@ -148,7 +148,7 @@ Partial Public NotInheritable Class ArticleManagementForm
 
         ' This check is independent of the one above, so both groups of columns can end up hidden.
         If TagliaService.IsCupManagementEnabled() Then
-            GetColumn33().Visible = False
+            GetArticleCupColumn().Visible = False
             GetSupplierColumn().Visible = False
         End If
 
