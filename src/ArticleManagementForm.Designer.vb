@@ -84,10 +84,10 @@ Partial Class ArticleManagementForm
         Me.SetColumn24(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn25(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn26(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetColumn31(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetOrderSizeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn32(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn27(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetSupplierColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetOrderCupColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetCodeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetDescriptionColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetQuantityColumn(New DevExpress.XtraGrid.Columns.GridColumn())
@@ -683,7 +683,7 @@ Partial Class ArticleManagementForm
         '
         'SecondaryView
         '
-        Me.GetSecondaryView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn21(), Me.GetColumn22(), Me.GetColumn23(), Me.GetColumn24(), Me.GetColumn25(), Me.GetColumn26(), Me.GetColumn31(), Me.GetColumn32(), Me.GetColumn27(), Me.GetSupplierColumn(), Me.GetCodeColumn(), Me.GetDescriptionColumn(), Me.GetQuantityColumn(), Me.GetPriceColumn(), Me.GetVatColumn(), Me.GetCupColumn(), Me.GetLineTotalColumn(), Me.GetOrderedColumn()})
+        Me.GetSecondaryView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn21(), Me.GetColumn22(), Me.GetColumn23(), Me.GetColumn24(), Me.GetColumn25(), Me.GetColumn26(), Me.GetOrderSizeColumn(), Me.GetColumn32(), Me.GetColumn27(), Me.GetOrderCupColumn(), Me.GetCodeColumn(), Me.GetDescriptionColumn(), Me.GetQuantityColumn(), Me.GetPriceColumn(), Me.GetVatColumn(), Me.GetCupColumn(), Me.GetLineTotalColumn(), Me.GetOrderedColumn()})
         Me.GetSecondaryView().GridControl = Me.GetSecondaryGrid()
         Me.GetSecondaryView().Name = ResourceStringResolver.GetString(359022387)
         Me.GetSecondaryView().OptionsNavigation.AutoFocusNewRow = True
@@ -732,14 +732,14 @@ Partial Class ArticleManagementForm
         Me.GetColumn26().Name = ResourceStringResolver.GetString(359022454)
         Me.GetColumn26().OptionsColumn.AllowEdit = False
         '
-        'Column31
+        'OrderSizeColumn
         '
-        Me.GetColumn31().Caption = ResourceStringResolver.GetString(358691982)
-        Me.GetColumn31().FieldName = ResourceStringResolver.GetString(358633047)
-        Me.GetColumn31().Name = ResourceStringResolver.GetString(359022444)
-        Me.GetColumn31().Visible = True
-        Me.GetColumn31().VisibleIndex = 2
-        Me.GetColumn31().Width = 39
+        Me.GetOrderSizeColumn().Caption = ResourceStringResolver.GetString(358691982)
+        Me.GetOrderSizeColumn().FieldName = ResourceStringResolver.GetString(358633047)
+        Me.GetOrderSizeColumn().Name = ResourceStringResolver.GetString(359022444)
+        Me.GetOrderSizeColumn().Visible = True
+        Me.GetOrderSizeColumn().VisibleIndex = 2
+        Me.GetOrderSizeColumn().Width = 39
         '
         'Column32
         '
@@ -759,11 +759,11 @@ Partial Class ArticleManagementForm
         '
         'SupplierColumn
         '
-        Me.GetSupplierColumn().FieldName = ResourceStringResolver.GetString(358633048)
-        Me.GetSupplierColumn().Name = ResourceStringResolver.GetString(359022262)
-        Me.GetSupplierColumn().Visible = True
-        Me.GetSupplierColumn().VisibleIndex = 4
-        Me.GetSupplierColumn().Width = 59
+        Me.GetOrderCupColumn().FieldName = ResourceStringResolver.GetString(358633048)
+        Me.GetOrderCupColumn().Name = ResourceStringResolver.GetString(359022262)
+        Me.GetOrderCupColumn().Visible = True
+        Me.GetOrderCupColumn().VisibleIndex = 4
+        Me.GetOrderCupColumn().Width = 59
         '
         'CodeColumn
         '

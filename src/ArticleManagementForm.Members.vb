@@ -433,10 +433,10 @@ Partial Class ArticleManagementForm
     Friend Sub SetColumn26(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column26 = value
     End Sub
-    Friend Function GetColumn31() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetOrderSizeColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column31
     End Function
-    Friend Sub SetColumn31(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetOrderSizeColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column31 = value
     End Sub
     Friend Function GetColumn32() As DevExpress.XtraGrid.Columns.GridColumn
@@ -451,10 +451,10 @@ Partial Class ArticleManagementForm
     Friend Sub SetColumn27(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column27 = value
     End Sub
-    Friend Function GetSupplierColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetOrderCupColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return SupplierColumn
     End Function
-    Friend Sub SetSupplierColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetOrderCupColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         SupplierColumn = value
     End Sub
     Friend Function GetCodeColumn() As DevExpress.XtraGrid.Columns.GridColumn

@@ -143,13 +143,13 @@ Partial Public NotInheritable Class ArticleManagementForm
             GetArticleSizeColumn().Visible = False
             GetArticleColorColumn().Visible = False
             GetColumn32().Visible = False
-            GetColumn31().Visible = False
+            GetOrderSizeColumn().Visible = False
         End If
 
         ' This check is independent of the one above, so both groups of columns can end up hidden.
         If TagliaService.IsCupManagementEnabled() Then
             GetArticleCupColumn().Visible = False
-            GetSupplierColumn().Visible = False
+            GetOrderCupColumn().Visible = False
         End If
 
         Try
