@@ -96,8 +96,8 @@ Partial Class ArticleManagementForm
         Me.SetCupColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetLineTotalColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetOrderedColumn(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetLookup(New DevExpress.XtraEditors.LookUpEdit())
-        Me.SetFilteredRecords(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetSupplierFilterLookUp(New DevExpress.XtraEditors.LookUpEdit())
+        Me.SetSupplierCollection(New DevExpress.Xpo.XPCollection(Me._components))
         Me.SetLayoutRootGroup(New DevExpress.XtraLayout.LayoutControlGroup())
         Me.SetSupplierFilterItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetOrderGroup(New DevExpress.XtraLayout.LayoutControlGroup())
@@ -152,8 +152,8 @@ Partial Class ArticleManagementForm
         CType(Me.GetSecondaryRecords(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSecondarySession(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSecondaryView(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetLookup().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetFilteredRecords(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSupplierFilterLookUp().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSupplierCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetLayoutRootGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSupplierFilterItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetOrderGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
@@ -558,7 +558,7 @@ Partial Class ArticleManagementForm
         Me.GetLayout().Controls.Add(Me.GetSearch())
         Me.GetLayout().Controls.Add(Me.GetMainGrid())
         Me.GetLayout().Controls.Add(Me.GetSecondaryGrid())
-        Me.GetLayout().Controls.Add(Me.GetLookup())
+        Me.GetLayout().Controls.Add(Me.GetSupplierFilterLookUp())
         Me.GetLayout().Dock = System.Windows.Forms.DockStyle.Fill
         Me.GetLayout().Location = New System.Drawing.Point(0, 0)
         Me.GetLayout().Name = ResourceStringResolver.GetString(358643298)
@@ -832,24 +832,24 @@ Partial Class ArticleManagementForm
         '
         'Lookup
         '
-        Me.GetLookup().Location = New System.Drawing.Point(52, 5)
-        Me.GetLookup().Name = ResourceStringResolver.GetString(358634370)
-        Me.GetLookup().Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
-        Me.GetLookup().Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Right)})
-        Me.GetLookup().Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632925), ResourceStringResolver.GetString(358724301), 65, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
-        Me.GetLookup().Properties.DataSource = Me.GetFilteredRecords()
-        Me.GetLookup().Properties.DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetLookup().Properties.NullText = ResourceStringResolver.GetString(359022191)
-        Me.GetLookup().Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
-        Me.GetLookup().Properties.ValueMember = ResourceStringResolver.GetString(358619135)
-        Me.GetLookup().Size = New System.Drawing.Size(729, 20)
-        Me.GetLookup().StyleController = Me.GetLayout()
-        Me.GetLookup().TabIndex = 4
+        Me.GetSupplierFilterLookUp().Location = New System.Drawing.Point(52, 5)
+        Me.GetSupplierFilterLookUp().Name = ResourceStringResolver.GetString(358634370)
+        Me.GetSupplierFilterLookUp().Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GetSupplierFilterLookUp().Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Right)})
+        Me.GetSupplierFilterLookUp().Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632925), ResourceStringResolver.GetString(358724301), 65, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetSupplierFilterLookUp().Properties.DataSource = Me.GetSupplierCollection()
+        Me.GetSupplierFilterLookUp().Properties.DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetSupplierFilterLookUp().Properties.NullText = ResourceStringResolver.GetString(359022191)
+        Me.GetSupplierFilterLookUp().Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
+        Me.GetSupplierFilterLookUp().Properties.ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetSupplierFilterLookUp().Size = New System.Drawing.Size(729, 20)
+        Me.GetSupplierFilterLookUp().StyleController = Me.GetLayout()
+        Me.GetSupplierFilterLookUp().TabIndex = 4
         '
         'FilteredRecords
         '
-        Me.GetFilteredRecords().ObjectType = GetType(CALTEVEX.COM.dati.fornitore)
-        Me.GetFilteredRecords().Session = Me.GetSession()
+        Me.GetSupplierCollection().ObjectType = GetType(CALTEVEX.COM.dati.fornitore)
+        Me.GetSupplierCollection().Session = Me.GetSession()
         '
         'LayoutRootGroup
         '
@@ -866,7 +866,7 @@ Partial Class ArticleManagementForm
         '
         'SupplierFilterItem
         '
-        Me.GetSupplierFilterItem().Control = Me.GetLookup()
+        Me.GetSupplierFilterItem().Control = Me.GetSupplierFilterLookUp()
         Me.GetSupplierFilterItem().CustomizationFormText = ResourceStringResolver.GetString(358724340)
         Me.GetSupplierFilterItem().Location = New System.Drawing.Point(0, 0)
         Me.GetSupplierFilterItem().Name = ResourceStringResolver.GetString(358808180)
@@ -1226,8 +1226,8 @@ Partial Class ArticleManagementForm
         CType(Me.GetSecondaryRecords(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSecondarySession(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSecondaryView(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetLookup().Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetFilteredRecords(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSupplierFilterLookUp().Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSupplierCollection(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetLayoutRootGroup(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSupplierFilterItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetOrderGroup(), System.ComponentModel.ISupportInitialize).EndInit()

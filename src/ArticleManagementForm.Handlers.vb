@@ -78,10 +78,10 @@ Partial Public NotInheritable Class ArticleManagementForm
                 End Using
 
 
-                If GetLookup().EditValue IsNot Nothing Then
+                If GetSupplierFilterLookUp().EditValue IsNot Nothing Then
                     ' The supplier is loaded through the unit of work so the order references an
                     ' object from its own session.
-                    Dim forn As fornitore = uow.GetObjectByKey(Of fornitore)(GetLookup().EditValue)
+                    Dim forn As fornitore = uow.GetObjectByKey(Of fornitore)(GetSupplierFilterLookUp().EditValue)
                     ord.fornitore = forn
                 Else
                     ord.fornitore = Nothing
@@ -156,12 +156,12 @@ Partial Public NotInheritable Class ArticleManagementForm
         ' leaving them marked as deleted.
         GetSecondarySession().Delete(GetOrderLines())
         GetSecondarySession().PurgeDeletedObjects()
-        GetLookup().EditValue = Nothing
+        GetSupplierFilterLookUp().EditValue = Nothing
         onActivate()
     End Sub
 
     Private Sub ApplySupplierFilter(ByVal a As Object, ByVal e As EventArgs) Handles Lookup.EditValueChanged
-        Dim forn As fornitore = GetSession().GetObjectByKey(Of fornitore)(GetLookup().EditValue)
+        Dim forn As fornitore = GetSession().GetObjectByKey(Of fornitore)(GetSupplierFilterLookUp().EditValue)
         Dim f As CriteriaOperator = Nothing
 
         Try
@@ -190,7 +190,7 @@ Partial Public NotInheritable Class ArticleManagementForm
 
     Private Sub ClearSupplierEdit(ByVal a As Object, ByVal e As ButtonPressedEventArgs) Handles Lookup.ButtonClick
         If e.Button.Kind = DevExpress.XtraEditors.Controls.ButtonPredefines.Right Then
-            GetLookup().EditValue = Nothing
+            GetSupplierFilterLookUp().EditValue = Nothing
         End If
     End Sub
 
@@ -334,7 +334,7 @@ Partial Public NotInheritable Class ArticleManagementForm
                     If codeParser.HasEntry Then GetSearch().EditValue = codeParser.ExtractValue
                 End If
             End Using
-        ElseIf GetMainView().RowCount = 0 AndAlso GetLookup().EditValue Is Nothing Then
+        ElseIf GetMainView().RowCount = 0 AndAlso GetSupplierFilterLookUp().EditValue Is Nothing Then
             GetMainView().ActiveFilterCriteria = Nothing
             GetMainView().FindFilterText = String.Empty
         End If

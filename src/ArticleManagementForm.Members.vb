@@ -61,10 +61,10 @@ Partial Class ArticleManagementForm
     Friend Sub SetSecondarySession(ByVal value As DevExpress.Xpo.Session)
         SecondarySession = value
     End Sub
-    Friend Function GetLookup() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetSupplierFilterLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return Lookup
     End Function
-    Friend Sub SetLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetSupplierFilterLookUp(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         Lookup = value
     End Sub
     Friend Function GetMainView() As DevExpress.XtraGrid.Views.Grid.GridView
@@ -505,10 +505,10 @@ Partial Class ArticleManagementForm
     Friend Sub SetOrderedColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         OrderedColumn = value
     End Sub
-    Friend Function GetFilteredRecords() As DevExpress.Xpo.XPCollection
+    Friend Function GetSupplierCollection() As DevExpress.Xpo.XPCollection
         Return FilteredRecords
     End Function
-    Friend Sub SetFilteredRecords(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetSupplierCollection(ByVal value As DevExpress.Xpo.XPCollection)
         FilteredRecords = value
     End Sub
     Friend Function GetLayoutRootGroup() As DevExpress.XtraLayout.LayoutControlGroup
