@@ -127,8 +127,8 @@ Partial Class ArticleManagementForm
         Me.SetConfirmButton(New DevExpress.XtraEditors.SimpleButton())
         Me.SetCancelButton(New DevExpress.XtraEditors.SimpleButton())
         Me.SetRootGroup(New DevExpress.XtraLayout.LayoutControlGroup())
-        Me.SetButtonItem(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetReorderItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetCancelItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetConfirmItem(New DevExpress.XtraLayout.LayoutControlItem())
         CType(Me.GetSession(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetMainGrid(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetRecords(), System.ComponentModel.ISupportInitialize).BeginInit()
@@ -178,8 +178,8 @@ Partial Class ArticleManagementForm
         CType(Me.GetLayoutControl(), System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GetLayoutControl().SuspendLayout()
         CType(Me.GetRootGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetButtonItem(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetReorderItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetCancelItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetConfirmItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'Session
@@ -1153,7 +1153,7 @@ Partial Class ArticleManagementForm
         Me.GetRootGroup().CustomizationFormText = ResourceStringResolver.GetString(358746363)
         Me.GetRootGroup().EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
         Me.GetRootGroup().GroupBordersVisible = False
-        Me.GetRootGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetButtonItem(), Me.GetReorderItem()})
+        Me.GetRootGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetCancelItem(), Me.GetConfirmItem()})
         Me.GetRootGroup().Location = New System.Drawing.Point(0, 0)
         Me.GetRootGroup().Name = ResourceStringResolver.GetString(358746363)
         Me.GetRootGroup().Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 5, 5)
@@ -1163,33 +1163,33 @@ Partial Class ArticleManagementForm
         '
         'ButtonItem
         '
-        Me.GetButtonItem().Control = Me.GetCancelButton()
-        Me.GetButtonItem().CustomizationFormText = ResourceStringResolver.GetString(358644961)
-        Me.GetButtonItem().Location = New System.Drawing.Point(0, 0)
-        Me.GetButtonItem().MinSize = New System.Drawing.Size(83, 26)
-        Me.GetButtonItem().Name = ResourceStringResolver.GetString(359021815)
-        Me.GetButtonItem().Padding = New DevExpress.XtraLayout.Utils.Padding(2, 2, 2, 4)
-        Me.GetButtonItem().Size = New System.Drawing.Size(200, 39)
-        Me.GetButtonItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-        Me.GetButtonItem().Text = ResourceStringResolver.GetString(359021815)
-        Me.GetButtonItem().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetButtonItem().TextToControlDistance = 0
-        Me.GetButtonItem().TextVisible = False
+        Me.GetCancelItem().Control = Me.GetCancelButton()
+        Me.GetCancelItem().CustomizationFormText = ResourceStringResolver.GetString(358644961)
+        Me.GetCancelItem().Location = New System.Drawing.Point(0, 0)
+        Me.GetCancelItem().MinSize = New System.Drawing.Size(83, 26)
+        Me.GetCancelItem().Name = ResourceStringResolver.GetString(359021815)
+        Me.GetCancelItem().Padding = New DevExpress.XtraLayout.Utils.Padding(2, 2, 2, 4)
+        Me.GetCancelItem().Size = New System.Drawing.Size(200, 39)
+        Me.GetCancelItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
+        Me.GetCancelItem().Text = ResourceStringResolver.GetString(359021815)
+        Me.GetCancelItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetCancelItem().TextToControlDistance = 0
+        Me.GetCancelItem().TextVisible = False
         '
         'ReorderItem
         '
-        Me.GetReorderItem().Control = Me.GetConfirmButton()
-        Me.GetReorderItem().CustomizationFormText = ResourceStringResolver.GetString(359021803)
-        Me.GetReorderItem().Location = New System.Drawing.Point(0, 39)
-        Me.GetReorderItem().MinSize = New System.Drawing.Size(83, 26)
-        Me.GetReorderItem().Name = ResourceStringResolver.GetString(359021803)
-        Me.GetReorderItem().Padding = New DevExpress.XtraLayout.Utils.Padding(2, 2, 4, 2)
-        Me.GetReorderItem().Size = New System.Drawing.Size(200, 40)
-        Me.GetReorderItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-        Me.GetReorderItem().Text = ResourceStringResolver.GetString(359021803)
-        Me.GetReorderItem().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetReorderItem().TextToControlDistance = 0
-        Me.GetReorderItem().TextVisible = False
+        Me.GetConfirmItem().Control = Me.GetConfirmButton()
+        Me.GetConfirmItem().CustomizationFormText = ResourceStringResolver.GetString(359021803)
+        Me.GetConfirmItem().Location = New System.Drawing.Point(0, 39)
+        Me.GetConfirmItem().MinSize = New System.Drawing.Size(83, 26)
+        Me.GetConfirmItem().Name = ResourceStringResolver.GetString(359021803)
+        Me.GetConfirmItem().Padding = New DevExpress.XtraLayout.Utils.Padding(2, 2, 4, 2)
+        Me.GetConfirmItem().Size = New System.Drawing.Size(200, 40)
+        Me.GetConfirmItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
+        Me.GetConfirmItem().Text = ResourceStringResolver.GetString(359021803)
+        Me.GetConfirmItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetConfirmItem().TextToControlDistance = 0
+        Me.GetConfirmItem().TextVisible = False
         '
         'ArticleManagementForm
         '
@@ -1252,8 +1252,8 @@ Partial Class ArticleManagementForm
         CType(Me.GetLayoutControl(), System.ComponentModel.ISupportInitialize).EndInit()
         Me.GetLayoutControl().ResumeLayout(False)
         CType(Me.GetRootGroup(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetButtonItem(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetReorderItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetCancelItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetConfirmItem(), System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub

@@ -679,16 +679,16 @@ Partial Class ArticleManagementForm
     Friend Sub SetRootGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         RootGroup = value
     End Sub
-    Friend Function GetButtonItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCancelItem() As DevExpress.XtraLayout.LayoutControlItem
         Return ButtonItem
     End Function
-    Friend Sub SetButtonItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCancelItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         ButtonItem = value
     End Sub
-    Friend Function GetReorderItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetConfirmItem() As DevExpress.XtraLayout.LayoutControlItem
         Return ReorderItem
     End Function
-    Friend Sub SetReorderItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetConfirmItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         ReorderItem = value
     End Sub
 End Class
