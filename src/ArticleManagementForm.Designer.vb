@@ -30,9 +30,9 @@ Partial Class ArticleManagementForm
         Me.SetColumn03(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn04(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn05(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetColumn06(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetArticleLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
-        Me.SetOrdersCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetProducerColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetProducerLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetProducerCollection(New DevExpress.Xpo.XPCollection(Me._components))
         Me.SetColumn07(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn08(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn09(New DevExpress.XtraGrid.Columns.GridColumn())
@@ -49,30 +49,30 @@ Partial Class ArticleManagementForm
         Me.SetColumn19(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetSizeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn20(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetColumn28(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetRepositoryLookup01(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
-        Me.SetRecords3(New DevExpress.Xpo.XPCollection(Me._components))
-        Me.SetColumn29(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetRepositoryLookup02(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
-        Me.SetRecords4(New DevExpress.Xpo.XPCollection(Me._components))
-        Me.SetColumn30(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetRepositoryLookup03(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
-        Me.SetRecords5(New DevExpress.Xpo.XPCollection(Me._components))
-        Me.SetColumn33(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetSupplierLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
-        Me.SetStockCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetArticleSizeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetSizeLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetSizeCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetArticleColorColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetColorLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetColorCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetSizeSystemColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetSizeSystemLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetSizeSystemCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetArticleCupColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetCupLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetCupCollection(New DevExpress.Xpo.XPCollection(Me._components))
         Me.SetArticleColumn(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetTotalColumn(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetProviderLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
-        Me.SetItemsCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetArticleGenderColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetGenderLookUp(New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit())
+        Me.SetGenderCollection(New DevExpress.Xpo.XPCollection(Me._components))
         Me.SetStockColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetLayout(New DevExpress.XtraLayout.LayoutControl())
         Me.SetApplyButton(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetButton05(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetButton03(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetButton04(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetButton01(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetButton02(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetCustomizeOrderGridButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetEnterQuantityButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetFilterButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetSaveOrderButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetClearOrderButton(New DevExpress.XtraEditors.SimpleButton())
         Me.SetSearch(New DevExpress.XtraEditors.SearchControl())
         Me.SetSecondaryGrid(New DevExpress.XtraGrid.GridControl())
         Me.SetSecondaryRecords(New DevExpress.Xpo.XPCollection(Me._components))
@@ -84,10 +84,10 @@ Partial Class ArticleManagementForm
         Me.SetColumn24(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn25(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn26(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetColumn31(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetOrderSizeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn32(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetColumn27(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetSupplierColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetOrderCupColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetCodeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetDescriptionColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetQuantityColumn(New DevExpress.XtraGrid.Columns.GridColumn())
@@ -96,24 +96,24 @@ Partial Class ArticleManagementForm
         Me.SetCupColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetLineTotalColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         Me.SetOrderedColumn(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetLookup(New DevExpress.XtraEditors.LookUpEdit())
-        Me.SetFilteredRecords(New DevExpress.Xpo.XPCollection(Me._components))
-        Me.SetRootGroup2(New DevExpress.XtraLayout.LayoutControlGroup())
-        Me.SetItem01(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetGroup01(New DevExpress.XtraLayout.LayoutControlGroup())
-        Me.SetItem02(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetGroup02(New DevExpress.XtraLayout.LayoutControlGroup())
-        Me.SetItem03(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetItem04(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetSupplierFilterLookUp(New DevExpress.XtraEditors.LookUpEdit())
+        Me.SetSupplierCollection(New DevExpress.Xpo.XPCollection(Me._components))
+        Me.SetLayoutRootGroup(New DevExpress.XtraLayout.LayoutControlGroup())
+        Me.SetSupplierFilterItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetOrderGroup(New DevExpress.XtraLayout.LayoutControlGroup())
+        Me.SetOrderGridItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetArticleGroup(New DevExpress.XtraLayout.LayoutControlGroup())
+        Me.SetSearchItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetMainGridItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetSpacer(New DevExpress.XtraLayout.EmptySpaceItem())
-        Me.SetItem07(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetItem08(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetItem09(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetFilterItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetEnterQuantityItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetCustomizeOrderGridItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetApplyItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetSpacerItem(New DevExpress.XtraLayout.EmptySpaceItem())
         Me.SetSplitter(New DevExpress.XtraLayout.SplitterItem())
-        Me.SetItem05(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetItem06(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetClearOrderItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetSaveOrderItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetBarManager(New DevExpress.XtraBars.BarManager(Me._components))
         Me.SetToolBar(New DevExpress.XtraBars.Bar())
         Me.SetReorderButtonItem(New DevExpress.XtraBars.BarButtonItem())
@@ -127,24 +127,24 @@ Partial Class ArticleManagementForm
         Me.SetConfirmButton(New DevExpress.XtraEditors.SimpleButton())
         Me.SetCancelButton(New DevExpress.XtraEditors.SimpleButton())
         Me.SetRootGroup(New DevExpress.XtraLayout.LayoutControlGroup())
-        Me.SetButtonItem(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetReorderItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetCancelItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetConfirmItem(New DevExpress.XtraLayout.LayoutControlItem())
         CType(Me.GetSession(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetMainGrid(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetRecords(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetMainView(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetArticleLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetOrdersCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRepositoryLookup01(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRecords3(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRepositoryLookup02(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRecords4(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRepositoryLookup03(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRecords5(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetSupplierLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetStockCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetProviderLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItemsCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetProducerLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetProducerCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSizeLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSizeCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetColorLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetColorCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSizeSystemLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSizeSystemCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetCupLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetCupCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetGenderLookUp(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetGenderCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetLayout(), System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GetLayout().SuspendLayout()
         CType(Me.GetSearch().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -152,24 +152,24 @@ Partial Class ArticleManagementForm
         CType(Me.GetSecondaryRecords(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSecondarySession(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSecondaryView(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetLookup().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetFilteredRecords(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetRootGroup2(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem01(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetGroup01(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem02(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetGroup02(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem03(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem04(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSupplierFilterLookUp().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSupplierCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetLayoutRootGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSupplierFilterItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetOrderGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetOrderGridItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetArticleGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSearchItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetMainGridItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSpacer(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem07(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem08(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem09(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetFilterItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetEnterQuantityItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetCustomizeOrderGridItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetApplyItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSpacerItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSplitter(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem05(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetItem06(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetClearOrderItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetSaveOrderItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetBarManager(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetFlyoutPanel(), System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GetFlyoutPanel().SuspendLayout()
@@ -178,8 +178,8 @@ Partial Class ArticleManagementForm
         CType(Me.GetLayoutControl(), System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GetLayoutControl().SuspendLayout()
         CType(Me.GetRootGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetButtonItem(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetReorderItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetCancelItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetConfirmItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'Session
@@ -195,7 +195,7 @@ Partial Class ArticleManagementForm
         Me.GetMainGrid().Location = New System.Drawing.Point(17, 292)
         Me.GetMainGrid().MainView = Me.GetMainView()
         Me.GetMainGrid().Name = ResourceStringResolver.GetString(358627301)
-        Me.GetMainGrid().RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.GetRepositoryLookup01(), Me.GetRepositoryLookup02(), Me.GetRepositoryLookup03(), Me.GetSupplierLookUp(), Me.GetArticleLookUp(), Me.GetProviderLookUp()})
+        Me.GetMainGrid().RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.GetSizeLookUp(), Me.GetColorLookUp(), Me.GetSizeSystemLookUp(), Me.GetCupLookUp(), Me.GetProducerLookUp(), Me.GetGenderLookUp()})
         Me.GetMainGrid().Size = New System.Drawing.Size(752, 142)
         Me.GetMainGrid().TabIndex = 0
         Me.GetMainGrid().ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GetMainView()})
@@ -208,7 +208,7 @@ Partial Class ArticleManagementForm
         '
         'MainView
         '
-        Me.GetMainView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn01(), Me.GetColumn02(), Me.GetColumn03(), Me.GetColumn04(), Me.GetColumn05(), Me.GetColumn06(), Me.GetColumn07(), Me.GetColumn08(), Me.GetColumn09(), Me.GetColumn10(), Me.GetColumn11(), Me.GetColumn12(), Me.GetColorColumn(), Me.GetColumn13(), Me.GetColumn14(), Me.GetColumn15(), Me.GetColumn16(), Me.GetColumn17(), Me.GetColumn18(), Me.GetColumn19(), Me.GetSizeColumn(), Me.GetColumn20(), Me.GetColumn28(), Me.GetColumn29(), Me.GetColumn30(), Me.GetColumn33(), Me.GetArticleColumn(), Me.GetTotalColumn(), Me.GetStockColumn()})
+        Me.GetMainView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn01(), Me.GetColumn02(), Me.GetColumn03(), Me.GetColumn04(), Me.GetColumn05(), Me.GetProducerColumn(), Me.GetColumn07(), Me.GetColumn08(), Me.GetColumn09(), Me.GetColumn10(), Me.GetColumn11(), Me.GetColumn12(), Me.GetColorColumn(), Me.GetColumn13(), Me.GetColumn14(), Me.GetColumn15(), Me.GetColumn16(), Me.GetColumn17(), Me.GetColumn18(), Me.GetColumn19(), Me.GetSizeColumn(), Me.GetColumn20(), Me.GetArticleSizeColumn(), Me.GetArticleColorColumn(), Me.GetSizeSystemColumn(), Me.GetArticleCupColumn(), Me.GetArticleColumn(), Me.GetArticleGenderColumn(), Me.GetStockColumn()})
         Me.GetMainView().GridControl = Me.GetMainGrid()
         Me.GetMainView().Name = ResourceStringResolver.GetString(359010837)
         Me.GetMainView().OptionsBehavior.AllowAddRows = DevExpress.Utils.DefaultBoolean.[False]
@@ -258,27 +258,27 @@ Partial Class ArticleManagementForm
         Me.GetColumn05().VisibleIndex = 1
         Me.GetColumn05().Width = 62
         '
-        'Column06
+        'ProducerColumn
         '
-        Me.GetColumn06().ColumnEdit = Me.GetArticleLookUp()
-        Me.GetColumn06().FieldName = ResourceStringResolver.GetString(358725143)
-        Me.GetColumn06().Name = ResourceStringResolver.GetString(358755214)
-        Me.GetColumn06().OptionsColumn.ReadOnly = True
+        Me.GetProducerColumn().ColumnEdit = Me.GetProducerLookUp()
+        Me.GetProducerColumn().FieldName = ResourceStringResolver.GetString(358725143)
+        Me.GetProducerColumn().Name = ResourceStringResolver.GetString(358755214)
+        Me.GetProducerColumn().OptionsColumn.ReadOnly = True
         '
         'ArticleLookUp
         '
-        Me.GetArticleLookUp().AutoHeight = False
-        Me.GetArticleLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GetArticleLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632942), ResourceStringResolver.GetString(358725242), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358725206), ResourceStringResolver.GetString(358725191), 62, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
-        Me.GetArticleLookUp().DataSource = Me.GetOrdersCollection()
-        Me.GetArticleLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetArticleLookUp().Name = ResourceStringResolver.GetString(358983131)
-        Me.GetArticleLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetProducerLookUp().AutoHeight = False
+        Me.GetProducerLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetProducerLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632942), ResourceStringResolver.GetString(358725242), 50, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358725206), ResourceStringResolver.GetString(358725191), 62, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetProducerLookUp().DataSource = Me.GetProducerCollection()
+        Me.GetProducerLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetProducerLookUp().Name = ResourceStringResolver.GetString(358983131)
+        Me.GetProducerLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
         '
         'OrdersCollection
         '
-        Me.GetOrdersCollection().ObjectType = GetType(CALTEVEX.COM.dati.produttori)
-        Me.GetOrdersCollection().Session = Me.GetSession()
+        Me.GetProducerCollection().ObjectType = GetType(CALTEVEX.COM.dati.produttori)
+        Me.GetProducerCollection().Session = Me.GetSession()
         '
         'Column07
         '
@@ -413,107 +413,107 @@ Partial Class ArticleManagementForm
         Me.GetColumn20().VisibleIndex = 7
         Me.GetColumn20().Width = 44
         '
-        'Column28
+        'ArticleSizeColumn
         '
-        Me.GetColumn28().Caption = ResourceStringResolver.GetString(358691982)
-        Me.GetColumn28().ColumnEdit = Me.GetRepositoryLookup01()
-        Me.GetColumn28().FieldName = ResourceStringResolver.GetString(358723599)
-        Me.GetColumn28().Name = ResourceStringResolver.GetString(358723708)
-        Me.GetColumn28().OptionsColumn.AllowEdit = False
-        Me.GetColumn28().OptionsColumn.ReadOnly = True
-        Me.GetColumn28().Visible = True
-        Me.GetColumn28().VisibleIndex = 3
-        Me.GetColumn28().Width = 47
+        Me.GetArticleSizeColumn().Caption = ResourceStringResolver.GetString(358691982)
+        Me.GetArticleSizeColumn().ColumnEdit = Me.GetSizeLookUp()
+        Me.GetArticleSizeColumn().FieldName = ResourceStringResolver.GetString(358723599)
+        Me.GetArticleSizeColumn().Name = ResourceStringResolver.GetString(358723708)
+        Me.GetArticleSizeColumn().OptionsColumn.AllowEdit = False
+        Me.GetArticleSizeColumn().OptionsColumn.ReadOnly = True
+        Me.GetArticleSizeColumn().Visible = True
+        Me.GetArticleSizeColumn().VisibleIndex = 3
+        Me.GetArticleSizeColumn().Width = 47
         '
-        'RepositoryLookup01
+        'SizeLookUp
         '
-        Me.GetRepositoryLookup01().AutoHeight = False
-        Me.GetRepositoryLookup01().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GetRepositoryLookup01().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358723692), ResourceStringResolver.GetString(358723692), 70, DevExpress.Utils.FormatType.Numeric, "", False, DevExpress.Utils.HorzAlignment.Far, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358723674), ResourceStringResolver.GetString(358723658), 61, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
-        Me.GetRepositoryLookup01().DataSource = Me.GetRecords3()
-        Me.GetRepositoryLookup01().DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetRepositoryLookup01().Name = ResourceStringResolver.GetString(358727608)
-        Me.GetRepositoryLookup01().ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetSizeLookUp().AutoHeight = False
+        Me.GetSizeLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetSizeLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358723692), ResourceStringResolver.GetString(358723692), 70, DevExpress.Utils.FormatType.Numeric, "", False, DevExpress.Utils.HorzAlignment.Far, DevExpress.Data.ColumnSortOrder.Ascending), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358723674), ResourceStringResolver.GetString(358723658), 61, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetSizeLookUp().DataSource = Me.GetSizeCollection()
+        Me.GetSizeLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetSizeLookUp().Name = ResourceStringResolver.GetString(358727608)
+        Me.GetSizeLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
         '
-        'Records3
+        'SizeCollection
         '
-        Me.GetRecords3().ObjectType = GetType(CALTEVEX.COM.dati.taglia)
-        Me.GetRecords3().Session = Me.GetSession()
+        Me.GetSizeCollection().ObjectType = GetType(CALTEVEX.COM.dati.taglia)
+        Me.GetSizeCollection().Session = Me.GetSession()
         '
-        'Column29
+        'ArticleColorColumn
         '
-        Me.GetColumn29().Caption = ResourceStringResolver.GetString(358691896)
-        Me.GetColumn29().ColumnEdit = Me.GetRepositoryLookup02()
-        Me.GetColumn29().FieldName = ResourceStringResolver.GetString(358727643)
-        Me.GetColumn29().Name = ResourceStringResolver.GetString(358727624)
-        Me.GetColumn29().OptionsColumn.AllowEdit = False
-        Me.GetColumn29().OptionsColumn.ReadOnly = True
-        Me.GetColumn29().Visible = True
-        Me.GetColumn29().VisibleIndex = 4
-        Me.GetColumn29().Width = 47
+        Me.GetArticleColorColumn().Caption = ResourceStringResolver.GetString(358691896)
+        Me.GetArticleColorColumn().ColumnEdit = Me.GetColorLookUp()
+        Me.GetArticleColorColumn().FieldName = ResourceStringResolver.GetString(358727643)
+        Me.GetArticleColorColumn().Name = ResourceStringResolver.GetString(358727624)
+        Me.GetArticleColorColumn().OptionsColumn.AllowEdit = False
+        Me.GetArticleColorColumn().OptionsColumn.ReadOnly = True
+        Me.GetArticleColorColumn().Visible = True
+        Me.GetArticleColorColumn().VisibleIndex = 4
+        Me.GetArticleColorColumn().Width = 47
         '
-        'RepositoryLookup02
+        'ColorLookUp
         '
-        Me.GetRepositoryLookup02().AutoHeight = False
-        Me.GetRepositoryLookup02().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GetRepositoryLookup02().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near, DevExpress.Data.ColumnSortOrder.Ascending)})
-        Me.GetRepositoryLookup02().DataSource = Me.GetRecords4()
-        Me.GetRepositoryLookup02().DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetRepositoryLookup02().Name = ResourceStringResolver.GetString(358727480)
-        Me.GetRepositoryLookup02().ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetColorLookUp().AutoHeight = False
+        Me.GetColorLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetColorLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near, DevExpress.Data.ColumnSortOrder.Ascending)})
+        Me.GetColorLookUp().DataSource = Me.GetColorCollection()
+        Me.GetColorLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetColorLookUp().Name = ResourceStringResolver.GetString(358727480)
+        Me.GetColorLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
         '
-        'Records4
+        'ColorCollection
         '
-        Me.GetRecords4().ObjectType = GetType(CALTEVEX.COM.dati.colore)
-        Me.GetRecords4().Session = Me.GetSession()
+        Me.GetColorCollection().ObjectType = GetType(CALTEVEX.COM.dati.colore)
+        Me.GetColorCollection().Session = Me.GetSession()
         '
-        'Column30
+        'SizeSystemColumn
         '
-        Me.GetColumn30().ColumnEdit = Me.GetRepositoryLookup03()
-        Me.GetColumn30().FieldName = ResourceStringResolver.GetString(358723796)
-        Me.GetColumn30().Name = ResourceStringResolver.GetString(359018908)
-        Me.GetColumn30().OptionsColumn.AllowEdit = False
-        Me.GetColumn30().OptionsColumn.ReadOnly = True
+        Me.GetSizeSystemColumn().ColumnEdit = Me.GetSizeSystemLookUp()
+        Me.GetSizeSystemColumn().FieldName = ResourceStringResolver.GetString(358723796)
+        Me.GetSizeSystemColumn().Name = ResourceStringResolver.GetString(359018908)
+        Me.GetSizeSystemColumn().OptionsColumn.AllowEdit = False
+        Me.GetSizeSystemColumn().OptionsColumn.ReadOnly = True
         '
-        'RepositoryLookup03
+        'SizeSystemLookUp
         '
-        Me.GetRepositoryLookup03().AutoHeight = False
-        Me.GetRepositoryLookup03().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GetRepositoryLookup03().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358684836), ResourceStringResolver.GetString(358684836), 31, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
-        Me.GetRepositoryLookup03().DataSource = Me.GetRecords5()
-        Me.GetRepositoryLookup03().DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetRepositoryLookup03().Name = ResourceStringResolver.GetString(358874663)
-        Me.GetRepositoryLookup03().ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetSizeSystemLookUp().AutoHeight = False
+        Me.GetSizeSystemLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetSizeSystemLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358684836), ResourceStringResolver.GetString(358684836), 31, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetSizeSystemLookUp().DataSource = Me.GetSizeSystemCollection()
+        Me.GetSizeSystemLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetSizeSystemLookUp().Name = ResourceStringResolver.GetString(358874663)
+        Me.GetSizeSystemLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
         '
-        'Records5
+        'SizeSystemCollection
         '
-        Me.GetRecords5().ObjectType = GetType(CALTEVEX.COM.dati.tgSistema)
-        Me.GetRecords5().Session = Me.GetSession()
+        Me.GetSizeSystemCollection().ObjectType = GetType(CALTEVEX.COM.dati.tgSistema)
+        Me.GetSizeSystemCollection().Session = Me.GetSession()
         '
-        'Column33
+        'ArticleCupColumn
         '
-        Me.GetColumn33().Caption = ResourceStringResolver.GetString(358691842)
-        Me.GetColumn33().ColumnEdit = Me.GetSupplierLookUp()
-        Me.GetColumn33().FieldName = ResourceStringResolver.GetString(358727313)
-        Me.GetColumn33().Name = ResourceStringResolver.GetString(358727297)
-        Me.GetColumn33().Visible = True
-        Me.GetColumn33().VisibleIndex = 5
-        Me.GetColumn33().Width = 47
+        Me.GetArticleCupColumn().Caption = ResourceStringResolver.GetString(358691842)
+        Me.GetArticleCupColumn().ColumnEdit = Me.GetCupLookUp()
+        Me.GetArticleCupColumn().FieldName = ResourceStringResolver.GetString(358727313)
+        Me.GetArticleCupColumn().Name = ResourceStringResolver.GetString(358727297)
+        Me.GetArticleCupColumn().Visible = True
+        Me.GetArticleCupColumn().VisibleIndex = 5
+        Me.GetArticleCupColumn().Width = 47
         '
         'SupplierLookUp
         '
-        Me.GetSupplierLookUp().AutoHeight = False
-        Me.GetSupplierLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GetSupplierLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358691842), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
-        Me.GetSupplierLookUp().DataSource = Me.GetStockCollection()
-        Me.GetSupplierLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetSupplierLookUp().Name = ResourceStringResolver.GetString(358727408)
-        Me.GetSupplierLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetCupLookUp().AutoHeight = False
+        Me.GetCupLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetCupLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358691842), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetCupLookUp().DataSource = Me.GetCupCollection()
+        Me.GetCupLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetCupLookUp().Name = ResourceStringResolver.GetString(358727408)
+        Me.GetCupLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
         '
         'StockCollection
         '
-        Me.GetStockCollection().ObjectType = GetType(CALTEVEX.COM.dati.coppa)
-        Me.GetStockCollection().Session = Me.GetSession()
+        Me.GetCupCollection().ObjectType = GetType(CALTEVEX.COM.dati.coppa)
+        Me.GetCupCollection().Session = Me.GetSession()
         '
         'ArticleColumn
         '
@@ -522,24 +522,24 @@ Partial Class ArticleManagementForm
         '
         'TotalColumn
         '
-        Me.GetTotalColumn().ColumnEdit = Me.GetProviderLookUp()
-        Me.GetTotalColumn().FieldName = ResourceStringResolver.GetString(358727508)
-        Me.GetTotalColumn().Name = ResourceStringResolver.GetString(359018999)
+        Me.GetArticleGenderColumn().ColumnEdit = Me.GetGenderLookUp()
+        Me.GetArticleGenderColumn().FieldName = ResourceStringResolver.GetString(358727508)
+        Me.GetArticleGenderColumn().Name = ResourceStringResolver.GetString(359018999)
         '
         'ProviderLookUp
         '
-        Me.GetProviderLookUp().AutoHeight = False
-        Me.GetProviderLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.GetProviderLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358614614), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
-        Me.GetProviderLookUp().DataSource = Me.GetItemsCollection()
-        Me.GetProviderLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetProviderLookUp().Name = ResourceStringResolver.GetString(359018980)
-        Me.GetProviderLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetGenderLookUp().AutoHeight = False
+        Me.GetGenderLookUp().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.GetGenderLookUp().Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358614614), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetGenderLookUp().DataSource = Me.GetGenderCollection()
+        Me.GetGenderLookUp().DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetGenderLookUp().Name = ResourceStringResolver.GetString(359018980)
+        Me.GetGenderLookUp().ValueMember = ResourceStringResolver.GetString(358619135)
         '
         'ItemsCollection
         '
-        Me.GetItemsCollection().ObjectType = GetType(CALTEVEX.COM.dati.genere)
-        Me.GetItemsCollection().Session = Me.GetSession()
+        Me.GetGenderCollection().ObjectType = GetType(CALTEVEX.COM.dati.genere)
+        Me.GetGenderCollection().Session = Me.GetSession()
         '
         'StockColumn
         '
@@ -550,20 +550,20 @@ Partial Class ArticleManagementForm
         'Layout
         '
         Me.GetLayout().Controls.Add(Me.GetApplyButton())
-        Me.GetLayout().Controls.Add(Me.GetButton05())
-        Me.GetLayout().Controls.Add(Me.GetButton03())
-        Me.GetLayout().Controls.Add(Me.GetButton04())
-        Me.GetLayout().Controls.Add(Me.GetButton01())
-        Me.GetLayout().Controls.Add(Me.GetButton02())
+        Me.GetLayout().Controls.Add(Me.GetCustomizeOrderGridButton())
+        Me.GetLayout().Controls.Add(Me.GetEnterQuantityButton())
+        Me.GetLayout().Controls.Add(Me.GetFilterButton())
+        Me.GetLayout().Controls.Add(Me.GetSaveOrderButton())
+        Me.GetLayout().Controls.Add(Me.GetClearOrderButton())
         Me.GetLayout().Controls.Add(Me.GetSearch())
         Me.GetLayout().Controls.Add(Me.GetMainGrid())
         Me.GetLayout().Controls.Add(Me.GetSecondaryGrid())
-        Me.GetLayout().Controls.Add(Me.GetLookup())
+        Me.GetLayout().Controls.Add(Me.GetSupplierFilterLookUp())
         Me.GetLayout().Dock = System.Windows.Forms.DockStyle.Fill
         Me.GetLayout().Location = New System.Drawing.Point(0, 0)
         Me.GetLayout().Name = ResourceStringResolver.GetString(358643298)
         Me.GetLayout().OptionsCustomizationForm.DesignTimeCustomizationFormPositionAndSize = New System.Drawing.Rectangle(1134, 216, 250, 350)
-        Me.GetLayout().Root = Me.GetRootGroup2()
+        Me.GetLayout().Root = Me.GetLayoutRootGroup()
         Me.GetLayout().Size = New System.Drawing.Size(786, 488)
         Me.GetLayout().TabIndex = 1
         Me.GetLayout().Text = ResourceStringResolver.GetString(358643298)
@@ -584,39 +584,39 @@ Partial Class ArticleManagementForm
         Me.GetApplyButton().TabIndex = 12
         Me.GetApplyButton().Text = ResourceStringResolver.GetString(358800169)
         '
-        'Button05
+        'CustomizeOrderGridButton
         '
-        Me.GetButton05().Image = ImageResources.aabk
-        Me.GetButton05().Location = New System.Drawing.Point(409, 266)
-        Me.GetButton05().Name = ResourceStringResolver.GetString(358885136)
-        Me.GetButton05().Size = New System.Drawing.Size(94, 22)
-        Me.GetButton05().StyleController = Me.GetLayout()
-        Me.GetButton05().TabIndex = 11
-        Me.GetButton05().Text = ResourceStringResolver.GetString(359018857)
+        Me.GetCustomizeOrderGridButton().Image = ImageResources.aabk
+        Me.GetCustomizeOrderGridButton().Location = New System.Drawing.Point(409, 266)
+        Me.GetCustomizeOrderGridButton().Name = ResourceStringResolver.GetString(358885136)
+        Me.GetCustomizeOrderGridButton().Size = New System.Drawing.Size(94, 22)
+        Me.GetCustomizeOrderGridButton().StyleController = Me.GetLayout()
+        Me.GetCustomizeOrderGridButton().TabIndex = 11
+        Me.GetCustomizeOrderGridButton().Text = ResourceStringResolver.GetString(359018857)
         '
-        'Button03
+        'EnterQuantityButton
         '
-        Me.GetButton03().Image = ImageResources.aadf
-        Me.GetButton03().Location = New System.Drawing.Point(97, 266)
-        Me.GetButton03().Name = ResourceStringResolver.GetString(359018842)
-        Me.GetButton03().Size = New System.Drawing.Size(78, 22)
-        Me.GetButton03().StyleController = Me.GetLayout()
+        Me.GetEnterQuantityButton().Image = ImageResources.aadf
+        Me.GetEnterQuantityButton().Location = New System.Drawing.Point(97, 266)
+        Me.GetEnterQuantityButton().Name = ResourceStringResolver.GetString(359018842)
+        Me.GetEnterQuantityButton().Size = New System.Drawing.Size(78, 22)
+        Me.GetEnterQuantityButton().StyleController = Me.GetLayout()
         ToolTipTitleItem2.Text = ResourceStringResolver.GetString(359018826)
         ToolTipItem2.LeftIndent = 6
         ToolTipItem2.Text = ResourceStringResolver.GetString(359018656)
         SuperToolTip2.Items.Add(ToolTipTitleItem2)
         SuperToolTip2.Items.Add(ToolTipItem2)
-        Me.GetButton03().SuperTip = SuperToolTip2
-        Me.GetButton03().TabIndex = 10
-        Me.GetButton03().Text = ResourceStringResolver.GetString(359018700)
+        Me.GetEnterQuantityButton().SuperTip = SuperToolTip2
+        Me.GetEnterQuantityButton().TabIndex = 10
+        Me.GetEnterQuantityButton().Text = ResourceStringResolver.GetString(359018700)
         '
-        'Button04
+        'FilterButton
         '
-        Me.GetButton04().Image = ImageResources.aadf
-        Me.GetButton04().Location = New System.Drawing.Point(17, 266)
-        Me.GetButton04().Name = ResourceStringResolver.GetString(359018546)
-        Me.GetButton04().Size = New System.Drawing.Size(76, 22)
-        Me.GetButton04().StyleController = Me.GetLayout()
+        Me.GetFilterButton().Image = ImageResources.aadf
+        Me.GetFilterButton().Location = New System.Drawing.Point(17, 266)
+        Me.GetFilterButton().Name = ResourceStringResolver.GetString(359018546)
+        Me.GetFilterButton().Size = New System.Drawing.Size(76, 22)
+        Me.GetFilterButton().StyleController = Me.GetLayout()
         ToolTipTitleItem3.Text = ResourceStringResolver.GetString(359018826)
         ToolTipItem3.LeftIndent = 6
         ToolTipItem3.Text = ResourceStringResolver.GetString(359018516)
@@ -625,28 +625,28 @@ Partial Class ArticleManagementForm
         SuperToolTip3.Items.Add(ToolTipTitleItem3)
         SuperToolTip3.Items.Add(ToolTipItem3)
         SuperToolTip3.Items.Add(ToolTipTitleItem4)
-        Me.GetButton04().SuperTip = SuperToolTip3
-        Me.GetButton04().TabIndex = 9
+        Me.GetFilterButton().SuperTip = SuperToolTip3
+        Me.GetFilterButton().TabIndex = 9
         '
-        'Button01
+        'SaveOrderButton
         '
-        Me.GetButton01().Image = CType(resources.GetObject(ResourceStringResolver.GetString(358741833)), System.Drawing.Image)
-        Me.GetButton01().Location = New System.Drawing.Point(5, 445)
-        Me.GetButton01().Name = ResourceStringResolver.GetString(358741664)
-        Me.GetButton01().Size = New System.Drawing.Size(386, 38)
-        Me.GetButton01().StyleController = Me.GetLayout()
-        Me.GetButton01().TabIndex = 8
-        Me.GetButton01().Text = ResourceStringResolver.GetString(358757637)
+        Me.GetSaveOrderButton().Image = CType(resources.GetObject(ResourceStringResolver.GetString(358741833)), System.Drawing.Image)
+        Me.GetSaveOrderButton().Location = New System.Drawing.Point(5, 445)
+        Me.GetSaveOrderButton().Name = ResourceStringResolver.GetString(358741664)
+        Me.GetSaveOrderButton().Size = New System.Drawing.Size(386, 38)
+        Me.GetSaveOrderButton().StyleController = Me.GetLayout()
+        Me.GetSaveOrderButton().TabIndex = 8
+        Me.GetSaveOrderButton().Text = ResourceStringResolver.GetString(358757637)
         '
-        'Button02
+        'ClearOrderButton
         '
-        Me.GetButton02().Image = CType(resources.GetObject(ResourceStringResolver.GetString(359022481)), System.Drawing.Image)
-        Me.GetButton02().Location = New System.Drawing.Point(395, 445)
-        Me.GetButton02().Name = ResourceStringResolver.GetString(359022579)
-        Me.GetButton02().Size = New System.Drawing.Size(386, 38)
-        Me.GetButton02().StyleController = Me.GetLayout()
-        Me.GetButton02().TabIndex = 7
-        Me.GetButton02().Text = ResourceStringResolver.GetString(358810362)
+        Me.GetClearOrderButton().Image = CType(resources.GetObject(ResourceStringResolver.GetString(359022481)), System.Drawing.Image)
+        Me.GetClearOrderButton().Location = New System.Drawing.Point(395, 445)
+        Me.GetClearOrderButton().Name = ResourceStringResolver.GetString(359022579)
+        Me.GetClearOrderButton().Size = New System.Drawing.Size(386, 38)
+        Me.GetClearOrderButton().StyleController = Me.GetLayout()
+        Me.GetClearOrderButton().TabIndex = 7
+        Me.GetClearOrderButton().Text = ResourceStringResolver.GetString(358810362)
         '
         'Search
         '
@@ -683,7 +683,7 @@ Partial Class ArticleManagementForm
         '
         'SecondaryView
         '
-        Me.GetSecondaryView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn21(), Me.GetColumn22(), Me.GetColumn23(), Me.GetColumn24(), Me.GetColumn25(), Me.GetColumn26(), Me.GetColumn31(), Me.GetColumn32(), Me.GetColumn27(), Me.GetSupplierColumn(), Me.GetCodeColumn(), Me.GetDescriptionColumn(), Me.GetQuantityColumn(), Me.GetPriceColumn(), Me.GetVatColumn(), Me.GetCupColumn(), Me.GetLineTotalColumn(), Me.GetOrderedColumn()})
+        Me.GetSecondaryView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetColumn21(), Me.GetColumn22(), Me.GetColumn23(), Me.GetColumn24(), Me.GetColumn25(), Me.GetColumn26(), Me.GetOrderSizeColumn(), Me.GetColumn32(), Me.GetColumn27(), Me.GetOrderCupColumn(), Me.GetCodeColumn(), Me.GetDescriptionColumn(), Me.GetQuantityColumn(), Me.GetPriceColumn(), Me.GetVatColumn(), Me.GetCupColumn(), Me.GetLineTotalColumn(), Me.GetOrderedColumn()})
         Me.GetSecondaryView().GridControl = Me.GetSecondaryGrid()
         Me.GetSecondaryView().Name = ResourceStringResolver.GetString(359022387)
         Me.GetSecondaryView().OptionsNavigation.AutoFocusNewRow = True
@@ -732,14 +732,14 @@ Partial Class ArticleManagementForm
         Me.GetColumn26().Name = ResourceStringResolver.GetString(359022454)
         Me.GetColumn26().OptionsColumn.AllowEdit = False
         '
-        'Column31
+        'OrderSizeColumn
         '
-        Me.GetColumn31().Caption = ResourceStringResolver.GetString(358691982)
-        Me.GetColumn31().FieldName = ResourceStringResolver.GetString(358633047)
-        Me.GetColumn31().Name = ResourceStringResolver.GetString(359022444)
-        Me.GetColumn31().Visible = True
-        Me.GetColumn31().VisibleIndex = 2
-        Me.GetColumn31().Width = 39
+        Me.GetOrderSizeColumn().Caption = ResourceStringResolver.GetString(358691982)
+        Me.GetOrderSizeColumn().FieldName = ResourceStringResolver.GetString(358633047)
+        Me.GetOrderSizeColumn().Name = ResourceStringResolver.GetString(359022444)
+        Me.GetOrderSizeColumn().Visible = True
+        Me.GetOrderSizeColumn().VisibleIndex = 2
+        Me.GetOrderSizeColumn().Width = 39
         '
         'Column32
         '
@@ -759,11 +759,11 @@ Partial Class ArticleManagementForm
         '
         'SupplierColumn
         '
-        Me.GetSupplierColumn().FieldName = ResourceStringResolver.GetString(358633048)
-        Me.GetSupplierColumn().Name = ResourceStringResolver.GetString(359022262)
-        Me.GetSupplierColumn().Visible = True
-        Me.GetSupplierColumn().VisibleIndex = 4
-        Me.GetSupplierColumn().Width = 59
+        Me.GetOrderCupColumn().FieldName = ResourceStringResolver.GetString(358633048)
+        Me.GetOrderCupColumn().Name = ResourceStringResolver.GetString(359022262)
+        Me.GetOrderCupColumn().Visible = True
+        Me.GetOrderCupColumn().VisibleIndex = 4
+        Me.GetOrderCupColumn().Width = 59
         '
         'CodeColumn
         '
@@ -832,103 +832,103 @@ Partial Class ArticleManagementForm
         '
         'Lookup
         '
-        Me.GetLookup().Location = New System.Drawing.Point(52, 5)
-        Me.GetLookup().Name = ResourceStringResolver.GetString(358634370)
-        Me.GetLookup().Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
-        Me.GetLookup().Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Right)})
-        Me.GetLookup().Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632925), ResourceStringResolver.GetString(358724301), 65, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
-        Me.GetLookup().Properties.DataSource = Me.GetFilteredRecords()
-        Me.GetLookup().Properties.DisplayMember = ResourceStringResolver.GetString(358618943)
-        Me.GetLookup().Properties.NullText = ResourceStringResolver.GetString(359022191)
-        Me.GetLookup().Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
-        Me.GetLookup().Properties.ValueMember = ResourceStringResolver.GetString(358619135)
-        Me.GetLookup().Size = New System.Drawing.Size(729, 20)
-        Me.GetLookup().StyleController = Me.GetLayout()
-        Me.GetLookup().TabIndex = 4
+        Me.GetSupplierFilterLookUp().Location = New System.Drawing.Point(52, 5)
+        Me.GetSupplierFilterLookUp().Name = ResourceStringResolver.GetString(358634370)
+        Me.GetSupplierFilterLookUp().Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GetSupplierFilterLookUp().Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Right)})
+        Me.GetSupplierFilterLookUp().Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358632925), ResourceStringResolver.GetString(358724301), 65, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo(ResourceStringResolver.GetString(358618943), ResourceStringResolver.GetString(358618943), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.GetSupplierFilterLookUp().Properties.DataSource = Me.GetSupplierCollection()
+        Me.GetSupplierFilterLookUp().Properties.DisplayMember = ResourceStringResolver.GetString(358618943)
+        Me.GetSupplierFilterLookUp().Properties.NullText = ResourceStringResolver.GetString(359022191)
+        Me.GetSupplierFilterLookUp().Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
+        Me.GetSupplierFilterLookUp().Properties.ValueMember = ResourceStringResolver.GetString(358619135)
+        Me.GetSupplierFilterLookUp().Size = New System.Drawing.Size(729, 20)
+        Me.GetSupplierFilterLookUp().StyleController = Me.GetLayout()
+        Me.GetSupplierFilterLookUp().TabIndex = 4
         '
         'FilteredRecords
         '
-        Me.GetFilteredRecords().ObjectType = GetType(CALTEVEX.COM.dati.fornitore)
-        Me.GetFilteredRecords().Session = Me.GetSession()
+        Me.GetSupplierCollection().ObjectType = GetType(CALTEVEX.COM.dati.fornitore)
+        Me.GetSupplierCollection().Session = Me.GetSession()
         '
-        'RootGroup2
+        'LayoutRootGroup
         '
-        Me.GetRootGroup2().CustomizationFormText = ResourceStringResolver.GetString(358631559)
-        Me.GetRootGroup2().EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
-        Me.GetRootGroup2().GroupBordersVisible = False
-        Me.GetRootGroup2().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem01(), Me.GetGroup01(), Me.GetGroup02(), Me.GetSplitter(), Me.GetItem05(), Me.GetItem06()})
-        Me.GetRootGroup2().Location = New System.Drawing.Point(0, 0)
-        Me.GetRootGroup2().Name = ResourceStringResolver.GetString(358631559)
-        Me.GetRootGroup2().Padding = New DevExpress.XtraLayout.Utils.Padding(3, 3, 3, 3)
-        Me.GetRootGroup2().Size = New System.Drawing.Size(786, 488)
-        Me.GetRootGroup2().Text = ResourceStringResolver.GetString(358631559)
-        Me.GetRootGroup2().TextVisible = False
+        Me.GetLayoutRootGroup().CustomizationFormText = ResourceStringResolver.GetString(358631559)
+        Me.GetLayoutRootGroup().EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GetLayoutRootGroup().GroupBordersVisible = False
+        Me.GetLayoutRootGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetSupplierFilterItem(), Me.GetOrderGroup(), Me.GetArticleGroup(), Me.GetSplitter(), Me.GetClearOrderItem(), Me.GetSaveOrderItem()})
+        Me.GetLayoutRootGroup().Location = New System.Drawing.Point(0, 0)
+        Me.GetLayoutRootGroup().Name = ResourceStringResolver.GetString(358631559)
+        Me.GetLayoutRootGroup().Padding = New DevExpress.XtraLayout.Utils.Padding(3, 3, 3, 3)
+        Me.GetLayoutRootGroup().Size = New System.Drawing.Size(786, 488)
+        Me.GetLayoutRootGroup().Text = ResourceStringResolver.GetString(358631559)
+        Me.GetLayoutRootGroup().TextVisible = False
         '
-        'Item01
+        'SupplierFilterItem
         '
-        Me.GetItem01().Control = Me.GetLookup()
-        Me.GetItem01().CustomizationFormText = ResourceStringResolver.GetString(358724340)
-        Me.GetItem01().Location = New System.Drawing.Point(0, 0)
-        Me.GetItem01().Name = ResourceStringResolver.GetString(358808180)
-        Me.GetItem01().Size = New System.Drawing.Size(780, 24)
-        Me.GetItem01().Text = ResourceStringResolver.GetString(358724340)
-        Me.GetItem01().TextSize = New System.Drawing.Size(44, 13)
+        Me.GetSupplierFilterItem().Control = Me.GetSupplierFilterLookUp()
+        Me.GetSupplierFilterItem().CustomizationFormText = ResourceStringResolver.GetString(358724340)
+        Me.GetSupplierFilterItem().Location = New System.Drawing.Point(0, 0)
+        Me.GetSupplierFilterItem().Name = ResourceStringResolver.GetString(358808180)
+        Me.GetSupplierFilterItem().Size = New System.Drawing.Size(780, 24)
+        Me.GetSupplierFilterItem().Text = ResourceStringResolver.GetString(358724340)
+        Me.GetSupplierFilterItem().TextSize = New System.Drawing.Size(44, 13)
         '
-        'Group01
+        'OrderGroup
         '
-        Me.GetGroup01().CustomizationFormText = ResourceStringResolver.GetString(358945033)
-        Me.GetGroup01().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem02()})
-        Me.GetGroup01().Location = New System.Drawing.Point(0, 24)
-        Me.GetGroup01().Name = ResourceStringResolver.GetString(359022156)
-        Me.GetGroup01().Padding = New DevExpress.XtraLayout.Utils.Padding(9, 9, 4, 4)
-        Me.GetGroup01().Size = New System.Drawing.Size(780, 206)
-        Me.GetGroup01().Text = ResourceStringResolver.GetString(358945033)
+        Me.GetOrderGroup().CustomizationFormText = ResourceStringResolver.GetString(358945033)
+        Me.GetOrderGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetOrderGridItem()})
+        Me.GetOrderGroup().Location = New System.Drawing.Point(0, 24)
+        Me.GetOrderGroup().Name = ResourceStringResolver.GetString(359022156)
+        Me.GetOrderGroup().Padding = New DevExpress.XtraLayout.Utils.Padding(9, 9, 4, 4)
+        Me.GetOrderGroup().Size = New System.Drawing.Size(780, 206)
+        Me.GetOrderGroup().Text = ResourceStringResolver.GetString(358945033)
         '
-        'Item02
+        'OrderGridItem
         '
-        Me.GetItem02().Control = Me.GetSecondaryGrid()
-        Me.GetItem02().CustomizationFormText = ResourceStringResolver.GetString(359022013)
-        Me.GetItem02().Location = New System.Drawing.Point(0, 0)
-        Me.GetItem02().Name = ResourceStringResolver.GetString(359022013)
-        Me.GetItem02().Size = New System.Drawing.Size(756, 173)
-        Me.GetItem02().Text = ResourceStringResolver.GetString(359022013)
-        Me.GetItem02().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem02().TextToControlDistance = 0
-        Me.GetItem02().TextVisible = False
+        Me.GetOrderGridItem().Control = Me.GetSecondaryGrid()
+        Me.GetOrderGridItem().CustomizationFormText = ResourceStringResolver.GetString(359022013)
+        Me.GetOrderGridItem().Location = New System.Drawing.Point(0, 0)
+        Me.GetOrderGridItem().Name = ResourceStringResolver.GetString(359022013)
+        Me.GetOrderGridItem().Size = New System.Drawing.Size(756, 173)
+        Me.GetOrderGridItem().Text = ResourceStringResolver.GetString(359022013)
+        Me.GetOrderGridItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetOrderGridItem().TextToControlDistance = 0
+        Me.GetOrderGridItem().TextVisible = False
         '
-        'Group02
+        'ArticleGroup
         '
-        Me.GetGroup02().CustomizationFormText = ResourceStringResolver.GetString(358617094)
-        Me.GetGroup02().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetItem03(), Me.GetItem04(), Me.GetSpacer(), Me.GetItem07(), Me.GetItem08(), Me.GetItem09(), Me.GetApplyItem(), Me.GetSpacerItem()})
-        Me.GetGroup02().Location = New System.Drawing.Point(0, 235)
-        Me.GetGroup02().Name = ResourceStringResolver.GetString(359021997)
-        Me.GetGroup02().Padding = New DevExpress.XtraLayout.Utils.Padding(9, 9, 4, 4)
-        Me.GetGroup02().Size = New System.Drawing.Size(780, 205)
-        Me.GetGroup02().Text = ResourceStringResolver.GetString(358617094)
+        Me.GetArticleGroup().CustomizationFormText = ResourceStringResolver.GetString(358617094)
+        Me.GetArticleGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetSearchItem(), Me.GetMainGridItem(), Me.GetSpacer(), Me.GetFilterItem(), Me.GetEnterQuantityItem(), Me.GetCustomizeOrderGridItem(), Me.GetApplyItem(), Me.GetSpacerItem()})
+        Me.GetArticleGroup().Location = New System.Drawing.Point(0, 235)
+        Me.GetArticleGroup().Name = ResourceStringResolver.GetString(359021997)
+        Me.GetArticleGroup().Padding = New DevExpress.XtraLayout.Utils.Padding(9, 9, 4, 4)
+        Me.GetArticleGroup().Size = New System.Drawing.Size(780, 205)
+        Me.GetArticleGroup().Text = ResourceStringResolver.GetString(358617094)
         '
-        'Item03
+        'SearchItem
         '
-        Me.GetItem03().Control = Me.GetSearch()
-        Me.GetItem03().CustomizationFormText = ResourceStringResolver.GetString(359021979)
-        Me.GetItem03().Location = New System.Drawing.Point(490, 0)
-        Me.GetItem03().Name = ResourceStringResolver.GetString(359021979)
-        Me.GetItem03().Size = New System.Drawing.Size(266, 26)
-        Me.GetItem03().Text = ResourceStringResolver.GetString(359021979)
-        Me.GetItem03().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem03().TextToControlDistance = 0
-        Me.GetItem03().TextVisible = False
+        Me.GetSearchItem().Control = Me.GetSearch()
+        Me.GetSearchItem().CustomizationFormText = ResourceStringResolver.GetString(359021979)
+        Me.GetSearchItem().Location = New System.Drawing.Point(490, 0)
+        Me.GetSearchItem().Name = ResourceStringResolver.GetString(359021979)
+        Me.GetSearchItem().Size = New System.Drawing.Size(266, 26)
+        Me.GetSearchItem().Text = ResourceStringResolver.GetString(359021979)
+        Me.GetSearchItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetSearchItem().TextToControlDistance = 0
+        Me.GetSearchItem().TextVisible = False
         '
-        'Item04
+        'MainGridItem
         '
-        Me.GetItem04().Control = Me.GetMainGrid()
-        Me.GetItem04().CustomizationFormText = ResourceStringResolver.GetString(359022067)
-        Me.GetItem04().Location = New System.Drawing.Point(0, 26)
-        Me.GetItem04().Name = ResourceStringResolver.GetString(359022067)
-        Me.GetItem04().Size = New System.Drawing.Size(756, 146)
-        Me.GetItem04().Text = ResourceStringResolver.GetString(359022067)
-        Me.GetItem04().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem04().TextToControlDistance = 0
-        Me.GetItem04().TextVisible = False
+        Me.GetMainGridItem().Control = Me.GetMainGrid()
+        Me.GetMainGridItem().CustomizationFormText = ResourceStringResolver.GetString(359022067)
+        Me.GetMainGridItem().Location = New System.Drawing.Point(0, 26)
+        Me.GetMainGridItem().Name = ResourceStringResolver.GetString(359022067)
+        Me.GetMainGridItem().Size = New System.Drawing.Size(756, 146)
+        Me.GetMainGridItem().Text = ResourceStringResolver.GetString(359022067)
+        Me.GetMainGridItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetMainGridItem().TextToControlDistance = 0
+        Me.GetMainGridItem().TextVisible = False
         '
         'Spacer
         '
@@ -940,41 +940,41 @@ Partial Class ArticleManagementForm
         Me.GetSpacer().Text = ResourceStringResolver.GetString(358644756)
         Me.GetSpacer().TextSize = New System.Drawing.Size(0, 0)
         '
-        'Item07
+        'FilterItem
         '
-        Me.GetItem07().Control = Me.GetButton04()
-        Me.GetItem07().CustomizationFormText = ResourceStringResolver.GetString(358644922)
-        Me.GetItem07().Location = New System.Drawing.Point(0, 0)
-        Me.GetItem07().Name = ResourceStringResolver.GetString(358644922)
-        Me.GetItem07().Size = New System.Drawing.Size(80, 26)
-        Me.GetItem07().Text = ResourceStringResolver.GetString(358644922)
-        Me.GetItem07().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem07().TextToControlDistance = 0
-        Me.GetItem07().TextVisible = False
+        Me.GetFilterItem().Control = Me.GetFilterButton()
+        Me.GetFilterItem().CustomizationFormText = ResourceStringResolver.GetString(358644922)
+        Me.GetFilterItem().Location = New System.Drawing.Point(0, 0)
+        Me.GetFilterItem().Name = ResourceStringResolver.GetString(358644922)
+        Me.GetFilterItem().Size = New System.Drawing.Size(80, 26)
+        Me.GetFilterItem().Text = ResourceStringResolver.GetString(358644922)
+        Me.GetFilterItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetFilterItem().TextToControlDistance = 0
+        Me.GetFilterItem().TextVisible = False
         '
-        'Item08
+        'EnterQuantityItem
         '
-        Me.GetItem08().Control = Me.GetButton03()
-        Me.GetItem08().CustomizationFormText = ResourceStringResolver.GetString(358644883)
-        Me.GetItem08().Location = New System.Drawing.Point(80, 0)
-        Me.GetItem08().Name = ResourceStringResolver.GetString(358644883)
-        Me.GetItem08().Size = New System.Drawing.Size(82, 26)
-        Me.GetItem08().Text = ResourceStringResolver.GetString(358644883)
-        Me.GetItem08().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem08().TextToControlDistance = 0
-        Me.GetItem08().TextVisible = False
+        Me.GetEnterQuantityItem().Control = Me.GetEnterQuantityButton()
+        Me.GetEnterQuantityItem().CustomizationFormText = ResourceStringResolver.GetString(358644883)
+        Me.GetEnterQuantityItem().Location = New System.Drawing.Point(80, 0)
+        Me.GetEnterQuantityItem().Name = ResourceStringResolver.GetString(358644883)
+        Me.GetEnterQuantityItem().Size = New System.Drawing.Size(82, 26)
+        Me.GetEnterQuantityItem().Text = ResourceStringResolver.GetString(358644883)
+        Me.GetEnterQuantityItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetEnterQuantityItem().TextToControlDistance = 0
+        Me.GetEnterQuantityItem().TextVisible = False
         '
-        'Item09
+        'CustomizeOrderGridItem
         '
-        Me.GetItem09().Control = Me.GetButton05()
-        Me.GetItem09().CustomizationFormText = ResourceStringResolver.GetString(358644872)
-        Me.GetItem09().Location = New System.Drawing.Point(392, 0)
-        Me.GetItem09().Name = ResourceStringResolver.GetString(358644872)
-        Me.GetItem09().Size = New System.Drawing.Size(98, 26)
-        Me.GetItem09().Text = ResourceStringResolver.GetString(358644872)
-        Me.GetItem09().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem09().TextToControlDistance = 0
-        Me.GetItem09().TextVisible = False
+        Me.GetCustomizeOrderGridItem().Control = Me.GetCustomizeOrderGridButton()
+        Me.GetCustomizeOrderGridItem().CustomizationFormText = ResourceStringResolver.GetString(358644872)
+        Me.GetCustomizeOrderGridItem().Location = New System.Drawing.Point(392, 0)
+        Me.GetCustomizeOrderGridItem().Name = ResourceStringResolver.GetString(358644872)
+        Me.GetCustomizeOrderGridItem().Size = New System.Drawing.Size(98, 26)
+        Me.GetCustomizeOrderGridItem().Text = ResourceStringResolver.GetString(358644872)
+        Me.GetCustomizeOrderGridItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetCustomizeOrderGridItem().TextToControlDistance = 0
+        Me.GetCustomizeOrderGridItem().TextVisible = False
         '
         'ApplyItem
         '
@@ -1006,29 +1006,29 @@ Partial Class ArticleManagementForm
         Me.GetSplitter().Name = ResourceStringResolver.GetString(358761997)
         Me.GetSplitter().Size = New System.Drawing.Size(780, 5)
         '
-        'Item05
+        'ClearOrderItem
         '
-        Me.GetItem05().Control = Me.GetButton02()
-        Me.GetItem05().CustomizationFormText = ResourceStringResolver.GetString(358645100)
-        Me.GetItem05().Location = New System.Drawing.Point(390, 440)
-        Me.GetItem05().Name = ResourceStringResolver.GetString(358645100)
-        Me.GetItem05().Size = New System.Drawing.Size(390, 42)
-        Me.GetItem05().Text = ResourceStringResolver.GetString(358645100)
-        Me.GetItem05().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem05().TextToControlDistance = 0
-        Me.GetItem05().TextVisible = False
+        Me.GetClearOrderItem().Control = Me.GetClearOrderButton()
+        Me.GetClearOrderItem().CustomizationFormText = ResourceStringResolver.GetString(358645100)
+        Me.GetClearOrderItem().Location = New System.Drawing.Point(390, 440)
+        Me.GetClearOrderItem().Name = ResourceStringResolver.GetString(358645100)
+        Me.GetClearOrderItem().Size = New System.Drawing.Size(390, 42)
+        Me.GetClearOrderItem().Text = ResourceStringResolver.GetString(358645100)
+        Me.GetClearOrderItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetClearOrderItem().TextToControlDistance = 0
+        Me.GetClearOrderItem().TextVisible = False
         '
-        'Item06
+        'SaveOrderItem
         '
-        Me.GetItem06().Control = Me.GetButton01()
-        Me.GetItem06().CustomizationFormText = ResourceStringResolver.GetString(358645061)
-        Me.GetItem06().Location = New System.Drawing.Point(0, 440)
-        Me.GetItem06().Name = ResourceStringResolver.GetString(358645061)
-        Me.GetItem06().Size = New System.Drawing.Size(390, 42)
-        Me.GetItem06().Text = ResourceStringResolver.GetString(358645061)
-        Me.GetItem06().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetItem06().TextToControlDistance = 0
-        Me.GetItem06().TextVisible = False
+        Me.GetSaveOrderItem().Control = Me.GetSaveOrderButton()
+        Me.GetSaveOrderItem().CustomizationFormText = ResourceStringResolver.GetString(358645061)
+        Me.GetSaveOrderItem().Location = New System.Drawing.Point(0, 440)
+        Me.GetSaveOrderItem().Name = ResourceStringResolver.GetString(358645061)
+        Me.GetSaveOrderItem().Size = New System.Drawing.Size(390, 42)
+        Me.GetSaveOrderItem().Text = ResourceStringResolver.GetString(358645061)
+        Me.GetSaveOrderItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetSaveOrderItem().TextToControlDistance = 0
+        Me.GetSaveOrderItem().TextVisible = False
         '
         'BarManager
         '
@@ -1153,7 +1153,7 @@ Partial Class ArticleManagementForm
         Me.GetRootGroup().CustomizationFormText = ResourceStringResolver.GetString(358746363)
         Me.GetRootGroup().EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
         Me.GetRootGroup().GroupBordersVisible = False
-        Me.GetRootGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetButtonItem(), Me.GetReorderItem()})
+        Me.GetRootGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetCancelItem(), Me.GetConfirmItem()})
         Me.GetRootGroup().Location = New System.Drawing.Point(0, 0)
         Me.GetRootGroup().Name = ResourceStringResolver.GetString(358746363)
         Me.GetRootGroup().Padding = New DevExpress.XtraLayout.Utils.Padding(5, 5, 5, 5)
@@ -1163,33 +1163,33 @@ Partial Class ArticleManagementForm
         '
         'ButtonItem
         '
-        Me.GetButtonItem().Control = Me.GetCancelButton()
-        Me.GetButtonItem().CustomizationFormText = ResourceStringResolver.GetString(358644961)
-        Me.GetButtonItem().Location = New System.Drawing.Point(0, 0)
-        Me.GetButtonItem().MinSize = New System.Drawing.Size(83, 26)
-        Me.GetButtonItem().Name = ResourceStringResolver.GetString(359021815)
-        Me.GetButtonItem().Padding = New DevExpress.XtraLayout.Utils.Padding(2, 2, 2, 4)
-        Me.GetButtonItem().Size = New System.Drawing.Size(200, 39)
-        Me.GetButtonItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-        Me.GetButtonItem().Text = ResourceStringResolver.GetString(359021815)
-        Me.GetButtonItem().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetButtonItem().TextToControlDistance = 0
-        Me.GetButtonItem().TextVisible = False
+        Me.GetCancelItem().Control = Me.GetCancelButton()
+        Me.GetCancelItem().CustomizationFormText = ResourceStringResolver.GetString(358644961)
+        Me.GetCancelItem().Location = New System.Drawing.Point(0, 0)
+        Me.GetCancelItem().MinSize = New System.Drawing.Size(83, 26)
+        Me.GetCancelItem().Name = ResourceStringResolver.GetString(359021815)
+        Me.GetCancelItem().Padding = New DevExpress.XtraLayout.Utils.Padding(2, 2, 2, 4)
+        Me.GetCancelItem().Size = New System.Drawing.Size(200, 39)
+        Me.GetCancelItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
+        Me.GetCancelItem().Text = ResourceStringResolver.GetString(359021815)
+        Me.GetCancelItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetCancelItem().TextToControlDistance = 0
+        Me.GetCancelItem().TextVisible = False
         '
         'ReorderItem
         '
-        Me.GetReorderItem().Control = Me.GetConfirmButton()
-        Me.GetReorderItem().CustomizationFormText = ResourceStringResolver.GetString(359021803)
-        Me.GetReorderItem().Location = New System.Drawing.Point(0, 39)
-        Me.GetReorderItem().MinSize = New System.Drawing.Size(83, 26)
-        Me.GetReorderItem().Name = ResourceStringResolver.GetString(359021803)
-        Me.GetReorderItem().Padding = New DevExpress.XtraLayout.Utils.Padding(2, 2, 4, 2)
-        Me.GetReorderItem().Size = New System.Drawing.Size(200, 40)
-        Me.GetReorderItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-        Me.GetReorderItem().Text = ResourceStringResolver.GetString(359021803)
-        Me.GetReorderItem().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetReorderItem().TextToControlDistance = 0
-        Me.GetReorderItem().TextVisible = False
+        Me.GetConfirmItem().Control = Me.GetConfirmButton()
+        Me.GetConfirmItem().CustomizationFormText = ResourceStringResolver.GetString(359021803)
+        Me.GetConfirmItem().Location = New System.Drawing.Point(0, 39)
+        Me.GetConfirmItem().MinSize = New System.Drawing.Size(83, 26)
+        Me.GetConfirmItem().Name = ResourceStringResolver.GetString(359021803)
+        Me.GetConfirmItem().Padding = New DevExpress.XtraLayout.Utils.Padding(2, 2, 4, 2)
+        Me.GetConfirmItem().Size = New System.Drawing.Size(200, 40)
+        Me.GetConfirmItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
+        Me.GetConfirmItem().Text = ResourceStringResolver.GetString(359021803)
+        Me.GetConfirmItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetConfirmItem().TextToControlDistance = 0
+        Me.GetConfirmItem().TextVisible = False
         '
         'ArticleManagementForm
         '
@@ -1207,18 +1207,18 @@ Partial Class ArticleManagementForm
         CType(Me.GetMainGrid(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetRecords(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetMainView(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetArticleLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetOrdersCollection(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRepositoryLookup01(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRecords3(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRepositoryLookup02(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRecords4(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRepositoryLookup03(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRecords5(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetSupplierLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetStockCollection(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetProviderLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItemsCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetProducerLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetProducerCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSizeLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSizeCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetColorLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetColorCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSizeSystemLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSizeSystemCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetCupLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetCupCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetGenderLookUp(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetGenderCollection(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetLayout(), System.ComponentModel.ISupportInitialize).EndInit()
         Me.GetLayout().ResumeLayout(False)
         CType(Me.GetSearch().Properties, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1226,24 +1226,24 @@ Partial Class ArticleManagementForm
         CType(Me.GetSecondaryRecords(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSecondarySession(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSecondaryView(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetLookup().Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetFilteredRecords(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetRootGroup2(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem01(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetGroup01(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem02(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetGroup02(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem03(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem04(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSupplierFilterLookUp().Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSupplierCollection(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetLayoutRootGroup(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSupplierFilterItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetOrderGroup(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetOrderGridItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetArticleGroup(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSearchItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetMainGridItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSpacer(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem07(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem08(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem09(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetFilterItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetEnterQuantityItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetCustomizeOrderGridItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetApplyItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSpacerItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSplitter(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem05(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetItem06(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetClearOrderItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetSaveOrderItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetBarManager(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetFlyoutPanel(), System.ComponentModel.ISupportInitialize).EndInit()
         Me.GetFlyoutPanel().ResumeLayout(False)
@@ -1252,8 +1252,8 @@ Partial Class ArticleManagementForm
         CType(Me.GetLayoutControl(), System.ComponentModel.ISupportInitialize).EndInit()
         Me.GetLayoutControl().ResumeLayout(False)
         CType(Me.GetRootGroup(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetButtonItem(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetReorderItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetCancelItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetConfirmItem(), System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub

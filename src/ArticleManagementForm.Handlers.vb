@@ -78,10 +78,10 @@ Partial Public NotInheritable Class ArticleManagementForm
                 End Using
 
 
-                If GetLookup().EditValue IsNot Nothing Then
+                If GetSupplierFilterLookUp().EditValue IsNot Nothing Then
                     ' The supplier is loaded through the unit of work so the order references an
                     ' object from its own session.
-                    Dim forn As fornitore = uow.GetObjectByKey(Of fornitore)(GetLookup().EditValue)
+                    Dim forn As fornitore = uow.GetObjectByKey(Of fornitore)(GetSupplierFilterLookUp().EditValue)
                     ord.fornitore = forn
                 Else
                     ord.fornitore = Nothing
@@ -156,12 +156,12 @@ Partial Public NotInheritable Class ArticleManagementForm
         ' leaving them marked as deleted.
         GetSecondarySession().Delete(GetOrderLines())
         GetSecondarySession().PurgeDeletedObjects()
-        GetLookup().EditValue = Nothing
+        GetSupplierFilterLookUp().EditValue = Nothing
         onActivate()
     End Sub
 
     Private Sub ApplySupplierFilter(ByVal a As Object, ByVal e As EventArgs) Handles Lookup.EditValueChanged
-        Dim forn As fornitore = GetSession().GetObjectByKey(Of fornitore)(GetLookup().EditValue)
+        Dim forn As fornitore = GetSession().GetObjectByKey(Of fornitore)(GetSupplierFilterLookUp().EditValue)
         Dim f As CriteriaOperator = Nothing
 
         Try
@@ -190,7 +190,7 @@ Partial Public NotInheritable Class ArticleManagementForm
 
     Private Sub ClearSupplierEdit(ByVal a As Object, ByVal e As ButtonPressedEventArgs) Handles Lookup.ButtonClick
         If e.Button.Kind = DevExpress.XtraEditors.Controls.ButtonPredefines.Right Then
-            GetLookup().EditValue = Nothing
+            GetSupplierFilterLookUp().EditValue = Nothing
         End If
     End Sub
 
@@ -244,12 +244,12 @@ Partial Public NotInheritable Class ArticleManagementForm
     Private Sub LoadSizeLookupSource(ByVal a As DevExpress.XtraEditors.FilterControl, ByVal e As DevExpress.XtraEditors.Filtering.ShowValueEditorEventArgs)
         ' The size lookup is filled only for this column, and only when the filter already holds a
         ' value for the size-system column.
-        If e.CurrentNode.FirstOperand.PropertyName = GetColumn28().FieldName Then
+        If e.CurrentNode.FirstOperand.PropertyName = GetArticleSizeColumn().FieldName Then
             Dim crit As CriteriaOperator = a.FilterCriteria
             Dim dict As Dictionary(Of String, Object) = CriteriaValueExtractor.ExtractPropertyValues(crit)
-            If dict.ContainsKey(GetColumn30().FieldName) Then
+            If dict.ContainsKey(GetSizeSystemColumn().FieldName) Then
                 Dim lu As LookUpEdit = CType(e.Editor, LookUpEdit)
-                Dim t As tgSistema = GetSession().GetObjectByKey(Of tgSistema)(dict(GetColumn30().FieldName))
+                Dim t As tgSistema = GetSession().GetObjectByKey(Of tgSistema)(dict(GetSizeSystemColumn().FieldName))
 
                 If t IsNot Nothing Then
                     ' The collection is kept in a field so it can be disposed after the filter
@@ -334,7 +334,7 @@ Partial Public NotInheritable Class ArticleManagementForm
                     If codeParser.HasEntry Then GetSearch().EditValue = codeParser.ExtractValue
                 End If
             End Using
-        ElseIf GetMainView().RowCount = 0 AndAlso GetLookup().EditValue Is Nothing Then
+        ElseIf GetMainView().RowCount = 0 AndAlso GetSupplierFilterLookUp().EditValue Is Nothing Then
             GetMainView().ActiveFilterCriteria = Nothing
             GetMainView().FindFilterText = String.Empty
         End If

@@ -61,10 +61,10 @@ Partial Class ArticleManagementForm
     Friend Sub SetSecondarySession(ByVal value As DevExpress.Xpo.Session)
         SecondarySession = value
     End Sub
-    Friend Function GetLookup() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetSupplierFilterLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return Lookup
     End Function
-    Friend Sub SetLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetSupplierFilterLookUp(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         Lookup = value
     End Sub
     Friend Function GetMainView() As DevExpress.XtraGrid.Views.Grid.GridView
@@ -79,16 +79,16 @@ Partial Class ArticleManagementForm
     Friend Sub SetRecords(ByVal value As DevExpress.Xpo.XPCollection)
         Records = value
     End Sub
-    Friend Function GetColumn28() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetArticleSizeColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column28
     End Function
-    Friend Sub SetColumn28(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetArticleSizeColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column28 = value
     End Sub
-    Friend Function GetColumn30() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetSizeSystemColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column30
     End Function
-    Friend Sub SetColumn30(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetSizeSystemColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column30 = value
     End Sub
     Friend Function GetMainGrid() As DevExpress.XtraGrid.GridControl
@@ -139,22 +139,22 @@ Partial Class ArticleManagementForm
     Friend Sub SetColumn05(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column5 = value
     End Sub
-    Friend Function GetColumn06() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetProducerColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column6
     End Function
-    Friend Sub SetColumn06(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetProducerColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column6 = value
     End Sub
-    Friend Function GetArticleLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetProducerLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return ArticleLookUp
     End Function
-    Friend Sub SetArticleLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+    Friend Sub SetProducerLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         ArticleLookUp = value
     End Sub
-    Friend Function GetOrdersCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetProducerCollection() As DevExpress.Xpo.XPCollection
         Return OrdersCollection
     End Function
-    Friend Sub SetOrdersCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetProducerCollection(ByVal value As DevExpress.Xpo.XPCollection)
         OrdersCollection = value
     End Sub
     Friend Function GetColumn07() As DevExpress.XtraGrid.Columns.GridColumn
@@ -253,64 +253,64 @@ Partial Class ArticleManagementForm
     Friend Sub SetColumn20(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column20 = value
     End Sub
-    Friend Function GetRepositoryLookup01() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetSizeLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return _repositoryLookup01
     End Function
-    Friend Sub SetRepositoryLookup01(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+    Friend Sub SetSizeLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         _repositoryLookup01 = value
     End Sub
-    Friend Function GetRecords3() As DevExpress.Xpo.XPCollection
+    Friend Function GetSizeCollection() As DevExpress.Xpo.XPCollection
         Return XpoAgenti
     End Function
-    Friend Sub SetRecords3(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetSizeCollection(ByVal value As DevExpress.Xpo.XPCollection)
         XpoAgenti = value
     End Sub
-    Friend Function GetColumn29() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetArticleColorColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column29
     End Function
-    Friend Sub SetColumn29(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetArticleColorColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column29 = value
     End Sub
-    Friend Function GetRepositoryLookup02() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetColorLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return _repositoryLookup02
     End Function
-    Friend Sub SetRepositoryLookup02(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+    Friend Sub SetColorLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         _repositoryLookup02 = value
     End Sub
-    Friend Function GetRecords4() As DevExpress.Xpo.XPCollection
+    Friend Function GetColorCollection() As DevExpress.Xpo.XPCollection
         Return Records4
     End Function
-    Friend Sub SetRecords4(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetColorCollection(ByVal value As DevExpress.Xpo.XPCollection)
         Records4 = value
     End Sub
-    Friend Function GetRepositoryLookup03() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetSizeSystemLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return _repositoryLookup03
     End Function
-    Friend Sub SetRepositoryLookup03(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+    Friend Sub SetSizeSystemLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         _repositoryLookup03 = value
     End Sub
-    Friend Function GetRecords5() As DevExpress.Xpo.XPCollection
+    Friend Function GetSizeSystemCollection() As DevExpress.Xpo.XPCollection
         Return Records5
     End Function
-    Friend Sub SetRecords5(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetSizeSystemCollection(ByVal value As DevExpress.Xpo.XPCollection)
         Records5 = value
     End Sub
-    Friend Function GetColumn33() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetArticleCupColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column33
     End Function
-    Friend Sub SetColumn33(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetArticleCupColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column33 = value
     End Sub
-    Friend Function GetSupplierLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetCupLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return SupplierLookUp
     End Function
-    Friend Sub SetSupplierLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+    Friend Sub SetCupLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         SupplierLookUp = value
     End Sub
-    Friend Function GetStockCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetCupCollection() As DevExpress.Xpo.XPCollection
         Return StockCollection
     End Function
-    Friend Sub SetStockCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetCupCollection(ByVal value As DevExpress.Xpo.XPCollection)
         StockCollection = value
     End Sub
     Friend Function GetArticleColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -319,22 +319,22 @@ Partial Class ArticleManagementForm
     Friend Sub SetArticleColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         ArticleColumn = value
     End Sub
-    Friend Function GetTotalColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetArticleGenderColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return TotalColumn
     End Function
-    Friend Sub SetTotalColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetArticleGenderColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         TotalColumn = value
     End Sub
-    Friend Function GetProviderLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend Function GetGenderLookUp() As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
         Return ProviderLookUp
     End Function
-    Friend Sub SetProviderLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+    Friend Sub SetGenderLookUp(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
         ProviderLookUp = value
     End Sub
-    Friend Function GetItemsCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetGenderCollection() As DevExpress.Xpo.XPCollection
         Return ItemsCollection
     End Function
-    Friend Sub SetItemsCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetGenderCollection(ByVal value As DevExpress.Xpo.XPCollection)
         ItemsCollection = value
     End Sub
     Friend Function GetStockColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -355,34 +355,34 @@ Partial Class ArticleManagementForm
     Friend Sub SetApplyButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         ApplyButton = value
     End Sub
-    Friend Function GetButton05() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetCustomizeOrderGridButton() As DevExpress.XtraEditors.SimpleButton
         Return _button05
     End Function
-    Friend Sub SetButton05(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetCustomizeOrderGridButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _button05 = value
     End Sub
-    Friend Function GetButton03() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetEnterQuantityButton() As DevExpress.XtraEditors.SimpleButton
         Return _button03
     End Function
-    Friend Sub SetButton03(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetEnterQuantityButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _button03 = value
     End Sub
-    Friend Function GetButton04() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetFilterButton() As DevExpress.XtraEditors.SimpleButton
         Return _button04
     End Function
-    Friend Sub SetButton04(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetFilterButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _button04 = value
     End Sub
-    Friend Function GetButton01() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetSaveOrderButton() As DevExpress.XtraEditors.SimpleButton
         Return _button01
     End Function
-    Friend Sub SetButton01(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetSaveOrderButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _button01 = value
     End Sub
-    Friend Function GetButton02() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetClearOrderButton() As DevExpress.XtraEditors.SimpleButton
         Return _button02
     End Function
-    Friend Sub SetButton02(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetClearOrderButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _button02 = value
     End Sub
     Friend Function GetSecondaryGrid() As DevExpress.XtraGrid.GridControl
@@ -433,10 +433,10 @@ Partial Class ArticleManagementForm
     Friend Sub SetColumn26(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column26 = value
     End Sub
-    Friend Function GetColumn31() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetOrderSizeColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _column31
     End Function
-    Friend Sub SetColumn31(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetOrderSizeColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column31 = value
     End Sub
     Friend Function GetColumn32() As DevExpress.XtraGrid.Columns.GridColumn
@@ -451,10 +451,10 @@ Partial Class ArticleManagementForm
     Friend Sub SetColumn27(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _column27 = value
     End Sub
-    Friend Function GetSupplierColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetOrderCupColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return SupplierColumn
     End Function
-    Friend Sub SetSupplierColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetOrderCupColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         SupplierColumn = value
     End Sub
     Friend Function GetCodeColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -505,52 +505,52 @@ Partial Class ArticleManagementForm
     Friend Sub SetOrderedColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         OrderedColumn = value
     End Sub
-    Friend Function GetFilteredRecords() As DevExpress.Xpo.XPCollection
+    Friend Function GetSupplierCollection() As DevExpress.Xpo.XPCollection
         Return FilteredRecords
     End Function
-    Friend Sub SetFilteredRecords(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetSupplierCollection(ByVal value As DevExpress.Xpo.XPCollection)
         FilteredRecords = value
     End Sub
-    Friend Function GetRootGroup2() As DevExpress.XtraLayout.LayoutControlGroup
+    Friend Function GetLayoutRootGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return _rootGroup2
     End Function
-    Friend Sub SetRootGroup2(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
+    Friend Sub SetLayoutRootGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _rootGroup2 = value
     End Sub
-    Friend Function GetItem01() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetSupplierFilterItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item01
     End Function
-    Friend Sub SetItem01(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetSupplierFilterItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item01 = value
     End Sub
-    Friend Function GetGroup01() As DevExpress.XtraLayout.LayoutControlGroup
+    Friend Function GetOrderGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return _group01
     End Function
-    Friend Sub SetGroup01(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
+    Friend Sub SetOrderGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _group01 = value
     End Sub
-    Friend Function GetItem02() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetOrderGridItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item02
     End Function
-    Friend Sub SetItem02(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetOrderGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item02 = value
     End Sub
-    Friend Function GetGroup02() As DevExpress.XtraLayout.LayoutControlGroup
+    Friend Function GetArticleGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return _group02
     End Function
-    Friend Sub SetGroup02(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
+    Friend Sub SetArticleGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _group02 = value
     End Sub
-    Friend Function GetItem03() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetSearchItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item03
     End Function
-    Friend Sub SetItem03(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetSearchItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item03 = value
     End Sub
-    Friend Function GetItem04() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetMainGridItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item04
     End Function
-    Friend Sub SetItem04(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetMainGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item04 = value
     End Sub
     Friend Function GetSpacer() As DevExpress.XtraLayout.EmptySpaceItem
@@ -559,22 +559,22 @@ Partial Class ArticleManagementForm
     Friend Sub SetSpacer(ByVal value As DevExpress.XtraLayout.EmptySpaceItem)
         _spacer = value
     End Sub
-    Friend Function GetItem07() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetFilterItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item07
     End Function
-    Friend Sub SetItem07(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetFilterItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item07 = value
     End Sub
-    Friend Function GetItem08() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetEnterQuantityItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item08
     End Function
-    Friend Sub SetItem08(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetEnterQuantityItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item08 = value
     End Sub
-    Friend Function GetItem09() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCustomizeOrderGridItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item09
     End Function
-    Friend Sub SetItem09(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCustomizeOrderGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item09 = value
     End Sub
     Friend Function GetApplyItem() As DevExpress.XtraLayout.LayoutControlItem
@@ -595,16 +595,16 @@ Partial Class ArticleManagementForm
     Friend Sub SetSplitter(ByVal value As DevExpress.XtraLayout.SplitterItem)
         _splitter = value
     End Sub
-    Friend Function GetItem05() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetClearOrderItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item05
     End Function
-    Friend Sub SetItem05(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetClearOrderItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item05 = value
     End Sub
-    Friend Function GetItem06() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetSaveOrderItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _item06
     End Function
-    Friend Sub SetItem06(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetSaveOrderItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _item06 = value
     End Sub
     Friend Function GetBarManager() As DevExpress.XtraBars.BarManager
@@ -679,16 +679,16 @@ Partial Class ArticleManagementForm
     Friend Sub SetRootGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         RootGroup = value
     End Sub
-    Friend Function GetButtonItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCancelItem() As DevExpress.XtraLayout.LayoutControlItem
         Return ButtonItem
     End Function
-    Friend Sub SetButtonItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCancelItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         ButtonItem = value
     End Sub
-    Friend Function GetReorderItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetConfirmItem() As DevExpress.XtraLayout.LayoutControlItem
         Return ReorderItem
     End Function
-    Friend Sub SetReorderItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetConfirmItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         ReorderItem = value
     End Sub
 End Class

@@ -140,16 +140,16 @@ Partial Public NotInheritable Class ArticleManagementForm
 
         'Imposto la visibilita' delle colonne.
         If Not TagliaService.IsSizeManagementEnabled() Then
-            GetColumn28().Visible = False
-            GetColumn29().Visible = False
+            GetArticleSizeColumn().Visible = False
+            GetArticleColorColumn().Visible = False
             GetColumn32().Visible = False
-            GetColumn31().Visible = False
+            GetOrderSizeColumn().Visible = False
         End If
 
         ' This check is independent of the one above, so both groups of columns can end up hidden.
         If TagliaService.IsCupManagementEnabled() Then
-            GetColumn33().Visible = False
-            GetSupplierColumn().Visible = False
+            GetArticleCupColumn().Visible = False
+            GetOrderCupColumn().Visible = False
         End If
 
         Try
