@@ -49,17 +49,17 @@ Friend NotInheritable Class ArticleBatchOperations
                 End If
                 art.idCodiceIVA = aliquota
                 If tipoPrezzo = ResourceStringResolver.GetString(358647653) Then
-                    art.listinoVendita = DateFormatter.RemoveVat(art.listinoVenditaIvato, aliquota.Percentuale)
-                    art.prezzoAcquisto = DateFormatter.RemoveVat(art.prezzoAcquistoIvato, aliquota.Percentuale)
-                    art.listinoWeb = DateFormatter.RemoveVat(art.listinoWebIvato, aliquota.Percentuale)
-                    art.listinoNoleggio = DateFormatter.RemoveVat(art.listinoNoleggioIvato, aliquota.Percentuale)
+                    art.listinoVendita = PriceMath.RemoveVat(art.listinoVenditaIvato, aliquota.Percentuale)
+                    art.prezzoAcquisto = PriceMath.RemoveVat(art.prezzoAcquistoIvato, aliquota.Percentuale)
+                    art.listinoWeb = PriceMath.RemoveVat(art.listinoWebIvato, aliquota.Percentuale)
+                    art.listinoNoleggio = PriceMath.RemoveVat(art.listinoNoleggioIvato, aliquota.Percentuale)
                 Else
                     ' The selling, web and rental prices are rounded with arrotondamento. The
                     ' purchase price on the next line is not rounded.
-                    art.listinoVenditaIvato = PriceMath.RoundToStep(DateFormatter.AddVat(art.listinoVendita, aliquota.Percentuale), arrotondamento)
-                    art.prezzoAcquistoIvato = DateFormatter.AddVat(art.prezzoAcquisto, aliquota.Percentuale)
-                    art.listinoWebIvato = PriceMath.RoundToStep(DateFormatter.AddVat(art.listinoWeb, aliquota.Percentuale), arrotondamento)
-                    art.listinoNoleggioIvato = PriceMath.RoundToStep(DateFormatter.AddVat(art.listinoNoleggio, aliquota.Percentuale), arrotondamento)
+                    art.listinoVenditaIvato = PriceMath.RoundToStep(PriceMath.AddVat(art.listinoVendita, aliquota.Percentuale), arrotondamento)
+                    art.prezzoAcquistoIvato = PriceMath.AddVat(art.prezzoAcquisto, aliquota.Percentuale)
+                    art.listinoWebIvato = PriceMath.RoundToStep(PriceMath.AddVat(art.listinoWeb, aliquota.Percentuale), arrotondamento)
+                    art.listinoNoleggioIvato = PriceMath.RoundToStep(PriceMath.AddVat(art.listinoNoleggio, aliquota.Percentuale), arrotondamento)
                 End If
                 ' The timestamp is set before Save so it is stored with the same change.
                 art.dataUltimaModifica = DateTime.Now

@@ -377,7 +377,7 @@ Public NotInheritable Class ArticleEditDialog
                 If vat Is Nothing Then
                     Exit Sub
                 End If
-                NetPriceEdit.EditValue = ViewHelpers.SumAmounts(Decimal.Parse(GrossPriceEdit.Text, NumberStyles.Currency), vat.Percentuale).ToString()
+                NetPriceEdit.EditValue = PriceMath.AddVatRounded(Decimal.Parse(GrossPriceEdit.Text, NumberStyles.Currency), vat.Percentuale).ToString()
             Catch ex As Exception
                 XtraMessageBox.Show("Inserire un'Aliquota IVA Valida", "Errore Inserimento", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
@@ -398,10 +398,10 @@ Public NotInheritable Class ArticleEditDialog
                     Exit Sub
                 End If
 
-                GrossPriceEdit.EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(NetPriceEdit.Text, NumberStyles.Currency), vat.Percentuale).ToString()
+                GrossPriceEdit.EditValue = PriceMath.RemoveVat(Decimal.Parse(NetPriceEdit.Text, NumberStyles.Currency), vat.Percentuale).ToString()
                 ' Text is written after EditValue so the field shows the amount in currency
                 ' format.
-                GrossPriceEdit.Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(NetPriceEdit.Text, NumberStyles.Currency), vat.Percentuale).ToString("C")
+                GrossPriceEdit.Text = PriceMath.RemoveVat(Decimal.Parse(NetPriceEdit.Text, NumberStyles.Currency), vat.Percentuale).ToString("C")
             Catch ex As Exception
                 MsgBox("Inserire un'Aliquota IVA Valida" & vbCrLf & "e un Prezzo Netto Valido")
             End Try

@@ -410,7 +410,7 @@ Partial Public NotInheritable Class ArticleEditForm
                 If row.idIva Is Nothing Then
                     XtraMessageBox.Show(ResourceStringResolver.GetString(358817346), ResourceStringResolver.GetString(358817162), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Else
-                    row.ivato = ViewHelpers.SumAmounts(row.netto, row.idIva.Percentuale)
+                    row.ivato = PriceMath.AddVatRounded(row.netto, row.idIva.Percentuale)
                     row.dataUltimaModifica = DateTime.Now
                     row.Save()
                 End If
@@ -418,7 +418,7 @@ Partial Public NotInheritable Class ArticleEditForm
                 If row.idIva Is Nothing Then
                     XtraMessageBox.Show(ResourceStringResolver.GetString(358817259), ResourceStringResolver.GetString(358817162), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Else
-                    row.netto = ViewHelpers.SumAmountsCurrency(row.ivato, row.idIva.Percentuale)
+                    row.netto = PriceMath.RemoveVat(row.ivato, row.idIva.Percentuale)
                     row.dataUltimaModifica = DateTime.Now
                     row.Save()
                 End If
@@ -427,9 +427,9 @@ Partial Public NotInheritable Class ArticleEditForm
                 ' recomputes gross, No keeps gross and recomputes net.
                 If row.idIva IsNot Nothing Then
                     If XtraMessageBox.Show(ResourceStringResolver.GetString(358719718), ResourceStringResolver.GetString(358815728), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                        row.ivato = ViewHelpers.SumAmounts(row.netto, row.idIva.Percentuale)
+                        row.ivato = PriceMath.AddVatRounded(row.netto, row.idIva.Percentuale)
                     Else
-                        row.netto = ViewHelpers.SumAmountsCurrency(row.ivato, row.idIva.Percentuale)
+                        row.netto = PriceMath.RemoveVat(row.ivato, row.idIva.Percentuale)
                     End If
                 Else
                     XtraMessageBox.Show(ResourceStringResolver.GetString(358817055), ResourceStringResolver.GetString(358723548), MessageBoxButtons.OK, MessageBoxIcon.Error)

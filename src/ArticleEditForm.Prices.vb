@@ -182,10 +182,10 @@ Partial Public NotInheritable Class ArticleEditForm
                 ' The flag is True only while the fields are written. Finally clears it, even when
                 ' parsing fails.
                 _isCalculatingPrices = True
-                GetSalePriceVatEdit().Text = ViewHelpers.SumAmounts(Decimal.Parse(GetSalePriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+                GetSalePriceVatEdit().Text = PriceMath.AddVatRounded(Decimal.Parse(GetSalePriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
                 ' The result goes through the same format string and is read back, so the article
                 ' stores the value exactly as the field shows it.
-                _article.listinoVenditaIvato = CDec(ViewHelpers.SumAmounts(Decimal.Parse(GetSalePriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677)))
+                _article.listinoVenditaIvato = CDec(PriceMath.AddVatRounded(Decimal.Parse(GetSalePriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677)))
             Catch ex As Exception
                 Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803734), ex, ResourceStringResolver.GetString(358803828))
                 ilang.ShowErrorDialog(True)
@@ -206,9 +206,9 @@ Partial Public NotInheritable Class ArticleEditForm
             End If
             ' EditValue is assigned after Text, so the editor ends up holding the unformatted
             ' decimal.
-            GetSalePriceEdit().Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetSalePriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-            GetSalePriceEdit().EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetSalePriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
-            _article.listinoVendita = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetSalePriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+            GetSalePriceEdit().Text = PriceMath.RemoveVat(Decimal.Parse(GetSalePriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+            GetSalePriceEdit().EditValue = PriceMath.RemoveVat(Decimal.Parse(GetSalePriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+            _article.listinoVendita = PriceMath.RemoveVat(Decimal.Parse(GetSalePriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
         Catch ex As Exception
             Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803784), ex, ResourceStringResolver.GetString(358803828))
             ilang.ShowErrorDialog(True)
@@ -240,7 +240,7 @@ Partial Public NotInheritable Class ArticleEditForm
                     Exit Sub
                 End If
                 _isCalculatingPrices = True
-                Dim b As Decimal = ViewHelpers.SumAmounts(Decimal.Parse(GetPurchasePriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+                Dim b As Decimal = PriceMath.AddVatRounded(Decimal.Parse(GetPurchasePriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
                 GetPurchaseVatEdit().Text = b.ToString(ResourceStringResolver.GetString(358634584))
                 _article.prezzoAcquistoIvato = b
                 RefreshPriceFields(True)
@@ -269,9 +269,9 @@ Partial Public NotInheritable Class ArticleEditForm
             If iva Is Nothing Then
                 Exit Sub
             End If
-            GetPurchasePriceEdit().Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-            GetPurchasePriceEdit().EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
-            _article.prezzoAcquisto = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+            GetPurchasePriceEdit().Text = PriceMath.RemoveVat(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+            GetPurchasePriceEdit().EditValue = PriceMath.RemoveVat(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+            _article.prezzoAcquisto = PriceMath.RemoveVat(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
         Catch ex As Exception
             Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803705), ex, ResourceStringResolver.GetString(358803828))
             ilang.ShowErrorDialog(True)
@@ -344,8 +344,8 @@ Partial Public NotInheritable Class ArticleEditForm
                     Exit Sub
                 End If
                 _isCalculatingPrices = True
-                GetWebPriceVatEdit().Text = ViewHelpers.SumAmounts(Decimal.Parse(GetWebPriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-                _article.listinoWebIvato = CDec(ViewHelpers.SumAmounts(Decimal.Parse(GetWebPriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677)))
+                GetWebPriceVatEdit().Text = PriceMath.AddVatRounded(Decimal.Parse(GetWebPriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+                _article.listinoWebIvato = CDec(PriceMath.AddVatRounded(Decimal.Parse(GetWebPriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677)))
             Catch ex As Exception
                 Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803523), ex, ResourceStringResolver.GetString(358803828))
                 ilang.ShowErrorDialog(True)
@@ -365,9 +365,9 @@ Partial Public NotInheritable Class ArticleEditForm
             If iva Is Nothing Then
                 Exit Sub
             End If
-            GetWebPriceEdit().Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetWebPriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-            GetWebPriceEdit().EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetWebPriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
-            _article.listinoWeb = ViewHelpers.SumAmountsCurrency(Decimal.Parse(GetWebPriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+            GetWebPriceEdit().Text = PriceMath.RemoveVat(Decimal.Parse(GetWebPriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+            GetWebPriceEdit().EditValue = PriceMath.RemoveVat(Decimal.Parse(GetWebPriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+            _article.listinoWeb = PriceMath.RemoveVat(Decimal.Parse(GetWebPriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
         Catch ex As Exception
             Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358815658), ex, ResourceStringResolver.GetString(358803828))
             ilang.ShowErrorDialog(True)
@@ -394,17 +394,17 @@ Partial Public NotInheritable Class ArticleEditForm
             If XtraMessageBox.Show(ResourceStringResolver.GetString(358719718), ResourceStringResolver.GetString(358815728), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 ' The rate comes from the article's own idCodiceIVA, not from the lookup's
                 ' selected row.
-                _article.listinoVenditaIvato = ViewHelpers.SumAmounts(_article.listinoVendita, _article.idCodiceIVA.Percentuale)
+                _article.listinoVenditaIvato = PriceMath.AddVatRounded(_article.listinoVendita, _article.idCodiceIVA.Percentuale)
                 GetSalePriceVatEdit().EditValue = _article.listinoVenditaIvato
 
-                _article.prezzoAcquistoIvato = ViewHelpers.SumAmounts(_article.prezzoAcquisto, _article.idCodiceIVA.Percentuale)
+                _article.prezzoAcquistoIvato = PriceMath.AddVatRounded(_article.prezzoAcquisto, _article.idCodiceIVA.Percentuale)
                 GetPurchaseVatEdit().EditValue = _article.prezzoAcquistoIvato
 
             Else
-                _article.listinoVendita = ViewHelpers.SumAmountsCurrency(_article.listinoVenditaIvato, _article.idCodiceIVA.Percentuale)
+                _article.listinoVendita = PriceMath.RemoveVat(_article.listinoVenditaIvato, _article.idCodiceIVA.Percentuale)
                 GetSalePriceEdit().EditValue = _article.listinoVendita
 
-                _article.prezzoAcquisto = ViewHelpers.SumAmountsCurrency(_article.prezzoAcquistoIvato, _article.idCodiceIVA.Percentuale)
+                _article.prezzoAcquisto = PriceMath.RemoveVat(_article.prezzoAcquistoIvato, _article.idCodiceIVA.Percentuale)
                 GetPurchasePriceEdit().EditValue = _article.prezzoAcquisto
 
             End If

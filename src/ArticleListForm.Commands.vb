@@ -464,7 +464,7 @@ Partial Public NotInheritable Class ArticleListForm
         End If
         ' Recomputes the price including VAT from the net list price and the percentage of the
         ' selected VAT code.
-        _art.listinoVenditaIvato = ViewHelpers.SumAmounts(_art.listinoVendita, _Iva.Percentuale)
+        _art.listinoVenditaIvato = PriceMath.AddVatRounded(_art.listinoVendita, _Iva.Percentuale)
         ' Stamps the change time before saving.
         _art.dataUltimaModifica = DateTime.Now
         _art.Save()

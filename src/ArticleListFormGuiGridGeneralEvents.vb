@@ -106,7 +106,7 @@ Partial Public NotInheritable Class ArticleListForm
                 Try
                     ' Only the net price is derived from the edited gross price, using the VAT
                     ' code's Percentuale. The row is then stamped and saved.
-                    art.listinoVendita = DateFormatter.RemoveVat(art.listinoVenditaIvato, ivs.Percentuale)
+                    art.listinoVendita = PriceMath.RemoveVat(art.listinoVenditaIvato, ivs.Percentuale)
                     art.dataUltimaModifica = Date.Now
                     art.Save()
                 Catch
@@ -123,7 +123,7 @@ Partial Public NotInheritable Class ArticleListForm
 
                     ' This branch recomputes the VAT-inclusive purchase price but does not call
                     ' Save, unlike the gross-price branch.
-                    art.prezzoAcquistoIvato = ViewHelpers.SumAmounts(art.prezzoAcquisto, art.idCodiceIVA.Percentuale)
+                    art.prezzoAcquistoIvato = PriceMath.AddVatRounded(art.prezzoAcquisto, art.idCodiceIVA.Percentuale)
                 End If
             Case GetGrossPurchasePriceColumn().Name
                 Dim imp As dati.codiciIVA = art.idCodiceIVA
@@ -132,7 +132,7 @@ Partial Public NotInheritable Class ArticleListForm
                     Exit Sub
                 End If
                 Try
-                    art.prezzoAcquisto = ViewHelpers.SumAmountsCurrency(art.prezzoAcquistoIvato, imp.Percentuale)
+                    art.prezzoAcquisto = PriceMath.RemoveVat(art.prezzoAcquistoIvato, imp.Percentuale)
                     art.dataUltimaModifica = Date.Now
                     art.Save()
                 Catch
@@ -146,7 +146,7 @@ Partial Public NotInheritable Class ArticleListForm
 
                 End If
                 Try
-                    art.listinoNoleggio = ViewHelpers.SumAmountsCurrency(art.listinoNoleggioIvato, ivs.Percentuale)
+                    art.listinoNoleggio = PriceMath.RemoveVat(art.listinoNoleggioIvato, ivs.Percentuale)
                     art.dataUltimaModifica = Date.Now
                     art.Save()
                 Catch
@@ -160,7 +160,7 @@ Partial Public NotInheritable Class ArticleListForm
                         Exit Sub
                     End If
                     ' This branch updates the VAT-inclusive rental price without calling Save.
-                    art.listinoNoleggioIvato = ViewHelpers.SumAmounts(art.listinoNoleggio, art.idCodiceIVA.Percentuale)
+                    art.listinoNoleggioIvato = PriceMath.AddVatRounded(art.listinoNoleggio, art.idCodiceIVA.Percentuale)
                 End If
 
             Case GetVatCodeColumn().Name
@@ -172,10 +172,10 @@ Partial Public NotInheritable Class ArticleListForm
                     ' not call Save.
                     If DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358719718), ResourceStringResolver.GetString(358719562), Windows.Forms.MessageBoxButtons.YesNo, Windows.Forms.MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
-                        art.listinoVenditaIvato = ViewHelpers.SumAmounts(art.listinoVendita, art.idCodiceIVA.Percentuale)
+                        art.listinoVenditaIvato = PriceMath.AddVatRounded(art.listinoVendita, art.idCodiceIVA.Percentuale)
 
                     Else
-                        art.listinoVendita = DateFormatter.RemoveVat(art.listinoVenditaIvato, art.idCodiceIVA.Percentuale)
+                        art.listinoVendita = PriceMath.RemoveVat(art.listinoVenditaIvato, art.idCodiceIVA.Percentuale)
 
                     End If
                     art.dataUltimaModifica = Date.Now
@@ -220,7 +220,7 @@ Partial Public NotInheritable Class ArticleListForm
             Exit Sub
         End If
 
-        a.listinoVenditaIvato = ViewHelpers.SumAmounts(a.listinoVendita, a.idCodiceIVA.Percentuale)
+        a.listinoVenditaIvato = PriceMath.AddVatRounded(a.listinoVendita, a.idCodiceIVA.Percentuale)
 
     End Sub
 

@@ -178,10 +178,10 @@ Public NotInheritable Class ArticlePriceForm
                         Me.XpoCollectionListinoDaModificare(0).ivato = PriceMath.RoundToStep(PriceMath.AddVatRounded(Me.XpoCollectionListinoDaModificare(0).netto, Me.XpoCollectionListinoDaModificare(0).idIva.Percentuale), CType(Me.VatModeCombo.SelectedIndex, PriceMath.RoundingMode))
                         ' The net is recomputed from the rounded gross, so the stored net matches
                         ' the stored gross rather than the first percentage result.
-                        Me.XpoCollectionListinoDaModificare(0).netto = DateFormatter.RemoveVat(Me.XpoCollectionListinoDaModificare(0).ivato, Me.XpoCollectionListinoDaModificare(0).idIva.Percentuale)
+                        Me.XpoCollectionListinoDaModificare(0).netto = PriceMath.RemoveVat(Me.XpoCollectionListinoDaModificare(0).ivato, Me.XpoCollectionListinoDaModificare(0).idIva.Percentuale)
                     Else
                         Me.XpoCollectionListinoDaModificare(0).ivato = Me.ManualValueEdit.EditValue
-                        Me.XpoCollectionListinoDaModificare(0).netto = DateFormatter.RemoveVat(Me.XpoCollectionListinoDaModificare(0).ivato, Me.XpoCollectionListinoDaModificare(0).idIva.Percentuale)
+                        Me.XpoCollectionListinoDaModificare(0).netto = PriceMath.RemoveVat(Me.XpoCollectionListinoDaModificare(0).ivato, Me.XpoCollectionListinoDaModificare(0).idIva.Percentuale)
                     End If
                     Me.XpoCollectionListinoDaModificare(0).Save()
 

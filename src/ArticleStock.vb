@@ -1396,7 +1396,7 @@ Partial Public NotInheritable Class ArticleStock
 
         art.listinoVenditaIvato = newPrezzo
         ' newPrezzo is the VAT-inclusive price; the net price is derived from it.
-        art.listinoVendita = DateFormatter.RemoveVat(art.listinoVenditaIvato, art.idCodiceIVA.Percentuale)
+        art.listinoVendita = PriceMath.RemoveVat(art.listinoVenditaIvato, art.idCodiceIVA.Percentuale)
 
         art.descrizione = ResourceStringResolver.GetString(358652787)
 

@@ -237,8 +237,8 @@ Partial Public NotInheritable Class ArticleWebEditor
             End If
             ' All three price pairs take the rate from the selling VAT lookup, including the
             ' purchase price.
-            Me.txtPrezzoListinoNonIvato.Text = ViewHelpers.SumAmounts(Decimal.Parse(Me.txtPrezzoListinoIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-            _family.listinoVenditaIvato = ViewHelpers.SumAmounts(Decimal.Parse(Me.txtPrezzoListinoIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
+            Me.txtPrezzoListinoNonIvato.Text = PriceMath.AddVatRounded(Decimal.Parse(Me.txtPrezzoListinoIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+            _family.listinoVenditaIvato = PriceMath.AddVatRounded(Decimal.Parse(Me.txtPrezzoListinoIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
             ' BeginInvoke runs the focus change after the Leave event has finished, not while
             ' focus is still moving.
             Me.BeginInvoke(New MethodInvoker(AddressOf FocusFirstPanel))
@@ -263,11 +263,11 @@ Partial Public NotInheritable Class ArticleWebEditor
             If Iva Is Nothing Then
                 Exit Sub
             End If
-            Me.txtPrezzoListinoIvato.Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.txtPrezzoListinoNonIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+            Me.txtPrezzoListinoIvato.Text = PriceMath.RemoveVat(Decimal.Parse(Me.txtPrezzoListinoNonIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
             ' EditValue is set as well as Text, so the editor holds a Decimal and not only display
             ' text. The VAT-inclusive handlers set only Text.
-            Me.txtPrezzoListinoIvato.EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.txtPrezzoListinoNonIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
-            _family.listinoVendita = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.txtPrezzoListinoNonIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
+            Me.txtPrezzoListinoIvato.EditValue = PriceMath.RemoveVat(Decimal.Parse(Me.txtPrezzoListinoNonIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
+            _family.listinoVendita = PriceMath.RemoveVat(Decimal.Parse(Me.txtPrezzoListinoNonIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
         Catch ex As Exception
             Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358803784),
                                         ex,
@@ -299,7 +299,7 @@ Partial Public NotInheritable Class ArticleWebEditor
             ' Here the flag is set only after the VAT check, so an early exit never touches it.
             Me._isCalculating = True
             Dim Pa As Decimal
-            Pa = ViewHelpers.SumAmounts(Decimal.Parse(Me.txtPrezzoAcquistoIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
+            Pa = PriceMath.AddVatRounded(Decimal.Parse(Me.txtPrezzoAcquistoIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
             Me.txtPrezzoAcquisto.Text = Pa.ToString(ResourceStringResolver.GetString(358634584))
             _family.prezzoAcquistoIvato = Pa
         Catch ex As Exception
@@ -323,7 +323,7 @@ Partial Public NotInheritable Class ArticleWebEditor
                 Exit Sub
             End If
             Dim Pa As Decimal
-            Pa = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.txtPrezzoAcquisto.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
+            Pa = PriceMath.RemoveVat(Decimal.Parse(Me.txtPrezzoAcquisto.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
             Me.txtPrezzoAcquistoIvato.Text = Pa.ToString(ResourceStringResolver.GetString(358634584))
             Me.txtPrezzoAcquistoIvato.EditValue = Pa
             _family.prezzoAcquisto = Pa
@@ -358,8 +358,8 @@ Partial Public NotInheritable Class ArticleWebEditor
             If Iva Is Nothing Then
                 Exit Sub
             End If
-            Me.GetWebPriceEdit.Text = ViewHelpers.SumAmounts(Decimal.Parse(Me.GetWebPriceVatEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-            _family.listinoWebIvato = ViewHelpers.SumAmounts(Decimal.Parse(Me.GetWebPriceVatEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
+            Me.GetWebPriceEdit.Text = PriceMath.AddVatRounded(Decimal.Parse(Me.GetWebPriceVatEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+            _family.listinoWebIvato = PriceMath.AddVatRounded(Decimal.Parse(Me.GetWebPriceVatEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
         Catch ex As Exception
             Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358853537),
                                         ex,
@@ -381,9 +381,9 @@ Partial Public NotInheritable Class ArticleWebEditor
             If Iva Is Nothing Then
                 Exit Sub
             End If
-            Me.GetWebPriceVatEdit.Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.GetWebPriceEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-            Me.GetWebPriceVatEdit.EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.GetWebPriceEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
-            _family.listinoWeb = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.GetWebPriceEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
+            Me.GetWebPriceVatEdit.Text = PriceMath.RemoveVat(Decimal.Parse(Me.GetWebPriceEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+            Me.GetWebPriceVatEdit.EditValue = PriceMath.RemoveVat(Decimal.Parse(Me.GetWebPriceEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
+            _family.listinoWeb = PriceMath.RemoveVat(Decimal.Parse(Me.GetWebPriceEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
         Catch ex As Exception
             Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358815658),
                                         ex,

@@ -60,23 +60,23 @@ Partial Public NotInheritable Class ColumnSetupForm
                             If Me.GetPurchasePriceVatCheckBox().Checked = True Then
                                 __descr = __descr + ResourceStringResolver.GetString(358896208)
                                 __prezzoLVI = CDec(Me.GetPurchasePriceSpinEdit().EditValue)
-                                __prezzoLV = ViewHelpers.SumAmountsCurrency(__prezzoLVI, __iva)
+                                __prezzoLV = PriceMath.RemoveVat(__prezzoLVI, __iva)
                             Else
                                 __prezzoLV = CDec(Me.GetPurchasePriceSpinEdit().EditValue)
-                                __prezzoLVI = ViewHelpers.SumAmounts(__prezzoLV, __iva)
-                                DateFormatter.AddVat(__prezzoLV, __iva)
+                                __prezzoLVI = PriceMath.AddVatRounded(__prezzoLV, __iva)
+                                PriceMath.AddVat(__prezzoLV, __iva)
                                 __descr = __descr + ResourceStringResolver.GetString(358896195)
                             End If
 
                         Case 2
                             __descr = String.Format(ResourceStringResolver.GetString(358896050), Me.GetPurchasePriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
                             __prezzoLV = DateFormatter.ApplyPercentage(__articolo.prezzoAcquisto, CDec(Me.GetPurchasePriceSpinEdit().EditValue))
-                            __prezzoLVI = DateFormatter.AddVat(__prezzoLV, __iva)
+                            __prezzoLVI = PriceMath.AddVat(__prezzoLV, __iva)
 
                         Case 4
                             __descr = String.Format(ResourceStringResolver.GetString(358896125), Me.GetPurchasePriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
                             __prezzoLV = DateFormatter.ApplyPercentage(__articolo.listinoVendita, CDec(Me.GetPurchasePriceSpinEdit().EditValue))
-                            __prezzoLVI = DateFormatter.AddVat(__prezzoLV, __iva)
+                            __prezzoLVI = PriceMath.AddVat(__prezzoLV, __iva)
 
                     End Select
                 End If
@@ -89,17 +89,17 @@ Partial Public NotInheritable Class ColumnSetupForm
                             If Me.GetSalePriceVatCheckBox().Checked = True Then
                                 __descr = __descr + ResourceStringResolver.GetString(358896208)
                                 __prezzoNVI = CDec(Me.GetSalePriceSpinEdit().EditValue)
-                                __prezzoNV = DateFormatter.RemoveVat(__prezzoNVI, __iva)
+                                __prezzoNV = PriceMath.RemoveVat(__prezzoNVI, __iva)
                             Else
                                 __prezzoNV = CDec(Me.GetSalePriceSpinEdit().EditValue)
-                                __prezzoNVI = DateFormatter.AddVat(__prezzoNV, __iva)
+                                __prezzoNVI = PriceMath.AddVat(__prezzoNV, __iva)
                                 __descr = __descr + ResourceStringResolver.GetString(358896195)
                             End If
 
                         Case 2
                             __descr = __descr + String.Format(ResourceStringResolver.GetString(358895971), Me.GetSalePriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
                             __prezzoNVI = DateFormatter.ApplyPercentage(__articolo.listinoVenditaIvato, CDec(Me.GetSalePriceSpinEdit().EditValue))
-                            __prezzoNV = DateFormatter.RemoveVat(__prezzoNVI, __iva)
+                            __prezzoNV = PriceMath.RemoveVat(__prezzoNVI, __iva)
 
                         Case 3
                             __descr = __descr + String.Format(ResourceStringResolver.GetString(358895789), Me.GetSalePriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
@@ -112,7 +112,7 @@ Partial Public NotInheritable Class ColumnSetupForm
                             Else
                                 __prezzoNVI = DateFormatter.ApplyPercentage(__articolo.prezzoAcquistoIvato, CDec(Me.GetSalePriceSpinEdit().EditValue))
                             End If
-                            __prezzoNV = DateFormatter.RemoveVat(__prezzoNVI, __iva)
+                            __prezzoNV = PriceMath.RemoveVat(__prezzoNVI, __iva)
                     End Select
 
                     ' Rounding is applied to the VAT-inclusive price, and the net price is then
@@ -123,7 +123,7 @@ Partial Public NotInheritable Class ColumnSetupForm
                     If Me.GetSalePriceRoundingComboBox().SelectedIndex > 0 Then
                         __descr = __descr + String.Format(ResourceStringResolver.GetString(358895835), CType(Me.GetSalePriceRoundingComboBox().SelectedIndex, PriceMath.RoundingMode), ResourceStringResolver.GetString(358635765))
                         __prezzoNVI = PriceMath.RoundToStep(__prezzoNVI, CType(Me.GetSalePriceRoundingComboBox().SelectedIndex, PriceMath.RoundingMode))
-                        __prezzoNV = DateFormatter.RemoveVat(__prezzoNVI, __iva)
+                        __prezzoNV = PriceMath.RemoveVat(__prezzoNVI, __iva)
                     End If
                 End If
 
@@ -135,17 +135,17 @@ Partial Public NotInheritable Class ColumnSetupForm
                             If Me.GetWebPriceVatCheckBox().Checked = True Then
                                 __descr = __descr + ResourceStringResolver.GetString(358896208)
                                 __prezzoCVI = CDec(Me.GetWebPriceSpinEdit().EditValue)
-                                __prezzoCV = DateFormatter.RemoveVat(__prezzoCVI, __iva)
+                                __prezzoCV = PriceMath.RemoveVat(__prezzoCVI, __iva)
                             Else
                                 __descr = __descr + ResourceStringResolver.GetString(358896195)
                                 __prezzoCV = CDec(Me.GetWebPriceSpinEdit().EditValue)
-                                __prezzoCVI = DateFormatter.AddVat(__prezzoCV, __iva)
+                                __prezzoCVI = PriceMath.AddVat(__prezzoCV, __iva)
                             End If
 
                         Case 2
                             __descr = __descr + String.Format(ResourceStringResolver.GetString(358895722), Me.GetWebPriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
                             __prezzoCVI = DateFormatter.ApplyPercentage(__articolo.listinoWebIvato, CDec(Me.GetWebPriceSpinEdit().EditValue))
-                            __prezzoCV = DateFormatter.RemoveVat(__prezzoCVI, __iva)
+                            __prezzoCV = PriceMath.RemoveVat(__prezzoCVI, __iva)
 
                         Case 3
                             __descr = __descr + String.Format(ResourceStringResolver.GetString(358899624), Me.GetWebPriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
@@ -154,7 +154,7 @@ Partial Public NotInheritable Class ColumnSetupForm
                             Else
                                 __prezzoCVI = DateFormatter.ApplyPercentage(__articolo.prezzoAcquistoIvato, CDec(Me.GetWebPriceSpinEdit().EditValue))
                             End If
-                            __prezzoCV = DateFormatter.RemoveVat(__prezzoCVI, __iva)
+                            __prezzoCV = PriceMath.RemoveVat(__prezzoCVI, __iva)
 
                         Case 4
                             __descr = __descr + String.Format(ResourceStringResolver.GetString(358899624), Me.GetWebPriceSpinEdit().EditValue, ResourceStringResolver.GetString(358635765))
@@ -166,7 +166,7 @@ Partial Public NotInheritable Class ColumnSetupForm
                             Else
                                 __prezzoCVI = DateFormatter.ApplyPercentage(__articolo.listinoVenditaIvato, CDec(Me.GetWebPriceSpinEdit().EditValue))
                             End If
-                            __prezzoCV = DateFormatter.RemoveVat(__prezzoCVI, __iva)
+                            __prezzoCV = PriceMath.RemoveVat(__prezzoCVI, __iva)
 
                     End Select
 
@@ -174,7 +174,7 @@ Partial Public NotInheritable Class ColumnSetupForm
                     ' from it. The combo order must match PriceMath.RoundingMode.
                     If Me.GetWebPriceRoundingComboBox().SelectedIndex > 0 Then
                         __prezzoCVI = PriceMath.RoundToStep(__prezzoCVI, CType(Me.GetWebPriceRoundingComboBox().SelectedIndex, PriceMath.RoundingMode))
-                        __prezzoCV = DateFormatter.RemoveVat(__prezzoCVI, __iva)
+                        __prezzoCV = PriceMath.RemoveVat(__prezzoCVI, __iva)
                     End If
                 End If
 

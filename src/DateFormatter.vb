@@ -146,16 +146,6 @@ Public NotInheritable Class DateFormatter
 
 #Region "prices"
 
-    ''' <summary>The price with VAT of a net price.</summary>
-    Friend Shared Function AddVat(ByVal net As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return PriceMath.AddVat(net, vatPercent)
-    End Function
-
-    ''' <summary>The net price of a price with VAT.</summary>
-    Friend Shared Function RemoveVat(ByVal gross As Decimal, ByVal vatPercent As Decimal) As Decimal
-        Return PriceMath.RemoveVat(gross, vatPercent)
-    End Function
-
     ''' <summary>The price raised by the percentage.</summary>
     Friend Shared Function ApplyPercentage(ByVal price As Decimal, ByVal percent As Decimal) As Decimal
         Return price + price * percent / 100D

@@ -439,7 +439,7 @@ Public NotInheritable Class DocumentBuilder
                 t.sconto = Math.Round(PriceMath.ComputeDiscountPercent(t.listinoNettoIvato, t.listinoIvato), 2, MidpointRounding.AwayFromZero)
             ElseIf TypeOf source Is docRig AndAlso DirectCast(source, docRig).sconto <> 0D Then
                 t.sconto = DirectCast(source, docRig).sconto
-                t.listino = DateFormatter.RemoveVat(t.listinoIvato, t.percIva)
+                t.listino = PriceMath.RemoveVat(t.listinoIvato, t.percIva)
             End If
         End If
         If t.listinoNetto = 0D Then t.listinoNetto = t.listino

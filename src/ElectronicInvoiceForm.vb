@@ -257,7 +257,7 @@ Public NotInheritable Class ElectronicInvoiceForm
             fr.importoNetto = riga.prezzoTotale
             ' The line's gross amount is derived from its own net amount and rate, not from the
             ' header total.
-            fr.importoIvato = DateFormatter.AddVat(fr.importoNetto, riga.aliquotaIVA)
+            fr.importoIvato = PriceMath.AddVat(fr.importoNetto, riga.aliquotaIVA)
             fr.qta = riga.Quantita
             fr.idDocumentoDiSpesa = doc
             fr.caricato = False

@@ -81,8 +81,8 @@ Public NotInheritable Class ExpenseLineForm
                     Exit Sub
                 End If
 
-                AmountEdit.EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(VatAmountEdit.Text, Globalization.NumberStyles.Currency), al.Percentuale)
-                currentLine.importoNetto = ViewHelpers.SumAmountsCurrency(Decimal.Parse(VatAmountEdit.Text, Globalization.NumberStyles.Currency), al.Percentuale)
+                AmountEdit.EditValue = PriceMath.RemoveVat(Decimal.Parse(VatAmountEdit.Text, Globalization.NumberStyles.Currency), al.Percentuale)
+                currentLine.importoNetto = PriceMath.RemoveVat(Decimal.Parse(VatAmountEdit.Text, Globalization.NumberStyles.Currency), al.Percentuale)
             Catch ex As Exception
                 Dim l As New ErrorReporter(ResourceStringResolver.GetString(358916883), ex, ResourceStringResolver.GetString(358803828))
                 l.ShowErrorDialog(True)
@@ -116,8 +116,8 @@ Public NotInheritable Class ExpenseLineForm
                     ' amount. The Finally clears it on every exit, including the early Exit Sub.
                     isComputingVat = True
 
-                    VatAmountEdit.EditValue = ViewHelpers.SumAmounts(Decimal.Parse(AmountEdit.Text, Globalization.NumberStyles.Currency), al.Percentuale)
-                    currentLine.importoIvato = ViewHelpers.SumAmounts(Decimal.Parse(AmountEdit.Text, Globalization.NumberStyles.Currency), al.Percentuale)
+                    VatAmountEdit.EditValue = PriceMath.AddVatRounded(Decimal.Parse(AmountEdit.Text, Globalization.NumberStyles.Currency), al.Percentuale)
+                    currentLine.importoIvato = PriceMath.AddVatRounded(Decimal.Parse(AmountEdit.Text, Globalization.NumberStyles.Currency), al.Percentuale)
                 Catch ex As Exception
                     Dim l As New ErrorReporter(ResourceStringResolver.GetString(358916848), ex, ResourceStringResolver.GetString(358803828))
                     l.ShowErrorDialog(True)

@@ -191,7 +191,7 @@ Public NotInheritable Class FamilyForm
                     DevExpress.XtraEditors.XtraMessageBox.Show("Non é stato selezionato alcun codice IVA corretto.", ResourceStringResolver.GetString(358720189), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 End If
-                fam.listinoVenditaIvato = ViewHelpers.SumAmounts(fam.listinoVendita, fam.idCodiceIVA.Percentuale)
+                fam.listinoVenditaIvato = PriceMath.AddVatRounded(fam.listinoVendita, fam.idCodiceIVA.Percentuale)
             End If
         ElseIf nomeColonna = GrossPriceColumn.Name Then
             Dim cv As codiciIVA = fam.idCodiceIVA
@@ -200,7 +200,7 @@ Public NotInheritable Class FamilyForm
                 Exit Sub
             End If
             Try
-                fam.listinoVendita = ViewHelpers.SumAmountsCurrency(fam.listinoVenditaIvato, cv.Percentuale)
+                fam.listinoVendita = PriceMath.RemoveVat(fam.listinoVenditaIvato, cv.Percentuale)
                 fam.dataUltimaModifica = Now
                 fam.Save()
             Catch ex As Exception
@@ -211,9 +211,9 @@ Public NotInheritable Class FamilyForm
                 ' Yes keeps the net price and recomputes the gross price; No keeps the gross price
                 ' and recomputes the net price.
                 If DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358719718), ResourceStringResolver.GetString(358719562), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                    fam.listinoVenditaIvato = ViewHelpers.SumAmounts(fam.listinoVendita, fam.idCodiceIVA.Percentuale)
+                    fam.listinoVenditaIvato = PriceMath.AddVatRounded(fam.listinoVendita, fam.idCodiceIVA.Percentuale)
                 Else
-                    fam.listinoVendita = ViewHelpers.SumAmountsCurrency(fam.listinoVenditaIvato, fam.idCodiceIVA.Percentuale)
+                    fam.listinoVendita = PriceMath.RemoveVat(fam.listinoVenditaIvato, fam.idCodiceIVA.Percentuale)
                 End If
             Else
                 DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358723485), ResourceStringResolver.GetString(358723548), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -509,7 +509,7 @@ Public NotInheritable Class FamilyForm
             DevExpress.XtraEditors.XtraMessageBox.Show("Non é stato selezionato alcun codice IVA corretto.", ResourceStringResolver.GetString(358720189), MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        ca.listinoVenditaIvato = ViewHelpers.SumAmounts(ca.listinoVendita, cv.Percentuale)
+        ca.listinoVenditaIvato = PriceMath.AddVatRounded(ca.listinoVendita, cv.Percentuale)
         ca.dataUltimaModifica = Now
         ca.Save()
     End Sub

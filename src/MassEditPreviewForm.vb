@@ -140,7 +140,7 @@ Public NotInheritable Class MassEditPreviewForm
                             newArt.prezzoAcquisto = item.acquistoNettoNuovo
                             ' For purchase the net price is the input and the VAT-inclusive price
                             ' is derived. For sales and web it is the other way round.
-                            newArt.prezzoAcquistoIvato = DateFormatter.AddVat(item.acquistoNettoNuovo, item.pervIva)
+                            newArt.prezzoAcquistoIvato = PriceMath.AddVat(item.acquistoNettoNuovo, item.pervIva)
                         End If
 
                         If mvVendita Then
@@ -149,7 +149,7 @@ Public NotInheritable Class MassEditPreviewForm
 
                             newArt.listinoVenditaIvato = item.venditaIvatoNuovo
 
-                            newArt.listinoVendita = DateFormatter.RemoveVat(item.venditaIvatoNuovo, item.pervIva)
+                            newArt.listinoVendita = PriceMath.RemoveVat(item.venditaIvatoNuovo, item.pervIva)
                         End If
 
                         If mvVetrina Then
@@ -157,7 +157,7 @@ Public NotInheritable Class MassEditPreviewForm
                             newBEItem.webIvatoNew = item.listinoWebIvatoNuovo
 
                             newArt.listinoWebIvato = item.listinoWebIvatoNuovo
-                            newArt.listinoWeb = DateFormatter.RemoveVat((item.listinoWebIvatoNuovo), item.pervIva)
+                            newArt.listinoWeb = PriceMath.RemoveVat((item.listinoWebIvatoNuovo), item.pervIva)
                         End If
 
                         newArt.dataUltimaModifica = DateTime.Now

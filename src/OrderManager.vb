@@ -120,7 +120,7 @@ Partial Friend NotInheritable Class OrderManager
             If rigoOrdCli.articolo.idCodiceIVA IsNot Nothing Then
                 Dim ivaPerc As Decimal = rigoOrdCli.articolo.idCodiceIVA.Percentuale
                 ' When there is no VAT code, totale is not set here.
-                ordTmp.totale = DateFormatter.RemoveVat(ordTmp.totaleIvato, ivaPerc)
+                ordTmp.totale = PriceMath.RemoveVat(ordTmp.totaleIvato, ivaPerc)
             End If
 
             ordTmp.Save()

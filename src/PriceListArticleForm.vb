@@ -160,7 +160,7 @@ Public NotInheritable Class PriceListArticleForm
             If iva Is Nothing Then
                 Return
             End If
-            Dim prezzoIvato As Decimal = ViewHelpers.SumAmounts(prezzoNetto, iva.Percentuale)
+            Dim prezzoIvato As Decimal = PriceMath.AddVatRounded(prezzoNetto, iva.Percentuale)
             VatAmountEdit.Text = prezzoIvato.ToString(ResourceStringResolver.GetString(358730677))
             currentItem.ivato = prezzoIvato
         Catch ex As Exception
@@ -179,9 +179,9 @@ Public NotInheritable Class PriceListArticleForm
                 End If
                 ' The net is derived from the VAT-included amount and the VAT rate, then the
                 ' margin is recomputed against the new net.
-                NetEdit.Text = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.VatAmountEdit.Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
-                NetEdit.EditValue = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.VatAmountEdit.Text, Globalization.NumberStyles.Currency), iva.Percentuale)
-                currentItem.netto = ViewHelpers.SumAmountsCurrency(Decimal.Parse(Me.VatAmountEdit.Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+                NetEdit.Text = PriceMath.RemoveVat(Decimal.Parse(Me.VatAmountEdit.Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
+                NetEdit.EditValue = PriceMath.RemoveVat(Decimal.Parse(Me.VatAmountEdit.Text, Globalization.NumberStyles.Currency), iva.Percentuale)
+                currentItem.netto = PriceMath.RemoveVat(Decimal.Parse(Me.VatAmountEdit.Text, Globalization.NumberStyles.Currency), iva.Percentuale)
                 Dim art As articolo = ViewHelpers.GetLookUpSourceRow(Of articolo)(Me.ArticleLookUp)
                 If art IsNot Nothing Then
                     CalculateMargin(art, True)

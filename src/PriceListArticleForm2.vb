@@ -164,7 +164,7 @@ Public NotInheritable Class PriceListArticleForm2
                     DevExpress.XtraEditors.XtraMessageBox.Show("A VAT must be selected for the calculation", "not possible", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Return
                 End If
-                obj.ivato = ViewHelpers.SumAmounts(obj.netto, obj.idIva.Percentuale)
+                obj.ivato = PriceMath.AddVatRounded(obj.netto, obj.idIva.Percentuale)
 
             Case IvatoColumn.Name
                 If obj.idIva Is Nothing Then
@@ -172,7 +172,7 @@ Public NotInheritable Class PriceListArticleForm2
                     Return
                 End If
                 Try
-                    obj.netto = ViewHelpers.SumAmountsCurrency(obj.ivato, obj.idIva.Percentuale)
+                    obj.netto = PriceMath.RemoveVat(obj.ivato, obj.idIva.Percentuale)
                     obj.dataUltimaModifica = DateTime.Now
                     obj.Save()
                 Catch ex As Exception
@@ -185,9 +185,9 @@ Public NotInheritable Class PriceListArticleForm2
                     ' Yes keeps netto and recalculates ivato; No keeps ivato and recalculates
                     ' netto.
                     If XtraMessageBox.Show("The article is connected to the List then you are not interested [VAT]?", "Information", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                        obj.ivato = ViewHelpers.SumAmounts(obj.netto, obj.idIva.Percentuale)
+                        obj.ivato = PriceMath.AddVatRounded(obj.netto, obj.idIva.Percentuale)
                     Else
-                        obj.netto = ViewHelpers.SumAmountsCurrency(obj.ivato, obj.idIva.Percentuale)
+                        obj.netto = PriceMath.RemoveVat(obj.ivato, obj.idIva.Percentuale)
                     End If
                 Else
                     XtraMessageBox.Show("A VAT must be set to be able to change the listing", "IMPOSSIBLE", MessageBoxButtons.OK, MessageBoxIcon.Error)

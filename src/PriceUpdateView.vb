@@ -201,10 +201,10 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
                         ' the net one is derived with RemoveVat, otherwise the reverse with AddVat.
                         If SellingVatCheck.Checked Then
                             grossPrice = New Decimal(sheetRow(sellingColumn).Value.NumericValue)
-                            netPrice = DateFormatter.RemoveVat(grossPrice, article.idCodiceIVA.Percentuale)
+                            netPrice = PriceMath.RemoveVat(grossPrice, article.idCodiceIVA.Percentuale)
                         Else
                             netPrice = New Decimal(sheetRow(sellingColumn).Value.NumericValue)
-                            grossPrice = DateFormatter.AddVat(netPrice, article.idCodiceIVA.Percentuale)
+                            grossPrice = PriceMath.AddVat(netPrice, article.idCodiceIVA.Percentuale)
                         End If
                         update.listinoIvatoNew = grossPrice
                         update.listinoNettoNew = netPrice
@@ -214,10 +214,10 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
                         Dim acquisitionColumn = CInt(AcquisitionPriceLookup.EditValue)
                         If AcquisitionVatCheck.Checked Then
                             grossCost = New Decimal(sheetRow(acquisitionColumn).Value.NumericValue)
-                            netCost = DateFormatter.RemoveVat(grossCost, article.idCodiceIVA.Percentuale)
+                            netCost = PriceMath.RemoveVat(grossCost, article.idCodiceIVA.Percentuale)
                         Else
                             netCost = New Decimal(sheetRow(acquisitionColumn).Value.NumericValue)
-                            grossCost = DateFormatter.AddVat(netCost, article.idCodiceIVA.Percentuale)
+                            grossCost = PriceMath.AddVat(netCost, article.idCodiceIVA.Percentuale)
                         End If
                         update.listinoAcquistoIvatoNew = grossCost
                         update.listinoAcquistoNew = netCost

@@ -66,7 +66,7 @@ Partial Public NotInheritable Class PromotionEditForm
                                     End If
 
                                     'calcolo prezzo senza iva
-                                    promoArticolo.prezzo = DateFormatter.RemoveVat(promoArticolo.prezzoIvato, objArticolo.idCodiceIVA.Percentuale)
+                                    promoArticolo.prezzo = PriceMath.RemoveVat(promoArticolo.prezzoIvato, objArticolo.idCodiceIVA.Percentuale)
                                 End If
 
                                 ' Fidelity points and the group code are set for every added

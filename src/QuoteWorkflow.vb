@@ -518,7 +518,7 @@ Public NotInheritable Class QuoteWorkflow
         ' quote's price. Rounding is half away from zero: 12.345 becomes 12.35. The net price is
         ' derived from amount using the VAT percentage.
         article.listinoVenditaIvato = Math.Round(amount, 2, MidpointRounding.AwayFromZero)
-        article.listinoVendita = DateFormatter.RemoveVat(amount, vat.Percentuale)
+        article.listinoVendita = PriceMath.RemoveVat(amount, vat.Percentuale)
         article.descrizione = String.Format(ResourceStringResolver.GetString(358708627), quote.numDoc, quote.dataDoc)
 
         article.descrizioneCassa = ResourceStringResolver.GetString(358708706) & quote.numDoc
@@ -655,7 +655,7 @@ Public NotInheritable Class QuoteWorkflow
                         ' Gross is rounded to 2 decimals half away from zero, and the net is
                         ' derived from this rounded gross, not from the raw total.
                         advanceArticle.listinoVenditaIvato = Math.Round(advanceDoc.totDocIvato, 2, MidpointRounding.AwayFromZero)
-                        advanceArticle.listinoVendita = DateFormatter.RemoveVat(advanceArticle.listinoVenditaIvato, vat.Percentuale)
+                        advanceArticle.listinoVendita = PriceMath.RemoveVat(advanceArticle.listinoVenditaIvato, vat.Percentuale)
                         advanceArticle.descrizione = String.Format(ResourceStringResolver.GetString(358708542), advanceDoc.numDoc, advanceDoc.data, advanceKind)
                         advanceArticle.descrizioneCassa = ResourceStringResolver.GetString(358708492)
                         advanceArticle.sconto = 0

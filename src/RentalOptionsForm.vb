@@ -64,11 +64,11 @@ Public NotInheritable Class RentalOptionsForm
     ''' raises no Validated, so the two handlers do not loop.
     ''' </summary>
     Private Sub AmountTextEdit_Validated(sender As Object, e As EventArgs) Handles AmountTextEdit.Validated
-        RateTextEdit.EditValue = DateFormatter.AddVat(CDec(AmountTextEdit.EditValue), uiva.Percentuale)
+        RateTextEdit.EditValue = PriceMath.AddVat(CDec(AmountTextEdit.EditValue), uiva.Percentuale)
     End Sub
 
     Private Sub RateTextEdit_Validated(sender As Object, e As EventArgs) Handles RateTextEdit.Validated
-        AmountTextEdit.EditValue = DateFormatter.RemoveVat(CDec(RateTextEdit.EditValue), uiva.Percentuale)
+        AmountTextEdit.EditValue = PriceMath.RemoveVat(CDec(RateTextEdit.EditValue), uiva.Percentuale)
     End Sub
 
     Public Function GetRate() As Decimal

@@ -218,7 +218,7 @@ Partial Public NotInheritable Class RepairEditForm
             If riga IsNot Nothing Then
                 ' Only an edit in this column triggers the update. The net price is recomputed
                 ' from the VAT-inclusive price and the row's VAT percentage.
-                riga.listino = DateFormatter.RemoveVat(riga.listinoIvato, riga.percIva)
+                riga.listino = PriceMath.RemoveVat(riga.listinoIvato, riga.percIva)
             Else
                 Dim tmp As New ErrorReporter("Non ho trovato riga:", Nothing, My.Resources.Messaggi.msg_titolo_errore)
                 tmp.ShowErrorDialog(True)

@@ -355,7 +355,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
         tmpArt.idDipartimento = tmpDip
         ' Rounded to two decimals away from zero, so 10.005 becomes 10.01.
         tmpArt.listinoVenditaIvato = Math.Round(prezzoIvato, 2, MidpointRounding.AwayFromZero)
-        tmpArt.listinoVendita = DateFormatter.RemoveVat(prezzoIvato, tmpIVA.Percentuale)
+        tmpArt.listinoVendita = PriceMath.RemoveVat(prezzoIvato, tmpIVA.Percentuale)
         tmpArt.descrizione = descrizione
         tmpArt.descrizioneCassa = "Acconto riparazione " & rip.codice
         tmpArt.sconto = 0D
@@ -537,7 +537,7 @@ Public NotInheritable Class RepairInvoicing : Inherits RepairDataContext
                         ' 30.00, added with -1 in place of 1, so it subtracts 30.00 from the new
                         ' document.
                         tmpArt.listinoVenditaIvato = Math.Round(doc.totDocIvato, 2, MidpointRounding.AwayFromZero)
-                        tmpArt.listinoVendita = DateFormatter.RemoveVat(tmpArt.listinoVenditaIvato, tmpIVA.Percentuale)
+                        tmpArt.listinoVendita = PriceMath.RemoveVat(tmpArt.listinoVenditaIvato, tmpIVA.Percentuale)
                         ' Produces "<tipo> - <data> - <numDoc>".
                         tmpArt.descrizione = String.Format("{2} - {1} - {0}", doc.numDoc, doc.data, descrx)
                         tmpArt.descrizioneCassa = "Doc. storico riparazione"

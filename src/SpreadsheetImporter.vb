@@ -1162,21 +1162,21 @@ Public NotInheritable Class SpreadsheetImporter
                 'PREZZO NETTO ESISTENTE--------------------------------------------
                 If MAP_PRICE_NETTO.Source IsNot Nothing Then
                     ' Net price comes from the net column when mapped. Otherwise it is derived
-                    ' from the gross column and the VAT percentage through DateFormatter.RemoveVat. With
+                    ' from the gross column and the VAT percentage through PriceMath.RemoveVat. With
                     ' neither column mapped it stays Decimal.MinValue.
                     tmp_netto = CDec(r(MAP_PRICE_NETTO.Source.indice).Value.NumericValue)
                 ElseIf MAP_PRICE_IVATO.Source IsNot Nothing Then
                     'PREZZO LORDO ESISTENTE--------------------------------------------
                     pend1 = CDec(r(MAP_PRICE_IVATO.Source.indice).Value.NumericValue)
-                    tmp_netto = DateFormatter.RemoveVat(pend1, BaseCodIVA.Percentuale)
+                    tmp_netto = PriceMath.RemoveVat(pend1, BaseCodIVA.Percentuale)
                 End If
 
                 ' Gross price comes from its column when mapped. Otherwise it is computed from a
-                ' positive net price with ViewHelpers.SumAmounts, and stays Decimal.MinValue when
+                ' positive net price with PriceMath.AddVatRounded, and stays Decimal.MinValue when
                 ' the net price is not positive.
                 If MAP_PRICE_IVATO.Source Is Nothing Then
                     If tmp_netto > 0 Then
-                        pend1 = ViewHelpers.SumAmounts(tmp_netto, BaseCodIVA.Percentuale)
+                        pend1 = PriceMath.AddVatRounded(tmp_netto, BaseCodIVA.Percentuale)
                     End If
                 Else
                     pend1 = CDec(r(MAP_PRICE_IVATO.Source.indice).Value.NumericValue)

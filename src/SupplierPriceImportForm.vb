@@ -504,12 +504,12 @@ Public NotInheritable Class SupplierPriceImportForm
                             netPrice = CDec(row(netPriceMap.Source.indice).Value.NumericValue)
                         ElseIf Not (grossPriceMap.Source Is Nothing) Then
                             grossPrice = CDec(row(grossPriceMap.Source.indice).Value.NumericValue)
-                            netPrice = ViewHelpers.SumAmountsCurrency(grossPrice, article.idCodiceIVA.Percentuale)
+                            netPrice = PriceMath.RemoveVat(grossPrice, article.idCodiceIVA.Percentuale)
                         End If
 
                         If grossPriceMap.Source Is Nothing Then
                             If netPrice > 0 Then
-                                grossPrice = ViewHelpers.SumAmounts(netPrice, article.idCodiceIVA.Percentuale)
+                                grossPrice = PriceMath.AddVatRounded(netPrice, article.idCodiceIVA.Percentuale)
                             End If
                         Else
                             grossPrice = CDec(row(grossPriceMap.Source.indice).Value.NumericValue)
@@ -529,7 +529,7 @@ Public NotInheritable Class SupplierPriceImportForm
 
                         ' The stored net price is derived back from the rounded gross, so the two
                         ' prices saved below agree with each other rather than with netPrice.
-                        Dim roundedNetPrice As Decimal = DateFormatter.RemoveVat(roundedGrossPrice, article.idCodiceIVA.Percentuale)
+                        Dim roundedNetPrice As Decimal = PriceMath.RemoveVat(roundedGrossPrice, article.idCodiceIVA.Percentuale)
 
                         'carica i valori di listino dal file che si sta importando e imposta il prodotto in memoria
                         Dim fileArticle As modArt = New modArt(Session)

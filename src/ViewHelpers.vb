@@ -54,14 +54,6 @@ Public NotInheritable Class ViewHelpers
         End Select
     End Function
 
-    Friend Shared Function SumAmounts(ByRef total As Decimal, ByVal amount As Decimal) As Decimal
-        Return PriceMath.AddVatRounded(total, amount)
-    End Function
-
-    Friend Shared Function SumAmountsCurrency(ByRef total As Decimal, ByVal amount As Decimal) As Decimal
-        Return DateFormatter.RemoveVat(total, amount)
-    End Function
-
     ''' <summary>
     ''' Casts the row at the focused handle to T, so T must match the row objects bound to the view.
     ''' </summary>

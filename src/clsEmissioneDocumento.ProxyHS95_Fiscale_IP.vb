@@ -34,7 +34,7 @@ Public NotInheritable Class PriceListArticleFactory
         ' The gross price is rounded to two decimals with halves away from zero (12.345 becomes
         ' 12.35) before netto is derived from it, so netto always follows the stored gross.
         s.ivato = Math.Round(prezzoIVA, 2, MidpointRounding.AwayFromZero)
-        s.netto = DateFormatter.RemoveVat(s.ivato, s.idIva.Percentuale)
+        s.netto = PriceMath.RemoveVat(s.ivato, s.idIva.Percentuale)
         s.Save()
 
     End Sub
@@ -68,7 +68,7 @@ Public NotInheritable Class PriceListArticleFactory
         ' goes in negated, and the result passes through RoundToStep with sconto before the final
         ' two-decimal rounding.
         s.ivato = Math.Round(PriceMath.RoundToStep(PriceMath.SubtractPercent(a.listinoVenditaIvato, -prezzoIVA), sconto), 2, MidpointRounding.AwayFromZero)
-        s.netto = DateFormatter.RemoveVat(s.ivato, s.idIva.Percentuale)
+        s.netto = PriceMath.RemoveVat(s.ivato, s.idIva.Percentuale)
         s.Save()
 
     End Sub

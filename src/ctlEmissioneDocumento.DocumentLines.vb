@@ -273,7 +273,7 @@ Partial Public Class ctlEmissioneDocumento
         ' Rounding is away from zero, so 2.345 becomes 2.35, where default banker's rounding would
         ' give 2.34.
         prezzoScontato = Math.Round(PriceMath.SubtractPercent(theArticolo.listinoVenditaIvato, sconto), 2, MidpointRounding.AwayFromZero)
-        listinoScontato = DateFormatter.RemoveVat(prezzoScontato, theArticolo.idCodiceIVA.Percentuale)
+        listinoScontato = PriceMath.RemoveVat(prezzoScontato, theArticolo.idCodiceIVA.Percentuale)
         If priceCode IsNot Nothing AndAlso priceCode.HasEntry() Then
             ' A price-tag code turns the tag into a quantity using the discounted unit price. It
             ' must therefore run after prezzoScontato is computed, and it overrides any quantity
@@ -305,11 +305,11 @@ Partial Public Class ctlEmissioneDocumento
             rigo.listinoIvato = prezzoScontato
             rigo.listino = listinoScontato
         Else
-            rigo.listino = DateFormatter.RemoveVat(theArticolo.listinoVenditaIvato, theArticolo.idCodiceIVA.Percentuale)
+            rigo.listino = PriceMath.RemoveVat(theArticolo.listinoVenditaIvato, theArticolo.idCodiceIVA.Percentuale)
             rigo.listinoIvato = theArticolo.listinoVenditaIvato
         End If
         rigo.listinoNettoIvato = theArticolo.listinoVenditaIvato
-        rigo.listinoNetto = DateFormatter.RemoveVat(rigo.listinoNettoIvato, theArticolo.idCodiceIVA.Percentuale)
+        rigo.listinoNetto = PriceMath.RemoveVat(rigo.listinoNettoIvato, theArticolo.idCodiceIVA.Percentuale)
         rigo.listinoOriIvato = theArticolo.listinoVenditaIvato
         rigo.idIva = theArticolo.idCodiceIVA.gid
         rigo.percIva = theArticolo.idCodiceIVA.Percentuale
@@ -343,7 +343,7 @@ Partial Public Class ctlEmissioneDocumento
             rigo.valore = rigo.listinoNetto
             rigo.valoreIvato = rigo.listinoNettoIvato
             rigo.sconto = 0
-            rigo.listino = DateFormatter.RemoveVat(prezzoNoleggio, theArticolo.idCodiceIVA.Percentuale)
+            rigo.listino = PriceMath.RemoveVat(prezzoNoleggio, theArticolo.idCodiceIVA.Percentuale)
             rigo.listinoIvato = prezzoNoleggio
             rigo.listinoNetto = rigo.listino
             rigo.listinoNettoIvato = rigo.listinoIvato
@@ -362,7 +362,7 @@ Partial Public Class ctlEmissioneDocumento
             rigo.coppa = theArticolo.coppa.descrizione
         End If
         rigo.prezzoAcquisto = theArticolo.prezzoAcquisto
-        rigo.prezzoAcquistoIvato = DateFormatter.AddVat(theArticolo.prezzoAcquisto, rigo.percIva)
+        rigo.prezzoAcquistoIvato = PriceMath.AddVat(theArticolo.prezzoAcquisto, rigo.percIva)
         ' When there is no average purchase price, the last purchase price is used instead.
         If theArticolo.prezzoAcquistoMedio = 0 Then
             rigo.prezzoAcquistoMedio = theArticolo.prezzoAcquisto

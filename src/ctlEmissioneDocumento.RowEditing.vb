@@ -157,19 +157,19 @@ Partial Public Class ctlEmissioneDocumento
                     If .tipoListino = 0 Then
                         'lista ivato
                         rigo.listinoNettoIvato = Math.Round(.listinoArticoli(0).ivato, 2, MidpointRounding.AwayFromZero)
-                        rigo.listinoNetto = DateFormatter.RemoveVat(rigo.listinoNettoIvato, rigo.percIva)
+                        rigo.listinoNetto = PriceMath.RemoveVat(rigo.listinoNettoIvato, rigo.percIva)
                         rigo.listino = rigo.listinoNetto
                         rigo.listinoIvato = rigo.listinoNettoIvato
                         rigo.sconto = 0
                     Else
                         'lista non ivato (sconto sul non ivato)
                         Dim listinoIvatoOriginale As Decimal = .listinoArticoli(0).ivato
-                        Dim listinoNettoIvato As Decimal = DateFormatter.RemoveVat(listinoIvatoOriginale, rigo.percIva)
+                        Dim listinoNettoIvato As Decimal = PriceMath.RemoveVat(listinoIvatoOriginale, rigo.percIva)
 
                         ' In other list types, moltipl is applied to the listed VAT-inclusive
                         ' price.
                         rigo.listinoIvato = Math.Round(PriceMath.SubtractPercent(listinoIvatoOriginale, moltipl), 2, MidpointRounding.AwayFromZero)
-                        rigo.listino = DateFormatter.RemoveVat(rigo.listinoIvato, rigo.percIva)
+                        rigo.listino = PriceMath.RemoveVat(rigo.listinoIvato, rigo.percIva)
                         ' The discount is measured against the listinoNettoIvato the row already
                         ' had, because this branch does not set it.
                         Dim see As Decimal = PriceMath.ComputeDiscountPercent(rigo.listinoNettoIvato, rigo.listinoIvato)
@@ -446,7 +446,7 @@ Partial Public Class ctlEmissioneDocumento
 
         If MainGridView.FocusedColumn.Name = ResourceStringResolver.GetString(358730665) Then
             'il listinoIvato c'è sempre, mentre il netto non sempre (potrebbe essere stato inserito l'imponibile da...)
-            item.listino = DateFormatter.RemoveVat(item.listinoIvato, item.percIva)
+            item.listino = PriceMath.RemoveVat(item.listinoIvato, item.percIva)
             ' A price can exist without a net price. A zero net is taken to equal the new price,
             ' which gives a zero discount.
             If item.listinoNettoIvato = 0 Then
@@ -471,10 +471,10 @@ Partial Public Class ctlEmissioneDocumento
             Dim wAliqIva As codiciIVA = CType(ThirdCollection.Lookup(item.idIva), codiciIVA)
             If wAliqIva IsNot Nothing Then
                 item.percIva = wAliqIva.Percentuale
-                item.listinoIvato = DateFormatter.AddVat(item.listino, item.percIva)
-                item.listinoNettoIvato = DateFormatter.AddVat(item.listinoNetto, item.percIva)
-                item.listino = DateFormatter.RemoveVat(item.listinoIvato, item.percIva)
-                item.listinoNetto = DateFormatter.RemoveVat(item.listinoNettoIvato, item.percIva)
+                item.listinoIvato = PriceMath.AddVat(item.listino, item.percIva)
+                item.listinoNettoIvato = PriceMath.AddVat(item.listinoNetto, item.percIva)
+                item.listino = PriceMath.RemoveVat(item.listinoIvato, item.percIva)
+                item.listinoNetto = PriceMath.RemoveVat(item.listinoNettoIvato, item.percIva)
             Else
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358736146), ResourceStringResolver.GetString(358736248), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -510,7 +510,7 @@ Partial Public Class ctlEmissioneDocumento
         ' The price is the net price less the discount, rounded to 2 decimals with midpoints away
         ' from zero. The net-of-VAT price follows from it.
         a.listinoIvato = Math.Round(PriceMath.SubtractPercent(a.listinoNettoIvato, CDec(a.sconto)), 2, MidpointRounding.AwayFromZero)
-        a.listino = DateFormatter.RemoveVat(a.listinoIvato, a.percIva)
+        a.listino = PriceMath.RemoveVat(a.listinoIvato, a.percIva)
     End Sub
 #End Region
 
