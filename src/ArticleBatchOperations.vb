@@ -202,7 +202,7 @@ Friend NotInheritable Class ArticleBatchOperations
     ''' Calls ArticleStock.AdjustStock with valore for each article. Articles with scade set are
     ''' skipped and reported in one information message.
     ''' </summary>
-    Public Shared Function ApplyDiscount(articoli As ArrayList, valore As Decimal) As Integer
+    Public Shared Function AdjustStock(articoli As ArrayList, valore As Decimal) As Integer
         Dim modificati, nonModificati, scaduti As Integer
         modificati = 0
         nonModificati = 0

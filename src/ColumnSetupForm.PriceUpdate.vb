@@ -345,7 +345,7 @@ Partial Public NotInheritable Class ColumnSetupForm
             Exit Sub
         End If
         ' The spin value is passed as the discount for every article in the list.
-        Dim __cont As Integer = ArticleBatchOperations.ApplyDiscount(Me._articles, CDec(Me.GetQuantitySpinEdit().EditValue))
+        Dim __cont As Integer = ArticleBatchOperations.AdjustStock(Me._articles, CDec(Me.GetQuantitySpinEdit().EditValue))
 
         If XtraMessageBox.Show(ResourceStringResolver.GetString(358899200), ResourceStringResolver.GetString(358899283), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             If __cont > 0 Then
