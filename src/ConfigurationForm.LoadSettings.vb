@@ -303,9 +303,9 @@ Partial Public NotInheritable Class ConfigurationForm
 
         ' As with the print mode, the value is converted to Short so it matches the radio group's
         ' item values.
-        GetRadioBox59.EditValue = CShort(AdvancedOptions.GetLaunchMode())
-        GetTextBox58.EditValue = AdvancedOptions.GetLaunchPath()
-        GetCheckEdit2.Checked = OrderManager.GetFlagSetting
+        GetLaunchModeRadioGroup.EditValue = CShort(AdvancedOptions.GetLaunchMode())
+        GetLaunchPathTextEdit.EditValue = AdvancedOptions.GetLaunchPath()
+        GetAutoImportSupplierOrdersCheckEdit.Checked = OrderManager.GetFlagSetting
         GetReportRecipientTextEdit.EditValue = EndpointProvider.GetFirstEndpoint()
         GetMailRecipientTextEdit.EditValue = EndpointProvider.GetSecondEndpoint
         GetCalendarYearTextEdit.EditValue = EndpointProvider.GetThirdEndpoint

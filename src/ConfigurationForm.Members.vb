@@ -201,7 +201,7 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetAccessTokenTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _accessTokenEdit
     End Function
-    Friend Function GetActivationRadioGroup() As DevExpress.XtraEditors.ImageComboBoxEdit
+    Friend Function GetPaymentLedgerModeComboBox() As DevExpress.XtraEditors.ImageComboBoxEdit
         Return _printModeComboBox
     End Function
     Private _appIdEdit As DevExpress.XtraEditors.TextEdit
@@ -280,7 +280,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _checkEdit1
     End Function
     Private _checkEdit2 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckEdit2() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetAutoImportSupplierOrdersCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkEdit2
     End Function
     Private _checkEdit3 As DevExpress.XtraEditors.CheckEdit
@@ -410,7 +410,7 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetLayoutItem5() As DevExpress.XtraLayout.LayoutControlItem
         Return _layoutItem5
     End Function
-    Friend Function GetLogPathTextEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetPortalSessionTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _codeTextEdit
     End Function
     Private _loginEdit As DevExpress.XtraEditors.TextEdit
@@ -523,7 +523,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _progressiveNumberEdit
     End Function
     Private _radioBox59 As DevExpress.XtraEditors.RadioGroup
-    Friend Function GetRadioBox59() As DevExpress.XtraEditors.RadioGroup
+    Friend Function GetLaunchModeRadioGroup() As DevExpress.XtraEditors.RadioGroup
         Return _radioBox59
     End Function
     Private _receiptBarcodeSwitch As DevExpress.XtraEditors.ToggleSwitch
@@ -677,7 +677,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _switch71
     End Function
     Private _textBox58 As DevExpress.XtraEditors.TextEdit
-    Friend Function GetTextBox58() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetLaunchPathTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _textBox58
     End Function
     Private _toggleSwitch1 As DevExpress.XtraEditors.ToggleSwitch
@@ -696,7 +696,7 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetTrackBar1() As DevExpress.XtraEditors.TrackBarControl
         Return _trackBar1
     End Function
-    Friend Function GetValueTextEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetLaunchArgumentsTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _summaryCodeTextEdit
     End Function
     Private _weekDaysEdit As DevExpress.XtraScheduler.UI.WeekDaysCheckEdit

@@ -64,15 +64,15 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
     Private Sub ApplyDocumentOptions()
 
-        AdvancedOptions.SetLaunchMode(GetRadioBox59().EditValue)
-        AdvancedOptions.SetLaunchPath(GetTextBox58().EditValue)
-        OrderManager.SetFlagSetting(GetCheckEdit2().Checked)
+        AdvancedOptions.SetLaunchMode(GetLaunchModeRadioGroup().EditValue)
+        AdvancedOptions.SetLaunchPath(GetLaunchPathTextEdit().EditValue)
+        OrderManager.SetFlagSetting(GetAutoImportSupplierOrdersCheckEdit().Checked)
 
         EndpointProvider.SetUserName(GetReportRecipientTextEdit().EditValue.ToString)
         EndpointProvider.SetAddress(GetMailRecipientTextEdit().EditValue.ToString)
         EndpointProvider.SetPath(GetCalendarYearTextEdit().EditValue.ToString)
 
-        AdvancedOptions.SetLaunchArguments(GetValueTextEdit().EditValue)
+        AdvancedOptions.SetLaunchArguments(GetLaunchArgumentsTextEdit().EditValue)
 
     End Sub
     ''' <summary>
@@ -378,7 +378,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         End Try
 
-        DocumentFactory.SaveStoredMode(GetActivationRadioGroup().EditValue)
+        DocumentFactory.SaveStoredMode(GetPaymentLedgerModeComboBox().EditValue)
 
     End Sub
     Private Sub ApplyReceiptOptions()
@@ -448,7 +448,7 @@ Partial Public NotInheritable Class ConfigurationForm
             ' stored.
             ConfigClient.SetPassword(CStr(GetPasswordTextEdit().Tag))
             ConfigClient.SetDebugMode(GetAutoPrintCheck().Checked)
-            ConfigClient.SetLogPath(GetLogPathTextEdit().Text)
+            ConfigClient.SetLogPath(GetPortalSessionTextEdit().Text)
 
 
         ElseIf String.IsNullOrWhiteSpace(GetLoginTextEdit().Text) = False Then
