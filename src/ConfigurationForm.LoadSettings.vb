@@ -101,7 +101,7 @@ Partial Public NotInheritable Class ConfigurationForm
         GetAppIdEdit.EditValue = AppPaths.LoadStoredAppId()
         GetStoredFolderEdit.EditValue = AppPaths.GetStoredFolder()
 
-        GetCheckBox14.Checked = AppPaths.IsFlagEnabled
+        GetCashPaymentDialogCheckEdit.Checked = AppPaths.IsFlagEnabled
         GetFocusTargetComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadFocusTarget
         GetSpokenReceiptComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.scontrinoParlante
         GetLabelCountSpinEdit.EditValue = ArticleStock.GetDefaultLabelCount()
@@ -114,34 +114,34 @@ Partial Public NotInheritable Class ConfigurationForm
                 ' 1-based number, so "COM3" gives index 2. A short or non-numeric name throws and
                 ' ends up in the error dialog below.
                 GetPrinterPortComboBox.SelectedIndex = Integer.Parse(FiscalPrinter.LoadPortName().Substring(3)) - 1
-                GetSpinEdit2.EditValue = FiscalPrinter.LoadCreditCardCode
-                GetSpinEdit3.EditValue = FiscalPrinter.LoadBancomatCode
-                GetSpinEdit7.EditValue = FiscalPrinter.LoadChequeCode
+                GetCreditCardCodeSpinEdit.EditValue = FiscalPrinter.LoadCreditCardCode
+                GetBancomatCodeSpinEdit.EditValue = FiscalPrinter.LoadBancomatCode
+                GetChequeCodeSpinEdit.EditValue = FiscalPrinter.LoadChequeCode
 
                 Dim driverType As Short = FiscalPrinter.LoadPrinterModel()
                 ' Model 2 selects the second entry, and every other model selects the first.
                 If driverType = 2 Then
-                    GetComboBoxEdit1.SelectedIndex = 1
+                    GetPrinterModelComboBox.SelectedIndex = 1
                 Else
-                    GetComboBoxEdit1.SelectedIndex = 0
+                    GetPrinterModelComboBox.SelectedIndex = 0
                 End If
             ElseIf CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat = CaltevexCom.ctlEmissioneDocumento.DocumentAction.ticketSmart Then
                 If ReceiptPrinter4.GetPrintMode() = 1 Then
-                    GetComboBoxEdit1.SelectedIndex = 1
+                    GetPrinterModelComboBox.SelectedIndex = 1
                 Else
-                    GetComboBoxEdit1.SelectedIndex = 0
+                    GetPrinterModelComboBox.SelectedIndex = 0
                 End If
 
-                GetSpinEdit2.EditValue = ReceiptPrinter4.GetCreditCardCode
-                GetSpinEdit3.EditValue = ReceiptPrinter4.GetBancomatCode
-                GetSpinEdit7.EditValue = ReceiptPrinter4.GetChequeCode
+                GetCreditCardCodeSpinEdit.EditValue = ReceiptPrinter4.GetCreditCardCode
+                GetBancomatCodeSpinEdit.EditValue = ReceiptPrinter4.GetBancomatCode
+                GetChequeCodeSpinEdit.EditValue = ReceiptPrinter4.GetChequeCode
             ElseIf CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat = CaltevexCom.ctlEmissioneDocumento.DocumentAction.resetOrderSmart Then
                 GetStoredFolderEdit.EditValue = AppPaths.GetStoredFolder()
             ElseIf CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat = CaltevexCom.ctlEmissioneDocumento.DocumentAction.stampanteCFeTimbro Then
                 If ReceiptPrinter6.ReadPrintMode = 1 Then
-                    GetComboBoxEdit1.SelectedIndex = 1
+                    GetPrinterModelComboBox.SelectedIndex = 1
                 Else
-                    GetComboBoxEdit1.SelectedIndex = 0
+                    GetPrinterModelComboBox.SelectedIndex = 0
                 End If
             Else
                 ' The stored index is 1-based, while the combo is 0-based.
@@ -169,26 +169,26 @@ Partial Public NotInheritable Class ConfigurationForm
 
         GetReceiptTextEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadReceiptText
         GetReadTaxCodeCheckEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.leggiCFeStampaScontrino
-        GetComboBox03.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadReceiptStyle
+        GetInsertPositionComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadReceiptStyle
 
         If LicenseManager.HasFeature32() Then
 
-            GetButtonBox18.EditValue = AppPaths.GetCustomDataPath()
+            GetCustomDataPathButtonEdit.EditValue = AppPaths.GetCustomDataPath()
             ' This keeps the loaded path for later comparison. Without feature 32 it stays
             ' Nothing.
-            _currentCustomerText = GetButtonBox18.EditValue
+            _currentCustomerText = GetCustomDataPathButtonEdit.EditValue
 
         End If
 
         If LabelCatalog.LoadFlag() Then
-            GetSwitch44.IsOn = True
+            GetOperatorManagementSwitch.IsOn = True
             ' _isLoaded is only ever set to True here, and the Else branch leaves it as it was.
             _isLoaded = True
         Else
-            GetSwitch44.IsOn = False
+            GetOperatorManagementSwitch.IsOn = False
         End If
 
-        GetCheckBox49.Checked = AppPaths.IsOptionEnabled
+        GetMaximizeWindowsCheckEdit.Checked = AppPaths.IsOptionEnabled
 
     End Sub
 
@@ -196,7 +196,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         GetCheckBox52.Checked = AppHelpers.GetTestMode()
         GetButtonBox55.EditValue = AppHelpers.GetPrinterName()
-        GetCheckBox64.Checked = AppHelpers.GetSyncOnStartup()
+        GetCustomerBalanceCheckEdit.Checked = AppHelpers.GetSyncOnStartup()
         GetSwitch71.IsOn = AppHelpers.GetSyncOnExit()
         GetDefaultCategoryEdit.EditValue = AppHelpers.GetDefaultCategoryId()
         ' The mode is converted to Short because the image combo matches EditValue against item
@@ -209,12 +209,12 @@ Partial Public NotInheritable Class ConfigurationForm
 
         GetPrintDiscountLineCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA
         ' The stored limit is divided by 1000 for display, so 2500 shows as 2.5.
-        GetSpinBox20.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadDefaultLimit / 1000
-        GetCheckEdit1.Checked = CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode
-        GetCheckEdit3.Checked = CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo
+        GetPrintDelaySpinEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadDefaultLimit / 1000
+        GetGiftReceiptBarcodeCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode
+        GetGiftReceiptPerArticleCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo
         GetReceiptBarcodeSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode
-        GetCheckBox22.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagB
-        GetToggleSwitch2.IsOn = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagC
+        GetSearchUnknownBarcodeCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagB
+        GetMultiSelectSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagC
         GetSinglePaymentCheckEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico
         GetRowHeightSpinEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.altezzaRighe
         _discountSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.verificaScontoMassimo

@@ -228,7 +228,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _button09
     End Function
     Private _buttonBox18 As DevExpress.XtraEditors.ButtonEdit
-    Friend Function GetButtonBox18() As DevExpress.XtraEditors.ButtonEdit
+    Friend Function GetCustomDataPathButtonEdit() As DevExpress.XtraEditors.ButtonEdit
         Return _buttonBox18
     End Function
     Private _buttonBox55 As DevExpress.XtraEditors.ButtonEdit
@@ -248,11 +248,11 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _checkBox08
     End Function
     Private _checkBox14 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox14() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetCashPaymentDialogCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox14
     End Function
     Private _checkBox22 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox22() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetSearchUnknownBarcodeCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox22
     End Function
     Private _checkBox25 As DevExpress.XtraEditors.CheckEdit
@@ -260,7 +260,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _checkBox25
     End Function
     Private _checkBox49 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox49() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetMaximizeWindowsCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox49
     End Function
     Private _checkBox51 As DevExpress.XtraEditors.CheckEdit
@@ -272,11 +272,11 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _checkBox52
     End Function
     Private _checkBox64 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox64() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetCustomerBalanceCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox64
     End Function
     Private _checkEdit1 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckEdit1() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetGiftReceiptBarcodeCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkEdit1
     End Function
     Private _checkEdit2 As DevExpress.XtraEditors.CheckEdit
@@ -284,7 +284,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _checkEdit2
     End Function
     Private _checkEdit3 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckEdit3() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetGiftReceiptPerArticleCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkEdit3
     End Function
     Private _clientCodeEdit As DevExpress.XtraEditors.TextEdit
@@ -296,7 +296,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _codeSeparatorTextEdit
     End Function
     Private _comboBox03 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetComboBox03() As DevExpress.XtraEditors.ComboBoxEdit
+    Friend Function GetInsertPositionComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _comboBox03
     End Function
     Private _comboBox35 As DevExpress.XtraEditors.ComboBoxEdit
@@ -304,7 +304,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _comboBox35
     End Function
     Private _comboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetComboBoxEdit1() As DevExpress.XtraEditors.ComboBoxEdit
+    Friend Function GetPrinterModelComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _comboBoxEdit1
     End Function
     Private _copyCountSpin As DevExpress.XtraEditors.SpinEdit
@@ -589,7 +589,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _spinBox05
     End Function
     Private _spinBox20 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinBox20() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetPrintDelaySpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinBox20
     End Function
     Private _spinBox26 As DevExpress.XtraEditors.SpinEdit
@@ -613,11 +613,11 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _spinEdit1
     End Function
     Private _spinEdit2 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit2() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetCreditCardCodeSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit2
     End Function
     Private _spinEdit3 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit3() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetBancomatCodeSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit3
     End Function
     Private _spinEdit4 As DevExpress.XtraEditors.SpinEdit
@@ -633,7 +633,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _spinEdit6
     End Function
     Private _spinEdit7 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit7() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetChequeCodeSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit7
     End Function
     Private _spinEdit8 As DevExpress.XtraEditors.SpinEdit
@@ -665,7 +665,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _storedVersionEdit
     End Function
     Private _switch44 As DevExpress.XtraEditors.ToggleSwitch
-    Friend Function GetSwitch44() As DevExpress.XtraEditors.ToggleSwitch
+    Friend Function GetOperatorManagementSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _switch44
     End Function
     Private _switch69 As DevExpress.XtraEditors.ToggleSwitch
@@ -685,7 +685,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _toggleSwitch1
     End Function
     Private _toggleSwitch2 As DevExpress.XtraEditors.ToggleSwitch
-    Friend Function GetToggleSwitch2() As DevExpress.XtraEditors.ToggleSwitch
+    Friend Function GetMultiSelectSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _toggleSwitch2
     End Function
     Private _toggleSwitch3 As DevExpress.XtraEditors.ToggleSwitch

@@ -52,18 +52,18 @@ Partial Public NotInheritable Class ConfigurationForm
 	        Case 0
 	            ' Assigning Items(0) and Items(1) requires the combo to already hold at least two
 	            ' items. Only the captions change, not the count.
-	            GetComboBoxEdit1().Properties.Items(0) = ResourceStringResolver.GetString(358933833)
-	            GetComboBoxEdit1().Properties.Items(1) = ResourceStringResolver.GetString(358933650)
+	            GetPrinterModelComboBox().Properties.Items(0) = ResourceStringResolver.GetString(358933833)
+	            GetPrinterModelComboBox().Properties.Items(1) = ResourceStringResolver.GetString(358933650)
 
 	            ' Print mode 1 selects the second entry. Every other value selects the first.
 	            If ReceiptPrinter4.GetPrintMode() = 1 Then
-	                GetComboBoxEdit1().SelectedIndex = 1
+	                GetPrinterModelComboBox().SelectedIndex = 1
 	            Else
-	                GetComboBoxEdit1().SelectedIndex = 0
+	                GetPrinterModelComboBox().SelectedIndex = 0
 	            End If
-	            GetSpinEdit3().EditValue = ReceiptPrinter4.GetBancomatCode()
-	            GetSpinEdit2().EditValue = ReceiptPrinter4.GetCreditCardCode()
-	            GetSpinEdit7().EditValue = ReceiptPrinter4.GetChequeCode()
+	            GetBancomatCodeSpinEdit().EditValue = ReceiptPrinter4.GetBancomatCode()
+	            GetCreditCardCodeSpinEdit().EditValue = ReceiptPrinter4.GetCreditCardCode()
+	            GetChequeCodeSpinEdit().EditValue = ReceiptPrinter4.GetChequeCode()
 
 	            GetLayoutGroup13().Visibility = LayoutVisibility.Never
 	            GetLayoutGroup10().Visibility = LayoutVisibility.Never
@@ -107,18 +107,18 @@ Partial Public NotInheritable Class ConfigurationForm
 	        ' Modes 3 and 10 share this block. Mode 10 differs only in the overrides at the end,
 	        ' which must stay after the shared settings.
 	        Case 3, 10
-	            GetSpinEdit7().EditValue = FiscalPrinter.LoadChequeCode()
-	            GetSpinEdit2().EditValue = FiscalPrinter.LoadCreditCardCode()
-	            GetSpinEdit3().EditValue = FiscalPrinter.LoadBancomatCode()
-	            GetComboBoxEdit1().Properties.Items(0) = ResourceStringResolver.GetString(358942936)
-	            GetComboBoxEdit1().Properties.Items(1) = ResourceStringResolver.GetString(358942925)
+	            GetChequeCodeSpinEdit().EditValue = FiscalPrinter.LoadChequeCode()
+	            GetCreditCardCodeSpinEdit().EditValue = FiscalPrinter.LoadCreditCardCode()
+	            GetBancomatCodeSpinEdit().EditValue = FiscalPrinter.LoadBancomatCode()
+	            GetPrinterModelComboBox().Properties.Items(0) = ResourceStringResolver.GetString(358942936)
+	            GetPrinterModelComboBox().Properties.Items(1) = ResourceStringResolver.GetString(358942925)
 	            Dim printerModel As Short = FiscalPrinter.LoadPrinterModel()
 	            ' The mapping is inverted compared with mode 0: model 1 selects the first entry
 	            ' and any other model selects the second.
 	            If printerModel = 1 Then
-	                GetComboBoxEdit1().SelectedIndex = 0
+	                GetPrinterModelComboBox().SelectedIndex = 0
 	            Else
-	                GetComboBoxEdit1().SelectedIndex = 1
+	                GetPrinterModelComboBox().SelectedIndex = 1
 	            End If
 
 	            GetLayoutGroup13().Visibility = LayoutVisibility.Always
@@ -187,8 +187,8 @@ Partial Public NotInheritable Class ConfigurationForm
 	            GetLayoutItem25().Visibility = LayoutVisibility.Never
 	        ' Only the bancomat and credit card codes are loaded in this mode.
 	        Case 8
-	            GetSpinEdit3().EditValue = FiscalPrinter.LoadBancomatCode()
-	            GetSpinEdit2().EditValue = FiscalPrinter.LoadCreditCardCode()
+	            GetBancomatCodeSpinEdit().EditValue = FiscalPrinter.LoadBancomatCode()
+	            GetCreditCardCodeSpinEdit().EditValue = FiscalPrinter.LoadCreditCardCode()
 	            GetLayoutGroup13().Visibility = LayoutVisibility.Always
 	            GetLayoutGroup10().Visibility = LayoutVisibility.Always
 	            GetButton09().Text = ResourceStringResolver.GetString(358942782)
@@ -202,11 +202,11 @@ Partial Public NotInheritable Class ConfigurationForm
 	            GetLayoutItem5().Visibility = LayoutVisibility.Never
 	            GetLayoutItem25().Visibility = LayoutVisibility.Never
 	        Case 9
-	            GetSpinEdit3().EditValue = ReceiptPrinter4.GetBancomatCode()
-	            GetSpinEdit2().EditValue = ReceiptPrinter4.GetCreditCardCode()
+	            GetBancomatCodeSpinEdit().EditValue = ReceiptPrinter4.GetBancomatCode()
+	            GetCreditCardCodeSpinEdit().EditValue = ReceiptPrinter4.GetCreditCardCode()
 	            ' In this mode the third spin edit holds the transfer terminal code from
 	            ' ReceiptPrinter5, not a cheque code.
-	            GetSpinEdit7().EditValue = ReceiptPrinter5.GetTransferTerminalCode()
+	            GetChequeCodeSpinEdit().EditValue = ReceiptPrinter5.GetTransferTerminalCode()
 
 	            GetLayoutGroup13().Visibility = LayoutVisibility.Never
 	            GetLayoutGroup10().Visibility = LayoutVisibility.Always
@@ -321,31 +321,31 @@ Partial Public NotInheritable Class ConfigurationForm
 	            If (XtraMessageBox.Show(ResourceStringResolver.GetString(358954952), ResourceStringResolver.GetString(358954867), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes) Then
 	                ' Clears with String.Empty rather than Nothing, so the ToString call on
 	                ' EditValue below still works.
-	                GetButtonBox18().EditValue = String.Empty
+	                GetCustomDataPathButtonEdit().EditValue = String.Empty
 	            End If
 	        End If
 	    Else
 	        Using fbd = New FolderBrowserDialog()
 	            ' EditValue must not be Nothing here, since ToString is called on it directly.
-	            fbd.SelectedPath = GetButtonBox18().EditValue.ToString()
+	            fbd.SelectedPath = GetCustomDataPathButtonEdit().EditValue.ToString()
 	            Dim result As DialogResult = fbd.ShowDialog()
 	            ' Cancelling leaves the current folder unchanged.
 	            If result = System.Windows.Forms.DialogResult.OK Then
-	                GetButtonBox18().EditValue = fbd.SelectedPath
+	                GetCustomDataPathButtonEdit().EditValue = fbd.SelectedPath
 	            End If
 	        End Using
 	    End If
 	End Sub
 	''' <summary>
-	''' Checking box 64 forces box 14 on and locks it. Unchecking only unlocks box 14 and leaves its
-	''' value as it is.
+	''' Checking the customer balance box forces the cash payment dialog box on and locks it.
+	''' Unchecking only unlocks that box and leaves its value as it is.
 	''' </summary>
 	Private Sub OnCheckboxChanged(sender As Object, e As EventArgs)
-	    If (GetCheckBox64().Checked) = True Then
-	        GetCheckBox14().Checked = True
-	        GetCheckBox14().Enabled = False
+	    If (GetCustomerBalanceCheckEdit().Checked) = True Then
+	        GetCashPaymentDialogCheckEdit().Checked = True
+	        GetCashPaymentDialogCheckEdit().Enabled = False
 	    Else
-	        GetCheckBox14().Enabled = True
+	        GetCashPaymentDialogCheckEdit().Enabled = True
 	    End If
 	End Sub
 	''' <summary>

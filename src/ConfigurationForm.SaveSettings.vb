@@ -129,7 +129,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         AppPaths.SetStoredFolder(GetStoredFolderEdit().EditValue)
 
-        AppPaths.SetFlagEnabled(GetCheckBox14().Checked)
+        AppPaths.SetFlagEnabled(GetCashPaymentDialogCheckEdit().Checked)
 
         CaltevexCom.ctlEmissioneDocumento.SaveFocusTarget(GetFocusTargetComboBox().SelectedIndex)
 
@@ -190,7 +190,7 @@ Partial Public NotInheritable Class ConfigurationForm
         ElseIf GetPrinterTypeComboBox().SelectedIndex = 4 Then
 
             ' Any index other than 1, including none, stores mode 0.
-            If GetComboBoxEdit1().SelectedIndex = 1 Then
+            If GetPrinterModelComboBox().SelectedIndex = 1 Then
                 ReceiptPrinter6.SavePrintMode(1)
             Else
                 ReceiptPrinter6.SavePrintMode(0)
@@ -201,7 +201,7 @@ Partial Public NotInheritable Class ConfigurationForm
         ElseIf GetPrinterTypeComboBox().SelectedIndex = 0 Then
 
             ' Any index other than 1 stores mode 2 here.
-            If GetComboBoxEdit1().SelectedIndex = 1 Then
+            If GetPrinterModelComboBox().SelectedIndex = 1 Then
                 ReceiptPrinter4.SetPrintMode(1)
             Else
                 ReceiptPrinter4.SetPrintMode(2)
@@ -211,8 +211,8 @@ Partial Public NotInheritable Class ConfigurationForm
                 ' Values above 1 are stored. Anything else forces 1, written only when the stored
                 ' code differs. A non-numeric or empty value makes CInt throw, which shows an
                 ' error, sends a report and leaves the code unchanged.
-                If CInt(GetSpinEdit2().EditValue) > 1 Then
-                    ReceiptPrinter4.SetCreditCardCode(GetSpinEdit2().EditValue)
+                If CInt(GetCreditCardCodeSpinEdit().EditValue) > 1 Then
+                    ReceiptPrinter4.SetCreditCardCode(GetCreditCardCodeSpinEdit().EditValue)
                 Else
                     If ReceiptPrinter4.GetCreditCardCode <> 1 Then
                         ReceiptPrinter4.SetCreditCardCode(1)
@@ -222,13 +222,13 @@ Partial Public NotInheritable Class ConfigurationForm
                 DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358940805), ResourceStringResolver.GetString(358940864), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
 
                 Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
-                lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetSpinEdit2().EditValue))
+                lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetCreditCardCodeSpinEdit().EditValue))
                 lerr.SendReport()
             End Try
 
             Try
-                If CInt(GetSpinEdit3().EditValue) > 1 Then
-                    ReceiptPrinter4.SetBancomatCode(GetSpinEdit3().EditValue)
+                If CInt(GetBancomatCodeSpinEdit().EditValue) > 1 Then
+                    ReceiptPrinter4.SetBancomatCode(GetBancomatCodeSpinEdit().EditValue)
                 Else
                     If ReceiptPrinter4.GetBancomatCode() <> 1 Then
                         ReceiptPrinter4.SetBancomatCode(1)
@@ -237,7 +237,7 @@ Partial Public NotInheritable Class ConfigurationForm
             Catch ex As Exception
                 DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358944701), ResourceStringResolver.GetString(358944759), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
-                lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetSpinEdit3().EditValue))
+                lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetBancomatCodeSpinEdit().EditValue))
                 lerr.SendReport()
 
             End Try
@@ -248,13 +248,13 @@ Partial Public NotInheritable Class ConfigurationForm
 
         CaltevexCom.ctlEmissioneDocumento.leggiCFeStampaScontrino = GetReadTaxCodeCheckEdit().EditValue
 
-        If GetComboBox03().SelectedIndex = 0 Then
+        If GetInsertPositionComboBox().SelectedIndex = 0 Then
             CaltevexCom.ctlEmissioneDocumento.SaveReceiptStyle(CaltevexCom.ctlEmissioneDocumento.DocInsertPosition.tagliorapido)
         Else
             CaltevexCom.ctlEmissioneDocumento.SaveReceiptStyle(CaltevexCom.ctlEmissioneDocumento.DocInsertPosition.goccia)
         End If
 
-        If GetSwitch44().IsOn Then
+        If GetOperatorManagementSwitch().IsOn Then
 
             ' When the form is marked loaded, an On switch saves nothing here, and the flag keeps
             ' its stored value.
@@ -302,24 +302,24 @@ Partial Public NotInheritable Class ConfigurationForm
 
                     ' Saved whatever the user answers to the question above. In the refused case
                     ' it is never saved.
-                    LabelCatalog.SaveFlag(GetSwitch44().IsOn)
+                    LabelCatalog.SaveFlag(GetOperatorManagementSwitch().IsOn)
 
                 End If
 
             End If
 
         Else
-            LabelCatalog.SaveFlag(GetSwitch44().IsOn)
+            LabelCatalog.SaveFlag(GetOperatorManagementSwitch().IsOn)
         End If
 
-        AppPaths.SetOptionEnabled(GetCheckBox49().Checked)
+        AppPaths.SetOptionEnabled(GetMaximizeWindowsCheckEdit().Checked)
 
 
     End Sub
     Private Sub ApplyReceiptCounters()
 
         ' Combo index 1 maps to model 2, and every other index, including -1, maps to model 1.
-        If GetComboBoxEdit1().SelectedIndex = 1 Then
+        If GetPrinterModelComboBox().SelectedIndex = 1 Then
             FiscalPrinter.SavePrinterModel(2)
         Else
             FiscalPrinter.SavePrinterModel(1)
@@ -329,13 +329,13 @@ Partial Public NotInheritable Class ConfigurationForm
 
             ' CShort throws OverflowException outside -32768..32767, as does CInt on a non-numeric
             ' value. The stored code then stays unchanged after the error report.
-            FiscalPrinter.SaveCreditCardCode(CShort(CInt(GetSpinEdit2().EditValue)))
+            FiscalPrinter.SaveCreditCardCode(CShort(CInt(GetCreditCardCodeSpinEdit().EditValue)))
 
         Catch ex As Exception
 
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358940805), ResourceStringResolver.GetString(358940864), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
             Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
-            lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetSpinEdit2().EditValue))
+            lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetCreditCardCodeSpinEdit().EditValue))
             lerr.SendReport()
 
         End Try
@@ -343,20 +343,20 @@ Partial Public NotInheritable Class ConfigurationForm
 
         Try
 
-            FiscalPrinter.SaveBancomatCode(CShort(CInt(GetSpinEdit3().EditValue)))
+            FiscalPrinter.SaveBancomatCode(CShort(CInt(GetBancomatCodeSpinEdit().EditValue)))
 
         Catch ex As Exception
 
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358944701), ResourceStringResolver.GetString(358944759), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
             Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
-            lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetSpinEdit3().EditValue))
+            lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetBancomatCodeSpinEdit().EditValue))
             lerr.SendReport()
 
         End Try
 
         Try
             ' Any failed conversion silently stores 2 instead of reporting.
-            FiscalPrinter.SaveChequeCode(CShort(CInt(GetSpinEdit7().EditValue)))
+            FiscalPrinter.SaveChequeCode(CShort(CInt(GetChequeCodeSpinEdit().EditValue)))
         Catch
             FiscalPrinter.SaveChequeCode(2)
         End Try
@@ -366,7 +366,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         AppHelpers.SetTestMode(GetCheckBox52().Checked)
         AppHelpers.SetPrinterName(GetButtonBox55().EditValue)
-        AppHelpers.SetSyncOnStartup(GetCheckBox64().Checked)
+        AppHelpers.SetSyncOnStartup(GetCustomerBalanceCheckEdit().Checked)
 
         AppHelpers.SetSyncOnExit(GetSwitch71().IsOn)
 
@@ -386,14 +386,14 @@ Partial Public NotInheritable Class ConfigurationForm
         CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagA(GetPrintDiscountLineCheckEdit().Checked)
         ' Stored as thousandths in an Integer, for example 2.5 becomes 2500. CInt rounds to even
         ' at the half, so 0.0005 becomes 0. Values above about 2147483.647 overflow.
-        CaltevexCom.ctlEmissioneDocumento.SaveDefaultLimit(CInt(CDec(GetSpinBox20().EditValue) * 1000))
+        CaltevexCom.ctlEmissioneDocumento.SaveDefaultLimit(CInt(CDec(GetPrintDelaySpinEdit().EditValue) * 1000))
 
-        CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode = GetCheckEdit1().Checked
+        CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode = GetGiftReceiptBarcodeCheckEdit().Checked
         CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode = GetReceiptBarcodeSwitch().IsOn
-        CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo = GetCheckEdit3().Checked
+        CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo = GetGiftReceiptPerArticleCheckEdit().Checked
 
-        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagB(GetCheckBox22().Checked)
-        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagC(GetToggleSwitch2().IsOn)
+        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagB(GetSearchUnknownBarcodeCheckEdit().Checked)
+        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagC(GetMultiSelectSwitch().IsOn)
 
         CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico = GetSinglePaymentCheckEdit().EditValue
 
@@ -505,7 +505,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
                 ' A change is detected by comparing with the folder held at load. Equal text means
                 ' no dialog and no save. The editor must hold a value, or ToString throws.
-                If _currentCustomerText <> GetButtonBox18().EditValue.ToString() Then
+                If _currentCustomerText <> GetCustomDataPathButtonEdit().EditValue.ToString() Then
                     Dim confirmation = New ConfirmationForm()
 
                     Try
@@ -514,8 +514,8 @@ Partial Public NotInheritable Class ConfigurationForm
                             Try
                                 ' The path is saved before the folders are opened. If opening
                                 ' fails, the warning appears but the new path is already stored.
-                                AppPaths.SetCustomDataPath(GetButtonBox18().EditValue)
-                                ViewHelpers.OpenFolder(GetButtonBox18().EditValue, True)
+                                AppPaths.SetCustomDataPath(GetCustomDataPathButtonEdit().EditValue)
+                                ViewHelpers.OpenFolder(GetCustomDataPathButtonEdit().EditValue, True)
 
                                 ' With no previous custom folder, the database path is opened as
                                 ' the old location.
@@ -540,7 +540,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Else
 
             ' In read-only mode the path is stored with no license check and no confirmation.
-            AppPaths.SetCustomDataPath(GetButtonBox18().EditValue)
+            AppPaths.SetCustomDataPath(GetCustomDataPathButtonEdit().EditValue)
         End If
 
     End Sub
