@@ -112,7 +112,7 @@ Partial Public NotInheritable Class ConfigurationForm
             If bPredefinito Then
                 oSession.ExecuteNonQuery(ResourceStringResolver.GetString(358954642))
             End If
-            Dim oContatore As New SequenceCounter(GetDataSession41().DataLayer, ResourceStringResolver.GetString(358954722), ResourceStringResolver.GetString(358954728), Guid.Empty)
+            Dim oContatore As New SequenceCounter(GetDataSession().DataLayer, ResourceStringResolver.GetString(358954722), ResourceStringResolver.GetString(358954728), Guid.Empty)
 
             Try
                 Dim myEc As CALTEVEX.COM.dati.fattureSerie
@@ -201,7 +201,7 @@ Partial Public NotInheritable Class ConfigurationForm
                 Dim msgDlg As New ErrorReporter(ResourceStringResolver.GetString(358954586), Nothing, ResourceStringResolver.GetString(358634157))
                 msgDlg.SendReport()
             Else
-                Dim oContatore As New SequenceCounter(GetDataSession41().DataLayer, myFatturaSerie.costante.idCostante, ResourceStringResolver.GetString(358954402), Guid.Empty)
+                Dim oContatore As New SequenceCounter(GetDataSession().DataLayer, myFatturaSerie.costante.idCostante, ResourceStringResolver.GetString(358954402), Guid.Empty)
 
                 ' The value is converted with CInt, so it must be numeric.
                 oContatore.SetValue(CInt(e.Value))
@@ -210,7 +210,7 @@ Partial Public NotInheritable Class ConfigurationForm
                 oContatore = Nothing
 
                 ' The constant is reloaded so the grid shows the value the counter stored.
-                GetDataSession41().Reload(myFatturaSerie.costante)
+                GetDataSession().Reload(myFatturaSerie.costante)
             End If
         End If
     End Sub

@@ -194,10 +194,10 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadPrintSettings()
 
-        GetCheckBox52.Checked = AppHelpers.GetTestMode()
-        GetButtonBox55.EditValue = AppHelpers.GetPrinterName()
+        GetPrivacyReportCheckEdit.Checked = AppHelpers.GetTestMode()
+        GetPrivacyPrinterButtonEdit.EditValue = AppHelpers.GetPrinterName()
         GetCustomerBalanceCheckEdit.Checked = AppHelpers.GetSyncOnStartup()
-        GetSwitch71.IsOn = AppHelpers.GetSyncOnExit()
+        GetTaxCodeValidationSwitch.IsOn = AppHelpers.GetSyncOnExit()
         GetDefaultCategoryEdit.EditValue = AppHelpers.GetDefaultCategoryId()
         ' The mode is converted to Short because the image combo matches EditValue against item
         ' values by type as well as number.
@@ -225,9 +225,9 @@ Partial Public NotInheritable Class ConfigurationForm
     Private Sub LoadDiscountSettings()
 
         GetCopyCountSpinEdit.Value = InvoiceController.LoadCopyCount()
-        GetSpinEdit1.Value = SavedDocumentService.GetPrintCopiesSetting()
+        GetSavedDocumentCopiesSpinEdit.Value = SavedDocumentService.GetPrintCopiesSetting()
         GetNextNumberSpinEdit.Value = InvoiceController.LoadNextNumber
-        GetSpinBox05.Value = SavedDocumentService.GetDocumentCounter
+        GetSavedDocumentCounterSpinEdit.Value = SavedDocumentService.GetDocumentCounter
         GetStoredPrinterEdit.EditValue = InvoiceController.LoadStoredPrinter()
         _roundingCheck.Checked = InvoiceController.LoadSendFlag()
 
@@ -245,14 +245,14 @@ Partial Public NotInheritable Class ConfigurationForm
         ' An empty stored Guid falls back to the application Guid, so the lookup is never left
         ' blank here.
         If idListinoPreferito = Guid.Empty Then
-            GetLookUpEdit1.EditValue = AppPaths.GetAppGuid()
+            GetPreferredPriceListLookUp.EditValue = AppPaths.GetAppGuid()
         Else
-            GetLookUpEdit1.EditValue = idListinoPreferito
+            GetPreferredPriceListLookUp.EditValue = idListinoPreferito
         End If
 
         Dim idListinoPrincipale = InvoiceController.LoadOtherGuid
         ' An empty Guid leaves the second lookup at its current value.
-        If idListinoPrincipale <> Guid.Empty Then GetLookUpEdit2.EditValue = idListinoPrincipale
+        If idListinoPrincipale <> Guid.Empty Then GetMainPriceListLookUp.EditValue = idListinoPrincipale
 
         GetAutoSendSwitch.IsOn = ElectronicInvoiceExporter.IsAutoSendEnabled()
         GetInvoiceFolderButtonEdit.EditValue = ElectronicInvoiceExporter.GetInvoiceOutputFolder()
@@ -282,11 +282,11 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadCustomerSettings()
 
-        GetCheckBox25.Checked = AffiliateCommissions.ReadBoolSetting()
-        GetSpinBox26.EditValue = AffiliateCommissions.ReadDecimalSetting()
+        GetAffiliateCommissionsCheckEdit.Checked = AffiliateCommissions.ReadBoolSetting()
+        GetAffiliatePercentSpinEdit.EditValue = AffiliateCommissions.ReadDecimalSetting()
         GetEmailSubjectTextEdit.Text = AffiliateCommissions.ReadEmailSubject()
-        GetMemoBox31.Text = AffiliateCommissions.ReadEmailBodyTemplate
-        GetComboBox35.SelectedIndex = AffiliateCommissions.ReadNotificationMode
+        GetEmailBodyMemoEdit.Text = AffiliateCommissions.ReadEmailBodyTemplate
+        GetNotificationModeComboBox.SelectedIndex = AffiliateCommissions.ReadNotificationMode
         GetLookUpBox39.EditValue = AffiliateCommissions.ReadIntSetting()
         GetLookUpBox37.EditValue = AffiliateCommissions.ReadSecondaryIntSetting()
 
@@ -315,9 +315,9 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadTotalsSettings()
 
-        GetSpinBox73.EditValue = ContractService.NextContractNumber
+        GetNextContractNumberSpinEdit.EditValue = ContractService.NextContractNumber
         GetSpinBox74.EditValue = ContractService.GetPreviewValue
-        GetSpinBox77.EditValue = ContractService.GetPrintCopies
+        GetContractCopiesSpinEdit.EditValue = ContractService.GetPrintCopies
         ' A version of zero or less shows an empty editor instead of the number.
         If TempDocumentRegistry.GetStoredVersion > 0 Then
             GetStoredVersionSpinEdit.EditValue = TempDocumentRegistry.GetStoredVersion

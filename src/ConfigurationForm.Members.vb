@@ -232,7 +232,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _buttonBox18
     End Function
     Private _buttonBox55 As DevExpress.XtraEditors.ButtonEdit
-    Friend Function GetButtonBox55() As DevExpress.XtraEditors.ButtonEdit
+    Friend Function GetPrivacyPrinterButtonEdit() As DevExpress.XtraEditors.ButtonEdit
         Return _buttonBox55
     End Function
     Private _buttonEdit1 As DevExpress.XtraEditors.ButtonEdit
@@ -256,7 +256,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _checkBox22
     End Function
     Private _checkBox25 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox25() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetAffiliateCommissionsCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox25
     End Function
     Private _checkBox49 As DevExpress.XtraEditors.CheckEdit
@@ -268,7 +268,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _checkBox51
     End Function
     Private _checkBox52 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox52() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetPrivacyReportCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox52
     End Function
     Private _checkBox64 As DevExpress.XtraEditors.CheckEdit
@@ -300,7 +300,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _comboBox03
     End Function
     Private _comboBox35 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetComboBox35() As DevExpress.XtraEditors.ComboBoxEdit
+    Friend Function GetNotificationModeComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _comboBox35
     End Function
     Private _comboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit
@@ -316,7 +316,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _customVisibleTimeCheck
     End Function
     Private _dataSession41 As DevExpress.Xpo.Session
-    Friend Function GetDataSession41() As DevExpress.Xpo.Session
+    Friend Function GetDataSession() As DevExpress.Xpo.Session
         Return _dataSession41
     End Function
     Friend Function GetDiscountSwitch() As DevExpress.XtraEditors.ToggleSwitch
@@ -426,11 +426,11 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _lookUpBox39
     End Function
     Private _lookUpEdit1 As DevExpress.XtraEditors.LookUpEdit
-    Friend Function GetLookUpEdit1() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetPreferredPriceListLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return _lookUpEdit1
     End Function
     Private _lookUpEdit2 As DevExpress.XtraEditors.LookUpEdit
-    Friend Function GetLookUpEdit2() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetMainPriceListLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return _lookUpEdit2
     End Function
     Private _customWorkTimeCheck As DevExpress.XtraEditors.ToggleSwitch
@@ -446,7 +446,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _lunchStartEdit
     End Function
     Private _memoBox31 As DevExpress.XtraEditors.MemoEdit
-    Friend Function GetMemoBox31() As DevExpress.XtraEditors.MemoEdit
+    Friend Function GetEmailBodyMemoEdit() As DevExpress.XtraEditors.MemoEdit
         Return _memoBox31
     End Function
     Friend Function GetModeComboBox() As DevExpress.XtraEditors.ComboBoxEdit
@@ -585,7 +585,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _smtpUserEdit
     End Function
     Private _spinBox05 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinBox05() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetSavedDocumentCounterSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinBox05
     End Function
     Private _spinBox20 As DevExpress.XtraEditors.SpinEdit
@@ -593,11 +593,11 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _spinBox20
     End Function
     Private _spinBox26 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinBox26() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetAffiliatePercentSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinBox26
     End Function
     Private _spinBox73 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinBox73() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetNextContractNumberSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinBox73
     End Function
     Private _spinBox74 As DevExpress.XtraEditors.SpinEdit
@@ -605,11 +605,11 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _spinBox74
     End Function
     Private _spinBox77 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinBox77() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetContractCopiesSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinBox77
     End Function
     Private _spinEdit1 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit1() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetSavedDocumentCopiesSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit1
     End Function
     Private _spinEdit2 As DevExpress.XtraEditors.SpinEdit
@@ -673,7 +673,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _switch69
     End Function
     Private _switch71 As DevExpress.XtraEditors.ToggleSwitch
-    Friend Function GetSwitch71() As DevExpress.XtraEditors.ToggleSwitch
+    Friend Function GetTaxCodeValidationSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _switch71
     End Function
     Private _textBox58 As DevExpress.XtraEditors.TextEdit

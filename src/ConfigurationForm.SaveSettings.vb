@@ -364,11 +364,11 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
     Private Sub ApplyFiscalSettings()
 
-        AppHelpers.SetTestMode(GetCheckBox52().Checked)
-        AppHelpers.SetPrinterName(GetButtonBox55().EditValue)
+        AppHelpers.SetTestMode(GetPrivacyReportCheckEdit().Checked)
+        AppHelpers.SetPrinterName(GetPrivacyPrinterButtonEdit().EditValue)
         AppHelpers.SetSyncOnStartup(GetCustomerBalanceCheckEdit().Checked)
 
-        AppHelpers.SetSyncOnExit(GetSwitch71().IsOn)
+        AppHelpers.SetSyncOnExit(GetTaxCodeValidationSwitch().IsOn)
 
         Try
             ' A value that is not a Guid throws and is ignored, keeping the previous category. An
@@ -408,7 +408,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         InvoiceController.SaveCopyCount(GetCopyCountSpinEdit().EditValue)
 
-        SavedDocumentService.SetPrintCopiesSetting(GetSpinEdit1().EditValue)
+        SavedDocumentService.SetPrintCopiesSetting(GetSavedDocumentCopiesSpinEdit().EditValue)
         InvoiceController.SaveNextNumber(GetNextNumberSpinEdit().EditValue)
         InvoiceController.SaveStoredPrinter(GetStoredPrinterEdit().EditValue)
         InvoiceController.SaveSendFlag(GetRoundingCheck().Checked)
@@ -419,17 +419,17 @@ Partial Public NotInheritable Class ConfigurationForm
             QuoteWorkflow.SetPrinterSetting(GetPrimaryButtonEdit().EditValue)
         End If
 
-        SavedDocumentService.SetDocumentCounter(GetSpinBox05().EditValue)
+        SavedDocumentService.SetDocumentCounter(GetSavedDocumentCounterSpinEdit().EditValue)
 
         ' Nothing converts to Guid.Empty, so the CType does not throw. Selecting the application's
         ' own Guid leaves the previously stored value in place.
-        If CType(GetLookUpEdit1().EditValue, Guid) <> AppPaths.GetAppGuid AndAlso Not GetLookUpEdit1().EditValue Is Nothing Then
-            InvoiceController.SaveStoredGuid(GetLookUpEdit1().EditValue)
+        If CType(GetPreferredPriceListLookUp().EditValue, Guid) <> AppPaths.GetAppGuid AndAlso Not GetPreferredPriceListLookUp().EditValue Is Nothing Then
+            InvoiceController.SaveStoredGuid(GetPreferredPriceListLookUp().EditValue)
 
         End If
 
-        If Not GetLookUpEdit2().EditValue Is Nothing Then
-            InvoiceController.SaveOtherGuid(GetLookUpEdit2().EditValue)
+        If Not GetMainPriceListLookUp().EditValue Is Nothing Then
+            InvoiceController.SaveOtherGuid(GetMainPriceListLookUp().EditValue)
         End If
 
         ElectronicInvoiceExporter.SetAutoSendEnabled(GetAutoSendSwitch().IsOn)
@@ -468,13 +468,13 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
     Private Sub ApplyPrintOptions()
 
-        AffiliateCommissions.WriteBoolSetting(GetCheckBox25().Checked)
-        AffiliateCommissions.WriteDecimalSetting(GetSpinBox26().EditValue)
-        AffiliateCommissions.WriteEmailBodyTemplate(GetMemoBox31().Text)
+        AffiliateCommissions.WriteBoolSetting(GetAffiliateCommissionsCheckEdit().Checked)
+        AffiliateCommissions.WriteDecimalSetting(GetAffiliatePercentSpinEdit().EditValue)
+        AffiliateCommissions.WriteEmailBodyTemplate(GetEmailBodyMemoEdit().Text)
         AffiliateCommissions.WriteEmailSubject(GetEmailSubjectTextEdit().Text)
 
         ' SelectedIndex is stored as is, so -1 is saved when nothing is selected.
-        AffiliateCommissions.WriteNotificationMode(GetComboBox35().SelectedIndex)
+        AffiliateCommissions.WriteNotificationMode(GetNotificationModeComboBox().SelectedIndex)
 
         AffiliateCommissions.WriteIntSetting(GetLookUpBox39().EditValue)
         AffiliateCommissions.WriteSecondaryIntSetting(GetLookUpBox37().EditValue)
@@ -482,9 +482,9 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
     Private Sub ApplyTerminalOptions()
 
-        ContractService.SaveContractNumber(GetSpinBox73().EditValue)
+        ContractService.SaveContractNumber(GetNextContractNumberSpinEdit().EditValue)
         ContractService.SetPreviewValue(GetSpinBox74().EditValue)
-        ContractService.SetPrintCopies(GetSpinBox77().EditValue)
+        ContractService.SetPrintCopies(GetContractCopiesSpinEdit().EditValue)
 
 
         ' An empty spin edit is stored as -1.
