@@ -68,10 +68,10 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub EditTextValueDialog(sender As Object, e As ButtonPressedEventArgs)
         Using dlg As New FolderPicker
-            dlg.SetInitialDirectory(CStr(GetButtonEdit1().EditValue))
+            dlg.SetInitialDirectory(CStr(GetImageFolderButtonEdit().EditValue))
             dlg.SetTitle(ResourceStringResolver.GetString(358954825))
             If dlg.ShowDialogForOwner(Me) = DialogResult.OK Then
-                GetButtonEdit1().EditValue = dlg.GetFileName()
+                GetImageFolderButtonEdit().EditValue = dlg.GetFileName()
             End If
         End Using
     End Sub

@@ -330,9 +330,9 @@ Partial Public NotInheritable Class ConfigurationForm
     Private Sub LoadOperatorSettings()
 
         ' The value is converted to Short to match the image combo's item values.
-        GetImageComboBox3.EditValue = CShort(ArticleStock.GetStockMode)
-        GetCheckBox08.Checked = TagliaService.IsSizeManagementEnabled
-        GetCheckBox51.Checked = TagliaService.IsCupManagementEnabled
+        GetArticleCodeTypeComboBox.EditValue = CShort(ArticleStock.GetStockMode)
+        GetSizeManagementCheckEdit.Checked = TagliaService.IsSizeManagementEnabled
+        GetCupManagementCheckEdit.Checked = TagliaService.IsCupManagementEnabled
         _currentProfile = SalesDiscounts.LoadDisplayMode
         ' The switch is on for every display mode except barcodeGS1.
         If Me._currentProfile = SalesDiscounts.DisplayMode.barcodeGS1 Then
@@ -340,9 +340,9 @@ Partial Public NotInheritable Class ConfigurationForm
         Else
             GetSwitch69.IsOn = True
         End If
-        GetButtonEdit1.EditValue = ImageHelper.GetSettingsFolder()
-        GetSpinEdit5.EditValue = ImageHelper.GetThumbnailWidth()
-        GetSpinEdit4.EditValue = ImageHelper.GetThumbnailHeight()
+        GetImageFolderButtonEdit.EditValue = ImageHelper.GetSettingsFolder()
+        GetThumbnailWidthSpinEdit.EditValue = ImageHelper.GetThumbnailWidth()
+        GetThumbnailHeightSpinEdit.EditValue = ImageHelper.GetThumbnailHeight()
 
         GetToggleSwitch1.IsOn = ArticleStock.GetFlagSetting
 
@@ -352,21 +352,21 @@ Partial Public NotInheritable Class ConfigurationForm
         ' A stored row count that fails the 0 to 25 check is replaced by 15, so the track bar
         ' never receives an out-of-range value.
         If DateFormatter.IsBetween(baseVal, 0, 25) Then
-            GetTrackBar1.Value = baseVal
+            GetSearchDelayTrackBar.Value = baseVal
         Else
-            GetTrackBar1.Value = 15
+            GetSearchDelayTrackBar.Value = 15
         End If
 
         Dim livelloPrioritaSconti = ArticleStock.GetMinimumStockSetting
         ' A negative minimum means the option is off. The spin editor is disabled and keeps its
         ' previous value.
         If livelloPrioritaSconti < 0 Then
-            GetToggleSwitch3.IsOn = False
-            GetSpinEdit6.Enabled = False
+            GetQuantityDecimalsSwitch.IsOn = False
+            GetQuantityDecimalsSpinEdit.Enabled = False
         Else
-            GetToggleSwitch3.IsOn = True
-            GetSpinEdit6.Enabled = True
-            GetSpinEdit6.EditValue = livelloPrioritaSconti
+            GetQuantityDecimalsSwitch.IsOn = True
+            GetQuantityDecimalsSpinEdit.Enabled = True
+            GetQuantityDecimalsSpinEdit.EditValue = livelloPrioritaSconti
         End If
 
         GetStartOffsetCombo.EditValue = ArticleStock.GetStartOffset
@@ -384,7 +384,7 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
 
     Private Sub SyncPrimaryButtonEnabled(sender As Object, e As EventArgs)
-        GetSpinEdit6.Enabled = GetToggleSwitch3.IsOn
+        GetQuantityDecimalsSpinEdit.Enabled = GetQuantityDecimalsSwitch.IsOn
     End Sub
 
 End Class

@@ -236,7 +236,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _buttonBox55
     End Function
     Private _buttonEdit1 As DevExpress.XtraEditors.ButtonEdit
-    Friend Function GetButtonEdit1() As DevExpress.XtraEditors.ButtonEdit
+    Friend Function GetImageFolderButtonEdit() As DevExpress.XtraEditors.ButtonEdit
         Return _buttonEdit1
     End Function
     Private _categoryLookUpEdit As DevExpress.XtraEditors.LookUpEdit
@@ -244,7 +244,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _categoryLookUpEdit
     End Function
     Private _checkBox08 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox08() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetSizeManagementCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox08
     End Function
     Private _checkBox14 As DevExpress.XtraEditors.CheckEdit
@@ -264,7 +264,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _checkBox49
     End Function
     Private _checkBox51 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox51() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetCupManagementCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox51
     End Function
     Private _checkBox52 As DevExpress.XtraEditors.CheckEdit
@@ -355,7 +355,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _imageComboBox2
     End Function
     Private _imageComboBox3 As DevExpress.XtraEditors.ImageComboBoxEdit
-    Friend Function GetImageComboBox3() As DevExpress.XtraEditors.ImageComboBoxEdit
+    Friend Function GetArticleCodeTypeComboBox() As DevExpress.XtraEditors.ImageComboBoxEdit
         Return _imageComboBox3
     End Function
     Private _invoiceFolderButtonEdit As DevExpress.XtraEditors.ButtonEdit
@@ -621,15 +621,15 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _spinEdit3
     End Function
     Private _spinEdit4 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit4() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetThumbnailHeightSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit4
     End Function
     Private _spinEdit5 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit5() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetThumbnailWidthSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit5
     End Function
     Private _spinEdit6 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit6() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetQuantityDecimalsSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit6
     End Function
     Private _spinEdit7 As DevExpress.XtraEditors.SpinEdit
@@ -637,11 +637,11 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _spinEdit7
     End Function
     Private _spinEdit8 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit8() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetCodeDigitsSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit8
     End Function
     Private _spinEdit9 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit9() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetCategoryCodeLengthSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit9
     End Function
     Private _spokenReceiptComboBox As DevExpress.XtraEditors.ComboBoxEdit
@@ -689,11 +689,11 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _toggleSwitch2
     End Function
     Private _toggleSwitch3 As DevExpress.XtraEditors.ToggleSwitch
-    Friend Function GetToggleSwitch3() As DevExpress.XtraEditors.ToggleSwitch
+    Friend Function GetQuantityDecimalsSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _toggleSwitch3
     End Function
     Private _trackBar1 As DevExpress.XtraEditors.TrackBarControl
-    Friend Function GetTrackBar1() As DevExpress.XtraEditors.TrackBarControl
+    Friend Function GetSearchDelayTrackBar() As DevExpress.XtraEditors.TrackBarControl
         Return _trackBar1
     End Function
     Friend Function GetLaunchArgumentsTextEdit() As DevExpress.XtraEditors.TextEdit

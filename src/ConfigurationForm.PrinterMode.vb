@@ -379,17 +379,17 @@ Partial Public NotInheritable Class ConfigurationForm
 	''' </summary>
 	Private Sub OnSelectionChanged(sender As Object, e As EventArgs)
 	    ' CInt throws if EditValue is not numeric.
-	    Select Case CInt(GetImageComboBox3().EditValue)
+	    Select Case CInt(GetArticleCodeTypeComboBox().EditValue)
 	        Case 2
 	            GetLayoutGroup6().Visibility = LayoutVisibility.Always
 	            GetLayoutGroup7().Visibility = LayoutVisibility.Never
 
 	            GetCodeSeparatorTextEdit().Text = ArticleStock.GetCodeSeparator()
-	            GetSpinEdit8().Text = CStr(ArticleStock.GetCodeDigits())
+	            GetCodeDigitsSpinEdit().Text = CStr(ArticleStock.GetCodeDigits())
 	        Case 1
 	            GetLayoutGroup7().Visibility = LayoutVisibility.Always
 	            GetLayoutGroup6().Visibility = LayoutVisibility.Never
-	            GetSpinEdit9().EditValue = ArticleStock.GetDecimalPlacesSetting()
+	            GetCategoryCodeLengthSpinEdit().EditValue = ArticleStock.GetDecimalPlacesSetting()
 	        Case 0
 	            GetLayoutGroup7().Visibility = LayoutVisibility.Never
 	            GetLayoutGroup6().Visibility = LayoutVisibility.Never

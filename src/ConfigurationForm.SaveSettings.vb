@@ -5,24 +5,24 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub ApplyEmissionSettings()
 
-        ArticleStock.SetStockMode(GetImageComboBox3().EditValue)
+        ArticleStock.SetStockMode(GetArticleCodeTypeComboBox().EditValue)
 
         ' Only stock modes 1 and 2 store their extra fields. Other modes keep the previous
         ' decimal, separator and digit values.
-        Select Case CInt(GetImageComboBox3().EditValue)
+        Select Case CInt(GetArticleCodeTypeComboBox().EditValue)
 
             Case 1
-                ArticleStock.SetDecimalPlacesSetting(GetSpinEdit9().EditValue)
+                ArticleStock.SetDecimalPlacesSetting(GetCategoryCodeLengthSpinEdit().EditValue)
 
             Case 2
                 ArticleStock.SetCodeSeparator(GetCodeSeparatorTextEdit().Text)
-                ArticleStock.SetCodeDigits(GetSpinEdit8().EditValue)
+                ArticleStock.SetCodeDigits(GetCodeDigitsSpinEdit().EditValue)
 
         End Select
 
-        TagliaService.SetSizeManagementEnabled(GetCheckBox08().Checked)
+        TagliaService.SetSizeManagementEnabled(GetSizeManagementCheckEdit().Checked)
 
-        TagliaService.SetCupManagementEnabled(GetCheckBox51().Checked)
+        TagliaService.SetCupManagementEnabled(GetCupManagementCheckEdit().Checked)
 
         ' Besides saving the mode, this relabels the first element of the main form's menu tile,
         ' so the menu matches without a restart.
@@ -38,17 +38,17 @@ Partial Public NotInheritable Class ConfigurationForm
 
         End If
 
-        ImageHelper.SetSettingsFolder(GetButtonEdit1().EditValue.ToString.Trim)
+        ImageHelper.SetSettingsFolder(GetImageFolderButtonEdit().EditValue.ToString.Trim)
 
-        ImageHelper.SetThumbnailWidth(GetSpinEdit5().EditValue)
-        ImageHelper.SetThumbnailHeight(GetSpinEdit4().EditValue)
+        ImageHelper.SetThumbnailWidth(GetThumbnailWidthSpinEdit().EditValue)
+        ImageHelper.SetThumbnailHeight(GetThumbnailHeightSpinEdit().EditValue)
 
         ArticleStock.SetFlagSetting(GetToggleSwitch1().IsOn)
 
-        ArticleStock.SetLabelRows(GetTrackBar1().Value)
+        ArticleStock.SetLabelRows(GetSearchDelayTrackBar().Value)
 
-        If GetToggleSwitch3().IsOn Then
-            ArticleStock.SetMinimumStockSetting(GetSpinEdit6().EditValue)
+        If GetQuantityDecimalsSwitch().IsOn Then
+            ArticleStock.SetMinimumStockSetting(GetQuantityDecimalsSpinEdit().EditValue)
         Else
             ' -1 is stored when the minimum-stock switch is off.
             ArticleStock.SetMinimumStockSetting(-1)
