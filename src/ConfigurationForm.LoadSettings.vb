@@ -101,7 +101,7 @@ Partial Public NotInheritable Class ConfigurationForm
         GetAppIdEdit.EditValue = AppPaths.LoadStoredAppId()
         GetStoredFolderEdit.EditValue = AppPaths.GetStoredFolder()
 
-        GetCheckBox14.Checked = AppPaths.IsFlagEnabled
+        GetCashPaymentDialogCheckEdit.Checked = AppPaths.IsFlagEnabled
         GetFocusTargetComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadFocusTarget
         GetSpokenReceiptComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.scontrinoParlante
         GetLabelCountSpinEdit.EditValue = ArticleStock.GetDefaultLabelCount()
@@ -114,34 +114,34 @@ Partial Public NotInheritable Class ConfigurationForm
                 ' 1-based number, so "COM3" gives index 2. A short or non-numeric name throws and
                 ' ends up in the error dialog below.
                 GetPrinterPortComboBox.SelectedIndex = Integer.Parse(FiscalPrinter.LoadPortName().Substring(3)) - 1
-                GetSpinEdit2.EditValue = FiscalPrinter.LoadCreditCardCode
-                GetSpinEdit3.EditValue = FiscalPrinter.LoadBancomatCode
-                GetSpinEdit7.EditValue = FiscalPrinter.LoadChequeCode
+                GetCreditCardCodeSpinEdit.EditValue = FiscalPrinter.LoadCreditCardCode
+                GetBancomatCodeSpinEdit.EditValue = FiscalPrinter.LoadBancomatCode
+                GetChequeCodeSpinEdit.EditValue = FiscalPrinter.LoadChequeCode
 
                 Dim driverType As Short = FiscalPrinter.LoadPrinterModel()
                 ' Model 2 selects the second entry, and every other model selects the first.
                 If driverType = 2 Then
-                    GetComboBoxEdit1.SelectedIndex = 1
+                    GetPrinterModelComboBox.SelectedIndex = 1
                 Else
-                    GetComboBoxEdit1.SelectedIndex = 0
+                    GetPrinterModelComboBox.SelectedIndex = 0
                 End If
             ElseIf CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat = CaltevexCom.ctlEmissioneDocumento.DocumentAction.ticketSmart Then
                 If ReceiptPrinter4.GetPrintMode() = 1 Then
-                    GetComboBoxEdit1.SelectedIndex = 1
+                    GetPrinterModelComboBox.SelectedIndex = 1
                 Else
-                    GetComboBoxEdit1.SelectedIndex = 0
+                    GetPrinterModelComboBox.SelectedIndex = 0
                 End If
 
-                GetSpinEdit2.EditValue = ReceiptPrinter4.GetCreditCardCode
-                GetSpinEdit3.EditValue = ReceiptPrinter4.GetBancomatCode
-                GetSpinEdit7.EditValue = ReceiptPrinter4.GetChequeCode
+                GetCreditCardCodeSpinEdit.EditValue = ReceiptPrinter4.GetCreditCardCode
+                GetBancomatCodeSpinEdit.EditValue = ReceiptPrinter4.GetBancomatCode
+                GetChequeCodeSpinEdit.EditValue = ReceiptPrinter4.GetChequeCode
             ElseIf CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat = CaltevexCom.ctlEmissioneDocumento.DocumentAction.resetOrderSmart Then
                 GetStoredFolderEdit.EditValue = AppPaths.GetStoredFolder()
             ElseIf CaltevexCom.ctlEmissioneDocumento.LoadPrintFormat = CaltevexCom.ctlEmissioneDocumento.DocumentAction.stampanteCFeTimbro Then
                 If ReceiptPrinter6.ReadPrintMode = 1 Then
-                    GetComboBoxEdit1.SelectedIndex = 1
+                    GetPrinterModelComboBox.SelectedIndex = 1
                 Else
-                    GetComboBoxEdit1.SelectedIndex = 0
+                    GetPrinterModelComboBox.SelectedIndex = 0
                 End If
             Else
                 ' The stored index is 1-based, while the combo is 0-based.
@@ -169,35 +169,35 @@ Partial Public NotInheritable Class ConfigurationForm
 
         GetReceiptTextEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadReceiptText
         GetReadTaxCodeCheckEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.leggiCFeStampaScontrino
-        GetComboBox03.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadReceiptStyle
+        GetInsertPositionComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadReceiptStyle
 
         If LicenseManager.HasFeature32() Then
 
-            GetButtonBox18.EditValue = AppPaths.GetCustomDataPath()
+            GetCustomDataPathButtonEdit.EditValue = AppPaths.GetCustomDataPath()
             ' This keeps the loaded path for later comparison. Without feature 32 it stays
             ' Nothing.
-            _currentCustomerText = GetButtonBox18.EditValue
+            _currentCustomerText = GetCustomDataPathButtonEdit.EditValue
 
         End If
 
         If LabelCatalog.LoadFlag() Then
-            GetSwitch44.IsOn = True
+            GetOperatorManagementSwitch.IsOn = True
             ' _isLoaded is only ever set to True here, and the Else branch leaves it as it was.
             _isLoaded = True
         Else
-            GetSwitch44.IsOn = False
+            GetOperatorManagementSwitch.IsOn = False
         End If
 
-        GetCheckBox49.Checked = AppPaths.IsOptionEnabled
+        GetMaximizeWindowsCheckEdit.Checked = AppPaths.IsOptionEnabled
 
     End Sub
 
     Private Sub LoadPrintSettings()
 
-        GetCheckBox52.Checked = AppHelpers.GetTestMode()
-        GetButtonBox55.EditValue = AppHelpers.GetPrinterName()
-        GetCheckBox64.Checked = AppHelpers.GetSyncOnStartup()
-        GetSwitch71.IsOn = AppHelpers.GetSyncOnExit()
+        GetPrivacyReportCheckEdit.Checked = AppHelpers.GetTestMode()
+        GetPrivacyPrinterButtonEdit.EditValue = AppHelpers.GetPrinterName()
+        GetCustomerBalanceCheckEdit.Checked = AppHelpers.GetSyncOnStartup()
+        GetTaxCodeValidationSwitch.IsOn = AppHelpers.GetSyncOnExit()
         GetDefaultCategoryEdit.EditValue = AppHelpers.GetDefaultCategoryId()
         ' The mode is converted to Short because the image combo matches EditValue against item
         ' values by type as well as number.
@@ -209,12 +209,12 @@ Partial Public NotInheritable Class ConfigurationForm
 
         GetPrintDiscountLineCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA
         ' The stored limit is divided by 1000 for display, so 2500 shows as 2.5.
-        GetSpinBox20.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadDefaultLimit / 1000
-        GetCheckEdit1.Checked = CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode
-        GetCheckEdit3.Checked = CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo
+        GetPrintDelaySpinEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadDefaultLimit / 1000
+        GetGiftReceiptBarcodeCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode
+        GetGiftReceiptPerArticleCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo
         GetReceiptBarcodeSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode
-        GetCheckBox22.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagB
-        GetToggleSwitch2.IsOn = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagC
+        GetSearchUnknownBarcodeCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagB
+        GetMultiSelectSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagC
         GetSinglePaymentCheckEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico
         GetRowHeightSpinEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.altezzaRighe
         _discountSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.verificaScontoMassimo
@@ -225,9 +225,9 @@ Partial Public NotInheritable Class ConfigurationForm
     Private Sub LoadDiscountSettings()
 
         GetCopyCountSpinEdit.Value = InvoiceController.LoadCopyCount()
-        GetSpinEdit1.Value = SavedDocumentService.GetPrintCopiesSetting()
+        GetSavedDocumentCopiesSpinEdit.Value = SavedDocumentService.GetPrintCopiesSetting()
         GetNextNumberSpinEdit.Value = InvoiceController.LoadNextNumber
-        GetSpinBox05.Value = SavedDocumentService.GetDocumentCounter
+        GetSavedDocumentCounterSpinEdit.Value = SavedDocumentService.GetDocumentCounter
         GetStoredPrinterEdit.EditValue = InvoiceController.LoadStoredPrinter()
         _roundingCheck.Checked = InvoiceController.LoadSendFlag()
 
@@ -245,14 +245,14 @@ Partial Public NotInheritable Class ConfigurationForm
         ' An empty stored Guid falls back to the application Guid, so the lookup is never left
         ' blank here.
         If idListinoPreferito = Guid.Empty Then
-            GetLookUpEdit1.EditValue = AppPaths.GetAppGuid()
+            GetPreferredPriceListLookUp.EditValue = AppPaths.GetAppGuid()
         Else
-            GetLookUpEdit1.EditValue = idListinoPreferito
+            GetPreferredPriceListLookUp.EditValue = idListinoPreferito
         End If
 
         Dim idListinoPrincipale = InvoiceController.LoadOtherGuid
         ' An empty Guid leaves the second lookup at its current value.
-        If idListinoPrincipale <> Guid.Empty Then GetLookUpEdit2.EditValue = idListinoPrincipale
+        If idListinoPrincipale <> Guid.Empty Then GetMainPriceListLookUp.EditValue = idListinoPrincipale
 
         GetAutoSendSwitch.IsOn = ElectronicInvoiceExporter.IsAutoSendEnabled()
         GetInvoiceFolderButtonEdit.EditValue = ElectronicInvoiceExporter.GetInvoiceOutputFolder()
@@ -282,11 +282,11 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadCustomerSettings()
 
-        GetCheckBox25.Checked = AffiliateCommissions.ReadBoolSetting()
-        GetSpinBox26.EditValue = AffiliateCommissions.ReadDecimalSetting()
+        GetAffiliateCommissionsCheckEdit.Checked = AffiliateCommissions.ReadBoolSetting()
+        GetAffiliatePercentSpinEdit.EditValue = AffiliateCommissions.ReadDecimalSetting()
         GetEmailSubjectTextEdit.Text = AffiliateCommissions.ReadEmailSubject()
-        GetMemoBox31.Text = AffiliateCommissions.ReadEmailBodyTemplate
-        GetComboBox35.SelectedIndex = AffiliateCommissions.ReadNotificationMode
+        GetEmailBodyMemoEdit.Text = AffiliateCommissions.ReadEmailBodyTemplate
+        GetNotificationModeComboBox.SelectedIndex = AffiliateCommissions.ReadNotificationMode
         GetLookUpBox39.EditValue = AffiliateCommissions.ReadIntSetting()
         GetLookUpBox37.EditValue = AffiliateCommissions.ReadSecondaryIntSetting()
 
@@ -303,9 +303,9 @@ Partial Public NotInheritable Class ConfigurationForm
 
         ' As with the print mode, the value is converted to Short so it matches the radio group's
         ' item values.
-        GetRadioBox59.EditValue = CShort(AdvancedOptions.GetLaunchMode())
-        GetTextBox58.EditValue = AdvancedOptions.GetLaunchPath()
-        GetCheckEdit2.Checked = OrderManager.GetFlagSetting
+        GetLaunchModeRadioGroup.EditValue = CShort(AdvancedOptions.GetLaunchMode())
+        GetLaunchPathTextEdit.EditValue = AdvancedOptions.GetLaunchPath()
+        GetAutoImportSupplierOrdersCheckEdit.Checked = OrderManager.GetFlagSetting
         GetReportRecipientTextEdit.EditValue = EndpointProvider.GetFirstEndpoint()
         GetMailRecipientTextEdit.EditValue = EndpointProvider.GetSecondEndpoint
         GetCalendarYearTextEdit.EditValue = EndpointProvider.GetThirdEndpoint
@@ -315,9 +315,9 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadTotalsSettings()
 
-        GetSpinBox73.EditValue = ContractService.NextContractNumber
+        GetNextContractNumberSpinEdit.EditValue = ContractService.NextContractNumber
         GetSpinBox74.EditValue = ContractService.GetPreviewValue
-        GetSpinBox77.EditValue = ContractService.GetPrintCopies
+        GetContractCopiesSpinEdit.EditValue = ContractService.GetPrintCopies
         ' A version of zero or less shows an empty editor instead of the number.
         If TempDocumentRegistry.GetStoredVersion > 0 Then
             GetStoredVersionSpinEdit.EditValue = TempDocumentRegistry.GetStoredVersion
@@ -330,9 +330,9 @@ Partial Public NotInheritable Class ConfigurationForm
     Private Sub LoadOperatorSettings()
 
         ' The value is converted to Short to match the image combo's item values.
-        GetImageComboBox3.EditValue = CShort(ArticleStock.GetStockMode)
-        GetCheckBox08.Checked = TagliaService.IsSizeManagementEnabled
-        GetCheckBox51.Checked = TagliaService.IsCupManagementEnabled
+        GetArticleCodeTypeComboBox.EditValue = CShort(ArticleStock.GetStockMode)
+        GetSizeManagementCheckEdit.Checked = TagliaService.IsSizeManagementEnabled
+        GetCupManagementCheckEdit.Checked = TagliaService.IsCupManagementEnabled
         _currentProfile = SalesDiscounts.LoadDisplayMode
         ' The switch is on for every display mode except barcodeGS1.
         If Me._currentProfile = SalesDiscounts.DisplayMode.barcodeGS1 Then
@@ -340,9 +340,9 @@ Partial Public NotInheritable Class ConfigurationForm
         Else
             GetSwitch69.IsOn = True
         End If
-        GetButtonEdit1.EditValue = ImageHelper.GetSettingsFolder()
-        GetSpinEdit5.EditValue = ImageHelper.GetThumbnailWidth()
-        GetSpinEdit4.EditValue = ImageHelper.GetThumbnailHeight()
+        GetImageFolderButtonEdit.EditValue = ImageHelper.GetSettingsFolder()
+        GetThumbnailWidthSpinEdit.EditValue = ImageHelper.GetThumbnailWidth()
+        GetThumbnailHeightSpinEdit.EditValue = ImageHelper.GetThumbnailHeight()
 
         GetToggleSwitch1.IsOn = ArticleStock.GetFlagSetting
 
@@ -352,21 +352,21 @@ Partial Public NotInheritable Class ConfigurationForm
         ' A stored row count that fails the 0 to 25 check is replaced by 15, so the track bar
         ' never receives an out-of-range value.
         If DateFormatter.IsBetween(baseVal, 0, 25) Then
-            GetTrackBar1.Value = baseVal
+            GetSearchDelayTrackBar.Value = baseVal
         Else
-            GetTrackBar1.Value = 15
+            GetSearchDelayTrackBar.Value = 15
         End If
 
         Dim livelloPrioritaSconti = ArticleStock.GetMinimumStockSetting
         ' A negative minimum means the option is off. The spin editor is disabled and keeps its
         ' previous value.
         If livelloPrioritaSconti < 0 Then
-            GetToggleSwitch3.IsOn = False
-            GetSpinEdit6.Enabled = False
+            GetQuantityDecimalsSwitch.IsOn = False
+            GetQuantityDecimalsSpinEdit.Enabled = False
         Else
-            GetToggleSwitch3.IsOn = True
-            GetSpinEdit6.Enabled = True
-            GetSpinEdit6.EditValue = livelloPrioritaSconti
+            GetQuantityDecimalsSwitch.IsOn = True
+            GetQuantityDecimalsSpinEdit.Enabled = True
+            GetQuantityDecimalsSpinEdit.EditValue = livelloPrioritaSconti
         End If
 
         GetStartOffsetCombo.EditValue = ArticleStock.GetStartOffset
@@ -384,7 +384,7 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
 
     Private Sub SyncPrimaryButtonEnabled(sender As Object, e As EventArgs)
-        GetSpinEdit6.Enabled = GetToggleSwitch3.IsOn
+        GetQuantityDecimalsSpinEdit.Enabled = GetQuantityDecimalsSwitch.IsOn
     End Sub
 
 End Class

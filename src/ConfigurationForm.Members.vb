@@ -201,7 +201,7 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetAccessTokenTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _accessTokenEdit
     End Function
-    Friend Function GetActivationRadioGroup() As DevExpress.XtraEditors.ImageComboBoxEdit
+    Friend Function GetPaymentLedgerModeComboBox() As DevExpress.XtraEditors.ImageComboBoxEdit
         Return _printModeComboBox
     End Function
     Private _appIdEdit As DevExpress.XtraEditors.TextEdit
@@ -228,15 +228,15 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _button09
     End Function
     Private _buttonBox18 As DevExpress.XtraEditors.ButtonEdit
-    Friend Function GetButtonBox18() As DevExpress.XtraEditors.ButtonEdit
+    Friend Function GetCustomDataPathButtonEdit() As DevExpress.XtraEditors.ButtonEdit
         Return _buttonBox18
     End Function
     Private _buttonBox55 As DevExpress.XtraEditors.ButtonEdit
-    Friend Function GetButtonBox55() As DevExpress.XtraEditors.ButtonEdit
+    Friend Function GetPrivacyPrinterButtonEdit() As DevExpress.XtraEditors.ButtonEdit
         Return _buttonBox55
     End Function
     Private _buttonEdit1 As DevExpress.XtraEditors.ButtonEdit
-    Friend Function GetButtonEdit1() As DevExpress.XtraEditors.ButtonEdit
+    Friend Function GetImageFolderButtonEdit() As DevExpress.XtraEditors.ButtonEdit
         Return _buttonEdit1
     End Function
     Private _categoryLookUpEdit As DevExpress.XtraEditors.LookUpEdit
@@ -244,47 +244,47 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _categoryLookUpEdit
     End Function
     Private _checkBox08 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox08() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetSizeManagementCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox08
     End Function
     Private _checkBox14 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox14() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetCashPaymentDialogCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox14
     End Function
     Private _checkBox22 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox22() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetSearchUnknownBarcodeCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox22
     End Function
     Private _checkBox25 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox25() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetAffiliateCommissionsCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox25
     End Function
     Private _checkBox49 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox49() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetMaximizeWindowsCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox49
     End Function
     Private _checkBox51 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox51() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetCupManagementCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox51
     End Function
     Private _checkBox52 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox52() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetPrivacyReportCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox52
     End Function
     Private _checkBox64 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckBox64() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetCustomerBalanceCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkBox64
     End Function
     Private _checkEdit1 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckEdit1() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetGiftReceiptBarcodeCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkEdit1
     End Function
     Private _checkEdit2 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckEdit2() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetAutoImportSupplierOrdersCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkEdit2
     End Function
     Private _checkEdit3 As DevExpress.XtraEditors.CheckEdit
-    Friend Function GetCheckEdit3() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetGiftReceiptPerArticleCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _checkEdit3
     End Function
     Private _clientCodeEdit As DevExpress.XtraEditors.TextEdit
@@ -296,15 +296,15 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _codeSeparatorTextEdit
     End Function
     Private _comboBox03 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetComboBox03() As DevExpress.XtraEditors.ComboBoxEdit
+    Friend Function GetInsertPositionComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _comboBox03
     End Function
     Private _comboBox35 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetComboBox35() As DevExpress.XtraEditors.ComboBoxEdit
+    Friend Function GetNotificationModeComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _comboBox35
     End Function
     Private _comboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetComboBoxEdit1() As DevExpress.XtraEditors.ComboBoxEdit
+    Friend Function GetPrinterModelComboBox() As DevExpress.XtraEditors.ComboBoxEdit
         Return _comboBoxEdit1
     End Function
     Private _copyCountSpin As DevExpress.XtraEditors.SpinEdit
@@ -316,7 +316,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _customVisibleTimeCheck
     End Function
     Private _dataSession41 As DevExpress.Xpo.Session
-    Friend Function GetDataSession41() As DevExpress.Xpo.Session
+    Friend Function GetDataSession() As DevExpress.Xpo.Session
         Return _dataSession41
     End Function
     Friend Function GetDiscountSwitch() As DevExpress.XtraEditors.ToggleSwitch
@@ -355,7 +355,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _imageComboBox2
     End Function
     Private _imageComboBox3 As DevExpress.XtraEditors.ImageComboBoxEdit
-    Friend Function GetImageComboBox3() As DevExpress.XtraEditors.ImageComboBoxEdit
+    Friend Function GetArticleCodeTypeComboBox() As DevExpress.XtraEditors.ImageComboBoxEdit
         Return _imageComboBox3
     End Function
     Private _invoiceFolderButtonEdit As DevExpress.XtraEditors.ButtonEdit
@@ -410,7 +410,7 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetLayoutItem5() As DevExpress.XtraLayout.LayoutControlItem
         Return _layoutItem5
     End Function
-    Friend Function GetLogPathTextEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetPortalSessionTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _codeTextEdit
     End Function
     Private _loginEdit As DevExpress.XtraEditors.TextEdit
@@ -426,11 +426,11 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _lookUpBox39
     End Function
     Private _lookUpEdit1 As DevExpress.XtraEditors.LookUpEdit
-    Friend Function GetLookUpEdit1() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetPreferredPriceListLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return _lookUpEdit1
     End Function
     Private _lookUpEdit2 As DevExpress.XtraEditors.LookUpEdit
-    Friend Function GetLookUpEdit2() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetMainPriceListLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return _lookUpEdit2
     End Function
     Private _customWorkTimeCheck As DevExpress.XtraEditors.ToggleSwitch
@@ -446,7 +446,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _lunchStartEdit
     End Function
     Private _memoBox31 As DevExpress.XtraEditors.MemoEdit
-    Friend Function GetMemoBox31() As DevExpress.XtraEditors.MemoEdit
+    Friend Function GetEmailBodyMemoEdit() As DevExpress.XtraEditors.MemoEdit
         Return _memoBox31
     End Function
     Friend Function GetModeComboBox() As DevExpress.XtraEditors.ComboBoxEdit
@@ -523,7 +523,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _progressiveNumberEdit
     End Function
     Private _radioBox59 As DevExpress.XtraEditors.RadioGroup
-    Friend Function GetRadioBox59() As DevExpress.XtraEditors.RadioGroup
+    Friend Function GetLaunchModeRadioGroup() As DevExpress.XtraEditors.RadioGroup
         Return _radioBox59
     End Function
     Private _receiptBarcodeSwitch As DevExpress.XtraEditors.ToggleSwitch
@@ -585,19 +585,19 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _smtpUserEdit
     End Function
     Private _spinBox05 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinBox05() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetSavedDocumentCounterSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinBox05
     End Function
     Private _spinBox20 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinBox20() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetPrintDelaySpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinBox20
     End Function
     Private _spinBox26 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinBox26() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetAffiliatePercentSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinBox26
     End Function
     Private _spinBox73 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinBox73() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetNextContractNumberSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinBox73
     End Function
     Private _spinBox74 As DevExpress.XtraEditors.SpinEdit
@@ -605,43 +605,43 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _spinBox74
     End Function
     Private _spinBox77 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinBox77() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetContractCopiesSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinBox77
     End Function
     Private _spinEdit1 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit1() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetSavedDocumentCopiesSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit1
     End Function
     Private _spinEdit2 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit2() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetCreditCardCodeSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit2
     End Function
     Private _spinEdit3 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit3() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetBancomatCodeSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit3
     End Function
     Private _spinEdit4 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit4() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetThumbnailHeightSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit4
     End Function
     Private _spinEdit5 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit5() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetThumbnailWidthSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit5
     End Function
     Private _spinEdit6 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit6() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetQuantityDecimalsSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit6
     End Function
     Private _spinEdit7 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit7() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetChequeCodeSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit7
     End Function
     Private _spinEdit8 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit8() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetCodeDigitsSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit8
     End Function
     Private _spinEdit9 As DevExpress.XtraEditors.SpinEdit
-    Friend Function GetSpinEdit9() As DevExpress.XtraEditors.SpinEdit
+    Friend Function GetCategoryCodeLengthSpinEdit() As DevExpress.XtraEditors.SpinEdit
         Return _spinEdit9
     End Function
     Private _spokenReceiptComboBox As DevExpress.XtraEditors.ComboBoxEdit
@@ -665,7 +665,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _storedVersionEdit
     End Function
     Private _switch44 As DevExpress.XtraEditors.ToggleSwitch
-    Friend Function GetSwitch44() As DevExpress.XtraEditors.ToggleSwitch
+    Friend Function GetOperatorManagementSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _switch44
     End Function
     Private _switch69 As DevExpress.XtraEditors.ToggleSwitch
@@ -673,11 +673,11 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _switch69
     End Function
     Private _switch71 As DevExpress.XtraEditors.ToggleSwitch
-    Friend Function GetSwitch71() As DevExpress.XtraEditors.ToggleSwitch
+    Friend Function GetTaxCodeValidationSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _switch71
     End Function
     Private _textBox58 As DevExpress.XtraEditors.TextEdit
-    Friend Function GetTextBox58() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetLaunchPathTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _textBox58
     End Function
     Private _toggleSwitch1 As DevExpress.XtraEditors.ToggleSwitch
@@ -685,18 +685,18 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _toggleSwitch1
     End Function
     Private _toggleSwitch2 As DevExpress.XtraEditors.ToggleSwitch
-    Friend Function GetToggleSwitch2() As DevExpress.XtraEditors.ToggleSwitch
+    Friend Function GetMultiSelectSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _toggleSwitch2
     End Function
     Private _toggleSwitch3 As DevExpress.XtraEditors.ToggleSwitch
-    Friend Function GetToggleSwitch3() As DevExpress.XtraEditors.ToggleSwitch
+    Friend Function GetQuantityDecimalsSwitch() As DevExpress.XtraEditors.ToggleSwitch
         Return _toggleSwitch3
     End Function
     Private _trackBar1 As DevExpress.XtraEditors.TrackBarControl
-    Friend Function GetTrackBar1() As DevExpress.XtraEditors.TrackBarControl
+    Friend Function GetSearchDelayTrackBar() As DevExpress.XtraEditors.TrackBarControl
         Return _trackBar1
     End Function
-    Friend Function GetValueTextEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetLaunchArgumentsTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _summaryCodeTextEdit
     End Function
     Private _weekDaysEdit As DevExpress.XtraScheduler.UI.WeekDaysCheckEdit
