@@ -56,7 +56,7 @@ Public NotInheritable Class CompanyDetailsControl
             _azienda.Save()
             ' The view navigates back only after a successful save; on error the user stays on the
             ' screen.
-            Startup.GetMainForm().MasterView.Controller.Back()
+            Startup.GetMainForm().GetWindowsUIView.Controller.Back()
         Catch ex As Exception
             Call XtraMessageBox.Show(ex.Message)
             Exit Sub
@@ -64,7 +64,7 @@ Public NotInheritable Class CompanyDetailsControl
     End Sub
 
     Private Sub esci() Handles HeaderPanel.Cancel
-        Startup.GetMainForm().MasterView.Controller.Back()
+        Startup.GetMainForm().GetWindowsUIView.Controller.Back()
     End Sub
 
 

@@ -33,10 +33,10 @@ Public Class CompanyExtraControl
         End If
         _company.dataUltimaModifica = Date.Now
         _company.Save()
-        Startup.GetMainForm().MasterView.Controller.Back()
+        Startup.GetMainForm().GetWindowsUIView.Controller.Back()
     End Sub
 
     Private Sub CancelAndClose() Handles HeaderPanel.Cancel
-        Startup.GetMainForm().MasterView.Controller.Back()
+        Startup.GetMainForm().GetWindowsUIView.Controller.Back()
     End Sub
 End Class

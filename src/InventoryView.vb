@@ -45,7 +45,7 @@ Public NotInheritable Class InventoryView
         If XtraMessageBox.Show("Si è certi di creare un nuovo inventario di magazzino, verranno cancellati i dati attualmente in tabella? " _
                                , "conferma azione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             If InventoryOperations.RunSqlCommand() Then
-                Startup.GetMainForm().WindowsUIView.ActivateContainer(Startup.GetMainForm().WindowsUIView.ActiveContentContainer.Parent)
+                Startup.GetMainForm().GetWindowsUIView.ActivateContainer(Startup.GetMainForm().GetWindowsUIView.ActiveContentContainer.Parent)
             End If
         End If
     End Sub
@@ -55,7 +55,7 @@ Public NotInheritable Class InventoryView
             ' Unlike the reset button, the result of this call does not affect the navigation that
             ' follows.
             InventoryOperations.RunSqlCommand()
-            Startup.GetMainForm().WindowsUIView.ActivateContainer(Startup.GetMainForm().WindowsUIView.ActiveContentContainer.Parent)
+            Startup.GetMainForm().GetWindowsUIView.ActivateContainer(Startup.GetMainForm().GetWindowsUIView.ActiveContentContainer.Parent)
         End If
     End Sub
 

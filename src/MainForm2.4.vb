@@ -67,7 +67,7 @@ Partial Public NotInheritable Class MainForm2
         If LabelCatalog.LoadFlag() Then
             For Each unTile In Startup.GetCurrentDocument().GetHiddenTiles()
                 ' Each returned field name must match a tile key in WindowsUIView.Tiles.
-                Me.WindowsUIView.Tiles(unTile.GetFieldName()).Visible = False
+                Me.GetWindowsUIView.Tiles(unTile.GetFieldName()).Visible = False
             Next
         End If
 
@@ -140,8 +140,8 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub OnAlertButtonClick(a As Object, e As DevExpress.XtraBars.Alerter.AlertButtonClickEventArgs) Handles _alertControl3.ButtonClick
-        Me.WindowsUIView.ActivateContainer(Me.TileContainer03)
-        Me.WindowsUIView.ActivateDocument(Me.GetContractsDocument)
+        Me.GetWindowsUIView.ActivateContainer(Me.TileContainer03)
+        Me.GetWindowsUIView.ActivateDocument(Me.GetContractsDocument)
 
         ' Null-conditional because Form2 stays Nothing if FormLoad never ran.
         Me.Form2?.Close()

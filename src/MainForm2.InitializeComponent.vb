@@ -286,19 +286,7 @@ Partial Public NotInheritable Class MainForm2
     Friend Function GetWindowsUIView() As WindowsUIView
         Return _windowsUIView
     End Function
-    Friend Function WindowsUIView() As WindowsUIView
-        Return _windowsUIView
-    End Function
-    Friend Function GetDocumentView() As WindowsUIView
-        Return _windowsUIView
-    End Function
-    Friend Function MasterView() As WindowsUIView
-        Return _windowsUIView
-    End Function
-    Friend Function __n15f367fd05e633fcd5d813c3() As WindowsUIView
-        Return _windowsUIView
-    End Function
-    Friend Function __n6b2289e25203fc8e427996f0() As Page
+    Friend Function GetPriceListArticlePage() As Page
         Return Page2
     End Function
     Friend Function Page02() As TileContainer

@@ -633,7 +633,7 @@ Partial Public NotInheritable Class OrderListControl
                 gestione.GenerateOrders(selezionato, f.GetSelectedChoice())
                 ' Blocks the UI thread for one second before the orders document is activated.
                 System.Threading.Thread.Sleep(1000)
-                Startup.GetMainForm().GetDocumentView().ActivateDocument(Startup.GetMainForm().GetOrdersDocument())
+                Startup.GetMainForm().GetWindowsUIView().ActivateDocument(Startup.GetMainForm().GetOrdersDocument())
             End If
 
 

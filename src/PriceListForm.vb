@@ -370,8 +370,8 @@ Public NotInheritable Class PriceListForm
         ' The current list is set before the prices page is activated, so that page opens on the
         ' selected list.
         Startup.SetCurrentPriceList(a)
-        Startup.GetMainForm().__n6b2289e25203fc8e427996f0().Caption = "Vedi prezzi: " & a.descrizione
-        Startup.GetMainForm().__n15f367fd05e633fcd5d813c3().ActivateContainer(DirectCast(Startup.GetMainForm().__n6b2289e25203fc8e427996f0(), IContentContainer))
+        Startup.GetMainForm().GetPriceListArticlePage().Caption = "Vedi prezzi: " & a.descrizione
+        Startup.GetMainForm().GetWindowsUIView().ActivateContainer(DirectCast(Startup.GetMainForm().GetPriceListArticlePage(), IContentContainer))
 
     End Sub
 End Class
