@@ -140,7 +140,7 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub OnAlertButtonClick(a As Object, e As DevExpress.XtraBars.Alerter.AlertButtonClickEventArgs) Handles _alertControl3.ButtonClick
-        Me.GetWindowsUIView.ActivateContainer(Me.TileContainer03)
+        Me.GetWindowsUIView.ActivateContainer(Me.GetTileContainer4)
         Me.GetWindowsUIView.ActivateDocument(Me.GetContractsDocument)
 
         ' Null-conditional because Form2 stays Nothing if FormLoad never ran.
@@ -182,12 +182,12 @@ Partial Public NotInheritable Class MainForm2
                 End If
 
 
-                Me.Page02.Subtitle = String.Format(ResourceStringResolver.GetString(358634656), AppPaths.GetClockValue(), dataInizio, avvertimentoGiorni)
+                Me.GetHomeContainer.Subtitle = String.Format(ResourceStringResolver.GetString(358634656), AppPaths.GetClockValue(), dataInizio, avvertimentoGiorni)
             Else
-                Me.Page02.Subtitle = String.Format(ResourceStringResolver.GetString(358634715), AppPaths.GetClockValue(), AppPaths.GetExpiryDate())
+                Me.GetHomeContainer.Subtitle = String.Format(ResourceStringResolver.GetString(358634715), AppPaths.GetClockValue(), AppPaths.GetExpiryDate())
             End If
         Else
-            Me.Page02.Subtitle = ResourceStringResolver.GetString(358634610)
+            Me.GetHomeContainer.Subtitle = ResourceStringResolver.GetString(358634610)
         End If
 
         ' Appends to the caption, so each extra call adds the version text again.

@@ -302,7 +302,7 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub ActivateFirstContainer(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs)
-        GetWindowsUIView().ActivateContainer(GetSixthContainer())
+        GetWindowsUIView().ActivateContainer(GetTileContainer7())
     End Sub
 
     Private Sub OnSalesTileClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs)
@@ -314,7 +314,7 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub ActivateSecondContainer(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs)
-        GetWindowsUIView().ActivateContainer(GetTileContainer01())
+        GetWindowsUIView().ActivateContainer(GetTileContainer2())
     End Sub
 
     Private Sub OnAboutClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs)
@@ -336,7 +336,7 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub ActivateThirdContainer(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs)
-        GetWindowsUIView().ActivateContainer(GetTileHost02())
+        GetWindowsUIView().ActivateContainer(GetTileContainer8())
     End Sub
 
     Private Sub OnCustomersTileClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs)

@@ -39,7 +39,7 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub OnAlertButtonClick2(a As Object, e As DevExpress.XtraBars.Alerter.AlertButtonClickEventArgs)
-        GetWindowsUIView().ActivateContainer(GetTileContainer01())
+        GetWindowsUIView().ActivateContainer(GetTileContainer2())
     End Sub
 
     ''' <summary>
@@ -217,20 +217,20 @@ Partial Public NotInheritable Class MainForm2
     Private Sub OnFirstTileClick(a As Object, e As TileClickEventArgs)
         ' This tile navigates only in the canada display mode. Otherwise the click does nothing.
         If SalesDiscounts.LoadDisplayMode = SalesDiscounts.DisplayMode.canada Then
-            GetWindowsUIView().ActivateContainer(GetTileContainer02())
+            GetWindowsUIView().ActivateContainer(GetTileContainer3())
         End If
     End Sub
 
     Private Sub OnSecondTileClick(a As Object, e As TileClickEventArgs)
-        GetWindowsUIView().ActivateContainer(GetTileContainer05())
+        GetWindowsUIView().ActivateContainer(GetTileContainer6())
     End Sub
 
     Private Sub OnThirdTileClick(a As Object, e As TileClickEventArgs)
-        GetWindowsUIView().ActivateContainer(GetTileContainer03())
+        GetWindowsUIView().ActivateContainer(GetTileContainer4())
     End Sub
 
     Private Sub OnFourthTileClick(a As Object, e As TileClickEventArgs)
-        GetWindowsUIView().ActivateContainer(GetTileContainer04())
+        GetWindowsUIView().ActivateContainer(GetTileContainer5())
     End Sub
 
     Private Sub OnControlReleasing(a As Object, e As DevExpress.XtraBars.Docking2010.Views.ControlReleasingEventArgs)

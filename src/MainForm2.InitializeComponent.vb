@@ -289,31 +289,28 @@ Partial Public NotInheritable Class MainForm2
     Friend Function GetPriceListArticlePage() As Page
         Return Page2
     End Function
-    Friend Function Page02() As TileContainer
+    Friend Function GetHomeContainer() As TileContainer
         Return TileContainer1
     End Function
-    Friend Function GetTileContainer01() As TileContainer
+    Friend Function GetTileContainer2() As TileContainer
         Return TileContainer2
     End Function
-    Friend Function GetTileContainer02() As TileContainer
+    Friend Function GetTileContainer3() As TileContainer
         Return TileContainer3
     End Function
-    Friend Function GetTileContainer03() As TileContainer
+    Friend Function GetTileContainer4() As TileContainer
         Return TileContainer4
     End Function
-    Friend Function TileContainer03() As TileContainer
-        Return TileContainer4
-    End Function
-    Friend Function GetTileContainer04() As TileContainer
+    Friend Function GetTileContainer5() As TileContainer
         Return TileContainer5
     End Function
-    Friend Function GetTileContainer05() As TileContainer
+    Friend Function GetTileContainer6() As TileContainer
         Return TileContainer6
     End Function
-    Friend Function GetSixthContainer() As TileContainer
+    Friend Function GetTileContainer7() As TileContainer
         Return TileContainer7
     End Function
-    Friend Function GetTileHost02() As TileContainer
+    Friend Function GetTileContainer8() As TileContainer
         Return TileContainer8
     End Function
     Friend Function GetInventoryPage() As Page

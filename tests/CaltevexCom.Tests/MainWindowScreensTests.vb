@@ -33,9 +33,9 @@ Public Class MainWindowScreensTests
             Application.DoEvents()
             Assert.NotNull(main.GetScheduleForm())
             Assert.False(main.GetScheduleForm().Visible)
-            Assert.Equal(ResourceStringResolver.GetString(358634610), main.Page02().Subtitle)
+            Assert.Equal(ResourceStringResolver.GetString(358634610), main.GetHomeContainer().Subtitle)
             ClickTile(main, main.Tile78)
-            Assert.Same(main.GetTileContainer01(), main.GetWindowsUIView().ActiveContentContainer)
+            Assert.Same(main.GetTileContainer2(), main.GetWindowsUIView().ActiveContentContainer)
             ClickTile(main, main.Tile1)
             Assert.IsType(Of VatCodeForm)(main.GetWindowsUIView().ActiveDocument.Control)
         Finally
@@ -188,7 +188,7 @@ Public Class MainWindowScreensTests
             Dim alert = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text = ResourceStringResolver.GetString(358636424) AndAlso f.Owner Is main)
             Assert.Contains(ResourceStringResolver.GetString(358636451), AllControls(alert).Select(Function(c) c.Text))
             AllControls(alert).OfType(Of Button)().Single().PerformClick()
-            Assert.Same(main.GetTileContainer01(), main.GetWindowsUIView().ActiveContentContainer)
+            Assert.Same(main.GetTileContainer2(), main.GetWindowsUIView().ActiveContentContainer)
             alert.Close()
         Finally
             main.Hide()
