@@ -503,7 +503,7 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub OnCalendarTileClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs)
-        ShowChildForm()
+        ShowScheduleForm()
     End Sub
 
     ''' <summary>

@@ -253,7 +253,7 @@ Partial Public NotInheritable Class MainForm2
         End If
     End Sub
 
-    Friend Sub ShowChildForm()
+    Friend Sub ShowScheduleForm()
         If GetScheduleForm() IsNot Nothing Then
             ' There is only one ScheduleForm at a time. A hidden one is shown again instead of
             ' creating another.
@@ -261,14 +261,14 @@ Partial Public NotInheritable Class MainForm2
             GetScheduleForm().Activate()
         Else
             SetScheduleForm(New ScheduleForm)
-            AddHandler GetScheduleForm().FormClosed, AddressOf OnChildFormClosed2
+            AddHandler GetScheduleForm().FormClosed, AddressOf OnScheduleFormClosed
             GetScheduleForm().Show()
         End If
     End Sub
 
-    Private Sub OnChildFormClosed2(a As Object, e As FormClosedEventArgs)
+    Private Sub OnScheduleFormClosed(a As Object, e As FormClosedEventArgs)
         Try
-            ' Finally clears the reference even if Dispose throws, so the next ShowChildForm
+            ' Finally clears the reference even if Dispose throws, so the next ShowScheduleForm
             ' creates a fresh form.
             GetScheduleForm().Dispose()
         Finally

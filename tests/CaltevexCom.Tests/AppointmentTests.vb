@@ -69,7 +69,7 @@ Public Class AppointmentTests
                 cfg.GetCustomVisibleTimeCheck().Checked = True
                 DirectCast(Controls(cfg).Single(Function(c) c.Name = "OkButton"), IButtonControl).PerformClick()
             End Using
-            Startup.GetMainForm().ShowChildForm()
+            Startup.GetMainForm().ShowScheduleForm()
             Dim schedule = Startup.GetMainForm().GetScheduleForm().Scheduler
             Dim monday = Today.AddDays(DayOfWeek.Monday - Today.DayOfWeek)
             Assert.Equal({False, True, False, False, False, True, False}, Enumerable.Range(0, 7).Select(Function(i) schedule.WorkDays.IsWorkDay(monday.AddDays(i))))
