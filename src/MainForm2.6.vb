@@ -435,7 +435,7 @@ Partial Public NotInheritable Class MainForm2
     End Function
 
     Friend Function GetDashboard() As DocumentIssueForm
-        Return _appState
+        Return _dashboard
     End Function
 
     Private Sub OnInventoryTileClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs)

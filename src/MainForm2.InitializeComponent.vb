@@ -332,13 +332,13 @@ Partial Public NotInheritable Class MainForm2
         Return _navigationPanel
     End Function
     Friend Function GetScheduleForm() As ScheduleForm
-        Return _navigationHost
+        Return _scheduleForm
     End Function
     Friend Sub SetScheduleForm(value As ScheduleForm)
-        _navigationHost = value
+        _scheduleForm = value
     End Sub
     Friend Sub SetDashboard(value As DocumentIssueForm)
-        _appState = value
+        _dashboard = value
     End Sub
     Friend Function GetExpiringLotsAlerter() As DevExpress.XtraBars.Alerter.AlertControl
         Return _alertControl1

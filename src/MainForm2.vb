@@ -38,8 +38,8 @@ Partial Public NotInheritable Class MainForm2
     Private Form1 As Form = Nothing
     Private Form2 As Form = Nothing
     Private _statusForm As ArticleListControl = Nothing
-    Private WithEvents _appState As DocumentIssueForm = Nothing
-    Private WithEvents _navigationHost As ScheduleForm = Nothing
+    Private WithEvents _dashboard As DocumentIssueForm = Nothing
+    Private WithEvents _scheduleForm As ScheduleForm = Nothing
     Private _dataSession As DevExpress.Xpo.Session = Nothing
     Private _contractCollection As XPCollection(Of contratto) = Nothing
     Private _scaricaFattureForm As CaltevexCom.frmTTScaricaFattureFornitori
@@ -94,10 +94,10 @@ Partial Public NotInheritable Class MainForm2
             Tile35.Elements(0).Text = ResourceStringResolver.GetString(358615579)
         End If
         Try
-            ' _navigationHost is declared WithEvents, so assigning it attaches its handlers. If
+            ' _scheduleForm is declared WithEvents, so assigning it attaches its handlers. If
             ' construction fails, the error is shown and the field stays Nothing, so any later use
             ' of it must allow for Nothing.
-            Me._navigationHost = New ScheduleForm() With {.Visible = False}
+            Me._scheduleForm = New ScheduleForm() With {.Visible = False}
         Catch ex As Exception
             Dim reporter As ErrorReporter
             reporter = New ErrorReporter(ResourceStringResolver.GetString(358615666), ex, ResourceStringResolver.GetString(358615647))
