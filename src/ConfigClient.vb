@@ -235,19 +235,14 @@ Public Class ConfigClient
     End Function
 
 
-    ''' <summary>The callers' name for SaveEncodedFile(path, timestamp).</summary>
-    Protected Friend Function __n680bedbba63e792af336fcc0(path As String, conTimestamp As Boolean) As String
-        Return SaveEncodedFile(path, conTimestamp)
-    End Function
+    Protected Friend Overridable Function SaveEncodedFile(folder As String) As String
 
-    Protected Friend Overridable Function SaveEncodedFile(barcode As String) As String
-
-        Return SaveEncodedFile(barcode, False)
+        Return SaveEncodedFile(folder, False)
 
     End Function
 
 
-    Protected Friend Overridable Function SaveEncodedFile(ItemBarcode As String, conTimestamp As Boolean) As String
+    Protected Friend Overridable Function SaveEncodedFile(folder As String, conTimestamp As Boolean) As String
 
         ' File name and encoded content must both be set before saving, or a SimpleException is
         ' thrown.
@@ -265,15 +260,15 @@ Public Class ConfigClient
 
         ' The argument is used as the destination folder. It is created if absent, and a failure
         ' is wrapped in SimpleException with the original as inner exception.
-        If Not Directory.Exists(ItemBarcode) Then
+        If Not Directory.Exists(folder) Then
 
             Try
 
-                Directory.CreateDirectory(ItemBarcode)
+                Directory.CreateDirectory(folder)
 
             Catch ex As Exception
 
-                Throw New SimpleException(String.Format(ResourceStringResolver.GetString(358718588), ItemBarcode), ex)
+                Throw New SimpleException(String.Format(ResourceStringResolver.GetString(358718588), folder), ex)
 
             End Try
 
@@ -283,7 +278,7 @@ Public Class ConfigClient
 
         ' The file goes into the given folder under the stored file name with its extension
         ' removed, followed by a timestamp when one is requested.
-        FileDest = Path.Combine(ItemBarcode, Path.GetFileNameWithoutExtension(Me._fileName))
+        FileDest = Path.Combine(folder, Path.GetFileNameWithoutExtension(Me._fileName))
         If conTimestamp Then FileDest = FileDest & "_" & DateTime.Now.ToString("yyyyMMddHHmmssfff", System.Globalization.CultureInfo.InvariantCulture)
 
         Dim Obj = New Chilkat.BinData

@@ -181,7 +181,7 @@ Public NotInheritable Class UpdateService
 
     Protected Friend Function ReadStoredTextFormatted(debug As Boolean) As String
 
-        Return MyBase.__n680bedbba63e792af336fcc0(GetStoragePath(), debug)
+        Return MyBase.SaveEncodedFile(GetStoragePath(), debug)
 
     End Function
 
