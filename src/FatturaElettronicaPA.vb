@@ -172,16 +172,16 @@ Public NotInheritable Class UpdateService
 
     End Function
 
-    Protected Friend Function ReadStoredText() As String
+    Protected Friend Function SaveEncodedFileToStorage() As String
 
-        ' Both stored-text readers use the fixed path from GetStoragePath.
+        ' Both save into the fixed folder from GetStoragePath.
         Return MyBase.SaveEncodedFile(GetStoragePath())
 
     End Function
 
-    Protected Friend Function ReadStoredTextFormatted(debug As Boolean) As String
+    Protected Friend Function SaveEncodedFileToStorage(conTimestamp As Boolean) As String
 
-        Return MyBase.SaveEncodedFile(GetStoragePath(), debug)
+        Return MyBase.SaveEncodedFile(GetStoragePath(), conTimestamp)
 
     End Function
 

@@ -137,7 +137,7 @@ Public Class frmTTScaricaFattureFornitori
                     Try
                         ' If the name is rejected, fullPath stays unset but the row is still
                         ' added. Opening it later fails the File.Exists check.
-                        FE.fullPath = sv3.ReadStoredTextFormatted(True)
+                        FE.fullPath = sv3.SaveEncodedFileToStorage(True)
                     Catch ex As SimpleException
                         Startup.GetMainForm().CloseWaitForm()
                         Dim lex As New ErrorReporter("Attenzione!", ex, "Nome file non valido")
