@@ -322,9 +322,6 @@ Partial NotInheritable Class DataEntryForm3
     Friend Function GetTransportReasonLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return lookUpEdit6
     End Function
-    Friend Function GetTransportReasonEdit() As DevExpress.XtraEditors.LookUpEdit
-        Return lookUpEdit6
-    End Function
     Friend Function GetAgentLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return lookUpEdit7
     End Function
@@ -398,9 +395,6 @@ Partial NotInheritable Class DataEntryForm3
         Return simpleButton3
     End Function
     ' The centre (cost centre or operator) the document is issued for.
-    Friend Function GetClickPanel() As DataEntryForm3
-        Return Me
-    End Function
     Friend Sub SetCentreId(ByVal id As Guid)
         _centreId = id
     End Sub

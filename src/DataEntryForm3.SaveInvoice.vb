@@ -82,7 +82,7 @@ Partial Public NotInheritable Class DataEntryForm3
             If GetStartDateEdit().EditValue Is Nothing Then
 
             Else
-                dati.causaleTrasporto = GetTransportReasonEdit().Text
+                dati.causaleTrasporto = GetTransportReasonLookUp().Text
                 dati.aspettoBeni = GetTitleEdit().Text
                 dati.nColli = GetQuantitySpin().Text
                 dati.peso = GetBolloSpinEdit().Text
@@ -154,7 +154,7 @@ Partial Public NotInheritable Class DataEntryForm3
             dati.r1Desc = String.Empty
             dati.r1Ivato = Decimal.Zero
             dati.r1Netto = Decimal.Zero
-            dati.causaleTrasporto = GetTransportReasonEdit().Text
+            dati.causaleTrasporto = GetTransportReasonLookUp().Text
             dati.aspettoBeni = GetTitleEdit().Text
             dati.nColli = GetQuantitySpin().Text
             dati.peso = GetBolloSpinEdit().Text

@@ -85,7 +85,7 @@ Partial Public NotInheritable Class DataEntryForm3
 
         Me._customer = oCliente
 
-        Me.GetClickPanel().SetCentreId(idxCentro)
+        Me.SetCentreId(idxCentro)
 
         Me.LoadCollections()
 
