@@ -65,7 +65,7 @@ Partial Public Class ctlEmissioneDocumento
                         If TotaleVendita.GetPayments().Count = 1 Then
                             _paymentType = TotaleVendita.GetPayments().Item(0).eTipoPagamento
                         ElseIf TotaleVendita.GetPayments().AsEnumerable().Count(AddressOf IsNotChangePayment) = 1 Then
-                            _paymentType = TotaleVendita.GetPayments().Where(AddressOf IsNotChangePaymentLine).First.eTipoPagamento
+                            _paymentType = TotaleVendita.GetPayments().Where(AddressOf IsNotChangePayment).First.eTipoPagamento
                         Else
                             _paymentType = DocumentBuilder.PaymentType.ePAGAMENTO_MISTO
                         End If
@@ -253,7 +253,7 @@ Partial Public Class ctlEmissioneDocumento
             Return Guid.Empty
         End If
 
-        Dim frmMemoScontrinoConvLibera As New DataEntryForm3(_customer, GetSecondarySession(), _documentLines, _documentNumber, GetBookings().GetCategoryName(), DocumentBuilder.eTipoDocumento.DeliveryNote, _appointmentId)
+        Dim frmMemoScontrinoConvLibera As New DataEntryForm3(_customer, GetSecondarySession(), _documentLines, _documentNumber, GetAssigneeId(), DocumentBuilder.eTipoDocumento.DeliveryNote, _appointmentId)
         Try
             If frmMemoScontrinoConvLibera.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.OK Then
                 Select Case frmMemoScontrinoConvLibera.GetCurrentKind()
@@ -343,7 +343,7 @@ Partial Public Class ctlEmissioneDocumento
             End Try
         End If
 
-        Dim frmMemoScontrino As New DataEntryForm3(_customer, GetSecondarySession(), _documentLines, _documentNumber, GetBookings().GetCategoryName(), DocumentBuilder.eTipoDocumento.FATTURA, _appointmentId)
+        Dim frmMemoScontrino As New DataEntryForm3(_customer, GetSecondarySession(), _documentLines, _documentNumber, GetAssigneeId(), DocumentBuilder.eTipoDocumento.FATTURA, _appointmentId)
         Try
             If frmMemoScontrino.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.OK Then
                 _dialogAccepted = True

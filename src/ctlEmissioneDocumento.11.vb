@@ -63,7 +63,7 @@ Partial Public Class ctlEmissioneDocumento
         If _documentId <> Guid.Empty Then lIsNuovo = False
         Dim lTmpDocs As XPCollection(Of tmp.tmpDoc) = GetTempDocuments()
         Dim lGuidVuoto As Guid = Guid.Empty
-        Dim lvenditaSaverDocTesAppena As docTes = lDocBuilder.Save(lTmpDocs, _paymentType, aListaPagamenti, "Sospeso automatico di vendita", _customer, lGuidVuoto, GetAppContext().GetCashDesk(), _fiscalCode, Nothing, lIsNuovo, aIsRegInCorso, aVecchioDocGid)
+        Dim lvenditaSaverDocTesAppena As docTes = lDocBuilder.Save(lTmpDocs, _paymentType, aListaPagamenti, "Sospeso automatico di vendita", _customer, lGuidVuoto, GetCashDesk(), _fiscalCode, Nothing, lIsNuovo, aIsRegInCorso, aVecchioDocGid)
         SetDocuments(lTmpDocs)
         Startup.GetMainForm().CloseWaitForm()
         Dim lvenditaTesAppena As docTes = Nothing
@@ -184,7 +184,7 @@ Partial Public Class ctlEmissioneDocumento
         _paymentType = DocumentBuilder.PaymentType.eNON_FISCALE
         Dim lTmpDocs As XPCollection(Of tmp.tmpDoc) = GetTempDocuments()
         Dim lGuidVuoto As Guid = Guid.Empty
-        Dim lvenditaSaverDocTesAppena As docTes = lDocBuilder.Save(lTmpDocs, CType(8, DocumentBuilder.PaymentType), BuildPaymentList(), "", _customer, lGuidVuoto, GetAppContext().GetCashDesk(), String.Empty, Nothing, True, False, Guid.Empty)
+        Dim lvenditaSaverDocTesAppena As docTes = lDocBuilder.Save(lTmpDocs, CType(8, DocumentBuilder.PaymentType), BuildPaymentList(), "", _customer, lGuidVuoto, GetCashDesk(), String.Empty, Nothing, True, False, Guid.Empty)
         SetDocuments(lTmpDocs)
         Startup.GetMainForm().CloseWaitForm()
 
@@ -244,7 +244,7 @@ Partial Public Class ctlEmissioneDocumento
         Dim lDocBuilder As New DocumentBuilder(GetSession())
         Dim lTmpDocs As XPCollection(Of tmp.tmpDoc) = GetTempDocuments()
         Dim lGuidVuoto As Guid = Guid.Empty
-        Dim lvenditaSaverDocTesAppena As docTes = lDocBuilder.Save(lTmpDocs, CType(8, DocumentBuilder.PaymentType), aListaPagamenti, "", _customer, lGuidVuoto, GetAppContext().GetCashDesk(), String.Empty, Nothing, True, False, Guid.Empty)
+        Dim lvenditaSaverDocTesAppena As docTes = lDocBuilder.Save(lTmpDocs, CType(8, DocumentBuilder.PaymentType), aListaPagamenti, "", _customer, lGuidVuoto, GetCashDesk(), String.Empty, Nothing, True, False, Guid.Empty)
         SetDocuments(lTmpDocs)
         Startup.GetMainForm().CloseWaitForm()
 

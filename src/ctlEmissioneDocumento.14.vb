@@ -528,7 +528,7 @@ Partial Public Class ctlEmissioneDocumento
     Private Sub SelectStaff(staffId As Guid)
         GetFlyoutPanel().HideBeakForm()
         Dim staf As staff = GetSession().GetObjectByKey(Of staff)(staffId)
-        GetStaffPanel().SetAssignee(staf)
+        SetAssignee(staf)
         FocusInputControl()
     End Sub
     Private Sub ShowBeak(sender As Object, e As EventArgs)

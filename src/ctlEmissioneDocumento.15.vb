@@ -15,7 +15,7 @@ Partial Public Class ctlEmissioneDocumento
         Else
             _appointment = appointment
             DocumentSource = source
-            GetSealControl().SetAssigneeId(_appointment.resource.gid)
+            SetAssigneeId(_appointment.resource.gid)
             ResetDocument()
 
             If Not appointment.cliente Is Nothing Then

@@ -438,22 +438,10 @@ Partial Public Class ctlEmissioneDocumento
         Return secondFlyoutPanel
     End Function
     ' The workstation, the operator (picked staff or the appointment's resource) and the sale's cash desk.
-    Friend Function GetAppContext() As ctlEmissioneDocumento
-        Return Me
-    End Function
-    Friend Function GetBookings() As ctlEmissioneDocumento
-        Return Me
-    End Function
-    Friend Function GetStaffPanel() As ctlEmissioneDocumento
-        Return Me
-    End Function
-    Friend Function GetSealControl() As ctlEmissioneDocumento
-        Return Me
-    End Function
     Friend Function GetCashDesk() As Guid
         Return New Guid(AppPaths.LoadStoredAppId())
     End Function
-    Friend Function GetCategoryName() As Guid
+    Friend Function GetAssigneeId() As Guid
         Return _assigneeId
     End Function
     Friend Sub SetAssignee(ByVal value As CALTEVEX.COM.dati.staff)
@@ -471,9 +459,6 @@ Partial Public Class ctlEmissioneDocumento
         Return line.GetPoints()
     End Function
     Private Shared Function IsNotChangePayment(ByVal p As clsPagamentoScontrino) As Boolean
-        Return p.eTipoPagamento <> DocumentBuilder.PaymentType.eRESTO
-    End Function
-    Private Shared Function IsNotChangePaymentLine(ByVal p As clsPagamentoScontrino) As Boolean
         Return p.eTipoPagamento <> DocumentBuilder.PaymentType.eRESTO
     End Function
     Private Shared Function ShouldRegister(ByVal r As tmp.tmpDoc) As Boolean

@@ -424,7 +424,7 @@ Public Class SalesTests
     ' Opens that window and runs act in it, answering the messages; gives how the window closed.
     Private Shared Function InDocumentWindow(till As ctlEmissioneDocumento, kind As DocumentBuilder.eTipoDocumento, act As Action(Of DataEntryForm3)) As DialogResult
         Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
-        Using answers = AnswerMessages(), window As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetBookings().GetCategoryName(), kind, Guid.Empty)
+        Using answers = AnswerMessages(), window As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetAssigneeId(), kind, Guid.Empty)
             OnDialog(Of DataEntryForm3)(act)
             Return window.ShowDialog(till.ParentForm)
         End Using
