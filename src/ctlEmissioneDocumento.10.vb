@@ -212,13 +212,13 @@ Partial Public Class ctlEmissioneDocumento
                 Select Case frmMemoScontrinoLibera.GetSelectedAction()
 
                     Case DocumentBuilder.DialogAction.Store
-                        Dim sesion As Session = GetSession()
+                        Dim sesion As Session = GetMainSession()
                         ' The session used for printing is then handed to SetDataSession.
                         QuoteWorkflow.PrintQuote(sesion, frmMemoScontrinoLibera.GetDocumentId(), String.Empty, False)
                         SetDataSession(sesion)
 
                     Case DocumentBuilder.DialogAction.Save
-                        Dim savedDoc As savedDocTes = GetSession().GetObjectByKey(Of savedDocTes)(frmMemoScontrinoLibera.GetDocumentId())
+                        Dim savedDoc As savedDocTes = GetMainSession().GetObjectByKey(Of savedDocTes)(frmMemoScontrinoLibera.GetDocumentId())
                         QuoteWorkflow.SendQuoteEmail(savedDoc, String.Empty)
 
                 End Select
@@ -259,12 +259,12 @@ Partial Public Class ctlEmissioneDocumento
                 Select Case frmMemoScontrinoConvLibera.GetCurrentKind()
 
                     Case DocumentBuilder.DialogAction.Store
-                        Dim sesion As Session = GetSession()
+                        Dim sesion As Session = GetMainSession()
                         SavedDocumentService.PrintSavedDocument(sesion, frmMemoScontrinoConvLibera.GetDocumentGid(), String.Empty, False)
                         SetDataSession(sesion)
 
                     Case DocumentBuilder.DialogAction.Save
-                        Dim savedDoc As savedDocTes = GetSession().GetObjectByKey(Of savedDocTes)(frmMemoScontrinoConvLibera.GetDocumentGid())
+                        Dim savedDoc As savedDocTes = GetMainSession().GetObjectByKey(Of savedDocTes)(frmMemoScontrinoConvLibera.GetDocumentGid())
                         SavedDocumentService.SendDocumentByEmail(savedDoc, String.Empty)
 
                 End Select
@@ -329,7 +329,7 @@ Partial Public Class ctlEmissioneDocumento
 
         If Not LicenseManager.HasFeature2() Then
             Try
-                Dim sesion As Session = GetSession()
+                Dim sesion As Session = GetMainSession()
                 Dim conteggio As Integer = Integer.Parse(CStr(sesion.Evaluate(Of docTes)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358680534)), CriteriaOperator.Parse(ResourceStringResolver.GetString(358749731), ResourceStringResolver.GetString(358640473)))))
                 ' Without the feature, invoicing stops once the evaluated count reaches 3. A
                 ' failure while counting also stops it.
@@ -351,7 +351,7 @@ Partial Public Class ctlEmissioneDocumento
                 Select Case frmMemoScontrino.GetCurrentKind()
 
                     Case DocumentBuilder.DialogAction.Store
-                        Dim sesion As Session = GetSession()
+                        Dim sesion As Session = GetMainSession()
                         InvoiceController.PrintInvoice(sesion, frmMemoScontrino.GetDocumentGid(), String.Empty, False)
                         SetDataSession(sesion)
 
@@ -360,14 +360,14 @@ Partial Public Class ctlEmissioneDocumento
                     Case DocumentBuilder.DialogAction.StoreNewGuid
 
                     Case DocumentBuilder.DialogAction.Save
-                        Dim invoiceDoc As docTes = GetSession().GetObjectByKey(Of docTes)(frmMemoScontrino.GetDocumentGid())
+                        Dim invoiceDoc As docTes = GetMainSession().GetObjectByKey(Of docTes)(frmMemoScontrino.GetDocumentGid())
                         InvoiceController.EmailInvoice(invoiceDoc, String.Empty)
                 End Select
 
                 ' The appointment is closed before the document is reloaded for sending, so
                 ' cleanup happens even if sending is skipped.
                 FinishAppointment()
-                If IsNothing(docT) Then docT = GetSession().GetObjectByKey(Of docTes)(frmMemoScontrino.GetDocumentGid())
+                If IsNothing(docT) Then docT = GetMainSession().GetObjectByKey(Of docTes)(frmMemoScontrino.GetDocumentGid())
                 Dim sicuro As Short = ConfigClient.GetConfigurationFlags()
                 If 0 = sicuro Then
                     ' Sending needs a frozen document and a non-blank note. Otherwise the method
@@ -527,7 +527,7 @@ Partial Public Class ctlEmissioneDocumento
             Try
                 ' GetObjectByKey returns Nothing when no object has this key. Delete then throws,
                 ' and the error is reported instead of propagating.
-                Dim tempTMP As tmpObj = GetSession().GetObjectByKey(Of tmpObj)(Me._customerId)
+                Dim tempTMP As tmpObj = GetMainSession().GetObjectByKey(Of tmpObj)(Me._customerId)
                 tempTMP.Delete()
             Catch ex As Exception
                 Dim lm As New ErrorReporter(ResourceStringResolver.GetString(358748950), ex, ResourceStringResolver.GetString(358749050))

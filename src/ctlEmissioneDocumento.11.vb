@@ -56,7 +56,7 @@ Partial Public Class ctlEmissioneDocumento
 
         Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().SetWaitCaption("Salvataggio Documento ...")
-        Dim lDocBuilder As New DocumentBuilder(GetSession())
+        Dim lDocBuilder As New DocumentBuilder(GetMainSession())
         Dim lIsNuovo As Boolean = True
         ' A non-empty _documentId means the sale was resumed from a saved document. It is saved as
         ' not new, and that saved document is removed afterwards.
@@ -67,26 +67,26 @@ Partial Public Class ctlEmissioneDocumento
         SetDocuments(lTmpDocs)
         Startup.GetMainForm().CloseWaitForm()
         Dim lvenditaTesAppena As docTes = Nothing
-        If lvenditaSaverDocTesAppena IsNot Nothing Then lvenditaTesAppena = GetSession().GetObjectByKey(Of docTes)(lvenditaSaverDocTesAppena.gid)
+        If lvenditaSaverDocTesAppena IsNot Nothing Then lvenditaTesAppena = GetMainSession().GetObjectByKey(Of docTes)(lvenditaSaverDocTesAppena.gid)
         If lvenditaTesAppena Is Nothing Then Return
         lvenditaTesAppena.FE_Status = Nothing
         lvenditaTesAppena.Save()
         ' For a sale in progress, the deposit document identified by _accontoScontrinoId is linked
         ' to the new document through its gid.
         If aIsRegInCorso Then
-            Dim lVenditaSavedDoc As savedDocTes = GetSession().GetObjectByKey(Of savedDocTes)(Me._accontoScontrinoId)
+            Dim lVenditaSavedDoc As savedDocTes = GetMainSession().GetObjectByKey(Of savedDocTes)(Me._accontoScontrinoId)
             If lVenditaSavedDoc IsNot Nothing Then
                 lVenditaSavedDoc.documentiCollegati = lvenditaTesAppena.gid.ToString
                 lVenditaSavedDoc.Save()
             End If
         End If
         If Not _documentId = Guid.Empty Then
-            Dim lSavedDocOrTes As savedDocTes = GetSession().GetObjectByKey(Of savedDocTes)(Me._documentId)
+            Dim lSavedDocOrTes As savedDocTes = GetMainSession().GetObjectByKey(Of savedDocTes)(Me._documentId)
             If lSavedDocOrTes IsNot Nothing Then
                 ' The rows of the resumed saved document are deleted before its header.
                 ' _documentId is then cleared so the next save starts a new document.
-                GetSession().Delete(lSavedDocOrTes.savedDocRigs)
-                GetSession().Save(lSavedDocOrTes.savedDocRigs)
+                GetMainSession().Delete(lSavedDocOrTes.savedDocRigs)
+                GetMainSession().Save(lSavedDocOrTes.savedDocRigs)
                 lSavedDocOrTes.Delete()
             End If
             Me._documentId = Guid.Empty
@@ -100,7 +100,7 @@ Partial Public Class ctlEmissioneDocumento
         ' used. Vouchers no longer found are skipped.
         If _vouchers.Count > 0 Then
             For Each lBuono As buoni In _vouchers
-                Dim lBuonoDb As buoni = GetSession().GetObjectByKey(Of buoni)(lBuono.gid)
+                Dim lBuonoDb As buoni = GetMainSession().GetObjectByKey(Of buoni)(lBuono.gid)
                 If lBuonoDb IsNot Nothing Then
                     lBuonoDb.dataUtilizzo = Date.Now
                     lBuonoDb.Save()
@@ -163,7 +163,7 @@ Partial Public Class ctlEmissioneDocumento
                     ' object reloaded so this session sees the new value.
                     If lvalCash.IsConfirmed() Then
                         Me._customer.calcolaSospeso(True)
-                        GetSession().Reload(Me._customer)
+                        GetMainSession().Reload(Me._customer)
                     End If
                 End Using
             End If
@@ -180,7 +180,7 @@ Partial Public Class ctlEmissioneDocumento
         If ReportInvalidRows(False) Then Return
         Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().SetWaitCaption("Salvataggio NON FISCALE ...")
-        Dim lDocBuilder As New DocumentBuilder(GetSession())
+        Dim lDocBuilder As New DocumentBuilder(GetMainSession())
         _paymentType = DocumentBuilder.PaymentType.eNON_FISCALE
         Dim lTmpDocs As XPCollection(Of tmp.tmpDoc) = GetTempDocuments()
         Dim lGuidVuoto As Guid = Guid.Empty
@@ -190,7 +190,7 @@ Partial Public Class ctlEmissioneDocumento
 
         If _vouchers.Count > 0 Then
             For Each lBuono As buoni In _vouchers
-                Dim lBuonoDb As buoni = GetSession().GetObjectByKey(Of buoni)(lBuono.gid)
+                Dim lBuonoDb As buoni = GetMainSession().GetObjectByKey(Of buoni)(lBuono.gid)
                 If lBuonoDb IsNot Nothing Then
                     lBuonoDb.dataUtilizzo = Date.Now
                     lBuonoDb.Save()
@@ -241,7 +241,7 @@ Partial Public Class ctlEmissioneDocumento
         If ReportInvalidRows(False) Then Return
         Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().SetWaitCaption("Salvataggio NON FISCALE ...")
-        Dim lDocBuilder As New DocumentBuilder(GetSession())
+        Dim lDocBuilder As New DocumentBuilder(GetMainSession())
         Dim lTmpDocs As XPCollection(Of tmp.tmpDoc) = GetTempDocuments()
         Dim lGuidVuoto As Guid = Guid.Empty
         Dim lvenditaSaverDocTesAppena As docTes = lDocBuilder.Save(lTmpDocs, CType(8, DocumentBuilder.PaymentType), aListaPagamenti, "", _customer, lGuidVuoto, GetCashDesk(), String.Empty, Nothing, True, False, Guid.Empty)
@@ -250,7 +250,7 @@ Partial Public Class ctlEmissioneDocumento
 
         If _vouchers.Count > 0 Then
             For Each lBuono As buoni In _vouchers
-                Dim lBuonoDb As buoni = GetSession().GetObjectByKey(Of buoni)(lBuono.gid)
+                Dim lBuonoDb As buoni = GetMainSession().GetObjectByKey(Of buoni)(lBuono.gid)
                 If lBuonoDb IsNot Nothing Then
                     lBuonoDb.dataUtilizzo = Date.Now
                     lBuonoDb.Save()
@@ -312,7 +312,7 @@ Partial Public Class ctlEmissioneDocumento
 
     Private Sub RedeemGiftCard(ByVal aidGiftCard As Guid, ByVal aImporto As Decimal)
         Dim lGiftCardMov As giftCardsMovimento
-        Dim lGiftCard As giftCard = GetSession().GetObjectByKey(Of giftCard)(aidGiftCard)
+        Dim lGiftCard As giftCard = GetMainSession().GetObjectByKey(Of giftCard)(aidGiftCard)
 
         If lGiftCard Is Nothing Then
             Dim lFhe As New ErrorReporter("GiftCard non trovata! Rivolgersi al supporto tecnico Cod.000005", Nothing, "Grave Problema")
@@ -323,7 +323,7 @@ Partial Public Class ctlEmissioneDocumento
         End If
 
 
-        lGiftCardMov = New giftCardsMovimento(GetSession())
+        lGiftCardMov = New giftCardsMovimento(GetMainSession())
         lGiftCardMov.gid = Guid.NewGuid
         lGiftCardMov.dataCreazione = Date.Now
         lGiftCardMov.dataUltimaModifica = Date.Now
@@ -341,7 +341,7 @@ Partial Public Class ctlEmissioneDocumento
     ''' </summary>
     Private Sub UpdateClientServices()
         For Each lIdServizio As Integer In _pendingIds
-            Dim lServizio As clienteServizi = GetSession().GetObjectByKey(Of clienteServizi)(lIdServizio)
+            Dim lServizio As clienteServizi = GetMainSession().GetObjectByKey(Of clienteServizi)(lIdServizio)
             If lServizio IsNot Nothing Then
                 lServizio.dataFruizione = Date.Now
                 lServizio.Save()
@@ -358,7 +358,7 @@ Partial Public Class ctlEmissioneDocumento
                     ' One service is created per whole unit of qta. For example, qta 3 runs 0..2
                     ' and gives 3 services, qta 2.5 runs 0..1 and gives 2, and qta 0 gives none.
                     For lIndice As Decimal = 0D To lCollegato.qta - 1D
-                        Dim lServizioNuovo As New clienteServizi(GetSession())
+                        Dim lServizioNuovo As New clienteServizi(GetMainSession())
                         lServizioNuovo.articolo = lCollegato.collegato
                         lServizioNuovo.cliente = _customer
                         lServizioNuovo.dataFruizione = lDataVuota
@@ -386,10 +386,10 @@ Partial Public Class ctlEmissioneDocumento
     ''' </summary>
     Friend Sub EditDefaultArticle()
         Dim lArticolo As articolo = Nothing
-        Dim lArticoli As New XPCollection(Of articolo)(GetSession(), CriteriaOperator.Parse(ResourceStringResolver.GetString(358650635), AppPaths.GetVersionLabel()))
+        Dim lArticoli As New XPCollection(Of articolo)(GetMainSession(), CriteriaOperator.Parse(ResourceStringResolver.GetString(358650635), AppPaths.GetVersionLabel()))
         If lArticoli.Count = 0 Then
             Try
-                Startup.SeedArticles(GetSession())
+                Startup.SeedArticles(GetMainSession())
             Catch ex As Exception
             End Try
             XtraMessageBox.Show(ResourceStringResolver.GetString(358743618), ResourceStringResolver.GetString(358743465), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -399,7 +399,7 @@ Partial Public Class ctlEmissioneDocumento
         lArticolo.descrizione = String.Empty
         lArticolo.listinoVendita = 0
         lArticolo.listinoVenditaIvato = 0
-        Using lFrmArticolo As New ArticleEditDialog(lArticolo, GetSession())
+        Using lFrmArticolo As New ArticleEditDialog(lArticolo, GetMainSession())
             If lFrmArticolo.ShowDialog(Me.ParentForm) = DialogResult.OK Then
                 ' Any other selection adds a message line holding the memo text instead of an
                 ' article.

@@ -94,7 +94,7 @@ Partial Public Class ctlEmissioneDocumento
             If form.ShowDialog(ParentForm) = DialogResult.OK Then
                 ' When no customer with the selected gid exists in the customer session, the
                 ' lookup falls back to a search by the selected code.
-                Me._customer = GetCustomerSession().FindObject(Of cliente)(CriteriaOperator.Parse("[gid] = ?", form.GetSelectedGuid()))
+                Me._customer = GetMainSession().FindObject(Of cliente)(CriteriaOperator.Parse("[gid] = ?", form.GetSelectedGuid()))
                 If (Me._customer IsNot Nothing) Then
                     _clientLoaded = True
                     RefreshClientInfo()

@@ -55,7 +55,7 @@ Partial Public Class ctlEmissioneDocumento
     Public Sub onActivate() Implements IActivatable.onActivate
         ' Dropping the identity map makes the reloads fetch current rows rather than objects this
         ' session has already cached.
-        GetSession().DropIdentityMap()
+        GetMainSession().DropIdentityMap()
         GetSecondaryCollection().Reload()
         GetSecondaryView().Reload()
         GetArticleCollection().Reload()
@@ -91,11 +91,11 @@ Partial Public Class ctlEmissioneDocumento
         ' Exactly one hit in the in-memory search list is loaded by key. Zero or several hits fall
         ' through to the database criteria below.
         If _clientCollection.Count = 1 Then
-            _customer = GetSession().GetObjectByKey(Of cliente)(_clientCollection(0).id)
+            _customer = GetMainSession().GetObjectByKey(Of cliente)(_clientCollection(0).id)
         Else
-            _customer = GetSession().FindObject(Of cliente)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358751563), GetSearchEdit().Text))
+            _customer = GetMainSession().FindObject(Of cliente)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358751563), GetSearchEdit().Text))
             If _customer Is Nothing Then
-                _customer = GetSession().FindObject(Of cliente)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358751419), GetSearchEdit().Text))
+                _customer = GetMainSession().FindObject(Of cliente)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358751419), GetSearchEdit().Text))
                 ' This collection decides the customer: no match clears it, one match is taken,
                 ' and several are handed to SelectCustomer.
                 Using cc As New XPCollection(_components)
@@ -103,7 +103,7 @@ Partial Public Class ctlEmissioneDocumento
                     ' collection is initialised with both in place before Criteria is applied.
                     CType(cc, System.ComponentModel.ISupportInitialize).BeginInit()
                     cc.ObjectType = GetType(cliente)
-                    cc.Session = GetSession()
+                    cc.Session = GetMainSession()
                     CType(cc, System.ComponentModel.ISupportInitialize).EndInit()
                     cc.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358751419), GetSearchEdit().Text)
                     cc.LoadingEnabled = True
@@ -147,27 +147,27 @@ Partial Public Class ctlEmissioneDocumento
     ''' restored and True is returned.
     ''' </summary>
     Private Function SaveNewClient() As Boolean
-        Dim c As New cliente(GetSession())
+        Dim c As New cliente(GetMainSession())
         Using f As New CustomerForm(c, New ToolbarForm.RecordCheckHandler(AddressOf SaveClientRecord))
             If f.ShowDialog(Me.ParentForm) = DialogResult.OK Then
                 Try
                     c.Save()
                     ' The new customer is added to the search list under idCliente, and below
                     ' under tessera when it has one, so both find it without reloading the list.
-                    _clientCollection.Add(New testClass(GetSession(), c.gid, c.idCliente))
+                    _clientCollection.Add(New testClass(GetMainSession(), c.gid, c.idCliente))
                     'colleziona che si debba assegnare punti fedelta
                     'per ogni fidpunto...
                     If Not f.GetPendingMovements() Is Nothing AndAlso f.GetPendingMovements().Count > 0 Then
                         ' Each pending movement becomes one fidelityPunto row for this customer.
                         ' The movement type is linked only when its token id is not Guid.Empty.
                         For Each i In f.GetPendingMovements()
-                            Dim fp As New fidelityPunto(GetSession())
+                            Dim fp As New fidelityPunto(GetMainSession())
                             fp.gid = System.Guid.NewGuid()
                             fp.dataCreazione = i.GetIssuedAt()
                             fp.dataUltimaModifica = Date.Now
                             fp.punti = i.GetSequence()
                             If i.GetTokenId() <> System.Guid.Empty Then
-                                Dim tm = GetSession().GetObjectByKey(Of fidelityTipiMovimento)(i.GetTokenId())
+                                Dim tm = GetMainSession().GetObjectByKey(Of fidelityTipiMovimento)(i.GetTokenId())
                                 fp.tipoMovimento = tm
                             End If
                             fp.cliente = c
@@ -176,7 +176,7 @@ Partial Public Class ctlEmissioneDocumento
                         Next i
                     End If
                     If Not String.IsNullOrWhiteSpace(c.tessera) Then
-                        _clientCollection.Add(New testClass(GetSession(), c.gid, c.tessera))
+                        _clientCollection.Add(New testClass(GetMainSession(), c.gid, c.tessera))
                     End If
                     ' The text is set before _clientLoaded, so the validation that follows skips
                     ' the lookup instead of searching again.
@@ -207,7 +207,7 @@ Partial Public Class ctlEmissioneDocumento
     End Function
     Private Sub RefreshClientInfo()
         GetDocumentLabel().Text = ResourceStringResolver.GetString(358647789)
-        If _customerServices Is Nothing Then _customerServices = New DevExpress.Xpo.XPCollection(Of clienteServizi)(GetSession())
+        If _customerServices Is Nothing Then _customerServices = New DevExpress.Xpo.XPCollection(Of clienteServizi)(GetMainSession())
         ' ParentForm must be a DocumentIssueForm; with any other host, or none, this line throws.
         CType(Me.ParentForm, DocumentIssueForm).CloseAlert()
         If Not _customer Is Nothing Then
@@ -298,7 +298,7 @@ Partial Public Class ctlEmissioneDocumento
     Private Sub ClearClient()
         ' Loads the default customer by key. If it is missing, RefreshClientInfo gets Nothing and
         ' clears the fields.
-        _customer = GetSession().GetObjectByKey(Of cliente)(AppHelpers.DefaultGuid())
+        _customer = GetMainSession().GetObjectByKey(Of cliente)(AppHelpers.DefaultGuid())
         RefreshClientInfo()
         GetSearchEdit().SelectAll()
         ' UpdateReceiptMode runs again here because RefreshClientInfo calls it only when a
@@ -315,7 +315,7 @@ Partial Public Class ctlEmissioneDocumento
         Dim objID As SequenceCounter = Nothing
         bool = False
         If _unitOfWork Is Nothing Then
-            _unitOfWork = GetSession().BeginNestedUnitOfWork
+            _unitOfWork = GetMainSession().BeginNestedUnitOfWork
         End If
         Try
             If t.gid = Guid.Empty Then
@@ -379,7 +379,7 @@ Partial Public Class ctlEmissioneDocumento
                     ' After the editor closes with OK, the debt is recomputed and the object is
                     ' reloaded from the session before the screen reads it.
                     _customer.calcolaSospeso(True)
-                    GetSession().Reload(_customer)
+                    GetMainSession().Reload(_customer)
                     RefreshClientInfo()
 
                 End If

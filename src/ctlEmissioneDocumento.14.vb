@@ -405,7 +405,7 @@ Partial Public Class ctlEmissioneDocumento
     End Sub
     Friend Sub LoadClient(cid As Guid)
         ' An unknown id leaves the previous customer and _clientLoaded unchanged.
-        Dim found As cliente = GetSession().GetObjectByKey(Of cliente)(cid)
+        Dim found As cliente = GetMainSession().GetObjectByKey(Of cliente)(cid)
         If found Is Nothing Then Exit Sub
         _customer = found
         _clientLoaded = True
@@ -426,7 +426,7 @@ Partial Public Class ctlEmissioneDocumento
                     ' contract is printed and the session is passed on to SetDataSession.
                     If frm.ShowDialog = DialogResult.OK Then
                         If Not (frm.GetSelectedDocument() Is Nothing) Then
-                            Dim vari As Session = GetSession()
+                            Dim vari As Session = GetMainSession()
                             ContractService.PrintContract(vari, CType(frm.GetSelectedDocument(), BASE_ALL).gid, String.Empty, False)
                             SetDataSession(vari)
                             Return True
@@ -492,7 +492,7 @@ Partial Public Class ctlEmissioneDocumento
         Dim frm As New ArticleQuantityDialog()
         Try
             If frm.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.OK Then
-                Dim art As articolo = GetSession().GetObjectByKey(Of articolo)(frm.GetSelectedId())
+                Dim art As articolo = GetMainSession().GetObjectByKey(Of articolo)(frm.GetSelectedId())
                 If art Is Nothing Then
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358648053), ResourceStringResolver.GetString(358728518) _
                                                                 , MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -511,15 +511,15 @@ Partial Public Class ctlEmissioneDocumento
                     Exit Sub
                 End If
                 ' Reloaded before each movement so that each one works on current stock.
-                GetSession().Reload(art)
+                GetMainSession().Reload(art)
                 ArticleStock.RemoveStockMovement(art, CDec(frm.GetQuantity()), ResourceStringResolver.GetString(358745169))
-                GetSession().Reload(art.articoloSingolo)
+                GetMainSession().Reload(art.articoloSingolo)
                 ' Singles added equal pzPerConfezione times packs removed. For example, 3 packs of
                 ' 12 give 36 singles.
                 ArticleStock.ApplyStockMovement(art.articoloSingolo, Decimal.Multiply(art.pzPerConfezione, CDec(frm.GetQuantity())), True, ResourceStringResolver.GetString(358744980))
                 ' Reloaded again so the screen shows the stock after both movements.
-                GetSession().Reload(art)
-                GetSession().Reload(art.articoloSingolo)
+                GetMainSession().Reload(art)
+                GetMainSession().Reload(art.articoloSingolo)
             End If
         Finally
             frm.Dispose()
@@ -527,7 +527,7 @@ Partial Public Class ctlEmissioneDocumento
     End Sub
     Private Sub SelectStaff(staffId As Guid)
         GetFlyoutPanel().HideBeakForm()
-        Dim staf As staff = GetSession().GetObjectByKey(Of staff)(staffId)
+        Dim staf As staff = GetMainSession().GetObjectByKey(Of staff)(staffId)
         SetAssignee(staf)
         FocusInputControl()
     End Sub

@@ -21,7 +21,7 @@ Partial Public Class ctlEmissioneDocumento
             If Not appointment.cliente Is Nothing Then
                 ' The customer is fetched again by gid through this control's XPO session rather
                 ' than reused from the appointment; the lookup can return Nothing.
-                _customer = GetSession().FindObject(Of CALTEVEX.COM.dati.cliente)(DevExpress.Data.Filtering.CriteriaOperator.Parse(ResourceStringResolver.GetString(358661595), New Object() {appointment.cliente.gid}))
+                _customer = GetMainSession().FindObject(Of CALTEVEX.COM.dati.cliente)(DevExpress.Data.Filtering.CriteriaOperator.Parse(ResourceStringResolver.GetString(358661595), New Object() {appointment.cliente.gid}))
                 RefreshClientInfo()
             Else
                 ClearClient()

@@ -188,25 +188,9 @@ Partial Public Class ctlEmissioneDocumento
     End Function
 
 #Region "Accessors"
-    Friend Function GetSession() As DevExpress.Xpo.Session
-        Return _session
-    End Function
     Friend Function GetMainSession() As DevExpress.Xpo.Session
         Return _session
     End Function
-    Friend Function GetCustomerSession() As DevExpress.Xpo.Session
-        Return _session
-    End Function
-    Private ReadOnly Property MainSession As DevExpress.Xpo.Session
-        Get
-            Return _session
-        End Get
-    End Property
-    Private ReadOnly Property dataLayer As DevExpress.Xpo.Session
-        Get
-            Return _session
-        End Get
-    End Property
     Friend Function GetDataSession() As DevExpress.Xpo.Session
         Return dataSession
     End Function

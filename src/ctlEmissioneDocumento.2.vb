@@ -137,8 +137,8 @@ Partial Public Class ctlEmissioneDocumento
         End If
 
         CountArticles()
-        _resultItems = New XPCollection(Of testClass)(dataLayer, False)
-        _clientCollection = New XPCollection(Of testClass)(dataLayer, False)
+        _resultItems = New XPCollection(Of testClass)(GetMainSession(), False)
+        _clientCollection = New XPCollection(Of testClass)(GetMainSession(), False)
         LoadArticleCodes()
         LoadClientCodes()
         If _customer Is Nothing Then ClearClient()
@@ -149,18 +149,18 @@ Partial Public Class ctlEmissioneDocumento
         GetActiveCheck.Checked = False
 
 
-        _articlePromotions = New XPCollection(Of CALTEVEX.COM.dati.promozioneArticolo)(dataLayer)
+        _articlePromotions = New XPCollection(Of CALTEVEX.COM.dati.promozioneArticolo)(GetMainSession())
         ' Today is passed for both date parameters. The promotions load once, so the set stays the
         ' same if the screen is left open past midnight.
         _articlePromotions.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358740554), PromotionPrinter.PromotionType.BuyXGetY, Today, Today)
         _articlePromotions.Load()
 
-        _activePromotions = New XPCollection(Of CALTEVEX.COM.dati.promozioneArticolo)(dataLayer)
+        _activePromotions = New XPCollection(Of CALTEVEX.COM.dati.promozioneArticolo)(GetMainSession())
         ' Same promotion type as _alternatePromotions. Only the criteria string differs.
         _activePromotions.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358740450), PromotionPrinter.PromotionType.Sconto, Today, Today)
         _activePromotions.Load()
 
-        _alternatePromotions = New XPCollection(Of CALTEVEX.COM.dati.promozioneArticolo)(dataLayer)
+        _alternatePromotions = New XPCollection(Of CALTEVEX.COM.dati.promozioneArticolo)(GetMainSession())
         _alternatePromotions.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358740304), PromotionPrinter.PromotionType.Sconto, Today, Today)
         _alternatePromotions.Load()
 

@@ -20,10 +20,10 @@ Partial Public Class ctlEmissioneDocumento
         Startup.GetMainForm().ShowWaitForm()
         Startup.GetMainForm().SetWaitCaption(ResourceStringResolver.GetString(358740207))
 
-        Dim xpqCodici = GetSession().Query(Of CodiciABarre)()
+        Dim xpqCodici = GetMainSession().Query(Of CodiciABarre)()
 
         For Each i In From a In xpqCodici Where a.codiceABarre <> String.Empty Select a.idArticolo.gid, a.codiceABarre
-            _resultItems.Add(New testClass(GetSession(), i.gid, i.codiceABarre))
+            _resultItems.Add(New testClass(GetMainSession(), i.gid, i.codiceABarre))
             ' With limited loading on, the cap is checked after each add against the whole of
             ' _resultItems, so anything already in it counts too; the loop stops once it holds 201
             ' items.
@@ -43,7 +43,7 @@ Partial Public Class ctlEmissioneDocumento
         ' stopped at.
         GetMainTextEdit().MaskBox.AutoCompleteCustomSource.AddRange((From a In xpqCodici Where a.codiceABarre <> String.Empty Select a.codiceABarre).ToArray)
 
-        Dim xpqArticoli = GetSession().Query(Of articolo)()
+        Dim xpqArticoli = GetMainSession().Query(Of articolo)()
 
         GetMainTextEdit().MaskBox.AutoCompleteCustomSource.AddRange((From a In xpqArticoli Where a.idArticolo <> String.Empty Select a.idArticolo).ToArray)
 
@@ -52,7 +52,7 @@ Partial Public Class ctlEmissioneDocumento
         Dim count As Integer = 0
 
         For Each i In From a In xpqArticoli Where a.idArticolo <> String.Empty Select a.gid, a.idArticolo
-            _resultItems.Add(New testClass(GetSession(), i.gid, i.idArticolo))
+            _resultItems.Add(New testClass(GetMainSession(), i.gid, i.idArticolo))
             If _autoPrint Then
                 count += 1
                 If count > 100 Then
@@ -64,12 +64,12 @@ Partial Public Class ctlEmissioneDocumento
         ' Any failure while reading lots only shows a message; client codes still load afterwards.
         Try
 
-            Dim xpqLotti = GetSession().Query(Of lotto)()
+            Dim xpqLotti = GetMainSession().Query(Of lotto)()
 
             Dim lotti = From a In xpqLotti Where a.idLotto <> String.Empty Select a.idArticolo.gid, a.idLotto
 
             For Each i In lotti
-                _resultItems.Add(New testClass(GetSession(), i.gid, i.idLotto))
+                _resultItems.Add(New testClass(GetMainSession(), i.gid, i.idLotto))
             Next
 
             ' Enumerating lotti again runs the query a second time.
@@ -94,12 +94,12 @@ Partial Public Class ctlEmissioneDocumento
         GetSearchEdit().MaskBox.AutoCompleteSource = AutoCompleteSource.CustomSource
         GetSearchEdit().MaskBox.AutoCompleteMode = AutoCompleteMode.SuggestAppend
 
-        Using xpcClienti As New XPCollection(Of cliente)(GetSession())
+        Using xpcClienti As New XPCollection(Of cliente)(GetMainSession())
 
             Dim result = From w In xpcClienti Where Not String.IsNullOrEmpty(w.tessera) Select First = w.tessera, Second = w.gid
 
             For Each w In result
-                _clientCollection.Add(New testClass(GetSession(), w.Second, CStr(w.First)))
+                _clientCollection.Add(New testClass(GetMainSession(), w.Second, CStr(w.First)))
             Next
 
             GetSearchEdit().MaskBox.AutoCompleteCustomSource.AddRange((From w In result Select Convert.ToString(w.First)).ToArray)
@@ -107,14 +107,14 @@ Partial Public Class ctlEmissioneDocumento
             Dim result_in = From w In xpcClienti Where String.IsNullOrEmpty(w.tessera) Select w
 
             For Each it In result_in
-                _clientCollection.Add(New testClass(GetSession(), it.gid, it.tessera))
+                _clientCollection.Add(New testClass(GetMainSession(), it.gid, it.tessera))
             Next
 
             GetSearchEdit().MaskBox.AutoCompleteCustomSource.AddRange((From w In result_in Select w.tessera).ToArray)
 
         End Using
 
-        Dim xpq_clienti = GetSession().Query(Of cliente)()
+        Dim xpq_clienti = GetMainSession().Query(Of cliente)()
 
     End Sub
 

@@ -100,7 +100,7 @@ Partial Public Class ctlEmissioneDocumento
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function FindPromotionByKey(ByVal idArt As Guid) As promozione
-        Return FindPromotion(GetSession().GetObjectByKey(Of articolo)(idArt))
+        Return FindPromotion(GetMainSession().GetObjectByKey(Of articolo)(idArt))
     End Function
 
     Private Function ComputeDiscount(ByVal art As articolo, ByVal qta As Decimal) As LineAmount

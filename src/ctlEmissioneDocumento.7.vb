@@ -30,7 +30,7 @@ Partial Public Class ctlEmissioneDocumento
                 Dim scontoPercPromo As Decimal
                 ' A failure on one line skips that line, and the loop goes on with the rest.
                 Try
-                    Dim theArticolo As articolo = GetSession().GetObjectByKey(Of articolo)(promoArticolo.gidArticolo)
+                    Dim theArticolo As articolo = GetMainSession().GetObjectByKey(Of articolo)(promoArticolo.gidArticolo)
 
                     If theArticolo IsNot Nothing Then
                         Dim prezzoPromo = ComputeDiscount(theArticolo, 0)
@@ -69,7 +69,7 @@ Partial Public Class ctlEmissioneDocumento
         End If
         Dim punti As LoyaltyPoints
         If _autoPrint Then
-            Using x_punti As New XPCollection(Of fidelityPunto)(GetSession())
+            Using x_punti As New XPCollection(Of fidelityPunto)(GetMainSession())
                 If x_punti.Count > 10 Then
                     XtraMessageBox.Show(ResourceStringResolver.GetString(358709100), ResourceStringResolver.GetString(358637498), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Return Nothing
@@ -111,7 +111,7 @@ Partial Public Class ctlEmissioneDocumento
                 Dim lotti As IEnumerable(Of lotto)
                 Dim msgEntry As DocumentEntry
                 If frm.GetRedeemMode() = FidelityRedeemDialog.RedeemMode.Prize Then
-                    premio = GetSession().GetObjectByKey(Of fidelityPremio)(frm.GetPrizeId())
+                    premio = GetMainSession().GetObjectByKey(Of fidelityPremio)(frm.GetPrizeId())
                     If premio IsNot Nothing Then
                         theLotto = Nothing
                         If Not DateFormatter.IsEmpty(premio.articolo) AndAlso premio.articolo.scade Then
@@ -119,7 +119,7 @@ Partial Public Class ctlEmissioneDocumento
                             ' Exactly one lot with stock is taken directly. With none or several,
                             ' the picker is shown.
                             If lotti.Count() = 1 Then
-                                theLotto = GetSession().GetObjectByKey(Of lotto)(lotti.ElementAtOrDefault(0).gid)
+                                theLotto = GetMainSession().GetObjectByKey(Of lotto)(lotti.ElementAtOrDefault(0).gid)
                             Else
                                 Using frmLotto As New ArticleLotPicker(ResourceStringResolver.GetString(358742073))
                                     frmLotto.SetArticle(premio.articolo)
@@ -130,7 +130,7 @@ Partial Public Class ctlEmissioneDocumento
                                             XtraMessageBox.Show(ResourceStringResolver.GetString(358742056), ResourceStringResolver.GetString(358737913), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                             Return
                                         End If
-                                        theLotto = GetSession().GetObjectByKey(Of lotto)(frmLotto.GetSelectedLot().gid)
+                                        theLotto = GetMainSession().GetObjectByKey(Of lotto)(frmLotto.GetSelectedLot().gid)
                                     End If
                                 End Using
                             End If

@@ -20,12 +20,12 @@ Partial Public Class ctlEmissioneDocumento
         rigo.idArticolo = ResourceStringResolver.GetString(358641156)
         ' If the special article is missing, articles are seeded, seeding errors are ignored, and
         ' Nothing is returned. Callers must handle Nothing.
-        Dim x As articolo = MainSession.FindObject(Of articolo)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358650635), ResourceStringResolver.GetString(358641156)))
+        Dim x As articolo = GetMainSession().FindObject(Of articolo)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358650635), ResourceStringResolver.GetString(358641156)))
         If x IsNot Nothing Then
             rigo.gidArticolo = x.gid
         Else
             Try
-                Startup.SeedArticles(MainSession)
+                Startup.SeedArticles(GetMainSession())
             Catch : End Try
             XtraMessageBox.Show(ResourceStringResolver.GetString(358743618), ResourceStringResolver.GetString(358743465), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return Nothing
@@ -72,12 +72,12 @@ Partial Public Class ctlEmissioneDocumento
         rigo.idArticolo = ResourceStringResolver.GetString(358637885)
         ' This is the same missing-article handling as for loyalty prizes. Nothing is returned and
         ' no row is saved.
-        Dim x As articolo = MainSession.FindObject(Of articolo)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358650635), ResourceStringResolver.GetString(358637885)))
+        Dim x As articolo = GetMainSession().FindObject(Of articolo)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358650635), ResourceStringResolver.GetString(358637885)))
         If x IsNot Nothing Then
             rigo.gidArticolo = x.gid
         Else
             Try
-                Startup.SeedArticles(MainSession)
+                Startup.SeedArticles(GetMainSession())
             Catch : End Try
             XtraMessageBox.Show(ResourceStringResolver.GetString(358743618), ResourceStringResolver.GetString(358743465), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return Nothing
@@ -237,13 +237,13 @@ Partial Public Class ctlEmissioneDocumento
             For Each k As Guid In _cache.Keys
                 If _cache.Item(k).IsActive() Then
                     If k = rigo.gidPromo Then
-                        Dim art1 As articolo = MainSession.GetObjectByKey(Of articolo)(rigo.gidArticolo)
+                        Dim art1 As articolo = GetMainSession().GetObjectByKey(Of articolo)(rigo.gidArticolo)
                         _cache.Item(k).GetDocuments().Remove(rigo)
                         If art1 IsNot Nothing Then UpdatePromoRow(art1, Nothing)
                     End If
                 Else
                     'cerco l'articolo nel dizionario
-                    Dim art2 As articolo = MainSession.GetObjectByKey(Of articolo)(k)
+                    Dim art2 As articolo = GetMainSession().GetObjectByKey(Of articolo)(k)
                     If art2 IsNot Nothing Then
                         If art2.idArticolo = rigo.idArticolo Then
                             _cache.Item(k).GetDocuments().Remove(rigo)

@@ -110,7 +110,7 @@ Public Class SalesTests
 
     ' Adds the article with the code as the till's code lookup does once it has found it (the lookup's criteria are hidden).
     Private Shared Sub AddLine(till As ctlEmissioneDocumento, code As String)
-        Dim art = New XPCollection(Of articolo)(till.GetSession()).Single(Function(a) a.idArticolo = code)
+        Dim art = New XPCollection(Of articolo)(till.GetMainSession()).Single(Function(a) a.idArticolo = code)
         GetType(ctlEmissioneDocumento).GetMethod("ResolveLot", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(till, New Object() {art, New PriceTagCodeParser(code)})
     End Sub
 
@@ -277,7 +277,7 @@ Public Class SalesTests
                 promo.articoli.Add(New promozioneArticolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = free, .sconto = 20D})
                 uow.CommitChanges()
             End Using
-            GetType(ctlEmissioneDocumento).GetField("_activePromotions", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(till, New XPCollection(Of promozioneArticolo)(till.GetSession()))
+            GetType(ctlEmissioneDocumento).GetField("_activePromotions", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(till, New XPCollection(Of promozioneArticolo)(till.GetMainSession()))
             AddLine(till, "A1")
             AddLine(till, "A2")
             AddLine(till, "FREE")
@@ -335,7 +335,7 @@ Public Class SalesTests
     <Fact>
     Public Sub InvoiceFromTheTillIsIssuedWithTheSaleRows()
         WithTill(Sub(till, dir)
-            till.LoadClient(New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105).gid)
+            till.LoadClient(New XPCollection(Of cliente)(till.GetMainSession()).Single(Function(c) c.idCliente = 105).gid)
             AddLine(till, "A1")
             AddLine(till, "A2")
             IssueFromWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, AddressOf PickInvoiceType)
@@ -353,7 +353,7 @@ Public Class SalesTests
     <Fact>
     Public Sub DemoEditionRefusesAnInvoiceFromTheTill()
         WithTill(Sub(till, dir)
-            till.LoadClient(New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105).gid)
+            till.LoadClient(New XPCollection(Of cliente)(till.GetMainSession()).Single(Function(c) c.idCliente = 105).gid)
             AddLine(till, "A1")
             Dim refused = DialogsDuring(Sub() till._printButton.PerformClick())
             Assert.Contains(ResourceStringResolver.GetString(358680245), Assert.Single(refused))
@@ -370,7 +370,7 @@ Public Class SalesTests
     <Fact>
     Public Sub QuoteFromTheTillBehindItsGateKeepsTheSaleRows()
         WithTill(Sub(till, dir)
-            Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
+            Dim customer = New XPCollection(Of cliente)(till.GetMainSession()).Single(Function(c) c.idCliente = 105)
             till.LoadClient(customer.gid)
             AddLine(till, "A1")
             AddLine(till, "A2")
@@ -396,7 +396,7 @@ Public Class SalesTests
     <Fact>
     Public Sub DeliveryNoteFromTheTillBehindItsGateKeepsTheSaleRows()
         WithTill(Sub(till, dir)
-            till.LoadClient(New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105).gid)
+            till.LoadClient(New XPCollection(Of cliente)(till.GetMainSession()).Single(Function(c) c.idCliente = 105).gid)
             AddLine(till, "A1")
             AddLine(till, "A3")
             IssueFromWindow(till, DocumentBuilder.eTipoDocumento.DeliveryNote)
@@ -423,7 +423,7 @@ Public Class SalesTests
 
     ' Opens that window and runs act in it, answering the messages; gives how the window closed.
     Private Shared Function InDocumentWindow(till As ctlEmissioneDocumento, kind As DocumentBuilder.eTipoDocumento, act As Action(Of DataEntryForm3)) As DialogResult
-        Dim customer = New XPCollection(Of cliente)(till.GetSession()).Single(Function(c) c.idCliente = 105)
+        Dim customer = New XPCollection(Of cliente)(till.GetMainSession()).Single(Function(c) c.idCliente = 105)
         Using answers = AnswerMessages(), window As New DataEntryForm3(customer, till.GetSecondarySession(), New List(Of DocumentEntry), 0, till.GetAssigneeId(), kind, Guid.Empty)
             OnDialog(Of DataEntryForm3)(act)
             Return window.ShowDialog(till.ParentForm)
@@ -486,7 +486,7 @@ Public Class SalesTests
                     DirectCast(AllControls(cfg).Single(Function(c) c.Name = "CreateInvoiceSeries"), DevExpress.XtraEditors.SimpleButton).PerformClick()
                 Next
             End Using
-            Dim series = New XPCollection(Of fattureSerie)(till.GetSession()).ToDictionary(Function(s) s.serie, Function(s) s.gid)
+            Dim series = New XPCollection(Of fattureSerie)(till.GetMainSession()).ToDictionary(Function(s) s.serie, Function(s) s.gid)
             AddLine(till, "A1")
             Dim issue = Function(name As String) IssueFromWindow(till, DocumentBuilder.eTipoDocumento.FATTURA, Sub(f)
                                                                                                                    f.GetCategoryLookUp().EditValue = series(name)
