@@ -154,7 +154,7 @@ Partial Public Class ctlEmissioneDocumento
     Private Function ValidateDocument() As Boolean
         ' Checks run in order: rows, then customer, then customer id. The first failure shows its
         ' message and stops.
-        If GetTmpDocs().Count = 0 Then
+        If GetTempDocuments().Count = 0 Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358738105),
                                 ResourceStringResolver.GetString(358738072),
                                 MessageBoxButtons.OK,
@@ -291,7 +291,7 @@ Partial Public Class ctlEmissioneDocumento
 
         Dim contatore As Integer = 0
 
-        For Each r As tmp.tmpDoc In GetTmpDocs()
+        For Each r As tmp.tmpDoc In GetTempDocuments()
 
             Dim m As Double = 100.0
             ' Lines with a discount above 100 or below -100 are counted. A value of exactly 100 or
@@ -540,7 +540,7 @@ Partial Public Class ctlEmissioneDocumento
 #End Region
 
     Friend Function HasRows() As Boolean
-        Return GetTmpDocs().Count > 0
+        Return GetTempDocuments().Count > 0
     End Function
 
     ''' <summary>
@@ -548,7 +548,7 @@ Partial Public Class ctlEmissioneDocumento
     ''' in the second case is sent either way.
     ''' </summary>
     Friend Function ReportInvalidRows(ByVal silent As Boolean) As Boolean
-        If GetTmpDocs().Count = 0 Then
+        If GetTempDocuments().Count = 0 Then
             If Not silent Then
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358748849), ResourceStringResolver.GetString(358748820), MessageBoxButtons.OK, MessageBoxIcon.Hand)
             End If
@@ -557,13 +557,13 @@ Partial Public Class ctlEmissioneDocumento
 
         ' Rows exist, but none passes ShouldRegister. The report lists every row with skipReg,
         ' article, quantity and total.
-        If GetTmpDocs().AsEnumerable().Count(AddressOf ShouldRegister) = 0 Then
+        If GetTempDocuments().AsEnumerable().Count(AddressOf ShouldRegister) = 0 Then
             If Not silent Then
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358748808), ResourceStringResolver.GetString(358748875), MessageBoxButtons.OK, MessageBoxIcon.Hand)
             End If
             Dim lm As New ErrorReporter(ResourceStringResolver.GetString(358748875), Nothing, ResourceStringResolver.GetString(358748709))
             Dim sb As New StringBuilder()
-            For Each riga As tmp.tmpDoc In GetTmpDocs()
+            For Each riga As tmp.tmpDoc In GetTempDocuments()
                 sb.AppendLine(String.Format(ResourceStringResolver.GetString(358748779), riga.skipReg, riga.idArticolo, riga.qta, riga.totRigoIvato))
             Next
             lm.SetDetails(sb.ToString())

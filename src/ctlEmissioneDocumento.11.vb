@@ -133,12 +133,12 @@ Partial Public Class ctlEmissioneDocumento
         Try
             For Each lrig As docRig In lvenditaTesAppena.docRigs
                 If Not lrig.idArticolo Is Nothing Then
-                    GetParentArticles().Session.Reload(lrig.idArticolo)
+                    GetArticleCollection().Session.Reload(lrig.idArticolo)
                 End If
             Next
         Catch ex As Exception
         End Try
-        GetParentArticles().Reload()
+        GetArticleCollection().Reload()
 
         ' A locked sale settles its debit and gift cards and shows the receipt. The cash balance
         ' dialog is not shown.

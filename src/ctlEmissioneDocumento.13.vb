@@ -235,7 +235,7 @@ Partial Public Class ctlEmissioneDocumento
                 ' Rows are recalculated only when there are price rows, a previous type is known,
                 ' and the new type differs. The first customer after a clear records its type
                 ' without recalculating.
-                If GetPriceListRows().Count <> 0 AndAlso _clientTypeId <> Guid.Empty AndAlso _clientTypeId <> _customer.idTipoCliente.gid Then
+                If GetTempDocuments().Count <> 0 AndAlso _clientTypeId <> Guid.Empty AndAlso _clientTypeId <> _customer.idTipoCliente.gid Then
                     RecalculateDocumentRows()
                 End If
                 _clientTypeId = _customer.idTipoCliente.gid

@@ -121,11 +121,11 @@ Partial Public Class ctlEmissioneDocumento
         If Decimal.TryParse(GetSecondTextBox().Text, System.Globalization.NumberStyles.Currency, System.Threading.Thread.CurrentThread.CurrentCulture, sc) Then
             Dim sc2 As Decimal = Decimal.Subtract(_discountTotal, sc)
             If sc2 > 0 Then
-                Dim frm As New DiscountDialog(sc2, GetDocumentRows())
+                Dim frm As New DiscountDialog(sc2, GetTempDocuments())
                 Try
                     If frm.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.OK Then
                         Dim rimasti As Integer = 0
-                        Dim cnt As Integer = GetDocumentRows().Count
+                        Dim cnt As Integer = GetTempDocuments().Count
                         Dim residuoTot As Decimal = 0
                         Dim residuoRigo As Decimal = 0
                         Dim sottoSoglia As Integer = 0
@@ -133,7 +133,7 @@ Partial Public Class ctlEmissioneDocumento
                         Dim extraScontoRigo As Decimal = 0
                         ' rimasti counts units, not rows. A row with qty 3 takes three shares.
                         For idx As Integer = 0 To cnt - 1
-                            Dim rig As tmpDoc = GetDocumentRows()(idx)
+                            Dim rig As tmpDoc = GetTempDocuments()(idx)
                             If Not frm.GetSelectedArticles().Contains(rig.Oid) Then Continue For
                             rimasti += rig.qta
                         Next
@@ -154,7 +154,7 @@ Partial Public Class ctlEmissioneDocumento
                         ' (share minus price) times qty goes into residuoTot, and those units are
                         ' counted in sottoSoglia.
                         For idx As Integer = 0 To cnt - 1
-                            Dim rig As tmpDoc = GetDocumentRows()(idx)
+                            Dim rig As tmpDoc = GetTempDocuments()(idx)
                             If Not frm.GetSelectedArticles().Contains(rig.Oid) Then Continue For
                             If rig.listinoIvato >= entroTot Then Continue For
                             residuoTot = Decimal.Add(residuoTot, Decimal.Multiply(Decimal.Subtract(entroTot, rig.listinoIvato), rig.qta))
@@ -178,7 +178,7 @@ Partial Public Class ctlEmissioneDocumento
                         End If
                         Dim tot As Decimal = 0
                         For idx As Integer = 0 To cnt - 1
-                            Dim rig As tmpDoc = GetDocumentRows()(idx)
+                            Dim rig As tmpDoc = GetTempDocuments()(idx)
                             If Not frm.GetSelectedArticles().Contains(rig.Oid) Then Continue For
                             ' A failure on one row is reported and the loop moves on, so rows
                             ' already saved keep their new prices.
@@ -269,7 +269,7 @@ Partial Public Class ctlEmissioneDocumento
                 ' into the debugger only in debug mode.
                 GetMainGrid().BeginUpdate()
                 Try
-                    GetDocumentRows().Reload()
+                    GetTempDocuments().Reload()
                 Catch
                     If AppPaths.IsDebugMode() Then
                         Diagnostics.Debugger.Break()
@@ -420,7 +420,7 @@ Partial Public Class ctlEmissioneDocumento
                 DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358745818), ResourceStringResolver.GetString(358745704), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return False
             Else
-                Using frm As New ClientDialog(GetDocumentRows(), _customer)
+                Using frm As New ClientDialog(GetTempDocuments(), _customer)
                     frm.SetDocumentDate(_documentDate)
                     ' Returns True only when the dialog is confirmed with a document chosen. The
                     ' contract is printed and the session is passed on to SetDataSession.
@@ -469,13 +469,13 @@ Partial Public Class ctlEmissioneDocumento
                 Finally
                     RefreshTotals()
 
-                    GetDocumentRows().Reload()
+                    GetTempDocuments().Reload()
                     GetMainGridView().EndDataUpdate()
                 End Try
             ElseIf res = Windows.Forms.DialogResult.OK Then
                 Try
                     GetMainGridView().BeginDataUpdate()
-                    GetDocumentRows().Reload()
+                    GetTempDocuments().Reload()
                     RefreshTotals()
                 Finally
                     GetMainGridView().EndDataUpdate()

@@ -200,40 +200,9 @@ Partial Public Class ctlEmissioneDocumento
     Friend Function GetSecondarySession() As DevExpress.Xpo.Session
         Return _reportSession
     End Function
-    Private ReadOnly Property SecondarySession As DevExpress.Xpo.Session
-        Get
-            Return _reportSession
-        End Get
-    End Property
     Friend Function GetTempDocuments() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
         Return tmpDocuments
     End Function
-    Friend Function GetDocumentCollection() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Friend Function GetDocCollection() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Friend Function GetDocumentLines() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Friend Function GetDocumentRows() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Friend Function GetTmpDocs() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Friend Function GetPrimaryCollection() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Friend Function GetPriceListRows() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Private ReadOnly Property DocumentCollection As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Get
-            Return tmpDocuments
-        End Get
-    End Property
     Friend Function GetDocuments() As DevExpress.Xpo.XPCollection
         Return pendingDocuments
     End Function
@@ -241,9 +210,6 @@ Partial Public Class ctlEmissioneDocumento
         pendingDocuments = value
     End Sub
     Friend Function GetArticleCollection() As DevExpress.Xpo.XPCollection
-        Return _articles
-    End Function
-    Friend Function GetParentArticles() As DevExpress.Xpo.XPCollection
         Return _articles
     End Function
     Friend Function GetSecondaryCollection() As DevExpress.Xpo.XPCollection

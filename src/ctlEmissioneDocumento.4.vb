@@ -221,7 +221,7 @@ Partial Public Class ctlEmissioneDocumento
             End Using
 
             Try
-                For Each tm As tmpDoc In GetDocumentLines()
+                For Each tm As tmpDoc In GetTempDocuments()
 
                     ' Stops the whole repricing when the customer has no type. Finally still
                     ' ends the grid update, but the totals are not refreshed.
@@ -295,7 +295,7 @@ Partial Public Class ctlEmissioneDocumento
 
                 Next
 
-                GetDocumentLines().Reload()
+                GetTempDocuments().Reload()
 
             Catch ex As Exception
 
@@ -387,7 +387,7 @@ Partial Public Class ctlEmissioneDocumento
                 Dim rp As tmpDoc = BuildDocFromPromotion(art, g, qtaMezze)
                 If rp Is Nothing Then Exit Sub
                 _cache(g).SetCurrentDocument(rp)
-                GetPrimaryCollection().Reload()
+                GetTempDocuments().Reload()
             Else
                 Dim rp As tmpDoc = GetSecondarySession().GetObjectByKey(Of tmpDoc)(_cache(g).GetCurrentDocument().Oid)
                 If rp IsNot Nothing Then
@@ -399,7 +399,7 @@ Partial Public Class ctlEmissioneDocumento
                     rp.totRigoIvato = rp.listinoIvato * rp.qta
                     rp.Save()
                 End If
-                GetPrimaryCollection().Reload()
+                GetTempDocuments().Reload()
             End If
 
         Else
@@ -409,7 +409,7 @@ Partial Public Class ctlEmissioneDocumento
                 Dim rp As tmpDoc = GetSecondarySession().GetObjectByKey(Of tmpDoc)(_cache(g).GetCurrentDocument().Oid)
                 rp.Delete()
                 _cache(g).SetCurrentDocument(Nothing)
-                GetPrimaryCollection().Reload()
+                GetTempDocuments().Reload()
             End If
         End If
 

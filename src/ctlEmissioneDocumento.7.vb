@@ -422,7 +422,7 @@ Partial Public Class ctlEmissioneDocumento
         If theArticolo.tipo = 2 Then
             _linkedArticles.Add(theArticolo)
             For Each collegato As articoliCollegati In theArticolo.collegati
-                For Each docRigo As tmpDoc In GetDocCollection()
+                For Each docRigo As tmpDoc In GetTempDocuments()
                     If docRigo.idArticolo = collegato.articolo.idArticolo Then
                         AddManualItem(collegato.articolo)
                         _pendingArticles.Add(collegato.articolo)
@@ -454,7 +454,7 @@ Partial Public Class ctlEmissioneDocumento
         End If
 
         ' Reload so the grid shows the new line and any queued linked lines.
-        GetDocCollection().Reload()
+        GetTempDocuments().Reload()
         If Not String.IsNullOrWhiteSpace(serial) Then
             CreateMessageLine(ResourceStringResolver.GetString(358737127) & serial, False)
         End If
@@ -500,7 +500,7 @@ Partial Public Class ctlEmissioneDocumento
         rigo.NOScontrino = False
         rigo.NOPunti = False
         rigo.Save()
-        GetDocCollection().Reload()
+        GetTempDocuments().Reload()
         If _insertPosition = DocInsertPosition.Bottom Then
             GetMainGridView().MoveLast()
         Else

@@ -15,7 +15,7 @@ Partial Public Class ctlEmissioneDocumento
 #Region " aggiunta articolo "
 
     Private Function BuildDocFromLoyaltyPrize(ByVal premio As fidelityPremio) As tmpDoc
-        Dim rigo As New tmpDoc(SecondarySession)
+        Dim rigo As New tmpDoc(GetSecondarySession())
         rigo.skipReg = False
         rigo.idArticolo = ResourceStringResolver.GetString(358641156)
         ' If the special article is missing, articles are seeded, seeding errors are ignored, and
@@ -60,14 +60,14 @@ Partial Public Class ctlEmissioneDocumento
         rigo.totRigoIvato = rigo.listinoIvato * rigo.qta
         ' The row is saved before the reload so the grid shows it.
         rigo.Save()
-        DocumentCollection.Reload()
+        GetTempDocuments().Reload()
 
         If _insertPosition = DocInsertPosition.Documento Then MainGridView.MoveLast() Else MainGridView.MoveFirst()
         Return rigo
     End Function
 
     Private Function BuildDocFromPromotion(ByVal art As articolo, ByVal gidPromo As Guid, ByVal quantiFree As Object) As tmpDoc
-        Dim rigo As New tmpDoc(SecondarySession)
+        Dim rigo As New tmpDoc(GetSecondarySession())
         rigo.skipReg = False
         rigo.idArticolo = ResourceStringResolver.GetString(358637885)
         ' This is the same missing-article handling as for loyalty prizes. Nothing is returned and
@@ -106,7 +106,7 @@ Partial Public Class ctlEmissioneDocumento
     End Function
 
     Private Sub AddManualItem(ByVal art As articolo)
-        Dim rigo As New tmpDoc(SecondarySession)
+        Dim rigo As New tmpDoc(GetSecondarySession())
         rigo.idArticolo = art.idArticolo
         rigo.descrizione = ResourceStringResolver.GetString(358737131)
         rigo.desCassa = DateFormatter.Truncate(rigo.descrizione, ArticleStock.GetDefaultLabelCount())
@@ -130,7 +130,7 @@ Partial Public Class ctlEmissioneDocumento
         End Try
         rigo.prezzoAcquisto = art.prezzoAcquisto
         rigo.Save()
-        DocumentCollection.Reload()
+        GetTempDocuments().Reload()
 
         RefreshCursorPosition()
     End Sub
@@ -228,7 +228,7 @@ Partial Public Class ctlEmissioneDocumento
                 If _couponLines.Item(x).GetDocument().Oid = rigo.Oid Then _couponLines.RemoveAt(x)
             Next
 
-            DocumentCollection.Remove(CType(MainGridView.GetFocusedRow, tmpDoc))
+            GetTempDocuments().Remove(CType(MainGridView.GetFocusedRow, tmpDoc))
             ' The promotion is looked up before the row is deleted, while its article gid is still
             ' at hand.
             promo = FindPromotionByKey(rigo.gidArticolo)

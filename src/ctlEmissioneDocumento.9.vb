@@ -44,7 +44,7 @@ Partial Public Class ctlEmissioneDocumento
 
             If Not artTmp Is Nothing Then
                 UpdatePromoRow(artTmp, Nothing)
-                GetDocumentCollection().Reload()
+                GetTempDocuments().Reload()
                 trovatoArticoloDaAggiornare = True
                 Exit For
             End If
@@ -92,7 +92,7 @@ Partial Public Class ctlEmissioneDocumento
         ' The row is saved before the reload so the grid reads the new totals.
         row.Save()
 
-        GetDocumentCollection().Reload()
+        GetTempDocuments().Reload()
 
     End Sub
     '*************************************************************************************
@@ -107,7 +107,7 @@ Partial Public Class ctlEmissioneDocumento
 
         Try
 
-            For Each row As tmp.tmpDoc In GetDocumentCollection()
+            For Each row As tmp.tmpDoc In GetTempDocuments()
 
                 If String.IsNullOrWhiteSpace(row.idArticolo) Then Continue For
 
@@ -138,7 +138,7 @@ Partial Public Class ctlEmissioneDocumento
 
             Next
 
-            GetDocumentCollection().Reload()
+            GetTempDocuments().Reload()
 
             RefreshTotals()
 
@@ -162,7 +162,7 @@ Partial Public Class ctlEmissioneDocumento
 
         ' With no rows, the fields are cleared and the caption shows zero instead of evaluating
         ' sums.
-        If GetDocumentCollection().Count = 0 Then
+        If GetTempDocuments().Count = 0 Then
 
             GetSecondTextBox().Text = String.Empty
             GetThirdTextBox().Text = String.Empty
@@ -220,7 +220,7 @@ Partial Public Class ctlEmissioneDocumento
         ' needs the row's gidArticolo. A failure on one row is reported and the loop moves on to
         ' the next row.
         If _blockingEnabled Then
-            For Each row As tmp.tmpDoc In GetDocumentCollection()
+            For Each row As tmp.tmpDoc In GetTempDocuments()
                 If Not row.idArticolo Is Nothing Then
                     Try
                         DeleteBlockingRecord(row)
@@ -238,7 +238,7 @@ Partial Public Class ctlEmissioneDocumento
 
         ' Rows are deleted and then purged so they do not linger in the secondary session.
         ' RefreshTotals further down then sees an empty collection.
-        GetSecondarySession().Delete(GetDocumentCollection())
+        GetSecondarySession().Delete(GetTempDocuments())
         GetSecondarySession().PurgeDeletedObjects()
 
         _vouchers.Clear()
@@ -278,7 +278,7 @@ Partial Public Class ctlEmissioneDocumento
     Private Sub OpenCustomerDialog(ByVal sender As Object, ByVal e As System.EventArgs)
 
 
-        Dim frm As New PreContoDialog(Me, _customer.RagioneSociale, GetDocumentCollection())
+        Dim frm As New PreContoDialog(Me, _customer.RagioneSociale, GetTempDocuments())
 
         Try
             frm.ShowDialog(ParentForm)
@@ -300,7 +300,7 @@ Partial Public Class ctlEmissioneDocumento
         ' When the start offset is 1, any large row blocks parking the receipt.
         If ArticleStock.GetStartOffset() = 1 Then
 
-            For Each row As tmp.tmpDoc In GetDocumentCollection()
+            For Each row As tmp.tmpDoc In GetTempDocuments()
 
                 If Not row.idArticolo Is Nothing AndAlso row.isLarge Then
 
@@ -339,7 +339,7 @@ Partial Public Class ctlEmissioneDocumento
 
                 DocumentXml.WriteVouchersXml(_vouchers, writer)
 
-                DocumentXml.WriteDocsToXml(GetDocumentCollection(), writer)
+                DocumentXml.WriteDocsToXml(GetTempDocuments(), writer)
 
                 writer.WriteEndElement()
                 writer.WriteEndDocument()
@@ -399,7 +399,7 @@ Partial Public Class ctlEmissioneDocumento
 
         ' If the user declines to discount the current receipt, it returns False and leaves
         ' everything untouched.
-        If GetDocumentCollection().Count > 0 Then
+        If GetTempDocuments().Count > 0 Then
             If DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358739390), ResourceStringResolver.GetString(358739441), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 ResetDocument()
             Else
@@ -441,9 +441,9 @@ Partial Public Class ctlEmissioneDocumento
 
                 ' Each imported row is relinked to its current article, and esi is refreshed from
                 ' esiQuick.
-                DocumentXml.ReadDocsFromXml(GetDocumentCollection(), xmlDoc)
+                DocumentXml.ReadDocsFromXml(GetTempDocuments(), xmlDoc)
 
-                For Each row As tmp.tmpDoc In GetDocumentCollection()
+                For Each row As tmp.tmpDoc In GetTempDocuments()
 
                     Dim tmpArt As articolo
 
@@ -478,7 +478,7 @@ Partial Public Class ctlEmissioneDocumento
                     Next
                 End If
 
-                GetDocumentCollection().Reload()
+                GetTempDocuments().Reload()
 
             Catch ex As Exception
                 Dim l As New ErrorReporter(ResourceStringResolver.GetString(358739083), ex, ResourceStringResolver.GetString(358739177))
