@@ -309,7 +309,7 @@ Partial Public Class ctlEmissioneDocumento
             Else
                 If listinoIvato >= totRigoIvato Then e.Appearance.BackColor = Color.PaleGreen
             End If
-        ElseIf e.Column Is GetAmountColumn() Then
+        ElseIf e.Column Is GetDiscountColumn() Then
             Dim promo As Boolean = CBool(GetMainGridView().GetRowCellValue(e.RowHandle, GetMainGridView().Columns(ResourceStringResolver.GetString(358730200))))
             If promo Then
                 e.Appearance.BackColor = Color.PaleGreen

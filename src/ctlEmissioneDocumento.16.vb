@@ -218,7 +218,7 @@ Partial Public Class ctlEmissioneDocumento
     Friend Function GetSecondaryView() As DevExpress.Xpo.XPView
         Return _articleView
     End Function
-    Private ReadOnly Property ThirdCollection As DevExpress.Xpo.XPCollection
+    Private ReadOnly Property VatRateCollection As DevExpress.Xpo.XPCollection
         Get
             Return _vatRates
         End Get
@@ -253,12 +253,7 @@ Partial Public Class ctlEmissioneDocumento
     Friend Function GetMainGridView() As DevExpress.XtraGrid.Views.Grid.GridView
         Return _gridView
     End Function
-    Private ReadOnly Property MainGridView As DevExpress.XtraGrid.Views.Grid.GridView
-        Get
-            Return _gridView
-        End Get
-    End Property
-    Private ReadOnly Property NumberColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Private ReadOnly Property CodeColumn As DevExpress.XtraGrid.Columns.GridColumn
         Get
             Return _columnCode
         End Get
@@ -268,28 +263,18 @@ Partial Public Class ctlEmissioneDocumento
             Return _columnDate
         End Get
     End Property
-    Private ReadOnly Property Column07 As DevExpress.XtraGrid.Columns.GridColumn
-        Get
-            Return _columnQuantity
-        End Get
-    End Property
-    Private ReadOnly Property Column06 As DevExpress.XtraGrid.Columns.GridColumn
+    Private ReadOnly Property PriceColumn As DevExpress.XtraGrid.Columns.GridColumn
         Get
             Return _columnPrice
         End Get
     End Property
-    Private ReadOnly Property AmountColumn As DevExpress.XtraGrid.Columns.GridColumn
-        Get
-            Return _columnDiscount
-        End Get
-    End Property
-    Friend Function GetAmountColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetDiscountColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnDiscount
     End Function
     Friend Function GetColumn03() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnTotal
     End Function
-    Friend Function GetValueColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetQuantityColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnQuantity
     End Function
     Friend Function GetSecondColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -298,11 +283,6 @@ Partial Public Class ctlEmissioneDocumento
     Friend Function GetMainTextEdit() As DevExpress.XtraEditors.TextEdit
         Return codeBox
     End Function
-    Private ReadOnly Property MainTextEdit As DevExpress.XtraEditors.TextEdit
-        Get
-            Return codeBox
-        End Get
-    End Property
     Friend Function GetSearchEdit() As DevExpress.XtraEditors.ButtonEdit
         Return lookupButtonEdit
     End Function

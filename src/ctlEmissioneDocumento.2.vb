@@ -173,7 +173,7 @@ Partial Public Class ctlEmissioneDocumento
         Dim t As Short = ArticleStock.GetMinimumStockSetting()
         ' A negative setting leaves the format unchanged. Otherwise the number is appended to the
         ' format prefix; a setting of 2 appends "2".
-        If t >= 0 Then GetValueColumn.DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & CStr(CInt(t))
+        If t >= 0 Then GetQuantityColumn.DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & CStr(CInt(t))
 
         Startup.GetMainForm().CloseWaitForm()
     End Sub

@@ -62,7 +62,7 @@ Partial Public Class ctlEmissioneDocumento
         rigo.Save()
         GetTempDocuments().Reload()
 
-        If _insertPosition = DocInsertPosition.Documento Then MainGridView.MoveLast() Else MainGridView.MoveFirst()
+        If _insertPosition = DocInsertPosition.Documento Then GetMainGridView().MoveLast() Else GetMainGridView().MoveFirst()
         Return rigo
     End Function
 
@@ -136,7 +136,7 @@ Partial Public Class ctlEmissioneDocumento
     End Sub
 
     Private Sub RefreshCursorPosition()
-        If _insertPosition = DocInsertPosition.Documento Then MainGridView.MoveLast() Else MainGridView.MoveFirst()
+        If _insertPosition = DocInsertPosition.Documento Then GetMainGridView().MoveLast() Else GetMainGridView().MoveFirst()
     End Sub
 
     Private Sub ApplyCustomerPricing(ByVal art As articolo, ByVal rigo As tmpDoc, ByVal moltipl As Decimal)
@@ -186,7 +186,7 @@ Partial Public Class ctlEmissioneDocumento
 #Region " gestione tabella "
 
     Private Function GetFocusedDoc() As tmpDoc
-        Return CType(MainGridView.GetFocusedRow, tmpDoc)
+        Return CType(GetMainGridView().GetFocusedRow, tmpDoc)
     End Function
 
     Private Sub OnPreviewKeyDown(sender As Object, e As System.Windows.Forms.PreviewKeyDownEventArgs)
@@ -198,7 +198,7 @@ Partial Public Class ctlEmissioneDocumento
 
     Private Sub DeleteSelectedDoc()
 
-        Dim rigo As tmpDoc = ViewHelpers.GetFocusedRow(Of tmpDoc)(MainGridView)
+        Dim rigo As tmpDoc = ViewHelpers.GetFocusedRow(Of tmpDoc)(GetMainGridView())
 
         If rigo Is Nothing Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358737093), ResourceStringResolver.GetString(358736933), MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
@@ -228,7 +228,7 @@ Partial Public Class ctlEmissioneDocumento
                 If _couponLines.Item(x).GetDocument().Oid = rigo.Oid Then _couponLines.RemoveAt(x)
             Next
 
-            GetTempDocuments().Remove(CType(MainGridView.GetFocusedRow, tmpDoc))
+            GetTempDocuments().Remove(CType(GetMainGridView().GetFocusedRow, tmpDoc))
             ' The promotion is looked up before the row is deleted, while its article gid is still
             ' at hand.
             promo = FindPromotionByKey(rigo.gidArticolo)
@@ -278,7 +278,7 @@ Partial Public Class ctlEmissioneDocumento
 
             RefreshTotals()
 
-            MainTextEdit.Focus()
+            GetMainTextEdit().Focus()
 
         End If
 
@@ -296,7 +296,7 @@ Partial Public Class ctlEmissioneDocumento
     ''' Answering No marks the value invalid, which raises OnInvalidValue for the same column.
     ''' </summary>
     Private Sub OnValidatingEditor(sender As Object, e As BaseContainerValidateEditorEventArgs)
-        If MainGridView.FocusedColumn.Name = ResourceStringResolver.GetString(358725335) Then
+        If GetMainGridView().FocusedColumn.Name = ResourceStringResolver.GetString(358725335) Then
             If XtraMessageBox.Show(ResourceStringResolver.GetString(358736435), ResourceStringResolver.GetString(358736388), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                 e.Valid = False
             End If
@@ -308,9 +308,9 @@ Partial Public Class ctlEmissioneDocumento
     ''' error shown.
     ''' </summary>
     Private Sub OnInvalidValue(sender As Object, e As InvalidValueExceptionEventArgs)
-        If MainGridView.FocusedColumn.Name = ResourceStringResolver.GetString(358725335) Then
+        If GetMainGridView().FocusedColumn.Name = ResourceStringResolver.GetString(358725335) Then
             e.ExceptionMode = ExceptionMode.Ignore
-            MainGridView.HideEditor()
+            GetMainGridView().HideEditor()
         End If
     End Sub
 
@@ -329,12 +329,12 @@ Partial Public Class ctlEmissioneDocumento
     Private Sub OnShowingEditor(sender As Object, e As CancelEventArgs)
 
         ' Number, date and the prefixed columns are never editable.
-        If MainGridView.FocusedColumn.Name = NumberColumn.Name Or MainGridView.FocusedColumn.Name = DateColumn.Name Or MainGridView.FocusedColumn.Name.Replace(ResourceStringResolver.GetString(358736292), String.Empty).ToLower.StartsWith(ResourceStringResolver.GetString(358619076)) Then
+        If GetMainGridView().FocusedColumn.Name = CodeColumn.Name Or GetMainGridView().FocusedColumn.Name = DateColumn.Name Or GetMainGridView().FocusedColumn.Name.Replace(ResourceStringResolver.GetString(358736292), String.Empty).ToLower.StartsWith(ResourceStringResolver.GetString(358619076)) Then
             e.Cancel = True
             Exit Sub
         End If
 
-        Dim rigo As tmpDoc = ViewHelpers.GetFocusedRow(Of tmpDoc)(MainGridView)
+        Dim rigo As tmpDoc = ViewHelpers.GetFocusedRow(Of tmpDoc)(GetMainGridView())
 
         If rigo IsNot Nothing Then
             ' Free promotional rows are derived from their promotion and cannot be edited.
@@ -344,10 +344,10 @@ Partial Public Class ctlEmissioneDocumento
             End If
         End If
 
-        Select Case MainGridView.FocusedColumn.Name
-            Case AmountColumn.Name
-                rigo = ViewHelpers.GetFocusedRow(Of tmpDoc)(MainGridView)
-                Dim oSconto As New DiscountDialog2(rigo.idArticolo, rigo.descrizione, AmountColumn.GetTextCaption, CDec(rigo.sconto), False)
+        Select Case GetMainGridView().FocusedColumn.Name
+            Case GetDiscountColumn().Name
+                rigo = ViewHelpers.GetFocusedRow(Of tmpDoc)(GetMainGridView())
+                Dim oSconto As New DiscountDialog2(rigo.idArticolo, rigo.descrizione, GetDiscountColumn().GetTextCaption, CDec(rigo.sconto), False)
                 With oSconto
                     Try
                         ' The in-cell editor is always cancelled. Only the dialog changes the
@@ -365,7 +365,7 @@ Partial Public Class ctlEmissioneDocumento
                                     rigo.sconto = oSconto.sconto
                                 Else
                                     'sconto non ivato
-                                    MainGridView.FocusedColumn = Column06
+                                    GetMainGridView().FocusedColumn = PriceColumn
                                     rigo.listinoIvato = rigo.listinoNettoIvato - oSconto.sconto
                                 End If
                                 rigo.Save()
@@ -373,17 +373,17 @@ Partial Public Class ctlEmissioneDocumento
                                 'verifica sconto massimo
                                 CheckMaxDiscount(rigo)
                             End If
-                            MainTextEdit.Focus()
+                            GetMainTextEdit().Focus()
                         End If
                     Finally
                         oSconto.Dispose()
                     End Try
                 End With
 
-            Case Column06.Name
+            Case PriceColumn.Name
 
-                rigo = ViewHelpers.GetFocusedRow(Of tmpDoc)(MainGridView)
-                Dim oSconto As New DiscountDialog2(rigo.idArticolo, rigo.descrizione, Column06.GetTextCaption, rigo.listinoIvato, True)
+                rigo = ViewHelpers.GetFocusedRow(Of tmpDoc)(GetMainGridView())
+                Dim oSconto As New DiscountDialog2(rigo.idArticolo, rigo.descrizione, PriceColumn.GetTextCaption, rigo.listinoIvato, True)
                 With oSconto
                     Try
                         e.Cancel = True
@@ -397,7 +397,7 @@ Partial Public Class ctlEmissioneDocumento
                                 RecalculateRow(oSconto.barraSpaziatore.Checked)
                                 'verifica sconto massimo
                                 CheckMaxDiscount(rigo)
-                                MainTextEdit.Focus()
+                                GetMainTextEdit().Focus()
                             Else
                                 XtraMessageBox.Show(ResourceStringResolver.GetString(358736298), ResourceStringResolver.GetString(358736187), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                 Exit Sub
@@ -407,8 +407,8 @@ Partial Public Class ctlEmissioneDocumento
                         oSconto.Dispose()
                     End Try
                 End With
-            Case Column07.Name
-                rigo = ViewHelpers.GetFocusedRow(Of tmpDoc)(MainGridView)
+            Case GetQuantityColumn().Name
+                rigo = ViewHelpers.GetFocusedRow(Of tmpDoc)(GetMainGridView())
                 ' Any quantity the dialog returns is stored, including zero or negative.
                 Dim oSconto As New DiscountDialog2(rigo.idArticolo, rigo.descrizione, ResourceStringResolver.GetString(358741953), rigo.qta, False)
                 With oSconto
@@ -418,7 +418,7 @@ Partial Public Class ctlEmissioneDocumento
                             rigo.qta = oSconto.sconto
                             rigo.Save()
                             RecalculateRow(True)
-                            MainTextEdit.Focus()
+                            GetMainTextEdit().Focus()
                         End If
                     Finally
                         oSconto.Dispose()
@@ -426,11 +426,11 @@ Partial Public Class ctlEmissioneDocumento
                 End With
         End Select
 
-        If MainGridView.FocusedColumn.Name = AmountColumn.Name Then
+        If GetMainGridView().FocusedColumn.Name = GetDiscountColumn().Name Then
 
-        ElseIf MainGridView.FocusedColumn.Name = Column06.Name Then
+        ElseIf GetMainGridView().FocusedColumn.Name = PriceColumn.Name Then
 
-        ElseIf MainGridView.FocusedColumn.Name = Column07.Name Then
+        ElseIf GetMainGridView().FocusedColumn.Name = GetQuantityColumn().Name Then
 
         End If
 
@@ -444,7 +444,7 @@ Partial Public Class ctlEmissioneDocumento
         Dim item As tmpDoc = GetFocusedDoc()
         Dim azzeraNetto As Boolean = False
 
-        If MainGridView.FocusedColumn.Name = ResourceStringResolver.GetString(358730665) Then
+        If GetMainGridView().FocusedColumn.Name = ResourceStringResolver.GetString(358730665) Then
             'il listinoIvato c'è sempre, mentre il netto non sempre (potrebbe essere stato inserito l'imponibile da...)
             item.listino = DateFormatter.RemoveVat(item.listinoIvato, item.percIva)
             ' A price can exist without a net price. A zero net is taken to equal the new price,
@@ -462,13 +462,13 @@ Partial Public Class ctlEmissioneDocumento
                 item.listinoNettoIvato = item.listinoIvato
                 item.listinoNetto = item.listino
             End If
-        ElseIf MainGridView.FocusedColumn.Name = ResourceStringResolver.GetString(358730877) Then
+        ElseIf GetMainGridView().FocusedColumn.Name = ResourceStringResolver.GetString(358730877) Then
             item.listinoIvato = Math.Round(PriceMath.AddVatRounded(item.listino, item.percIva), 2, MidpointRounding.AwayFromZero)
             item.sconto = Math.Round(PriceMath.ComputeDiscountPercent(item.listinoNettoIvato, item.listinoIvato), 2, MidpointRounding.AwayFromZero)
-        ElseIf MainGridView.FocusedColumn.Name = ResourceStringResolver.GetString(358730730) Then
+        ElseIf GetMainGridView().FocusedColumn.Name = ResourceStringResolver.GetString(358730730) Then
             ' A VAT change recomputes the VAT-inclusive prices from the net-of-VAT ones, then
             ' derives the net-of-VAT values back from those.
-            Dim wAliqIva As codiciIVA = CType(ThirdCollection.Lookup(item.idIva), codiciIVA)
+            Dim wAliqIva As codiciIVA = CType(VatRateCollection.Lookup(item.idIva), codiciIVA)
             If wAliqIva IsNot Nothing Then
                 item.percIva = wAliqIva.Percentuale
                 item.listinoIvato = DateFormatter.AddVat(item.listino, item.percIva)
@@ -478,13 +478,13 @@ Partial Public Class ctlEmissioneDocumento
             Else
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358736146), ResourceStringResolver.GetString(358736248), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
-        ElseIf MainGridView.FocusedColumn.Name = ResourceStringResolver.GetString(358730739) Then
+        ElseIf GetMainGridView().FocusedColumn.Name = ResourceStringResolver.GetString(358730739) Then
             ' This column only flags the row for RefreshDocumentRow, which runs after the per-row
             ' recalculation.
             azzeraNetto = True
-        ElseIf MainGridView.FocusedColumn.Name = AmountColumn.Name Then
+        ElseIf GetMainGridView().FocusedColumn.Name = GetDiscountColumn().Name Then
             RecalculateFromPrice(item)
-        ElseIf MainGridView.FocusedColumn.Name = NumberColumn.Name Then
+        ElseIf GetMainGridView().FocusedColumn.Name = CodeColumn.Name Then
         End If
 
         ' Failures in the per-row recalculation are swallowed, so the totals below are still
