@@ -67,7 +67,7 @@ Partial Public NotInheritable Class MainForm2
         If LabelCatalog.LoadFlag() Then
             For Each unTile In Startup.GetCurrentOperator().GetHiddenTiles()
                 ' Each returned field name must match a tile key in WindowsUIView.Tiles.
-                Me.WindowsUIView.Tiles(unTile.GetFieldName()).Visible = False
+                Me.GetWindowsUIView.Tiles(unTile.GetFieldName()).Visible = False
             Next
         End If
 
@@ -140,8 +140,8 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub OnAlertButtonClick(a As Object, e As DevExpress.XtraBars.Alerter.AlertButtonClickEventArgs) Handles _alertControl3.ButtonClick
-        Me.WindowsUIView.ActivateContainer(Me.TileContainer03)
-        Me.WindowsUIView.ActivateDocument(Me.GetContractsDocument)
+        Me.GetWindowsUIView.ActivateContainer(Me.GetTileContainer4)
+        Me.GetWindowsUIView.ActivateDocument(Me.GetContractsDocument)
 
         ' Null-conditional because Form2 stays Nothing if FormLoad never ran.
         Me.Form2?.Close()
@@ -182,12 +182,12 @@ Partial Public NotInheritable Class MainForm2
                 End If
 
 
-                Me.Page02.Subtitle = String.Format(ResourceStringResolver.GetString(358634656), AppPaths.GetClockValue(), dataInizio, avvertimentoGiorni)
+                Me.GetHomeContainer.Subtitle = String.Format(ResourceStringResolver.GetString(358634656), AppPaths.GetClockValue(), dataInizio, avvertimentoGiorni)
             Else
-                Me.Page02.Subtitle = String.Format(ResourceStringResolver.GetString(358634715), AppPaths.GetClockValue(), AppPaths.GetExpiryDate())
+                Me.GetHomeContainer.Subtitle = String.Format(ResourceStringResolver.GetString(358634715), AppPaths.GetClockValue(), AppPaths.GetExpiryDate())
             End If
         Else
-            Me.Page02.Subtitle = ResourceStringResolver.GetString(358634610)
+            Me.GetHomeContainer.Subtitle = ResourceStringResolver.GetString(358634610)
         End If
 
         ' Appends to the caption, so each extra call adds the version text again.

@@ -286,46 +286,31 @@ Partial Public NotInheritable Class MainForm2
     Friend Function GetWindowsUIView() As WindowsUIView
         Return _windowsUIView
     End Function
-    Friend Function WindowsUIView() As WindowsUIView
-        Return _windowsUIView
-    End Function
-    Friend Function GetDocumentView() As WindowsUIView
-        Return _windowsUIView
-    End Function
-    Friend Function MasterView() As WindowsUIView
-        Return _windowsUIView
-    End Function
-    Friend Function __n15f367fd05e633fcd5d813c3() As WindowsUIView
-        Return _windowsUIView
-    End Function
-    Friend Function __n6b2289e25203fc8e427996f0() As Page
+    Friend Function GetPriceListArticlePage() As Page
         Return Page2
     End Function
-    Friend Function Page02() As TileContainer
+    Friend Function GetHomeContainer() As TileContainer
         Return TileContainer1
     End Function
-    Friend Function GetTileContainer01() As TileContainer
+    Friend Function GetTileContainer2() As TileContainer
         Return TileContainer2
     End Function
-    Friend Function GetTileContainer02() As TileContainer
+    Friend Function GetTileContainer3() As TileContainer
         Return TileContainer3
     End Function
-    Friend Function GetTileContainer03() As TileContainer
+    Friend Function GetTileContainer4() As TileContainer
         Return TileContainer4
     End Function
-    Friend Function TileContainer03() As TileContainer
-        Return TileContainer4
-    End Function
-    Friend Function GetTileContainer04() As TileContainer
+    Friend Function GetTileContainer5() As TileContainer
         Return TileContainer5
     End Function
-    Friend Function GetTileContainer05() As TileContainer
+    Friend Function GetTileContainer6() As TileContainer
         Return TileContainer6
     End Function
-    Friend Function GetSixthContainer() As TileContainer
+    Friend Function GetTileContainer7() As TileContainer
         Return TileContainer7
     End Function
-    Friend Function GetTileHost02() As TileContainer
+    Friend Function GetTileContainer8() As TileContainer
         Return TileContainer8
     End Function
     Friend Function GetInventoryPage() As Page
@@ -347,13 +332,13 @@ Partial Public NotInheritable Class MainForm2
         Return _navigationPanel
     End Function
     Friend Function GetScheduleForm() As ScheduleForm
-        Return _navigationHost
+        Return _scheduleForm
     End Function
     Friend Sub SetScheduleForm(value As ScheduleForm)
-        _navigationHost = value
+        _scheduleForm = value
     End Sub
     Friend Sub SetDashboard(value As DocumentIssueForm)
-        _appState = value
+        _dashboard = value
     End Sub
     Friend Function GetExpiringLotsAlerter() As DevExpress.XtraBars.Alerter.AlertControl
         Return _alertControl1

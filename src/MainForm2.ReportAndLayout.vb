@@ -39,7 +39,7 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub OnAlertButtonClick2(a As Object, e As DevExpress.XtraBars.Alerter.AlertButtonClickEventArgs)
-        GetWindowsUIView().ActivateContainer(GetTileContainer01())
+        GetWindowsUIView().ActivateContainer(GetTileContainer2())
     End Sub
 
     ''' <summary>
@@ -217,20 +217,20 @@ Partial Public NotInheritable Class MainForm2
     Private Sub OnFirstTileClick(a As Object, e As TileClickEventArgs)
         ' This tile navigates only in the canada display mode. Otherwise the click does nothing.
         If SalesDiscounts.LoadDisplayMode = SalesDiscounts.DisplayMode.canada Then
-            GetWindowsUIView().ActivateContainer(GetTileContainer02())
+            GetWindowsUIView().ActivateContainer(GetTileContainer3())
         End If
     End Sub
 
     Private Sub OnSecondTileClick(a As Object, e As TileClickEventArgs)
-        GetWindowsUIView().ActivateContainer(GetTileContainer05())
+        GetWindowsUIView().ActivateContainer(GetTileContainer6())
     End Sub
 
     Private Sub OnThirdTileClick(a As Object, e As TileClickEventArgs)
-        GetWindowsUIView().ActivateContainer(GetTileContainer03())
+        GetWindowsUIView().ActivateContainer(GetTileContainer4())
     End Sub
 
     Private Sub OnFourthTileClick(a As Object, e As TileClickEventArgs)
-        GetWindowsUIView().ActivateContainer(GetTileContainer04())
+        GetWindowsUIView().ActivateContainer(GetTileContainer5())
     End Sub
 
     Private Sub OnControlReleasing(a As Object, e As DevExpress.XtraBars.Docking2010.Views.ControlReleasingEventArgs)
@@ -253,7 +253,7 @@ Partial Public NotInheritable Class MainForm2
         End If
     End Sub
 
-    Friend Sub ShowChildForm()
+    Friend Sub ShowScheduleForm()
         If GetScheduleForm() IsNot Nothing Then
             ' There is only one ScheduleForm at a time. A hidden one is shown again instead of
             ' creating another.
@@ -261,14 +261,14 @@ Partial Public NotInheritable Class MainForm2
             GetScheduleForm().Activate()
         Else
             SetScheduleForm(New ScheduleForm)
-            AddHandler GetScheduleForm().FormClosed, AddressOf OnChildFormClosed2
+            AddHandler GetScheduleForm().FormClosed, AddressOf OnScheduleFormClosed
             GetScheduleForm().Show()
         End If
     End Sub
 
-    Private Sub OnChildFormClosed2(a As Object, e As FormClosedEventArgs)
+    Private Sub OnScheduleFormClosed(a As Object, e As FormClosedEventArgs)
         Try
-            ' Finally clears the reference even if Dispose throws, so the next ShowChildForm
+            ' Finally clears the reference even if Dispose throws, so the next ShowScheduleForm
             ' creates a fresh form.
             GetScheduleForm().Dispose()
         Finally

@@ -15,13 +15,13 @@ Partial Public Class ctlEmissioneDocumento
         Else
             _appointment = appointment
             DocumentSource = source
-            GetSealControl().SetAssigneeId(_appointment.resource.gid)
+            SetAssigneeId(_appointment.resource.gid)
             ResetDocument()
 
             If Not appointment.cliente Is Nothing Then
                 ' The customer is fetched again by gid through this control's XPO session rather
                 ' than reused from the appointment; the lookup can return Nothing.
-                _customer = GetSession().FindObject(Of CALTEVEX.COM.dati.cliente)(DevExpress.Data.Filtering.CriteriaOperator.Parse(ResourceStringResolver.GetString(358661595), New Object() {appointment.cliente.gid}))
+                _customer = GetMainSession().FindObject(Of CALTEVEX.COM.dati.cliente)(DevExpress.Data.Filtering.CriteriaOperator.Parse(ResourceStringResolver.GetString(358661595), New Object() {appointment.cliente.gid}))
                 RefreshClientInfo()
             Else
                 ClearClient()

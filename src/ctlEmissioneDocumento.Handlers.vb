@@ -121,11 +121,11 @@ Partial Public Class ctlEmissioneDocumento
         If Decimal.TryParse(GetSecondTextBox().Text, System.Globalization.NumberStyles.Currency, System.Threading.Thread.CurrentThread.CurrentCulture, sc) Then
             Dim sc2 As Decimal = Decimal.Subtract(_discountTotal, sc)
             If sc2 > 0 Then
-                Dim frm As New DiscountDialog(sc2, GetDocumentRows())
+                Dim frm As New DiscountDialog(sc2, GetTempDocuments())
                 Try
                     If frm.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.OK Then
                         Dim rimasti As Integer = 0
-                        Dim cnt As Integer = GetDocumentRows().Count
+                        Dim cnt As Integer = GetTempDocuments().Count
                         Dim residuoTot As Decimal = 0
                         Dim residuoRigo As Decimal = 0
                         Dim sottoSoglia As Integer = 0
@@ -133,7 +133,7 @@ Partial Public Class ctlEmissioneDocumento
                         Dim extraScontoRigo As Decimal = 0
                         ' rimasti counts units, not rows. A row with qty 3 takes three shares.
                         For idx As Integer = 0 To cnt - 1
-                            Dim rig As tmpDoc = GetDocumentRows()(idx)
+                            Dim rig As tmpDoc = GetTempDocuments()(idx)
                             If Not frm.GetSelectedArticles().Contains(rig.Oid) Then Continue For
                             rimasti += rig.qta
                         Next
@@ -154,7 +154,7 @@ Partial Public Class ctlEmissioneDocumento
                         ' (share minus price) times qty goes into residuoTot, and those units are
                         ' counted in sottoSoglia.
                         For idx As Integer = 0 To cnt - 1
-                            Dim rig As tmpDoc = GetDocumentRows()(idx)
+                            Dim rig As tmpDoc = GetTempDocuments()(idx)
                             If Not frm.GetSelectedArticles().Contains(rig.Oid) Then Continue For
                             If rig.listinoIvato >= entroTot Then Continue For
                             residuoTot = Decimal.Add(residuoTot, Decimal.Multiply(Decimal.Subtract(entroTot, rig.listinoIvato), rig.qta))
@@ -178,7 +178,7 @@ Partial Public Class ctlEmissioneDocumento
                         End If
                         Dim tot As Decimal = 0
                         For idx As Integer = 0 To cnt - 1
-                            Dim rig As tmpDoc = GetDocumentRows()(idx)
+                            Dim rig As tmpDoc = GetTempDocuments()(idx)
                             If Not frm.GetSelectedArticles().Contains(rig.Oid) Then Continue For
                             ' A failure on one row is reported and the loop moves on, so rows
                             ' already saved keep their new prices.
@@ -269,7 +269,7 @@ Partial Public Class ctlEmissioneDocumento
                 ' into the debugger only in debug mode.
                 GetMainGrid().BeginUpdate()
                 Try
-                    GetDocumentRows().Reload()
+                    GetTempDocuments().Reload()
                 Catch
                     If AppPaths.IsDebugMode() Then
                         Diagnostics.Debugger.Break()
@@ -309,7 +309,7 @@ Partial Public Class ctlEmissioneDocumento
             Else
                 If listinoIvato >= totRigoIvato Then e.Appearance.BackColor = Color.PaleGreen
             End If
-        ElseIf e.Column Is GetAmountColumn() Then
+        ElseIf e.Column Is GetDiscountColumn() Then
             Dim promo As Boolean = CBool(GetMainGridView().GetRowCellValue(e.RowHandle, GetMainGridView().Columns(ResourceStringResolver.GetString(358730200))))
             If promo Then
                 e.Appearance.BackColor = Color.PaleGreen
@@ -405,7 +405,7 @@ Partial Public Class ctlEmissioneDocumento
     End Sub
     Friend Sub LoadClient(cid As Guid)
         ' An unknown id leaves the previous customer and _clientLoaded unchanged.
-        Dim found As cliente = GetSession().GetObjectByKey(Of cliente)(cid)
+        Dim found As cliente = GetMainSession().GetObjectByKey(Of cliente)(cid)
         If found Is Nothing Then Exit Sub
         _customer = found
         _clientLoaded = True
@@ -420,13 +420,13 @@ Partial Public Class ctlEmissioneDocumento
                 DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358745818), ResourceStringResolver.GetString(358745704), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return False
             Else
-                Using frm As New ClientDialog(GetDocumentRows(), _customer)
+                Using frm As New ClientDialog(GetTempDocuments(), _customer)
                     frm.SetDocumentDate(_documentDate)
                     ' Returns True only when the dialog is confirmed with a document chosen. The
                     ' contract is printed and the session is passed on to SetDataSession.
                     If frm.ShowDialog = DialogResult.OK Then
                         If Not (frm.GetSelectedDocument() Is Nothing) Then
-                            Dim vari As Session = GetSession()
+                            Dim vari As Session = GetMainSession()
                             ContractService.PrintContract(vari, CType(frm.GetSelectedDocument(), BASE_ALL).gid, String.Empty, False)
                             SetDataSession(vari)
                             Return True
@@ -469,13 +469,13 @@ Partial Public Class ctlEmissioneDocumento
                 Finally
                     RefreshTotals()
 
-                    GetDocumentRows().Reload()
+                    GetTempDocuments().Reload()
                     GetMainGridView().EndDataUpdate()
                 End Try
             ElseIf res = Windows.Forms.DialogResult.OK Then
                 Try
                     GetMainGridView().BeginDataUpdate()
-                    GetDocumentRows().Reload()
+                    GetTempDocuments().Reload()
                     RefreshTotals()
                 Finally
                     GetMainGridView().EndDataUpdate()
@@ -492,7 +492,7 @@ Partial Public Class ctlEmissioneDocumento
         Dim frm As New ArticleQuantityDialog()
         Try
             If frm.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.OK Then
-                Dim art As articolo = GetSession().GetObjectByKey(Of articolo)(frm.GetSelectedId())
+                Dim art As articolo = GetMainSession().GetObjectByKey(Of articolo)(frm.GetSelectedId())
                 If art Is Nothing Then
                     DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358648053), ResourceStringResolver.GetString(358728518) _
                                                                 , MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -511,15 +511,15 @@ Partial Public Class ctlEmissioneDocumento
                     Exit Sub
                 End If
                 ' Reloaded before each movement so that each one works on current stock.
-                GetSession().Reload(art)
+                GetMainSession().Reload(art)
                 ArticleStock.RemoveStockMovement(art, CDec(frm.GetQuantity()), ResourceStringResolver.GetString(358745169))
-                GetSession().Reload(art.articoloSingolo)
+                GetMainSession().Reload(art.articoloSingolo)
                 ' Singles added equal pzPerConfezione times packs removed. For example, 3 packs of
                 ' 12 give 36 singles.
                 ArticleStock.ApplyStockMovement(art.articoloSingolo, Decimal.Multiply(art.pzPerConfezione, CDec(frm.GetQuantity())), True, ResourceStringResolver.GetString(358744980))
                 ' Reloaded again so the screen shows the stock after both movements.
-                GetSession().Reload(art)
-                GetSession().Reload(art.articoloSingolo)
+                GetMainSession().Reload(art)
+                GetMainSession().Reload(art.articoloSingolo)
             End If
         Finally
             frm.Dispose()
@@ -527,8 +527,8 @@ Partial Public Class ctlEmissioneDocumento
     End Sub
     Private Sub SelectStaff(staffId As Guid)
         GetFlyoutPanel().HideBeakForm()
-        Dim staf As staff = GetSession().GetObjectByKey(Of staff)(staffId)
-        GetStaffPanel().SetAssignee(staf)
+        Dim staf As staff = GetMainSession().GetObjectByKey(Of staff)(staffId)
+        SetAssignee(staf)
         FocusInputControl()
     End Sub
     Private Sub ShowBeak(sender As Object, e As EventArgs)

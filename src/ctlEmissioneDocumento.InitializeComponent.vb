@@ -188,25 +188,9 @@ Partial Public Class ctlEmissioneDocumento
     End Function
 
 #Region "Accessors"
-    Friend Function GetSession() As DevExpress.Xpo.Session
-        Return _session
-    End Function
     Friend Function GetMainSession() As DevExpress.Xpo.Session
         Return _session
     End Function
-    Friend Function GetCustomerSession() As DevExpress.Xpo.Session
-        Return _session
-    End Function
-    Private ReadOnly Property MainSession As DevExpress.Xpo.Session
-        Get
-            Return _session
-        End Get
-    End Property
-    Private ReadOnly Property dataLayer As DevExpress.Xpo.Session
-        Get
-            Return _session
-        End Get
-    End Property
     Friend Function GetDataSession() As DevExpress.Xpo.Session
         Return dataSession
     End Function
@@ -216,40 +200,9 @@ Partial Public Class ctlEmissioneDocumento
     Friend Function GetSecondarySession() As DevExpress.Xpo.Session
         Return _reportSession
     End Function
-    Private ReadOnly Property SecondarySession As DevExpress.Xpo.Session
-        Get
-            Return _reportSession
-        End Get
-    End Property
     Friend Function GetTempDocuments() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
         Return tmpDocuments
     End Function
-    Friend Function GetDocumentCollection() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Friend Function GetDocCollection() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Friend Function GetDocumentLines() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Friend Function GetDocumentRows() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Friend Function GetTmpDocs() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Friend Function GetPrimaryCollection() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Friend Function GetPriceListRows() As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Return tmpDocuments
-    End Function
-    Private ReadOnly Property DocumentCollection As DevExpress.Xpo.XPCollection(Of tmp.tmpDoc)
-        Get
-            Return tmpDocuments
-        End Get
-    End Property
     Friend Function GetDocuments() As DevExpress.Xpo.XPCollection
         Return pendingDocuments
     End Function
@@ -259,16 +212,13 @@ Partial Public Class ctlEmissioneDocumento
     Friend Function GetArticleCollection() As DevExpress.Xpo.XPCollection
         Return _articles
     End Function
-    Friend Function GetParentArticles() As DevExpress.Xpo.XPCollection
-        Return _articles
-    End Function
     Friend Function GetSecondaryCollection() As DevExpress.Xpo.XPCollection
         Return _documents
     End Function
     Friend Function GetSecondaryView() As DevExpress.Xpo.XPView
         Return _articleView
     End Function
-    Private ReadOnly Property ThirdCollection As DevExpress.Xpo.XPCollection
+    Private ReadOnly Property VatRateCollection As DevExpress.Xpo.XPCollection
         Get
             Return _vatRates
         End Get
@@ -303,12 +253,7 @@ Partial Public Class ctlEmissioneDocumento
     Friend Function GetMainGridView() As DevExpress.XtraGrid.Views.Grid.GridView
         Return _gridView
     End Function
-    Private ReadOnly Property MainGridView As DevExpress.XtraGrid.Views.Grid.GridView
-        Get
-            Return _gridView
-        End Get
-    End Property
-    Private ReadOnly Property NumberColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Private ReadOnly Property CodeColumn As DevExpress.XtraGrid.Columns.GridColumn
         Get
             Return _columnCode
         End Get
@@ -318,28 +263,18 @@ Partial Public Class ctlEmissioneDocumento
             Return _columnDate
         End Get
     End Property
-    Private ReadOnly Property Column07 As DevExpress.XtraGrid.Columns.GridColumn
-        Get
-            Return _columnQuantity
-        End Get
-    End Property
-    Private ReadOnly Property Column06 As DevExpress.XtraGrid.Columns.GridColumn
+    Private ReadOnly Property PriceColumn As DevExpress.XtraGrid.Columns.GridColumn
         Get
             Return _columnPrice
         End Get
     End Property
-    Private ReadOnly Property AmountColumn As DevExpress.XtraGrid.Columns.GridColumn
-        Get
-            Return _columnDiscount
-        End Get
-    End Property
-    Friend Function GetAmountColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetDiscountColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnDiscount
     End Function
     Friend Function GetColumn03() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnTotal
     End Function
-    Friend Function GetValueColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetQuantityColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnQuantity
     End Function
     Friend Function GetSecondColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -348,11 +283,6 @@ Partial Public Class ctlEmissioneDocumento
     Friend Function GetMainTextEdit() As DevExpress.XtraEditors.TextEdit
         Return codeBox
     End Function
-    Private ReadOnly Property MainTextEdit As DevExpress.XtraEditors.TextEdit
-        Get
-            Return codeBox
-        End Get
-    End Property
     Friend Function GetSearchEdit() As DevExpress.XtraEditors.ButtonEdit
         Return lookupButtonEdit
     End Function
@@ -438,22 +368,10 @@ Partial Public Class ctlEmissioneDocumento
         Return secondFlyoutPanel
     End Function
     ' The workstation, the operator (picked staff or the appointment's resource) and the sale's cash desk.
-    Friend Function GetAppContext() As ctlEmissioneDocumento
-        Return Me
-    End Function
-    Friend Function GetBookings() As ctlEmissioneDocumento
-        Return Me
-    End Function
-    Friend Function GetStaffPanel() As ctlEmissioneDocumento
-        Return Me
-    End Function
-    Friend Function GetSealControl() As ctlEmissioneDocumento
-        Return Me
-    End Function
     Friend Function GetCashDesk() As Guid
         Return New Guid(AppPaths.LoadStoredAppId())
     End Function
-    Friend Function GetCategoryName() As Guid
+    Friend Function GetAssigneeId() As Guid
         Return _assigneeId
     End Function
     Friend Sub SetAssignee(ByVal value As CALTEVEX.COM.dati.staff)
@@ -471,9 +389,6 @@ Partial Public Class ctlEmissioneDocumento
         Return line.GetPoints()
     End Function
     Private Shared Function IsNotChangePayment(ByVal p As clsPagamentoScontrino) As Boolean
-        Return p.eTipoPagamento <> DocumentBuilder.PaymentType.eRESTO
-    End Function
-    Private Shared Function IsNotChangePaymentLine(ByVal p As clsPagamentoScontrino) As Boolean
         Return p.eTipoPagamento <> DocumentBuilder.PaymentType.eRESTO
     End Function
     Private Shared Function ShouldRegister(ByVal r As tmp.tmpDoc) As Boolean

@@ -65,7 +65,7 @@ Partial Public Class ctlEmissioneDocumento
                         If TotaleVendita.GetPayments().Count = 1 Then
                             _paymentType = TotaleVendita.GetPayments().Item(0).eTipoPagamento
                         ElseIf TotaleVendita.GetPayments().AsEnumerable().Count(AddressOf IsNotChangePayment) = 1 Then
-                            _paymentType = TotaleVendita.GetPayments().Where(AddressOf IsNotChangePaymentLine).First.eTipoPagamento
+                            _paymentType = TotaleVendita.GetPayments().Where(AddressOf IsNotChangePayment).First.eTipoPagamento
                         Else
                             _paymentType = DocumentBuilder.PaymentType.ePAGAMENTO_MISTO
                         End If
@@ -154,7 +154,7 @@ Partial Public Class ctlEmissioneDocumento
     Private Function ValidateDocument() As Boolean
         ' Checks run in order: rows, then customer, then customer id. The first failure shows its
         ' message and stops.
-        If GetTmpDocs().Count = 0 Then
+        If GetTempDocuments().Count = 0 Then
             XtraMessageBox.Show(ResourceStringResolver.GetString(358738105),
                                 ResourceStringResolver.GetString(358738072),
                                 MessageBoxButtons.OK,
@@ -212,13 +212,13 @@ Partial Public Class ctlEmissioneDocumento
                 Select Case frmMemoScontrinoLibera.GetSelectedAction()
 
                     Case DocumentBuilder.DialogAction.Store
-                        Dim sesion As Session = GetSession()
+                        Dim sesion As Session = GetMainSession()
                         ' The session used for printing is then handed to SetDataSession.
                         QuoteWorkflow.PrintQuote(sesion, frmMemoScontrinoLibera.GetDocumentId(), String.Empty, False)
                         SetDataSession(sesion)
 
                     Case DocumentBuilder.DialogAction.Save
-                        Dim savedDoc As savedDocTes = GetSession().GetObjectByKey(Of savedDocTes)(frmMemoScontrinoLibera.GetDocumentId())
+                        Dim savedDoc As savedDocTes = GetMainSession().GetObjectByKey(Of savedDocTes)(frmMemoScontrinoLibera.GetDocumentId())
                         QuoteWorkflow.SendQuoteEmail(savedDoc, String.Empty)
 
                 End Select
@@ -253,18 +253,18 @@ Partial Public Class ctlEmissioneDocumento
             Return Guid.Empty
         End If
 
-        Dim frmMemoScontrinoConvLibera As New DataEntryForm3(_customer, GetSecondarySession(), _documentLines, _documentNumber, GetBookings().GetCategoryName(), DocumentBuilder.eTipoDocumento.DeliveryNote, _appointmentId)
+        Dim frmMemoScontrinoConvLibera As New DataEntryForm3(_customer, GetSecondarySession(), _documentLines, _documentNumber, GetAssigneeId(), DocumentBuilder.eTipoDocumento.DeliveryNote, _appointmentId)
         Try
             If frmMemoScontrinoConvLibera.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.OK Then
                 Select Case frmMemoScontrinoConvLibera.GetCurrentKind()
 
                     Case DocumentBuilder.DialogAction.Store
-                        Dim sesion As Session = GetSession()
+                        Dim sesion As Session = GetMainSession()
                         SavedDocumentService.PrintSavedDocument(sesion, frmMemoScontrinoConvLibera.GetDocumentGid(), String.Empty, False)
                         SetDataSession(sesion)
 
                     Case DocumentBuilder.DialogAction.Save
-                        Dim savedDoc As savedDocTes = GetSession().GetObjectByKey(Of savedDocTes)(frmMemoScontrinoConvLibera.GetDocumentGid())
+                        Dim savedDoc As savedDocTes = GetMainSession().GetObjectByKey(Of savedDocTes)(frmMemoScontrinoConvLibera.GetDocumentGid())
                         SavedDocumentService.SendDocumentByEmail(savedDoc, String.Empty)
 
                 End Select
@@ -291,7 +291,7 @@ Partial Public Class ctlEmissioneDocumento
 
         Dim contatore As Integer = 0
 
-        For Each r As tmp.tmpDoc In GetTmpDocs()
+        For Each r As tmp.tmpDoc In GetTempDocuments()
 
             Dim m As Double = 100.0
             ' Lines with a discount above 100 or below -100 are counted. A value of exactly 100 or
@@ -329,7 +329,7 @@ Partial Public Class ctlEmissioneDocumento
 
         If Not LicenseManager.HasFeature2() Then
             Try
-                Dim sesion As Session = GetSession()
+                Dim sesion As Session = GetMainSession()
                 Dim conteggio As Integer = Integer.Parse(CStr(sesion.Evaluate(Of docTes)(CriteriaOperator.Parse(ResourceStringResolver.GetString(358680534)), CriteriaOperator.Parse(ResourceStringResolver.GetString(358749731), ResourceStringResolver.GetString(358640473)))))
                 ' Without the feature, invoicing stops once the evaluated count reaches 3. A
                 ' failure while counting also stops it.
@@ -343,7 +343,7 @@ Partial Public Class ctlEmissioneDocumento
             End Try
         End If
 
-        Dim frmMemoScontrino As New DataEntryForm3(_customer, GetSecondarySession(), _documentLines, _documentNumber, GetBookings().GetCategoryName(), DocumentBuilder.eTipoDocumento.FATTURA, _appointmentId)
+        Dim frmMemoScontrino As New DataEntryForm3(_customer, GetSecondarySession(), _documentLines, _documentNumber, GetAssigneeId(), DocumentBuilder.eTipoDocumento.FATTURA, _appointmentId)
         Try
             If frmMemoScontrino.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.OK Then
                 _dialogAccepted = True
@@ -351,7 +351,7 @@ Partial Public Class ctlEmissioneDocumento
                 Select Case frmMemoScontrino.GetCurrentKind()
 
                     Case DocumentBuilder.DialogAction.Store
-                        Dim sesion As Session = GetSession()
+                        Dim sesion As Session = GetMainSession()
                         InvoiceController.PrintInvoice(sesion, frmMemoScontrino.GetDocumentGid(), String.Empty, False)
                         SetDataSession(sesion)
 
@@ -360,14 +360,14 @@ Partial Public Class ctlEmissioneDocumento
                     Case DocumentBuilder.DialogAction.StoreNewGuid
 
                     Case DocumentBuilder.DialogAction.Save
-                        Dim invoiceDoc As docTes = GetSession().GetObjectByKey(Of docTes)(frmMemoScontrino.GetDocumentGid())
+                        Dim invoiceDoc As docTes = GetMainSession().GetObjectByKey(Of docTes)(frmMemoScontrino.GetDocumentGid())
                         InvoiceController.EmailInvoice(invoiceDoc, String.Empty)
                 End Select
 
                 ' The appointment is closed before the document is reloaded for sending, so
                 ' cleanup happens even if sending is skipped.
                 FinishAppointment()
-                If IsNothing(docT) Then docT = GetSession().GetObjectByKey(Of docTes)(frmMemoScontrino.GetDocumentGid())
+                If IsNothing(docT) Then docT = GetMainSession().GetObjectByKey(Of docTes)(frmMemoScontrino.GetDocumentGid())
                 Dim sicuro As Short = ConfigClient.GetConfigurationFlags()
                 If 0 = sicuro Then
                     ' Sending needs a frozen document and a non-blank note. Otherwise the method
@@ -527,7 +527,7 @@ Partial Public Class ctlEmissioneDocumento
             Try
                 ' GetObjectByKey returns Nothing when no object has this key. Delete then throws,
                 ' and the error is reported instead of propagating.
-                Dim tempTMP As tmpObj = GetSession().GetObjectByKey(Of tmpObj)(Me._customerId)
+                Dim tempTMP As tmpObj = GetMainSession().GetObjectByKey(Of tmpObj)(Me._customerId)
                 tempTMP.Delete()
             Catch ex As Exception
                 Dim lm As New ErrorReporter(ResourceStringResolver.GetString(358748950), ex, ResourceStringResolver.GetString(358749050))
@@ -540,7 +540,7 @@ Partial Public Class ctlEmissioneDocumento
 #End Region
 
     Friend Function HasRows() As Boolean
-        Return GetTmpDocs().Count > 0
+        Return GetTempDocuments().Count > 0
     End Function
 
     ''' <summary>
@@ -548,7 +548,7 @@ Partial Public Class ctlEmissioneDocumento
     ''' in the second case is sent either way.
     ''' </summary>
     Friend Function ReportInvalidRows(ByVal silent As Boolean) As Boolean
-        If GetTmpDocs().Count = 0 Then
+        If GetTempDocuments().Count = 0 Then
             If Not silent Then
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358748849), ResourceStringResolver.GetString(358748820), MessageBoxButtons.OK, MessageBoxIcon.Hand)
             End If
@@ -557,13 +557,13 @@ Partial Public Class ctlEmissioneDocumento
 
         ' Rows exist, but none passes ShouldRegister. The report lists every row with skipReg,
         ' article, quantity and total.
-        If GetTmpDocs().AsEnumerable().Count(AddressOf ShouldRegister) = 0 Then
+        If GetTempDocuments().AsEnumerable().Count(AddressOf ShouldRegister) = 0 Then
             If Not silent Then
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358748808), ResourceStringResolver.GetString(358748875), MessageBoxButtons.OK, MessageBoxIcon.Hand)
             End If
             Dim lm As New ErrorReporter(ResourceStringResolver.GetString(358748875), Nothing, ResourceStringResolver.GetString(358748709))
             Dim sb As New StringBuilder()
-            For Each riga As tmp.tmpDoc In GetTmpDocs()
+            For Each riga As tmp.tmpDoc In GetTempDocuments()
                 sb.AppendLine(String.Format(ResourceStringResolver.GetString(358748779), riga.skipReg, riga.idArticolo, riga.qta, riga.totRigoIvato))
             Next
             lm.SetDetails(sb.ToString())
