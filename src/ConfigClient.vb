@@ -359,13 +359,13 @@ Public Class ConfigClient
 
     End Sub
 
-    Public Shared Function GetLogPath() As String
+    Public Shared Function GetPortalSession() As String
 
         Return ValueStore.LoadString(ResourceStringResolver.GetString(358718228), String.Empty)
 
     End Function
 
-    Public Shared Sub SetLogPath(ByVal values As String)
+    Public Shared Sub SetPortalSession(ByVal values As String)
 
         ValueStore.SaveString(ResourceStringResolver.GetString(358718228), values)
 

@@ -265,7 +265,7 @@ Partial Public NotInheritable Class ConfigurationForm
             ' stored in Tag. The member name comes from the resource table.
             GetPasswordTextEdit.Text = DateFormatter.Truncate(ConfigClient.GetEncryptedPassword, CInt(CallByName(GetPasswordTextEdit.Tag, ResourceStringResolver.GetString(358941763), CallType.Get)))
             _autoPrintCheck.Checked = ConfigClient.GetDebugMode()
-            _codeTextEdit.Text = ConfigClient.GetLogPath()
+            _codeTextEdit.Text = ConfigClient.GetPortalSession()
         End If
 
         GetElectronicInvoiceSwitch.IsOn = InvoiceController.LoadBoolFlag()

@@ -448,7 +448,7 @@ Partial Public NotInheritable Class ConfigurationForm
             ' stored.
             ConfigClient.SetPassword(CStr(GetPasswordTextEdit().Tag))
             ConfigClient.SetDebugMode(GetAutoPrintCheck().Checked)
-            ConfigClient.SetLogPath(GetPortalSessionTextEdit().Text)
+            ConfigClient.SetPortalSession(GetPortalSessionTextEdit().Text)
 
 
         ElseIf String.IsNullOrWhiteSpace(GetLoginTextEdit().Text) = False Then

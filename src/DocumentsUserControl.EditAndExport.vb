@@ -361,7 +361,7 @@ Partial Public NotInheritable Class DocumentsUserControl
 #Region "Scarica i dati delle fatture"
 
             Dim resp As New PortalClient
-            resp.SetName(ConfigClient.GetLogPath())
+            resp.SetName(ConfigClient.GetPortalSession())
 
             pathFileLog = resp.ExecuteDefault()
 

@@ -61,7 +61,7 @@ Public Class frmTTScaricaFattureFornitori
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
         ' Scarica i dati
         Dim C As New UpdateService
-        C.SetName(ConfigClient.GetLogPath())
+        C.SetName(ConfigClient.GetPortalSession())
 
         ' Estrae eventuali errori
         Dim err As String = String.Empty
