@@ -28,9 +28,9 @@ Public NotInheritable Class ClientBalanceForm
         Me.document = docT
 
 
-        ' The balance row is shown only when sync on startup is enabled and the client id is 100
-        ' or more. With sync on, cli must not be Nothing, because its id is read here.
-        If AppHelpers.GetSyncOnStartup() Then
+        ' The balance row is shown only when customer balances are on and the client id is 100 or
+        ' more. With them on, cli must not be Nothing, because its id is read here.
+        If AppHelpers.GetCustomerBalanceEnabled() Then
             If Me.client.idCliente < 100 Then
                 Me.BalanceItem.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             End If
@@ -65,7 +65,7 @@ Public NotInheritable Class ClientBalanceForm
                 ' separators. A parse failure shows the message and keeps focus on PaidEdit.
                 Me.paidAmount = Decimal.Parse(Me.PaidEdit.Text, Globalization.NumberStyles.Currency)
 
-                If AppHelpers.GetSyncOnStartup() Then
+                If AppHelpers.GetCustomerBalanceEnabled() Then
                     ' For example, total 10 and paid 7 gives a balance of 3 and an empty change.
                     ' Paid 12 gives a change of 2, and paid 10 gives a change of 0.
                     If Me.paidAmount < totalAmount Then
@@ -126,7 +126,7 @@ Public NotInheritable Class ClientBalanceForm
 
         ' The shortfall is recorded only for clients with id above 99. An empty paid amount asks
         ' for confirmation, and answering Yes closes without recording anything.
-        If Me.client IsNot Nothing AndAlso AppHelpers.GetSyncOnStartup() AndAlso Me.client.idCliente > 99 Then
+        If Me.client IsNot Nothing AndAlso AppHelpers.GetCustomerBalanceEnabled() AndAlso Me.client.idCliente > 99 Then
             If String.IsNullOrEmpty(Me.PaidEdit.Text) Then
                 If XtraMessageBox.Show("Non hai inserito il totale ricevuto da questo cliente. Vuoi vendergli merce senza ricevere i soldi ?", "attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
                     Me.PaidEdit.Focus()

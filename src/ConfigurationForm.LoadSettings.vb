@@ -194,10 +194,10 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadPrintSettings()
 
-        GetPrivacyReportCheckEdit.Checked = AppHelpers.GetTestMode()
+        GetPrivacyReportCheckEdit.Checked = AppHelpers.GetPrivacyReportEnabled()
         GetPrivacyPrinterButtonEdit.EditValue = AppHelpers.GetPrinterName()
-        GetCustomerBalanceCheckEdit.Checked = AppHelpers.GetSyncOnStartup()
-        GetTaxCodeValidationSwitch.IsOn = AppHelpers.GetSyncOnExit()
+        GetCustomerBalanceCheckEdit.Checked = AppHelpers.GetCustomerBalanceEnabled()
+        GetTaxCodeValidationSwitch.IsOn = AppHelpers.GetTaxCodeValidationEnabled()
         GetDefaultCategoryEdit.EditValue = AppHelpers.GetDefaultCategoryId()
         ' The mode is converted to Short because the image combo matches EditValue against item
         ' values by type as well as number.

@@ -364,11 +364,11 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
     Private Sub ApplyFiscalSettings()
 
-        AppHelpers.SetTestMode(GetPrivacyReportCheckEdit().Checked)
+        AppHelpers.SetPrivacyReportEnabled(GetPrivacyReportCheckEdit().Checked)
         AppHelpers.SetPrinterName(GetPrivacyPrinterButtonEdit().EditValue)
-        AppHelpers.SetSyncOnStartup(GetCustomerBalanceCheckEdit().Checked)
+        AppHelpers.SetCustomerBalanceEnabled(GetCustomerBalanceCheckEdit().Checked)
 
-        AppHelpers.SetSyncOnExit(GetTaxCodeValidationSwitch().IsOn)
+        AppHelpers.SetTaxCodeValidationEnabled(GetTaxCodeValidationSwitch().IsOn)
 
         Try
             ' A value that is not a Guid throws and is ignored, keeping the previous category. An

@@ -165,11 +165,11 @@ Partial Public NotInheritable Class CustomerForm
     End Sub
 
     ''' <summary>
-    ''' Runs only when GetSyncOnExit is on. A blank field or a customer with a non-empty nation code
-    ''' is not checked.
+    ''' Runs only when GetTaxCodeValidationEnabled is on. A blank field or a customer with a
+    ''' non-empty nation code is not checked.
     ''' </summary>
     Private Sub ValidateTaxCode(sender As Object, e As CancelEventArgs)
-        If AppHelpers.GetSyncOnExit() Then
+        If AppHelpers.GetTaxCodeValidationEnabled() Then
             Dim wEdit As TextEdit = CType(sender, TextEdit)
             If String.IsNullOrWhiteSpace(wEdit.Text) Then
                 Return

@@ -131,9 +131,9 @@ Partial Public NotInheritable Class CustomerForm
         GetServicesSource().Session = DataSession
         GetServicesSource().Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358824008), Customer)
         GetServicesSource().Reload()
-        ' When startup sync is off, the accounts tab and the balance are hidden and account entries
+        ' When customer balances are off, the accounts tab and the balance are hidden and account entries
         ' are never queried. UpdateBalanceDisplay then does not run either.
-        If Not AppHelpers.GetSyncOnStartup() Then
+        If Not AppHelpers.GetCustomerBalanceEnabled() Then
             GetAccountsGroup().Visibility = LayoutVisibility.Never
             GetBalanceItem().Visibility = LayoutVisibility.Never
         Else

@@ -193,8 +193,8 @@ Public NotInheritable Class CustomerForm2
                         Next
                     End If
 
-                    ' The privacy report is offered only in test mode.
-                    If AppHelpers.GetTestMode() AndAlso XtraMessageBox.Show(ResourceStringResolver.GetString(358751294), ResourceStringResolver.GetString(358751258), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+                    ' The privacy report is offered only when its setting is on.
+                    If AppHelpers.GetPrivacyReportEnabled() AndAlso XtraMessageBox.Show(ResourceStringResolver.GetString(358751294), ResourceStringResolver.GetString(358751258), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                         AppHelpers.PrintPrivacyReport(item)
                     End If
 

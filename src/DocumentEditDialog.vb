@@ -234,7 +234,7 @@ Public Class DocumentEditDialog
                 ' source.
                 Me.CustomerLookup.EditValue = a_uow.gid
 
-                If AppHelpers.GetTestMode() Then
+                If AppHelpers.GetPrivacyReportEnabled() Then
                     If (DevExpress.XtraEditors.XtraMessageBox.Show(My.Resources.Progr_fedeltà_ask_if_open_map, _
                                                    My.Resources.Progr_fedeltà_ask_if_open_map_brief, _
                                                    MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes) Then

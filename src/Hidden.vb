@@ -344,15 +344,15 @@ Public NotInheritable Class AppHelpers
         st.setValue(ResourceStringResolver.GetString(358648837), CStr(val), ResourceStringResolver.GetString(358648959))
         st = Nothing
     End Sub
-    Public Shared Function GetTestMode() As Boolean
+    Public Shared Function GetPrivacyReportEnabled() As Boolean
         Dim st As CaltevexCom.DNSettings = SettingsProvider.GetSettings()
-        ' Passes False as the fallback. Test mode and the printer name share one section, which
+        ' Passes False as the fallback. The privacy report and its printer share one section, which
         ' differs from the section used for record and retry counts.
         Dim result As Boolean = st.getValue(ResourceStringResolver.GetString(358648943), False, ResourceStringResolver.GetString(358640926))
         Return result
     End Function
 
-    Public Shared Sub SetTestMode(val As Boolean)
+    Public Shared Sub SetPrivacyReportEnabled(val As Boolean)
         Dim st As CaltevexCom.DNSettings = SettingsProvider.GetSettings()
         st.setValue(ResourceStringResolver.GetString(358648943), CStr(val), ResourceStringResolver.GetString(358640926))
         st = Nothing
@@ -371,16 +371,16 @@ Public NotInheritable Class AppHelpers
         st.setValue(ResourceStringResolver.GetString(358648900), val, ResourceStringResolver.GetString(358640926))
     End Sub
 
-    Public Shared Function GetSyncOnStartup() As Boolean
+    Public Shared Function GetCustomerBalanceEnabled() As Boolean
         Return ValueStore.LoadBool(ResourceStringResolver.GetString(358648760), False)
     End Function
-    Public Shared Sub SetSyncOnStartup(val As Boolean)
+    Public Shared Sub SetCustomerBalanceEnabled(val As Boolean)
         Call ValueStore.SaveBool(ResourceStringResolver.GetString(358648760), val)
     End Sub
-    Public Shared Function GetSyncOnExit() As Boolean
+    Public Shared Function GetTaxCodeValidationEnabled() As Boolean
         Return ValueStore.LoadBool(ResourceStringResolver.GetString(358648730), False)
     End Function
-    Public Shared Sub SetSyncOnExit(val As Boolean)
+    Public Shared Sub SetTaxCodeValidationEnabled(val As Boolean)
         Call ValueStore.SaveBool(ResourceStringResolver.GetString(358648730), val)
     End Sub
     Public Shared Function GetDefaultCategoryId() As System.Guid

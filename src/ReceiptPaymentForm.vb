@@ -55,10 +55,11 @@ Public NotInheritable Class ReceiptPaymentForm
             End If
 
         Else
-            ' Leaving an unpaid balance needs both GetSyncOnStartup and a customer id above 99.
+            ' Leaving an unpaid balance needs both GetCustomerBalanceEnabled and a customer id
+            ' above 99.
             ' Only then can Confirm be pressed while underpaid, and the shortfall is kept as the
             ' customer credit. _cliente is read here, so it must be set before calcola runs.
-            If AppHelpers.GetSyncOnStartup() AndAlso Me._cliente.idCliente > 99 Then
+            If AppHelpers.GetCustomerBalanceEnabled() AndAlso Me._cliente.idCliente > 99 Then
                 Me.RemainingLabel.Text = String.Format(ResourceStringResolver.GetString(358907389), Diff)
                 Me.ConfirmButton.Enabled = True
                 Me._MontoIncassoCliente = Diff
@@ -219,7 +220,7 @@ Public NotInheritable Class ReceiptPaymentForm
         ' The license and the customer id are checked again here before a balance is left on the
         ' account.
         If Me._MontoIncassoCliente > 0 Then 'ho un incasso
-            If Not AppHelpers.GetSyncOnStartup() Then
+            If Not AppHelpers.GetCustomerBalanceEnabled() Then
                 DevExpress.XtraEditors.XtraMessageBox.Show("Mancanza Licenza Wholesale", "sale", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Return
             End If

@@ -184,8 +184,8 @@ Partial Public Class ctlEmissioneDocumento
                     _customer = c
                     Me._clientLoaded = True
                     RefreshClientInfo()
-                    ' The privacy report is offered only in test mode.
-                    If AppHelpers.GetTestMode() Then
+                    ' The privacy report is offered only when its setting is on.
+                    If AppHelpers.GetPrivacyReportEnabled() Then
                         If XtraMessageBox.Show(ResourceStringResolver.GetString(358751294), ResourceStringResolver.GetString(358751258), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                             AppHelpers.PrintPrivacyReport(_customer)
                         End If
