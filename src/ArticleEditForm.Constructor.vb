@@ -204,9 +204,9 @@ Partial Public NotInheritable Class ArticleEditForm
 
         If ArticleStock.GetStockMode() = ArticleStock.StockMode.PiecesAndCartons Then 'Pezzi e cartoni
             Dim qtyNumIntCartone As Int16
-            ' Example: 2 decimal places and 4 code digits give 6, so MaxLength becomes 8 and the
-            ' mask is built around 6.
-            qtyNumIntCartone = ArticleStock.GetDecimalPlacesSetting() + ArticleStock.GetCodeDigits()
+            ' Example: a category code length of 2 and 4 code digits give 6, so MaxLength becomes 8
+            ' and the mask is built around 6.
+            qtyNumIntCartone = ArticleStock.GetCategoryCodeLengthSetting() + ArticleStock.GetCodeDigits()
 
             GetNameEdit().Properties.MaxLength = 2 + qtyNumIntCartone
             GetNameEdit().Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx

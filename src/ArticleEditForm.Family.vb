@@ -86,10 +86,10 @@ Partial Public NotInheritable Class ArticleEditForm
     Private Sub HandleInvalidCode(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.InvalidValueExceptionEventArgs)
         If ReadSavedFlag() Then
             ' prima di tutto da qui devo verificare che sia così lungo
-            Dim lunghezzaCodiceArticoloTotale = 2 + ArticleStock.GetDecimalPlacesSetting
+            Dim lunghezzaCodiceArticoloTotale = 2 + ArticleStock.GetCategoryCodeLengthSetting
 
 
-            ' Only an entry of exactly 2 plus the decimal-places setting characters is expanded.
+            ' Only an entry of exactly 2 plus the category code length characters is expanded.
             ' For example, a setting of 4 means a 6-character entry. Any other length keeps the
             ' default invalid-value handling.
             If GetNameEdit.EditValue.ToString.Length = lunghezzaCodiceArticoloTotale Then

@@ -9,7 +9,7 @@ Partial Public NotInheritable Class ArticleEditForm
 
         ' The setting is appended as digits after the resolved prefix. For example, r = 3 gives
         ' the prefix followed by "3".
-        Dim r As Short = ArticleStock.GetMinimumStockSetting()
+        Dim r As Short = ArticleStock.GetQuantityDecimalsSetting()
         If r >= 0 Then
 
             Me.GetStockEdit().Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
@@ -81,7 +81,7 @@ Partial Public NotInheritable Class ArticleEditForm
 
         ' Here the setting is read as an Integer and converted with CStr. Only the display format
         ' is set, so editing a cell keeps the editor's own format.
-        Dim r As Integer = ArticleStock.GetMinimumStockSetting()
+        Dim r As Integer = ArticleStock.GetQuantityDecimalsSetting()
         If r >= 0 Then
             Me.GetColumnThree().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
             Me.GetColumnThree().DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & CStr(r)

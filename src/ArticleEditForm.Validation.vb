@@ -212,10 +212,10 @@ Partial Public NotInheritable Class ArticleEditForm
                     End Try
 
                     ' The category code follows the producer code, and its length comes from
-                    ' GetDecimalPlacesSetting. With code "AB012X" and a setting of 3, producer is
-                    ' "AB" and category is CInt("012") = 12. Leading zeros are dropped before the
-                    ' lookup.
-                    Dim LunghezzaMerceologia As Integer = CInt(ArticleStock.GetDecimalPlacesSetting())
+                    ' GetCategoryCodeLengthSetting. With code "AB012X" and a setting of 3, producer
+                    ' is "AB" and category is CInt("012") = 12. Leading zeros are dropped before
+                    ' the lookup.
+                    Dim LunghezzaMerceologia As Integer = CInt(ArticleStock.GetCategoryCodeLengthSetting())
                     Dim CodiceMerceologiaLegacy As Integer
                     If GetNameEdit().Text.Length < 2 + LunghezzaMerceologia OrElse Not Integer.TryParse(GetNameEdit().Text.Substring(2, LunghezzaMerceologia), CodiceMerceologiaLegacy) Then Return
                     Try

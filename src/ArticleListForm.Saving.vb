@@ -73,7 +73,7 @@ Partial Public NotInheritable Class ArticleListForm
     Private Sub ApplyQuantityFormat(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.ColumnSlot30.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.QuantityEditor.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Dim y As Short = ArticleStock.GetMinimumStockSetting()
+        Dim y As Short = ArticleStock.GetQuantityDecimalsSetting()
         ' A negative setting keeps the designer formats. Otherwise the setting is appended as text
         ' to the resolved prefix, so 3 gives the prefix followed by "3".
         If y >= 0 Then

@@ -171,7 +171,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         End If
 
         'Controllo l'impostazione dei decimali per la formattazione dei prezzi.
-        Dim ncd As Int16 = ArticleStock.GetMinimumStockSetting()
+        Dim ncd As Int16 = ArticleStock.GetQuantityDecimalsSetting()
 
         ' A negative setting keeps the designer formats. Otherwise the decimal count is appended
         ' to the resource prefix, so ncd = 2 appends "2".
@@ -210,7 +210,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         'Gestione AutoSearch mediante uso del SearchControl.
         Try
             Dim intValue As Integer
-            intValue = ArticleStock.GetLabelRows()
+            intValue = ArticleStock.GetSearchDelaySetting()
             ' Zero turns off automatic search, so a search is applied only on explicit request.
             If intValue = 0 Then
                 GetSearch().Properties.AllowAutoApply = False

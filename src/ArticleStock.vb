@@ -113,7 +113,7 @@ Partial Public NotInheritable Class ArticleStock
 
     Friend Shared Function GetDefaultLabelCount() As Integer
         Dim s1 As DNSettings = SettingsProvider.GetSettings()
-        ' Returns 16 when nothing is stored. This setting and the row count share the same
+        ' Returns 16 when nothing is stored. This setting and the search delay share the same
         ' settings section.
         Dim ris As Integer = s1.getValue(ResourceStringResolver.GetString(358640931), 16, ResourceStringResolver.GetString(358640926))
         s1 = Nothing
@@ -137,16 +137,16 @@ Partial Public NotInheritable Class ArticleStock
         ValueStore.SaveBool(ResourceStringResolver.GetString(358640897), value)
     End Sub
 
-    Friend Shared Function GetLabelRows() As Integer
+    Friend Shared Function GetSearchDelaySetting() As Integer
         Dim s1 As DNSettings = SettingsProvider.GetSettings()
         Dim ris As Integer = s1.getValue(ResourceStringResolver.GetString(358641016), 15, ResourceStringResolver.GetString(358640926))
         s1 = Nothing
         Return ris
 
     End Function
-    Friend Shared Sub SetLabelRows(ByVal nGiorni As Integer)
-        ' Out-of-range values are replaced by 15, the same value GetLabelRows returns when nothing
-        ' is stored.
+    Friend Shared Sub SetSearchDelaySetting(ByVal nGiorni As Integer)
+        ' Out-of-range values are replaced by 15, the same value GetSearchDelaySetting returns when
+        ' nothing is stored.
         If Not DateFormatter.IsBetween(nGiorni, 0, 25) Then
             nGiorni = 15
         End If
@@ -168,7 +168,7 @@ Partial Public NotInheritable Class ArticleStock
         ValueStore.SaveShort(ResourceStringResolver.GetString(358640982), Larghezza)
     End Sub
 
-    Friend Shared Function GetDecimalPlacesSetting() As Short
+    Friend Shared Function GetCategoryCodeLengthSetting() As Short
         Dim ris As Short = 2
 
         Dim valueFromDB As Short = ValueStore.LoadShort(ResourceStringResolver.GetString(358640960), ris)
@@ -180,7 +180,7 @@ Partial Public NotInheritable Class ArticleStock
         End If
 
     End Function
-    Friend Shared Sub SetDecimalPlacesSetting(ByVal LunghezzaCodice As Short)
+    Friend Shared Sub SetCategoryCodeLengthSetting(ByVal LunghezzaCodice As Short)
 
         ValueStore.SaveShort(ResourceStringResolver.GetString(358640960), LunghezzaCodice)
 
@@ -198,26 +198,26 @@ Partial Public NotInheritable Class ArticleStock
 
     End Sub
 
-    Friend Shared Function GetMinimumStockSetting() As Short
+    Friend Shared Function GetQuantityDecimalsSetting() As Short
         ' Returns -1 when nothing is stored.
         Dim ris As Short = -1
 
         Return ValueStore.LoadShort(ResourceStringResolver.GetString(358640787), ris)
 
     End Function
-    Friend Shared Sub SetMinimumStockSetting(ByVal tipoCod As Short)
+    Friend Shared Sub SetQuantityDecimalsSetting(ByVal tipoCod As Short)
 
         ValueStore.SaveShort(ResourceStringResolver.GetString(358640787), tipoCod)
 
     End Sub
 
-    Friend Shared Function GetStartOffset() As Short
+    Friend Shared Function GetStockBlockMode() As Short
         Dim ris As Short = 0
 
         Return ValueStore.LoadShort(ResourceStringResolver.GetString(358640769), ris)
 
     End Function
-    Friend Shared Sub SetStartOffset(ByVal tipoCod As Short)
+    Friend Shared Sub SetStockBlockMode(ByVal tipoCod As Short)
 
         ValueStore.SaveShort(ResourceStringResolver.GetString(358640769), tipoCod)
 
@@ -653,9 +653,9 @@ Partial Public NotInheritable Class ArticleStock
 
     Friend Shared Function GenerateArticleCode(ByVal produttore As produttori, ByVal merceologica As Merceologiche, ByVal session As Session) As String
         ' The code is the producer's codiceAlfa, then the merceologica id formatted to
-        ' GetDecimalPlacesSetting digits (2 to 5), then a sequence number formatted to
+        ' GetCategoryCodeLengthSetting digits (2 to 5), then a sequence number formatted to
         ' GetCodeDigits digits. The query arguments are the full code length and the prefix.
-        Dim formatoMerceologica As String = ResourceStringResolver.GetString(358639838) & CStr(GetDecimalPlacesSetting())
+        Dim formatoMerceologica As String = ResourceStringResolver.GetString(358639838) & CStr(GetCategoryCodeLengthSetting())
         Dim codiceMerceologica As String = merceologica.idMerceologica.ToString(formatoMerceologica)
         Dim codePrefix As String = produttore.codiceAlfa & codiceMerceologica
         Dim formatoCodice As String = ResourceStringResolver.GetString(358639838) & CStr(GetCodeDigits())

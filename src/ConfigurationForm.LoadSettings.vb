@@ -348,8 +348,8 @@ Partial Public NotInheritable Class ConfigurationForm
 
         Dim baseVal As Integer
 
-        baseVal = ArticleStock.GetLabelRows
-        ' A stored row count that fails the 0 to 25 check is replaced by 15, so the track bar
+        baseVal = ArticleStock.GetSearchDelaySetting
+        ' A stored search delay that fails the 0 to 25 check is replaced by 15, so the track bar
         ' never receives an out-of-range value.
         If DateFormatter.IsBetween(baseVal, 0, 25) Then
             GetSearchDelayTrackBar.Value = baseVal
@@ -357,19 +357,19 @@ Partial Public NotInheritable Class ConfigurationForm
             GetSearchDelayTrackBar.Value = 15
         End If
 
-        Dim livelloPrioritaSconti = ArticleStock.GetMinimumStockSetting
-        ' A negative minimum means the option is off. The spin editor is disabled and keeps its
+        Dim decimaliQuantita = ArticleStock.GetQuantityDecimalsSetting
+        ' A negative setting means the option is off. The spin editor is disabled and keeps its
         ' previous value.
-        If livelloPrioritaSconti < 0 Then
+        If decimaliQuantita < 0 Then
             GetQuantityDecimalsSwitch.IsOn = False
             GetQuantityDecimalsSpinEdit.Enabled = False
         Else
             GetQuantityDecimalsSwitch.IsOn = True
             GetQuantityDecimalsSpinEdit.Enabled = True
-            GetQuantityDecimalsSpinEdit.EditValue = livelloPrioritaSconti
+            GetQuantityDecimalsSpinEdit.EditValue = decimaliQuantita
         End If
 
-        GetStartOffsetCombo.EditValue = ArticleStock.GetStartOffset
+        GetStartOffsetCombo.EditValue = ArticleStock.GetStockBlockMode
         GetImageComboBox2.EditValue = ArticleStock.GetShowDiscountsSetting
 
         ' The button is disabled for NESSUNA but never re-enabled here, so it depends on its

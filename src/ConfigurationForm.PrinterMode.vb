@@ -389,7 +389,7 @@ Partial Public NotInheritable Class ConfigurationForm
 	        Case 1
 	            GetLayoutGroup7().Visibility = LayoutVisibility.Always
 	            GetLayoutGroup6().Visibility = LayoutVisibility.Never
-	            GetCategoryCodeLengthSpinEdit().EditValue = ArticleStock.GetDecimalPlacesSetting()
+	            GetCategoryCodeLengthSpinEdit().EditValue = ArticleStock.GetCategoryCodeLengthSetting()
 	        Case 0
 	            GetLayoutGroup7().Visibility = LayoutVisibility.Never
 	            GetLayoutGroup6().Visibility = LayoutVisibility.Never

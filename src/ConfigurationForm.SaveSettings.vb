@@ -8,11 +8,11 @@ Partial Public NotInheritable Class ConfigurationForm
         ArticleStock.SetStockMode(GetArticleCodeTypeComboBox().EditValue)
 
         ' Only stock modes 1 and 2 store their extra fields. Other modes keep the previous
-        ' decimal, separator and digit values.
+        ' category code length, separator and digit values.
         Select Case CInt(GetArticleCodeTypeComboBox().EditValue)
 
             Case 1
-                ArticleStock.SetDecimalPlacesSetting(GetCategoryCodeLengthSpinEdit().EditValue)
+                ArticleStock.SetCategoryCodeLengthSetting(GetCategoryCodeLengthSpinEdit().EditValue)
 
             Case 2
                 ArticleStock.SetCodeSeparator(GetCodeSeparatorTextEdit().Text)
@@ -45,16 +45,16 @@ Partial Public NotInheritable Class ConfigurationForm
 
         ArticleStock.SetFlagSetting(GetToggleSwitch1().IsOn)
 
-        ArticleStock.SetLabelRows(GetSearchDelayTrackBar().Value)
+        ArticleStock.SetSearchDelaySetting(GetSearchDelayTrackBar().Value)
 
         If GetQuantityDecimalsSwitch().IsOn Then
-            ArticleStock.SetMinimumStockSetting(GetQuantityDecimalsSpinEdit().EditValue)
+            ArticleStock.SetQuantityDecimalsSetting(GetQuantityDecimalsSpinEdit().EditValue)
         Else
-            ' -1 is stored when the minimum-stock switch is off.
-            ArticleStock.SetMinimumStockSetting(-1)
+            ' -1 is stored when the quantity-decimals switch is off.
+            ArticleStock.SetQuantityDecimalsSetting(-1)
         End If
 
-        ArticleStock.SetStartOffset(GetStartOffsetCombo().EditValue)
+        ArticleStock.SetStockBlockMode(GetStartOffsetCombo().EditValue)
         ArticleStock.SetShowDiscountsSetting(GetImageComboBox2().EditValue)
 
         ArticleStock.SetPrintBarcodesSetting(GetPrintBarcodesSwitch().IsOn)

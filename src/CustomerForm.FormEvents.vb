@@ -87,7 +87,7 @@ Partial Public NotInheritable Class CustomerForm
             End If
         End If
 
-        Dim NumeroCifreVisualizzazione As Int16 = ArticleStock.GetMinimumStockSetting()
+        Dim NumeroCifreVisualizzazione As Int16 = ArticleStock.GetQuantityDecimalsSetting()
         ' A negative setting leaves the column's existing format; otherwise the digit count is
         ' appended to the format prefix, so a setting of 2 ends the format string with "2".
         If NumeroCifreVisualizzazione >= 0 Then

@@ -7,7 +7,7 @@ Public NotInheritable Class DocumentListForm
         ' Aggiungere il codice di inizializzazione dopo la chiamata a InitializeComponent
         GridControl.DataSource = documentList
         DiscountColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Dim precision As Short = ArticleStock.GetMinimumStockSetting()
+        Dim precision As Short = ArticleStock.GetQuantityDecimalsSetting()
         ' A negative setting leaves the discount column with no format string.
         If precision >= 0 Then DiscountColumn.DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & precision
     End Sub

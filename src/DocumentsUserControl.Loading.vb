@@ -42,7 +42,7 @@ Partial Public NotInheritable Class DocumentsUserControl
 
         'Valuta
         Dim IDValuta As Short
-        IDValuta = ArticleStock.GetMinimumStockSetting()
+        IDValuta = ArticleStock.GetQuantityDecimalsSetting()
         'Se è predefinita
         If IDValuta >= 0 Then
             'Formatta

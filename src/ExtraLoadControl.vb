@@ -80,7 +80,7 @@ Public NotInheritable Class ExtraLoadControl
             Me.PriceEdit.Enabled = False
         End If
 
-        Dim precision As Short = ArticleStock.GetMinimumStockSetting()
+        Dim precision As Short = ArticleStock.GetQuantityDecimalsSetting()
 
         ' A negative setting keeps the default formats and leaves formatoQta empty; with 2, a
         ' quantity of 3 shows as 3.00 in the editor and the grid.

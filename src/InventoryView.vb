@@ -22,7 +22,7 @@ Public NotInheritable Class InventoryView
             ValueColumn.OptionsColumn.ShowInExpressionEditor = False
         End If
 
-        Dim num_dec As Int16 = ArticleStock.GetMinimumStockSetting()
+        Dim num_dec As Int16 = ArticleStock.GetQuantityDecimalsSetting()
 
         ' For example, a value of 2 gives the format string "{0:n2}"; zero or less keeps the
         ' designer formats.

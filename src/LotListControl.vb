@@ -16,7 +16,7 @@ Public NotInheritable Class LotListControl
             Lots.TopReturnedObjects = 5
         End If
         'faccio vedere i decimali della stampata
-        Dim ddd = ArticleStock.GetMinimumStockSetting
+        Dim ddd = ArticleStock.GetQuantityDecimalsSetting
         ' A negative setting keeps the default format. For example, 2 gives "c2".
         If ddd >= 0 Then
             IdColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric

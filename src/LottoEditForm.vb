@@ -95,7 +95,7 @@ Public NotInheritable Class LottoEditForm
             BtnAuto.Enabled = False
         End If
 
-        Dim decimali As Short = ArticleStock.GetMinimumStockSetting()  'quanti decimali devo far vedere
+        Dim decimali As Short = ArticleStock.GetQuantityDecimalsSetting()  'quanti decimali devo far vedere
         ' A negative setting leaves the quantity editor with its default formats.
         If decimali >= 0 Then
             ' stampa

@@ -38,7 +38,7 @@ Partial Public NotInheritable Class OrderListControl
         End If
 
         ' A negative setting leaves the default format. A value of 2, for example, gives "n2".
-        Dim decimaliquantita As Short = ArticleStock.GetMinimumStockSetting()
+        Dim decimaliquantita As Short = ArticleStock.GetQuantityDecimalsSetting()
         If decimaliquantita >= 0 Then
             Me.ArticleCodeColumn.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
             Me.ArticleCodeColumn.DisplayFormat.FormatString = "n" & decimaliquantita

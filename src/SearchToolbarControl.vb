@@ -39,7 +39,7 @@ Public NotInheritable Class SearchToolbarControl
             ' A stored value of 0 turns off automatic searching, so the grid filters only when the
             ' user applies the search. Any other value is in tenths of a second: 15 gives a
             ' FindDelay of 1500 ms.
-            Dim TempoRicerca As Integer = ArticleStock.GetLabelRows()
+            Dim TempoRicerca As Integer = ArticleStock.GetSearchDelaySetting()
             If TempoRicerca = 0 Then
                 SearchInput.Properties.AllowAutoApply = False
             Else

@@ -1050,7 +1050,7 @@ Public NotInheritable Class SpreadsheetImporter
                         ' In the other mode, the prefix comes from a resource format filled with
                         ' the producer codiceAlfa and the category idMerceologica. The number is
                         ' appended without padding.
-                        Dim total As String = String.Format(ResourceStringResolver.GetString(358691753), StrDup(CInt(ArticleStock.GetDecimalPlacesSetting()), ResourceStringResolver.GetString(358647789)))
+                        Dim total As String = String.Format(ResourceStringResolver.GetString(358691753), StrDup(CInt(ArticleStock.GetCategoryCodeLengthSetting()), ResourceStringResolver.GetString(358647789)))
                         codePrefix = String.Format(total, BASEIudFour.codiceAlfa, MERCEOLOGICA.idMerceologica)
 
                         Dim numb As Integer

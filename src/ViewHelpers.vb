@@ -301,7 +301,7 @@ Public NotInheritable Class ViewHelpers
 
 
     Friend Shared Sub SetDecimalDisplayFormat(column As DevExpress.XtraGrid.Columns.GridColumn)
-        Dim DecimPriceINV_ As Short = ArticleStock.GetMinimumStockSetting()
+        Dim DecimPriceINV_ As Short = ArticleStock.GetQuantityDecimalsSetting()
         ' A negative setting leaves the column's format as it was.
         If DecimPriceINV_ >= 0 Then
             column.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric

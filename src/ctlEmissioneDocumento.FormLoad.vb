@@ -170,7 +170,7 @@ Partial Public Class ctlEmissioneDocumento
             terminalLink.HideOperator()
         End If
 
-        Dim t As Short = ArticleStock.GetMinimumStockSetting()
+        Dim t As Short = ArticleStock.GetQuantityDecimalsSetting()
         ' A negative setting leaves the format unchanged. Otherwise the number is appended to the
         ' format prefix; a setting of 2 appends "2".
         If t >= 0 Then GetValueColumn.DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569) & CStr(CInt(t))

@@ -297,8 +297,8 @@ Partial Public Class ctlEmissioneDocumento
         ' Rows that fail validation stop the save before anything is written.
         If ReportInvalidRows(False) Then Exit Sub
 
-        ' When the start offset is 1, any large row blocks parking the receipt.
-        If ArticleStock.GetStartOffset() = 1 Then
+        ' When the stock block mode is BLOCCA, any large row blocks parking the receipt.
+        If ArticleStock.GetStockBlockMode() = ArticleStock.StockBlockMode.BLOCCA Then
 
             For Each row As tmp.tmpDoc In GetDocumentCollection()
 

@@ -16,7 +16,7 @@ Partial Public Class frmTaglieColoriGriglia
         FieldVisibleCheck.Checked = False
         ' A negative setting leaves the designer's cell formats in place; otherwise the same
         ' format, ending in the setting's digits, goes on all four data fields.
-        Dim cincLast As Short = ArticleStock.GetMinimumStockSetting()
+        Dim cincLast As Short = ArticleStock.GetQuantityDecimalsSetting()
         If cincLast >= 0 Then
             ItemField.CellFormat.FormatType = DevExpress.Utils.FormatType.Numeric
             ItemField.CellFormat.FormatString = ResourceStringResolver.GetString(358681569) + CStr(cincLast)

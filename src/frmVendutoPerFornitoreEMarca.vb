@@ -7,7 +7,7 @@ Public Class frmVendutoPerFornitoreEMarca
     Private Const DIALOG_ERROR_DEFAULT As String = "DIALOG_ERROR_DEFAULT"
 
     Private Sub frmVendutoPerFornitoreEMarca_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim impostazione As Short = Global.CaltevexCom.ArticleStock.GetMinimumStockSetting()
+        Dim impostazione As Short = Global.CaltevexCom.ArticleStock.GetQuantityDecimalsSetting()
 
         ' A negative setting keeps the designer formats.
         If impostazione >= 0 Then
