@@ -360,7 +360,7 @@ Partial Public Class AppointmentForm
 
             Using FrmGRU = New ArticleSelectionForm2
 
-                FrmGRU.EnableMultiSelect(CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagC)
+                FrmGRU.EnableMultiSelect(CaltevexCom.ctlEmissioneDocumento.LoadMultiSelect)
                 FrmGRU.SetActiveOnly(True)
 
                 If FrmGRU.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then

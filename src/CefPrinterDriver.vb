@@ -185,7 +185,7 @@ Public NotInheritable Class CefPrinterDriver
                     ' This branch applies only to positive quantities whose listinoNettoIvato
                     ' exceeds listinoIvato. The item prints at listinoNettoIvato, and a second
                     ' line then carries the discount.
-                    If CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA() AndAlso (riga.Qta > 0 And riga.listinoNettoIvato - riga.listinoIvato > 0) Then
+                    If CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine() AndAlso (riga.Qta > 0 And riga.listinoNettoIvato - riga.listinoIvato > 0) Then
 
                         Prezzo = (riga.Qta * riga.listinoNettoIvato * 100).ToString(ResourceStringResolver.GetString(358646729))
                         ' Discount in hundredths: Qta 2, listinoNettoIvato 10 and listinoNetto 8
@@ -208,7 +208,7 @@ Public NotInheritable Class CefPrinterDriver
                     ' inside the row handler.
                     Dim vai As New ErrorReporter(ResourceStringResolver.GetString(358646535), gir, ResourceStringResolver.GetString(358634157))
                     Try
-                        vai.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA(), riga.Qta, riga.idDipartimento.idDipartimento, riga.desCassa, riga.listinoIvato))
+                        vai.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine(), riga.Qta, riga.idDipartimento.idDipartimento, riga.desCassa, riga.listinoIvato))
                         ' ris holds the result of the last write that completed before the
                         ' failure, which need not belong to this row.
                         vai.SetDetails(vai.GetDetails() & String.Format(ResourceStringResolver.GetString(358646514), ResourceStringResolver.GetString(358635765), ris, handle))
@@ -370,7 +370,7 @@ Public NotInheritable Class CefPrinterDriver
                         ' The details include department and price fields that this listing never
                         ' prints. A row without a department makes this line throw, and the inner
                         ' handler takes over.
-                        vai.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA(), riga.Qta, riga.idDipartimento.idDipartimento, riga.desCassa, riga.listinoIvato))
+                        vai.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine(), riga.Qta, riga.idDipartimento.idDipartimento, riga.desCassa, riga.listinoIvato))
                         vai.SetDetails(vai.GetDetails() & String.Format(ResourceStringResolver.GetString(358646514), ResourceStringResolver.GetString(358635765), ris, handle))
                     Catch ex As Exception
                         vai.SetDetails(ResourceStringResolver.GetString(358646483) & ex.Message)

@@ -207,14 +207,14 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadDisplaySettings()
 
-        GetPrintDiscountLineCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA
+        GetPrintDiscountLineCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine
         ' The stored limit is divided by 1000 for display, so 2500 shows as 2.5.
         GetPrintDelaySpinEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadDefaultLimit / 1000
         GetGiftReceiptBarcodeCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode
         GetGiftReceiptPerArticleCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo
         GetReceiptBarcodeSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode
-        GetSearchUnknownBarcodeCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagB
-        GetMultiSelectSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagC
+        GetSearchUnknownBarcodeCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadSearchUnknownBarcode
+        GetMultiSelectSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.LoadMultiSelect
         GetSinglePaymentCheckEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico
         GetRowHeightSpinEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.altezzaRighe
         _discountSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.verificaScontoMassimo

@@ -383,7 +383,7 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
     Private Sub ApplyReceiptOptions()
 
-        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagA(GetPrintDiscountLineCheckEdit().Checked)
+        CaltevexCom.ctlEmissioneDocumento.SavePrintDiscountLine(GetPrintDiscountLineCheckEdit().Checked)
         ' Stored as thousandths in an Integer, for example 2.5 becomes 2500. CInt rounds to even
         ' at the half, so 0.0005 becomes 0. Values above about 2147483.647 overflow.
         CaltevexCom.ctlEmissioneDocumento.SaveDefaultLimit(CInt(CDec(GetPrintDelaySpinEdit().EditValue) * 1000))
@@ -392,8 +392,8 @@ Partial Public NotInheritable Class ConfigurationForm
         CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode = GetReceiptBarcodeSwitch().IsOn
         CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo = GetGiftReceiptPerArticleCheckEdit().Checked
 
-        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagB(GetSearchUnknownBarcodeCheckEdit().Checked)
-        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagC(GetMultiSelectSwitch().IsOn)
+        CaltevexCom.ctlEmissioneDocumento.SaveSearchUnknownBarcode(GetSearchUnknownBarcodeCheckEdit().Checked)
+        CaltevexCom.ctlEmissioneDocumento.SaveMultiSelect(GetMultiSelectSwitch().IsOn)
 
         CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico = GetSinglePaymentCheckEdit().EditValue
 

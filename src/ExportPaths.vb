@@ -99,7 +99,7 @@ Public NotInheritable Class ExportPaths
                     ' the discount (listinoNettoIvato - listinoIvato) x Qta. Example: 10.00 and
                     ' 8.00 with Qta 3 give a 6.00 discount. This branch needs the flag on, Qta
                     ' above 0 and a positive difference.
-                    If (CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA() AndAlso (CDec(objRig.Qta) > 0 And (CDec(objRig.listinoNettoIvato) - CDec(objRig.listinoIvato) > 0))) Then
+                    If (CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine() AndAlso (CDec(objRig.Qta) > 0 And (CDec(objRig.listinoNettoIvato) - CDec(objRig.listinoIvato) > 0))) Then
                         'scrivo lo sconto sulla riga successiva 
                         objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716049), DateFormatter.ToPrintable(objRig.desCassa), CDec(objRig.listinoNettoIvato).ToString(ResourceStringResolver.GetString(358669822), CultureInfo.InvariantCulture), CDec(objRig.Qta).ToString(ResourceStringResolver.GetString(358669706), CultureInfo.InvariantCulture), objRig.idDipartimento.idDipartimento))
                         objSw.WriteLine(String.Format(ResourceStringResolver.GetString(358716151), ((CDec(objRig.listinoNettoIvato) - CDec(objRig.listinoIvato)) * CDec(objRig.Qta)).ToString(ResourceStringResolver.GetString(358669822), CultureInfo.InvariantCulture)))

@@ -460,7 +460,7 @@ Public NotInheritable Class ExtraLoadControl
             lt1.ShowErrorDialog(True)
             Exit Sub
         Else
-            If CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagB() Then
+            If CaltevexCom.ctlEmissioneDocumento.LoadSearchUnknownBarcode() Then
                 Me.OpenArticleSearch(Me.BarcodeEdit.Text)
                 Exit Sub
             Else

@@ -97,7 +97,7 @@ Public NotInheritable Class FiscalPrinter
                     ' net price, then a discount line for the difference times the quantity. For
                     ' example, net 12.00, price 10.00 and Qta 3 print 36.00 less 6.00. That equals
                     ' the 30.00 added to totScont.
-                    If ctlEmissioneDocumento.LoadBoolFlagA() AndAlso
+                    If ctlEmissioneDocumento.LoadPrintDiscountLine() AndAlso
                        (riga.Qta > 0 And riga.listinoNettoIvato - riga.listinoIvato > 0) _
                         Then
                         ' Commas become dots, so the printer gets a dot decimal separator whatever
@@ -141,10 +141,10 @@ Public NotInheritable Class FiscalPrinter
                                 sam.SetDetails(sam.GetDetails() + riga.idArticolo.idArticolo + String.Empty)
                         Else
                             If ViewHelpers.IsNullOrDbNull(riga.desCassa) Then
-                                sam.SetDetails(String.Format(ResourceStringResolver.GetString(358713790), ctlEmissioneDocumento.LoadBoolFlagA(),
+                                sam.SetDetails(String.Format(ResourceStringResolver.GetString(358713790), ctlEmissioneDocumento.LoadPrintDiscountLine(),
                                                     riga.Qta, riga.idDipartimento.idDipartimento, riga.listinoIvato))
                             Else
-                                sam.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), ctlEmissioneDocumento.LoadBoolFlagA(),
+                                sam.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), ctlEmissioneDocumento.LoadPrintDiscountLine(),
                                                     riga.Qta, riga.idDipartimento.idDipartimento, riga.desCassa, riga.listinoIvato))
                             End If
 

@@ -64,7 +64,7 @@ Friend NotInheritable Class ReceiptPrinter
         Dim report As XtraReport = Nothing
         Dim fn As String = String.Empty
 
-        If (CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA()) Then
+        If (CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine()) Then
             report = New CaltevexCom.rptScontrino
             fn = ResourceStringResolver.GetString(358660502)
         Else

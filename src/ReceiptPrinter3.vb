@@ -47,7 +47,7 @@ Public NotInheritable Class ReceiptPrinter3
                             ' line carries listinoNettoIvato and a second line carries the
                             ' difference times Qta. For example, 12.00 against 10.00 at Qta 3
                             ' prints 12.00 each and a discount of 6.00.
-                            If ctlEmissioneDocumento.LoadBoolFlagA() AndAlso siga.listinoNettoIvato - siga.listinoIvato > 0 Then
+                            If ctlEmissioneDocumento.LoadPrintDiscountLine() AndAlso siga.listinoNettoIvato - siga.listinoIvato > 0 Then
                                 ' Quantities get a dot as decimal separator whatever the current
                                 ' culture uses.
                                 keys.Add(String.Format(ResourceStringResolver.GetString(358707755),

@@ -43,7 +43,7 @@ Friend NotInheritable Class ReceiptPrinter4
                     ' is printed at the net price, followed by a separate line for the difference
                     ' times the quantity. For example, net 12.00, list 10.00 and quantity 3 give
                     ' 6.00.
-                    If CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA() AndAlso (mov.Qta > 0 And mov.listinoNettoIvato - mov.listinoIvato > 0) Then
+                    If CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine() AndAlso (mov.Qta > 0 And mov.listinoNettoIvato - mov.listinoIvato > 0) Then
                         ' Numbers are formatted with the current culture and commas are then
                         ' swapped for dots, so the file always uses a dot as the decimal
                         ' separator.

@@ -102,7 +102,7 @@ Friend NotInheritable Class ReceiptPrinter5
                     ' the list price plus a discount line; returns and undiscounted rows print the
                     ' charged price. Example: list 10.00, charged 8.00, Qta 3 prints a discount of
                     ' (10.00 - 8.00) * 3 = 6.00.
-                    If CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA() AndAlso (r.Qta > 0 And (r.listinoNettoIvato - r.listinoIvato) > 0) Then
+                    If CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine() AndAlso (r.Qta > 0 And (r.listinoNettoIvato - r.listinoIvato) > 0) Then
                         ' InvariantCulture keeps the decimal separator independent of the
                         ' terminal's regional settings.
                         sw.WriteLine(String.Format("[{0}] [{1}] x Prz.Unit.: {2} [{3}] IVA: {4}%", r.desCassa, r.Qta.ToString(ResourceStringResolver.GetString(358698608), Globalization.CultureInfo.InvariantCulture), r.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669822), Globalization.CultureInfo.InvariantCulture), r.idDipartimento.idDipartimento, r.idIVA.Percentuale.ToString(ResourceStringResolver.GetString(358698596), Globalization.CultureInfo.InvariantCulture)))

@@ -46,7 +46,7 @@ Public NotInheritable Class ReceiptPrinter6
 					' Full price then discount only when the flag is on, Qta is positive and
 					' listinoNettoIvato exceeds listinoIvato. Example: 12.00 and 10.00 with Qta 3
 					' give the item at 12.00 and a discount of 6.00.
-					If ctlEmissioneDocumento.LoadBoolFlagA() AndAlso (rg.Qta > 0 And rg.listinoNettoIvato - rg.listinoIvato > 0) Then
+					If ctlEmissioneDocumento.LoadPrintDiscountLine() AndAlso (rg.Qta > 0 And rg.listinoNettoIvato - rg.listinoIvato > 0) Then
 						' stampo l'articolo al prezzo pieno e poi lo sconto
 						sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669251), rg.desCassa, rg.Qta.ToString(ResourceStringResolver.GetString(358669706)), rg.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669822)), rg.idDipartimento.idDipartimento))
 						sw.WriteLine(String.Format(ResourceStringResolver.GetString(358669098), ((rg.listinoNettoIvato - rg.listinoIvato) * rg.Qta).ToString(ResourceStringResolver.GetString(358669822)), rg.idDipartimento.idDipartimento))

@@ -64,7 +64,7 @@ Friend NotInheritable Class ReceiptPrinter7
                         ' listinoIvato, the row is printed at listinoNettoIvato and followed by a
                         ' discount line. Example: 12.00 against 10.00 with quantity 3 gives a
                         ' discount of 6.00.
-                        If CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA() AndAlso (r.Qta > 0 And (r.listinoNettoIvato - r.listinoIvato) > 0) Then
+                        If CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine() AndAlso (r.Qta > 0 And (r.listinoNettoIvato - r.listinoIvato) > 0) Then
                             swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697889), r.desCassa, r.Qta.ToString(ResourceStringResolver.GetString(358669706)), r.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669822)), r.idDipartimento.idDipartimento))
                             swFido.WriteLine(String.Format(ResourceStringResolver.GetString(358697857), ((r.listinoNettoIvato - r.listinoIvato) * r.Qta).ToString(ResourceStringResolver.GetString(358669822))))
                         Else

@@ -87,7 +87,7 @@ Partial Public NotInheritable Class RepairEditForm
     Private Sub AddArticleClick(ByVal sender As Object, ByVal e As EventArgs) Handles _saveButton.Click
 
         Using win As New ArticleSelectionForm2
-            win.EnableMultiSelect(ctlEmissioneDocumento.LoadBoolFlagC())
+            win.EnableMultiSelect(ctlEmissioneDocumento.LoadMultiSelect())
             If win.ShowDialog(Me) = DialogResult.OK Then
                 If win.IsMultiSelect() Then
                     'Inserimento prodotti ricerca articolo

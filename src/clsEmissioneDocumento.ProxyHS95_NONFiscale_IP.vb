@@ -174,7 +174,7 @@ Friend NotInheritable Class ReceiptPrinter2
                                 ' listinoNettoIvato exceeds the charged price, the row is printed
                                 ' at listinoNettoIvato, followed by a line for the difference. For
                                 ' example, 10.00 against 8.50 with quantity 2 gives a 3.00 line.
-                                If ctlEmissioneDocumento.LoadBoolFlagA() AndAlso r.Qta > 0 And ((r.listinoNettoIvato - r.listinoIvato) > 0) Then
+                                If ctlEmissioneDocumento.LoadPrintDiscountLine() AndAlso r.Qta > 0 And ((r.listinoNettoIvato - r.listinoIvato) > 0) Then
 
                                     ' Decimal commas are turned into dots whatever the current
                                     ' culture, and a further string is removed, so the printer
@@ -207,9 +207,9 @@ Friend NotInheritable Class ReceiptPrinter2
                                     If Not r.idArticolo Is Nothing Then notifica.SetDetails(notifica.GetDetails() & r.idArticolo.idArticolo & String.Empty)
                                 Else
                                     If ViewHelpers.IsNullOrDbNull(r.desCassa) Then
-                                        notifica.SetDetails(String.Format(ResourceStringResolver.GetString(358713790), ctlEmissioneDocumento.LoadBoolFlagA(), r.Qta, r.idDipartimento.idDipartimento, r.listinoIvato))
+                                        notifica.SetDetails(String.Format(ResourceStringResolver.GetString(358713790), ctlEmissioneDocumento.LoadPrintDiscountLine(), r.Qta, r.idDipartimento.idDipartimento, r.listinoIvato))
                                     Else
-                                        notifica.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), ctlEmissioneDocumento.LoadBoolFlagA(), r.Qta, r.idDipartimento.idDipartimento, r.desCassa, r.listinoIvato))
+                                        notifica.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), ctlEmissioneDocumento.LoadPrintDiscountLine(), r.Qta, r.idDipartimento.idDipartimento, r.desCassa, r.listinoIvato))
                                     End If
                                 End If
                             Catch mex As Exception

@@ -523,7 +523,7 @@ Partial Public Class ctlEmissioneDocumento
         Dim cfg = SettingsProvider.GetSettings()
         cfg.setValue(ResourceStringResolver.GetString(358750637), setto, ResourceStringResolver.GetString(358660329))
     End Sub
-    Friend Shared Function LoadBoolFlagA() As Boolean
+    Friend Shared Function LoadPrintDiscountLine() As Boolean
         Dim cfg = SettingsProvider.GetSettings()
         Dim dummy As Boolean = False
         dummy = cfg.getValue(ResourceStringResolver.GetString(358750599), dummy, ResourceStringResolver.GetString(358660329))
@@ -531,7 +531,7 @@ Partial Public Class ctlEmissioneDocumento
         Return dummy
     End Function
 
-    Friend Shared Sub SaveBoolFlagA(ByVal value As Boolean)
+    Friend Shared Sub SavePrintDiscountLine(ByVal value As Boolean)
         Dim cfg = SettingsProvider.GetSettings()
         cfg.setValue(ResourceStringResolver.GetString(358750599), value, ResourceStringResolver.GetString(358660329))
     End Sub
@@ -576,7 +576,7 @@ Partial Public Class ctlEmissioneDocumento
         End Set
     End Property
 
-    Friend Shared Function LoadBoolFlagB() As Boolean
+    Friend Shared Function LoadSearchUnknownBarcode() As Boolean
         Dim cfg = SettingsProvider.GetSettings()
         Dim dummy As Boolean = True
         dummy = cfg.getValue(ResourceStringResolver.GetString(358750682), dummy, ResourceStringResolver.GetString(358660329))
@@ -584,11 +584,11 @@ Partial Public Class ctlEmissioneDocumento
         Return dummy
     End Function
 
-    Friend Shared Sub SaveBoolFlagB(ByVal val As Boolean)
+    Friend Shared Sub SaveSearchUnknownBarcode(ByVal val As Boolean)
         Dim cfg = SettingsProvider.GetSettings()
         cfg.setValue(ResourceStringResolver.GetString(358750682), val, ResourceStringResolver.GetString(358660329))
     End Sub
-    Friend Shared Function LoadBoolFlagC() As Boolean
+    Friend Shared Function LoadMultiSelect() As Boolean
         Dim cfg = SettingsProvider.GetSettings()
         Dim dummy As Boolean = False
         dummy = cfg.getValue(ResourceStringResolver.GetString(358750514), dummy, ResourceStringResolver.GetString(358660329))
@@ -596,7 +596,7 @@ Partial Public Class ctlEmissioneDocumento
         Return dummy
     End Function
 
-    Friend Shared Sub SaveBoolFlagC(ByVal val As Boolean)
+    Friend Shared Sub SaveMultiSelect(ByVal val As Boolean)
         Dim cfg = SettingsProvider.GetSettings()
         cfg.setValue(ResourceStringResolver.GetString(358750514), val, ResourceStringResolver.GetString(358660329))
     End Sub

@@ -310,7 +310,7 @@ Partial Public Class ctlEmissioneDocumento
                             ' 10.00, list 8.00 and Qta 2 print at 10.00, then a line for 4.00.
                             ' Replacing commas with dots keeps a dot decimal separator whatever
                             ' the culture.
-                            If LoadBoolFlagA() AndAlso (rig.Qta > 0 And (rig.listinoNettoIvato - rig.listinoIvato) > 0) Then
+                            If LoadPrintDiscountLine() AndAlso (rig.Qta > 0 And (rig.listinoNettoIvato - rig.listinoIvato) > 0) Then
                                 txt.WriteLine(String.Format(ResourceStringResolver.GetString(358669754), rig.idDipartimento.idDipartimento, rig.Qta.ToString(ResourceStringResolver.GetString(358669706)).Replace(","c, "."c), rig.listinoNettoIvato.ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c), rig.desCassa.Replace("'"c, " "c)))
                                 txt.WriteLine(ResourceStringResolver.GetString(358669797) & ((rig.listinoNettoIvato - rig.listinoIvato) * rig.Qta).ToString(ResourceStringResolver.GetString(358669822)).Replace(","c, "."c))
                             Else

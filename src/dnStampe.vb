@@ -170,7 +170,7 @@ Public NotInheritable Class ReceiptWriter
                             ' The price line plus discount line form is used only for positive
                             ' quantities with listinoNettoIvato above listinoIvato. Returns and
                             ' rows with no difference take the single-line form.
-                            If ctlEmissioneDocumento.LoadBoolFlagA() AndAlso (riga.Qta > 0 And riga.listinoNettoIvato - riga.listinoIvato > 0) Then
+                            If ctlEmissioneDocumento.LoadPrintDiscountLine() AndAlso (riga.Qta > 0 And riga.listinoNettoIvato - riga.listinoIvato > 0) Then
                                 ' Where the current culture formats a comma in a number, the file
                                 ' gets a dot instead, and the resolved string is removed from the
                                 ' amount.
