@@ -229,7 +229,7 @@ Partial Public NotInheritable Class ConfigurationForm
         GetNextNumberSpinEdit.Value = InvoiceController.LoadNextNumber
         GetSavedDocumentCounterSpinEdit.Value = SavedDocumentService.GetDocumentCounter
         GetStoredPrinterEdit.EditValue = InvoiceController.LoadStoredPrinter()
-        _roundingCheck.Checked = InvoiceController.LoadSendFlag()
+        _roundingCheck.Checked = InvoiceController.LoadUseStoredPrinter()
 
         ' When the flag is set, both printer editors show the invoice printer instead of their own
         ' stored printers.
@@ -268,7 +268,7 @@ Partial Public NotInheritable Class ConfigurationForm
             _codeTextEdit.Text = ConfigClient.GetPortalSession()
         End If
 
-        GetElectronicInvoiceSwitch.IsOn = InvoiceController.LoadBoolFlag()
+        GetElectronicInvoiceSwitch.IsOn = InvoiceController.LoadElectronicInvoicing()
 
     End Sub
 

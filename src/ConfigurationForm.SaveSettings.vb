@@ -411,7 +411,7 @@ Partial Public NotInheritable Class ConfigurationForm
         SavedDocumentService.SetPrintCopiesSetting(GetSavedDocumentCopiesSpinEdit().EditValue)
         InvoiceController.SaveNextNumber(GetNextNumberSpinEdit().EditValue)
         InvoiceController.SaveStoredPrinter(GetStoredPrinterEdit().EditValue)
-        InvoiceController.SaveSendFlag(GetRoundingCheck().Checked)
+        InvoiceController.SaveUseStoredPrinter(GetRoundingCheck().Checked)
         ' With this box checked, the two printer settings are not written and keep their previous
         ' values.
         If GetRoundingCheck().Checked = False Then
@@ -456,7 +456,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         End If
 
-        InvoiceController.SaveBoolFlag(GetElectronicInvoiceSwitch().IsOn)
+        InvoiceController.SaveElectronicInvoicing(GetElectronicInvoiceSwitch().IsOn)
 
     End Sub
     Private Sub ApplyHeaderTexts()

@@ -83,9 +83,9 @@ Partial Public NotInheritable Class DataEntryForm3
                             Return True
                         End If
                     End If
-                    ' `Or` does not short-circuit, so LoadBoolFlag runs even when the series is
-                    ' electronic.
-                    If InvoiceController.LoadBoolFlag() Or _isElectronic Then
+                    ' `Or` does not short-circuit, so LoadElectronicInvoicing runs even when the series
+                    ' is electronic.
+                    If InvoiceController.LoadElectronicInvoicing() Or _isElectronic Then
                         If mCancel Then Return False
                         ' Runs before the customer check, so a valid code typed on the form is
                         ' already stored when the customer is validated.
@@ -110,7 +110,7 @@ Partial Public NotInheritable Class DataEntryForm3
             End If
         Else
             ' For non-invoice documents an invalid recipient code only asks for confirmation.
-            If InvoiceController.LoadBoolFlag() Then
+            If InvoiceController.LoadElectronicInvoicing() Then
                 UpdateRecipientCode()
                 If Not ElectronicInvoiceExporter.IsValidRecipientCode(_customer.codiceDestinatario) Then
                     If DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358865374), ResourceStringResolver.GetString(358865224), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then Return False

@@ -34,7 +34,7 @@ Partial Public NotInheritable Class DocumentsUserControl
         End If
         ' Series checks run only when this flag is False. A document without a series goes on only
         ' if the user answers Yes. A series with fatturaElettronica False always stops here.
-        If Not InvoiceController.LoadBoolFlag() Then
+        If Not InvoiceController.LoadElectronicInvoicing() Then
             If vDoc.serie Is Nothing Then
                 If XtraMessageBox.Show(ResourceStringResolver.GetString(358753147), ResourceStringResolver.GetString(358752901), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                     Return

@@ -263,7 +263,7 @@ Partial Public NotInheritable Class ElectronicInvoiceExporter
     Friend Shared Function ExportInvoiceXml(doc As docTes) As String
         ' With the flag off and no series set, the user may cancel. Answering No returns an empty
         ' string in place of a file path.
-        If Not InvoiceController.LoadBoolFlag() AndAlso doc.serie Is Nothing AndAlso XtraMessageBox.Show(ResourceStringResolver.GetString(358684052), ResourceStringResolver.GetString(358683991), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
+        If Not InvoiceController.LoadElectronicInvoicing() AndAlso doc.serie Is Nothing AndAlso XtraMessageBox.Show(ResourceStringResolver.GetString(358684052), ResourceStringResolver.GetString(358683991), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
             Return String.Empty
         End If
 

@@ -811,13 +811,13 @@ Public NotInheritable Class InvoiceController
     End Sub
 
 
-    Public Shared Function LoadBoolFlag() As Boolean
+    Public Shared Function LoadElectronicInvoicing() As Boolean
         Dim key As String = ResourceStringResolver.GetString(358677744)
         Dim value As Boolean = False
         Return ValueStore.LoadBool(key, value)
     End Function
 
-    Public Shared Sub SaveBoolFlag(value As Boolean)
+    Public Shared Sub SaveElectronicInvoicing(value As Boolean)
         ValueStore.SaveBool(ResourceStringResolver.GetString(358677744), value)
     End Sub
 
@@ -845,9 +845,9 @@ Public NotInheritable Class InvoiceController
 
 
     ''' <summary>
-    ''' Sending defaults to True when the setting is absent.
+    ''' Using the stored printer defaults to True when the setting is absent.
     ''' </summary>
-    Friend Shared Function LoadSendFlag() As Boolean
+    Friend Shared Function LoadUseStoredPrinter() As Boolean
         Dim settings As DNSettings = SettingsProvider.GetSettings()
         Dim result As Boolean = True
         result = settings.getValue(ResourceStringResolver.GetString(358677742), result, ResourceStringResolver.GetString(358640926))
@@ -856,7 +856,7 @@ Public NotInheritable Class InvoiceController
     End Function
 
 
-    Friend Shared Sub SaveSendFlag(value As Boolean)
+    Friend Shared Sub SaveUseStoredPrinter(value As Boolean)
         Dim settings As DNSettings = SettingsProvider.GetSettings()
         settings.setValue(ResourceStringResolver.GetString(358677742), CStr(value), ResourceStringResolver.GetString(358640926))
     End Sub
@@ -865,7 +865,7 @@ Public NotInheritable Class InvoiceController
         ' And does not short-circuit, so the stored flag is always read even when a series is
         ' given. With no series, the result is the stored flag. With a series, it is only that
         ' series' fatturaElettronica.
-        If LoadBoolFlag() And series Is Nothing Then
+        If LoadElectronicInvoicing() And series Is Nothing Then
             Return True
         End If
         Return series IsNot Nothing AndAlso series.fatturaElettronica

@@ -404,10 +404,10 @@ Public NotInheritable Class QuoteWorkflow
             Using pt As New ReportPrintTool(rp)
 
                 rp.PrintingSystem.ShowMarginsWarning = False
-                ' Prints to the stored printer when the send flag is set, otherwise to the receipt
-                ' printer setting. Preview ignores both.
+                ' Prints to the stored printer when it is set for all documents, otherwise to the
+                ' receipt printer setting. Preview ignores both.
                 If Not preview Then
-                    If InvoiceController.LoadSendFlag() Then
+                    If InvoiceController.LoadUseStoredPrinter() Then
                         pt.Print(InvoiceController.LoadStoredPrinter())
                     Else
                         pt.Print(GetPrinterSetting())

@@ -75,9 +75,9 @@ Public NotInheritable Class SavedDocumentService
                         scopePrinterNumCopie = GetPrintCopiesSetting()
                         AddHandler report.PrintingSystem.StartPrint, AddressOf ePrintDocument_StartPrint
                     End If
-                    ' The stored printer is used when the send flag is set. Otherwise the printer
-                    ' from the settings is used.
-                    If (InvoiceController.LoadSendFlag()) Then
+                    ' The stored printer is used when it is set for all documents. Otherwise the
+                    ' printer from the settings is used.
+                    If (InvoiceController.LoadUseStoredPrinter()) Then
                         ePrintTool.Print(InvoiceController.LoadStoredPrinter())
                     Else
                         ePrintTool.Print(GetDefaultPrinter())
