@@ -309,11 +309,11 @@ Partial Public NotInheritable Class ConfigurationForm
 
 
     ''' <summary>
-    ''' Both button editors are disabled while the rounding check is checked.
+    ''' Both button editors are disabled while the stored printer is used for all documents.
     ''' </summary>
     Private Sub SyncEnabledWithCheckbox(sender As Object, e As EventArgs)
-        GetSecondaryButtonEdit().Enabled = Not GetRoundingCheck().Checked
-        GetPrimaryButtonEdit().Enabled = Not GetRoundingCheck().Checked
+        GetSecondaryButtonEdit().Enabled = Not GetUseStoredPrinterCheckEdit().Checked
+        GetPrimaryButtonEdit().Enabled = Not GetUseStoredPrinterCheckEdit().Checked
     End Sub
 
 End Class

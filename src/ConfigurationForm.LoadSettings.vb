@@ -383,7 +383,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
     End Sub
 
-    Private Sub SyncPrimaryButtonEnabled(sender As Object, e As EventArgs)
+    Private Sub SyncQuantityDecimalsEnabled(sender As Object, e As EventArgs)
         GetQuantityDecimalsSpinEdit.Enabled = GetQuantityDecimalsSwitch.IsOn
     End Sub
 

@@ -145,7 +145,7 @@ Partial Public NotInheritable Class ConfigurationForm
         AddHandler _checkBox64.CheckedChanged, AddressOf OnCheckboxChanged
         AddHandler _customWorkTimeCheck.CheckedChanged, AddressOf ToggleTimeEditorsEnabled
         AddHandler _roundingCheck.CheckedChanged, AddressOf SyncEnabledWithCheckbox
-        AddHandler _toggleSwitch3.CheckedChanged, AddressOf SyncPrimaryButtonEnabled
+        AddHandler _toggleSwitch3.CheckedChanged, AddressOf SyncQuantityDecimalsEnabled
         AddHandler _programToggle.CheckedChanged, AddressOf WarnIfSeriesExist
         For i As Integer = 0 To 10
             _authMethodCombo.Properties.Items.Add(i.ToString())
@@ -212,7 +212,7 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetAuthMethodCombo() As DevExpress.XtraEditors.ComboBoxEdit
         Return _authMethodCombo
     End Function
-    Friend Function GetAutoPrintCheck() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetDebugModeCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _autoPrintCheck
     End Function
     Private _autoSendSwitch As DevExpress.XtraEditors.ToggleSwitch
@@ -488,7 +488,7 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetPasswordTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _passwordEdit
     End Function
-    Friend Function GetPaymentRadioGroup() As DevExpress.XtraEditors.RadioGroup
+    Friend Function GetNegativeReceiptVoucherRadioGroup() As DevExpress.XtraEditors.RadioGroup
         Return _paymentRadioGroup
     End Function
     Private _portCombo As DevExpress.XtraEditors.ComboBoxEdit
@@ -534,7 +534,7 @@ Partial Public NotInheritable Class ConfigurationForm
     Friend Function GetReceiptTextEdit() As DevExpress.XtraEditors.TextEdit
         Return _receiptTextEdit
     End Function
-    Friend Function GetRoundingCheck() As DevExpress.XtraEditors.CheckEdit
+    Friend Function GetUseStoredPrinterCheckEdit() As DevExpress.XtraEditors.CheckEdit
         Return _roundingCheck
     End Function
     Private _rowHeightEdit As DevExpress.XtraEditors.SpinEdit

@@ -401,7 +401,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         CaltevexCom.ctlEmissioneDocumento.verificaScontoMassimo = GetDiscountSwitch().IsOn
 
-        CaltevexCom.ctlEmissioneDocumento.stampaBuonoSeScontrinoNegativo = GetPaymentRadioGroup().EditValue
+        CaltevexCom.ctlEmissioneDocumento.stampaBuonoSeScontrinoNegativo = GetNegativeReceiptVoucherRadioGroup().EditValue
 
     End Sub
     Private Sub ApplyCustomerOptions()
@@ -411,10 +411,10 @@ Partial Public NotInheritable Class ConfigurationForm
         SavedDocumentService.SetPrintCopiesSetting(GetSavedDocumentCopiesSpinEdit().EditValue)
         InvoiceController.SaveNextNumber(GetNextNumberSpinEdit().EditValue)
         InvoiceController.SaveStoredPrinter(GetStoredPrinterEdit().EditValue)
-        InvoiceController.SaveUseStoredPrinter(GetRoundingCheck().Checked)
+        InvoiceController.SaveUseStoredPrinter(GetUseStoredPrinterCheckEdit().Checked)
         ' With this box checked, the two printer settings are not written and keep their previous
         ' values.
-        If GetRoundingCheck().Checked = False Then
+        If GetUseStoredPrinterCheckEdit().Checked = False Then
             SavedDocumentService.SetDefaultPrinter(GetSecondaryButtonEdit().EditValue)
             QuoteWorkflow.SetPrinterSetting(GetPrimaryButtonEdit().EditValue)
         End If
@@ -447,7 +447,7 @@ Partial Public NotInheritable Class ConfigurationForm
             ' The password is read from Tag, not Text, so the editor's display text is never
             ' stored.
             ConfigClient.SetPassword(CStr(GetPasswordTextEdit().Tag))
-            ConfigClient.SetDebugMode(GetAutoPrintCheck().Checked)
+            ConfigClient.SetDebugMode(GetDebugModeCheckEdit().Checked)
             ConfigClient.SetPortalSession(GetPortalSessionTextEdit().Text)
 
 
