@@ -306,9 +306,9 @@ Partial Public NotInheritable Class ConfigurationForm
         GetLaunchModeRadioGroup.EditValue = CShort(AdvancedOptions.GetLaunchMode())
         GetLaunchPathTextEdit.EditValue = AdvancedOptions.GetLaunchPath()
         GetAutoImportSupplierOrdersCheckEdit.Checked = OrderManager.GetFlagSetting
-        GetReportRecipientTextEdit.EditValue = EndpointProvider.GetFirstEndpoint()
-        GetMailRecipientTextEdit.EditValue = EndpointProvider.GetSecondEndpoint
-        GetCalendarYearTextEdit.EditValue = EndpointProvider.GetThirdEndpoint
+        GetReportRecipientTextEdit.EditValue = AdvancedOptions.GetReportRecipient()
+        GetMailRecipientTextEdit.EditValue = AdvancedOptions.GetMailRecipient
+        GetCalendarYearTextEdit.EditValue = AdvancedOptions.CalendarioAnno
         _summaryCodeTextEdit.EditValue = AdvancedOptions.GetLaunchArguments()
 
     End Sub

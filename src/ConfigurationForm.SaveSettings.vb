@@ -68,9 +68,9 @@ Partial Public NotInheritable Class ConfigurationForm
         AdvancedOptions.SetLaunchPath(GetLaunchPathTextEdit().EditValue)
         OrderManager.SetFlagSetting(GetAutoImportSupplierOrdersCheckEdit().Checked)
 
-        EndpointProvider.SetUserName(GetReportRecipientTextEdit().EditValue.ToString)
-        EndpointProvider.SetAddress(GetMailRecipientTextEdit().EditValue.ToString)
-        EndpointProvider.SetPath(GetCalendarYearTextEdit().EditValue.ToString)
+        AdvancedOptions.SetReportRecipient(GetReportRecipientTextEdit().EditValue.ToString)
+        AdvancedOptions.SetMailRecipient(GetMailRecipientTextEdit().EditValue.ToString)
+        AdvancedOptions.SetCalendarioAnno(GetCalendarYearTextEdit().EditValue.ToString)
 
         AdvancedOptions.SetLaunchArguments(GetLaunchArgumentsTextEdit().EditValue)
 

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The web service settings: host, key and secret, and the texts shown for the shop, stored in the settings file in
-''' their own section; and the configuration's three advanced values, which AdvancedOptions keeps.
+''' their own section.
 ''' </summary>
 Friend NotInheritable Class EndpointProvider
     Private Const Section As String = "EndpointProvider"
@@ -48,27 +48,5 @@ Friend NotInheritable Class EndpointProvider
     End Function
     Friend Shared Sub SetSecret(ByVal value As String)
         Store("Secret", value)
-    End Sub
-
-    ''' <summary>The three values of the configuration's advanced page, as it shows and saves them, are the advanced options
-    ''' that the program reads: the daily report's recipients, the address documents are mailed to, and the value that
-    ''' offers the period report's mail.</summary>
-    Friend Shared Function GetFirstEndpoint() As String
-        Return AdvancedOptions.GetReportRecipient()
-    End Function
-    Friend Shared Sub SetUserName(ByVal value As String)
-        AdvancedOptions.SetReportRecipient(value)
-    End Sub
-    Friend Shared Function GetSecondEndpoint() As String
-        Return AdvancedOptions.GetMailRecipient()
-    End Function
-    Friend Shared Sub SetAddress(ByVal value As String)
-        AdvancedOptions.SetMailRecipient(value)
-    End Sub
-    Friend Shared Function GetThirdEndpoint() As String
-        Return AdvancedOptions.CalendarioAnno()
-    End Function
-    Friend Shared Sub SetPath(ByVal value As String)
-        AdvancedOptions.SetCalendarioAnno(value)
     End Sub
 End Class
