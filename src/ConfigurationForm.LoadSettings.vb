@@ -194,10 +194,10 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadPrintSettings()
 
-        GetPrivacyReportCheckEdit.Checked = AppHelpers.GetTestMode()
+        GetPrivacyReportCheckEdit.Checked = AppHelpers.GetPrivacyReportEnabled()
         GetPrivacyPrinterButtonEdit.EditValue = AppHelpers.GetPrinterName()
-        GetCustomerBalanceCheckEdit.Checked = AppHelpers.GetSyncOnStartup()
-        GetTaxCodeValidationSwitch.IsOn = AppHelpers.GetSyncOnExit()
+        GetCustomerBalanceCheckEdit.Checked = AppHelpers.GetCustomerBalanceEnabled()
+        GetTaxCodeValidationSwitch.IsOn = AppHelpers.GetTaxCodeValidationEnabled()
         GetDefaultCategoryEdit.EditValue = AppHelpers.GetDefaultCategoryId()
         ' The mode is converted to Short because the image combo matches EditValue against item
         ' values by type as well as number.
@@ -207,14 +207,14 @@ Partial Public NotInheritable Class ConfigurationForm
 
     Private Sub LoadDisplaySettings()
 
-        GetPrintDiscountLineCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagA
+        GetPrintDiscountLineCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine
         ' The stored limit is divided by 1000 for display, so 2500 shows as 2.5.
         GetPrintDelaySpinEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadDefaultLimit / 1000
         GetGiftReceiptBarcodeCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode
         GetGiftReceiptPerArticleCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo
         GetReceiptBarcodeSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode
-        GetSearchUnknownBarcodeCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagB
-        GetMultiSelectSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.LoadBoolFlagC
+        GetSearchUnknownBarcodeCheckEdit.Checked = CaltevexCom.ctlEmissioneDocumento.LoadSearchUnknownBarcode
+        GetMultiSelectSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.LoadMultiSelect
         GetSinglePaymentCheckEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico
         GetRowHeightSpinEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.altezzaRighe
         _discountSwitch.IsOn = CaltevexCom.ctlEmissioneDocumento.verificaScontoMassimo
@@ -229,7 +229,7 @@ Partial Public NotInheritable Class ConfigurationForm
         GetNextNumberSpinEdit.Value = InvoiceController.LoadNextNumber
         GetSavedDocumentCounterSpinEdit.Value = SavedDocumentService.GetDocumentCounter
         GetStoredPrinterEdit.EditValue = InvoiceController.LoadStoredPrinter()
-        _roundingCheck.Checked = InvoiceController.LoadSendFlag()
+        _roundingCheck.Checked = InvoiceController.LoadUseStoredPrinter()
 
         ' When the flag is set, both printer editors show the invoice printer instead of their own
         ' stored printers.
@@ -265,10 +265,10 @@ Partial Public NotInheritable Class ConfigurationForm
             ' stored in Tag. The member name comes from the resource table.
             GetPasswordTextEdit.Text = DateFormatter.Truncate(ConfigClient.GetEncryptedPassword, CInt(CallByName(GetPasswordTextEdit.Tag, ResourceStringResolver.GetString(358941763), CallType.Get)))
             _autoPrintCheck.Checked = ConfigClient.GetDebugMode()
-            _codeTextEdit.Text = ConfigClient.GetLogPath()
+            _codeTextEdit.Text = ConfigClient.GetPortalSession()
         End If
 
-        GetElectronicInvoiceSwitch.IsOn = InvoiceController.LoadBoolFlag()
+        GetElectronicInvoiceSwitch.IsOn = InvoiceController.LoadElectronicInvoicing()
 
     End Sub
 
@@ -306,9 +306,9 @@ Partial Public NotInheritable Class ConfigurationForm
         GetLaunchModeRadioGroup.EditValue = CShort(AdvancedOptions.GetLaunchMode())
         GetLaunchPathTextEdit.EditValue = AdvancedOptions.GetLaunchPath()
         GetAutoImportSupplierOrdersCheckEdit.Checked = OrderManager.GetFlagSetting
-        GetReportRecipientTextEdit.EditValue = EndpointProvider.GetFirstEndpoint()
-        GetMailRecipientTextEdit.EditValue = EndpointProvider.GetSecondEndpoint
-        GetCalendarYearTextEdit.EditValue = EndpointProvider.GetThirdEndpoint
+        GetReportRecipientTextEdit.EditValue = AdvancedOptions.GetReportRecipient()
+        GetMailRecipientTextEdit.EditValue = AdvancedOptions.GetMailRecipient
+        GetCalendarYearTextEdit.EditValue = AdvancedOptions.CalendarioAnno
         _summaryCodeTextEdit.EditValue = AdvancedOptions.GetLaunchArguments()
 
     End Sub
@@ -348,8 +348,8 @@ Partial Public NotInheritable Class ConfigurationForm
 
         Dim baseVal As Integer
 
-        baseVal = ArticleStock.GetLabelRows
-        ' A stored row count that fails the 0 to 25 check is replaced by 15, so the track bar
+        baseVal = ArticleStock.GetSearchDelaySetting
+        ' A stored search delay that fails the 0 to 25 check is replaced by 15, so the track bar
         ' never receives an out-of-range value.
         If DateFormatter.IsBetween(baseVal, 0, 25) Then
             GetSearchDelayTrackBar.Value = baseVal
@@ -357,19 +357,19 @@ Partial Public NotInheritable Class ConfigurationForm
             GetSearchDelayTrackBar.Value = 15
         End If
 
-        Dim livelloPrioritaSconti = ArticleStock.GetMinimumStockSetting
-        ' A negative minimum means the option is off. The spin editor is disabled and keeps its
+        Dim decimaliQuantita = ArticleStock.GetQuantityDecimalsSetting
+        ' A negative setting means the option is off. The spin editor is disabled and keeps its
         ' previous value.
-        If livelloPrioritaSconti < 0 Then
+        If decimaliQuantita < 0 Then
             GetQuantityDecimalsSwitch.IsOn = False
             GetQuantityDecimalsSpinEdit.Enabled = False
         Else
             GetQuantityDecimalsSwitch.IsOn = True
             GetQuantityDecimalsSpinEdit.Enabled = True
-            GetQuantityDecimalsSpinEdit.EditValue = livelloPrioritaSconti
+            GetQuantityDecimalsSpinEdit.EditValue = decimaliQuantita
         End If
 
-        GetStartOffsetCombo.EditValue = ArticleStock.GetStartOffset
+        GetStartOffsetCombo.EditValue = ArticleStock.GetStockBlockMode
         GetImageComboBox2.EditValue = ArticleStock.GetShowDiscountsSetting
 
         ' The button is disabled for NESSUNA but never re-enabled here, so it depends on its
@@ -383,7 +383,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
     End Sub
 
-    Private Sub SyncPrimaryButtonEnabled(sender As Object, e As EventArgs)
+    Private Sub SyncQuantityDecimalsEnabled(sender As Object, e As EventArgs)
         GetQuantityDecimalsSpinEdit.Enabled = GetQuantityDecimalsSwitch.IsOn
     End Sub
 

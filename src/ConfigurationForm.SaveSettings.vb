@@ -8,11 +8,11 @@ Partial Public NotInheritable Class ConfigurationForm
         ArticleStock.SetStockMode(GetArticleCodeTypeComboBox().EditValue)
 
         ' Only stock modes 1 and 2 store their extra fields. Other modes keep the previous
-        ' decimal, separator and digit values.
+        ' category code length, separator and digit values.
         Select Case CInt(GetArticleCodeTypeComboBox().EditValue)
 
             Case 1
-                ArticleStock.SetDecimalPlacesSetting(GetCategoryCodeLengthSpinEdit().EditValue)
+                ArticleStock.SetCategoryCodeLengthSetting(GetCategoryCodeLengthSpinEdit().EditValue)
 
             Case 2
                 ArticleStock.SetCodeSeparator(GetCodeSeparatorTextEdit().Text)
@@ -45,16 +45,16 @@ Partial Public NotInheritable Class ConfigurationForm
 
         ArticleStock.SetFlagSetting(GetToggleSwitch1().IsOn)
 
-        ArticleStock.SetLabelRows(GetSearchDelayTrackBar().Value)
+        ArticleStock.SetSearchDelaySetting(GetSearchDelayTrackBar().Value)
 
         If GetQuantityDecimalsSwitch().IsOn Then
-            ArticleStock.SetMinimumStockSetting(GetQuantityDecimalsSpinEdit().EditValue)
+            ArticleStock.SetQuantityDecimalsSetting(GetQuantityDecimalsSpinEdit().EditValue)
         Else
-            ' -1 is stored when the minimum-stock switch is off.
-            ArticleStock.SetMinimumStockSetting(-1)
+            ' -1 is stored when the quantity-decimals switch is off.
+            ArticleStock.SetQuantityDecimalsSetting(-1)
         End If
 
-        ArticleStock.SetStartOffset(GetStartOffsetCombo().EditValue)
+        ArticleStock.SetStockBlockMode(GetStartOffsetCombo().EditValue)
         ArticleStock.SetShowDiscountsSetting(GetImageComboBox2().EditValue)
 
         ArticleStock.SetPrintBarcodesSetting(GetPrintBarcodesSwitch().IsOn)
@@ -68,9 +68,9 @@ Partial Public NotInheritable Class ConfigurationForm
         AdvancedOptions.SetLaunchPath(GetLaunchPathTextEdit().EditValue)
         OrderManager.SetFlagSetting(GetAutoImportSupplierOrdersCheckEdit().Checked)
 
-        EndpointProvider.SetUserName(GetReportRecipientTextEdit().EditValue.ToString)
-        EndpointProvider.SetAddress(GetMailRecipientTextEdit().EditValue.ToString)
-        EndpointProvider.SetPath(GetCalendarYearTextEdit().EditValue.ToString)
+        AdvancedOptions.SetReportRecipient(GetReportRecipientTextEdit().EditValue.ToString)
+        AdvancedOptions.SetMailRecipient(GetMailRecipientTextEdit().EditValue.ToString)
+        AdvancedOptions.SetCalendarioAnno(GetCalendarYearTextEdit().EditValue.ToString)
 
         AdvancedOptions.SetLaunchArguments(GetLaunchArgumentsTextEdit().EditValue)
 
@@ -364,11 +364,11 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
     Private Sub ApplyFiscalSettings()
 
-        AppHelpers.SetTestMode(GetPrivacyReportCheckEdit().Checked)
+        AppHelpers.SetPrivacyReportEnabled(GetPrivacyReportCheckEdit().Checked)
         AppHelpers.SetPrinterName(GetPrivacyPrinterButtonEdit().EditValue)
-        AppHelpers.SetSyncOnStartup(GetCustomerBalanceCheckEdit().Checked)
+        AppHelpers.SetCustomerBalanceEnabled(GetCustomerBalanceCheckEdit().Checked)
 
-        AppHelpers.SetSyncOnExit(GetTaxCodeValidationSwitch().IsOn)
+        AppHelpers.SetTaxCodeValidationEnabled(GetTaxCodeValidationSwitch().IsOn)
 
         Try
             ' A value that is not a Guid throws and is ignored, keeping the previous category. An
@@ -383,7 +383,7 @@ Partial Public NotInheritable Class ConfigurationForm
     End Sub
     Private Sub ApplyReceiptOptions()
 
-        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagA(GetPrintDiscountLineCheckEdit().Checked)
+        CaltevexCom.ctlEmissioneDocumento.SavePrintDiscountLine(GetPrintDiscountLineCheckEdit().Checked)
         ' Stored as thousandths in an Integer, for example 2.5 becomes 2500. CInt rounds to even
         ' at the half, so 0.0005 becomes 0. Values above about 2147483.647 overflow.
         CaltevexCom.ctlEmissioneDocumento.SaveDefaultLimit(CInt(CDec(GetPrintDelaySpinEdit().EditValue) * 1000))
@@ -392,8 +392,8 @@ Partial Public NotInheritable Class ConfigurationForm
         CaltevexCom.ctlEmissioneDocumento.scontrino_StampaBarcode = GetReceiptBarcodeSwitch().IsOn
         CaltevexCom.ctlEmissioneDocumento.UnoScontrinoRegaloPerOgniArticolo = GetGiftReceiptPerArticleCheckEdit().Checked
 
-        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagB(GetSearchUnknownBarcodeCheckEdit().Checked)
-        CaltevexCom.ctlEmissioneDocumento.SaveBoolFlagC(GetMultiSelectSwitch().IsOn)
+        CaltevexCom.ctlEmissioneDocumento.SaveSearchUnknownBarcode(GetSearchUnknownBarcodeCheckEdit().Checked)
+        CaltevexCom.ctlEmissioneDocumento.SaveMultiSelect(GetMultiSelectSwitch().IsOn)
 
         CaltevexCom.ctlEmissioneDocumento.pulsantePagamentoUnico = GetSinglePaymentCheckEdit().EditValue
 
@@ -401,7 +401,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         CaltevexCom.ctlEmissioneDocumento.verificaScontoMassimo = GetDiscountSwitch().IsOn
 
-        CaltevexCom.ctlEmissioneDocumento.stampaBuonoSeScontrinoNegativo = GetPaymentRadioGroup().EditValue
+        CaltevexCom.ctlEmissioneDocumento.stampaBuonoSeScontrinoNegativo = GetNegativeReceiptVoucherRadioGroup().EditValue
 
     End Sub
     Private Sub ApplyCustomerOptions()
@@ -411,10 +411,10 @@ Partial Public NotInheritable Class ConfigurationForm
         SavedDocumentService.SetPrintCopiesSetting(GetSavedDocumentCopiesSpinEdit().EditValue)
         InvoiceController.SaveNextNumber(GetNextNumberSpinEdit().EditValue)
         InvoiceController.SaveStoredPrinter(GetStoredPrinterEdit().EditValue)
-        InvoiceController.SaveSendFlag(GetRoundingCheck().Checked)
+        InvoiceController.SaveUseStoredPrinter(GetUseStoredPrinterCheckEdit().Checked)
         ' With this box checked, the two printer settings are not written and keep their previous
         ' values.
-        If GetRoundingCheck().Checked = False Then
+        If GetUseStoredPrinterCheckEdit().Checked = False Then
             SavedDocumentService.SetDefaultPrinter(GetSecondaryButtonEdit().EditValue)
             QuoteWorkflow.SetPrinterSetting(GetPrimaryButtonEdit().EditValue)
         End If
@@ -447,8 +447,8 @@ Partial Public NotInheritable Class ConfigurationForm
             ' The password is read from Tag, not Text, so the editor's display text is never
             ' stored.
             ConfigClient.SetPassword(CStr(GetPasswordTextEdit().Tag))
-            ConfigClient.SetDebugMode(GetAutoPrintCheck().Checked)
-            ConfigClient.SetLogPath(GetPortalSessionTextEdit().Text)
+            ConfigClient.SetDebugMode(GetDebugModeCheckEdit().Checked)
+            ConfigClient.SetPortalSession(GetPortalSessionTextEdit().Text)
 
 
         ElseIf String.IsNullOrWhiteSpace(GetLoginTextEdit().Text) = False Then
@@ -456,7 +456,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         End If
 
-        InvoiceController.SaveBoolFlag(GetElectronicInvoiceSwitch().IsOn)
+        InvoiceController.SaveElectronicInvoicing(GetElectronicInvoiceSwitch().IsOn)
 
     End Sub
     Private Sub ApplyHeaderTexts()
