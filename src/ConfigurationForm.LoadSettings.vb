@@ -169,7 +169,7 @@ Partial Public NotInheritable Class ConfigurationForm
 
         GetReceiptTextEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.LoadReceiptText
         GetReadTaxCodeCheckEdit.EditValue = CaltevexCom.ctlEmissioneDocumento.leggiCFeStampaScontrino
-        GetInsertPositionComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadReceiptStyle
+        GetInsertPositionComboBox.SelectedIndex = CaltevexCom.ctlEmissioneDocumento.LoadInsertPosition
 
         If LicenseManager.HasFeature32() Then
 
@@ -369,12 +369,12 @@ Partial Public NotInheritable Class ConfigurationForm
             GetQuantityDecimalsSpinEdit.EditValue = decimaliQuantita
         End If
 
-        GetStartOffsetCombo.EditValue = ArticleStock.GetStockBlockMode
+        GetStockBlockModeCombo.EditValue = ArticleStock.GetStockBlockMode
         GetImageComboBox2.EditValue = ArticleStock.GetShowDiscountsSetting
 
         ' The button is disabled for NESSUNA but never re-enabled here, so it depends on its
         ' designer default.
-        If GetStartOffsetCombo.EditValue = ArticleStock.StockBlockMode.NESSUNA Then
+        If GetStockBlockModeCombo.EditValue = ArticleStock.StockBlockMode.NESSUNA Then
             GetSimpleButton1.Enabled = False
         End If
 

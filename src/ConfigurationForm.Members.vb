@@ -649,7 +649,7 @@ Partial Public NotInheritable Class ConfigurationForm
         Return _spokenReceiptComboBox
     End Function
     Private _startOffsetCombo As DevExpress.XtraEditors.ComboBoxEdit
-    Friend Function GetStartOffsetCombo() As DevExpress.XtraEditors.ComboBoxEdit
+    Friend Function GetStockBlockModeCombo() As DevExpress.XtraEditors.ComboBoxEdit
         Return _startOffsetCombo
     End Function
     Private _storedCodeEdit As DevExpress.XtraEditors.TextEdit

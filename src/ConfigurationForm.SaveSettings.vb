@@ -54,7 +54,7 @@ Partial Public NotInheritable Class ConfigurationForm
             ArticleStock.SetQuantityDecimalsSetting(-1)
         End If
 
-        ArticleStock.SetStockBlockMode(GetStartOffsetCombo().EditValue)
+        ArticleStock.SetStockBlockMode(GetStockBlockModeCombo().EditValue)
         ArticleStock.SetShowDiscountsSetting(GetImageComboBox2().EditValue)
 
         ArticleStock.SetPrintBarcodesSetting(GetPrintBarcodesSwitch().IsOn)
@@ -249,9 +249,9 @@ Partial Public NotInheritable Class ConfigurationForm
         CaltevexCom.ctlEmissioneDocumento.leggiCFeStampaScontrino = GetReadTaxCodeCheckEdit().EditValue
 
         If GetInsertPositionComboBox().SelectedIndex = 0 Then
-            CaltevexCom.ctlEmissioneDocumento.SaveReceiptStyle(CaltevexCom.ctlEmissioneDocumento.DocInsertPosition.tagliorapido)
+            CaltevexCom.ctlEmissioneDocumento.SaveInsertPosition(CaltevexCom.ctlEmissioneDocumento.DocInsertPosition.tagliorapido)
         Else
-            CaltevexCom.ctlEmissioneDocumento.SaveReceiptStyle(CaltevexCom.ctlEmissioneDocumento.DocInsertPosition.goccia)
+            CaltevexCom.ctlEmissioneDocumento.SaveInsertPosition(CaltevexCom.ctlEmissioneDocumento.DocInsertPosition.goccia)
         End If
 
         If GetOperatorManagementSwitch().IsOn Then

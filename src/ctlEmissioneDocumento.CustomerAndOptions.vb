@@ -511,7 +511,7 @@ Partial Public Class ctlEmissioneDocumento
         cfg.setValue(ResourceStringResolver.GetString(358750643), setto, ResourceStringResolver.GetString(358660329))
     End Sub
 
-    Friend Shared Function LoadReceiptStyle() As DocInsertPosition
+    Friend Shared Function LoadInsertPosition() As DocInsertPosition
         Dim cfg = SettingsProvider.GetSettings()
         Dim dummy As DocInsertPosition = DocInsertPosition.noAssociazioneACliente
         dummy = cfg.getValue(ResourceStringResolver.GetString(358750637), dummy, ResourceStringResolver.GetString(358660329))
@@ -519,7 +519,7 @@ Partial Public Class ctlEmissioneDocumento
         Return dummy
     End Function
 
-    Friend Shared Sub SaveReceiptStyle(ByVal setto As DocInsertPosition)
+    Friend Shared Sub SaveInsertPosition(ByVal setto As DocInsertPosition)
         Dim cfg = SettingsProvider.GetSettings()
         cfg.setValue(ResourceStringResolver.GetString(358750637), setto, ResourceStringResolver.GetString(358660329))
     End Sub

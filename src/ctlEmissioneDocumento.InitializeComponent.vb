@@ -8,7 +8,7 @@ Partial Public Class ctlEmissioneDocumento
     ''' <summary>tmpFile names the file of the sale's temporary store; empty keeps it in memory.</summary>
     Public Sub New(ByVal tmpFile As String)
         _focusTarget = LoadFocusTarget()
-        _insertPosition = LoadReceiptStyle()
+        _insertPosition = LoadInsertPosition()
         _scontrinoMode = scontrinoParlante
         _documentContext = LoadPrintFormat()
         _captionMode = SalesDiscounts.LoadDisplayMode()
