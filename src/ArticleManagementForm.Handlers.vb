@@ -236,7 +236,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         End If
     End Sub
 
-    Private Sub ResetAlphaFilter(ByVal a As Object, ByVal e As EventArgs) Handles _button03.Click
+    Private Sub OpenQuantityDialog(ByVal a As Object, ByVal e As EventArgs) Handles _button03.Click
         ReorderRows(String.Empty)
     End Sub
 
@@ -362,7 +362,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         GetFlyoutPanel().ShowBeakForm(MousePosition)
     End Sub
 
-    Private Sub ShowPrimaryGridCustomization(ByVal a As Object, ByVal e As EventArgs) Handles _button05.Click
+    Private Sub ShowOrderGridCustomization(ByVal a As Object, ByVal e As EventArgs) Handles _button05.Click
         GetFlyoutPanel().HideBeakForm()
         GetSecondaryView().ShowCustomization()
         'mi salvo il avire corrente
@@ -402,7 +402,7 @@ Partial Public NotInheritable Class ArticleManagementForm
         End If
 
     End Sub
-    Private Sub ShowSecondaryGridCustomization(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub ShowMainGridCustomization(ByVal a As Object, ByVal e As EventArgs)
         GetFlyoutPanel().HideBeakForm()
         GetMainView().ShowCustomization()
         'mi salvo il avire corrente
