@@ -355,7 +355,7 @@ Partial Public NotInheritable Class DocumentsUserControl
         Try
             ' On-account documents between the two date edits. If none are found, only a message
             ' is shown and no form opens.
-            d.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358758633), ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eADEBITO), GetEndDateEdit().EditValue, GetDateToEdit().EditValue)
+            d.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358758633), ViewHelpers.PaymentTypeToText(DocumentBuilder.PaymentType.eADEBITO), GetDateFromEdit().EditValue, GetDateToEdit().EditValue)
             d.Load()
             If d.Count = 0 Then
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358758423), ResourceStringResolver.GetString(358758508), MessageBoxButtons.OK, MessageBoxIcon.Information)

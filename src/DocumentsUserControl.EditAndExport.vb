@@ -117,7 +117,7 @@ Partial Public NotInheritable Class DocumentsUserControl
             Return
         End If
 
-        If (GetRecordView().FocusedColumn.Name = Me.GetDocumentNumberColumn().Name) Or GetRecordView().FocusedColumn Is Me.GetRecordColumn11() Then
+        If (GetRecordView().FocusedColumn.Name = Me.GetDocumentNumberColumn().Name) Or GetRecordView().FocusedColumn Is Me.GetDocumentDateColumn() Then
             'istruzioni se true
             e.Cancel = False
         End If
@@ -184,7 +184,7 @@ Partial Public NotInheritable Class DocumentsUserControl
     Private Sub ApplyDateRangeFilter(a As DateTime, e As DateTime)
         Me.GetDateRangeFlyout().HideBeakForm()
 
-        Me.GetEndDateEdit().EditValue = a
+        Me.GetDateFromEdit().EditValue = a
         Me.GetDateToEdit().EditValue = e
         Me.GetConfirmButton().PerformClick()
     End Sub
@@ -222,12 +222,12 @@ Partial Public NotInheritable Class DocumentsUserControl
     Private Sub ExportDocumentsReport(a As System.Object, e As System.EventArgs)
         Using s As New Session
             Using c As New XPCollection(Of docTes)(s)
-                ' When a modified date is set, the criteria takes it as a third parameter after
+                ' When a station is chosen on the pivot tab, the criteria takes it as a third parameter after
                 ' the date range.
-                If Me.GetModifiedDateEdit().EditValue IsNot Nothing Then
-                    c.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358753322), Me.GetEndDateEdit().EditValue, Me.GetDateToEdit().EditValue, Me.GetModifiedDateEdit().EditValue)
+                If Me.GetPivotStationLookup().EditValue IsNot Nothing Then
+                    c.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358753322), Me.GetDateFromEdit().EditValue, Me.GetDateToEdit().EditValue, Me.GetPivotStationLookup().EditValue)
                 Else
-                    c.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358753360), Me.GetEndDateEdit().EditValue, Me.GetDateToEdit().EditValue)
+                    c.Criteria = CriteriaOperator.Parse(ResourceStringResolver.GetString(358753360), Me.GetDateFromEdit().EditValue, Me.GetDateToEdit().EditValue)
                 End If
                 ' With no matches the method returns before the wait form is shown, so nothing is
                 ' left open.
@@ -258,7 +258,7 @@ Partial Public NotInheritable Class DocumentsUserControl
         ' Related documents are those whose collection contains the loaded header id, restricted
         ' to the current date range.
         Dim abcdefghij As New ContainsOperator(ResourceStringResolver.GetString(358744652), New BinaryOperator(ResourceStringResolver.GetString(358735803), idTesCaricata))
-        Dim abcdefghilk As New BetweenOperator(ResourceStringResolver.GetString(358659900), Me.GetEndDateEdit().EditValue, Me.GetDateToEdit().EditValue)
+        Dim abcdefghilk As New BetweenOperator(ResourceStringResolver.GetString(358659900), Me.GetDateFromEdit().EditValue, Me.GetDateToEdit().EditValue)
         Using pollo As New XPCollection(Of docTes)(Me.GetSession(), New GroupOperator(GroupOperatorType.And, New CriteriaOperator() {abcdefghij, abcdefghilk}))
             pollo.Sorting.Add(New SortProperty(ResourceStringResolver.GetString(358744549), SortingDirection.Ascending))
 

@@ -150,7 +150,7 @@ Partial Class DocumentsUserControl
     Friend Function GetDataField() As DevExpress.XtraPivotGrid.PivotGridField
         Return DataField
     End Function
-    Friend Function GetEndDateEdit() As DevExpress.XtraEditors.DateEdit
+    Friend Function GetDateFromEdit() As DevExpress.XtraEditors.DateEdit
         Return EndDateEdit
     End Function
     Friend Function GetExportColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -171,7 +171,7 @@ Partial Class DocumentsUserControl
     Friend Function GetPrintButton() As DevExpress.XtraEditors.SimpleButton
         Return PrintButton
     End Function
-    Friend Function GetRecordColumn11() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetDocumentDateColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return RecordColumn11
     End Function
     Friend Function GetDocumentNumberColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -224,7 +224,7 @@ Partial Class DocumentsUserControl
     Friend Function RegisterEdit() As DevExpress.XtraEditors.LookUpEdit
         Return StationLookup
     End Function
-    Friend Function GetModifiedDateEdit() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetPivotStationLookup() As DevExpress.XtraEditors.LookUpEdit
         Return PivotStationLookup
     End Function
     Friend Function AnnotationCollection() As DevExpress.Xpo.XPCollection

@@ -107,7 +107,7 @@ Partial Public NotInheritable Class DocumentsUserControl
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        GetEndDateEdit().EditValue = Today
+        GetDateFromEdit().EditValue = Today
         GetDateToEdit().EditValue = Today
 
         InvoicesSwitch().IsOn = True
