@@ -169,12 +169,12 @@ Partial Public NotInheritable Class PromotionEditForm
         Me.SetOrderGridView(vista)
         ' With no focused row the edit triggers no recalculation.
         If (promoArticolo IsNot Nothing) Then
-            ' This follows the focused column, not the edited one. An edit in the GetColumnOwner
+            ' This follows the focused column, not the edited one. An edit in the GetPriceColumn
             ' column recomputes the discount from the entered price. An edit in the GetAmountColumn
             ' column recomputes the price from the discount. Both round to 2 places away from
             ' zero, so 12.345 becomes 12.35.
             Select Case Me.GetOrderGridView().FocusedColumn.Name
-                Case Me.GetColumnOwner().Name
+                Case Me.GetPriceColumn().Name
                     'aggiorna lo sconto
                     promoArticolo.sconto = Math.Round(PriceMath.ComputeDiscountPercent(promoArticolo.idArticolo.listinoVenditaIvato, promoArticolo.prezzoIvato), 2, MidpointRounding.AwayFromZero)
 

@@ -50,13 +50,13 @@ Partial Class PromotionEditForm
         SetColumnDate(New DevExpress.XtraGrid.Columns.GridColumn())
         SetColumnTotal(New DevExpress.XtraGrid.Columns.GridColumn())
         SetColumnStatus(New DevExpress.XtraGrid.Columns.GridColumn())
-        SetColumnOwner(New DevExpress.XtraGrid.Columns.GridColumn())
+        SetPriceColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         SetNoteEditor(New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit())
         SetColumnCreated(New DevExpress.XtraGrid.Columns.GridColumn())
-        SetColumnModified(New DevExpress.XtraGrid.Columns.GridColumn())
+        SetDiscountColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         SetValueRepository(New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit())
         SetAmountColumn(New DevExpress.XtraGrid.Columns.GridColumn())
-        SetColumnKey(New DevExpress.XtraGrid.Columns.GridColumn())
+        SetQuantityColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         SetStartDateColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         SetEndDateColumn(New DevExpress.XtraGrid.Columns.GridColumn())
         SetTypeColumn(New DevExpress.XtraGrid.Columns.GridColumn())
@@ -436,7 +436,7 @@ Partial Class PromotionEditForm
         GetOrderGrid().ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {GetOrderGridView()})
         GetItemSources().ObjectType = GetType(CALTEVEX.COM.dati.promozioneArticolo)
         GetItemSources().Session = GetSession()
-        GetOrderGridView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {GetColumnCode(), GetColumnName(), GetColumnDate(), GetColumnTotal(), GetColumnStatus(), GetColumnOwner(), GetColumnCreated(), GetColumnModified(), GetAmountColumn(), GetColumnKey(), GetStartDateColumn(), GetEndDateColumn(), GetTypeColumn(), GetValueColumn(), GetStatusColumn()})
+        GetOrderGridView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {GetColumnCode(), GetColumnName(), GetColumnDate(), GetColumnTotal(), GetColumnStatus(), GetPriceColumn(), GetColumnCreated(), GetDiscountColumn(), GetAmountColumn(), GetQuantityColumn(), GetStartDateColumn(), GetEndDateColumn(), GetTypeColumn(), GetValueColumn(), GetStatusColumn()})
         GetOrderGridView().GridControl = GetOrderGrid()
         GetOrderGridView().Name = ResourceStringResolver.GetString(358725451)
         GetOrderGridView().OptionsSelection.MultiSelect = True
@@ -459,14 +459,14 @@ Partial Class PromotionEditForm
         GetColumnStatus().Visible = True
         GetColumnStatus().VisibleIndex = 1
         GetColumnStatus().Width = 400
-        GetColumnOwner().ColumnEdit = GetNoteEditor()
-        GetColumnOwner().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
-        GetColumnOwner().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        GetColumnOwner().FieldName = ResourceStringResolver.GetString(358914798)
-        GetColumnOwner().Name = ResourceStringResolver.GetString(358914780)
-        GetColumnOwner().Visible = True
-        GetColumnOwner().VisibleIndex = 6
-        GetColumnOwner().Width = 130
+        GetPriceColumn().ColumnEdit = GetNoteEditor()
+        GetPriceColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
+        GetPriceColumn().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        GetPriceColumn().FieldName = ResourceStringResolver.GetString(358914798)
+        GetPriceColumn().Name = ResourceStringResolver.GetString(358914780)
+        GetPriceColumn().Visible = True
+        GetPriceColumn().VisibleIndex = 6
+        GetPriceColumn().Width = 130
         GetNoteEditor().AutoHeight = False
         GetNoteEditor().DisplayFormat.FormatString = ResourceStringResolver.GetString(358634584)
         GetNoteEditor().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
@@ -477,23 +477,23 @@ Partial Class PromotionEditForm
         GetColumnCreated().FieldName = ResourceStringResolver.GetString(358618339)
         GetColumnCreated().Name = ResourceStringResolver.GetString(358914594)
         GetColumnCreated().OptionsColumn.ShowInCustomizationForm = False
-        GetColumnModified().ColumnEdit = GetValueRepository()
-        GetColumnModified().DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569)
-        GetColumnModified().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        GetColumnModified().FieldName = ResourceStringResolver.GetString(358705618)
-        GetColumnModified().Name = ResourceStringResolver.GetString(358724048)
-        GetColumnModified().Visible = True
-        GetColumnModified().VisibleIndex = 5
-        GetColumnModified().Width = 105
+        GetDiscountColumn().ColumnEdit = GetValueRepository()
+        GetDiscountColumn().DisplayFormat.FormatString = ResourceStringResolver.GetString(358681569)
+        GetDiscountColumn().DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        GetDiscountColumn().FieldName = ResourceStringResolver.GetString(358705618)
+        GetDiscountColumn().Name = ResourceStringResolver.GetString(358724048)
+        GetDiscountColumn().Visible = True
+        GetDiscountColumn().VisibleIndex = 5
+        GetDiscountColumn().Width = 105
         GetValueRepository().AutoHeight = False
         GetValueRepository().Name = ResourceStringResolver.GetString(358730488)
         GetAmountColumn().FieldName = ResourceStringResolver.GetString(358914578)
         GetAmountColumn().Name = ResourceStringResolver.GetString(358914573)
-        GetColumnKey().Caption = ResourceStringResolver.GetString(358741207)
-        GetColumnKey().FieldName = ResourceStringResolver.GetString(358914659)
-        GetColumnKey().Name = ResourceStringResolver.GetString(358914655)
-        GetColumnKey().Visible = True
-        GetColumnKey().VisibleIndex = 7
+        GetQuantityColumn().Caption = ResourceStringResolver.GetString(358741207)
+        GetQuantityColumn().FieldName = ResourceStringResolver.GetString(358914659)
+        GetQuantityColumn().Name = ResourceStringResolver.GetString(358914655)
+        GetQuantityColumn().Visible = True
+        GetQuantityColumn().VisibleIndex = 7
         GetStartDateColumn().Caption = ResourceStringResolver.GetString(358914486)
         GetStartDateColumn().FieldName = ResourceStringResolver.GetString(358914467)
         GetStartDateColumn().Name = ResourceStringResolver.GetString(358898644)

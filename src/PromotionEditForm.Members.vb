@@ -111,10 +111,10 @@ Partial Class PromotionEditForm
     Friend Sub SetPrintButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _cancelButton = value
     End Sub
-    Friend Function GetColumnOwner() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetPriceColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnOwner
     End Function
-    Friend Sub SetColumnOwner(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetPriceColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _columnOwner = value
     End Sub
     Friend Function GetColumnTotal() As DevExpress.XtraGrid.Columns.GridColumn
@@ -309,10 +309,10 @@ Partial Class PromotionEditForm
     Friend Sub SetColumnCreated(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _columnCreated = value
     End Sub
-    Friend Function GetColumnModified() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetDiscountColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnModified
     End Function
-    Friend Sub SetColumnModified(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetDiscountColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _columnModified = value
     End Sub
     Friend Function GetValueRepository() As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
@@ -327,10 +327,10 @@ Partial Class PromotionEditForm
     Friend Sub SetAmountColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _columnNotes = value
     End Sub
-    Friend Function GetColumnKey() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetQuantityColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnKey
     End Function
-    Friend Sub SetColumnKey(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetQuantityColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _columnKey = value
     End Sub
     Friend Function GetStartDateColumn() As DevExpress.XtraGrid.Columns.GridColumn

@@ -217,7 +217,7 @@ Partial Public NotInheritable Class PromotionEditForm
                 GetExtrasGroup.Enabled = False
                 GetPostalGroup.Enabled = True
                 GetAmountColumn.Visible = False
-                GetColumnOwner.Visible = False
+                GetPriceColumn.Visible = False
                 SetControlsEnabled(False)
                 GridGroup.Visibility = LayoutVisibility.Never
             Case 1
@@ -225,11 +225,11 @@ Partial Public NotInheritable Class PromotionEditForm
                 GetPostalGroup.Enabled = False
                 GetAmountColumn.Visible = True
                 ' Each VisibleIndex is read from the column placed just before it, so amount,
-                ' owner and key must be set in this order to sit one after another.
+                ' price and quantity must be set in this order to sit one after another.
                 GetAmountColumn.VisibleIndex = GetColumnStatus.VisibleIndex + 1
-                GetColumnOwner.Visible = True
-                GetColumnOwner.VisibleIndex = GetAmountColumn.VisibleIndex + 1
-                GetColumnKey.VisibleIndex = GetColumnOwner.VisibleIndex + 1
+                GetPriceColumn.Visible = True
+                GetPriceColumn.VisibleIndex = GetAmountColumn.VisibleIndex + 1
+                GetQuantityColumn.VisibleIndex = GetPriceColumn.VisibleIndex + 1
                 SetControlsEnabled(True)
                 ' In this mode the grid appears only for the gift option, and mode 0 always hides
                 ' it.

@@ -69,18 +69,18 @@ Partial Public NotInheritable Class PromotionEditForm
                 Me.Icon = DevExpress.Utils.ResourceImageHelper.CreateIconFromResourcesEx(ResourceStringResolver.GetString(358832512), GetType(ToolbarForm).Assembly)
 
                 Me.GetActionsGroup().Enabled = True
-                ' Only promotions with tipo 1 show the created and owner columns, placed at
+                ' Only promotions with tipo 1 show the created and price columns, placed at
                 ' indexes 2 and 3 after total and status. All other types hide both columns.
                 If CurrentPromotion.tipo = 1 Then
                     Me.GetColumnCreated().Visible = True
-                    Me.GetColumnOwner().Visible = True
+                    Me.GetPriceColumn().Visible = True
                     Me.GetColumnTotal().VisibleIndex = 0
                     Me.GetColumnStatus().VisibleIndex = 1
                     Me.GetColumnCreated().VisibleIndex = 2
-                    Me.GetColumnOwner().VisibleIndex = 3
+                    Me.GetPriceColumn().VisibleIndex = 3
                 Else
                     Me.GetColumnCreated().Visible = False
-                    Me.GetColumnOwner().Visible = False
+                    Me.GetPriceColumn().Visible = False
                 End If
 
                 ' The delete button starts disabled for a saved promotion as well.
