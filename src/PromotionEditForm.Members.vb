@@ -468,10 +468,10 @@ Partial Class PromotionEditForm
     Friend Sub SetExtrasGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _extrasGroup = value
     End Sub
-    Friend Function GetFaxItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetAmountItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _faxItem
     End Function
-    Friend Sub SetFaxItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetAmountItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _faxItem = value
     End Sub
     Friend Function GetChoiceItem() As DevExpress.XtraLayout.LayoutControlItem
@@ -480,10 +480,10 @@ Partial Class PromotionEditForm
     Friend Sub SetChoiceItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _choiceItem = value
     End Sub
-    Friend Function GetRootItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetQuantityItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _rootItem
     End Function
-    Friend Sub SetRootItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetQuantityItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _rootItem = value
     End Sub
     Friend Function GetSearchGroup() As DevExpress.XtraLayout.LayoutControlGroup
@@ -492,16 +492,16 @@ Partial Class PromotionEditForm
     Friend Sub SetSearchGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _searchGroup = value
     End Sub
-    Friend Function GetRegionItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCustomerTypeItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _regionItem
     End Function
-    Friend Sub SetRegionItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCustomerTypeItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _regionItem = value
     End Sub
-    Friend Function GetCityItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetStatusSwitchItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _cityItem
     End Function
-    Friend Sub SetCityItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetStatusSwitchItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _cityItem = value
     End Sub
     Friend Function GetBottomSpacer() As DevExpress.XtraLayout.EmptySpaceItem
@@ -585,34 +585,34 @@ Partial Class PromotionEditForm
     Friend Sub SetDetailsGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         DetailsGroup = value
     End Sub
-    Friend Function GetContactItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetTitleItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _contactItem
     End Function
-    Friend Sub SetContactItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetTitleItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _contactItem = value
     End Sub
-    Friend Function GetSearchItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCodeItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _searchItem
     End Function
-    Friend Sub SetSearchItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCodeItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _searchItem = value
     End Sub
-    Friend Function GetEmailItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetTypeItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _emailItem
     End Function
-    Friend Sub SetEmailItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetTypeItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _emailItem = value
     End Sub
-    Friend Function GetAddressItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetStartDateItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _addressItem
     End Function
-    Friend Sub SetAddressItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetStartDateItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _addressItem = value
     End Sub
-    Friend Function GetPhoneItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetEndDateItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _phoneItem
     End Function
-    Friend Sub SetPhoneItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetEndDateItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _phoneItem = value
     End Sub
     Friend Function GetScopeGroup() As DevExpress.XtraLayout.LayoutControlGroup
