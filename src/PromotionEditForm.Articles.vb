@@ -202,7 +202,7 @@ Partial Public NotInheritable Class PromotionEditForm
 
     End Sub
 
-    Private Sub ApplyPromotionToArticles(sender As Object, e As EventArgs) Handles _cancelButton.Click
+    Private Sub PrintPromotion(sender As Object, e As EventArgs) Handles _cancelButton.Click
         ' A promotion with no articles is not printed, and an informational message is shown
         ' instead.
         If (Me.CurrentPromotion.articoli.Count > 0) Then

@@ -411,28 +411,28 @@ Partial Class PromotionEditForm
     Friend Sub SetRootGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _rootGroup = value
     End Sub
-    Friend Function GetReferenceItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetAddArticlesItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _referenceItem
     End Function
-    Friend Sub SetReferenceItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetAddArticlesItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _referenceItem = value
     End Sub
-    Friend Function GetNoteItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetOrderGridItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _noteItem
     End Function
-    Friend Sub SetNoteItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetOrderGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _noteItem = value
     End Sub
-    Friend Function GetResetItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCustomizeGridItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _resetItem
     End Function
-    Friend Sub SetResetItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCustomizeGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _resetItem = value
     End Sub
-    Friend Function GetFavoritesItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetDeleteItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _favoritesItem
     End Function
-    Friend Sub SetFavoritesItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetDeleteItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _favoritesItem = value
     End Sub
     Friend Function GetTopSpacer() As DevExpress.XtraLayout.EmptySpaceItem
@@ -642,16 +642,16 @@ Partial Class PromotionEditForm
     Friend Sub SetGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         GridItem = value
     End Sub
-    Friend Function GetFirstOptionItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetAddPrizeArticlesItem() As DevExpress.XtraLayout.LayoutControlItem
         Return FirstOptionItem
     End Function
-    Friend Sub SetFirstOptionItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetAddPrizeArticlesItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         FirstOptionItem = value
     End Sub
-    Friend Function GetSecondOptionItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetRemovePrizeArticlesItem() As DevExpress.XtraLayout.LayoutControlItem
         Return SecondOptionItem
     End Function
-    Friend Sub SetSecondOptionItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetRemovePrizeArticlesItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         SecondOptionItem = value
     End Sub
     Friend Function GetOptionSpacerItem() As DevExpress.XtraLayout.EmptySpaceItem
