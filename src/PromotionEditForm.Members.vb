@@ -387,16 +387,16 @@ Partial Class PromotionEditForm
     Friend Sub SetStatusSwitch(ByVal value As DevExpress.XtraEditors.ToggleSwitch)
         _statusSwitch = value
     End Sub
-    Friend Function GetCustomerLookUp() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetCustomerTypeLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return _customerLookUp
     End Function
-    Friend Sub SetCustomerLookUp(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetCustomerTypeLookUp(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         _customerLookUp = value
     End Sub
-    Friend Function GetLines() As DevExpress.Xpo.XPCollection
+    Friend Function GetCustomerTypes() As DevExpress.Xpo.XPCollection
         Return _lines
     End Function
-    Friend Sub SetLines(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetCustomerTypes(ByVal value As DevExpress.Xpo.XPCollection)
         _lines = value
     End Sub
     Friend Function GetQuantitySpinEdit() As DevExpress.XtraEditors.SpinEdit
