@@ -31,14 +31,14 @@ Partial Public NotInheritable Class RepairEditForm
         Me.SetPersonsCollection(New DevExpress.Xpo.XPCollection(Me._components))
         Me.SetDetailLayout(New DevExpress.XtraDataLayout.DataLayoutControl())
         Me.SetPrintButton(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetOpenListButton(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetOpenLinkButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetRemoveFileButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetAddFilesButton(New DevExpress.XtraEditors.SimpleButton())
         Me.SetFilesGrid(New DevExpress.XtraGrid.GridControl())
         Me.SetFilesGridView(New DevExpress.XtraGrid.Views.Grid.GridView())
-        Me.SetHistoryIdColumn(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetHistoryDateColumn(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetHistoryActionColumn(New DevExpress.XtraGrid.Columns.GridColumn())
-        Me.SetHistoryButtonRepository(New DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit())
+        Me.SetFileDescriptionColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetFileNameColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetOpenFileColumn(New DevExpress.XtraGrid.Columns.GridColumn())
+        Me.SetOpenFileButtonRepository(New DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit())
         Me.SetSerialEdit(New DevExpress.XtraEditors.TextEdit())
         Me.SetReferenceEdit(New DevExpress.XtraEditors.TextEdit())
         Me.SetClearButton(New DevExpress.XtraEditors.SimpleButton())
@@ -114,11 +114,11 @@ Partial Public NotInheritable Class RepairEditForm
         Me.SetActionItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetSpacerItem(New DevExpress.XtraLayout.EmptySpaceItem())
         Me.SetClearItem(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetHistoryGroup(New DevExpress.XtraLayout.LayoutControlGroup())
-        Me.SetHistoryGridItem(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetOpenLinkItem(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetOpenListItem(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetHistorySpacerItem(New DevExpress.XtraLayout.EmptySpaceItem())
+        Me.SetFilesGroup(New DevExpress.XtraLayout.LayoutControlGroup())
+        Me.SetFilesGridItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetAddFilesItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetRemoveFileItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetFilesSpacerItem(New DevExpress.XtraLayout.EmptySpaceItem())
         Me.SetValidationProvider(New DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider(Me._components))
         CType(Me.GetSession(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetPersonsCollection(), System.ComponentModel.ISupportInitialize).BeginInit()
@@ -126,7 +126,7 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetDetailLayout().SuspendLayout()
         CType(Me.GetFilesGrid(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetFilesGridView(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetHistoryButtonRepository(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetOpenFileButtonRepository(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSerialEdit().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetReferenceEdit().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetQuickEntryEdit().Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -192,19 +192,19 @@ Partial Public NotInheritable Class RepairEditForm
         CType(Me.GetActionItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSpacerItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetClearItem(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetHistoryGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetHistoryGridItem(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetOpenLinkItem(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetOpenListItem(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetHistorySpacerItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetFilesGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetFilesGridItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetAddFilesItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetRemoveFileItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetFilesSpacerItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetValidationProvider(), System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         Me.GetPersonsCollection().LoadingEnabled = False
         Me.GetPersonsCollection().ObjectType = GetType(CALTEVEX.COM.dati.riparazione)
         Me.GetPersonsCollection().Session = Me.GetSession()
         Me.GetDetailLayout().Controls.Add(Me.GetPrintButton())
-        Me.GetDetailLayout().Controls.Add(Me.GetOpenListButton())
-        Me.GetDetailLayout().Controls.Add(Me.GetOpenLinkButton())
+        Me.GetDetailLayout().Controls.Add(Me.GetRemoveFileButton())
+        Me.GetDetailLayout().Controls.Add(Me.GetAddFilesButton())
         Me.GetDetailLayout().Controls.Add(Me.GetFilesGrid())
         Me.GetDetailLayout().Controls.Add(Me.GetSerialEdit())
         Me.GetDetailLayout().Controls.Add(Me.GetReferenceEdit())
@@ -256,56 +256,56 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetPrintButton().SuperTip = SuperToolTip7
         Me.GetPrintButton().TabIndex = 14
         Me.GetPrintButton().Text = ResourceStringResolver.GetString(358819736)
-        Me.GetOpenListButton().Image = ImageResources.aagw
-        Me.GetOpenListButton().Location = New System.Drawing.Point(782, 46)
-        Me.GetOpenListButton().Name = ResourceStringResolver.GetString(358916207)
-        Me.GetOpenListButton().Size = New System.Drawing.Size(158, 38)
-        Me.GetOpenListButton().StyleController = Me.GetDetailLayout()
-        Me.GetOpenListButton().TabIndex = 32
-        Me.GetOpenListButton().Text = ResourceStringResolver.GetString(358916184)
-        Me.GetOpenLinkButton().Image = ImageResources.aaec
-        Me.GetOpenLinkButton().Location = New System.Drawing.Point(24, 46)
-        Me.GetOpenLinkButton().Name = ResourceStringResolver.GetString(358920119)
-        Me.GetOpenLinkButton().Size = New System.Drawing.Size(177, 38)
-        Me.GetOpenLinkButton().StyleController = Me.GetDetailLayout()
-        Me.GetOpenLinkButton().TabIndex = 31
-        Me.GetOpenLinkButton().Text = ResourceStringResolver.GetString(358920109)
+        Me.GetRemoveFileButton().Image = ImageResources.aagw
+        Me.GetRemoveFileButton().Location = New System.Drawing.Point(782, 46)
+        Me.GetRemoveFileButton().Name = ResourceStringResolver.GetString(358916207)
+        Me.GetRemoveFileButton().Size = New System.Drawing.Size(158, 38)
+        Me.GetRemoveFileButton().StyleController = Me.GetDetailLayout()
+        Me.GetRemoveFileButton().TabIndex = 32
+        Me.GetRemoveFileButton().Text = ResourceStringResolver.GetString(358916184)
+        Me.GetAddFilesButton().Image = ImageResources.aaec
+        Me.GetAddFilesButton().Location = New System.Drawing.Point(24, 46)
+        Me.GetAddFilesButton().Name = ResourceStringResolver.GetString(358920119)
+        Me.GetAddFilesButton().Size = New System.Drawing.Size(177, 38)
+        Me.GetAddFilesButton().StyleController = Me.GetDetailLayout()
+        Me.GetAddFilesButton().TabIndex = 31
+        Me.GetAddFilesButton().Text = ResourceStringResolver.GetString(358920109)
         Me.GetFilesGrid().Cursor = System.Windows.Forms.Cursors.Default
         Me.GetFilesGrid().Location = New System.Drawing.Point(24, 88)
         Me.GetFilesGrid().MainView = Me.GetFilesGridView()
         Me.GetFilesGrid().MenuManager = Me.GetBarManager()
         Me.GetFilesGrid().Name = ResourceStringResolver.GetString(358807290)
-        Me.GetFilesGrid().RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.GetHistoryButtonRepository()})
+        Me.GetFilesGrid().RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.GetOpenFileButtonRepository()})
         Me.GetFilesGrid().Size = New System.Drawing.Size(916, 467)
         Me.GetFilesGrid().TabIndex = 1
         Me.GetFilesGrid().ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GetFilesGridView()})
-        Me.GetFilesGridView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetHistoryIdColumn(), Me.GetHistoryDateColumn(), Me.GetHistoryActionColumn()})
+        Me.GetFilesGridView().Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GetFileDescriptionColumn(), Me.GetFileNameColumn(), Me.GetOpenFileColumn()})
         Me.GetFilesGridView().GridControl = Me.GetFilesGrid()
         Me.GetFilesGridView().Name = ResourceStringResolver.GetString(358920069)
         Me.GetFilesGridView().OptionsView.ShowGroupPanel = False
-        Me.GetHistoryIdColumn().Caption = ResourceStringResolver.GetString(358682754)
-        Me.GetHistoryIdColumn().FieldName = ResourceStringResolver.GetString(358618943)
-        Me.GetHistoryIdColumn().Name = ResourceStringResolver.GetString(358920179)
-        Me.GetHistoryIdColumn().Visible = True
-        Me.GetHistoryIdColumn().VisibleIndex = 0
-        Me.GetHistoryIdColumn().Width = 299
-        Me.GetHistoryDateColumn().Caption = ResourceStringResolver.GetString(358892475)
-        Me.GetHistoryDateColumn().FieldName = ResourceStringResolver.GetString(358920148)
-        Me.GetHistoryDateColumn().Name = ResourceStringResolver.GetString(358920135)
-        Me.GetHistoryDateColumn().OptionsColumn.ReadOnly = True
-        Me.GetHistoryDateColumn().Visible = True
-        Me.GetHistoryDateColumn().VisibleIndex = 1
-        Me.GetHistoryDateColumn().Width = 488
-        Me.GetHistoryActionColumn().Caption = ResourceStringResolver.GetString(358919997)
-        Me.GetHistoryActionColumn().ColumnEdit = Me.GetHistoryButtonRepository()
-        Me.GetHistoryActionColumn().Name = ResourceStringResolver.GetString(358919977)
-        Me.GetHistoryActionColumn().Visible = True
-        Me.GetHistoryActionColumn().VisibleIndex = 2
-        Me.GetHistoryActionColumn().Width = 111
-        Me.GetHistoryButtonRepository().AutoHeight = False
-        Me.GetHistoryButtonRepository().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, ResourceStringResolver.GetString(358919943), -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, ImageResources.aacs, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject19, "", Nothing, Nothing, True)})
-        Me.GetHistoryButtonRepository().Name = ResourceStringResolver.GetString(358920055)
-        Me.GetHistoryButtonRepository().TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.HideTextEditor
+        Me.GetFileDescriptionColumn().Caption = ResourceStringResolver.GetString(358682754)
+        Me.GetFileDescriptionColumn().FieldName = ResourceStringResolver.GetString(358618943)
+        Me.GetFileDescriptionColumn().Name = ResourceStringResolver.GetString(358920179)
+        Me.GetFileDescriptionColumn().Visible = True
+        Me.GetFileDescriptionColumn().VisibleIndex = 0
+        Me.GetFileDescriptionColumn().Width = 299
+        Me.GetFileNameColumn().Caption = ResourceStringResolver.GetString(358892475)
+        Me.GetFileNameColumn().FieldName = ResourceStringResolver.GetString(358920148)
+        Me.GetFileNameColumn().Name = ResourceStringResolver.GetString(358920135)
+        Me.GetFileNameColumn().OptionsColumn.ReadOnly = True
+        Me.GetFileNameColumn().Visible = True
+        Me.GetFileNameColumn().VisibleIndex = 1
+        Me.GetFileNameColumn().Width = 488
+        Me.GetOpenFileColumn().Caption = ResourceStringResolver.GetString(358919997)
+        Me.GetOpenFileColumn().ColumnEdit = Me.GetOpenFileButtonRepository()
+        Me.GetOpenFileColumn().Name = ResourceStringResolver.GetString(358919977)
+        Me.GetOpenFileColumn().Visible = True
+        Me.GetOpenFileColumn().VisibleIndex = 2
+        Me.GetOpenFileColumn().Width = 111
+        Me.GetOpenFileButtonRepository().AutoHeight = False
+        Me.GetOpenFileButtonRepository().Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, ResourceStringResolver.GetString(358919943), -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, ImageResources.aacs, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject19, "", Nothing, Nothing, True)})
+        Me.GetOpenFileButtonRepository().Name = ResourceStringResolver.GetString(358920055)
+        Me.GetOpenFileButtonRepository().TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.HideTextEditor
         Me.GetSerialEdit().DataBindings.Add(New System.Windows.Forms.Binding(ResourceStringResolver.GetString(358793286), Me.GetPersonsCollection(), ResourceStringResolver.GetString(358871341), True))
         Me.GetSerialEdit().Location = New System.Drawing.Point(586, 46)
         Me.GetSerialEdit().MenuManager = Me.GetBarManager()
@@ -651,7 +651,7 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetTabGroup().SelectedTabPage = Me.GetContactGroup()
         Me.GetTabGroup().SelectedTabPageIndex = 0
         Me.GetTabGroup().Size = New System.Drawing.Size(944, 559)
-        Me.GetTabGroup().TabPages.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetContactGroup(), Me.GetDatesGroup(), Me.GetGridGroup(), Me.GetHistoryGroup()})
+        Me.GetTabGroup().TabPages.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetContactGroup(), Me.GetDatesGroup(), Me.GetGridGroup(), Me.GetFilesGroup()})
         Me.GetTabGroup().Text = ResourceStringResolver.GetString(358919145)
         Me.GetContactGroup().AllowDrawBackground = False
         Me.GetContactGroup().CustomizationFormText = ResourceStringResolver.GetString(358919128)
@@ -897,46 +897,46 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetClearItem().TextSize = New System.Drawing.Size(0, 0)
         Me.GetClearItem().TextToControlDistance = 0
         Me.GetClearItem().TextVisible = False
-        Me.GetHistoryGroup().CustomizationFormText = ResourceStringResolver.GetString(358918584)
-        Me.GetHistoryGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetHistoryGridItem(), Me.GetOpenLinkItem(), Me.GetOpenListItem(), Me.GetHistorySpacerItem()})
-        Me.GetHistoryGroup().Location = New System.Drawing.Point(0, 0)
-        Me.GetHistoryGroup().Name = ResourceStringResolver.GetString(358639155)
-        Me.GetHistoryGroup().Size = New System.Drawing.Size(920, 513)
-        Me.GetHistoryGroup().Text = ResourceStringResolver.GetString(358918584)
-        Me.GetHistoryGridItem().Control = Me.GetFilesGrid()
-        Me.GetHistoryGridItem().CustomizationFormText = ResourceStringResolver.GetString(358644706)
-        Me.GetHistoryGridItem().Location = New System.Drawing.Point(0, 42)
-        Me.GetHistoryGridItem().Name = ResourceStringResolver.GetString(358644706)
-        Me.GetHistoryGridItem().Size = New System.Drawing.Size(920, 471)
-        Me.GetHistoryGridItem().Text = ResourceStringResolver.GetString(358644706)
-        Me.GetHistoryGridItem().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetHistoryGridItem().TextToControlDistance = 0
-        Me.GetHistoryGridItem().TextVisible = False
-        Me.GetOpenLinkItem().Control = Me.GetOpenLinkButton()
-        Me.GetOpenLinkItem().CustomizationFormText = ResourceStringResolver.GetString(358644696)
-        Me.GetOpenLinkItem().Location = New System.Drawing.Point(0, 0)
-        Me.GetOpenLinkItem().Name = ResourceStringResolver.GetString(358644696)
-        Me.GetOpenLinkItem().Size = New System.Drawing.Size(181, 42)
-        Me.GetOpenLinkItem().Text = ResourceStringResolver.GetString(358644696)
-        Me.GetOpenLinkItem().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetOpenLinkItem().TextToControlDistance = 0
-        Me.GetOpenLinkItem().TextVisible = False
-        Me.GetOpenListItem().Control = Me.GetOpenListButton()
-        Me.GetOpenListItem().CustomizationFormText = ResourceStringResolver.GetString(358639145)
-        Me.GetOpenListItem().Location = New System.Drawing.Point(758, 0)
-        Me.GetOpenListItem().Name = ResourceStringResolver.GetString(358639145)
-        Me.GetOpenListItem().Size = New System.Drawing.Size(162, 42)
-        Me.GetOpenListItem().Text = ResourceStringResolver.GetString(358639145)
-        Me.GetOpenListItem().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetOpenListItem().TextToControlDistance = 0
-        Me.GetOpenListItem().TextVisible = False
-        Me.GetHistorySpacerItem().AllowHotTrack = False
-        Me.GetHistorySpacerItem().CustomizationFormText = ResourceStringResolver.GetString(358643858)
-        Me.GetHistorySpacerItem().Location = New System.Drawing.Point(181, 0)
-        Me.GetHistorySpacerItem().Name = ResourceStringResolver.GetString(358643858)
-        Me.GetHistorySpacerItem().Size = New System.Drawing.Size(577, 42)
-        Me.GetHistorySpacerItem().Text = ResourceStringResolver.GetString(358643858)
-        Me.GetHistorySpacerItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetFilesGroup().CustomizationFormText = ResourceStringResolver.GetString(358918584)
+        Me.GetFilesGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetFilesGridItem(), Me.GetAddFilesItem(), Me.GetRemoveFileItem(), Me.GetFilesSpacerItem()})
+        Me.GetFilesGroup().Location = New System.Drawing.Point(0, 0)
+        Me.GetFilesGroup().Name = ResourceStringResolver.GetString(358639155)
+        Me.GetFilesGroup().Size = New System.Drawing.Size(920, 513)
+        Me.GetFilesGroup().Text = ResourceStringResolver.GetString(358918584)
+        Me.GetFilesGridItem().Control = Me.GetFilesGrid()
+        Me.GetFilesGridItem().CustomizationFormText = ResourceStringResolver.GetString(358644706)
+        Me.GetFilesGridItem().Location = New System.Drawing.Point(0, 42)
+        Me.GetFilesGridItem().Name = ResourceStringResolver.GetString(358644706)
+        Me.GetFilesGridItem().Size = New System.Drawing.Size(920, 471)
+        Me.GetFilesGridItem().Text = ResourceStringResolver.GetString(358644706)
+        Me.GetFilesGridItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetFilesGridItem().TextToControlDistance = 0
+        Me.GetFilesGridItem().TextVisible = False
+        Me.GetAddFilesItem().Control = Me.GetAddFilesButton()
+        Me.GetAddFilesItem().CustomizationFormText = ResourceStringResolver.GetString(358644696)
+        Me.GetAddFilesItem().Location = New System.Drawing.Point(0, 0)
+        Me.GetAddFilesItem().Name = ResourceStringResolver.GetString(358644696)
+        Me.GetAddFilesItem().Size = New System.Drawing.Size(181, 42)
+        Me.GetAddFilesItem().Text = ResourceStringResolver.GetString(358644696)
+        Me.GetAddFilesItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetAddFilesItem().TextToControlDistance = 0
+        Me.GetAddFilesItem().TextVisible = False
+        Me.GetRemoveFileItem().Control = Me.GetRemoveFileButton()
+        Me.GetRemoveFileItem().CustomizationFormText = ResourceStringResolver.GetString(358639145)
+        Me.GetRemoveFileItem().Location = New System.Drawing.Point(758, 0)
+        Me.GetRemoveFileItem().Name = ResourceStringResolver.GetString(358639145)
+        Me.GetRemoveFileItem().Size = New System.Drawing.Size(162, 42)
+        Me.GetRemoveFileItem().Text = ResourceStringResolver.GetString(358639145)
+        Me.GetRemoveFileItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetRemoveFileItem().TextToControlDistance = 0
+        Me.GetRemoveFileItem().TextVisible = False
+        Me.GetFilesSpacerItem().AllowHotTrack = False
+        Me.GetFilesSpacerItem().CustomizationFormText = ResourceStringResolver.GetString(358643858)
+        Me.GetFilesSpacerItem().Location = New System.Drawing.Point(181, 0)
+        Me.GetFilesSpacerItem().Name = ResourceStringResolver.GetString(358643858)
+        Me.GetFilesSpacerItem().Size = New System.Drawing.Size(577, 42)
+        Me.GetFilesSpacerItem().Text = ResourceStringResolver.GetString(358643858)
+        Me.GetFilesSpacerItem().TextSize = New System.Drawing.Size(0, 0)
         Me.Appearance.Options.UseFont = True
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 17.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -953,7 +953,7 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetDetailLayout().ResumeLayout(False)
         CType(Me.GetFilesGrid(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetFilesGridView(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetHistoryButtonRepository(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetOpenFileButtonRepository(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSerialEdit().Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetReferenceEdit().Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetQuickEntryEdit().Properties, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1019,11 +1019,11 @@ Partial Public NotInheritable Class RepairEditForm
         CType(Me.GetActionItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSpacerItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetClearItem(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetHistoryGroup(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetHistoryGridItem(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetOpenLinkItem(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetOpenListItem(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetHistorySpacerItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetFilesGroup(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetFilesGridItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetAddFilesItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetRemoveFileItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetFilesSpacerItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetValidationProvider(), System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 

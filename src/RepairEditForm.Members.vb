@@ -184,16 +184,16 @@ Partial Class RepairEditForm
     Friend Sub SetPrintButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         NewClientButton = value
     End Sub
-    Friend Function GetOpenListButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetRemoveFileButton() As DevExpress.XtraEditors.SimpleButton
         Return _openListButton
     End Function
-    Friend Sub SetOpenListButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetRemoveFileButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _openListButton = value
     End Sub
-    Friend Function GetOpenLinkButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetAddFilesButton() As DevExpress.XtraEditors.SimpleButton
         Return _openLinkButton
     End Function
-    Friend Sub SetOpenLinkButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetAddFilesButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _openLinkButton = value
     End Sub
     Friend Function GetFilesGrid() As DevExpress.XtraGrid.GridControl
@@ -202,28 +202,28 @@ Partial Class RepairEditForm
     Friend Sub SetFilesGrid(ByVal value As DevExpress.XtraGrid.GridControl)
         _historyGrid = value
     End Sub
-    Friend Function GetHistoryIdColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetFileDescriptionColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _historyIdColumn
     End Function
-    Friend Sub SetHistoryIdColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetFileDescriptionColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _historyIdColumn = value
     End Sub
-    Friend Function GetHistoryDateColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetFileNameColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _historyDateColumn
     End Function
-    Friend Sub SetHistoryDateColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetFileNameColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _historyDateColumn = value
     End Sub
-    Friend Function GetHistoryActionColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetOpenFileColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _historyActionColumn
     End Function
-    Friend Sub SetHistoryActionColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetOpenFileColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _historyActionColumn = value
     End Sub
-    Friend Function GetHistoryButtonRepository() As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend Function GetOpenFileButtonRepository() As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
         Return _historyButtonRepository
     End Function
-    Friend Sub SetHistoryButtonRepository(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit)
+    Friend Sub SetOpenFileButtonRepository(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit)
         _historyButtonRepository = value
     End Sub
     Friend Function GetSerialEdit() As DevExpress.XtraEditors.TextEdit
@@ -574,34 +574,34 @@ Partial Class RepairEditForm
     Friend Sub SetClearItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _clearItem = value
     End Sub
-    Friend Function GetHistoryGroup() As DevExpress.XtraLayout.LayoutControlGroup
+    Friend Function GetFilesGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return _historyGroup
     End Function
-    Friend Sub SetHistoryGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
+    Friend Sub SetFilesGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _historyGroup = value
     End Sub
-    Friend Function GetHistoryGridItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetFilesGridItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _historyGridItem
     End Function
-    Friend Sub SetHistoryGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetFilesGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _historyGridItem = value
     End Sub
-    Friend Function GetOpenLinkItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetAddFilesItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _openLinkItem
     End Function
-    Friend Sub SetOpenLinkItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetAddFilesItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _openLinkItem = value
     End Sub
-    Friend Function GetOpenListItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetRemoveFileItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _openListItem
     End Function
-    Friend Sub SetOpenListItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetRemoveFileItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _openListItem = value
     End Sub
-    Friend Function GetHistorySpacerItem() As DevExpress.XtraLayout.EmptySpaceItem
+    Friend Function GetFilesSpacerItem() As DevExpress.XtraLayout.EmptySpaceItem
         Return _historySpacerItem
     End Function
-    Friend Sub SetHistorySpacerItem(ByVal value As DevExpress.XtraLayout.EmptySpaceItem)
+    Friend Sub SetFilesSpacerItem(ByVal value As DevExpress.XtraLayout.EmptySpaceItem)
         _historySpacerItem = value
     End Sub
     Friend Function GetBarManager() As DevExpress.XtraBars.BarManager

@@ -373,7 +373,7 @@ Public Class RepairTests
             RepairInvoicing.SetDocumentFolderSetting(IO.Path.Combine(dir, "Riparazioni"))
             AddRepair(Sub(f)
                           ChooseFile(photo)
-                          f.GetOpenLinkButton().PerformClick()
+                          f.GetAddFilesButton().PerformClick()
                       End Sub)
             Dim codice As String
             Using uow As New UnitOfWork()
