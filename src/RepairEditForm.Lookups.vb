@@ -235,9 +235,9 @@ Partial Public NotInheritable Class RepairEditForm
                     Try
                         Using myf As New CustomerForm(NewCliente, AddressOf Me.WriteSaveState)
                             If myf.ShowDialog(Me.ParentForm) = Windows.Forms.DialogResult.OK Then
-                                Me.GetPersonsCollection().Session.Reload(mcliente)
+                                Me.GetRepairsCollection().Session.Reload(mcliente)
 
-                                Me.GetInvoicesCollection().Reload()
+                                Me.GetCustomersCollection().Reload()
                                 LoadCustomerInfo()
                             End If
                         End Using
@@ -291,14 +291,14 @@ Partial Public NotInheritable Class RepairEditForm
                             ' record is therefore fetched again by key into DataSession before it
                             ' is added to the list and assigned to the job.
                             Dim NewParent = Me.DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.Merceologiche)(mOggetto.gid)
-                            Me.GetEmailsCollection().Add(NewParent)
-                            Me.GetEmailsCollection().Reload()
+                            Me.GetCategoriesCollection().Add(NewParent)
+                            Me.GetCategoriesCollection().Reload()
 
                             Me.GetCountryLookup().Text = mOggetto.descrizione
                             Me.Repair.merceologica = NewParent
                         Else
-                            Me.GetEmailsCollection().Add(mOggetto)
-                            Me.GetEmailsCollection().Reload()
+                            Me.GetCategoriesCollection().Add(mOggetto)
+                            Me.GetCategoriesCollection().Reload()
 
                             Me.GetCountryLookup().Text = mOggetto.descrizione
                             Me.Repair.merceologica = mOggetto
@@ -343,15 +343,15 @@ Partial Public NotInheritable Class RepairEditForm
                         mOggetto.Save()
                         If s IsNot Nothing Then
                             Dim NewParent = Me.DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.produttori)(mOggetto.gid)
-                            Me.GetPhonesCollection().Add(NewParent)
-                            Me.GetPhonesCollection().Reload()
+                            Me.GetProducersCollection().Add(NewParent)
+                            Me.GetProducersCollection().Reload()
 
                             Me.GetProducerLookup().Text = NewParent.descrizione
                             Me.GetProducerLookup().EditValue = NewParent.gid
                             Me.Repair.produttore = NewParent
                         Else
-                            Me.GetPhonesCollection().Add(mOggetto)
-                            Me.GetPhonesCollection().Reload()
+                            Me.GetProducersCollection().Add(mOggetto)
+                            Me.GetProducersCollection().Reload()
 
                             Me.GetProducerLookup().Text = mOggetto.descrizione
                             Me.Repair.produttore = mOggetto
@@ -394,12 +394,12 @@ Partial Public NotInheritable Class RepairEditForm
                     mOggetto.Save()
                     If s IsNot Nothing Then
                         Dim NewCliente As CALTEVEX.COM.dati.cliente = Me.DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.cliente)(mOggetto.gid)
-                        Me.GetInvoicesCollection().Add(NewCliente)
-                        Me.GetInvoicesCollection().Reload()
+                        Me.GetCustomersCollection().Add(NewCliente)
+                        Me.GetCustomersCollection().Reload()
                         Me.Repair.cliente = NewCliente
                     Else
-                        Me.GetInvoicesCollection().Add(mOggetto)
-                        Me.GetInvoicesCollection().Reload()
+                        Me.GetCustomersCollection().Add(mOggetto)
+                        Me.GetCustomersCollection().Reload()
                         Me.Repair.cliente = mOggetto
                     End If
                     ' The key is the same in both sessions, so mOggetto.gid selects the right
@@ -464,15 +464,15 @@ Partial Public NotInheritable Class RepairEditForm
                         mOggetto.Save()
                         If s IsNot Nothing Then
                             Dim NewParent = Me.DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.riparazioneLaboratorio)(mOggetto.gid)
-                            Me.GetGroupsCollection().Add(NewParent)
-                            Me.GetGroupsCollection().Reload()
+                            Me.GetLabsCollection().Add(NewParent)
+                            Me.GetLabsCollection().Reload()
 
                             Me.GetGroupLookup().Text = NewParent.descrizione
                             Me.GetGroupLookup().EditValue = NewParent.gid
                             Me.Repair.labExt = NewParent
                         Else
-                            Me.GetGroupsCollection().Add(mOggetto)
-                            Me.GetGroupsCollection().Reload()
+                            Me.GetLabsCollection().Add(mOggetto)
+                            Me.GetLabsCollection().Reload()
 
                             Me.GetGroupLookup().Text = mOggetto.descrizione
                             Me.Repair.labExt = mOggetto

@@ -130,16 +130,16 @@ Partial Class RepairEditForm
     Friend Sub SetFilterEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
         _filterEdit = value
     End Sub
-    Friend Function GetPersonsCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetRepairsCollection() As DevExpress.Xpo.XPCollection
         Return _personsCollection
     End Function
-    Friend Sub SetPersonsCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetRepairsCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _personsCollection = value
     End Sub
-    Friend Function GetInvoicesCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetCustomersCollection() As DevExpress.Xpo.XPCollection
         Return _invoicesCollection
     End Function
-    Friend Sub SetInvoicesCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetCustomersCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _invoicesCollection = value
     End Sub
     Friend Function GetCountryLookup() As DevExpress.XtraEditors.LookUpEdit
@@ -148,16 +148,16 @@ Partial Class RepairEditForm
     Friend Sub SetCountryLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         _countryLookup = value
     End Sub
-    Friend Function GetEmailsCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetCategoriesCollection() As DevExpress.Xpo.XPCollection
         Return _emailsCollection
     End Function
-    Friend Sub SetEmailsCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetCategoriesCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _emailsCollection = value
     End Sub
-    Friend Function GetPhonesCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetProducersCollection() As DevExpress.Xpo.XPCollection
         Return _phonesCollection
     End Function
-    Friend Sub SetPhonesCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetProducersCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _phonesCollection = value
     End Sub
     Friend Function GetSearchButton() As DevExpress.XtraEditors.SimpleButton
@@ -166,10 +166,10 @@ Partial Class RepairEditForm
     Friend Sub SetSearchButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _searchButton = value
     End Sub
-    Friend Function GetGroupsCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetLabsCollection() As DevExpress.Xpo.XPCollection
         Return _groupsCollection
     End Function
-    Friend Sub SetGroupsCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetLabsCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _groupsCollection = value
     End Sub
     Friend Function GetGroupLookup() As DevExpress.XtraEditors.LookUpEdit
@@ -364,10 +364,10 @@ Partial Class RepairEditForm
     Friend Sub SetAddressMemo(ByVal value As DevExpress.XtraEditors.MemoEdit)
         _addressMemo = value
     End Sub
-    Friend Function GetOrdersCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetStatusesCollection() As DevExpress.Xpo.XPCollection
         Return _ordersCollection
     End Function
-    Friend Sub SetOrdersCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetStatusesCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _ordersCollection = value
     End Sub
     Friend Function GetExtraNotesEdit() As DevExpress.XtraEditors.MemoEdit

@@ -37,28 +37,28 @@ Partial Public NotInheritable Class RepairEditForm
 
         ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
         DataSession = repairRecord.Session
-        ' The persons collection must share the repair's session before the repair is added to it.
+        ' The repairs collection must share the repair's session before the repair is added to it.
         ' Mixing sessions in XPO raises an error.
-        GetPersonsCollection().Session = repairRecord.Session
+        GetRepairsCollection().Session = repairRecord.Session
 
         Repair = repairRecord
         Validator = checkHandler
-        GetPersonsCollection().Add(repairRecord)
+        GetRepairsCollection().Add(repairRecord)
 
         ' Every lookup collection is pointed at the repair's session before it is reloaded.
         ' Objects picked from them then belong to the same session as the repair.
-        GetInvoicesCollection().Session = DataSession
-        GetOrdersCollection().Session = DataSession
+        GetCustomersCollection().Session = DataSession
+        GetStatusesCollection().Session = DataSession
 
-        GetEmailsCollection().Session = DataSession
-        GetEmailsCollection().Reload()
-        GetPhonesCollection().Session = DataSession
-        GetPhonesCollection().Reload()
+        GetCategoriesCollection().Session = DataSession
+        GetCategoriesCollection().Reload()
+        GetProducersCollection().Session = DataSession
+        GetProducersCollection().Reload()
 
-        GetOrdersCollection().Reload()
-        GetInvoicesCollection().Reload()
-        GetGroupsCollection().Session = DataSession
-        GetGroupsCollection().Reload()
+        GetStatusesCollection().Reload()
+        GetCustomersCollection().Reload()
+        GetLabsCollection().Session = DataSession
+        GetLabsCollection().Reload()
 
         ArticleRows = New List(Of clsRiparazioneArticolo)
         FileRows = New List(Of clsRiparazioneFile)
