@@ -313,8 +313,8 @@ Partial Public NotInheritable Class RepairEditForm
 
 #Region " FUNZIONI & PROCEDURE "
 
-    Private Sub FocusLookupBox()
-        LayoutControl1.FocusHelper.FocusElement(GetCityItem, True)
+    Private Sub FocusDescription()
+        LayoutControl1.FocusHelper.FocusElement(GetDescriptionItem, True)
     End Sub
 
     <DebuggerStepThrough()>

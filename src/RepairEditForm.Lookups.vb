@@ -31,7 +31,7 @@ Partial Public NotInheritable Class RepairEditForm
             ' F8 opens the customer picker. Cancelling it leaves the current customer unchanged.
             Using picker As New CustomerPickerForm2
                 If picker.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                    Me.GetStateLookup().EditValue = picker.GetSelectedGuid()
+                    Me.GetCustomerLookup().EditValue = picker.GetSelectedGuid()
                 End If
             End Using
         End If
@@ -44,7 +44,7 @@ Partial Public NotInheritable Class RepairEditForm
             Dim stato As CALTEVEX.COM.dati.riparazioneStato = Me.DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.riparazioneStato)(New Guid(ResourceStringResolver.GetString(358709585)))
             ' If the default status record is not found, the lookup is left empty.
             If stato IsNot Nothing Then
-                Me.GetCityLookup().EditValue = stato.gid
+                Me.GetStatusLookup().EditValue = stato.gid
             End If
         Else
             LoadCustomerInfo()
@@ -54,7 +54,7 @@ Partial Public NotInheritable Class RepairEditForm
     Private Sub ScheduleFocus(sender As Object, e As EventArgs) Handles Me.Shown
         ' BeginInvoke posts the call to the message queue, so focus is set only after the current
         ' event has finished.
-        Me.BeginInvoke(New MethodInvoker(AddressOf FocusLookupBox))
+        Me.BeginInvoke(New MethodInvoker(AddressOf FocusDescription))
     End Sub
 
     ''' <summary>
@@ -68,7 +68,7 @@ Partial Public NotInheritable Class RepairEditForm
             Return
         End If
         ' A job with no customer is allowed, but only after the user answers Yes.
-        If Me.GetStateLookup().EditValue Is Nothing AndAlso XtraMessageBox.Show(ResourceStringResolver.GetString(358918404), ResourceStringResolver.GetString(358651428), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
+        If Me.GetCustomerLookup().EditValue Is Nothing AndAlso XtraMessageBox.Show(ResourceStringResolver.GetString(358918404), ResourceStringResolver.GetString(358651428), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
             Return
         End If
 
@@ -195,11 +195,11 @@ Partial Public NotInheritable Class RepairEditForm
     Private Sub LoadCustomerInfo()
         Dim mcliente As CALTEVEX.COM.dati.cliente = GetCustomerByKey()
         If mcliente IsNot Nothing Then
-            Me.GetSearchEdit().Text = mcliente.mobile & String.Empty
-            Me.GetFilterEdit().Text = mcliente.telefono & String.Empty
+            Me.GetCustomerMobileEdit().Text = mcliente.mobile & String.Empty
+            Me.GetCustomerPhoneEdit().Text = mcliente.telefono & String.Empty
         Else
-            Me.GetSearchEdit().Text = String.Empty
-            Me.GetFilterEdit().Text = String.Empty
+            Me.GetCustomerMobileEdit().Text = String.Empty
+            Me.GetCustomerPhoneEdit().Text = String.Empty
         End If
     End Sub
 
@@ -211,9 +211,9 @@ Partial Public NotInheritable Class RepairEditForm
         Dim mRet As CALTEVEX.COM.dati.cliente = Nothing
 
         If Me.DataSession Is Nothing Then Return Nothing
-        If Me.GetStateLookup().EditValue Is Nothing Or Me.GetStateLookup().EditValue Is System.DBNull.Value Then Return Nothing
+        If Me.GetCustomerLookup().EditValue Is Nothing Or Me.GetCustomerLookup().EditValue Is System.DBNull.Value Then Return Nothing
         Try
-            mRet = Me.DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.cliente)(Me.GetStateLookup().EditValue)
+            mRet = Me.DataSession.GetObjectByKey(Of CALTEVEX.COM.dati.cliente)(Me.GetCustomerLookup().EditValue)
         Catch
         End Try
 
@@ -261,7 +261,7 @@ Partial Public NotInheritable Class RepairEditForm
     ''' </summary>
     Private Sub CategoryLookup_ProcessNewValue(sender As Object, e As ProcessNewValueEventArgs) Handles _countryLookup.ProcessNewValue
         If e.DisplayValue.ToString = String.Empty Then
-            Me.GetCountryLookup().EditValue = Nothing
+            Me.GetCategoryLookup().EditValue = Nothing
             Return
         End If
 
@@ -294,13 +294,13 @@ Partial Public NotInheritable Class RepairEditForm
                             Me.GetCategoriesCollection().Add(NewParent)
                             Me.GetCategoriesCollection().Reload()
 
-                            Me.GetCountryLookup().Text = mOggetto.descrizione
+                            Me.GetCategoryLookup().Text = mOggetto.descrizione
                             Me.Repair.merceologica = NewParent
                         Else
                             Me.GetCategoriesCollection().Add(mOggetto)
                             Me.GetCategoriesCollection().Reload()
 
-                            Me.GetCountryLookup().Text = mOggetto.descrizione
+                            Me.GetCategoryLookup().Text = mOggetto.descrizione
                             Me.Repair.merceologica = mOggetto
                         End If
                         ' This value is read back through SaveCategory.
@@ -404,9 +404,9 @@ Partial Public NotInheritable Class RepairEditForm
                     End If
                     ' The key is the same in both sessions, so mOggetto.gid selects the right
                     ' customer in either branch.
-                    Me.GetStateLookup().EditValue = mOggetto.gid
+                    Me.GetCustomerLookup().EditValue = mOggetto.gid
                     ' Disabled once a customer has been created from this form.
-                    Me.GetSearchButton().Enabled = False
+                    Me.GetEditCustomerButton().Enabled = False
                 Catch ex As Exception
                     Dim nuovo As New ErrorReporter(ResourceStringResolver.GetString(358751358), ex, ResourceStringResolver.GetString(358634157))
                     nuovo.ShowErrorDialog(False)
@@ -416,7 +416,7 @@ Partial Public NotInheritable Class RepairEditForm
                 ' Cancelling the customer form leaves the job with no customer, whatever was
                 ' selected before.
                 Me.Repair.cliente = Nothing
-                Me.GetStateLookup().EditValue = Nothing
+                Me.GetCustomerLookup().EditValue = Nothing
 
             End If
         End Using
@@ -432,9 +432,9 @@ Partial Public NotInheritable Class RepairEditForm
         If XtraMessageBox.Show(c, ResourceStringResolver.GetString(358751448), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             ' The lookup is cleared and its popup closed before the modal customer form opens, so
             ' the typed text is not left behind as the lookup's value.
-            Me.GetStateLookup().Text = String.Empty
-            Me.GetStateLookup().EditValue = Nothing
-            Me.GetStateLookup().ClosePopup()
+            Me.GetCustomerLookup().Text = String.Empty
+            Me.GetCustomerLookup().EditValue = Nothing
+            Me.GetCustomerLookup().ClosePopup()
             Me.InsertNewCustomer(e.DisplayValue.ToString)
         End If
     End Sub
@@ -467,14 +467,14 @@ Partial Public NotInheritable Class RepairEditForm
                             Me.GetLabsCollection().Add(NewParent)
                             Me.GetLabsCollection().Reload()
 
-                            Me.GetGroupLookup().Text = NewParent.descrizione
-                            Me.GetGroupLookup().EditValue = NewParent.gid
+                            Me.GetLabLookup().Text = NewParent.descrizione
+                            Me.GetLabLookup().EditValue = NewParent.gid
                             Me.Repair.labExt = NewParent
                         Else
                             Me.GetLabsCollection().Add(mOggetto)
                             Me.GetLabsCollection().Reload()
 
-                            Me.GetGroupLookup().Text = mOggetto.descrizione
+                            Me.GetLabLookup().Text = mOggetto.descrizione
                             Me.Repair.labExt = mOggetto
                         End If
                         ' This value is read back through SaveLab.

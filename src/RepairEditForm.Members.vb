@@ -94,22 +94,22 @@ Partial Class RepairEditForm
     Friend Sub SetDateColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _dateColumn = value
     End Sub
-    Friend Function GetCityItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetDescriptionItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _cityItem
     End Function
-    Friend Sub SetCityItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetDescriptionItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _cityItem = value
     End Sub
-    Friend Function GetStateLookup() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetCustomerLookup() As DevExpress.XtraEditors.LookUpEdit
         Return _stateLookUp
     End Function
-    Friend Sub SetStateLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetCustomerLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         _stateLookUp = value
     End Sub
-    Friend Function GetCityLookup() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetStatusLookup() As DevExpress.XtraEditors.LookUpEdit
         Return _cityLookup
     End Function
-    Friend Sub SetCityLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetStatusLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         _cityLookup = value
     End Sub
     Friend Function GetValidationProvider() As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider
@@ -118,16 +118,16 @@ Partial Class RepairEditForm
     Friend Sub SetValidationProvider(ByVal value As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider)
         _validationProvider = value
     End Sub
-    Friend Function GetSearchEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetCustomerMobileEdit() As DevExpress.XtraEditors.TextEdit
         Return _searchEdit
     End Function
-    Friend Sub SetSearchEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
+    Friend Sub SetCustomerMobileEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
         _searchEdit = value
     End Sub
-    Friend Function GetFilterEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetCustomerPhoneEdit() As DevExpress.XtraEditors.TextEdit
         Return _filterEdit
     End Function
-    Friend Sub SetFilterEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
+    Friend Sub SetCustomerPhoneEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
         _filterEdit = value
     End Sub
     Friend Function GetRepairsCollection() As DevExpress.Xpo.XPCollection
@@ -142,10 +142,10 @@ Partial Class RepairEditForm
     Friend Sub SetCustomersCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _invoicesCollection = value
     End Sub
-    Friend Function GetCountryLookup() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetCategoryLookup() As DevExpress.XtraEditors.LookUpEdit
         Return _countryLookup
     End Function
-    Friend Sub SetCountryLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetCategoryLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         _countryLookup = value
     End Sub
     Friend Function GetCategoriesCollection() As DevExpress.Xpo.XPCollection
@@ -160,10 +160,10 @@ Partial Class RepairEditForm
     Friend Sub SetProducersCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _phonesCollection = value
     End Sub
-    Friend Function GetSearchButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetEditCustomerButton() As DevExpress.XtraEditors.SimpleButton
         Return _searchButton
     End Function
-    Friend Sub SetSearchButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetEditCustomerButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _searchButton = value
     End Sub
     Friend Function GetLabsCollection() As DevExpress.Xpo.XPCollection
@@ -172,16 +172,16 @@ Partial Class RepairEditForm
     Friend Sub SetLabsCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _groupsCollection = value
     End Sub
-    Friend Function GetGroupLookup() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetLabLookup() As DevExpress.XtraEditors.LookUpEdit
         Return _groupLookup
     End Function
-    Friend Sub SetGroupLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetLabLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         _groupLookup = value
     End Sub
-    Friend Function GetPrintButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetNewCustomerButton() As DevExpress.XtraEditors.SimpleButton
         Return NewClientButton
     End Function
-    Friend Sub SetPrintButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetNewCustomerButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         NewClientButton = value
     End Sub
     Friend Function GetRemoveFileButton() As DevExpress.XtraEditors.SimpleButton
@@ -322,10 +322,10 @@ Partial Class RepairEditForm
     Friend Sub SetReviewDateEdit(ByVal value As DevExpress.XtraEditors.DateEdit)
         _reviewDateEdit = value
     End Sub
-    Friend Function GetNameEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetDescriptionEdit() As DevExpress.XtraEditors.TextEdit
         Return _nameEdit
     End Function
-    Friend Sub SetNameEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
+    Friend Sub SetDescriptionEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
         _nameEdit = value
     End Sub
     Friend Function GetProducerLookup() As DevExpress.XtraEditors.LookUpEdit
@@ -412,10 +412,10 @@ Partial Class RepairEditForm
     Friend Sub SetDetailsGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _detailsGroup = value
     End Sub
-    Friend Function GetStateItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCategoryItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _stateItem
     End Function
-    Friend Sub SetStateItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCategoryItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _stateItem = value
     End Sub
     Friend Function GetZipItem() As DevExpress.XtraLayout.LayoutControlItem
@@ -430,16 +430,16 @@ Partial Class RepairEditForm
     Friend Sub SetCountryItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _countryItem = value
     End Sub
-    Friend Function GetRegionItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetProducerItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _regionItem
     End Function
-    Friend Sub SetRegionItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetProducerItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _regionItem = value
     End Sub
-    Friend Function GetWebItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetStatusItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _webItem
     End Function
-    Friend Sub SetWebItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetStatusItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _webItem = value
     End Sub
     Friend Function GetBirthDateItem() As DevExpress.XtraLayout.LayoutControlItem
@@ -460,46 +460,46 @@ Partial Class RepairEditForm
     Friend Sub SetReviewDateItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _reviewDateItem = value
     End Sub
-    Friend Function GetContactsGroup() As DevExpress.XtraLayout.LayoutControlGroup
+    Friend Function GetCustomerGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return _contactsGroup
     End Function
-    Friend Sub SetContactsGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
+    Friend Sub SetCustomerGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _contactsGroup = value
     End Sub
-    Friend Function GetSearchItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCustomerPhoneItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _searchItem
     End Function
-    Friend Sub SetSearchItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCustomerPhoneItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _searchItem = value
     End Sub
-    Friend Function GetFilterItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCustomerMobileItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _filterItem
     End Function
-    Friend Sub SetFilterItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCustomerMobileItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _filterItem = value
     End Sub
-    Friend Function GetAddressItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCustomerItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _addressItem
     End Function
-    Friend Sub SetAddressItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCustomerItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _addressItem = value
     End Sub
-    Friend Function GetButtonItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetEditCustomerItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _buttonItem
     End Function
-    Friend Sub SetButtonItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetEditCustomerItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _buttonItem = value
     End Sub
-    Friend Function GetPrintItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetNewCustomerItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _printItem
     End Function
-    Friend Sub SetPrintItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetNewCustomerItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _printItem = value
     End Sub
-    Friend Function GetGroupItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetLabItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _groupItem
     End Function
-    Friend Sub SetGroupItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetLabItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _groupItem = value
     End Sub
     Friend Function GetDatesGroup() As DevExpress.XtraLayout.LayoutControlGroup

@@ -84,7 +84,7 @@ Partial Public NotInheritable Class RepairEditForm
             Try
                 ' Any exception while reading the nested state, for example a repair with no
                 ' state, is ignored. The lookup stays empty and the form still opens.
-                GetCityLookup().EditValue = Repair.stato.stato.gid
+                GetStatusLookup().EditValue = Repair.stato.stato.gid
             Catch
             End Try
 

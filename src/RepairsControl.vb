@@ -207,7 +207,7 @@ Public NotInheritable Class RepairsControl
                 ' Separate try blocks. A failed status write does not stop the rows and
                 ' attachments below from being saved.
                 Try
-                    AddStatusHistory(newRepair, CType(editForm.GetCityLookup.EditValue, Guid))
+                    AddStatusHistory(newRepair, CType(editForm.GetStatusLookup.EditValue, Guid))
                     newRepair.Session.Reload(newRepair)
 
                 Catch ex As Exception
@@ -513,7 +513,7 @@ Public NotInheritable Class RepairsControl
 
                 Try
 
-                    newStatus = CType(editForm.GetCityLookup.EditValue, Guid)
+                    newStatus = CType(editForm.GetStatusLookup.EditValue, Guid)
 
                     If newStatus <> oldStatus Then
                         ' XpoSession saves every property (TrackPropertiesModifications is off).

@@ -59,10 +59,10 @@ Public Class RepairTests
         Dim statusAfterEdit As Guid, historyAfterEdit As Integer
         OnRepairsPage(Sub(page)
                           OnDialog(Of RepairEditForm)(Sub(f)
-                                                          f.GetStateLookup().EditValue = CType(page.RepairView.GetRow(0), riparazione).cliente.gid
-                                                          f.GetCityLookup().EditValue = working
+                                                          f.GetCustomerLookup().EditValue = CType(page.RepairView.GetRow(0), riparazione).cliente.gid
+                                                          f.GetStatusLookup().EditValue = working
                                                           EditWindowFieldsTests.Typed(f.GetReviewDateEdit(), Today.AddDays(7))
-                                                          EditWindowFieldsTests.Typed(f.GetNameEdit(), "Schermo rotto")
+                                                          EditWindowFieldsTests.Typed(f.GetDescriptionEdit(), "Schermo rotto")
                                                           f.ConfirmDialog()
                                                           If f.DialogResult <> System.Windows.Forms.DialogResult.OK Then f.Close()
                                                       End Sub)
@@ -271,10 +271,10 @@ Public Class RepairTests
             host.Show()
             OnDialog(Of RepairEditForm)(Sub(f)
                                             OnDialog(Of RepairForm)(Sub(card) card.Close())
-                                            f.GetStateLookup().EditValue = customer
-                                            f.GetCityLookup().EditValue = RepairInvoicing.RepairStatusKeys()(1)
+                                            f.GetCustomerLookup().EditValue = customer
+                                            f.GetStatusLookup().EditValue = RepairInvoicing.RepairStatusKeys()(1)
                                             EditWindowFieldsTests.Typed(f.GetReviewDateEdit(), Today.AddDays(7))
-                                            EditWindowFieldsTests.Typed(f.GetNameEdit(), "Schermo rotto")
+                                            EditWindowFieldsTests.Typed(f.GetDescriptionEdit(), "Schermo rotto")
                                             job(f)
                                             f.ConfirmDialog()
                                             If f.DialogResult <> System.Windows.Forms.DialogResult.OK Then f.Close()
@@ -342,9 +342,9 @@ Public Class RepairTests
         Dim removed As String = Nothing
         OnRepairsPage(Sub(page)
                           OnDialog(Of RepairEditForm)(Sub(f)
-                                                          f.GetStateLookup().EditValue = New XPCollection(Of cliente)(f.DataSession).Single().gid
+                                                          f.GetCustomerLookup().EditValue = New XPCollection(Of cliente)(f.DataSession).Single().gid
                                                           EditWindowFieldsTests.Typed(f.GetReviewDateEdit(), Today.AddDays(7))
-                                                          EditWindowFieldsTests.Typed(f.GetNameEdit(), "Schermo rotto")
+                                                          EditWindowFieldsTests.Typed(f.GetDescriptionEdit(), "Schermo rotto")
                                                           removed = CType(f.GetRecordsGridView().GetRow(0), clsRiparazioneArticolo).idArticolo
                                                           Dim table = Controls(f.GetGridHost()).OfType(Of DataGridView)().Single()
                                                           table.CurrentCell = table(table.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Tag Is f.DeleteColumn).Index, 0)
