@@ -41,10 +41,10 @@ Partial Public NotInheritable Class RepairEditForm
         Me.SetOpenFileButtonRepository(New DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit())
         Me.SetSerialEdit(New DevExpress.XtraEditors.TextEdit())
         Me.SetReferenceEdit(New DevExpress.XtraEditors.TextEdit())
-        Me.SetClearButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetAddByCodeButton(New DevExpress.XtraEditors.SimpleButton())
         Me.SetQuickEntryEdit(New DevExpress.XtraEditors.TextEdit())
-        Me.SetSaveButton(New DevExpress.XtraEditors.SimpleButton())
-        Me.SetCancelButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetPickArticlesButton(New DevExpress.XtraEditors.SimpleButton())
+        Me.SetNewArticleButton(New DevExpress.XtraEditors.SimpleButton())
         Me.SetGridHost(New DevExpress.XtraGrid.GridControl())
         Me.SetRecordsGridView(New DevExpress.XtraGrid.Views.Grid.GridView())
         Me.SetTotalColumn(New DevExpress.XtraGrid.Columns.GridColumn())
@@ -109,11 +109,11 @@ Partial Public NotInheritable Class RepairEditForm
         Me.SetSerialItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetGridGroup(New DevExpress.XtraLayout.LayoutControlGroup())
         Me.SetGridItem(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetGridFooterItem(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetGridButtonItem(New DevExpress.XtraLayout.LayoutControlItem())
-        Me.SetActionItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetNewArticleItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetPickArticlesItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetQuickEntryItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetSpacerItem(New DevExpress.XtraLayout.EmptySpaceItem())
-        Me.SetClearItem(New DevExpress.XtraLayout.LayoutControlItem())
+        Me.SetAddByCodeItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetFilesGroup(New DevExpress.XtraLayout.LayoutControlGroup())
         Me.SetFilesGridItem(New DevExpress.XtraLayout.LayoutControlItem())
         Me.SetAddFilesItem(New DevExpress.XtraLayout.LayoutControlItem())
@@ -187,11 +187,11 @@ Partial Public NotInheritable Class RepairEditForm
         CType(Me.GetSerialItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetGridGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetGridItem(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetGridFooterItem(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetGridButtonItem(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetActionItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetNewArticleItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetPickArticlesItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetQuickEntryItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetSpacerItem(), System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetClearItem(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GetAddByCodeItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetFilesGroup(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetFilesGridItem(), System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetAddFilesItem(), System.ComponentModel.ISupportInitialize).BeginInit()
@@ -208,10 +208,10 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetDetailLayout().Controls.Add(Me.GetFilesGrid())
         Me.GetDetailLayout().Controls.Add(Me.GetSerialEdit())
         Me.GetDetailLayout().Controls.Add(Me.GetReferenceEdit())
-        Me.GetDetailLayout().Controls.Add(Me.GetClearButton())
+        Me.GetDetailLayout().Controls.Add(Me.GetAddByCodeButton())
         Me.GetDetailLayout().Controls.Add(Me.GetQuickEntryEdit())
-        Me.GetDetailLayout().Controls.Add(Me.GetSaveButton())
-        Me.GetDetailLayout().Controls.Add(Me.GetCancelButton())
+        Me.GetDetailLayout().Controls.Add(Me.GetPickArticlesButton())
+        Me.GetDetailLayout().Controls.Add(Me.GetNewArticleButton())
         Me.GetDetailLayout().Controls.Add(Me.GetGridHost())
         Me.GetDetailLayout().Controls.Add(Me.GetLabLookup())
         Me.GetDetailLayout().Controls.Add(Me.GetEditCustomerButton())
@@ -320,12 +320,12 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetReferenceEdit().Size = New System.Drawing.Size(354, 20)
         Me.GetReferenceEdit().StyleController = Me.GetDetailLayout()
         Me.GetReferenceEdit().TabIndex = 1
-        Me.GetClearButton().Image = ImageResources.zwt
-        Me.GetClearButton().ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
-        Me.GetClearButton().Location = New System.Drawing.Point(378, 46)
-        Me.GetClearButton().Name = ResourceStringResolver.GetString(358728404)
-        Me.GetClearButton().Size = New System.Drawing.Size(105, 38)
-        Me.GetClearButton().StyleController = Me.GetDetailLayout()
+        Me.GetAddByCodeButton().Image = ImageResources.zwt
+        Me.GetAddByCodeButton().ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
+        Me.GetAddByCodeButton().Location = New System.Drawing.Point(378, 46)
+        Me.GetAddByCodeButton().Name = ResourceStringResolver.GetString(358728404)
+        Me.GetAddByCodeButton().Size = New System.Drawing.Size(105, 38)
+        Me.GetAddByCodeButton().StyleController = Me.GetDetailLayout()
         ToolTipTitleItem57.Text = ResourceStringResolver.GetString(358728393)
         ToolTipItem62.LeftIndent = 6
         ToolTipItem62.Text = ResourceStringResolver.GetString(358728236)
@@ -334,9 +334,9 @@ Partial Public NotInheritable Class RepairEditForm
         SuperToolTip8.Items.Add(ToolTipTitleItem57)
         SuperToolTip8.Items.Add(ToolTipItem62)
         SuperToolTip8.Items.Add(ToolTipTitleItem58)
-        Me.GetClearButton().SuperTip = SuperToolTip8
-        Me.GetClearButton().TabIndex = 30
-        Me.GetClearButton().Text = ResourceStringResolver.GetString(358728393)
+        Me.GetAddByCodeButton().SuperTip = SuperToolTip8
+        Me.GetAddByCodeButton().TabIndex = 30
+        Me.GetAddByCodeButton().Text = ResourceStringResolver.GetString(358728393)
         Me.GetQuickEntryEdit().EnterMoveNextControl = True
         Me.GetQuickEntryEdit().Location = New System.Drawing.Point(24, 62)
         Me.GetQuickEntryEdit().MenuManager = Me.GetBarManager()
@@ -344,34 +344,34 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetQuickEntryEdit().Size = New System.Drawing.Size(259, 20)
         Me.GetQuickEntryEdit().StyleController = Me.GetDetailLayout()
         Me.GetQuickEntryEdit().TabIndex = 1
-        Me.GetSaveButton().Image = ImageResources.zzg
-        Me.GetSaveButton().ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
-        Me.GetSaveButton().Location = New System.Drawing.Point(853, 46)
-        Me.GetSaveButton().Name = ResourceStringResolver.GetString(358757652)
-        Me.GetSaveButton().Size = New System.Drawing.Size(87, 38)
-        Me.GetSaveButton().StyleController = Me.GetDetailLayout()
+        Me.GetPickArticlesButton().Image = ImageResources.zzg
+        Me.GetPickArticlesButton().ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
+        Me.GetPickArticlesButton().Location = New System.Drawing.Point(853, 46)
+        Me.GetPickArticlesButton().Name = ResourceStringResolver.GetString(358757652)
+        Me.GetPickArticlesButton().Size = New System.Drawing.Size(87, 38)
+        Me.GetPickArticlesButton().StyleController = Me.GetDetailLayout()
         ToolTipTitleItem59.Text = ResourceStringResolver.GetString(358800169)
         ToolTipItem63.LeftIndent = 6
         ToolTipItem63.Text = ResourceStringResolver.GetString(358920032)
         SuperToolTip9.Items.Add(ToolTipTitleItem59)
         SuperToolTip9.Items.Add(ToolTipItem63)
-        Me.GetSaveButton().SuperTip = SuperToolTip9
-        Me.GetSaveButton().TabIndex = 3
-        Me.GetSaveButton().Text = ResourceStringResolver.GetString(358800169)
-        Me.GetCancelButton().Image = ImageResources.aafp
-        Me.GetCancelButton().ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
-        Me.GetCancelButton().Location = New System.Drawing.Point(287, 46)
-        Me.GetCancelButton().Name = ResourceStringResolver.GetString(358741949)
-        Me.GetCancelButton().Size = New System.Drawing.Size(87, 38)
-        Me.GetCancelButton().StyleController = Me.GetDetailLayout()
+        Me.GetPickArticlesButton().SuperTip = SuperToolTip9
+        Me.GetPickArticlesButton().TabIndex = 3
+        Me.GetPickArticlesButton().Text = ResourceStringResolver.GetString(358800169)
+        Me.GetNewArticleButton().Image = ImageResources.aafp
+        Me.GetNewArticleButton().ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
+        Me.GetNewArticleButton().Location = New System.Drawing.Point(287, 46)
+        Me.GetNewArticleButton().Name = ResourceStringResolver.GetString(358741949)
+        Me.GetNewArticleButton().Size = New System.Drawing.Size(87, 38)
+        Me.GetNewArticleButton().StyleController = Me.GetDetailLayout()
         ToolTipTitleItem60.Text = ResourceStringResolver.GetString(358920014)
         ToolTipItem64.LeftIndent = 6
         ToolTipItem64.Text = ResourceStringResolver.GetString(358919865)
         SuperToolTip10.Items.Add(ToolTipTitleItem60)
         SuperToolTip10.Items.Add(ToolTipItem64)
-        Me.GetCancelButton().SuperTip = SuperToolTip10
-        Me.GetCancelButton().TabIndex = 2
-        Me.GetCancelButton().Text = ResourceStringResolver.GetString(358729814)
+        Me.GetNewArticleButton().SuperTip = SuperToolTip10
+        Me.GetNewArticleButton().TabIndex = 2
+        Me.GetNewArticleButton().Text = ResourceStringResolver.GetString(358729814)
         Me.GetGridHost().Cursor = System.Windows.Forms.Cursors.Default
         Me.GetGridHost().Location = New System.Drawing.Point(24, 88)
         Me.GetGridHost().MainView = Me.GetRecordsGridView()
@@ -835,7 +835,7 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetSerialItem().Text = ResourceStringResolver.GetString(358638903)
         Me.GetSerialItem().TextSize = New System.Drawing.Size(99, 13)
         Me.GetGridGroup().CustomizationFormText = ResourceStringResolver.GetString(358918723)
-        Me.GetGridGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetGridItem(), Me.GetGridFooterItem(), Me.GetGridButtonItem(), Me.GetActionItem(), Me.GetSpacerItem(), Me.GetClearItem()})
+        Me.GetGridGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetGridItem(), Me.GetNewArticleItem(), Me.GetPickArticlesItem(), Me.GetQuickEntryItem(), Me.GetSpacerItem(), Me.GetAddByCodeItem()})
         Me.GetGridGroup().Location = New System.Drawing.Point(0, 0)
         Me.GetGridGroup().Name = ResourceStringResolver.GetString(358807658)
         Me.GetGridGroup().Size = New System.Drawing.Size(920, 513)
@@ -849,36 +849,36 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetGridItem().TextSize = New System.Drawing.Size(0, 0)
         Me.GetGridItem().TextToControlDistance = 0
         Me.GetGridItem().TextVisible = False
-        Me.GetGridFooterItem().Control = Me.GetCancelButton()
-        Me.GetGridFooterItem().CustomizationFormText = ResourceStringResolver.GetString(358644836)
-        Me.GetGridFooterItem().Location = New System.Drawing.Point(263, 0)
-        Me.GetGridFooterItem().MinSize = New System.Drawing.Size(46, 42)
-        Me.GetGridFooterItem().Name = ResourceStringResolver.GetString(358644836)
-        Me.GetGridFooterItem().Size = New System.Drawing.Size(91, 42)
-        Me.GetGridFooterItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-        Me.GetGridFooterItem().Text = ResourceStringResolver.GetString(358644836)
-        Me.GetGridFooterItem().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetGridFooterItem().TextToControlDistance = 0
-        Me.GetGridFooterItem().TextVisible = False
-        Me.GetGridButtonItem().Control = Me.GetSaveButton()
-        Me.GetGridButtonItem().CustomizationFormText = ResourceStringResolver.GetString(358644826)
-        Me.GetGridButtonItem().Location = New System.Drawing.Point(829, 0)
-        Me.GetGridButtonItem().MinSize = New System.Drawing.Size(82, 42)
-        Me.GetGridButtonItem().Name = ResourceStringResolver.GetString(358644826)
-        Me.GetGridButtonItem().Size = New System.Drawing.Size(91, 42)
-        Me.GetGridButtonItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-        Me.GetGridButtonItem().Text = ResourceStringResolver.GetString(358644826)
-        Me.GetGridButtonItem().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetGridButtonItem().TextToControlDistance = 0
-        Me.GetGridButtonItem().TextVisible = False
-        Me.GetActionItem().Control = Me.GetQuickEntryEdit()
-        Me.GetActionItem().CustomizationFormText = ResourceStringResolver.GetString(358691657)
-        Me.GetActionItem().Location = New System.Drawing.Point(0, 0)
-        Me.GetActionItem().Name = ResourceStringResolver.GetString(358644656)
-        Me.GetActionItem().Size = New System.Drawing.Size(263, 42)
-        Me.GetActionItem().Text = ResourceStringResolver.GetString(358691657)
-        Me.GetActionItem().TextLocation = DevExpress.Utils.Locations.Top
-        Me.GetActionItem().TextSize = New System.Drawing.Size(99, 13)
+        Me.GetNewArticleItem().Control = Me.GetNewArticleButton()
+        Me.GetNewArticleItem().CustomizationFormText = ResourceStringResolver.GetString(358644836)
+        Me.GetNewArticleItem().Location = New System.Drawing.Point(263, 0)
+        Me.GetNewArticleItem().MinSize = New System.Drawing.Size(46, 42)
+        Me.GetNewArticleItem().Name = ResourceStringResolver.GetString(358644836)
+        Me.GetNewArticleItem().Size = New System.Drawing.Size(91, 42)
+        Me.GetNewArticleItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
+        Me.GetNewArticleItem().Text = ResourceStringResolver.GetString(358644836)
+        Me.GetNewArticleItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetNewArticleItem().TextToControlDistance = 0
+        Me.GetNewArticleItem().TextVisible = False
+        Me.GetPickArticlesItem().Control = Me.GetPickArticlesButton()
+        Me.GetPickArticlesItem().CustomizationFormText = ResourceStringResolver.GetString(358644826)
+        Me.GetPickArticlesItem().Location = New System.Drawing.Point(829, 0)
+        Me.GetPickArticlesItem().MinSize = New System.Drawing.Size(82, 42)
+        Me.GetPickArticlesItem().Name = ResourceStringResolver.GetString(358644826)
+        Me.GetPickArticlesItem().Size = New System.Drawing.Size(91, 42)
+        Me.GetPickArticlesItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
+        Me.GetPickArticlesItem().Text = ResourceStringResolver.GetString(358644826)
+        Me.GetPickArticlesItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetPickArticlesItem().TextToControlDistance = 0
+        Me.GetPickArticlesItem().TextVisible = False
+        Me.GetQuickEntryItem().Control = Me.GetQuickEntryEdit()
+        Me.GetQuickEntryItem().CustomizationFormText = ResourceStringResolver.GetString(358691657)
+        Me.GetQuickEntryItem().Location = New System.Drawing.Point(0, 0)
+        Me.GetQuickEntryItem().Name = ResourceStringResolver.GetString(358644656)
+        Me.GetQuickEntryItem().Size = New System.Drawing.Size(263, 42)
+        Me.GetQuickEntryItem().Text = ResourceStringResolver.GetString(358691657)
+        Me.GetQuickEntryItem().TextLocation = DevExpress.Utils.Locations.Top
+        Me.GetQuickEntryItem().TextSize = New System.Drawing.Size(99, 13)
         Me.GetSpacerItem().AllowHotTrack = False
         Me.GetSpacerItem().CustomizationFormText = ResourceStringResolver.GetString(358644756)
         Me.GetSpacerItem().Location = New System.Drawing.Point(463, 0)
@@ -886,17 +886,17 @@ Partial Public NotInheritable Class RepairEditForm
         Me.GetSpacerItem().Size = New System.Drawing.Size(366, 42)
         Me.GetSpacerItem().Text = ResourceStringResolver.GetString(358644756)
         Me.GetSpacerItem().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetClearItem().Control = Me.GetClearButton()
-        Me.GetClearItem().CustomizationFormText = ResourceStringResolver.GetString(358643938)
-        Me.GetClearItem().Location = New System.Drawing.Point(354, 0)
-        Me.GetClearItem().MinSize = New System.Drawing.Size(46, 42)
-        Me.GetClearItem().Name = ResourceStringResolver.GetString(358643938)
-        Me.GetClearItem().Size = New System.Drawing.Size(109, 42)
-        Me.GetClearItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-        Me.GetClearItem().Text = ResourceStringResolver.GetString(358643938)
-        Me.GetClearItem().TextSize = New System.Drawing.Size(0, 0)
-        Me.GetClearItem().TextToControlDistance = 0
-        Me.GetClearItem().TextVisible = False
+        Me.GetAddByCodeItem().Control = Me.GetAddByCodeButton()
+        Me.GetAddByCodeItem().CustomizationFormText = ResourceStringResolver.GetString(358643938)
+        Me.GetAddByCodeItem().Location = New System.Drawing.Point(354, 0)
+        Me.GetAddByCodeItem().MinSize = New System.Drawing.Size(46, 42)
+        Me.GetAddByCodeItem().Name = ResourceStringResolver.GetString(358643938)
+        Me.GetAddByCodeItem().Size = New System.Drawing.Size(109, 42)
+        Me.GetAddByCodeItem().SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
+        Me.GetAddByCodeItem().Text = ResourceStringResolver.GetString(358643938)
+        Me.GetAddByCodeItem().TextSize = New System.Drawing.Size(0, 0)
+        Me.GetAddByCodeItem().TextToControlDistance = 0
+        Me.GetAddByCodeItem().TextVisible = False
         Me.GetFilesGroup().CustomizationFormText = ResourceStringResolver.GetString(358918584)
         Me.GetFilesGroup().Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.GetFilesGridItem(), Me.GetAddFilesItem(), Me.GetRemoveFileItem(), Me.GetFilesSpacerItem()})
         Me.GetFilesGroup().Location = New System.Drawing.Point(0, 0)
@@ -1014,11 +1014,11 @@ Partial Public NotInheritable Class RepairEditForm
         CType(Me.GetSerialItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetGridGroup(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetGridItem(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetGridFooterItem(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetGridButtonItem(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetActionItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetNewArticleItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetPickArticlesItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetQuickEntryItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetSpacerItem(), System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetClearItem(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GetAddByCodeItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetFilesGroup(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetFilesGridItem(), System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetAddFilesItem(), System.ComponentModel.ISupportInitialize).EndInit()

@@ -238,22 +238,22 @@ Partial Class RepairEditForm
     Friend Sub SetReferenceEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
         _referenceEdit = value
     End Sub
-    Friend Function GetClearButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetAddByCodeButton() As DevExpress.XtraEditors.SimpleButton
         Return _clearButton
     End Function
-    Friend Sub SetClearButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetAddByCodeButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _clearButton = value
     End Sub
-    Friend Function GetSaveButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetPickArticlesButton() As DevExpress.XtraEditors.SimpleButton
         Return _saveButton
     End Function
-    Friend Sub SetSaveButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetPickArticlesButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _saveButton = value
     End Sub
-    Friend Function GetCancelButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetNewArticleButton() As DevExpress.XtraEditors.SimpleButton
         Return _cancelButton
     End Function
-    Friend Sub SetCancelButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetNewArticleButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _cancelButton = value
     End Sub
     Friend Function GetGridHost() As DevExpress.XtraGrid.GridControl
@@ -544,22 +544,22 @@ Partial Class RepairEditForm
     Friend Sub SetGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _gridItem = value
     End Sub
-    Friend Function GetGridFooterItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetNewArticleItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _gridFooterItem
     End Function
-    Friend Sub SetGridFooterItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetNewArticleItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _gridFooterItem = value
     End Sub
-    Friend Function GetGridButtonItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetPickArticlesItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _gridButtonItem
     End Function
-    Friend Sub SetGridButtonItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetPickArticlesItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _gridButtonItem = value
     End Sub
-    Friend Function GetActionItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetQuickEntryItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _actionItem
     End Function
-    Friend Sub SetActionItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetQuickEntryItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _actionItem = value
     End Sub
     Friend Function GetSpacerItem() As DevExpress.XtraLayout.EmptySpaceItem
@@ -568,10 +568,10 @@ Partial Class RepairEditForm
     Friend Sub SetSpacerItem(ByVal value As DevExpress.XtraLayout.EmptySpaceItem)
         SpacerItem = value
     End Sub
-    Friend Function GetClearItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetAddByCodeItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _clearItem
     End Function
-    Friend Sub SetClearItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetAddByCodeItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _clearItem = value
     End Sub
     Friend Function GetFilesGroup() As DevExpress.XtraLayout.LayoutControlGroup

@@ -314,7 +314,7 @@ Public Class RepairTests
         AddRepair(Sub(f)
                       For Each typed In {"Vetro", "Batteria"}
                           f.GetQuickEntryEdit().Text = typed
-                          f.GetClearButton().PerformClick()
+                          f.GetAddByCodeButton().PerformClick()
                       Next
                   End Sub)
     End Sub
