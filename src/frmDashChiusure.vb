@@ -112,7 +112,7 @@ Public Class frmDashChiusure
         CaricaDati()
     End Sub
 
-    Private Sub dis(dataInizio As Date, dataFine As Date) Handles Calendar.DateRangeChanged
+    Private Sub Calendar_DateRangeChanged(dataInizio As Date, dataFine As Date) Handles Calendar.DateRangeChanged
         FlyoutPanel.HideBeakForm()
         Me.FromDateEdit.EditValue = dataInizio
         Me.ToDateEdit.EditValue = dataFine
