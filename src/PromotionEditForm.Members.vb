@@ -111,10 +111,10 @@ Partial Class PromotionEditForm
     Friend Sub SetPrintButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _cancelButton = value
     End Sub
-    Friend Function GetColumnOwner() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetPriceColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnOwner
     End Function
-    Friend Sub SetColumnOwner(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetPriceColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _columnOwner = value
     End Sub
     Friend Function GetColumnTotal() As DevExpress.XtraGrid.Columns.GridColumn
@@ -309,10 +309,10 @@ Partial Class PromotionEditForm
     Friend Sub SetColumnCreated(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _columnCreated = value
     End Sub
-    Friend Function GetColumnModified() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetDiscountColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnModified
     End Function
-    Friend Sub SetColumnModified(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetDiscountColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _columnModified = value
     End Sub
     Friend Function GetValueRepository() As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
@@ -327,10 +327,10 @@ Partial Class PromotionEditForm
     Friend Sub SetAmountColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _columnNotes = value
     End Sub
-    Friend Function GetColumnKey() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetQuantityColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _columnKey
     End Function
-    Friend Sub SetColumnKey(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetQuantityColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _columnKey = value
     End Sub
     Friend Function GetStartDateColumn() As DevExpress.XtraGrid.Columns.GridColumn
@@ -387,16 +387,16 @@ Partial Class PromotionEditForm
     Friend Sub SetStatusSwitch(ByVal value As DevExpress.XtraEditors.ToggleSwitch)
         _statusSwitch = value
     End Sub
-    Friend Function GetCustomerLookUp() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetCustomerTypeLookUp() As DevExpress.XtraEditors.LookUpEdit
         Return _customerLookUp
     End Function
-    Friend Sub SetCustomerLookUp(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetCustomerTypeLookUp(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         _customerLookUp = value
     End Sub
-    Friend Function GetLines() As DevExpress.Xpo.XPCollection
+    Friend Function GetCustomerTypes() As DevExpress.Xpo.XPCollection
         Return _lines
     End Function
-    Friend Sub SetLines(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetCustomerTypes(ByVal value As DevExpress.Xpo.XPCollection)
         _lines = value
     End Sub
     Friend Function GetQuantitySpinEdit() As DevExpress.XtraEditors.SpinEdit
@@ -411,28 +411,28 @@ Partial Class PromotionEditForm
     Friend Sub SetRootGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _rootGroup = value
     End Sub
-    Friend Function GetReferenceItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetAddArticlesItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _referenceItem
     End Function
-    Friend Sub SetReferenceItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetAddArticlesItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _referenceItem = value
     End Sub
-    Friend Function GetNoteItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetOrderGridItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _noteItem
     End Function
-    Friend Sub SetNoteItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetOrderGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _noteItem = value
     End Sub
-    Friend Function GetResetItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCustomizeGridItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _resetItem
     End Function
-    Friend Sub SetResetItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCustomizeGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _resetItem = value
     End Sub
-    Friend Function GetFavoritesItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetDeleteItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _favoritesItem
     End Function
-    Friend Sub SetFavoritesItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetDeleteItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _favoritesItem = value
     End Sub
     Friend Function GetTopSpacer() As DevExpress.XtraLayout.EmptySpaceItem
@@ -468,10 +468,10 @@ Partial Class PromotionEditForm
     Friend Sub SetExtrasGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _extrasGroup = value
     End Sub
-    Friend Function GetFaxItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetAmountItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _faxItem
     End Function
-    Friend Sub SetFaxItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetAmountItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _faxItem = value
     End Sub
     Friend Function GetChoiceItem() As DevExpress.XtraLayout.LayoutControlItem
@@ -480,10 +480,10 @@ Partial Class PromotionEditForm
     Friend Sub SetChoiceItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _choiceItem = value
     End Sub
-    Friend Function GetRootItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetQuantityItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _rootItem
     End Function
-    Friend Sub SetRootItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetQuantityItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _rootItem = value
     End Sub
     Friend Function GetSearchGroup() As DevExpress.XtraLayout.LayoutControlGroup
@@ -492,16 +492,16 @@ Partial Class PromotionEditForm
     Friend Sub SetSearchGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _searchGroup = value
     End Sub
-    Friend Function GetRegionItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCustomerTypeItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _regionItem
     End Function
-    Friend Sub SetRegionItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCustomerTypeItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _regionItem = value
     End Sub
-    Friend Function GetCityItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetStatusSwitchItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _cityItem
     End Function
-    Friend Sub SetCityItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetStatusSwitchItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _cityItem = value
     End Sub
     Friend Function GetBottomSpacer() As DevExpress.XtraLayout.EmptySpaceItem
@@ -585,34 +585,34 @@ Partial Class PromotionEditForm
     Friend Sub SetDetailsGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         DetailsGroup = value
     End Sub
-    Friend Function GetContactItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetTitleItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _contactItem
     End Function
-    Friend Sub SetContactItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetTitleItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _contactItem = value
     End Sub
-    Friend Function GetSearchItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCodeItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _searchItem
     End Function
-    Friend Sub SetSearchItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCodeItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _searchItem = value
     End Sub
-    Friend Function GetEmailItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetTypeItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _emailItem
     End Function
-    Friend Sub SetEmailItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetTypeItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _emailItem = value
     End Sub
-    Friend Function GetAddressItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetStartDateItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _addressItem
     End Function
-    Friend Sub SetAddressItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetStartDateItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _addressItem = value
     End Sub
-    Friend Function GetPhoneItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetEndDateItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _phoneItem
     End Function
-    Friend Sub SetPhoneItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetEndDateItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _phoneItem = value
     End Sub
     Friend Function GetScopeGroup() As DevExpress.XtraLayout.LayoutControlGroup
@@ -642,16 +642,16 @@ Partial Class PromotionEditForm
     Friend Sub SetGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         GridItem = value
     End Sub
-    Friend Function GetFirstOptionItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetAddPrizeArticlesItem() As DevExpress.XtraLayout.LayoutControlItem
         Return FirstOptionItem
     End Function
-    Friend Sub SetFirstOptionItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetAddPrizeArticlesItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         FirstOptionItem = value
     End Sub
-    Friend Function GetSecondOptionItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetRemovePrizeArticlesItem() As DevExpress.XtraLayout.LayoutControlItem
         Return SecondOptionItem
     End Function
-    Friend Sub SetSecondOptionItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetRemovePrizeArticlesItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         SecondOptionItem = value
     End Sub
     Friend Function GetOptionSpacerItem() As DevExpress.XtraLayout.EmptySpaceItem

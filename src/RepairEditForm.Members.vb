@@ -94,22 +94,22 @@ Partial Class RepairEditForm
     Friend Sub SetDateColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _dateColumn = value
     End Sub
-    Friend Function GetCityItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetDescriptionItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _cityItem
     End Function
-    Friend Sub SetCityItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetDescriptionItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _cityItem = value
     End Sub
-    Friend Function GetStateLookup() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetCustomerLookup() As DevExpress.XtraEditors.LookUpEdit
         Return _stateLookUp
     End Function
-    Friend Sub SetStateLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetCustomerLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         _stateLookUp = value
     End Sub
-    Friend Function GetCityLookup() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetStatusLookup() As DevExpress.XtraEditors.LookUpEdit
         Return _cityLookup
     End Function
-    Friend Sub SetCityLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetStatusLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         _cityLookup = value
     End Sub
     Friend Function GetValidationProvider() As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider
@@ -118,82 +118,82 @@ Partial Class RepairEditForm
     Friend Sub SetValidationProvider(ByVal value As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider)
         _validationProvider = value
     End Sub
-    Friend Function GetSearchEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetCustomerMobileEdit() As DevExpress.XtraEditors.TextEdit
         Return _searchEdit
     End Function
-    Friend Sub SetSearchEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
+    Friend Sub SetCustomerMobileEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
         _searchEdit = value
     End Sub
-    Friend Function GetFilterEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetCustomerPhoneEdit() As DevExpress.XtraEditors.TextEdit
         Return _filterEdit
     End Function
-    Friend Sub SetFilterEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
+    Friend Sub SetCustomerPhoneEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
         _filterEdit = value
     End Sub
-    Friend Function GetPersonsCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetRepairsCollection() As DevExpress.Xpo.XPCollection
         Return _personsCollection
     End Function
-    Friend Sub SetPersonsCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetRepairsCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _personsCollection = value
     End Sub
-    Friend Function GetInvoicesCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetCustomersCollection() As DevExpress.Xpo.XPCollection
         Return _invoicesCollection
     End Function
-    Friend Sub SetInvoicesCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetCustomersCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _invoicesCollection = value
     End Sub
-    Friend Function GetCountryLookup() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetCategoryLookup() As DevExpress.XtraEditors.LookUpEdit
         Return _countryLookup
     End Function
-    Friend Sub SetCountryLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetCategoryLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         _countryLookup = value
     End Sub
-    Friend Function GetEmailsCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetCategoriesCollection() As DevExpress.Xpo.XPCollection
         Return _emailsCollection
     End Function
-    Friend Sub SetEmailsCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetCategoriesCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _emailsCollection = value
     End Sub
-    Friend Function GetPhonesCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetProducersCollection() As DevExpress.Xpo.XPCollection
         Return _phonesCollection
     End Function
-    Friend Sub SetPhonesCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetProducersCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _phonesCollection = value
     End Sub
-    Friend Function GetSearchButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetEditCustomerButton() As DevExpress.XtraEditors.SimpleButton
         Return _searchButton
     End Function
-    Friend Sub SetSearchButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetEditCustomerButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _searchButton = value
     End Sub
-    Friend Function GetGroupsCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetLabsCollection() As DevExpress.Xpo.XPCollection
         Return _groupsCollection
     End Function
-    Friend Sub SetGroupsCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetLabsCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _groupsCollection = value
     End Sub
-    Friend Function GetGroupLookup() As DevExpress.XtraEditors.LookUpEdit
+    Friend Function GetLabLookup() As DevExpress.XtraEditors.LookUpEdit
         Return _groupLookup
     End Function
-    Friend Sub SetGroupLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
+    Friend Sub SetLabLookup(ByVal value As DevExpress.XtraEditors.LookUpEdit)
         _groupLookup = value
     End Sub
-    Friend Function GetPrintButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetNewCustomerButton() As DevExpress.XtraEditors.SimpleButton
         Return NewClientButton
     End Function
-    Friend Sub SetPrintButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetNewCustomerButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         NewClientButton = value
     End Sub
-    Friend Function GetOpenListButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetRemoveFileButton() As DevExpress.XtraEditors.SimpleButton
         Return _openListButton
     End Function
-    Friend Sub SetOpenListButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetRemoveFileButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _openListButton = value
     End Sub
-    Friend Function GetOpenLinkButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetAddFilesButton() As DevExpress.XtraEditors.SimpleButton
         Return _openLinkButton
     End Function
-    Friend Sub SetOpenLinkButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetAddFilesButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _openLinkButton = value
     End Sub
     Friend Function GetFilesGrid() As DevExpress.XtraGrid.GridControl
@@ -202,28 +202,28 @@ Partial Class RepairEditForm
     Friend Sub SetFilesGrid(ByVal value As DevExpress.XtraGrid.GridControl)
         _historyGrid = value
     End Sub
-    Friend Function GetHistoryIdColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetFileDescriptionColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _historyIdColumn
     End Function
-    Friend Sub SetHistoryIdColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetFileDescriptionColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _historyIdColumn = value
     End Sub
-    Friend Function GetHistoryDateColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetFileNameColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _historyDateColumn
     End Function
-    Friend Sub SetHistoryDateColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetFileNameColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _historyDateColumn = value
     End Sub
-    Friend Function GetHistoryActionColumn() As DevExpress.XtraGrid.Columns.GridColumn
+    Friend Function GetOpenFileColumn() As DevExpress.XtraGrid.Columns.GridColumn
         Return _historyActionColumn
     End Function
-    Friend Sub SetHistoryActionColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
+    Friend Sub SetOpenFileColumn(ByVal value As DevExpress.XtraGrid.Columns.GridColumn)
         _historyActionColumn = value
     End Sub
-    Friend Function GetHistoryButtonRepository() As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend Function GetOpenFileButtonRepository() As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
         Return _historyButtonRepository
     End Function
-    Friend Sub SetHistoryButtonRepository(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit)
+    Friend Sub SetOpenFileButtonRepository(ByVal value As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit)
         _historyButtonRepository = value
     End Sub
     Friend Function GetSerialEdit() As DevExpress.XtraEditors.TextEdit
@@ -238,22 +238,22 @@ Partial Class RepairEditForm
     Friend Sub SetReferenceEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
         _referenceEdit = value
     End Sub
-    Friend Function GetClearButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetAddByCodeButton() As DevExpress.XtraEditors.SimpleButton
         Return _clearButton
     End Function
-    Friend Sub SetClearButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetAddByCodeButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _clearButton = value
     End Sub
-    Friend Function GetSaveButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetPickArticlesButton() As DevExpress.XtraEditors.SimpleButton
         Return _saveButton
     End Function
-    Friend Sub SetSaveButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetPickArticlesButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _saveButton = value
     End Sub
-    Friend Function GetCancelButton() As DevExpress.XtraEditors.SimpleButton
+    Friend Function GetNewArticleButton() As DevExpress.XtraEditors.SimpleButton
         Return _cancelButton
     End Function
-    Friend Sub SetCancelButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
+    Friend Sub SetNewArticleButton(ByVal value As DevExpress.XtraEditors.SimpleButton)
         _cancelButton = value
     End Sub
     Friend Function GetGridHost() As DevExpress.XtraGrid.GridControl
@@ -322,10 +322,10 @@ Partial Class RepairEditForm
     Friend Sub SetReviewDateEdit(ByVal value As DevExpress.XtraEditors.DateEdit)
         _reviewDateEdit = value
     End Sub
-    Friend Function GetNameEdit() As DevExpress.XtraEditors.TextEdit
+    Friend Function GetDescriptionEdit() As DevExpress.XtraEditors.TextEdit
         Return _nameEdit
     End Function
-    Friend Sub SetNameEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
+    Friend Sub SetDescriptionEdit(ByVal value As DevExpress.XtraEditors.TextEdit)
         _nameEdit = value
     End Sub
     Friend Function GetProducerLookup() As DevExpress.XtraEditors.LookUpEdit
@@ -364,10 +364,10 @@ Partial Class RepairEditForm
     Friend Sub SetAddressMemo(ByVal value As DevExpress.XtraEditors.MemoEdit)
         _addressMemo = value
     End Sub
-    Friend Function GetOrdersCollection() As DevExpress.Xpo.XPCollection
+    Friend Function GetStatusesCollection() As DevExpress.Xpo.XPCollection
         Return _ordersCollection
     End Function
-    Friend Sub SetOrdersCollection(ByVal value As DevExpress.Xpo.XPCollection)
+    Friend Sub SetStatusesCollection(ByVal value As DevExpress.Xpo.XPCollection)
         _ordersCollection = value
     End Sub
     Friend Function GetExtraNotesEdit() As DevExpress.XtraEditors.MemoEdit
@@ -412,10 +412,10 @@ Partial Class RepairEditForm
     Friend Sub SetDetailsGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _detailsGroup = value
     End Sub
-    Friend Function GetStateItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCategoryItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _stateItem
     End Function
-    Friend Sub SetStateItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCategoryItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _stateItem = value
     End Sub
     Friend Function GetZipItem() As DevExpress.XtraLayout.LayoutControlItem
@@ -430,16 +430,16 @@ Partial Class RepairEditForm
     Friend Sub SetCountryItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _countryItem = value
     End Sub
-    Friend Function GetRegionItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetProducerItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _regionItem
     End Function
-    Friend Sub SetRegionItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetProducerItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _regionItem = value
     End Sub
-    Friend Function GetWebItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetStatusItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _webItem
     End Function
-    Friend Sub SetWebItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetStatusItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _webItem = value
     End Sub
     Friend Function GetBirthDateItem() As DevExpress.XtraLayout.LayoutControlItem
@@ -460,46 +460,46 @@ Partial Class RepairEditForm
     Friend Sub SetReviewDateItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _reviewDateItem = value
     End Sub
-    Friend Function GetContactsGroup() As DevExpress.XtraLayout.LayoutControlGroup
+    Friend Function GetCustomerGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return _contactsGroup
     End Function
-    Friend Sub SetContactsGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
+    Friend Sub SetCustomerGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _contactsGroup = value
     End Sub
-    Friend Function GetSearchItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCustomerPhoneItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _searchItem
     End Function
-    Friend Sub SetSearchItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCustomerPhoneItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _searchItem = value
     End Sub
-    Friend Function GetFilterItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCustomerMobileItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _filterItem
     End Function
-    Friend Sub SetFilterItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCustomerMobileItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _filterItem = value
     End Sub
-    Friend Function GetAddressItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetCustomerItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _addressItem
     End Function
-    Friend Sub SetAddressItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetCustomerItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _addressItem = value
     End Sub
-    Friend Function GetButtonItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetEditCustomerItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _buttonItem
     End Function
-    Friend Sub SetButtonItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetEditCustomerItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _buttonItem = value
     End Sub
-    Friend Function GetPrintItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetNewCustomerItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _printItem
     End Function
-    Friend Sub SetPrintItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetNewCustomerItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _printItem = value
     End Sub
-    Friend Function GetGroupItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetLabItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _groupItem
     End Function
-    Friend Sub SetGroupItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetLabItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _groupItem = value
     End Sub
     Friend Function GetDatesGroup() As DevExpress.XtraLayout.LayoutControlGroup
@@ -544,22 +544,22 @@ Partial Class RepairEditForm
     Friend Sub SetGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _gridItem = value
     End Sub
-    Friend Function GetGridFooterItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetNewArticleItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _gridFooterItem
     End Function
-    Friend Sub SetGridFooterItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetNewArticleItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _gridFooterItem = value
     End Sub
-    Friend Function GetGridButtonItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetPickArticlesItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _gridButtonItem
     End Function
-    Friend Sub SetGridButtonItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetPickArticlesItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _gridButtonItem = value
     End Sub
-    Friend Function GetActionItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetQuickEntryItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _actionItem
     End Function
-    Friend Sub SetActionItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetQuickEntryItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _actionItem = value
     End Sub
     Friend Function GetSpacerItem() As DevExpress.XtraLayout.EmptySpaceItem
@@ -568,40 +568,40 @@ Partial Class RepairEditForm
     Friend Sub SetSpacerItem(ByVal value As DevExpress.XtraLayout.EmptySpaceItem)
         SpacerItem = value
     End Sub
-    Friend Function GetClearItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetAddByCodeItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _clearItem
     End Function
-    Friend Sub SetClearItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetAddByCodeItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _clearItem = value
     End Sub
-    Friend Function GetHistoryGroup() As DevExpress.XtraLayout.LayoutControlGroup
+    Friend Function GetFilesGroup() As DevExpress.XtraLayout.LayoutControlGroup
         Return _historyGroup
     End Function
-    Friend Sub SetHistoryGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
+    Friend Sub SetFilesGroup(ByVal value As DevExpress.XtraLayout.LayoutControlGroup)
         _historyGroup = value
     End Sub
-    Friend Function GetHistoryGridItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetFilesGridItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _historyGridItem
     End Function
-    Friend Sub SetHistoryGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetFilesGridItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _historyGridItem = value
     End Sub
-    Friend Function GetOpenLinkItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetAddFilesItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _openLinkItem
     End Function
-    Friend Sub SetOpenLinkItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetAddFilesItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _openLinkItem = value
     End Sub
-    Friend Function GetOpenListItem() As DevExpress.XtraLayout.LayoutControlItem
+    Friend Function GetRemoveFileItem() As DevExpress.XtraLayout.LayoutControlItem
         Return _openListItem
     End Function
-    Friend Sub SetOpenListItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
+    Friend Sub SetRemoveFileItem(ByVal value As DevExpress.XtraLayout.LayoutControlItem)
         _openListItem = value
     End Sub
-    Friend Function GetHistorySpacerItem() As DevExpress.XtraLayout.EmptySpaceItem
+    Friend Function GetFilesSpacerItem() As DevExpress.XtraLayout.EmptySpaceItem
         Return _historySpacerItem
     End Function
-    Friend Sub SetHistorySpacerItem(ByVal value As DevExpress.XtraLayout.EmptySpaceItem)
+    Friend Sub SetFilesSpacerItem(ByVal value As DevExpress.XtraLayout.EmptySpaceItem)
         _historySpacerItem = value
     End Sub
     Friend Function GetBarManager() As DevExpress.XtraBars.BarManager
