@@ -105,8 +105,8 @@ Partial Public NotInheritable Class AffiliateCommissions
         End If
         Dim lac As New DevExpress.Xpo.XPCollection(Of dati.Company)(clieCr.Session)
         If lac.Count < 1 Then
-            Dim dal As New ErrorReporter(ResourceStringResolver.GetString(358637591), Nothing, ResourceStringResolver.GetString(358637581))
-            dal.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358637591), Nothing, ResourceStringResolver.GetString(358637581))
+            reporter.ShowErrorDialog(True)
             Exit Sub
         End If
         Using spsFe As Chilkat.MailMan = MailSettings.CreateMailer()

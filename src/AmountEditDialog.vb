@@ -35,9 +35,9 @@ Public NotInheritable Class AmountEditDialog
             Try
                 debito_ = CDec(Me.FirstAmountSpin.EditValue)
             Catch ex As Exception
-                Dim b As New ErrorReporter(msg.btn_NOERROR, Nothing, msg.ERRORE_CENTRO_RIPARAZIONE)
-                b.SetDetails(bsd.msg.NUMERO_NON_VALIDO & Me.FirstAmountSpin.Text)
-                b.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(msg.btn_NOERROR, Nothing, msg.ERRORE_CENTRO_RIPARAZIONE)
+                reporter.SetDetails(bsd.msg.NUMERO_NON_VALIDO & Me.FirstAmountSpin.Text)
+                reporter.ShowErrorDialog(True)
                 Me.FirstAmountSpin.Focus()
                 Exit Sub
             End Try
@@ -49,9 +49,9 @@ Public NotInheritable Class AmountEditDialog
             Try
                 credito_ = CDec(Me.SecondAmountSpin.EditValue)
             Catch ex As Exception
-                Dim b As New ErrorReporter(msg.btn_NOERROR, Nothing, msg.ERRORE_CENTRO_RIPARAZIONE)
-                b.SetDetails(bsd.msg.NUMERO_NON_VALIDO & Me.SecondAmountSpin.Text)
-                b.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(msg.btn_NOERROR, Nothing, msg.ERRORE_CENTRO_RIPARAZIONE)
+                reporter.SetDetails(bsd.msg.NUMERO_NON_VALIDO & Me.SecondAmountSpin.Text)
+                reporter.ShowErrorDialog(True)
                 Me.SecondAmountSpin.Focus()
                 Exit Sub
             End Try

@@ -211,15 +211,15 @@ Partial Public Class AppointmentForm
         Catch ex As DevExpress.Xpo.DB.Exceptions.LockingException
             ' After a locking failure the active view is reloaded so it shows the stored state.
             Startup.GetMainForm().GetActiveView().ReloadData()
-            Dim lex As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358795097), ex, ResourceStringResolver.GetString(358794901))
-            lex.ShowErrorDialog(True)
+            Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358795097), ex, ResourceStringResolver.GetString(358794901))
+            reporter.ShowErrorDialog(True)
             Return
 
 
         Catch ex As Exception
 
-            Dim lex As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358795097), ex, ResourceStringResolver.GetString(358794811))
-            lex.ShowErrorDialog(True)
+            Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358795097), ex, ResourceStringResolver.GetString(358794811))
+            reporter.ShowErrorDialog(True)
             Return
         End Try
 
@@ -509,16 +509,16 @@ Partial Public Class AppointmentForm
         Catch cvEx As DevExpress.Xpo.DB.Exceptions.ConstraintViolationException
 
 
-            Dim lex As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358649061), cvEx, ResourceStringResolver.GetString(358648964))
-            lex.ShowErrorDialog(True)
+            Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358649061), cvEx, ResourceStringResolver.GetString(358648964))
+            reporter.ShowErrorDialog(True)
 
             ' A new record gets its gid put back to empty, so a retry treats it as new again and
             ' draws a new number.
             If isnew Then record.gid = Nothing
 
         Catch ex As Exception
-            Dim lex As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358750974), ex, ResourceStringResolver.GetString(358649031))
-            lex.ShowErrorDialog(True)
+            Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358750974), ex, ResourceStringResolver.GetString(358649031))
+            reporter.ShowErrorDialog(True)
             If isnew Then record.gid = Nothing
             success = False
         Finally

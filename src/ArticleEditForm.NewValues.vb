@@ -185,8 +185,8 @@ Partial Public NotInheritable Class ArticleEditForm
 
                         Catch ex As Exception
 
-                            Dim sh As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358733807))
-                            sh.ShowErrorDialog(True)
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358733807))
+                            reporter.ShowErrorDialog(True)
 
                         End Try
 
@@ -249,8 +249,8 @@ Partial Public NotInheritable Class ArticleEditForm
 
                         Catch ex As Exception
 
-                            Dim sh As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358733807))
-                            sh.ShowErrorDialog(True)
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358733807))
+                            reporter.ShowErrorDialog(True)
 
                         End Try
 
@@ -305,8 +305,8 @@ Partial Public NotInheritable Class ArticleEditForm
 
                         Catch ex As Exception
 
-                            Dim sh As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                            sh.ShowErrorDialog(True)
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                            reporter.ShowErrorDialog(True)
 
                         End Try
 
@@ -501,8 +501,8 @@ Partial Public NotInheritable Class ArticleEditForm
 
                     Catch ex As Exception
 
-                        Dim sh As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                        sh.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
 
                     End Try
 
@@ -553,8 +553,8 @@ Partial Public NotInheritable Class ArticleEditForm
 
                     Catch ex As Exception
 
-                        Dim sh As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                        sh.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
 
                     End Try
 

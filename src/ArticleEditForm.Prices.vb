@@ -52,8 +52,8 @@ Partial Public NotInheritable Class ArticleEditForm
                         ' error dialog appears and the lookup, article and flag stay as they were.
                         _canEditPrice = True
                     Catch ex As Exception
-                        Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                        ilang.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             End Using
@@ -98,8 +98,8 @@ Partial Public NotInheritable Class ArticleEditForm
                         ' Set only after a successful save.
                         _canEditPackage = True
                     Catch ex As Exception
-                        Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                        ilang.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             End Using
@@ -144,8 +144,8 @@ Partial Public NotInheritable Class ArticleEditForm
                         ' Set only after a successful save.
                         _isValid = True
                     Catch ex As Exception
-                        Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                        ilang.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             End Using
@@ -187,8 +187,8 @@ Partial Public NotInheritable Class ArticleEditForm
                 ' stores the value exactly as the field shows it.
                 _article.listinoVenditaIvato = CDec(PriceMath.AddVatRounded(Decimal.Parse(GetSalePriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677)))
             Catch ex As Exception
-                Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803734), ex, ResourceStringResolver.GetString(358803828))
-                ilang.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358803734), ex, ResourceStringResolver.GetString(358803828))
+                reporter.ShowErrorDialog(True)
             Finally
                 _isCalculatingPrices = False
             End Try
@@ -210,8 +210,8 @@ Partial Public NotInheritable Class ArticleEditForm
             GetSalePriceEdit().EditValue = PriceMath.RemoveVat(Decimal.Parse(GetSalePriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
             _article.listinoVendita = PriceMath.RemoveVat(Decimal.Parse(GetSalePriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
         Catch ex As Exception
-            Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803784), ex, ResourceStringResolver.GetString(358803828))
-            ilang.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358803784), ex, ResourceStringResolver.GetString(358803828))
+            reporter.ShowErrorDialog(True)
         End Try
         ' This runs after a caught error as well. It is skipped only when no VAT row is selected,
         ' since that exits early.
@@ -252,8 +252,8 @@ Partial Public NotInheritable Class ArticleEditForm
                     GetMarkupEdit().Focus()
                 End If
             Catch ex As Exception
-                Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803602), ex, ResourceStringResolver.GetString(358803828))
-                ilang.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358803602), ex, ResourceStringResolver.GetString(358803828))
+                reporter.ShowErrorDialog(True)
             Finally
                 _isCalculatingPrices = False
             End Try
@@ -273,8 +273,8 @@ Partial Public NotInheritable Class ArticleEditForm
             GetPurchasePriceEdit().EditValue = PriceMath.RemoveVat(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
             _article.prezzoAcquisto = PriceMath.RemoveVat(Decimal.Parse(GetPurchaseVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
         Catch ex As Exception
-            Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803705), ex, ResourceStringResolver.GetString(358803828))
-            ilang.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358803705), ex, ResourceStringResolver.GetString(358803828))
+            reporter.ShowErrorDialog(True)
         End Try
         RefreshPriceFields(True)
         ' This check also runs when the conversion above failed, because it sits outside the Try.
@@ -306,8 +306,8 @@ Partial Public NotInheritable Class ArticleEditForm
                     GetRentalGridView().RefreshData()
                     GetRentalGridView().EndDataUpdate()
                 Catch ex As Exception
-                    Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803656), ex, ResourceStringResolver.GetString(358803486))
-                    ilang.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358803656), ex, ResourceStringResolver.GetString(358803486))
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         End Using
@@ -347,8 +347,8 @@ Partial Public NotInheritable Class ArticleEditForm
                 GetWebPriceVatEdit().Text = PriceMath.AddVatRounded(Decimal.Parse(GetWebPriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
                 _article.listinoWebIvato = CDec(PriceMath.AddVatRounded(Decimal.Parse(GetWebPriceEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677)))
             Catch ex As Exception
-                Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358803523), ex, ResourceStringResolver.GetString(358803828))
-                ilang.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358803523), ex, ResourceStringResolver.GetString(358803828))
+                reporter.ShowErrorDialog(True)
             Finally
                 _isCalculatingPrices = False
             End Try
@@ -369,8 +369,8 @@ Partial Public NotInheritable Class ArticleEditForm
             GetWebPriceEdit().EditValue = PriceMath.RemoveVat(Decimal.Parse(GetWebPriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
             _article.listinoWeb = PriceMath.RemoveVat(Decimal.Parse(GetWebPriceVatEdit().Text, Globalization.NumberStyles.Currency), iva.Percentuale)
         Catch ex As Exception
-            Dim ilang As New ErrorReporter(ResourceStringResolver.GetString(358815658), ex, ResourceStringResolver.GetString(358803828))
-            ilang.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358815658), ex, ResourceStringResolver.GetString(358803828))
+            reporter.ShowErrorDialog(True)
         End Try
     End Sub
 

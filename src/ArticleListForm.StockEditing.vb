@@ -67,8 +67,8 @@ Partial Public NotInheritable Class ArticleListForm
             Dim r = ViewHelpers.GetFocusedRow(Of dati.articolo)(view)
             SetMainGridView(view)
             If r Is Nothing Then
-                Dim lop As New ErrorReporter(ResourceStringResolver.GetString(358732461), Nothing, ResourceStringResolver.GetString(358634157))
-                lop.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358732461), Nothing, ResourceStringResolver.GetString(358634157))
+                reporter.ShowErrorDialog(True)
                 Exit Sub
             End If
 
@@ -220,9 +220,9 @@ Partial Public NotInheritable Class ArticleListForm
                 ArticleStock.PublishArticle(r, True)
 
             Catch ex As Exception
-                Dim lop As New ErrorReporter(ResourceStringResolver.GetString(358717092), ex, ResourceStringResolver.GetString(358731988))
-                lop.SetDetails(er)
-                lop.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358717092), ex, ResourceStringResolver.GetString(358731988))
+                reporter.SetDetails(er)
+                reporter.ShowErrorDialog(True)
             Finally
                 ' The log window opened above is closed whether publishing succeeds or fails.
                 Startup.GetMainForm().CloseWaitForm()

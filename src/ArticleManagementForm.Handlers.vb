@@ -59,8 +59,8 @@ Partial Public NotInheritable Class ArticleManagementForm
                     ord.totaleListinoIvato = totIvatolistino
                     ord.totaleListinoNetto = totNettoListino
                 Catch ex As Exception
-                    Dim el As New ErrorReporter("Impossibile calcolare il netto e ivato totale", ex, "ordini.Salva_Ordine")
-                    el.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("Impossibile calcolare il netto e ivato totale", ex, "ordini.Salva_Ordine")
+                    reporter.ShowErrorDialog(True)
                 End Try
 
                 ord.gid = Guid.NewGuid
@@ -221,8 +221,8 @@ Partial Public NotInheritable Class ArticleManagementForm
                 Next
 
             Catch ex As Exception
-                Dim el As New ErrorReporter("Impossibile aggiungere gli articoli all'ordine", ex, "ordini.ApplyReorderQuantities")
-                el.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter("Impossibile aggiungere gli articoli all'ordine", ex, "ordini.ApplyReorderQuantities")
+                reporter.ShowErrorDialog(True)
                 Return
             Finally
                 GetSecondaryView().EndDataUpdate()

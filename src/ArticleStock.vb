@@ -330,8 +330,8 @@ Partial Public NotInheritable Class ArticleStock
             Try
                 UpdateAverageCost(art, qta)
             Catch ex As Exception
-                Dim lo As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358640681))
-                lo.SendReport()
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358640681))
+                reporter.SendReport()
             End Try
 
             Dim sql As String = ResourceStringResolver.GetString(358640748)
@@ -1322,8 +1322,8 @@ Partial Public NotInheritable Class ArticleStock
                         artNew.Save()
                         xuow.CommitChanges()
                     Else
-                        Dim eev As New ErrorReporter(ResourceStringResolver.GetString(358653401), Nothing, ResourceStringResolver.GetString(358653221))
-                        eev.SendReport()
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358653401), Nothing, ResourceStringResolver.GetString(358653221))
+                        reporter.SendReport()
                         Startup.WriteLogWithResult(ResourceStringResolver.GetString(358653210), clsWLog.LogLevel.Warning)
                     End If
                 Finally

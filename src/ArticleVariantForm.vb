@@ -31,8 +31,8 @@ Public NotInheritable Class ArticleVariantForm
         ' assigned with objects from this Session.
         Me._articoloSorgente = Me.Session.GetObjectByKey(Of articolo)(p_articolo.gid)
         If Me._articoloSorgente Is Nothing Then
-            Dim ldle As New ErrorReporter("eu.l'articolo originale non è stato reperito", Nothing, "eu.dichiarazione inizializzata")
-            ldle.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("eu.l'articolo originale non è stato reperito", Nothing, "eu.dichiarazione inizializzata")
+            reporter.ShowErrorDialog(True)
             Me.Close()
             Exit Sub
         End If
@@ -391,8 +391,8 @@ Public NotInheritable Class ArticleVariantForm
             ' loop.
             If Not a_erroriRiportatiMessaggioUtente Then
                 a_erroriRiportatiMessaggioUtente = True
-                Dim lde As New ErrorReporter("eu.errore in fase di aggiunta listino.consultare Mario Rossi", ex, "eu.errore")
-                lde.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter("eu.errore in fase di aggiunta listino.consultare Mario Rossi", ex, "eu.errore")
+                reporter.ShowErrorDialog(True)
             End If
         End Try
 

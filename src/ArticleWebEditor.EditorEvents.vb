@@ -91,10 +91,10 @@ Partial Public NotInheritable Class ArticleWebEditor
                         ' The caller reads this flag through MerceologicalChanged.
                         _isSaving = True
                     Catch ex As Exception
-                        Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358733807),
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807),
                                             ex,
                                             ResourceStringResolver.GetString(358634157))
-                        hndl.ShowErrorDialog(True)
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             End Using
@@ -124,10 +124,10 @@ Partial Public NotInheritable Class ArticleWebEditor
                         ' The caller reads this flag through ProducerChanged.
                         _isLoading = True
                     Catch ex As Exception
-                        Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358733807),
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807),
                                             ex,
                                             ResourceStringResolver.GetString(358634157))
-                        hndl.ShowErrorDialog(True)
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             End Using
@@ -200,10 +200,10 @@ Partial Public NotInheritable Class ArticleWebEditor
                         Me.GetSeasonLookup.Text = Merc.descrizione
                         _family.stagione = Merc
                     Catch ex As Exception
-                        Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358853739),
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358853739),
                                             ex,
                                             ResourceStringResolver.GetString(358634157))
-                        hndl.ShowErrorDialog(True)
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             End Using
@@ -243,11 +243,11 @@ Partial Public NotInheritable Class ArticleWebEditor
             ' focus is still moving.
             Me.BeginInvoke(New MethodInvoker(AddressOf FocusFirstPanel))
         Catch ex As Exception
-            Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358803734),
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358803734),
                                         ex,
                                         ResourceStringResolver.GetString(358803828))
-            hndl.SetDetails(ResourceStringResolver.GetString(358853555))
-            hndl.ShowErrorDialog(True)
+            reporter.SetDetails(ResourceStringResolver.GetString(358853555))
+            reporter.ShowErrorDialog(True)
         Finally
             Me._isCalculating = False
         End Try
@@ -269,10 +269,10 @@ Partial Public NotInheritable Class ArticleWebEditor
             Me.txtPrezzoListinoIvato.EditValue = PriceMath.RemoveVat(Decimal.Parse(Me.txtPrezzoListinoNonIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
             _family.listinoVendita = PriceMath.RemoveVat(Decimal.Parse(Me.txtPrezzoListinoNonIvato.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
         Catch ex As Exception
-            Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358803784),
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358803784),
                                         ex,
                                         ResourceStringResolver.GetString(358803828))
-            hndl.ShowErrorDialog(True)
+            reporter.ShowErrorDialog(True)
         End Try
 
     End Sub
@@ -303,10 +303,10 @@ Partial Public NotInheritable Class ArticleWebEditor
             Me.txtPrezzoAcquisto.Text = Pa.ToString(ResourceStringResolver.GetString(358634584))
             _family.prezzoAcquistoIvato = Pa
         Catch ex As Exception
-            Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358803602),
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358803602),
                                         ex,
                                         ResourceStringResolver.GetString(358803828))
-            hndl.ShowErrorDialog(True)
+            reporter.ShowErrorDialog(True)
         Finally
             Me._isCalculating = False
         End Try
@@ -328,10 +328,10 @@ Partial Public NotInheritable Class ArticleWebEditor
             Me.txtPrezzoAcquistoIvato.EditValue = Pa
             _family.prezzoAcquisto = Pa
         Catch ex As Exception
-            Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358803705),
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358803705),
                                         ex,
                                         ResourceStringResolver.GetString(358803828))
-            hndl.ShowErrorDialog(True)
+            reporter.ShowErrorDialog(True)
         End Try
 
     End Sub
@@ -361,11 +361,11 @@ Partial Public NotInheritable Class ArticleWebEditor
             Me.GetWebPriceEdit.Text = PriceMath.AddVatRounded(Decimal.Parse(Me.GetWebPriceVatEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale).ToString(ResourceStringResolver.GetString(358730677))
             _family.listinoWebIvato = PriceMath.AddVatRounded(Decimal.Parse(Me.GetWebPriceVatEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
         Catch ex As Exception
-            Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358853537),
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358853537),
                                         ex,
                                         ResourceStringResolver.GetString(358803828))
-            hndl.SetDetails(ResourceStringResolver.GetString(358853555))
-            hndl.ShowErrorDialog(True)
+            reporter.SetDetails(ResourceStringResolver.GetString(358853555))
+            reporter.ShowErrorDialog(True)
         Finally
             Me._isCalculating = False
         End Try
@@ -385,10 +385,10 @@ Partial Public NotInheritable Class ArticleWebEditor
             Me.GetWebPriceVatEdit.EditValue = PriceMath.RemoveVat(Decimal.Parse(Me.GetWebPriceEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
             _family.listinoWeb = PriceMath.RemoveVat(Decimal.Parse(Me.GetWebPriceEdit.Text, Globalization.NumberStyles.Currency), Iva.Percentuale)
         Catch ex As Exception
-            Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358815658),
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358815658),
                                         ex,
                                         ResourceStringResolver.GetString(358803828))
-            hndl.ShowErrorDialog(True)
+            reporter.ShowErrorDialog(True)
         End Try
 
     End Sub
@@ -428,10 +428,10 @@ Partial Public NotInheritable Class ArticleWebEditor
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             Catch ex As Exception
                 _family.gid = Guid.Empty
-                Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358755776),
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358755776),
                                     ex,
                                     ResourceStringResolver.GetString(358634157))
-                hndl.ShowErrorDialog(True)
+                reporter.ShowErrorDialog(True)
             End Try
 
         End If
@@ -602,10 +602,10 @@ Partial Public NotInheritable Class ArticleWebEditor
             Try
                 IO.File.Delete(NewFn)
             Catch ex As Exception
-                Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358811635), ex, ResourceStringResolver.GetString(358811610))
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358811635), ex, ResourceStringResolver.GetString(358811610))
                 ' Delete failures are only reported, never rethrown, so SaveImage still goes on to
                 ' copy the new image.
-                hndl.SendReport()
+                reporter.SendReport()
 
             End Try
         End If
@@ -613,8 +613,8 @@ Partial Public NotInheritable Class ArticleWebEditor
             Try
                 IO.File.Delete(NewThumbFn)
             Catch ex As Exception
-                Dim hndl As New ErrorReporter(ResourceStringResolver.GetString(358811435), ex, ResourceStringResolver.GetString(358811610))
-                hndl.SendReport()
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358811435), ex, ResourceStringResolver.GetString(358811610))
+                reporter.SendReport()
 
             End Try
         End If

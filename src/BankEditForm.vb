@@ -114,8 +114,8 @@ Public NotInheritable Class BankEditForm
                                 e.Handled = True
                             End If
                         Catch ex As Exception
-                            Dim aa As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                            aa.ShowErrorDialog(False)
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                            reporter.ShowErrorDialog(False)
                         End Try
 
                     End If

@@ -51,8 +51,8 @@ Public NotInheritable Class BankEditForm2
             Catch ex As Exception
                 ' Clearing gid lets a retry pass the check above and get a fresh gid.
                 currentBank.gid = Guid.Empty
-                Dim n As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                n.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                reporter.ShowErrorDialog(True)
             End Try
         End If
     End Sub

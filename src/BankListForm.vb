@@ -82,8 +82,8 @@ Public NotInheritable Class BankListForm
             End If
             result = False
 
-            Dim lEx As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, "NODATA")
-            lEx.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, "NODATA")
+            reporter.ShowErrorDialog(True)
         Finally
             If result Then
                 _uow.Dispose()
@@ -110,8 +110,8 @@ Public NotInheritable Class BankListForm
                     Me.Banks.Add(Obj)
                     Me.Banks.Reload()
                 Catch ex As Exception
-                    Dim lEx As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, "NODATA")
-                    lEx.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, "NODATA")
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         Finally
@@ -142,8 +142,8 @@ Public NotInheritable Class BankListForm
                 Try
                     Me.Banks.Reload()
                 Catch ex As Exception
-                    Dim lEx As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, "NODATA")
-                    lEx.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, "NODATA")
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         Finally
@@ -167,8 +167,8 @@ Public NotInheritable Class BankListForm
                 Obj.Delete()
                 Me.Banks.Reload()
             Catch ex As Exception
-                Dim lEx As New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, "NODATA")
-                lEx.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, "NODATA")
+                reporter.ShowErrorDialog(True)
             End Try
         End If
 
@@ -280,9 +280,9 @@ Public NotInheritable Class BankListForm
             ' The bank is re-read so the row shows its stored state after the sync.
             obj.Session.Reload(obj)
         Catch ex As Exception
-            Dim lEx As New ErrorReporter(ResourceStringResolver.GetString(358717092), ex, "Errore imprevisto nell'invio delle informazione al programma di fattura")
-            lEx.SetDetails(strEsito)
-            lEx.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358717092), ex, "Errore imprevisto nell'invio delle informazione al programma di fattura")
+            reporter.SetDetails(strEsito)
+            reporter.ShowErrorDialog(True)
         Finally
             ' Closing the wait panel in Finally keeps it from staying open after an error.
             Startup.GetMainForm().CloseWaitForm()

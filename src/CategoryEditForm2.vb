@@ -85,8 +85,8 @@ Partial Public NotInheritable Class CategoryEditForm2
             ' Clearing the gid again lets a retry pass the Guid.Empty check above instead of
             ' throwing.
             Me.oggetto.gid = Guid.Empty
-            Dim l As New ErrorReporter("Non riesco a salvare questa categoria", ex, "wizard")
-            l.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Non riesco a salvare questa categoria", ex, "wizard")
+            reporter.ShowErrorDialog(True)
         End Try
         '
     End Sub

@@ -87,8 +87,8 @@ Partial Public NotInheritable Class CategoryManagerForm
                 x.gid = Guid.Empty
             End If
             isValid = False
-            Dim s As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-            s.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(True)
         Finally
             ' Clears uoW only after a successful commit, so a retry from the open dialog reuses it.
             If isValid Then
@@ -166,8 +166,8 @@ Partial Public NotInheritable Class CategoryManagerForm
                 et.Delete()
                 Categories.Reload()
             Catch ex As Exception
-                Dim s As New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
-                s.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
+                reporter.ShowErrorDialog(True)
             End Try
         End If
     End Sub

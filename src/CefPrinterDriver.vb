@@ -41,9 +41,9 @@ Public NotInheritable Class CefPrinterDriver
             ' Any nonzero open result counts as failure. The details carry that code and the
             ' current handle, and nothing is written.
             If hr <> 0 Then
-                Dim ko As New ErrorReporter(ResourceStringResolver.GetString(358647374), Nothing, ResourceStringResolver.GetString(358647201))
-                ko.SetDetails(String.Format(ResourceStringResolver.GetString(358647236), hr, handle))
-                ko.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358647374), Nothing, ResourceStringResolver.GetString(358647201))
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358647236), hr, handle))
+                reporter.ShowErrorDialog(True)
                 Return
             End If
             Dim temp As String = ResourceStringResolver.GetString(358647078)
@@ -51,11 +51,11 @@ Public NotInheritable Class CefPrinterDriver
 
             hr = VbCEFClose(handle)
         Catch ex1 As DllNotFoundException
-            Dim vai As New ErrorReporter(ResourceStringResolver.GetString(358647082), ex1, ResourceStringResolver.GetString(358647137))
-            vai.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358647082), ex1, ResourceStringResolver.GetString(358647137))
+            reporter.ShowErrorDialog(True)
         Catch ex2 As Exception
-            Dim vai As New ErrorReporter(ResourceStringResolver.GetString(358647374), ex2, ResourceStringResolver.GetString(358646986))
-            vai.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358647374), ex2, ResourceStringResolver.GetString(358646986))
+            reporter.ShowErrorDialog(True)
         End Try
 
     End Sub
@@ -67,9 +67,9 @@ Public NotInheritable Class CefPrinterDriver
             Dim hr As Integer
             hr = AprirPorta()
             If hr <> 0 Then
-                Dim ko As New ErrorReporter(ResourceStringResolver.GetString(358647374), Nothing, ResourceStringResolver.GetString(358647201))
-                ko.SetDetails(String.Format(ResourceStringResolver.GetString(358647236), hr, handle))
-                ko.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358647374), Nothing, ResourceStringResolver.GetString(358647201))
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358647236), hr, handle))
+                reporter.ShowErrorDialog(True)
                 Return
             End If
 
@@ -78,8 +78,8 @@ Public NotInheritable Class CefPrinterDriver
 
             hr = VbCEFClose(handle)
         Catch ex2 As Exception
-            Dim vai As New ErrorReporter(ResourceStringResolver.GetString(358647374), ex2, ResourceStringResolver.GetString(358646986))
-            vai.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358647374), ex2, ResourceStringResolver.GetString(358646986))
+            reporter.ShowErrorDialog(True)
         End Try
     End Sub
 
@@ -93,9 +93,9 @@ Public NotInheritable Class CefPrinterDriver
             Dim hr As Integer
             hr = AprirPorta()
             If hr <> 0 Then
-                Dim ko As New ErrorReporter(ResourceStringResolver.GetString(358647374), Nothing, ResourceStringResolver.GetString(358647201))
-                ko.SetDetails(String.Format(ResourceStringResolver.GetString(358647236), hr, handle))
-                ko.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358647374), Nothing, ResourceStringResolver.GetString(358647201))
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358647236), hr, handle))
+                reporter.ShowErrorDialog(True)
                 Return
             End If
 
@@ -104,8 +104,8 @@ Public NotInheritable Class CefPrinterDriver
 
             hr = VbCEFClose(handle)
         Catch ex2 As Exception
-            Dim vai As New ErrorReporter(ResourceStringResolver.GetString(358647374), ex2, ResourceStringResolver.GetString(358646986))
-            vai.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358647374), ex2, ResourceStringResolver.GetString(358646986))
+            reporter.ShowErrorDialog(True)
         End Try
     End Sub
 
@@ -113,8 +113,8 @@ Public NotInheritable Class CefPrinterDriver
     ''' Only shows a fixed error; it opens no port and sends nothing.
     ''' </summary>
     Public Sub ReportMissingDocument(ByVal doc As CALTEVEX.COM.dati.docTes)
-        Dim ko As New ErrorReporter(ResourceStringResolver.GetString(358646867), Nothing, ResourceStringResolver.GetString(358646707))
-        ko.ShowErrorDialog(True)
+        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358646867), Nothing, ResourceStringResolver.GetString(358646707))
+        reporter.ShowErrorDialog(True)
     End Sub
 
     ''' <summary>
@@ -134,9 +134,9 @@ Public NotInheritable Class CefPrinterDriver
             Dim hr As Integer
             hr = AprirPorta()
             If hr <> 0 Then
-                Dim ko As New ErrorReporter(ResourceStringResolver.GetString(358647374), Nothing, ResourceStringResolver.GetString(358647201))
-                ko.SetDetails(String.Format(ResourceStringResolver.GetString(358647236), hr, handle))
-                ko.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358647374), Nothing, ResourceStringResolver.GetString(358647201))
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358647236), hr, handle))
+                reporter.ShowErrorDialog(True)
                 Return
             End If
 
@@ -206,16 +206,16 @@ Public NotInheritable Class CefPrinterDriver
                     ' The report exists before its details are filled. Filling them reads
                     ' idDipartimento, which may be Nothing, and the inner Try keeps that failure
                     ' inside the row handler.
-                    Dim vai As New ErrorReporter(ResourceStringResolver.GetString(358646535), gir, ResourceStringResolver.GetString(358634157))
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358646535), gir, ResourceStringResolver.GetString(358634157))
                     Try
-                        vai.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine(), riga.Qta, riga.idDipartimento.idDipartimento, riga.desCassa, riga.listinoIvato))
+                        reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine(), riga.Qta, riga.idDipartimento.idDipartimento, riga.desCassa, riga.listinoIvato))
                         ' ris holds the result of the last write that completed before the
                         ' failure, which need not belong to this row.
-                        vai.SetDetails(vai.GetDetails() & String.Format(ResourceStringResolver.GetString(358646514), ResourceStringResolver.GetString(358635765), ris, handle))
+                        reporter.SetDetails(reporter.GetDetails() & String.Format(ResourceStringResolver.GetString(358646514), ResourceStringResolver.GetString(358635765), ris, handle))
                     Catch ex As Exception
-                        vai.SetDetails(ResourceStringResolver.GetString(358646483) & ex.Message)
+                        reporter.SetDetails(ResourceStringResolver.GetString(358646483) & ex.Message)
                     End Try
-                    vai.ShowErrorDialog(True)
+                    reporter.ShowErrorDialog(True)
                 End Try
             Next
 
@@ -318,8 +318,8 @@ Public NotInheritable Class CefPrinterDriver
 
             hr = VbCEFClose(handle)
         Catch ex2 As Exception
-            Dim vai As New ErrorReporter(ResourceStringResolver.GetString(358647374), ex2, ResourceStringResolver.GetString(358646986))
-            vai.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358647374), ex2, ResourceStringResolver.GetString(358646986))
+            reporter.ShowErrorDialog(True)
         End Try
     End Sub
 
@@ -337,9 +337,9 @@ Public NotInheritable Class CefPrinterDriver
             Dim hr As Integer
             hr = AprirPorta()
             If hr <> 0 Then
-                Dim ko As New ErrorReporter(ResourceStringResolver.GetString(358647374), Nothing, ResourceStringResolver.GetString(358647201))
-                ko.SetDetails(String.Format(ResourceStringResolver.GetString(358647236), hr, handle))
-                ko.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358647374), Nothing, ResourceStringResolver.GetString(358647201))
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358647236), hr, handle))
+                reporter.ShowErrorDialog(True)
                 Return
             End If
 
@@ -365,17 +365,17 @@ Public NotInheritable Class CefPrinterDriver
                     ris = VbCEFWrite(rigaStampa, handle)
 
                 Catch gir As Exception
-                    Dim vai As New ErrorReporter(ResourceStringResolver.GetString(358646535), gir, ResourceStringResolver.GetString(358634157))
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358646535), gir, ResourceStringResolver.GetString(358634157))
                     Try
                         ' The details include department and price fields that this listing never
                         ' prints. A row without a department makes this line throw, and the inner
                         ' handler takes over.
-                        vai.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine(), riga.Qta, riga.idDipartimento.idDipartimento, riga.desCassa, riga.listinoIvato))
-                        vai.SetDetails(vai.GetDetails() & String.Format(ResourceStringResolver.GetString(358646514), ResourceStringResolver.GetString(358635765), ris, handle))
+                        reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine(), riga.Qta, riga.idDipartimento.idDipartimento, riga.desCassa, riga.listinoIvato))
+                        reporter.SetDetails(reporter.GetDetails() & String.Format(ResourceStringResolver.GetString(358646514), ResourceStringResolver.GetString(358635765), ris, handle))
                     Catch ex As Exception
-                        vai.SetDetails(ResourceStringResolver.GetString(358646483) & ex.Message)
+                        reporter.SetDetails(ResourceStringResolver.GetString(358646483) & ex.Message)
                     End Try
-                    vai.ShowErrorDialog(True)
+                    reporter.ShowErrorDialog(True)
 
                 End Try
 
@@ -386,8 +386,8 @@ Public NotInheritable Class CefPrinterDriver
 
             hr = VbCEFClose(handle)
         Catch ex2 As Exception
-            Dim vai As New ErrorReporter(ResourceStringResolver.GetString(358647374), ex2, ResourceStringResolver.GetString(358646986))
-            vai.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358647374), ex2, ResourceStringResolver.GetString(358646986))
+            reporter.ShowErrorDialog(True)
         End Try
 
     End Sub

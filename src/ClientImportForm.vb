@@ -39,22 +39,22 @@ Partial Public NotInheritable Class ClientImportForm
             ClientsGrid.ForceInitialize()
         Catch
 
-            Dim aa As New ErrorReporter("Error in Grid Form Aliquote: ", Nothing, "")
-            aa.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Error in Grid Form Aliquote: ", Nothing, "")
+            reporter.ShowErrorDialog(True)
         End Try
         ' Each column is hidden in its own Try, so one missing column does not stop the others.
         Try
             ClientsView.Columns("GID").Visible = False
         Catch
 
-            Dim bb As New ErrorReporter("Error in Grid Form Aliquote: ", Nothing, "")
-            bb.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Error in Grid Form Aliquote: ", Nothing, "")
+            reporter.ShowErrorDialog(True)
         End Try
         Try
             ClientsView.Columns("elabora").Visible = False
         Catch
-            Dim bb As New ErrorReporter("Error in Grid Form Aliquote: ", Nothing, "")
-            bb.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Error in Grid Form Aliquote: ", Nothing, "")
+            reporter.ShowErrorDialog(True)
         End Try
     End Sub
 

@@ -70,8 +70,8 @@ Public NotInheritable Class ColorPickerForm
             Try
                 listcolor.Add(TryCast(Me.GridView.GetRow(i_index), CALTEVEX.COM.dati.colore))
             Catch ex As Exception
-                Dim lf As New ErrorReporter(Me.Name, ex, "SimpleButtonOk_Click")
-                lf.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(Me.Name, ex, "SimpleButtonOk_Click")
+                reporter.ShowErrorDialog(True)
             End Try
 
         Next i_index

@@ -70,8 +70,8 @@ Public NotInheritable Class ColorServerSync
                 Else
                     ' A missing local record is reported and ends the call early, so the result
                     ' logging below is skipped.
-                    Dim _n As New ErrorReporter(ResourceStringResolver.GetString(358648571), Nothing, "failed to retrive right oid from cache")
-                    _n.SendReport()
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358648571), Nothing, "failed to retrive right oid from cache")
+                    reporter.SendReport()
 
                     Startup.WriteLogWithResult("right object not retrived", CaltevexCom.clsWLog.LogLevel.ERROR)
                     Return risultOp

@@ -221,9 +221,9 @@ Partial Public NotInheritable Class ConfigurationForm
             Catch ex As Exception
                 DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358940805), ResourceStringResolver.GetString(358940864), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
 
-                Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
-                lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetCreditCardCodeSpinEdit().EditValue))
-                lerr.SendReport()
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetCreditCardCodeSpinEdit().EditValue))
+                reporter.SendReport()
             End Try
 
             Try
@@ -236,9 +236,9 @@ Partial Public NotInheritable Class ConfigurationForm
                 End If
             Catch ex As Exception
                 DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358944701), ResourceStringResolver.GetString(358944759), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
-                Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
-                lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetBancomatCodeSpinEdit().EditValue))
-                lerr.SendReport()
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetBancomatCodeSpinEdit().EditValue))
+                reporter.SendReport()
 
             End Try
 
@@ -294,8 +294,8 @@ Partial Public NotInheritable Class ConfigurationForm
                         Try
                             Process.Start(ResourceStringResolver.GetString(358944155))
                         Catch ex As Exception
-                            Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358944222), ex, ResourceStringResolver.GetString(358944020))
-                            lerr.ShowErrorDialog(True)
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358944222), ex, ResourceStringResolver.GetString(358944020))
+                            reporter.ShowErrorDialog(True)
                         End Try
 
                     End If
@@ -334,9 +334,9 @@ Partial Public NotInheritable Class ConfigurationForm
         Catch ex As Exception
 
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358940805), ResourceStringResolver.GetString(358940864), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
-            Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
-            lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetCreditCardCodeSpinEdit().EditValue))
-            lerr.SendReport()
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
+            reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetCreditCardCodeSpinEdit().EditValue))
+            reporter.SendReport()
 
         End Try
 
@@ -348,9 +348,9 @@ Partial Public NotInheritable Class ConfigurationForm
         Catch ex As Exception
 
             DevExpress.XtraEditors.XtraMessageBox.Show(ResourceStringResolver.GetString(358944701), ResourceStringResolver.GetString(358944759), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
-            Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
-            lerr.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetBancomatCodeSpinEdit().EditValue))
-            lerr.SendReport()
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358940692), Nothing, ResourceStringResolver.GetString(358940791))
+            reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetBancomatCodeSpinEdit().EditValue))
+            reporter.SendReport()
 
         End Try
 
@@ -559,8 +559,8 @@ Partial Public NotInheritable Class ConfigurationForm
         Catch ex As Exception
             ' Any exception from the save steps is shown here and the form stays open, so the user
             ' can correct the value and retry.
-            Dim lerr As New ErrorReporter(ResourceStringResolver.GetString(358943684), ex, ResourceStringResolver.GetString(358943520))
-            lerr.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358943684), ex, ResourceStringResolver.GetString(358943520))
+            reporter.ShowErrorDialog(True)
             Exit Sub
 
         End Try

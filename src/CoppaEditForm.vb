@@ -69,9 +69,9 @@ Public NotInheritable Class CoppaEditForm
                 REM roll back
                 Me.m_editObject.gid = Guid.Empty
 
-                Dim so_close As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+                Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
 
-                so_close.ShowErrorDialog(True)
+                reporter.ShowErrorDialog(True)
             End Try
         Else
             Dim save_success As Boolean = False

@@ -67,8 +67,8 @@ Public NotInheritable Class CupResultSync
                     CoppaOnNass.Save()
                     uow.CommitChanges()
                 Else
-                    Dim kl As New ErrorReporter("Errore di Sincronizzazione", Nothing, "M[99999999947]")
-                    kl.SendReport()
+                    Dim reporter As New ErrorReporter("Errore di Sincronizzazione", Nothing, "M[99999999947]")
+                    reporter.SendReport()
                     Startup.WriteLogWithResult("M[99999999916]", clsWLog.LogLevel.Errors)
                 End If
 

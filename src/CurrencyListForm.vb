@@ -69,8 +69,8 @@ Public NotInheritable Class CurrencyListForm
             If nuovo Then oggettoSave.gid = Guid.Empty
 
             esito = False
-            Dim l As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-            l.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(True)
         Finally
             If esito Then
                 CType(UOW, Global.System.ComponentModel.Component).Dispose()
@@ -91,8 +91,8 @@ Public NotInheritable Class CurrencyListForm
                         Me.CurrencyCollection.Add(obj)
                         Me.CurrencyCollection.Reload()
                     Catch ex As Exception
-                        Dim l As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-                        l.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
                     End Try
             End Select
         End Using
@@ -129,8 +129,8 @@ Public NotInheritable Class CurrencyListForm
                     Try
                         Me.CurrencyCollection.Reload()
                     Catch ex As Exception
-                        Dim l As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-                        l.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
                     End Try
             End Select
         End Using
@@ -158,8 +158,8 @@ Public NotInheritable Class CurrencyListForm
                 objSelect.Delete()
                 Me.CurrencyCollection.Reload()
             Catch ex As Exception
-                Dim l As New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
-                l.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
+                reporter.ShowErrorDialog(True)
             End Try
         End If
 

@@ -141,8 +141,8 @@ Partial Public NotInheritable Class CustomerForm
                         IsLoaded = True
 
                     Catch ex As Exception
-                        Dim lf As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                        lf.ShowErrorDialog(False)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(False)
                     End Try
                 End If
 
@@ -187,8 +187,8 @@ Partial Public NotInheritable Class CustomerForm
                         IsLoaded = True
 
                     Catch ex As Exception
-                        Dim lf As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                        lf.ShowErrorDialog(False)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(False)
                     End Try
                 End If
 
@@ -234,8 +234,8 @@ Partial Public NotInheritable Class CustomerForm
                         IsLoaded = True
 
                     Catch ex As Exception
-                        Dim lf As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                        lf.ShowErrorDialog(False)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(False)
                     End Try
                 End If
 

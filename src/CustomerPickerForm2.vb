@@ -159,8 +159,8 @@ Partial Public NotInheritable Class CustomerPickerForm2
                     selectedGuid = cliente.gid
                     Me.DialogResult = System.Windows.Forms.DialogResult.OK
                 Else
-                    Dim strM As New ErrorReporter("cliente non valido", Nothing, "Prego inserire una verso un cliente valido")
-                    strM.SendReport()
+                    Dim reporter As New ErrorReporter("cliente non valido", Nothing, "Prego inserire una verso un cliente valido")
+                    reporter.SendReport()
                     DevExpress.XtraEditors.XtraMessageBox.Show("il cliente selezionato non risulta valido nel database", "ATTENZIONE", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
                 End If

@@ -107,15 +107,15 @@ Partial Public Class CustomerTypesForm
 
             'gestione della violazione di vincolo
             '------------------------------------
-            Dim cve As New ErrorReporter("Dato già presente su database", ex, "saveObj")
-            cve.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Dato già presente su database", ex, "saveObj")
+            reporter.ShowErrorDialog(True)
 
         Catch ex As Exception
 
             'errore generico
             '---------------
-            Dim evs As New ErrorReporter("salvataggio non riuscito", ex, "saveObj")
-            evs.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("salvataggio non riuscito", ex, "saveObj")
+            reporter.ShowErrorDialog(True)
 
             If salvaNow Then
                 'se il salvataggio su db è andato a buon fine ma il commit non è acvvenuto perche' 

@@ -550,8 +550,8 @@ Public Class clsS_Articolo
 
             Catch ex As Exception
 
-                Dim lw As New ErrorReporter(ResourceStringResolver.GetString(358706585), ex, ResourceStringResolver.GetString(358706642))
-                lw.SendReport()
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358706585), ex, ResourceStringResolver.GetString(358706642))
+                reporter.SendReport()
             End Try
 
 

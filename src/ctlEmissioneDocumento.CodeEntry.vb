@@ -347,8 +347,8 @@ Partial Public Class ctlEmissioneDocumento
                 If String.IsNullOrWhiteSpace(_customer.tessera) Then Exit Sub
             End If
         Catch ex As Exception
-            Dim x As New ErrorReporter(ResourceStringResolver.GetString(358743182), ex, ResourceStringResolver.GetString(358742986))
-            x.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358743182), ex, ResourceStringResolver.GetString(358742986))
+            reporter.ShowErrorDialog(True)
         End Try
 
         Try
@@ -356,8 +356,8 @@ Partial Public Class ctlEmissioneDocumento
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim x As New ErrorReporter(ResourceStringResolver.GetString(358742855), ex, ResourceStringResolver.GetString(358742718))
-            x.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358742855), ex, ResourceStringResolver.GetString(358742718))
+            reporter.ShowErrorDialog(True)
         End Try
 
         'aggancio la riga ai fidelity point

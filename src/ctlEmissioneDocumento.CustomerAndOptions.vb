@@ -195,8 +195,8 @@ Partial Public Class ctlEmissioneDocumento
                     GetMainTextEdit().Focus()
                     Return True
                 Catch ex As Exception
-                    Dim k As New ErrorReporter(ResourceStringResolver.GetString(358751358), ex, ResourceStringResolver.GetString(358634157))
-                    k.ShowErrorDialog(False)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358751358), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(False)
                     Return False
                 End Try
             Else
@@ -263,8 +263,8 @@ Partial Public Class ctlEmissioneDocumento
                     _documentNumber = LoyaltyPoints.GetCustomerPoints(_customer, Nothing)
                     GetDocumentLabel().Text = CStr(_documentNumber)
                 Catch ex As Exception
-                    Dim c As New ErrorReporter(ResourceStringResolver.GetString(358751022), ex, ResourceStringResolver.GetString(358751093))
-                    c.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358751022), ex, ResourceStringResolver.GetString(358751093))
+                    reporter.ShowErrorDialog(True)
                 End Try
 
 
@@ -345,8 +345,8 @@ Partial Public Class ctlEmissioneDocumento
 
             End If
         Catch ex2 As Exception
-            Dim clx As New ErrorReporter(ResourceStringResolver.GetString(358750974), ex2, ResourceStringResolver.GetString(358649031))
-            clx.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358750974), ex2, ResourceStringResolver.GetString(358649031))
+            reporter.ShowErrorDialog(True)
             If gSealed Then
                 t.gid = Guid.Empty
             End If

@@ -110,12 +110,12 @@ Partial Public Class ctlEmissioneDocumento
 
             End If
         Catch ex As Exception
-            Dim mb As New ErrorReporter(ResourceStringResolver.GetString(358738788),
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358738788),
                                         ex,
                                         ResourceStringResolver.GetString(358738765))
 
 
-            mb.ShowErrorDialog(True)
+            reporter.ShowErrorDialog(True)
         End Try
 
         ' Temporary data and counts are reset whether or not there was an appointment and whether
@@ -442,15 +442,15 @@ Partial Public Class ctlEmissioneDocumento
                 ltitle = ResourceStringResolver.GetString(358749351)
             End If
 
-            Dim lm As New ErrorReporter(emessage, e.[Error], ltitle)
-            lm.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(emessage, e.[Error], ltitle)
+            reporter.ShowErrorDialog(True)
         Else
             Dim result As String = CStr(e.Result)
             ' In debug mode the raw worker result is sent as a report before it is parsed.
             If ConfigClient.GetDebugMode() Then
-                Dim lm As New ErrorReporter(ResourceStringResolver.GetString(358749326), Nothing, ResourceStringResolver.GetString(358634157))
-                lm.SetDetails(result)
-                lm.SendReport()
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358749326), Nothing, ResourceStringResolver.GetString(358634157))
+                reporter.SetDetails(result)
+                reporter.SendReport()
             End If
 
             Dim guidResponse As String = String.Empty
@@ -461,9 +461,9 @@ Partial Public Class ctlEmissioneDocumento
 
                 If Not b Then
 
-                    Dim lm As New ErrorReporter(ResourceStringResolver.GetString(358653514), Nothing, ResourceStringResolver.GetString(358749411))
-                    lm.SetDetails(result)
-                    lm.SendReport()
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358653514), Nothing, ResourceStringResolver.GetString(358749411))
+                    reporter.SetDetails(result)
+                    reporter.SendReport()
                     Startup.GetMainForm().ShowAlert(ResourceStringResolver.GetString(358749222), ResourceStringResolver.GetString(358749213), False, ImageResources.CancelIcon)
 
                     ' Exit Try leaves guidResponse empty, and the parse in the next block then
@@ -496,9 +496,9 @@ Partial Public Class ctlEmissioneDocumento
                                 sMessage = sMessage & ResourceStringResolver.GetString(358635765) & message
                             End If
 
-                            Dim lm As New ErrorReporter(ResourceStringResolver.GetString(358749135), Nothing, sMessage)
-                            lm.SetDetails(guidResponse)
-                            lm.ShowErrorDialog(True)
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358749135), Nothing, sMessage)
+                            reporter.SetDetails(guidResponse)
+                            reporter.ShowErrorDialog(True)
 
                         End If
                     End If
@@ -530,8 +530,8 @@ Partial Public Class ctlEmissioneDocumento
                 Dim tempTMP As tmpObj = GetMainSession().GetObjectByKey(Of tmpObj)(Me._customerId)
                 tempTMP.Delete()
             Catch ex As Exception
-                Dim lm As New ErrorReporter(ResourceStringResolver.GetString(358748950), ex, ResourceStringResolver.GetString(358749050))
-                lm.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358748950), ex, ResourceStringResolver.GetString(358749050))
+                reporter.ShowErrorDialog(True)
             End Try
         End If
 
@@ -561,13 +561,13 @@ Partial Public Class ctlEmissioneDocumento
             If Not silent Then
                 XtraMessageBox.Show(ResourceStringResolver.GetString(358748808), ResourceStringResolver.GetString(358748875), MessageBoxButtons.OK, MessageBoxIcon.Hand)
             End If
-            Dim lm As New ErrorReporter(ResourceStringResolver.GetString(358748875), Nothing, ResourceStringResolver.GetString(358748709))
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358748875), Nothing, ResourceStringResolver.GetString(358748709))
             Dim sb As New StringBuilder()
             For Each riga As tmp.tmpDoc In GetTempDocuments()
                 sb.AppendLine(String.Format(ResourceStringResolver.GetString(358748779), riga.skipReg, riga.idArticolo, riga.qta, riga.totRigoIvato))
             Next
-            lm.SetDetails(sb.ToString())
-            lm.SendReport()
+            reporter.SetDetails(sb.ToString())
+            reporter.SendReport()
             Return True
         End If
 

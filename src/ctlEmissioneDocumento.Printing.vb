@@ -324,8 +324,8 @@ Partial Public Class ctlEmissioneDocumento
                             End If
                         End If
                     Catch ex As Exception
-                        Dim stxt As New ErrorReporter("Stampa non disponibile", ex, "Errore durante la stampa")
-                        stxt.ShowErrorDialog(False)
+                        Dim reporter As New ErrorReporter("Stampa non disponibile", ex, "Errore durante la stampa")
+                        reporter.ShowErrorDialog(False)
                     End Try
 
                 End If
@@ -412,9 +412,9 @@ Partial Public Class ctlEmissioneDocumento
                         ' still written, with an empty code.
                         ean = DocumentBuilder.GenerateEan(_dirTes)
                     Catch ex As Exception
-                        Dim stxt As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
-                        stxt.SetDetails(ResourceStringResolver.GetString(358751795) & ean)
-                        stxt.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
+                        reporter.SetDetails(ResourceStringResolver.GetString(358751795) & ean)
+                        reporter.ShowErrorDialog(True)
                     End Try
                     txt.WriteLine(String.Format(ResourceStringResolver.GetString(358751775), ean))
                 End If
@@ -459,8 +459,8 @@ Partial Public Class ctlEmissioneDocumento
                                 txt.WriteLine(String.Format(ResourceStringResolver.GetString(358751811), rig.idArticolo.idArticolo, rig.idArticolo.descrizioneCassa))
                             End If
                         Catch ex As Exception
-                            Dim stxt As New ErrorReporter(ResourceStringResolver.GetString(358751652), ex, "Errore durante la stampa")
-                            stxt.ShowErrorDialog(True)
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358751652), ex, "Errore durante la stampa")
+                            reporter.ShowErrorDialog(True)
                             ' The barcode and footer are skipped for this row; the Finally still
                             ' disposes the writer.
                             Continue For
@@ -477,9 +477,9 @@ Partial Public Class ctlEmissioneDocumento
                                 ean = DocumentBuilder.GenerateEan(_dirTes)
                                 If Not String.IsNullOrWhiteSpace(ean) Then txt.WriteLine(String.Format(ResourceStringResolver.GetString(358751720), ean))
                             Catch ex As Exception
-                                Dim stxt As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
-                                stxt.SetDetails(ResourceStringResolver.GetString(358751795) & ean)
-                                stxt.ShowErrorDialog(True)
+                                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
+                                reporter.SetDetails(ResourceStringResolver.GetString(358751795) & ean)
+                                reporter.ShowErrorDialog(True)
                             End Try
                         End If
 
@@ -526,8 +526,8 @@ Partial Public Class ctlEmissioneDocumento
                             txt.WriteLine(String.Format(ResourceStringResolver.GetString(358751811), rig1.idArticolo.idArticolo, rig1.idArticolo.descrizioneCassa))
                         End If
                     Catch ex As Exception
-                        Dim stxt As New ErrorReporter("Stampa non disponibile", ex, "Errore durante la stampa")
-                        stxt.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter("Stampa non disponibile", ex, "Errore durante la stampa")
+                        reporter.ShowErrorDialog(True)
                     End Try
                 Next
 
@@ -537,9 +537,9 @@ Partial Public Class ctlEmissioneDocumento
                         ean = DocumentBuilder.GenerateEan(_dirTes)
                         If Not String.IsNullOrWhiteSpace(ean) Then txt.WriteLine(String.Format(ResourceStringResolver.GetString(358751720), ean))
                     Catch ex As Exception
-                        Dim stxt As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
-                        stxt.SetDetails(ResourceStringResolver.GetString(358751795) & ean)
-                        stxt.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
+                        reporter.SetDetails(ResourceStringResolver.GetString(358751795) & ean)
+                        reporter.ShowErrorDialog(True)
                     End Try
 
                 End If

@@ -124,9 +124,9 @@ Partial Public Class ctlEmissioneDocumento
             Case Else
                 ' Unknown subtypes show an error dialog and then fall through to an empty
                 ' LineAmount.
-                Dim c As New ErrorReporter(ResourceStringResolver.GetString(358742312), Nothing, ResourceStringResolver.GetString(358742384))
-                c.SetDetails("caso non implementato: " & CInt(promo.subTipo))
-                c.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358742312), Nothing, ResourceStringResolver.GetString(358742384))
+                reporter.SetDetails("caso non implementato: " & CInt(promo.subTipo))
+                reporter.ShowErrorDialog(True)
 
         End Select
 

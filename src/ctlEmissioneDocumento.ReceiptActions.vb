@@ -143,8 +143,8 @@ Partial Public Class ctlEmissioneDocumento
             RefreshTotals()
 
         Catch ex As Exception
-            Dim l As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358736218))
-            l.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358736218))
+            reporter.ShowErrorDialog(True)
         Finally
             GetMainGrid().EndUpdate()
         End Try
@@ -225,8 +225,8 @@ Partial Public Class ctlEmissioneDocumento
                     Try
                         DeleteBlockingRecord(row)
                     Catch ex As Exception
-                        Dim l As New ErrorReporter(ResourceStringResolver.GetString(358739922), ex, ResourceStringResolver.GetString(358736710))
-                        l.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358739922), ex, ResourceStringResolver.GetString(358736710))
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             Next
@@ -388,8 +388,8 @@ Partial Public Class ctlEmissioneDocumento
 
         Else
 
-            Dim l As New ErrorReporter(ResourceStringResolver.GetString(358739473), Nothing, ResourceStringResolver.GetString(358739580))
-            l.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358739473), Nothing, ResourceStringResolver.GetString(358739580))
+            reporter.ShowErrorDialog(True)
 
         End If
 
@@ -419,9 +419,9 @@ Partial Public Class ctlEmissioneDocumento
 
             Catch ex As Exception
 
-                Dim l As New ErrorReporter(ResourceStringResolver.GetString(358705887), ex, ResourceStringResolver.GetString(358739414))
-                l.SetDetails(ResourceStringResolver.GetString(358739236) & xmlTesto)
-                l.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358705887), ex, ResourceStringResolver.GetString(358739414))
+                reporter.SetDetails(ResourceStringResolver.GetString(358739236) & xmlTesto)
+                reporter.ShowErrorDialog(True)
 
                 ' On unreadable XML it returns False, and the error details include the raw text.
                 Return False
@@ -481,8 +481,8 @@ Partial Public Class ctlEmissioneDocumento
                 GetTempDocuments().Reload()
 
             Catch ex As Exception
-                Dim l As New ErrorReporter(ResourceStringResolver.GetString(358739083), ex, ResourceStringResolver.GetString(358739177))
-                l.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358739083), ex, ResourceStringResolver.GetString(358739177))
+                reporter.ShowErrorDialog(True)
             Finally
                 GetMainGrid().EndUpdate()
             End Try
@@ -521,8 +521,8 @@ Partial Public Class ctlEmissioneDocumento
                     Try
                         xmlDoc.Load(mSelect.GetSelectedFileName())
                     Catch ex As Exception
-                        Dim l As New ErrorReporter(ResourceStringResolver.GetString(358693639), ex, ResourceStringResolver.GetString(358693749))
-                        l.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358693639), ex, ResourceStringResolver.GetString(358693749))
+                        reporter.ShowErrorDialog(True)
                         Exit Sub
                     End Try
 
@@ -552,8 +552,8 @@ Partial Public Class ctlEmissioneDocumento
                                 End If
 
                             Catch ex As Exception
-                                Dim l As New ErrorReporter(ResourceStringResolver.GetString(358739083), ex, ResourceStringResolver.GetString(358738972))
-                                l.ShowErrorDialog(True)
+                                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358739083), ex, ResourceStringResolver.GetString(358738972))
+                                reporter.ShowErrorDialog(True)
                             End Try
                         Next
                     Catch ex As Exception

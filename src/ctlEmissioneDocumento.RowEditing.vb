@@ -259,8 +259,8 @@ Partial Public Class ctlEmissioneDocumento
             Try
                 DeleteBlockingRecord(rigo)
             Catch ex As Exception
-                Dim virg As New ErrorReporter(ResourceStringResolver.GetString(358736740), ex, ResourceStringResolver.GetString(358736710))
-                virg.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358736740), ex, ResourceStringResolver.GetString(358736710))
+                reporter.ShowErrorDialog(True)
             End Try
             rigo.Delete()
 

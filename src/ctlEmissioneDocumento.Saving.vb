@@ -315,10 +315,10 @@ Partial Public Class ctlEmissioneDocumento
         Dim lGiftCard As giftCard = GetMainSession().GetObjectByKey(Of giftCard)(aidGiftCard)
 
         If lGiftCard Is Nothing Then
-            Dim lFhe As New ErrorReporter("GiftCard non trovata! Rivolgersi al supporto tecnico Cod.000005", Nothing, "Grave Problema")
-            lFhe.SetDetails(lFhe.GetDetails() & " GUID gift = " & aidGiftCard.ToString)
+            Dim reporter As New ErrorReporter("GiftCard non trovata! Rivolgersi al supporto tecnico Cod.000005", Nothing, "Grave Problema")
+            reporter.SetDetails(reporter.GetDetails() & " GUID gift = " & aidGiftCard.ToString)
 
-            lFhe.ShowErrorDialog(True)
+            reporter.ShowErrorDialog(True)
             Return
         End If
 
@@ -346,9 +346,9 @@ Partial Public Class ctlEmissioneDocumento
                 lServizio.dataFruizione = Date.Now
                 lServizio.Save()
             Else
-                Dim lFhe As New ErrorReporter(ResourceStringResolver.GetString(358752146), Nothing, ResourceStringResolver.GetString(358752243))
-                lFhe.SetDetails(ResourceStringResolver.GetString(358752023) & CStr(lIdServizio))
-                lFhe.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358752146), Nothing, ResourceStringResolver.GetString(358752243))
+                reporter.SetDetails(ResourceStringResolver.GetString(358752023) & CStr(lIdServizio))
+                reporter.ShowErrorDialog(True)
             End If
         Next
         Dim lDataVuota As Date?
