@@ -342,8 +342,8 @@ Partial Public NotInheritable Class DataEntryForm2
 
             Catch ex As Exception
                 Startup.GetMainForm().CloseWaitForm()
-                Dim exx As New ErrorReporter("Errore durante il salvataggio", ex, "Err")
-                exx.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter("Errore durante il salvataggio", ex, "Err")
+                reporter.ShowErrorDialog(True)
 
                 Return
             End Try

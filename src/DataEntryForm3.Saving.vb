@@ -163,8 +163,8 @@ Partial Public NotInheritable Class DataEntryForm3
             End If
             _buttonChoice = DocumentBuilder.DialogAction.PREVENTIVO
         Catch ex As Exception
-            Dim l As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358865045))
-            l.SendReport()
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358865045))
+            reporter.SendReport()
             ' If the cast or matching throws, the error is reported and the action becomes
             ' NOTACREDITO.
             _buttonChoice = DocumentBuilder.DialogAction.NOTACREDITO
@@ -197,8 +197,8 @@ continua:
                     End If
                 End If
             Catch ex As Exception
-                Dim l As New ErrorReporter(ResourceStringResolver.GetString(358864930), ex, ResourceStringResolver.GetString(358865012))
-                l.SendReport()
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358864930), ex, ResourceStringResolver.GetString(358865012))
+                reporter.SendReport()
             End Try
             Dim mUpload As clsDatiPagamento = Nothing
             If LoyaltyPoints.GetFlagSetting() Then
@@ -215,8 +215,8 @@ continua:
                     ' An export failure is shown, but the invoice and payments stay saved.
                     _displayText = ElectronicInvoiceExporter.ExportInvoiceXml(mTes)
                 Catch ex As Exception
-                    Dim l As New ErrorReporter(ResourceStringResolver.GetString(358860689), ex, ResourceStringResolver.GetString(358860753))
-                    l.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358860689), ex, ResourceStringResolver.GetString(358860753))
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
             Me._documentGid = mTes.gid
@@ -233,10 +233,10 @@ continua:
             Me._documentGid = msavedDocTes.gid
 
         Else
-            Dim l As New ErrorReporter(ResourceStringResolver.GetString(358860651), Nothing, ResourceStringResolver.GetString(358860617))
-            l.SetDetails(ResourceStringResolver.GetString(358860429) & CStr(_documentType))
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358860651), Nothing, ResourceStringResolver.GetString(358860617))
+            reporter.SetDetails(ResourceStringResolver.GetString(358860429) & CStr(_documentType))
             Startup.GetMainForm().CloseWaitForm()
-            l.ShowErrorDialog(True)
+            reporter.ShowErrorDialog(True)
             Exit Sub
         End If
         saveTabSelected()
@@ -303,12 +303,12 @@ continua:
                     mitem.Save()
                 End If
             Catch ex As CupSyncException
-                Dim l As New ErrorReporter(ResourceStringResolver.GetString(358860510), ex, ResourceStringResolver.GetString(358860338))
-                l.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358860510), ex, ResourceStringResolver.GetString(358860338))
+                reporter.ShowErrorDialog(True)
                 Return Nothing
             Catch ex As Exception
-                Dim l As New ErrorReporter(ResourceStringResolver.GetString(358860385), ex, ResourceStringResolver.GetString(358634157))
-                l.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358860385), ex, ResourceStringResolver.GetString(358634157))
+                reporter.ShowErrorDialog(True)
                 Return Nothing
             End Try
             Return mitem

@@ -43,8 +43,8 @@ Public NotInheritable Class DepartmentSync
         Try
             rx = JsonConvert.DeserializeObject(Of clsRisultatoOperazione)(Risposta)
         Catch exMsg As Exception
-            Dim sex As New ErrorReporter(ResourceStringResolver.GetString(358660988), exMsg, ResourceStringResolver.GetString(358634157))
-            sex.SendReport()
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358660988), exMsg, ResourceStringResolver.GetString(358634157))
+            reporter.SendReport()
             Startup.WriteLogWithResult(ResourceStringResolver.GetString(358660933), clsWLog.LogLevel.errore)
             ' An unreadable reply is reported and returns Nothing.
             Return rx

@@ -127,8 +127,8 @@ Public NotInheritable Class DiscountForm2
                     DiscountSource.Add(scontoCorrente)
                     DiscountSource.Reload()
                 Catch ex As Exception
-                    Dim sa As New ErrorReporter("Salvataggio sconto fallito", ex, "mostraFormInserimento")
-                    sa.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("Salvataggio sconto fallito", ex, "mostraFormInserimento")
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         Finally
@@ -154,8 +154,8 @@ Public NotInheritable Class DiscountForm2
                 Try
                     DiscountSource.Reload()
                 Catch ex As Exception
-                    Dim sa As New ErrorReporter("Salvataggio sconto fallito", ex, "mostraFormInserimento")
-                    sa.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("Salvataggio sconto fallito", ex, "mostraFormInserimento")
+                    reporter.ShowErrorDialog(True)
                 End Try
             Else
                 'Annulla le modifiche fatte sul form
@@ -183,8 +183,8 @@ Public NotInheritable Class DiscountForm2
                 DiscountSource.Remove(sco)
                 DiscountSource.Reload()
             Catch ex As Exception
-                Dim sa As New ErrorReporter("Eliminazione sconto fallita", ex, "mostraFormInserimento")
-                sa.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter("Eliminazione sconto fallita", ex, "mostraFormInserimento")
+                reporter.ShowErrorDialog(True)
             End Try
         End If
     End Sub

@@ -251,10 +251,10 @@ Public Class DocumentEditDialog
 
 
             Catch ex As Exception
-                Dim a_gx As ErrorReporter = New ErrorReporter(My.Resources.Bradetia_Gui_SAVEDOCDETAILS_OBJ_SAVE_ERROR, _
+                Dim reporter As ErrorReporter = New ErrorReporter(My.Resources.Bradetia_Gui_SAVEDOCDETAILS_OBJ_SAVE_ERROR, _
                                                               ex,
                                                               My.Resources.app_general_ID)
-                a_gx.ShowErrorDialog(False)
+                reporter.ShowErrorDialog(False)
 
             End Try
 
@@ -339,10 +339,10 @@ Public Class DocumentEditDialog
 
             is_new = False
 
-            Dim a_gx As ErrorReporter = New ErrorReporter(My.Resources.Bradetia_Gui_SAVEDOCDETAILS_OBJ_SAVE_ERROR, _
+            Dim reporter As ErrorReporter = New ErrorReporter(My.Resources.Bradetia_Gui_SAVEDOCDETAILS_OBJ_SAVE_ERROR, _
                                                           ex,
                                                           My.Resources.app_general_ID)
-            a_gx.ShowErrorDialog(True)
+            reporter.ShowErrorDialog(True)
             Exit Sub
 
         Finally

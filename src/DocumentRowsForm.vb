@@ -177,8 +177,8 @@ Public NotInheritable Class DocumentRowsForm
                     ' twice from this dialog.
                     Me.IssueButton.Enabled = False
                 Catch ex As Exception
-                    Dim oTmp As New ErrorReporter(ResourceStringResolver.GetString(358824608), ex, ex.Message)
-                    oTmp.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358824608), ex, ex.Message)
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         End Using

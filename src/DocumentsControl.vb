@@ -148,8 +148,8 @@ Public NotInheritable Class DocumentsControl
             If AppPaths.IsDebugMode() Then
                 Debugger.Break()
             End If
-            Dim lf As New ErrorReporter(ex.Message, ex, ResourceStringResolver.GetString(358634157))
-            lf.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ex.Message, ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(True)
         Finally
             lc_pag.Properties.DataSource = lstClienti
         End Try
@@ -492,8 +492,8 @@ Public NotInheritable Class DocumentsControl
                     SavedDocumentService.DeleteSavedDocument(curr_doc_tes.gid, ss_tmp_session, eliminaOrigine, ResourceStringResolver.GetString(359000923))
                     xpcDocumenti.Reload()
                 Catch ex As Exception
-                    Dim lf As New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
-                    lf.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
 
@@ -540,8 +540,8 @@ Public NotInheritable Class DocumentsControl
                     Try
                         DocumentBuilder.ToTmpDoc(myRow, issueSession, Nothing)
                     Catch ex As Exception
-                        Dim lf As New ErrorReporter(ResourceStringResolver.GetString(358745530), ex, ResourceStringResolver.GetString(358753737))
-                        lf.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358745530), ex, ResourceStringResolver.GetString(358753737))
+                        reporter.ShowErrorDialog(True)
                     End Try
                 Next
 
@@ -733,8 +733,8 @@ Public NotInheritable Class DocumentsControl
             curr_doc = CType(grid_row.GetRow(DocRow), savedDocTes)
             ' A row that cannot be read is reported and shown to the user, then skipped.
             If curr_doc Is Nothing Then
-                Dim lg As New ErrorReporter(ResourceStringResolver.GetString(359000208), Nothing, ResourceStringResolver.GetString(359000202))
-                lg.SendReport()
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(359000208), Nothing, ResourceStringResolver.GetString(359000202))
+                reporter.SendReport()
                 XtraMessageBox.Show(ResourceStringResolver.GetString(359000287), ResourceStringResolver.GetString(359000208), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Continue For
             End If

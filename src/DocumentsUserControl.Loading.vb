@@ -141,10 +141,10 @@ Partial Public NotInheritable Class DocumentsUserControl
             End Try
 
         Catch ex As System.Exception
-            Dim app As ErrorReporter
-            app = New ErrorReporter(ResourceStringResolver.GetString(358757333), ex, ResourceStringResolver.GetString(358757159))
-            app.SetDetails(String.Format(ResourceStringResolver.GetString(358757206), Records.Count, ResourceStringResolver.GetString(358635765), EndDateEdit.EditValue, GetDateToEdit.EditValue))
-            app.ShowErrorDialog(True)
+            Dim reporter As ErrorReporter
+            reporter = New ErrorReporter(ResourceStringResolver.GetString(358757333), ex, ResourceStringResolver.GetString(358757159))
+            reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358757206), Records.Count, ResourceStringResolver.GetString(358635765), EndDateEdit.EditValue, GetDateToEdit.EditValue))
+            reporter.ShowErrorDialog(True)
         Finally
             ' Each grid's updates are ended in every case, matching the BeginUpdate calls at the
             ' top, including after an error.
@@ -183,9 +183,9 @@ Partial Public NotInheritable Class DocumentsUserControl
             GetSummaryGrid.DataSource = DocumentView
 
         Catch ex As System.Exception
-            Dim app As ErrorReporter
-            app = New ErrorReporter(ResourceStringResolver.GetString(358705887), ex, ResourceStringResolver.GetString(358757053))
-            app.ShowErrorDialog(True)
+            Dim reporter As ErrorReporter
+            reporter = New ErrorReporter(ResourceStringResolver.GetString(358705887), ex, ResourceStringResolver.GetString(358757053))
+            reporter.ShowErrorDialog(True)
         Finally
             GetSummaryGrid.EndUpdate()
         End Try

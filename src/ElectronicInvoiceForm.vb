@@ -164,8 +164,8 @@ Public NotInheritable Class ElectronicInvoiceForm
                 Try
                     forn.Save()
                 Catch ex As Exception
-                    Dim lex As New ErrorReporter(ResourceStringResolver.GetString(358851306), ex, ResourceStringResolver.GetString(358851273))
-                    lex.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358851306), ex, ResourceStringResolver.GetString(358851273))
+                    reporter.ShowErrorDialog(True)
                     Return
                 End Try
                 sg.Save()
@@ -364,8 +364,8 @@ Public NotInheritable Class ElectronicInvoiceForm
                         AccountLookupEdit.Text = DirectCast(newContoAcq, BASE_ALL_DESC).descrizione
 
                     Catch ex As Exception
-                        Dim lex As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                        lex.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             End Using

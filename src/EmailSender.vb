@@ -75,18 +75,18 @@ Public NotInheritable Class EmailSender
       r = e.AddFileAttachment(a)
       If String.IsNullOrWhiteSpace(r) Then
         Startup.GetMainForm().CloseWaitForm()
-        Dim w As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358693028), Nothing, ResourceStringResolver.GetString(358693022))
-        w.SetDetails(ResourceStringResolver.GetString(358693057) & a)
-        w.ShowErrorDialog(True)
+        Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358693028), Nothing, ResourceStringResolver.GetString(358693022))
+        reporter.SetDetails(ResourceStringResolver.GetString(358693057) & a)
+        reporter.ShowErrorDialog(True)
         Return False
       End If
       s = g.SendEmail(e)
       If Not s Then
         Startup.GetMainForm().CloseWaitForm()
-        Dim w As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358693212), Nothing, ResourceStringResolver.GetString(358661711))
-        w.SetDetails(g.LastErrorText)
-        w.SetDetails(w.GetDetails() & ResourceStringResolver.GetString(358635765) & Environment.StackTrace.ToString())
-        w.ShowErrorDialog(True)
+        Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358693212), Nothing, ResourceStringResolver.GetString(358661711))
+        reporter.SetDetails(g.LastErrorText)
+        reporter.SetDetails(reporter.GetDetails() & ResourceStringResolver.GetString(358635765) & Environment.StackTrace.ToString())
+        reporter.ShowErrorDialog(True)
         Return False
       End If
       Startup.GetMainForm().CloseWaitForm()

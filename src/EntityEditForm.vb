@@ -84,8 +84,8 @@ Partial Public NotInheritable Class EntityEditForm
             ' Clearing gid after a failed save lets a retry pass the empty-gid check above and get
             ' a fresh gid.
             Me.entity.gid = Guid.Empty
-            Dim s As New ErrorReporter("Errore", ex, "Errore durante il salvataggio")
-            s.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Errore", ex, "Errore durante il salvataggio")
+            reporter.ShowErrorDialog(True)
         End Try
 
     End Sub

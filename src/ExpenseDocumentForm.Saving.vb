@@ -238,8 +238,8 @@ Partial Public NotInheritable Class ExpenseDocumentForm
                 Catch ex As Exception
 
                     Me._currentExpense.gid = Guid.Empty
-                    Dim l As New ErrorReporter("Errore durante il salvataggio", ex, "Modulo documentoDiSpesa")
-                    l.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("Errore durante il salvataggio", ex, "Modulo documentoDiSpesa")
+                    reporter.ShowErrorDialog(True)
 
                 End Try
             End If
@@ -425,8 +425,8 @@ Partial Public NotInheritable Class ExpenseDocumentForm
                             End If
 
                         Catch ex As Exception
-                            Dim l As New ErrorReporter("Errore durante il salvataggio", ex, "Modulo documentoDiSpesa")
-                            l.ShowErrorDialog(False)
+                            Dim reporter As New ErrorReporter("Errore durante il salvataggio", ex, "Modulo documentoDiSpesa")
+                            reporter.ShowErrorDialog(False)
                         End Try
                     End If
                 End Using

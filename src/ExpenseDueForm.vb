@@ -47,8 +47,8 @@ Public NotInheritable Class ExpenseDueForm
                 ' Restores the empty gid so a retry passes the new-record check above and gets a
                 ' fresh gid.
                 Me.dueRecord.gid = Guid.Empty
-                Dim knm As New ErrorReporter("Errore nel salvataggio", ex, ResourceStringResolver.GetString(358634157))
-                knm.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter("Errore nel salvataggio", ex, ResourceStringResolver.GetString(358634157))
+                reporter.ShowErrorDialog(True)
             End Try
         End If
     End Sub

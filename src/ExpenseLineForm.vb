@@ -84,8 +84,8 @@ Public NotInheritable Class ExpenseLineForm
                 AmountEdit.EditValue = PriceMath.RemoveVat(Decimal.Parse(VatAmountEdit.Text, Globalization.NumberStyles.Currency), al.Percentuale)
                 currentLine.importoNetto = PriceMath.RemoveVat(Decimal.Parse(VatAmountEdit.Text, Globalization.NumberStyles.Currency), al.Percentuale)
             Catch ex As Exception
-                Dim l As New ErrorReporter(ResourceStringResolver.GetString(358916883), ex, ResourceStringResolver.GetString(358803828))
-                l.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358916883), ex, ResourceStringResolver.GetString(358803828))
+                reporter.ShowErrorDialog(True)
             End Try
 
         End If
@@ -119,8 +119,8 @@ Public NotInheritable Class ExpenseLineForm
                     VatAmountEdit.EditValue = PriceMath.AddVatRounded(Decimal.Parse(AmountEdit.Text, Globalization.NumberStyles.Currency), al.Percentuale)
                     currentLine.importoIvato = PriceMath.AddVatRounded(Decimal.Parse(AmountEdit.Text, Globalization.NumberStyles.Currency), al.Percentuale)
                 Catch ex As Exception
-                    Dim l As New ErrorReporter(ResourceStringResolver.GetString(358916848), ex, ResourceStringResolver.GetString(358803828))
-                    l.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358916848), ex, ResourceStringResolver.GetString(358803828))
+                    reporter.ShowErrorDialog(True)
                 End Try
             Finally
                 isComputingVat = False
@@ -185,8 +185,8 @@ Public NotInheritable Class ExpenseLineForm
                     ' This is set only after the save and the binding have both succeeded.
                     accountAdded = True
                 Catch ex As Exception
-                    Dim l As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                    l.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(True)
                 End Try
 
             End If

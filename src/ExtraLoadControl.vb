@@ -244,8 +244,8 @@ Public NotInheritable Class ExtraLoadControl
                         End If
                     End If
                 Catch ex As Exception
-                    Dim ltTemp As New ErrorReporter("Errore gestione costo articolo", ex, "impostazioni.costoArticolo")
-                    ltTemp.SendReport()
+                    Dim reporter As New ErrorReporter("Errore gestione costo articolo", ex, "impostazioni.costoArticolo")
+                    reporter.SendReport()
                 Finally
                     ' Reset in Finally so the cost question comes at most once per article
                     ' selection, whatever the answer or error.
@@ -272,8 +272,8 @@ Public NotInheritable Class ExtraLoadControl
                     carico1.Save()
                     Me.ExtraLoads.Add(carico1)
                 Else
-                    Dim ltTemp As New ErrorReporter("Seleziona un lotto", Nothing, "impostazioni.associaLotto.selezionaLottoDaAfrontareDalCANVAS")
-                    ltTemp.SendReport()
+                    Dim reporter As New ErrorReporter("Seleziona un lotto", Nothing, "impostazioni.associaLotto.selezionaLottoDaAfrontareDalCANVAS")
+                    reporter.SendReport()
                     XtraMessageBox.Show("Se il lotto non è presente inseriscilo dalla scheda articolo", "Gestione lotti", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
 
@@ -422,8 +422,8 @@ Public NotInheritable Class ExtraLoadControl
         Try
             If String.IsNullOrWhiteSpace(Me.BarcodeEdit.Text) Then Exit Sub
         Catch ex As Exception
-            Dim ltTemp As New ErrorReporter("Barcode non riconosciuto", ex, "impostazioni.barcode")
-            ltTemp.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Barcode non riconosciuto", ex, "impostazioni.barcode")
+            reporter.ShowErrorDialog(True)
             If AppPaths.IsDebugMode() Then
                 Debugger.Break()
             End If
@@ -448,16 +448,16 @@ Public NotInheritable Class ExtraLoadControl
             Me.SelectArticle(New Guid((Me.uowCarichiExtraOrdine(0).id.ToString)))
         ElseIf Me.uowCarichiExtraOrdine.Count > 1 Then
 
-            Dim lt1 As ErrorReporter
-            lt1 = New ErrorReporter("Trovato più di un articolo", Nothing, "documentiArcaRicercaAvanzata")
-            lt1.SetDetails("Elementi trovati " & Me.uowCarichiExtraOrdine.Count)
+            Dim reporter As ErrorReporter
+            reporter = New ErrorReporter("Trovato più di un articolo", Nothing, "documentiArcaRicercaAvanzata")
+            reporter.SetDetails("Elementi trovati " & Me.uowCarichiExtraOrdine.Count)
             For i As Integer = 0 To Me.uowCarichiExtraOrdine.Count - 1
-                lt1.SetDetails(lt1.GetDetails() & "; " & Me.uowCarichiExtraOrdine(i).barcode)
+                reporter.SetDetails(reporter.GetDetails() & "; " & Me.uowCarichiExtraOrdine(i).barcode)
                 ' The exit test runs after appending, so the details list at most 12 codes,
                 ' indices 0 to 11.
                 If i > 10 Then Exit For
             Next
-            lt1.ShowErrorDialog(True)
+            reporter.ShowErrorDialog(True)
             Exit Sub
         Else
             If CaltevexCom.ctlEmissioneDocumento.LoadSearchUnknownBarcode() Then

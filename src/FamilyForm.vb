@@ -333,8 +333,8 @@ Public NotInheritable Class FamilyForm
             f.attributiNonVariabili = JsonConvert.SerializeObject(arg)
             f.Save()
         Catch ex As Exception
-            Dim lt As New ErrorReporter("Errore imprevisto salvataggio attributi non variabili", ex, ResourceStringResolver.GetString(358999781))
-            lt.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Errore imprevisto salvataggio attributi non variabili", ex, ResourceStringResolver.GetString(358999781))
+            reporter.ShowErrorDialog(True)
         End Try
     End Sub
 
@@ -396,8 +396,8 @@ Public NotInheritable Class FamilyForm
                 Try
                     Families.Reload()
                 Catch ex As Exception
-                    Dim lt As New ErrorReporter("Impossibile ricaricare i dati. Provare ad accedere nuovamente al prodotto.", ex, ResourceStringResolver.GetString(358634157))
-                    lt.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("Impossibile ricaricare i dati. Provare ad accedere nuovamente al prodotto.", ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(True)
                 End Try
                 ' The grid's own object is reloaded so it shows what was committed. The
                 ' non-variable attributes are then saved on that object in the grid session.
@@ -436,8 +436,8 @@ Public NotInheritable Class FamilyForm
                 Families.Remove(ca)
                 Families.Reload()
             Catch ex As Exception
-                Dim lt As New ErrorReporter("Impossibile eliminare la famiglia. Si è verificato un errore.", ex, ResourceStringResolver.GetString(358634157))
-                lt.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter("Impossibile eliminare la famiglia. Si è verificato un errore.", ex, ResourceStringResolver.GetString(358634157))
+                reporter.ShowErrorDialog(True)
             End Try
         End If
     End Sub
@@ -584,8 +584,8 @@ Public NotInheritable Class FamilyForm
             ' line is written in both cases.
             FamilyPublisher.PublishFamily(ar, False, True)
         Catch ex As Exception
-            Dim lt As New ErrorReporter("Errore durante l'apertura della scheda prodotto", ex, ResourceStringResolver.GetString(358731988))
-            lt.SendReport()
+            Dim reporter As New ErrorReporter("Errore durante l'apertura della scheda prodotto", ex, ResourceStringResolver.GetString(358731988))
+            reporter.SendReport()
             Startup.WriteLogWithResult("ss", clsWLog.LogLevel.tzu_Errore)
         End Try
         Startup.WriteLogWithResult("rt", clsWLog.LogLevel.tzu_Blu)

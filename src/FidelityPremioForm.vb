@@ -119,8 +119,8 @@ Public NotInheritable Class FidelityPremioForm
             ' se c'e errore lo segnala e poi annulla le modifiche
             cancel = False
             ' messaggio errore
-            Dim m As ErrorReporter = New ErrorReporter("Errore durante il salvataggio!", ex, "fidelityPremiForm.vb")
-            m.ShowErrorDialog(True)
+            Dim reporter As ErrorReporter = New ErrorReporter("Errore durante il salvataggio!", ex, "fidelityPremiForm.vb")
+            reporter.ShowErrorDialog(True)
         Finally
             ' dispose della session
             If cancel Then
@@ -141,8 +141,8 @@ Public NotInheritable Class FidelityPremioForm
                     PremiItems.Add(f)
                     PremiItems.Reload()
                 Catch ex As Exception
-                    Dim m As New ErrorReporter("Errore durante il salvataggio!", ex, "fidelityPremiForm.vb")
-                    m.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("Errore durante il salvataggio!", ex, "fidelityPremiForm.vb")
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         End Using
@@ -171,8 +171,8 @@ Public NotInheritable Class FidelityPremioForm
                 Try
                     PremiItems.Reload()
                 Catch ex As Exception
-                    Dim m As New ErrorReporter("Errore durante il salvataggio!", ex, "fidelityPremiForm.vb")
-                    m.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("Errore durante il salvataggio!", ex, "fidelityPremiForm.vb")
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         End Using
@@ -189,8 +189,8 @@ Public NotInheritable Class FidelityPremioForm
                     f.Delete()
                     PremiItems.Reload()
                 Catch ex As Exception
-                    Dim m As New ErrorReporter("Errore durante la cancellazione!", ex, "fidelityPremiForm.vb")
-                    m.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("Errore durante la cancellazione!", ex, "fidelityPremiForm.vb")
+                    reporter.ShowErrorDialog(True)
                 End Try
 
             End If

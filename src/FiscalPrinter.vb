@@ -54,12 +54,12 @@ Public NotInheritable Class FiscalPrinter
             Try
                 ser.Open()
             Catch ex As Exception
-                Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358714230), ex, ResourceStringResolver.GetString(358714198))
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358714230), ex, ResourceStringResolver.GetString(358714198))
 
-                sam.SetDetails(String.Format(ResourceStringResolver.GetString(358714008), _
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358714008), _
                            mePORT, meBAUD, CInt(meParity), meDataBits, CInt(meStopP)))
 
-                sam.ShowErrorDialog(True)
+                reporter.ShowErrorDialog(True)
                 Exit Sub
             End Try
 
@@ -127,7 +127,7 @@ Public NotInheritable Class FiscalPrinter
                     ' Any text already sent for this row stays on the receipt. totScont was
                     ' increased before the writes, so this row still counts in the payment
                     ' comparison.
-                    Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358646535), ex, ResourceStringResolver.GetString(358634157))
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358646535), ex, ResourceStringResolver.GetString(358634157))
 
                     ' This inner Try keeps a failure while building the details from escaping the
                     ' handler. That way the dialog is always shown.
@@ -135,27 +135,27 @@ Public NotInheritable Class FiscalPrinter
                         ' A missing department makes the row's format call throw, so it gets its
                         ' own details text.
                         If riga.idDipartimento Is Nothing Then
-                            sam.SetDetails(ResourceStringResolver.GetString(358713856))
-                            sam.SetDetails(sam.GetDetails() + String.Format(ResourceStringResolver.GetString(358713944), ResourceStringResolver.GetString(358635765), riga.desCassa))
+                            reporter.SetDetails(ResourceStringResolver.GetString(358713856))
+                            reporter.SetDetails(reporter.GetDetails() + String.Format(ResourceStringResolver.GetString(358713944), ResourceStringResolver.GetString(358635765), riga.desCassa))
                             If Not riga.idArticolo Is Nothing Then _
-                                sam.SetDetails(sam.GetDetails() + riga.idArticolo.idArticolo + String.Empty)
+                                reporter.SetDetails(reporter.GetDetails() + riga.idArticolo.idArticolo + String.Empty)
                         Else
                             If ViewHelpers.IsNullOrDbNull(riga.desCassa) Then
-                                sam.SetDetails(String.Format(ResourceStringResolver.GetString(358713790), ctlEmissioneDocumento.LoadPrintDiscountLine(),
+                                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358713790), ctlEmissioneDocumento.LoadPrintDiscountLine(),
                                                     riga.Qta, riga.idDipartimento.idDipartimento, riga.listinoIvato))
                             Else
-                                sam.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), ctlEmissioneDocumento.LoadPrintDiscountLine(),
+                                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358646596), ctlEmissioneDocumento.LoadPrintDiscountLine(),
                                                     riga.Qta, riga.idDipartimento.idDipartimento, riga.desCassa, riga.listinoIvato))
                             End If
 
                         End If
 
                     Catch ex2 As Exception
-                        sam.SetDetails(ResourceStringResolver.GetString(358646483) & ex2.Message)
+                        reporter.SetDetails(ResourceStringResolver.GetString(358646483) & ex2.Message)
                     End Try
 
 
-                    sam.ShowErrorDialog(True)
+                    reporter.ShowErrorDialog(True)
                 End Try
 
             Next
@@ -187,10 +187,10 @@ Public NotInheritable Class FiscalPrinter
                     barCode = DocumentBuilder.GenerateEan(tes)
                     If Not String.IsNullOrWhiteSpace(barCode) Then scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713655), barCode))
                 Catch ex As Exception
-                    Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358668710), ex, ResourceStringResolver.GetString(358668687))
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358668710), ex, ResourceStringResolver.GetString(358668687))
 
-                    sam.SetDetails(ResourceStringResolver.GetString(358698449) + barCode)
-                    sam.ShowErrorDialog(True)
+                    reporter.SetDetails(ResourceStringResolver.GetString(358698449) + barCode)
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
 
@@ -281,12 +281,12 @@ Public NotInheritable Class FiscalPrinter
                     Try
                         ser.Open()
                     Catch ex As Exception
-                        Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358714230), ex, ResourceStringResolver.GetString(358714198))
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358714230), ex, ResourceStringResolver.GetString(358714198))
 
-                        sam.SetDetails(String.Format(ResourceStringResolver.GetString(358714008),
+                        reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358714008),
                                    mePORT, meBAUD, CInt(meParity), meDataBits, CInt(meStopP)))
 
-                        sam.ShowErrorDialog(True)
+                        reporter.ShowErrorDialog(True)
                         Exit Sub
                     End Try
 
@@ -301,9 +301,9 @@ Public NotInheritable Class FiscalPrinter
                         End If
                         scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713631), DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.idArt)), DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.desCassa))))
                     Catch ex As Exception
-                        Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
 
-                        sam.ShowErrorDialog(True)
+                        reporter.ShowErrorDialog(True)
                         ser.Write(ResourceStringResolver.GetString(358647661))
                         Continue For
                     End Try
@@ -316,10 +316,10 @@ Public NotInheritable Class FiscalPrinter
                             barCode = DocumentBuilder.GenerateEan(tes)
                             If Not String.IsNullOrWhiteSpace(barCode) Then scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713655), barCode))
                         Catch ex As Exception
-                            Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
 
-                            sam.SetDetails(ResourceStringResolver.GetString(358698449) + barCode)
-                            sam.ShowErrorDialog(True)
+                            reporter.SetDetails(ResourceStringResolver.GetString(358698449) + barCode)
+                            reporter.ShowErrorDialog(True)
                         End Try
                     End If
 
@@ -345,12 +345,12 @@ Public NotInheritable Class FiscalPrinter
             Try
                 ser.Open()
             Catch ex As Exception
-                Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358714230), ex, ResourceStringResolver.GetString(358714198))
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358714230), ex, ResourceStringResolver.GetString(358714198))
 
-                sam.SetDetails(String.Format(ResourceStringResolver.GetString(358714008),
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358714008),
                            mePORT, meBAUD, CInt(meParity), meDataBits, CInt(meStopP)))
 
-                sam.ShowErrorDialog(True)
+                reporter.ShowErrorDialog(True)
                 Exit Sub
             End Try
 
@@ -367,9 +367,9 @@ Public NotInheritable Class FiscalPrinter
                     End If
                     scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713631), DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.idArt)), DateFormatter.RemoveNulls(DateFormatter.ToPrintable(riga.desCassa))))
                 Catch ex As Exception
-                    Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
 
-                    sam.ShowErrorDialog(True)
+                    reporter.ShowErrorDialog(True)
                     Continue For
                 End Try
 
@@ -381,10 +381,10 @@ Public NotInheritable Class FiscalPrinter
                     barCode = DocumentBuilder.GenerateEan(tes)
                     If Not String.IsNullOrWhiteSpace(barCode) Then scriviRiga(ser, String.Format(ResourceStringResolver.GetString(358713655), barCode))
                 Catch ex As Exception
-                    Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
 
-                    sam.SetDetails(ResourceStringResolver.GetString(358698449) + barCode)
-                    sam.ShowErrorDialog(True)
+                    reporter.SetDetails(ResourceStringResolver.GetString(358698449) + barCode)
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
 
@@ -403,12 +403,12 @@ Public NotInheritable Class FiscalPrinter
             Try
                 ser.Open()
             Catch ex As Exception
-                Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358714230), ex, ResourceStringResolver.GetString(358714198))
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358714230), ex, ResourceStringResolver.GetString(358714198))
 
-                sam.SetDetails(String.Format(ResourceStringResolver.GetString(358714008),
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358714008),
                            mePORT, meBAUD, CInt(meParity), meDataBits, CInt(meStopP)))
 
-                sam.ShowErrorDialog(True)
+                reporter.ShowErrorDialog(True)
                 Exit Sub
             End Try
 
@@ -428,12 +428,12 @@ Public NotInheritable Class FiscalPrinter
             Try
                 ser.Open()
             Catch ex As Exception
-                Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358714230), ex, ResourceStringResolver.GetString(358714198))
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358714230), ex, ResourceStringResolver.GetString(358714198))
 
-                sam.SetDetails(String.Format(ResourceStringResolver.GetString(358714008),
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358714008),
                                                      mePORT, meBAUD, CInt(meParity), meDataBits, CInt(meStopP)))
 
-                sam.ShowErrorDialog(True)
+                reporter.ShowErrorDialog(True)
                 Exit Sub
             End Try
 
@@ -461,13 +461,13 @@ Public NotInheritable Class FiscalPrinter
             Try
                 ser.Open()
             Catch ex As Exception
-                Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358714230), ex, ResourceStringResolver.GetString(358714198))
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358714230), ex, ResourceStringResolver.GetString(358714198))
 
-                sam.SetDetails(String.Format(ResourceStringResolver.GetString(358714008),
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358714008),
                                                      mePORT, meBAUD, CInt(meParity), meDataBits, CInt(meStopP)))
 
 
-                sam.ShowErrorDialog(True)
+                reporter.ShowErrorDialog(True)
                 Exit Sub
             End Try
 
@@ -635,9 +635,9 @@ Public NotInheritable Class FiscalPrinter
         Dim possibili_valori As Short() = {1, 2, 3, 4, 8}
 
         If Not possibili_valori.Contains(value) Then
-            Dim sam As New ErrorReporter(ResourceStringResolver.GetString(358669336), Nothing, ResourceStringResolver.GetString(358669409))
-            sam.SetDetails(ResourceStringResolver.GetString(358669206) + CStr(value))
-            sam.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358669336), Nothing, ResourceStringResolver.GetString(358669409))
+            reporter.SetDetails(ResourceStringResolver.GetString(358669206) + CStr(value))
+            reporter.ShowErrorDialog(True)
             Exit Sub
         End If
 

@@ -91,16 +91,16 @@ Public NotInheritable Class InventoryValuationControl
             Me.ListaRiepilogoGiacenzeGirocoppe.LoadData(Session.ExecuteQuery(ReceiptTexts.BuildSampleReceipt(), Fields, Value))
             Me.GridControl1.DataSource = Me.ListaRiepilogoGiacenzeGirocoppe
         Catch ex As Exception
-            Dim SES As New ErrorReporter(ResourceStringResolver.GetString(359032308), ex, ResourceStringResolver.GetString(358920930))
-            SES.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(359032308), ex, ResourceStringResolver.GetString(358920930))
+            reporter.ShowErrorDialog(True)
         Finally
             ' The filter is applied in Finally even when loading failed. Its errors are only sent
             ' as a report, so EndDataUpdate is always reached.
             Try
                 imposta_filtro_data()
             Catch ex As Exception
-                Dim SES As New ErrorReporter(ResourceStringResolver.GetString(359032285), ex, ResourceStringResolver.GetString(359032265))
-                SES.SendReport()
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(359032285), ex, ResourceStringResolver.GetString(359032265))
+                reporter.SendReport()
             End Try
             ' This must pair with BeginDataUpdate above, or the grid stays frozen.
             GridView.EndDataUpdate()

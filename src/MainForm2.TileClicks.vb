@@ -126,9 +126,9 @@ Partial Public NotInheritable Class MainForm2
                     CType(_openForms(k), Control).Show()
 
                 Catch ex As Exception
-                    Dim l As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358634322), ex, ResourceStringResolver.GetString(358634157))
-                    l.SetDetails(ResourceStringResolver.GetString(358634192) & NomeForm)
-                    l.ShowErrorDialog(True)
+                    Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358634322), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.SetDetails(ResourceStringResolver.GetString(358634192) & NomeForm)
+                    reporter.ShowErrorDialog(True)
                 End Try
                 ' Activation is tried even after a failed creation. The empty handler absorbs the
                 ' case where the slot is still Nothing.
@@ -190,8 +190,8 @@ Partial Public NotInheritable Class MainForm2
             ' such as a Nothing type, reach the caller's handler in OpenForm.
             i = Activator.CreateInstance(ti)
         Catch ex As System.Reflection.TargetInvocationException
-            Dim l As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358633721), ex, ResourceStringResolver.GetString(358634157))
-            l.ShowErrorDialog(True)
+            Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358633721), ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(True)
         End Try
         Return i
     End Function

@@ -77,8 +77,8 @@ Public NotInheritable Class ManagementForm
             DataSession.DropIdentityMap()
             ReloadCustomers()
         Catch ex As Exception
-            Dim m As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-            m.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(True)
         Finally
             GridView.EndUpdate()
         End Try
@@ -132,8 +132,8 @@ Public NotInheritable Class ManagementForm
                 record.gid = System.Guid.Empty
             End If
             isOk = False
-            Dim myble As New ErrorReporter("Si è verificato un errore durante il salvataggio dei dati.", ex, ResourceStringResolver.GetString(358634157))
-            myble.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Si è verificato un errore durante il salvataggio dei dati.", ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(True)
         Finally
             ' The unit of work is released here only after a successful save; after a failure it
             ' stays open so the record can be saved again or rolled back on cancel.
@@ -169,8 +169,8 @@ Public NotInheritable Class ManagementForm
                 Try
                     CustomersSource.Reload()
                 Catch exX As Exception
-                    Dim m As New ErrorReporter(ResourceStringResolver.GetString(358733807), exX, ResourceStringResolver.GetString(358634157))
-                    m.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), exX, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(True)
                 End Try
             Else
 

@@ -173,8 +173,8 @@ Public NotInheritable Class MassEditPreviewForm
                             ' list.
                             If itemEraStatoSalvatoPrimaDeCommit = False Then
 
-                                Dim qf As New ErrorReporter("Impossibile salvare questo articolo: questo corrisponde ad un bug nel programma.", ex, ResourceStringResolver.GetString(358634157))
-                                qf.SendReport()
+                                Dim reporter As New ErrorReporter("Impossibile salvare questo articolo: questo corrisponde ad un bug nel programma.", ex, ResourceStringResolver.GetString(358634157))
+                                reporter.SendReport()
                                 itemEraStatoSalvatoPrimaDeCommit = True
 
                             End If
@@ -190,8 +190,8 @@ Public NotInheritable Class MassEditPreviewForm
                             ' or not the article save above succeeded.
                             If itemBulkEditOpSalvato = False Then
 
-                                Dim qf As New ErrorReporter("Impossibile salvare il bulkEditItem: questo corrisponde ad un bug nel programma.", ex, ResourceStringResolver.GetString(358634157))
-                                qf.SendReport()
+                                Dim reporter As New ErrorReporter("Impossibile salvare il bulkEditItem: questo corrisponde ad un bug nel programma.", ex, ResourceStringResolver.GetString(358634157))
+                                reporter.SendReport()
                                 itemBulkEditOpSalvato = True
 
                             End If

@@ -378,8 +378,8 @@ Public NotInheritable Class MerceologicheListForm
                 'alla fine faccio un reload
                 q.Session.Reload(q)
             Catch exAHHH As Exception
-                Dim A As New ErrorReporter("errore di eliminazione workflow", exAHHH, ResourceStringResolver.GetString(358731988))
-                A.SendReport()
+                Dim reporter As New ErrorReporter("errore di eliminazione workflow", exAHHH, ResourceStringResolver.GetString(358731988))
+                reporter.SendReport()
             End Try
         End If
 

@@ -34,9 +34,9 @@ Friend NotInheritable Class MovementWriter
 
     ' A missing article is reported together with the caller's name in the details.
     If art Is Nothing Then
-      Dim e As New ErrorReporter("20013", Nothing, "Articolo non trovato: movimento fallito ")
-      e.SetDetails("Articolo non trovato: movimento fallito " & chiamante)
-      e.SendReport()
+      Dim reporter As New ErrorReporter("20013", Nothing, "Articolo non trovato: movimento fallito ")
+      reporter.SetDetails("Articolo non trovato: movimento fallito " & chiamante)
+      reporter.SendReport()
       Return
     End If
 
@@ -70,8 +70,8 @@ Friend NotInheritable Class MovementWriter
     Try
       nm.Save()
     Catch ex As Exception
-      Dim e As New ErrorReporter("20018", ex, "Salvataggio movimento fallito: ")
-      e.SendReport()
+      Dim reporter As New ErrorReporter("20018", ex, "Salvataggio movimento fallito: ")
+      reporter.SendReport()
     End Try
   End Sub
 

@@ -92,10 +92,10 @@ Public Class frmTTScaricaFattureFornitori
             export = Newtonsoft.Json.JsonConvert.DeserializeObject(Of clsExport)(err)
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
-            Dim lex As New ErrorReporter("Errore", ex, "Errore durante la conversione del file")
+            Dim reporter As New ErrorReporter("Errore", ex, "Errore durante la conversione del file")
             ' On a parse failure the raw payload is attached as details.
-            lex.SetDetails(err)
-            lex.ShowErrorDialog(True)
+            reporter.SetDetails(err)
+            reporter.ShowErrorDialog(True)
             Exit Sub
         End Try
 
@@ -140,9 +140,9 @@ Public Class frmTTScaricaFattureFornitori
                         FE.fullPath = sv3.SaveEncodedFileToStorage(True)
                     Catch ex As SimpleException
                         Startup.GetMainForm().CloseWaitForm()
-                        Dim lex As New ErrorReporter("Attenzione!", ex, "Nome file non valido")
-                        lex.SetDetails($"{UpdateService.GetStoragePath()}\{sv3.GetFileName()}")
-                        lex.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter("Attenzione!", ex, "Nome file non valido")
+                        reporter.SetDetails($"{UpdateService.GetStoragePath()}\{sv3.GetFileName()}")
+                        reporter.ShowErrorDialog(True)
                         Startup.GetMainForm().ShowWaitForm()
                     End Try
 
@@ -161,13 +161,13 @@ Public Class frmTTScaricaFattureFornitori
                     If TT_Doc_Start IsNot Nothing Then
                         If TT_Doc_Start.TT_Registrata Then
                             Startup.GetMainForm().CloseWaitForm()
-                            Dim lge As New ErrorReporter("Attenzione!", Nothing, $"Uno o più fatture (es. {sv3.GetCategory()} del {sv3.GetStartDateValue().ToShortDateString}) sono già state registrate in TeamSystem, le fatture non verranno mostrate in elenco per evitare duplicazioni.")
+                            Dim reporter As New ErrorReporter("Attenzione!", Nothing, $"Uno o più fatture (es. {sv3.GetCategory()} del {sv3.GetStartDateValue().ToShortDateString}) sono già state registrate in TeamSystem, le fatture non verranno mostrate in elenco per evitare duplicazioni.")
                             ' Only the first warning carries the raw payload. Example: three
                             ' registered invoices give three dialogs, and only the first has
                             ' details.
-                            If Not daniente Then lge.SetDetails(err)
+                            If Not daniente Then reporter.SetDetails(err)
                             daniente = True
-                            lge.ShowErrorDialog(True)
+                            reporter.ShowErrorDialog(True)
                             Startup.GetMainForm().ShowWaitForm()
                         End If
 
@@ -181,15 +181,15 @@ Public Class frmTTScaricaFattureFornitori
 
                   Catch exFa As Exception
                     Startup.GetMainForm().CloseWaitForm()
-                    Dim lfx As New ErrorReporter("Attenzione", exFa, "Elaborazione fattura non riuscita")
-                    lfx.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("Attenzione", exFa, "Elaborazione fattura non riuscita")
+                    reporter.ShowErrorDialog(True)
                     Startup.GetMainForm().ShowWaitForm()
                   End Try
                 Next
             End If
         Catch ex As Exception
-            Dim lex As New ErrorReporter("Attenzione", ex, "Elaborazione dati non riuscita")
-            lex.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Attenzione", ex, "Elaborazione dati non riuscita")
+            reporter.ShowErrorDialog(True)
 
         Finally
             GridView1.RefreshData()
@@ -217,9 +217,9 @@ Public Class frmTTScaricaFattureFornitori
         'Esiste il file?
         If Not File.Exists(_element.fullPath) Then
             XtraMessageBox.Show("Transazione Nexo non trovata con il download", "Attenzione!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Dim lee As New ErrorReporter("Attenzione!", Nothing, "Transazione Nexo non trovata con il download")
-            lee.SetDetails("File non trovato: " & _element.fullPath)
-            lee.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Attenzione!", Nothing, "Transazione Nexo non trovata con il download")
+            reporter.SetDetails("File non trovato: " & _element.fullPath)
+            reporter.ShowErrorDialog(True)
             Exit Sub
         End If
 
