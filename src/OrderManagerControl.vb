@@ -62,8 +62,8 @@ Public NotInheritable Class OrderManagerControl
             End Using
         Catch ex As System.Exception
             Startup.GetMainForm().CloseWaitForm()
-            Dim l As New ErrorReporter("errore durante la decodifica degli ordini web:", ex, "Impossibile effettuare la ricerca degli ordini web")
-            l.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("errore durante la decodifica degli ordini web:", ex, "Impossibile effettuare la ricerca degli ordini web")
+            reporter.ShowErrorDialog(True)
             Exit Sub
         End Try
 
@@ -86,8 +86,8 @@ Public NotInheritable Class OrderManagerControl
                         End If
                     Catch ex As System.Exception
                         Startup.GetMainForm().CloseWaitForm()
-                        Dim l As New ErrorReporter("errore durante la decodifica dell'ordine ID: " & oid.ToString, ex, "errore durante la decodifica dell'ordine web")
-                        l.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter("errore durante la decodifica dell'ordine ID: " & oid.ToString, ex, "errore durante la decodifica dell'ordine web")
+                        reporter.ShowErrorDialog(True)
                         Startup.GetMainForm().ShowWaitForm()
                     End Try
                 Next
@@ -167,8 +167,8 @@ Public NotInheritable Class OrderManagerControl
             End If
         Catch ex As Exception
             Startup.GetMainForm().CloseWaitForm()
-            Dim l As New ErrorReporter("errore nell'aggiornameno dello stato dell'ordine", ex, "errore aggiornamento ordine")
-            l.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("errore nell'aggiornameno dello stato dell'ordine", ex, "errore aggiornamento ordine")
+            reporter.ShowErrorDialog(True)
         Finally
             Startup.GetMainForm().CloseWaitForm()
         End Try

@@ -157,11 +157,11 @@ Public NotInheritable Class PaymentForm
                 p.gid = Guid.Empty
             End If
         Catch ex As Exception
-            Dim lg As New ErrorReporter("Impossibile salvare le modifiche" & ControlChars.NewLine & ex.Message,
+            Dim reporter As New ErrorReporter("Impossibile salvare le modifiche" & ControlChars.NewLine & ex.Message,
                              ex,
                              "Errore")
 
-            lg.ShowErrorDialog(False)
+            reporter.ShowErrorDialog(False)
             ' Resetting the key lets a retry of the same object take the "new" path again.
             If isNew Then
                 p.gid = Guid.Empty

@@ -76,8 +76,8 @@ Public NotInheritable Class PaymentForm3
                     ' can be repeated.
                     NonFiscalButton.Enabled = False
                 Catch ex As Exception
-                    Dim gef As New ErrorReporter("neemmlCreaMovimentiFtlXcl", ex, ex.Message)
-                    gef.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("neemmlCreaMovimentiFtlXcl", ex, ex.Message)
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         Finally

@@ -216,9 +216,9 @@ Public NotInheritable Class PaymentForm4
 
                         If (dipartimento Is Nothing) Then
 
-                            Dim l As New ErrorReporter(ResourceStringResolver.GetString(358695540), Nothing, "Dipartimento non definito")
-                            l.SetDetails("gid:" & q.GetTargetId().ToString())
-                            l.ShowErrorDialog(True)
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358695540), Nothing, "Dipartimento non definito")
+                            reporter.SetDetails("gid:" & q.GetTargetId().ToString())
+                            reporter.ShowErrorDialog(True)
 
                             ' Abort tells the caller the deposit was not completed.
                             Me.DialogResult = DialogResult.Abort
@@ -226,9 +226,9 @@ Public NotInheritable Class PaymentForm4
                         End If
 
                         If (iva Is Nothing) Then
-                            Dim l As New ErrorReporter(ResourceStringResolver.GetString(358695769), Nothing, "Codice Aliquota Non Definita")
-                            l.SetDetails("gid:" & q.GetCategoryId().ToString())
-                            l.ShowErrorDialog(True)
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358695769), Nothing, "Codice Aliquota Non Definita")
+                            reporter.SetDetails("gid:" & q.GetCategoryId().ToString())
+                            reporter.ShowErrorDialog(True)
                             Me.DialogResult = DialogResult.Abort
                             Exit Sub
                         End If

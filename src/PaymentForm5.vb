@@ -63,8 +63,8 @@ Public NotInheritable Class PaymentForm5
                 _lista.Clear()
             End If
         Catch ex As Exception
-            Dim l As New ErrorReporter("Error creename details", ex, ResourceStringResolver.GetString(358634157))
-            l.SendReport()
+            Dim reporter As New ErrorReporter("Error creename details", ex, ResourceStringResolver.GetString(358634157))
+            reporter.SendReport()
         Finally
             PaymentsView.EndDataUpdate()
         End Try
@@ -76,8 +76,8 @@ Public NotInheritable Class PaymentForm5
                 CreaRate()
                 PaymentsView.RefreshData()
             Catch ex As Exception
-                Dim l As New ErrorReporter("Error give drop details", ex, ResourceStringResolver.GetString(358634157))
-                l.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter("Error give drop details", ex, ResourceStringResolver.GetString(358634157))
+                reporter.ShowErrorDialog(True)
             Finally
                 PaymentsView.EndDataUpdate()
             End Try

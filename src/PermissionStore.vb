@@ -56,9 +56,9 @@ Public NotInheritable Class PermissionStore
 
       Catch ex As Exception
 
-         Dim ee As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358711347), ex, ResourceStringResolver.GetString(358711311))
+         Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358711347), ex, ResourceStringResolver.GetString(358711311))
 
-         Call ee.SendReport()
+         Call reporter.SendReport()
 
          Call XtraMessageBox.Show(ResourceStringResolver.GetString(358715303), ResourceStringResolver.GetString(358715371), MessageBoxButtons.OK, MessageBoxIcon.Error)
 
@@ -77,9 +77,9 @@ Public NotInheritable Class PermissionStore
             Dim staff As staff = cs.GetObjectByKey(Of staff)(Me.idUtente)
             If staff Is Nothing Then
 
-               Dim ee As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358715340), Nothing, ResourceStringResolver.GetString(358715170))
-               Call ee.SetDetails(ResourceStringResolver.GetString(358715241) & idUtente.ToString)
-               Call ee.ShowErrorDialog(True)
+               Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358715340), Nothing, ResourceStringResolver.GetString(358715170))
+               Call reporter.SetDetails(ResourceStringResolver.GetString(358715241) & idUtente.ToString)
+               Call reporter.ShowErrorDialog(True)
 
             End If
 
@@ -111,9 +111,9 @@ Public NotInheritable Class PermissionStore
 
       Catch ex As Exception
 
-         Dim ee As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358715065), ex, ResourceStringResolver.GetString(358715123))
+         Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358715065), ex, ResourceStringResolver.GetString(358715123))
 
-         Call ee.SendReport()
+         Call reporter.SendReport()
 
          Call XtraMessageBox.Show(ResourceStringResolver.GetString(358715303), ResourceStringResolver.GetString(358715371), MessageBoxButtons.OK, MessageBoxIcon.Error)
 
@@ -141,9 +141,9 @@ Public NotInheritable Class PermissionStore
             Dim staff As staff = cs.GetObjectByKey(Of staff)(pstaff.gid)
             If staff Is Nothing Then
 
-               Dim ee As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358715340), Nothing, ResourceStringResolver.GetString(358715170))
-               Call ee.SetDetails(String.Format(ResourceStringResolver.GetString(358714905), pstaff.gid, pstaff.dataCreazione))
-               Call ee.ShowErrorDialog(True)
+               Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358715340), Nothing, ResourceStringResolver.GetString(358715170))
+               Call reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358714905), pstaff.gid, pstaff.dataCreazione))
+               Call reporter.ShowErrorDialog(True)
 
             End If
 
@@ -175,9 +175,9 @@ Public NotInheritable Class PermissionStore
 
       Catch ex As Exception
 
-         Dim ee As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358715065), ex, ResourceStringResolver.GetString(358715123))
+         Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358715065), ex, ResourceStringResolver.GetString(358715123))
 
-         Call ee.SendReport()
+         Call reporter.SendReport()
 
          Call XtraMessageBox.Show(ResourceStringResolver.GetString(358714993), ResourceStringResolver.GetString(358715371), MessageBoxButtons.OK, MessageBoxIcon.Error)
 

@@ -244,9 +244,9 @@ Public NotInheritable Class PortalClient
                 Return ElectronicInvoiceExporter.ResultKind.CHANGE_PASSWORD
         End Select
 
-        Dim _n As New ErrorReporter(ResourceStringResolver.GetString(358719122), Nothing, "httpResponse mapping state")
-        _n.SetDetails(_state)
-        _n.ShowErrorDialog(True)
+        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358719122), Nothing, "httpResponse mapping state")
+        reporter.SetDetails(_state)
+        reporter.ShowErrorDialog(True)
 
     End Function
 

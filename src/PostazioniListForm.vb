@@ -90,8 +90,8 @@ Partial Public NotInheritable Class PostazioniListForm
             fAldo = True
 
         Catch ex As Exception
-            Dim sd As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-            sd.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(True)
             fAldo = False
         Finally
             If fAldo Then
@@ -133,8 +133,8 @@ Partial Public NotInheritable Class PostazioniListForm
                     DataSession.DropIdentityMap()
                     Stations.Reload()
                 Catch ex As Exception
-                    Dim sd As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-                    sd.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         End Using
@@ -158,8 +158,8 @@ Partial Public NotInheritable Class PostazioniListForm
                 postazione.Delete()
                 Stations.Reload()
             Catch ex As Exception
-                Dim sd As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
-                sd.ShowErrorDialog(True)
+                Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
+                reporter.ShowErrorDialog(True)
             End Try
         End If
     End Sub

@@ -73,8 +73,8 @@ Public NotInheritable Class PriceListArticleForm2
     Protected Friend Overrides Sub onActivate()
         MyBase.onActivate()
         If Startup.GetCurrentPriceList() Is Nothing Then
-            Dim W As New ErrorReporter("To access this function you need to open at least one sheet", Nothing, "NOT AVAILABLE")
-            W.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("To access this function you need to open at least one sheet", Nothing, "NOT AVAILABLE")
+            reporter.ShowErrorDialog(True)
         Else
 
             ' The price list is fetched again through this screen's session, so the criteria
@@ -176,8 +176,8 @@ Public NotInheritable Class PriceListArticleForm2
                     obj.dataUltimaModifica = DateTime.Now
                     obj.Save()
                 Catch ex As Exception
-                    Dim w As New ErrorReporter("Problem modifying field", ex, "Warning")
-                    w.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("Problem modifying field", ex, "Warning")
+                    reporter.ShowErrorDialog(True)
                 End Try
             Case ButtonColumn.Name
                 If obj.idIva IsNot Nothing Then
@@ -244,8 +244,8 @@ Public NotInheritable Class PriceListArticleForm2
                 Try
                     Articles.Reload()
                 Catch ex As Exception
-                    Dim w As New ErrorReporter("Problem Saving Elements", ex, "Error")
-                    w.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("Problem Saving Elements", ex, "Error")
+                    reporter.ShowErrorDialog(True)
                 End Try
 
             Else

@@ -113,8 +113,8 @@ Public NotInheritable Class PriceListForm
             ko = True
 
         Catch ex As Exception
-            Dim lt_ As New ErrorReporter("GME_NFS", ex, "Errore grave")
-            lt_.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("GME_NFS", ex, "Errore grave")
+            reporter.ShowErrorDialog(True)
 
             ' Clearing the key lets the next attempt treat the record as new again and assign a
             ' fresh key and creation date.
@@ -146,8 +146,8 @@ Public NotInheritable Class PriceListForm
                     PriceLists.Add(aggiornamento)
                     PriceLists.Reload()
                 Catch ex As Exception
-                    Dim lt_ As New ErrorReporter("GME_EL", ex, "Errore")
-                    lt_.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("GME_EL", ex, "Errore")
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         End Using
@@ -189,16 +189,16 @@ Public NotInheritable Class PriceListForm
                         Next
 
                     Catch ex As Exception
-                        Dim lt_ As New ErrorReporter("GME_DL", ex, "Errore")
-                        lt_.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter("GME_DL", ex, "Errore")
+                        reporter.ShowErrorDialog(True)
                     Finally
                         ' CloseWaitForm runs whether the copy succeeds or fails, matching the ShowWaitForm call
                         ' before the loop.
                         Startup.GetMainForm().CloseWaitForm()
                     End Try
                 Catch ex As Exception
-                    Dim lt_ As New ErrorReporter("GME_EL", ex, "Errore")
-                    lt_.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("GME_EL", ex, "Errore")
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         End Using
@@ -228,8 +228,8 @@ Public NotInheritable Class PriceListForm
                     PriceLists.Reload()
                     Return
                 Catch ex As Exception
-                    Dim lt_ As New ErrorReporter("GME_AOC", ex, "Errore")
-                    lt_.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter("GME_AOC", ex, "Errore")
+                    reporter.ShowErrorDialog(True)
                     Return
                 End Try
 

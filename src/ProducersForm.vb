@@ -94,7 +94,7 @@ Partial Public NotInheritable Class ProducersForm
 
             pReturn = True
         Catch ex As Exception
-            Dim nl As New ErrorReporter(ResourceStringResolver.GetString(358755776), ex, ResourceStringResolver.GetString(358649031)) : nl.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358755776), ex, ResourceStringResolver.GetString(358649031)) : reporter.ShowErrorDialog(True)
             ' Resetting the key makes a retry take the insert branch again, with a fresh key,
             ' creation date and code.
             If inserimento = True Then
@@ -125,7 +125,7 @@ Partial Public NotInheritable Class ProducersForm
                     ProducersCollection.Add(oggetto)
                     ProducersCollection.Reload()
                 Catch ex As Exception
-                    Dim nl As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358634157)) : nl.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358634157)) : reporter.ShowErrorDialog(True)
                 End Try
             End If
         End Using
@@ -151,7 +151,7 @@ Partial Public NotInheritable Class ProducersForm
                 Try
                     ProducersCollection.Reload()
                 Catch ex As Exception
-                    Dim nl As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157)) : nl.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157)) : reporter.ShowErrorDialog(True)
                 End Try
             Else
                 ' Only the cancel path cleans up here; after OK, SaveProducer has already disposed
@@ -303,7 +303,7 @@ Partial Public NotInheritable Class ProducersForm
         Catch ex As Exception
             ' A failed sync is reported in the background and written to the log, without an error
             ' dialog.
-            Dim nl As New ErrorReporter(ResourceStringResolver.GetString(358717092), ex, ResourceStringResolver.GetString(358731988)) : nl.SendReport()
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358717092), ex, ResourceStringResolver.GetString(358731988)) : reporter.SendReport()
             Startup.WriteLogWithResult(ResourceStringResolver.GetString(358754877), CaltevexCom.clsWLog.LogLevel.Normal)
         End Try
     End Sub

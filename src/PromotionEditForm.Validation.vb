@@ -109,8 +109,8 @@ Partial Public NotInheritable Class PromotionEditForm
                 ' Resetting the gid lets a retry after a failed save pass the new-promotion check
                 ' above instead of throwing.
                 CurrentPromotion.gid = Guid.Empty
-                Dim ea As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358909289))
-                ea.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358909289))
+                reporter.ShowErrorDialog(True)
             End Try
         End If
     End Sub
@@ -133,9 +133,9 @@ Partial Public NotInheritable Class PromotionEditForm
                 percentuale_inizio = Decimal.Parse(GetDiscountSpinEdit.Text, Globalization.NumberStyles.AllowDecimalPoint)
                 percentuale_fine = Decimal.Parse(GetTaxSpinEdit.Text, Globalization.NumberStyles.AllowDecimalPoint)
             Catch ex As Exception
-                Dim ea As New ErrorReporter(ResourceStringResolver.GetString(358909161), ex, ResourceStringResolver.GetString(358908981))
-                ea.SetDetails(String.Format(ResourceStringResolver.GetString(358908850), GetDiscountSpinEdit.Text, GetTaxSpinEdit.Text))
-                ea.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358909161), ex, ResourceStringResolver.GetString(358908981))
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358908850), GetDiscountSpinEdit.Text, GetTaxSpinEdit.Text))
+                reporter.ShowErrorDialog(True)
             End Try
             ' A parse failure above does not return, and the value left at 0 always trips this
             ' check, since AllowDecimalPoint rejects a sign. The start must be strictly below the
@@ -149,9 +149,9 @@ Partial Public NotInheritable Class PromotionEditForm
             Try
                 valore_sconto = Decimal.Parse(CStr(GetAmountSpinEdit.EditValue), Globalization.NumberStyles.AllowDecimalPoint)
             Catch ex As Exception
-                Dim ea As New ErrorReporter(ResourceStringResolver.GetString(358908885), ex, ResourceStringResolver.GetString(358908875))
-                ea.SetDetails(ResourceStringResolver.GetString(358669206) & GetAmountSpinEdit.EditValue)
-                ea.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358908885), ex, ResourceStringResolver.GetString(358908875))
+                reporter.SetDetails(ResourceStringResolver.GetString(358669206) & GetAmountSpinEdit.EditValue)
+                reporter.ShowErrorDialog(True)
                 GetAmountSpinEdit.Focus()
                 Return False
             End Try
@@ -160,9 +160,9 @@ Partial Public NotInheritable Class PromotionEditForm
                 ' one. A value beyond the Int32 range throws and is reported below.
                 valore_omaggio = GetQuantitySpinEdit.EditValue
             Catch ex As Exception
-                Dim ea As New ErrorReporter(ResourceStringResolver.GetString(358908783), ex, ResourceStringResolver.GetString(358908875))
-                ea.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetQuantitySpinEdit.EditValue))
-                ea.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358908783), ex, ResourceStringResolver.GetString(358908875))
+                reporter.SetDetails(String.Format(ResourceStringResolver.GetString(358908596), GetQuantitySpinEdit.EditValue))
+                reporter.ShowErrorDialog(True)
                 GetQuantitySpinEdit.Focus()
                 Return False
             End Try

@@ -238,8 +238,8 @@ Public NotInheritable Class PromotionsForm
 
             bOpOk = False
 
-            Dim t As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-            t.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(True)
 
         Finally
 
@@ -383,8 +383,8 @@ Public NotInheritable Class PromotionsForm
 
                     Catch ex As Exception
 
-                        Dim t As New ErrorReporter(ResourceStringResolver.GetString(358834214), ex, ResourceStringResolver.GetString(358634157))
-                        t.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358834214), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
 
                     End Try
 

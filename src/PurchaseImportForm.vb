@@ -54,8 +54,8 @@ Public NotInheritable Class PurchaseImportForm
             Spreadsheet.LoadDocument(CStr(FileButtonEdit.EditValue))
             Spreadsheet.ActiveWorksheet.Columns.AutoFit(0, 20)
         Catch ex As Exception
-            Dim aa As New ErrorReporter("Nome File", ex, "sausaus")
-            aa.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Nome File", ex, "sausaus")
+            reporter.ShowErrorDialog(True)
         End Try
 
     End Sub
@@ -480,9 +480,9 @@ Public NotInheritable Class PurchaseImportForm
                     Next
                     n1.Save()
                 Else
-                    Dim Q3 As New ErrorReporter("Conferma", Nothing, "CARICO ARTICOLO")
-                    Q3.SetDetails("Impossibile trovare l'articolo con oid " & uni.ToString)
-                    Q3.SendReport()
+                    Dim reporter As New ErrorReporter("Conferma", Nothing, "CARICO ARTICOLO")
+                    reporter.SetDetails("Impossibile trovare l'articolo con oid " & uni.ToString)
+                    reporter.SendReport()
                 End If
                 conta += 1
             Next
@@ -505,8 +505,8 @@ Public NotInheritable Class PurchaseImportForm
             second.totaleListinoIvato = w
             second.totaleListinoNetto = s
         Catch ex As Exception
-            Dim h1 As New ErrorReporter("Totale conferma ordine", ex, "importazioneordini")
-            h1.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Totale conferma ordine", ex, "importazioneordini")
+            reporter.ShowErrorDialog(True)
         End Try
 
         second.gid = Guid.NewGuid
@@ -570,8 +570,8 @@ Public NotInheritable Class PurchaseImportForm
         Catch ex As Exception
             ' CloseWaitForm is called before returning so the ShowWaitForm above is matched on this exit too.
             Startup.GetMainForm().CloseWaitForm()
-            Dim cz As New ErrorReporter("Nome File", ex, "")
-            cz.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Nome File", ex, "")
+            reporter.ShowErrorDialog(True)
             Return
         End Try
 

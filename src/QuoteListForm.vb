@@ -355,8 +355,8 @@ Partial Class QuoteListForm
                     unitOfW.CommitChanges()
                     DocumentsCollection.Reload()
                 Catch ex As Exception
-                    Dim rh As ErrorReporter = New ErrorReporter("Errore in eliminazione del preventivo", ex, "Eliminazione preventivo")
-                    rh.ShowErrorDialog(True)
+                    Dim reporter As ErrorReporter = New ErrorReporter("Errore in eliminazione del preventivo", ex, "Eliminazione preventivo")
+                    reporter.ShowErrorDialog(True)
                 End Try
 
             End If

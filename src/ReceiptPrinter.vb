@@ -41,8 +41,8 @@ Friend NotInheritable Class ReceiptPrinter
                     port.WriteLine(ResourceStringResolver.GetString(358660815))
                 End Using
             Catch ex As Exception
-                Dim c As New ErrorReporter(ResourceStringResolver.GetString(358660658), ex, ResourceStringResolver.GetString(358660629))
-                c.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358660658), ex, ResourceStringResolver.GetString(358660629))
+                reporter.ShowErrorDialog(True)
             End Try
         End If
     End Sub

@@ -76,8 +76,8 @@ Public NotInheritable Class ReceiptPrinter3
                                                    DateFormatter.ToPrintable(siga.desCassa)))
                         End If
                     Catch ex As Exception
-                        Dim da As New ErrorReporter(ResourceStringResolver.GetString(358707820), ex, ResourceStringResolver.GetString(358634157))
-                        da.ShowErrorDialog(False)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358707820), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(False)
                     End Try
                 End If
             Next
@@ -170,9 +170,9 @@ exitImportoDefault:
                         keys.Add(String.Format(ResourceStringResolver.GetString(358707675), codiceBarre))
                     End If
                 Catch ex As Exception
-                    Dim da As New ErrorReporter(ResourceStringResolver.GetString(358668710), ex, ResourceStringResolver.GetString(358668687))
-                    da.SetDetails(ResourceStringResolver.GetString(358707657) & codiceBarre)
-                    da.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358668710), ex, ResourceStringResolver.GetString(358668687))
+                    reporter.SetDetails(ResourceStringResolver.GetString(358707657) & codiceBarre)
+                    reporter.ShowErrorDialog(True)
                 End Try
 
                 ' This closing line is written only when totals follow payments. Without a barcode
@@ -299,8 +299,8 @@ exitImportoDefault:
                             keys.Add(String.Format(ResourceStringResolver.GetString(358707550), A.idArticolo.idArticolo, A.desCassa.Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c)))
                         End If
                     Catch ex As Exception
-                        Dim da As New ErrorReporter(ResourceStringResolver.GetString(358707531), ex, ResourceStringResolver.GetString(358707384))
-                        da.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358707531), ex, ResourceStringResolver.GetString(358707384))
+                        reporter.ShowErrorDialog(True)
                         ' A row whose line can't be built is reported and gets no receipt. Finally
                         ' still disposes the writer, and the driver is not started for that row.
                         Continue For
@@ -316,9 +316,9 @@ exitImportoDefault:
                                 keys.Add(String.Format(ResourceStringResolver.GetString(358707675), Barcode))
                             End If
                         Catch ex As Exception
-                            Dim da As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
-                            da.SetDetails(ResourceStringResolver.GetString(358707657) & Barcode)
-                            da.ShowErrorDialog(True)
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
+                            reporter.SetDetails(ResourceStringResolver.GetString(358707657) & Barcode)
+                            reporter.ShowErrorDialog(True)
                         End Try
                     End If
 
@@ -360,8 +360,8 @@ exitImportoDefault:
                             keys.Add(String.Format(ResourceStringResolver.GetString(358707550), A.idArticolo.idArticolo, A.desCassa.Replace(ResourceStringResolver.GetString(358618306), ResourceStringResolver.GetString(358618167)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c)))
                         End If
                     Catch ex As Exception
-                        Dim da As New ErrorReporter(ResourceStringResolver.GetString(358707531), ex, ResourceStringResolver.GetString(358646535))
-                        da.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358707531), ex, ResourceStringResolver.GetString(358646535))
+                        reporter.ShowErrorDialog(True)
                         Continue For
                     End Try
                 Next
@@ -375,9 +375,9 @@ exitImportoDefault:
                             keys.Add(String.Format(ResourceStringResolver.GetString(358707675), Barcode))
                         End If
                     Catch ex As Exception
-                        Dim da As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
-                        da.SetDetails(ResourceStringResolver.GetString(358707657) & Barcode)
-                        da.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
+                        reporter.SetDetails(ResourceStringResolver.GetString(358707657) & Barcode)
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
 
@@ -487,8 +487,8 @@ exitImportoDefault:
             da.StartInfo.FileName = GetEmulatorExePath()
             da.Start()
         Catch ex As Exception
-            Dim da As New ErrorReporter(ResourceStringResolver.GetString(358707250), ex, ResourceStringResolver.GetString(358707200))
-            da.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358707250), ex, ResourceStringResolver.GetString(358707200))
+            reporter.ShowErrorDialog(True)
         End Try
 
     End Sub

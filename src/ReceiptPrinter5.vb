@@ -120,8 +120,8 @@ Friend NotInheritable Class ReceiptPrinter5
                         sw.WriteLine(prezzoUnitario)
                     End If
                 Catch ex As Exception
-                    Dim ncex As New ErrorReporter(ResourceStringResolver.GetString(358646535), ex, ResourceStringResolver.GetString(358634157))
-                    ncex.ShowErrorDialog(False)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358646535), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(False)
                 End Try
             Next
 
@@ -163,9 +163,9 @@ Friend NotInheritable Class ReceiptPrinter5
                         sw.WriteLine(String.Format("BARCODE: {0} [{1}] ", cBarcode, cBarcode.Length)) ' CODICE + checksum
                     End If
                 Catch ex As Exception
-                    Dim ncex As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
-                    ncex.SetDetails(ResourceStringResolver.GetString(358698449) & cBarcode)
-                    ncex.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
+                    reporter.SetDetails(ResourceStringResolver.GetString(358698449) & cBarcode)
+                    reporter.ShowErrorDialog(True)
                 End Try
 
 
@@ -230,8 +230,8 @@ Friend NotInheritable Class ReceiptPrinter5
 
                         sw.WriteLine(String.Format("*{0}* {1}", DateFormatter.ToPrintable(DateFormatter.ToPrintable(r.idArt)), DateFormatter.ToPrintable(DateFormatter.ToPrintable(r.desCassa))))
                     Catch ex As Exception
-                        Dim ncex As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
-                        ncex.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
+                        reporter.ShowErrorDialog(True)
                     End Try
 
                     If CaltevexCom.ctlEmissioneDocumento.scontrinoRegalo_StampaBarcode Then
@@ -245,9 +245,9 @@ Friend NotInheritable Class ReceiptPrinter5
                                 sw.WriteLine(String.Format("BARCODE: {0} [{1}] ", cBarcode, cBarcode.Length)) ' CODICE + checksum
                             End If
                         Catch ex As Exception
-                            Dim ncex As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
-                            ncex.SetDetails(ResourceStringResolver.GetString(358698449) & cBarcode)
-                            ncex.ShowErrorDialog(True)
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
+                            reporter.SetDetails(ResourceStringResolver.GetString(358698449) & cBarcode)
+                            reporter.ShowErrorDialog(True)
                         End Try
                     End If
                     sw.WriteLine(ResourceStringResolver.GetString(358698314))
@@ -273,8 +273,8 @@ Friend NotInheritable Class ReceiptPrinter5
 
                         sw.WriteLine(String.Format("*{0}* {1}", DateFormatter.ToPrintable(DateFormatter.ToPrintable(r.idArt)), DateFormatter.ToPrintable(DateFormatter.ToPrintable(r.desCassa))))
                     Catch ex As Exception
-                        Dim ncex As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
-                        ncex.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358698351), ex, ResourceStringResolver.GetString(358664181))
+                        reporter.ShowErrorDialog(True)
                     End Try
                 Next
 
@@ -287,9 +287,9 @@ Friend NotInheritable Class ReceiptPrinter5
                             sw.WriteLine(String.Format("BARCODE: {0} [{1}] ", cBarcode, cBarcode.Length)) ' CODICE + checksum
                         End If
                     Catch ex As Exception
-                        Dim ncex As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
-                        ncex.SetDetails(ResourceStringResolver.GetString(358698449) & cBarcode)
-                        ncex.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
+                        reporter.SetDetails(ResourceStringResolver.GetString(358698449) & cBarcode)
+                        reporter.ShowErrorDialog(True)
                     End Try
 
                 End If

@@ -110,9 +110,9 @@ Public NotInheritable Class ReceiptPrinter6
 						sw.WriteLine(ResourceStringResolver.GetString(358668905) & BarcodeCliente)
 					End If
 				Catch ex As Exception
-					Dim exh As New ErrorReporter(ResourceStringResolver.GetString(358668710), ex, ResourceStringResolver.GetString(358668687))
-					exh.SetDetails(ResourceStringResolver.GetString(358668754) & BarcodeCliente)
-					exh.ShowErrorDialog(True)
+					Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358668710), ex, ResourceStringResolver.GetString(358668687))
+					reporter.SetDetails(ResourceStringResolver.GetString(358668754) & BarcodeCliente)
+					reporter.ShowErrorDialog(True)
 				End Try
 			End If
 
@@ -234,9 +234,9 @@ Public NotInheritable Class ReceiptPrinter6
 								sw.WriteLine(ResourceStringResolver.GetString(358668905) & SCB)
 							End If
 						Catch ex As Exception
-							Dim exh As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
-							exh.SetDetails(ResourceStringResolver.GetString(358668754) & SCB)
-							exh.ShowErrorDialog(True)
+							Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
+							reporter.SetDetails(ResourceStringResolver.GetString(358668754) & SCB)
+							reporter.ShowErrorDialog(True)
 						End Try
 					End If
 					sw.WriteLine(ResourceStringResolver.GetString(358664051))
@@ -276,9 +276,9 @@ Public NotInheritable Class ReceiptPrinter6
 							sw.WriteLine(ResourceStringResolver.GetString(358668905) & SCB)
 						End If
 					Catch ex As Exception
-						Dim exh As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
-						exh.SetDetails(ResourceStringResolver.GetString(358668754) & SCB)
-						exh.ShowErrorDialog(True)
+						Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358663974), ex, ResourceStringResolver.GetString(358668687))
+						reporter.SetDetails(ResourceStringResolver.GetString(358668754) & SCB)
+						reporter.ShowErrorDialog(True)
 					End Try
 				End If
 				sw.WriteLine(ResourceStringResolver.GetString(358664051))
@@ -334,9 +334,9 @@ Public NotInheritable Class ReceiptPrinter6
 		' Only 0 and 1 are stored; any other value is reported and nothing is saved.
 		Dim AcceptableValues() As Int16 = New Int16() {0, 1}
 		If Not AcceptableValues.Contains(value) Then
-			Dim exh As New ErrorReporter(ResourceStringResolver.GetString(358669336), Nothing, ResourceStringResolver.GetString(358669409))
-			exh.SetDetails(ResourceStringResolver.GetString(358669206) & value)
-			exh.ShowErrorDialog(True)
+			Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358669336), Nothing, ResourceStringResolver.GetString(358669409))
+			reporter.SetDetails(ResourceStringResolver.GetString(358669206) & value)
+			reporter.ShowErrorDialog(True)
 			Return
 		End If
 		Dim CurrentSettings As CaltevexCom.DNSettings = SettingsProvider.GetSettings()

@@ -82,8 +82,8 @@ Public Class RecordListForm
                 iPass.gid = Guid.Empty
             End If
             oPass = False
-            Dim e As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-            e.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(True)
         Finally
             XiaUnit.Dispose()
             XiaUnit = Nothing
@@ -100,8 +100,8 @@ Public Class RecordListForm
                     Records.Add(u)
                     Records.Reload()
                 Catch ex As Exception
-                    Dim e As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-                    e.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         Finally
@@ -126,8 +126,8 @@ Public Class RecordListForm
                 Try
                     Records.Reload()
                 Catch ex As Exception
-                    Dim e As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-                    e.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         Finally
@@ -156,8 +156,8 @@ Public Class RecordListForm
                 dsst.Delete()
                 Records.Reload()
             Catch ex As Exception
-                Dim e As New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
-                e.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
+                reporter.ShowErrorDialog(True)
             End Try
         End If
     End Sub
@@ -239,9 +239,9 @@ Public Class RecordListForm
             ' Reloads the object so the grid shows the values changed by the sync.
             u.Session.Reload(u)
         Catch ex As Exception
-            Dim e As New ErrorReporter(ResourceStringResolver.GetString(358717092), ex, ResourceStringResolver.GetString(358731988))
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358717092), ex, ResourceStringResolver.GetString(358731988))
             ' Sync errors are sent as a report instead of shown in a dialog.
-            e.SendReport()
+            reporter.SendReport()
         End Try
     End Sub
 

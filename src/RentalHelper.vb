@@ -96,8 +96,8 @@ Partial Public NotInheritable Class RentalHelper
                                                                                                                          1D,
                                                                                                                          m)
             Catch ex As Exception
-                Dim eout As New ErrorReporter(ResourceStringResolver.GetString(358652552), ex, ResourceStringResolver.GetString(358652648))
-                eout.SendReport()
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358652552), ex, ResourceStringResolver.GetString(358652648))
+                reporter.SendReport()
             End Try
         End If
 

@@ -48,8 +48,8 @@ Partial Public NotInheritable Class RepairEditForm
             End If
             bContinueOperation = True
         Catch ex As DevExpress.Xpo.DB.Exceptions.ConstraintViolationException
-            Dim win As New ErrorReporter(My.Resources.Messaggi.err_precisa_inserimento, ex, My.Resources.Messaggi.msg_titolo_errore)
-            win.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(My.Resources.Messaggi.err_precisa_inserimento, ex, My.Resources.Messaggi.msg_titolo_errore)
+            reporter.ShowErrorDialog(True)
             'rollback automatico
             If bDaIncrementare Then
                 ' Puts the empty gid back so the next save attempt still treats the record as new
@@ -58,8 +58,8 @@ Partial Public NotInheritable Class RepairEditForm
             End If
         Catch ex As Exception
             'se metto in bContinueOperation = False allora viene aperto un pannello con il messaggio di errore del SAVE che altrimenti sarebbe ignorato
-            Dim win As New ErrorReporter(My.Resources.Messaggi.err_precisa_inserimento, ex, My.Resources.Messaggi.msg_titolo_errore)
-            win.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(My.Resources.Messaggi.err_precisa_inserimento, ex, My.Resources.Messaggi.msg_titolo_errore)
+            reporter.ShowErrorDialog(True)
             If bDaIncrementare Then
                 obj.gid = Guid.Empty
             End If
@@ -220,8 +220,8 @@ Partial Public NotInheritable Class RepairEditForm
                 ' from the VAT-inclusive price and the row's VAT percentage.
                 riga.listino = PriceMath.RemoveVat(riga.listinoIvato, riga.percIva)
             Else
-                Dim tmp As New ErrorReporter("Non ho trovato riga:", Nothing, My.Resources.Messaggi.msg_titolo_errore)
-                tmp.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter("Non ho trovato riga:", Nothing, My.Resources.Messaggi.msg_titolo_errore)
+                reporter.ShowErrorDialog(True)
             End If
         End If
     End Sub

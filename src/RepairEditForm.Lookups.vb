@@ -242,8 +242,8 @@ Partial Public NotInheritable Class RepairEditForm
                             End If
                         End Using
                     Catch ex As Exception
-                        Dim nuovo As New ErrorReporter(ResourceStringResolver.GetString(358918182), ex, ResourceStringResolver.GetString(358634157))
-                        nuovo.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358918182), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             End Using
@@ -306,8 +306,8 @@ Partial Public NotInheritable Class RepairEditForm
                         ' This value is read back through SaveCategory.
                         Me._categoryChanged = True
                     Catch ex As Exception
-                        Dim nuovo As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358733807))
-                        nuovo.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358640676), ex, ResourceStringResolver.GetString(358733807))
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             End Using
@@ -359,8 +359,8 @@ Partial Public NotInheritable Class RepairEditForm
                         ' This value is read back through SaveProducer.
                         Me._isInitializing = True
                     Catch ex As Exception
-                        Dim nuovo As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                        nuovo.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             End Using
@@ -408,8 +408,8 @@ Partial Public NotInheritable Class RepairEditForm
                     ' Disabled once a customer has been created from this form.
                     Me.GetEditCustomerButton().Enabled = False
                 Catch ex As Exception
-                    Dim nuovo As New ErrorReporter(ResourceStringResolver.GetString(358751358), ex, ResourceStringResolver.GetString(358634157))
-                    nuovo.ShowErrorDialog(False)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358751358), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(False)
                 End Try
             Else
 
@@ -480,8 +480,8 @@ Partial Public NotInheritable Class RepairEditForm
                         ' This value is read back through SaveLab.
                         Me._isLoaded = True
                     Catch ex As Exception
-                        Dim nuovo As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-                        nuovo.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             End Using

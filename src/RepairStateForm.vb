@@ -80,8 +80,8 @@ Public NotInheritable Class RepairStateForm
                 v.gid = Guid.Empty
             End If
             r = False
-            Dim yui As New ErrorReporter(e.ERR_SAVE_COLORE, ex, e.SAVE_NEW_COLORE_ERROR)
-            yui.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(e.ERR_SAVE_COLORE, ex, e.SAVE_NEW_COLORE_ERROR)
+            reporter.ShowErrorDialog(True)
         Finally
             ' Disposed and cleared unless a failed save must be retried on the caller's unit of work.
             If createdHere OrElse r Then
@@ -101,8 +101,8 @@ Public NotInheritable Class RepairStateForm
                     RepairStates.Add(v)
                     RepairStates.Reload()
                 Catch ex As Exception
-                    Dim yui As New ErrorReporter(e.ERR_SAVE_COLORE, ex, e.SAVE_NEW_COLORE_ERROR)
-                    yui.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(e.ERR_SAVE_COLORE, ex, e.SAVE_NEW_COLORE_ERROR)
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         Finally
@@ -135,8 +135,8 @@ Public NotInheritable Class RepairStateForm
                 Try
                     RepairStates.Reload()
                 Catch ex As Exception
-                    Dim yui As New ErrorReporter(e.ERR_SAVE_COLORE, ex, e.SAVE_NEW_COLORE_ERROR)
-                    yui.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(e.ERR_SAVE_COLORE, ex, e.SAVE_NEW_COLORE_ERROR)
+                    reporter.ShowErrorDialog(True)
                 End Try
             End If
         Finally
@@ -164,8 +164,8 @@ Public NotInheritable Class RepairStateForm
                 v.Delete()
                 RepairStates.Reload()
             Catch ex As Exception
-                Dim yui As New ErrorReporter(e.DELETING_ERROR, ex, e.SAVE_NEW_COLORE_ERROR)
-                yui.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(e.DELETING_ERROR, ex, e.SAVE_NEW_COLORE_ERROR)
+                reporter.ShowErrorDialog(True)
             End Try
         End If
 

@@ -20,8 +20,8 @@ Public NotInheritable Class RepairStateForm2
         Else
             ' Reserved statuses stop here: the title and date captions are never set.
             If RepairInvoicing.RepairStatusKeys().Contains(a.gid) Then
-                Dim sdl As New ErrorReporter(My.Resources.errore_duranteFileString, Nothing, My.Resources.dimostraIllusString1)
-                sdl.SendReport()
+                Dim reporter As New ErrorReporter(My.Resources.errore_duranteFileString, Nothing, My.Resources.dimostraIllusString1)
+                reporter.SendReport()
 
                 DevExpress.XtraEditors.XtraMessageBox.Show(My.Resources.dimostraIllusString1, My.Resources.attecioneString1, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 closeOnShown = True
@@ -56,8 +56,8 @@ Public NotInheritable Class RepairStateForm2
                 ' Reset the key so the status still counts as new; otherwise a retry would hit the
                 ' exception above.
                 Me.myDataSource.gid = Guid.Empty
-                Dim sdl As New ErrorReporter(My.Resources.creaRireclameString1, ex, My.Resources.grupiDisneString1)
-                sdl.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(My.Resources.creaRireclameString1, ex, My.Resources.grupiDisneString1)
+                reporter.ShowErrorDialog(True)
             End Try
         End If
     End Sub

@@ -35,8 +35,8 @@ Public Class rptPreventivo
                 End If
             End If
         Catch ex As Exception
-            Dim f0 As New ErrorReporter("rePositionBefPrintColumn: ", ex, "Detail_BeforePrint")
-            f0.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("rePositionBefPrintColumn: ", ex, "Detail_BeforePrint")
+            reporter.ShowErrorDialog(True)
         End Try
     End Sub
 

@@ -43,8 +43,8 @@ Public Class rptScontrino
                 End If
             End If
         Catch ex As Exception
-            Dim lerr As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358967588))
-            lerr.ShowErrorDialog(True)
+            Dim reporter As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358967588))
+            reporter.ShowErrorDialog(True)
         End Try
     End Sub
 
@@ -72,8 +72,8 @@ Public Class rptScontrino
             Me.XrPictureBox1.Image = img
 
         Catch ex As Exception
-            Dim lErr As New ErrorReporter(ResourceStringResolver.GetString(358986952), ex, ResourceStringResolver.GetString(358986779))
-            lErr.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358986952), ex, ResourceStringResolver.GetString(358986779))
+            reporter.ShowErrorDialog(True)
         End Try
 
     End Sub

@@ -39,8 +39,8 @@ Public Class rptScontrinoCortesia
             End If
         Catch ex As Exception
 
-            Dim nw As New ErrorReporter("bPrint: ", ex, "Detail_BeforePrint")
-            nw.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("bPrint: ", ex, "Detail_BeforePrint")
+            reporter.ShowErrorDialog(True)
         End Try
     End Sub
 
