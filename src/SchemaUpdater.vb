@@ -40,15 +40,15 @@ Public NotInheritable Class SchemaUpdater
 			ses.PurgeDeletedObjects()
 		Catch ex As SchemaCorrectionNeededException
 		Catch ex2 As Exception
-			Dim nas As New ErrorReporter("98_updatePostSchemaCorrection1", ex2, "Errore nell'aggiornamento della versore del database.")
-			nas.ShowErrorDialog(False)
+			Dim reporter As New ErrorReporter("98_updatePostSchemaCorrection1", ex2, "Errore nell'aggiornamento della versore del database.")
+			reporter.ShowErrorDialog(False)
 			Return
 		End Try
 		Try
 			SeedConstants(ses)
 		Catch ex2 As Exception
-			Dim nas As New ErrorReporter("98_updatePostSchemaCorrection2", ex2, "Errore nell'aggiornamento della versore del database.")
-			nas.ShowErrorDialog(False)
+			Dim reporter As New ErrorReporter("98_updatePostSchemaCorrection2", ex2, "Errore nell'aggiornamento della versore del database.")
+			reporter.ShowErrorDialog(False)
 		End Try
 	End Sub
 
@@ -63,8 +63,8 @@ Public NotInheritable Class SchemaUpdater
 				ses_ureg.PurgeDeletedObjects()
 			Catch ex As SchemaCorrectionNeededException
 			Catch ex2 As Exception
-				Dim nas As New ErrorReporter("98_updatePostSchemaCorrection1", ex2, "Errore nell'aggiornamento della versore del database.")
-				nas.ShowErrorDialog(False)
+				Dim reporter As New ErrorReporter("98_updatePostSchemaCorrection1", ex2, "Errore nell'aggiornamento della versore del database.")
+				reporter.ShowErrorDialog(False)
 			Finally
 				ses_ureg.Dispose()
 			End Try
@@ -109,8 +109,8 @@ Public NotInheritable Class SchemaUpdater
 				curC = Startup.GetCurrentCompany().idCliMin
 				curN = Startup.GetCurrentCompany().idCliMax
 			Catch ex As Exception
-				Dim nas As New ErrorReporter("98_upgradeUregistry_cliente", ex, "Errore controllo uregistry")
-				nas.SendReport()
+				Dim reporter As New ErrorReporter("98_upgradeUregistry_cliente", ex, "Errore controllo uregistry")
+				reporter.SendReport()
 				Return
 			End Try
 
@@ -169,16 +169,16 @@ Public NotInheritable Class SchemaUpdater
 		Try
 			ses.ExecuteNonQuery("EXEC spGrantIndexPermissionsToPublic;")
 		Catch ex As Exception
-			Dim nas As New ErrorReporter("98_aggiornaIDX", ex, "Errore durante l'aggiornamento degli indici dati.")
-			nas.SendReport()
+			Dim reporter As New ErrorReporter("98_aggiornaIDX", ex, "Errore durante l'aggiornamento degli indici dati.")
+			reporter.SendReport()
 		End Try
 	End Sub
 	Public Shared Sub ExecuteSecondScript(ses As Session)
 		Try
 			ses.ExecuteNonQuery("EXEC spSetFulltextEnabled")
 		Catch ex As Exception
-			Dim nas As New ErrorReporter("98_aggiornaIDX", ex, "Errore durante l'aggiornamento degli indici per l'indice fulltext.")
-			nas.SendReport()
+			Dim reporter As New ErrorReporter("98_aggiornaIDX", ex, "Errore durante l'aggiornamento degli indici per l'indice fulltext.")
+			reporter.SendReport()
 		End Try
 	End Sub
 	''' <summary>
@@ -287,14 +287,14 @@ Public NotInheritable Class SchemaUpdater
 		Try
 			ses.ExecuteNonQuery(ResourceStringResolver.GetString(358696341))
 		Catch ex As Exception
-			Dim nas As New ErrorReporter(ResourceStringResolver.GetString(358696427), ex, ResourceStringResolver.GetString(358696397))
-			nas.SendReport()
+			Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358696427), ex, ResourceStringResolver.GetString(358696397))
+			reporter.SendReport()
 		End Try
 		Try
 			ses.ExecuteNonQuery(ResourceStringResolver.GetString(358696220))
 		Catch ex As Exception
-			Dim nas As New ErrorReporter(ResourceStringResolver.GetString(358696111), ex, ResourceStringResolver.GetString(358696064))
-			nas.SendReport()
+			Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358696111), ex, ResourceStringResolver.GetString(358696064))
+			reporter.SendReport()
 		End Try
 	End Sub
 
@@ -317,8 +317,8 @@ Public NotInheritable Class SchemaUpdater
 		Try
 			ses.ExecuteNonQuery(ResourceStringResolver.GetString(358695858))
 		Catch ex As Exception
-			Dim nas As New ErrorReporter("98_aggiornaIDX", ex, "Errore durante l'aggiornamento degli indici per l'indice fulltext.")
-			nas.SendReport()
+			Dim reporter As New ErrorReporter("98_aggiornaIDX", ex, "Errore durante l'aggiornamento degli indici per l'indice fulltext.")
+			reporter.SendReport()
 		End Try
 	End Sub
 

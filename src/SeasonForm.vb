@@ -61,8 +61,8 @@ Public NotInheritable Class SeasonForm
                 ' Restores the unsaved marker so a retry passes the check above and is saved as
                 ' new again.
                 _stagione.gid = Guid.Empty
-                Dim hp As New ErrorReporter("Error during adding stagione", ex, "contattarci")
-                hp.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter("Error during adding stagione", ex, "contattarci")
+                reporter.ShowErrorDialog(True)
             End Try
         End If
     End Sub

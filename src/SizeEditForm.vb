@@ -74,8 +74,8 @@ Public NotInheritable Class SizeEditForm
                     ' A failed save resets gid to empty, so the record counts as new again and a
                     ' retry takes the add path.
                     mTaglia.gid = Guid.Empty
-                    Dim svuota As New ErrorReporter(My.Resources.ERROR_OCCURED_NO_SAVE_NO_LOG, ex, My.Resources.ERR)
-                    svuota.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(My.Resources.ERROR_OCCURED_NO_SAVE_NO_LOG, ex, My.Resources.ERR)
+                    reporter.ShowErrorDialog(True)
                 End Try
 
             End If

@@ -95,8 +95,8 @@ Public Class SizeForm
                 dato.gid = Guid.Empty
             End If
             result = False
-            Dim ms As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-            ms.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(True)
         Finally
             If result Then
                 testateUowNestedMantainer.Dispose()
@@ -192,8 +192,8 @@ Public Class SizeForm
                         ' reloaded to show the saved values.
                         GetSizes.Reload()
                     Catch ex As Exception
-                        Dim ms As New ErrorReporter(ResourceStringResolver.GetString(358834214), ex, ResourceStringResolver.GetString(358634157))
-                        ms.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358834214), ex, ResourceStringResolver.GetString(358634157))
+                        reporter.ShowErrorDialog(True)
                     End Try
                 End If
             Finally
@@ -288,8 +288,8 @@ Public Class SizeForm
                 ' The object is refreshed from the database after the reload.
                 dato.Session.Reload(dato)
             Catch ex As Exception
-                Dim ms As New ErrorReporter(ResourceStringResolver.GetString(358717092), ex, ResourceStringResolver.GetString(358731988))
-                ms.SendReport()
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358717092), ex, ResourceStringResolver.GetString(358731988))
+                reporter.SendReport()
                 Startup.WriteLogWithResult(ResourceStringResolver.GetString(359035119), CaltevexCom.clsWLog.LogLevel.[ERROR])
             End Try
         End If

@@ -93,8 +93,8 @@ Public NotInheritable Class SizeImportForm
                     If sist IsNot Nothing Then
                         r.sistema = sist
                     Else
-                        Dim cc As New ErrorReporter(impConst.sGidSistema, Nothing, String.Format("manca il sistema per il record con la descrizione {0} nella tabella {1}", xpIS.descrizione, impTaglia.nomeTabella))
-                        cc.ShowErrorDialog(True)
+                        Dim reporter As New ErrorReporter(impConst.sGidSistema, Nothing, String.Format("manca il sistema per il record con la descrizione {0} nella tabella {1}", xpIS.descrizione, impTaglia.nomeTabella))
+                        reporter.ShowErrorDialog(True)
                     End If
 
                     r.Save()

@@ -27,8 +27,8 @@ Public NotInheritable Class SpreadsheetImportForm
 			' Only columns 0 to 20 are auto-fitted.
 			Me.Spreadsheet.ActiveWorksheet.Columns.AutoFit(0, 20)
 		Catch ex As Exception
-			Dim l As ErrorReporter = New ErrorReporter("apertura del documento", ex, ResourceStringResolver.GetString(358634157))
-			l.ShowErrorDialog(True)
+			Dim reporter As ErrorReporter = New ErrorReporter("apertura del documento", ex, ResourceStringResolver.GetString(358634157))
+			reporter.ShowErrorDialog(True)
 			' A load failure leaves the form with DialogResult Abort for the caller to check.
 			Me.DialogResult = System.Windows.Forms.DialogResult.Abort
 		End Try
@@ -141,8 +141,8 @@ Public NotInheritable Class SpreadsheetImportForm
 			importatore.Import()
 		Catch ex As Exception
 			Startup.GetMainForm().CloseWaitForm()
-			Dim l As ErrorReporter = New ErrorReporter("Importazione da file non riuscita", ex, ResourceStringResolver.GetString(358634157))
-			l.ShowErrorDialog(True)
+			Dim reporter As ErrorReporter = New ErrorReporter("Importazione da file non riuscita", ex, ResourceStringResolver.GetString(358634157))
+			reporter.ShowErrorDialog(True)
 			Return
 		End Try
 		Try

@@ -225,8 +225,8 @@ Public Class SpreadsheetImportForm2
                 m1.Save()
             End If
         Catch ex As Exception
-            Dim lt1 As New ErrorReporter(ResourceStringResolver.GetString(358881449), ex, ResourceStringResolver.GetString(358881507))
-            lt1.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358881449), ex, ResourceStringResolver.GetString(358881507))
+            reporter.ShowErrorDialog(True)
         End Try
         ' A fixed value is checked against existing producers only when the other field is
         ' unmapped.

@@ -102,8 +102,8 @@ Public NotInheritable Class StaffListForm
             'ripongo la gid a guid.empty
             If AddNew = True Then objToEdit.gid = Guid.Empty
             OperOk = False
-            Dim el As New ErrorReporter("Problemi durante il salvataggio", erre, myname)
-            el.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Problemi durante il salvataggio", erre, myname)
+            reporter.ShowErrorDialog(True)
 
         Finally
             ' The unit of work is always disposed and cleared, so the next save starts fresh.

@@ -86,8 +86,8 @@ Public NotInheritable Class StatisticalGroupForm
 
             bSuccess = False
 
-            Dim l As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-            l.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(True)
         Finally
             ' The unit is disposed and cleared on every path, so the next save starts with a fresh
             ' unit instead of reusing a committed or failed one.
@@ -121,8 +121,8 @@ Public NotInheritable Class StatisticalGroupForm
                     StatisticalGroups.Reload()
 
                 Catch ex As Exception
-                    Dim l As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-                    l.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(True)
 
                 End Try
             End If
@@ -155,8 +155,8 @@ Public NotInheritable Class StatisticalGroupForm
                     StatisticalGroups.Reload()
 
                 Catch ex As Exception
-                    Dim l As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-                    l.ShowErrorDialog(True)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(True)
 
                 End Try
             End If
@@ -192,8 +192,8 @@ Public NotInheritable Class StatisticalGroupForm
                 StatisticalGroups.Reload()
 
             Catch ex As Exception
-                Dim iul As New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
-                iul.ShowErrorDialog(True)
+                Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358661337), ex, ResourceStringResolver.GetString(358634157))
+                reporter.ShowErrorDialog(True)
 
             End Try
         End If

@@ -206,9 +206,9 @@ Public NotInheritable Class StockMovementForm
             ' the quantity.
             valueTile = Decimal.Parse(Me.QuantityEdit.Text)
         Catch ex As Exception
-            Dim classe As New ErrorReporter("Inserire un valore in decimal", ex, "carico_nummer")
-            classe.SetDetails("è stato inserito: " & Me.QuantityEdit.Text)
-            classe.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter("Inserire un valore in decimal", ex, "carico_nummer")
+            reporter.SetDetails("è stato inserito: " & Me.QuantityEdit.Text)
+            reporter.ShowErrorDialog(True)
             Me.QuantityEdit.Focus()
             Me.QuantityEdit.SelectAll()
             Exit Sub

@@ -142,8 +142,8 @@ Public NotInheritable Class SupplierForm : Inherits PageHostControl
             ' draws a fresh number.
             If mustSave Then bo.gid = Guid.Empty
             toSave = False
-            Dim lex As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
-            lex.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358649031), ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(True)
 
         Finally
             If noSave IsNot Nothing Then noSave.Dispose()
@@ -185,8 +185,8 @@ Public NotInheritable Class SupplierForm : Inherits PageHostControl
 
                             Suppliers.Reload()
                         Catch ex As Exception
-                            Dim lex As New ErrorReporter(ResourceStringResolver.GetString(358834214), ex, ResourceStringResolver.GetString(358634157))
-                            lex.ShowErrorDialog(True)
+                            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358834214), ex, ResourceStringResolver.GetString(358634157))
+                            reporter.ShowErrorDialog(True)
                         End Try
                     End If
                 Finally

@@ -96,8 +96,8 @@ Public NotInheritable Class TransportReasonForm
             Me.DataSession.DropIdentityMap() 'il refresh non funzionava nonostante in più query... ora funziona 
             LoadGrid()
         Catch ex As Exception
-            Dim _e As New ErrorReporter("Errore durante il caricamento delle causali.", ex, conf.displaySupport_errors_CaratteristicheDato)
-            _e.ShowErrorDialog(False)
+            Dim reporter As New ErrorReporter("Errore durante il caricamento delle causali.", ex, conf.displaySupport_errors_CaratteristicheDato)
+            reporter.ShowErrorDialog(False)
         Finally
             ' EndUpdate sits in Finally so the view is never left locked when loading throws.
             Me.GridView.EndUpdate()
@@ -183,8 +183,8 @@ Public NotInheritable Class TransportReasonForm
 
                     Me.xpc_listino.Reload()
                 Catch ex As Exception
-                    Dim _e As New ErrorReporter(z.msg_err_gen_catch_msg_con_fatture_presenti, ex, conf.displaySupport_errors_CaratteristicheDato)
-                    _e.ShowErrorDialog(False)
+                    Dim reporter As New ErrorReporter(z.msg_err_gen_catch_msg_con_fatture_presenti, ex, conf.displaySupport_errors_CaratteristicheDato)
+                    reporter.ShowErrorDialog(False)
                 End Try
 
             End If
@@ -214,8 +214,8 @@ Public NotInheritable Class TransportReasonForm
                     ' confirmed.
                     Exit Sub
                 Catch ex As Exception
-                    Dim _e As New ErrorReporter("Errore durante il salvataggio della causale.", ex, conf.displaySupport_errors_CaratteristicheDato)
-                    _e.ShowErrorDialog(False)
+                    Dim reporter As New ErrorReporter("Errore durante il salvataggio della causale.", ex, conf.displaySupport_errors_CaratteristicheDato)
+                    reporter.ShowErrorDialog(False)
                     Exit Sub
                 End Try
             End If

@@ -73,8 +73,8 @@ Public NotInheritable Class VettoreListForm
             GetDataSession().DropIdentityMap()
             ReloadData()
         Catch ex As Exception
-            Dim es As New ErrorReporter(ResourceStringResolver.GetString(358996577), ex, ResourceStringResolver.GetString(358634157))
-            es.ShowErrorDialog(False)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358996577), ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(False)
         Finally
             GridView1.EndUpdate()
         End Try
@@ -124,8 +124,8 @@ Public NotInheritable Class VettoreListForm
                 b.gid = Guid.Empty
             End If
         Catch ex As Exception
-            Dim es As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
-            es.ShowErrorDialog(False)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358733807), ex, ResourceStringResolver.GetString(358634157))
+            reporter.ShowErrorDialog(False)
             ' A key assigned in this call is reset, so a retry is again treated as new.
             If isNew Then
                 b.gid = Guid.Empty
@@ -155,8 +155,8 @@ Public NotInheritable Class VettoreListForm
                         ReloadData()
                     End If
                 Catch ex As Exception
-                    Dim es As New ErrorReporter(ResourceStringResolver.GetString(359031950), ex, ResourceStringResolver.GetString(358634157))
-                    es.ShowErrorDialog(False)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(359031950), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(False)
                 End Try
             End If
         Finally
@@ -187,8 +187,8 @@ Public NotInheritable Class VettoreListForm
                         ReloadData()
                     End If
                 Catch ex As Exception
-                    Dim es As New ErrorReporter(ResourceStringResolver.GetString(358996577), ex, ResourceStringResolver.GetString(358634157))
-                    es.ShowErrorDialog(False)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358996577), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(False)
                 End Try
             Else
                 If uow IsNot Nothing Then

@@ -128,8 +128,8 @@ Public Class WebOrderClientDialog
                     CreateClientButton.Enabled = False
                     ClientLookup.Enabled = False
                 Catch ex As Exception
-                    Dim X As New ErrorReporter(ResourceStringResolver.GetString(358751358), ex, ResourceStringResolver.GetString(358634157))
-                    X.ShowErrorDialog(False)
+                    Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358751358), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.ShowErrorDialog(False)
                 End Try
             End If
         End Using
@@ -179,8 +179,8 @@ Public Class WebOrderClientDialog
                 [nuovo_record].gid = Guid.Empty
             End If
 
-            Dim X22 As New ErrorReporter(ResourceStringResolver.GetString(358959412), hj, ResourceStringResolver.GetString(358648964))
-            X22.ShowErrorDialog(True)
+            Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358959412), hj, ResourceStringResolver.GetString(358648964))
+            reporter.ShowErrorDialog(True)
         Catch ex As Exception
             Dim zz = New ErrorReporter(ResourceStringResolver.GetString(358750974), ex, ResourceStringResolver.GetString(358649031))
             zz.ShowErrorDialog(True)
