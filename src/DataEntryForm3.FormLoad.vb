@@ -101,9 +101,9 @@ Partial Public NotInheritable Class DataEntryForm3
                         _linkedDocuments = storedDocs
                     End If
                 Catch ex As Exception
-                    Dim uu = New ErrorReporter(ResourceStringResolver.GetString(358863501), ex, ResourceStringResolver.GetString(358634157))
-                    uu.SetDetails(_document.documentiCollegati)
-                    uu.SendReport()
+                    Dim reporter = New ErrorReporter(ResourceStringResolver.GetString(358863501), ex, ResourceStringResolver.GetString(358634157))
+                    reporter.SetDetails(_document.documentiCollegati)
+                    reporter.SendReport()
                 End Try
 
             End If

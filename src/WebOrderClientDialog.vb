@@ -22,9 +22,9 @@ Public Class WebOrderClientDialog
         ' ConfirmButton_Click goes through this Session.
         weOrdine = Session.GetObjectByKey(Of CALTEVEX.COM.dati.webOrdine)(ordine.gid)
         If weOrdine Is Nothing Then
-            Dim x = New ErrorReporter(ResourceStringResolver.GetString(358960159), Nothing, ResourceStringResolver.GetString(358960240))
-            x.SetDetails(ResourceStringResolver.GetString(358960042))
-            x.ShowErrorDialog(True)
+            Dim reporter = New ErrorReporter(ResourceStringResolver.GetString(358960159), Nothing, ResourceStringResolver.GetString(358960240))
+            reporter.SetDetails(ResourceStringResolver.GetString(358960042))
+            reporter.ShowErrorDialog(True)
             ' When the order is not found, no web customer is bound and the dialog is marked
             ' Cancel.
             DialogResult = System.Windows.Forms.DialogResult.Cancel
@@ -76,8 +76,8 @@ Public Class WebOrderClientDialog
         Using uow2 = New DevExpress.Xpo.Session
             Dim A1 = uow2.GetObjectByKey(Of CALTEVEX.COM.dati.cliente)(ClientLookup.EditValue)
             If A1 Is Nothing Then
-                Dim x = New ErrorReporter(ResourceStringResolver.GetString(358751448), Nothing, ResourceStringResolver.GetString(358959507))
-                x.ShowErrorDialog(True)
+                Dim reporter = New ErrorReporter(ResourceStringResolver.GetString(358751448), Nothing, ResourceStringResolver.GetString(358959507))
+                reporter.ShowErrorDialog(True)
                 Return
             End If
             ' Uses a separate Session and reloads the web customer from the database before
@@ -182,8 +182,8 @@ Public Class WebOrderClientDialog
             Dim reporter As New ErrorReporter(ResourceStringResolver.GetString(358959412), hj, ResourceStringResolver.GetString(358648964))
             reporter.ShowErrorDialog(True)
         Catch ex As Exception
-            Dim zz = New ErrorReporter(ResourceStringResolver.GetString(358750974), ex, ResourceStringResolver.GetString(358649031))
-            zz.ShowErrorDialog(True)
+            Dim reporter = New ErrorReporter(ResourceStringResolver.GetString(358750974), ex, ResourceStringResolver.GetString(358649031))
+            reporter.ShowErrorDialog(True)
             If azzera_gid = True Then
                 [nuovo_record].gid = Guid.Empty
             End If
