@@ -62,10 +62,10 @@ Public Class AppointmentControl
     End Property
 
     Private Sub WaitButton_Click(sender As System.Object, e As System.EventArgs) Handles WaitButton.Click
-        RaiseEvent CancelRequested(Me._Appuntamento.gid)
+        RaiseEvent WaitRequested(Me._Appuntamento.gid)
     End Sub
 
     Private Sub CancelButton_Click(sender As System.Object, e As System.EventArgs) Handles CancelButton.Click
-        RaiseEvent WaitRequested(Me._Appuntamento.gid)
+        RaiseEvent CancelRequested(Me._Appuntamento.gid)
     End Sub
 End Class

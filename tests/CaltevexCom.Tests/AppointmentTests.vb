@@ -154,4 +154,30 @@ Public Class AppointmentTests
         End Sub)
     End Sub
 
+    ' Job: on the main window's appointments page, the wait button of an appointment of today marks it waiting (its time in
+    ' waiting), not as a no-show; the out-of-waiting button marks it a no-show.
+    <Fact>
+    Public Sub WaitButtonMarksTheAppointmentWaitingAndOutButtonANoShow()
+        UseFreshStore()
+        Dim gids = {Guid.NewGuid(), Guid.NewGuid()}
+        Using uow As New UnitOfWork()
+            For i = 0 To 1
+                Dim app As New appuntamento(uow) With {.gid = gids(i), .dataInizio = Today.AddHours(10 + i)}
+            Next
+            uow.CommitChanges()
+        End Using
+        Using host As New Form(), page As New ActivationHandler With {.Dock = DockStyle.Fill}
+            host.Controls.Add(page)
+            host.Show()
+            page.onActivate()
+            DirectCast(Controls(page).Where(Function(c) c.Name = "btn_in").First(), IButtonControl).PerformClick()
+            DirectCast(Controls(page).Where(Function(c) c.Name = "btn_outAtt").Last(), IButtonControl).PerformClick()
+        End Using
+        Using uow As New UnitOfWork()
+            Dim apps = gids.Select(Function(g) uow.GetObjectByKey(Of appuntamento)(g)).ToList()
+            Assert.Equal({True, False}, apps.Select(Function(a) a.inAttesa.HasValue))
+            Assert.Equal({False, True}, apps.Select(Function(a) a.noShow))
+        End Using
+    End Sub
+
 End Class
