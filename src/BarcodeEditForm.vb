@@ -53,7 +53,7 @@ Public NotInheritable Class BarcodeEditForm
     End Sub
     Private Sub archivio_ProcessNewValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ProcessNewValueEventArgs) Handles ArticleLookUp.ProcessNewValue
         If String.IsNullOrWhiteSpace(e.DisplayValue) Then Exit Sub
-        Dim matricola As CALTEVEX.COM.dati.articolo = GetSession().FindObject(Of CALTEVEX.COM.dati.articolo)(DevExpress.Data.Filtering.CriteriaOperator.Parse("[descrizione] = ? ", e.DisplayValue))
+        Dim matricola As CALTEVEX.COM.dati.articolo = GetSession().FindObject(Of CALTEVEX.COM.dati.articolo)(DevExpress.Data.Filtering.CriteriaOperator.Parse("[idArticolo] = ? ", e.DisplayValue))
         If matricola Is Nothing Then
             DevExpress.XtraEditors.XtraMessageBox.Show("Non ho trovato articoli con queste caratteristiche. Usare F8/View per maggiori dettagli.", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub

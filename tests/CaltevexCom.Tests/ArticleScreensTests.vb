@@ -494,6 +494,35 @@ Public Class ArticleScreensTests
         End Using
     End Sub
 
+    ' Barcodes page (New): the article code typed into the barcode window's article box finds that article; the barcode is
+    ' saved for it.
+    <Fact>
+    Public Sub BarcodeIsSavedForTheArticleCodeTyped()
+        UseFreshStore()
+        GetType(Startup).GetMethod("LoadConfigFiles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+        Using uow As New UnitOfWork()
+            StoredArticle(uow, "MAG01", 0D)
+            StoredArticle(uow, "MAG02", 0D)
+            uow.CommitChanges()
+        End Using
+        Using host As New Form(), page As New BarcodeForm With {.Dock = DockStyle.Fill}
+            host.Controls.Add(page)
+            host.Show()
+            OnDialog(Of BarcodeEditForm)(Sub(f)
+                                             f.ArticleLookUp.Text = "MAG02"
+                                             EditWindowFieldsTests.Typed(f.CodeEdit, "8001234567897")
+                                             f.ConfirmDialog()
+                                             If f.DialogResult = DialogResult.None Then f.CancelDialog()
+                                         End Sub)
+            Using AnswerMessages()
+                page.GetTopPanel().FirstButton.PerformClick()
+            End Using
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal("MAG02", Assert.Single(New XPCollection(Of CodiciABarre)(uow)).idArticolo.idArticolo)
+        End Using
+    End Sub
+
     ' Articles with variants (article list): the window opens on the chosen saved article and shows its code and description.
     <Fact>
     Public Sub ArticleVariantWindowShowsTheChosenArticle()
