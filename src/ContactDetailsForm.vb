@@ -22,9 +22,7 @@ Public NotInheritable Class ContactDetailsForm
 
 #Region "Metodi Salvataggio"
     Private Sub SalvaImpostazioni()
-        ' CInt throws on empty or non-numeric text, and this is the first assignment, so on such
-        ' input nothing is saved and the dialog stays open.
-        ReceiptPrinter3.Telefono = CInt(CodeEdit.EditValue)
+        ReceiptPrinter3.Telefono = CStr(CodeEdit.EditValue)
         ReceiptPrinter3.Fax = CStr(FaxEdit.EditValue)
         ReceiptPrinter3.Info = CStr(PickerEdit.EditValue)
         ReceiptPrinter3.Intestazione = CStr(DescriptionEdit.EditValue)

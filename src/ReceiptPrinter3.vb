@@ -622,12 +622,12 @@ exitImportoDefault:
     ''' <summary>
     ''' The receipt settings of the settings dialog, stored in the driver section under their own names.
     ''' </summary>
-    Friend Shared Property Telefono As Integer
+    Friend Shared Property Telefono As String
         Get
-            Return CInt(SettingsProvider.GetSettings().getValue("Telefono", 0, ResourceStringResolver.GetString(358711293)))
+            Return CStr(SettingsProvider.GetSettings().getValue("Telefono", String.Empty, ResourceStringResolver.GetString(358711293)))
         End Get
-        Set(value As Integer)
-            SettingsProvider.GetSettings().setValue("Telefono", CStr(value), ResourceStringResolver.GetString(358711293))
+        Set(value As String)
+            SettingsProvider.GetSettings().setValue("Telefono", value, ResourceStringResolver.GetString(358711293))
         End Set
     End Property
 

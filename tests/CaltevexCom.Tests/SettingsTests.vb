@@ -190,6 +190,22 @@ Public Class SettingsTests
             End Sub)
     End Sub
 
+    ' Receipt printer settings: the shop's telephone number typed in the receipt printer's settings window is saved as typed,
+    ' its leading zero kept.
+    <Fact>
+    Public Sub ReceiptPrinterTelephoneIsSavedAsTyped()
+        WithConfiguration(
+            Sub(cfg)
+                OnDialog(Of ContactDetailsForm)(Sub(d)
+                                                    d.CodeEdit.EditValue = "0612345678"
+                                                    d.OkButton.PerformClick()
+                                                End Sub)
+                cfg.GetModeComboBox().SelectedIndex = 2
+                Press(cfg, "OpenDialog")
+                Assert.Equal("0612345678", CStr(ReceiptPrinter3.Telefono))
+            End Sub)
+    End Sub
+
     ' Document printers: the printer typed in the print settings window (from the configuration window) is saved.
     <Fact>
     Public Sub DocumentPrinterIsSaved()
