@@ -318,7 +318,7 @@ Partial Class DocumentRowsReport
         '
         'CompanyNameLabel
         '
-        Me.CompanyNameLabel.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Me.LogoRecords, "docRig.descrizione")})
+        Me.CompanyNameLabel.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Me.LogoRecords, "azi.descrizione")})
         Me.CompanyNameLabel.LocationFloat = New DevExpress.Utils.PointFloat(196.875!, 10.00001!)
         Me.CompanyNameLabel.Name = "shm"
         Me.CompanyNameLabel.Padding = New DevExpress.XtraPrinting.PaddingInfo(2, 2, 0, 0, 100.0!)
@@ -444,7 +444,7 @@ Partial Class DocumentRowsReport
         '
         'FooterTitleLabel
         '
-        Me.FooterTitleLabel.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Me.LogoRecords, "docRig.descrizione")})
+        Me.FooterTitleLabel.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Me.LogoRecords, "azi.descrizione")})
         Me.FooterTitleLabel.LocationFloat = New DevExpress.Utils.PointFloat(140.7915!, 9.999974!)
         Me.FooterTitleLabel.Name = "shz"
         Me.FooterTitleLabel.Padding = New DevExpress.XtraPrinting.PaddingInfo(2, 2, 0, 0, 100.0!)
