@@ -58,6 +58,7 @@ Partial Public NotInheritable Class OrderReport2
         Me.TotalsLabel = New DevExpress.XtraReports.UI.XRLabel
         Me.DiscountField = New DevExpress.XtraReports.UI.CalculatedField
         Me.NetTotalField = New DevExpress.XtraReports.UI.CalculatedField
+        Me.CompanyPlaceField = New DevExpress.XtraReports.UI.CalculatedField
         Me.HeaderNoteLabel = New DevExpress.XtraReports.UI.XRLabel
         CType(Me.Session, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Orders, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -126,6 +127,7 @@ Partial Public NotInheritable Class OrderReport2
         '
         'XrLabel5
         '
+        Me.OrderDate.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "CalculatedField5")})
         Me.OrderDate.Dpi = 254.0!
         Me.OrderDate.LocationFloat = New DevExpress.Utils.PointFloat(901.7502!, 100.8441!)
         Me.OrderDate.Name = "XrLabel5"
@@ -400,6 +402,11 @@ Partial Public NotInheritable Class OrderReport2
         Me.NetTotalField.Expression = "ordineTes.Nome"
         Me.NetTotalField.Name = "CalculatedField4"
         '
+        'CalculatedField5
+        '
+        Me.CompanyPlaceField.Expression = "[ordineTes.company.cap] + ' ' + [ordineTes.company.citta]"
+        Me.CompanyPlaceField.Name = "CalculatedField5"
+        '
         'XrLabel29
         '
         Me.HeaderNoteLabel.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "ordineTes.Nome")})
@@ -415,7 +422,7 @@ Partial Public NotInheritable Class OrderReport2
         'OrderReport2
         '
         Me.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.DetailBand, Me.TopMargin, Me.BottomMargin, Me.ReportHeader, Me.PageHeader, Me.DetailReport, Me.PageFooter})
-        Me.CalculatedFields.AddRange(New DevExpress.XtraReports.UI.CalculatedField() {Me.OrderTotalField, Me.GroupCountField, Me.DiscountField, Me.NetTotalField})
+        Me.CalculatedFields.AddRange(New DevExpress.XtraReports.UI.CalculatedField() {Me.OrderTotalField, Me.GroupCountField, Me.DiscountField, Me.NetTotalField, Me.CompanyPlaceField})
         Me.DataSource = Me.Orders
         Me.Dpi = 254.0!
         Me.Font = New System.Drawing.Font("Arial", 9.75!)
@@ -469,5 +476,6 @@ Partial Public NotInheritable Class OrderReport2
     Friend WithEvents TotalsLabel As DevExpress.XtraReports.UI.XRLabel
     Friend WithEvents DiscountField As DevExpress.XtraReports.UI.CalculatedField
     Friend WithEvents NetTotalField As DevExpress.XtraReports.UI.CalculatedField
+    Friend WithEvents CompanyPlaceField As DevExpress.XtraReports.UI.CalculatedField
     Friend WithEvents HeaderNoteLabel As DevExpress.XtraReports.UI.XRLabel
 End Class

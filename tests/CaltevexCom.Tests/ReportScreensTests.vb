@@ -318,6 +318,24 @@ Public Class ReportScreensTests
         Return DialogsDuring(Sub() f.OpenButton.PerformClick())
     End Function
 
+    ' Supplier order print (OrderReport2, as the order list opens it without the thermal layout): the header prints the
+    ' company's postcode and city.
+    <Fact>
+    Public Sub OrderPrintHeaderShowsTheCompanysPostcodeAndCity()
+        UseFreshStore()
+        Dim order As Guid
+        Using uow As New UnitOfWork()
+            Dim shop As New Company(uow) With {.gid = Guid.NewGuid(), .descrizione = "Negozio", .cap = "20121", .city = "Milano"}
+            Dim supplier As New fornitore(uow) With {.gid = Guid.NewGuid(), .descrizione = "Grossista"}
+            Dim o As New ordineTes(uow) With {.gid = Guid.NewGuid(), .fornitore = supplier, .azienda = shop, .numOrdine = 5}
+            uow.CommitChanges()
+            order = o.gid
+        End Using
+        Using rep As New OrderReport2(order)
+            Assert.Contains("20121 Milano", PreviewLines(Sub() rep.ShowRibbonPreviewDialog()))
+        End Using
+    End Sub
+
     ' Rental options: the article window opens the dialog with the article's VAT code; entering the gross price fills the net one.
     <Fact>
     Public Sub RentalOptionsFormWorksOutTheNetPrice()
