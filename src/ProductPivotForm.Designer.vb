@@ -77,7 +77,7 @@ Partial Class ProductPivotForm
         Me.SecondUnboundField.AreaIndex = 1
         Me.SecondUnboundField.Caption = "tipo"
         Me.SecondUnboundField.Name = "pgUNBOUND_TIPO"
-        Me.SecondUnboundField.UnboundExpression = "iif([tipo]=0,'a',iif([tipo]=1,'p',iif([tipo]=2,'p')))"
+        Me.SecondUnboundField.UnboundExpression = "iif([tipo]=0,'a',iif([tipo]=1,'p',iif([tipo]=2,'p','')))"
         Me.SecondUnboundField.UnboundFieldName = "pgUNBOUND_TIPO"
         Me.SecondUnboundField.UnboundType = DevExpress.Data.UnboundColumnType.[String]
         Me.SecondUnboundField.Width = 176
