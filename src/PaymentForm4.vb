@@ -233,7 +233,7 @@ Public NotInheritable Class PaymentForm4
                             Exit Sub
                         End If
 
-                        Dim dip As CALTEVEX.COM.dati.articolo = ArticleStock.CreateDefaultArticle(prevDip, prevIVA, q.GetPriceValue())
+                        Dim dip As CALTEVEX.COM.dati.articolo = ArticleStock.CreateDefaultArticle(dipartimento, iva, q.GetPriceValue())
                         If dip Is Nothing Then
                             Me.DialogResult = DialogResult.Abort
                             Exit Sub
