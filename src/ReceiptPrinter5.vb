@@ -179,16 +179,16 @@ Friend NotInheritable Class ReceiptPrinter5
                 ' Gift card, mixed payment and change entries write no line.
                 Select Case pagamento.eTipoPagamento
                     Case DocumentBuilder.PaymentType.eCASH
-                        sw.WriteLine(String.Format("{1}CONTANTI: {0}", doc.totDocIvato.ToString(ResourceStringResolver.GetString(358669822), Globalization.CultureInfo.InvariantCulture), strTipoPagamento))
+                        sw.WriteLine(String.Format("{1}CONTANTI: {0}", pagamento.importo.ToString(ResourceStringResolver.GetString(358669822), Globalization.CultureInfo.InvariantCulture), strTipoPagamento))
                     Case DocumentBuilder.PaymentType.eBANCOMAT, DocumentBuilder.PaymentType.eCCREDITO
                         ' The resource format receives the amount as {0}, the terminal code as {1}
                         ' and the prefix as {2}. The terminal code is reread from settings for
                         ' every line.
-                        sw.WriteLine(String.Format(ResourceStringResolver.GetString(358698260), doc.totDocIvato.ToString(ResourceStringResolver.GetString(358669822), Globalization.CultureInfo.InvariantCulture), GetBancomatTerminalCode(), strTipoPagamento))
+                        sw.WriteLine(String.Format(ResourceStringResolver.GetString(358698260), pagamento.importo.ToString(ResourceStringResolver.GetString(358669822), Globalization.CultureInfo.InvariantCulture), GetBancomatTerminalCode(), strTipoPagamento))
                     Case DocumentBuilder.PaymentType.eADEBITO
-                        sw.WriteLine(String.Format(ResourceStringResolver.GetString(358698260), doc.totDocIvato.ToString(ResourceStringResolver.GetString(358669822), Globalization.CultureInfo.InvariantCulture), GetDebitTerminalCode(), strTipoPagamento))
+                        sw.WriteLine(String.Format(ResourceStringResolver.GetString(358698260), pagamento.importo.ToString(ResourceStringResolver.GetString(358669822), Globalization.CultureInfo.InvariantCulture), GetDebitTerminalCode(), strTipoPagamento))
                     Case DocumentBuilder.PaymentType.eASSEGNO, DocumentBuilder.PaymentType.eBONIFICO
-                        sw.WriteLine(String.Format(ResourceStringResolver.GetString(358698260), doc.totDocIvato.ToString(ResourceStringResolver.GetString(358669822), Globalization.CultureInfo.InvariantCulture), GetTransferTerminalCode(), strTipoPagamento))
+                        sw.WriteLine(String.Format(ResourceStringResolver.GetString(358698260), pagamento.importo.ToString(ResourceStringResolver.GetString(358669822), Globalization.CultureInfo.InvariantCulture), GetTransferTerminalCode(), strTipoPagamento))
                     Case DocumentBuilder.PaymentType.eGIFT_CARD
                     Case DocumentBuilder.PaymentType.ePAGAMENTO_MISTO
                     Case DocumentBuilder.PaymentType.eRESTO
