@@ -188,9 +188,9 @@ Public NotInheritable Class CefPrinterDriver
                     If CaltevexCom.ctlEmissioneDocumento.LoadPrintDiscountLine() AndAlso (riga.Qta > 0 And riga.listinoNettoIvato - riga.listinoIvato > 0) Then
 
                         Prezzo = (riga.Qta * riga.listinoNettoIvato * 100).ToString(ResourceStringResolver.GetString(358646729))
-                        ' Discount in hundredths: Qta 2, listinoNettoIvato 10 and listinoNetto 8
+                        ' Discount in hundredths: Qta 2, listinoNettoIvato 10 and listinoIvato 8
                         ' give 400.
-                        Dim s_sc As String = (riga.Qta * (riga.listinoNettoIvato - riga.listinoNetto) * 100).ToString(ResourceStringResolver.GetString(358646729))
+                        Dim s_sc As String = (riga.Qta * (riga.listinoNettoIvato - riga.listinoIvato) * 100).ToString(ResourceStringResolver.GetString(358646729))
 
                         ris = VbCEFWrite(__TotaleScontrino + Articoli + __Reparto + sl + s + Prezzo, handle)
 
