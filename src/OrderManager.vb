@@ -143,7 +143,7 @@ Partial Friend NotInheritable Class OrderManager
     End Function
 
     Friend Shared Sub UpdateOrderedQuantities(ByVal unitWork As UnitOfWork)
-        unitWork.ExecuteNonQuery("update Articolo set impegnato = 0")
+        unitWork.ExecuteNonQuery("update Articolo set ordinato = 0")
 
         ' Only orders that are not customer proformas add to the ordered quantity.
         Using ordini As New XPCollection(Of ordineTes)(unitWork, CriteriaOperator.Parse("isProformaClienti = @p1", False))

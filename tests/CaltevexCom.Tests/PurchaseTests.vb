@@ -1,4 +1,4 @@
-' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML; downloading the suppliers' invoices from the portal; an expense document's attachment; the lines of its attached e-invoice viewed and saved to Excel; an instalment edited from the payables schedule.
+' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the ordered quantities recounted by the database upgrade; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML; downloading the suppliers' invoices from the portal; an expense document's attachment; the lines of its attached e-invoice viewed and saved to Excel; an instalment edited from the payables schedule.
 
 Public Class PurchaseTests
     Implements IDisposable
@@ -44,6 +44,30 @@ Public Class PurchaseTests
         Assert.Equal({15D, 35D}, lines.Select(Function(o) o.qtaInserita))
         Assert.Equal(40.4D, lines(1).totRigoAcquisto)
         Assert.Equal(100D, lines(0).totale)
+    End Sub
+
+    ' Job: the database upgrade's recount of the ordered quantities: each article gets the sum of its rows in the orders that
+    ' are not customer proformas, however often the upgrade runs (3 + 2 ordered, counted twice, is still 5).
+    <Fact>
+    Public Sub OrderedQuantitiesAreCountedAfreshOnEachUpgrade()
+        UseFreshStore()
+        Dim artGid = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim art As New articolo(uow) With {.gid = artGid, .idArticolo = "A1"}
+            Dim order As New ordineTes(uow) With {.gid = Guid.NewGuid()}
+            For Each q In {3D, 2D}
+                order.ordineRigs.Add(New ordineRig(uow) With {.gid = Guid.NewGuid(), .articolo = art, .qtaOrdinata = q})
+            Next
+            uow.CommitChanges()
+        End Using
+        For run = 1 To 2
+            Using uow As New UnitOfWork()
+                OrderManager.UpdateOrderedQuantities(uow)
+            End Using
+        Next
+        Using uow As New UnitOfWork()
+            Assert.Equal(5D, uow.GetObjectByKey(Of articolo)(artGid).ordinato)
+        End Using
     End Sub
 
     ' Job: the supplier reorder page orders the articles under their minimum stock, each rounded up to its reorder lot (one
