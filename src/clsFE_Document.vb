@@ -218,48 +218,48 @@ Public Class clsFE_Document
             aziendaAnagrafica.Sede.siglaNazione = XMLparser.GetChildContent(tagName)
         End If
 
-        ' Customer details. These are read with the same tag names as the supplier block above.
+        ' Customer details. These are the second occurrence of the supplier block's tag names above.
         clienteAnagrafica = New clsFE_Anagrafica
 
-        tagName = "IdPaese"
+        tagName = "IdPaese[1]"
         If XMLparser.HasChildWithTag(tagName) Then
             clienteAnagrafica.siglaNazione = XMLparser.GetChildContent(tagName)
         End If
 
-        tagName = "IdCodice"
+        tagName = "IdCodice[1]"
         If XMLparser.HasChildWithTag(tagName) Then
             clienteAnagrafica.codice = XMLparser.GetChildContent(tagName)
         End If
 
-        tagName = "Denominazione"
+        tagName = "Denominazione[1]"
         If XMLparser.HasChildWithTag(tagName) Then
             clienteAnagrafica.denominazione = XMLparser.GetChildContent(tagName)
         End If
 
         clienteAnagrafica.Sede = New clsFE_Sede
 
-        tagName = "Indirizzo"
+        tagName = "Indirizzo[1]"
         If XMLparser.HasChildWithTag(tagName) Then
             clienteAnagrafica.Sede.indirizzo = XMLparser.GetChildContent(tagName)
         End If
 
 
-        tagName = "CAP"
+        tagName = "CAP[1]"
         If XMLparser.HasChildWithTag(tagName) Then
             clienteAnagrafica.Sede.CAP = XMLparser.GetChildContent(tagName)
         End If
 
-        tagName = "Comune"
+        tagName = "Comune[1]"
         If XMLparser.HasChildWithTag(tagName) Then
             clienteAnagrafica.Sede.Comune = XMLparser.GetChildContent(tagName)
         End If
 
-        tagName = "Provincia"
+        tagName = "Provincia[1]"
         If XMLparser.HasChildWithTag(tagName) Then
             clienteAnagrafica.Sede.Provincia = XMLparser.GetChildContent(tagName)
         End If
 
-        tagName = "Nazione"
+        tagName = "Nazione[1]"
         If XMLparser.HasChildWithTag(tagName) Then
             clienteAnagrafica.Sede.siglaNazione = XMLparser.GetChildContent(tagName)
         End If

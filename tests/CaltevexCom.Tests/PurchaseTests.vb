@@ -1,4 +1,4 @@
-' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the ordered quantities recounted by the database upgrade; the reorder page's order; a supplier's e-invoice loaded from XML; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML; downloading the suppliers' invoices from the portal; an expense document's attachment; the lines of its attached e-invoice viewed and saved to Excel; an instalment edited from the payables schedule.
+' Supplier orders: the reorder lines of a customer order rounded up to the article's minimum reorder lot; the ordered quantities recounted by the database upgrade; the reorder page's order; a supplier's e-invoice loaded from XML, its customer apart from its supplier; mailing an order to its supplier; deleting an order; receiving one; importing purchases from a spreadsheet and from an order XML; downloading the suppliers' invoices from the portal; an expense document's attachment; the lines of its attached e-invoice viewed and saved to Excel; an instalment edited from the payables schedule.
 
 Public Class PurchaseTests
     Implements IDisposable
@@ -142,6 +142,27 @@ Public Class PurchaseTests
             Assert.Equal({New Date(2026, 12, 20), New Date(2027, 1, 20)}, due.Select(Function(d) d.dataScadenza))
             Assert.Equal({91.5D, 91.5D}, due.Select(Function(d) d.importoIvato))
         End Using
+    End Sub
+
+    ' Job: a supplier's e-invoice whose file holds the supplier's details and then the customer's (the same tags again) shows
+    ' each in its own part of the import window.
+    <Fact>
+    Public Sub EInvoiceShowsTheCustomerApartFromTheSupplier()
+        UseFreshStore()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "caltevex-einvoice-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        Dim file = IO.Path.Combine(dir, "invoice.xml")
+        IO.File.WriteAllText(file, "<FatturaFornitore><RiferimentoFattura>1</RiferimentoFattura><Tipo>TD01</Tipo><Data>2026-11-20</Data><Numero>FT-78</Numero>" &
+            "<IdPaese>IT</IdPaese><IdCodice>09876543210</IdCodice><Denominazione>Forniture Srl</Denominazione><Indirizzo>Via Roma 1</Indirizzo><CAP>20100</CAP><Comune>Milano</Comune><Provincia>MI</Provincia><Nazione>IT</Nazione>" &
+            "<IdPaese>IT</IdPaese><IdCodice>01234567890</IdCodice><Denominazione>Negozio Srl</Denominazione><Indirizzo>Via Po 2</Indirizzo><CAP>10100</CAP><Comune>Torino</Comune><Provincia>TO</Provincia><Nazione>IT</Nazione></FatturaFornitore>")
+        Try
+            Using f As New ElectronicInvoiceForm(New clsFE_Document(file))
+                Assert.Equal({"Forniture Srl", "09876543210", "Via Roma 1", "20100 Milano (MI)"}, {f.SupplierNameEdit.Text, f.SupplierCodeEdit.Text, f.SupplierAddressEdit.Text, f.SupplierCityEdit.Text})
+                Assert.Equal({"Negozio Srl", "01234567890", "Via Po 2", "10100 Torino (TO)"}, {f.CustomerNameEdit.Text, f.CustomerCodeEdit.Text, f.CustomerAddressEdit.Text, f.CustomerCityEdit.Text})
+            End Using
+        Finally
+            IO.Directory.Delete(dir, True)
+        End Try
     End Sub
 
     ' The open order no. 5 of a supplier with the mail address given, sent by mail from the order list (to a mail server the
