@@ -298,7 +298,7 @@ Partial Class CompanyDetailsControl
         '
         'AccountTypeEdit
         '
-        Me.AccountTypeEdit.DataBindings.Add(New System.Windows.Forms.Binding("editValue", Me.CompanyCollection, "descrizione", True))
+        Me.AccountTypeEdit.DataBindings.Add(New System.Windows.Forms.Binding("editValue", Me.CompanyCollection, "predefinita", True))
         Me.AccountTypeEdit.EditValue = ""
         Me.AccountTypeEdit.Location = New System.Drawing.Point(610, 252)
         Me.AccountTypeEdit.MenuManager = Me.BarManager

@@ -32,7 +32,7 @@ Namespace Global.CALTEVEX.COM.dati
         <PersistentAlias("via")> Public ReadOnly Property indirizzo As String
         <PersistentAlias("piva")> Public ReadOnly Property iva As String
         <PersistentAlias("aziLogo")> Public ReadOnly Property logo As Image
-        Public Property predefinita As Boolean
+        Public Property predefinita As String
         Public Property stampaStampaRigaCosto As Boolean
         Public Property cURL As String
         Public Property label As String

@@ -136,6 +136,30 @@ Public Class SettingsTests
         End Using
     End Sub
 
+    ' Company details: a choice picked in the yes/no box of the company tab (the one left of the last) is kept, and the
+    ' company name stays as it was.
+    <Fact>
+    Public Sub CompanyYesNoChoiceKeepsTheCompanyName()
+        UseFreshStore()
+        Startup.SetCurrentCompany(New Company(New Session()) With {.gid = Guid.NewGuid(), .descrizione = "Negozio Bianchi"})
+        Startup.GetCurrentCompany().Save()
+        Using main = UseMainWindow(), answers = AnswerMessages(DialogResult.Yes, New List(Of String))
+            Using host As New Form(), page As New CompanyDetailsControl()
+                host.Controls.Add(page)
+                host.Show()
+                page.AccountTypeEdit.SelectedIndex = 2
+                page.AccountTypeEdit.DoValidate()
+                Assert.Equal("Negozio Bianchi", CType(page.CompanyCollection(0), Company).descrizione)
+                page.HeaderPanel.GetActionButton().PerformClick()
+            End Using
+            Using host As New Form(), page As New CompanyDetailsControl()
+                host.Controls.Add(page)
+                host.Show()
+                Assert.Equal({"Negozio Bianchi", "Si"}, {page.CompanyNameEdit.Text, page.AccountTypeEdit.Text})
+            End Using
+        End Using
+    End Sub
+
     ' Fiscal and receipt printer settings: each printer type's settings window (its Open button, by the type chosen) saves what
     ' is typed; the one whose report folder is required stays open without it.
     <Fact>
