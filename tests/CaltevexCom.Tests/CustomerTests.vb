@@ -80,6 +80,29 @@ Public Class CustomerTests
         End Using
     End Sub
 
+    ' Editing a customer's site (customer card, sites, edit): the window shows the site's name, and a name typed there is saved.
+    <Fact>
+    Public Sub EditedSiteShowsAndSavesItsName()
+        UseFreshStore()
+        SaveCustomers()
+        Dim gid = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim site As New clienteSede(uow) With {.gid = gid, .descrizione = "Sede Milano", .citta = "Milano", .idCliente = uow.FindObject(Of cliente)(Nothing)}
+            uow.CommitChanges()
+        End Using
+        Using uow As New UnitOfWork(), f As New SiteEditForm(uow.GetObjectByKey(Of clienteSede)(gid))
+            f.Show()
+            Assert.Equal("Sede Milano", f.NameEdit.Text)
+            EditWindowFieldsTests.Typed(f.NameEdit, "Sede Roma")
+            f.ConfirmDialog()
+            Assert.Equal(DialogResult.OK, f.DialogResult)
+            uow.CommitChanges()
+        End Using
+        Using s As New Session()
+            Assert.Equal("Sede Roma", s.GetObjectByKey(Of clienteSede)(gid).descrizione)
+        End Using
+    End Sub
+
     ' Customers management page: it lists the customers sorted by name. Its own filter is the hidden criterion 358991091, which
     ' the test lifts, as its own step.
     <Fact>
