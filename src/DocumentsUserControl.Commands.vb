@@ -240,7 +240,7 @@ Partial Public NotInheritable Class DocumentsUserControl
     End Sub
 
     Private Sub SaveNamedLayout(sender As Object, e As EventArgs)
-        RemoveHandler GetRecordView().HideCustomizationForm, AddressOf SaveNamedLayout
+        RemoveHandler GetSummaryView().HideCustomizationForm, AddressOf SaveNamedLayout
         Dim frm_access As LicenseStatus = LicenseStatus.eADMIN
         Try
             frm_access = LicenseService.CheckAccess(20, 14, True, False)
@@ -257,7 +257,7 @@ Partial Public NotInheritable Class DocumentsUserControl
             Exit Sub
         End If
         ' The caption plus a suffix gives a registry key separate from the default layout.
-        GetRecordView().SaveLayoutToRegistry(AppPaths.BuildTitle(Me.Caption & ResourceStringResolver.GetString(358757344)))
+        GetSummaryView().SaveLayoutToRegistry(AppPaths.BuildTitle(Me.Caption & ResourceStringResolver.GetString(358757344)))
     End Sub
 
     Private Sub EditActiveFilter(sender As Object, e As EventArgs)

@@ -286,8 +286,8 @@ Partial Public NotInheritable Class DocumentsUserControl
     End Sub
 
     Private Sub ShowLayoutCustomization(a As Object, e As EventArgs)
-        GetRecordView().ShowCustomization()
-        AddHandler GetSummaryView().HideCustomizationForm, AddressOf SaveDefaultLayout
+        GetSummaryView().ShowCustomization()
+        AddHandler GetSummaryView().HideCustomizationForm, AddressOf SaveNamedLayout
     End Sub
 
     Private Sub SendElectronicInvoice(a As Object, e As EventArgs)

@@ -891,6 +891,40 @@ Public Class SalesTests
         End Using
     End Sub
 
+    ' Job: the sales archive's layout customization (the button beside the summary) lists the summary grid's columns, and one
+    ' the user unticks leaves the summary grid once the list is closed; each closing then checks the licence once (the
+    ' message it shows), however often the list was opened.
+    <Fact>
+    Public Sub ArchiveSummaryCustomizationHidesASummaryColumn()
+        UseFreshStore()
+        Dim messages = 0
+        Using answer As New Windows.Forms.Timer With {.Interval = 50}, host As New Windows.Forms.Form()
+            AddHandler answer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                                            messages += 1
+                                            box.DialogResult = DialogResult.OK
+                                        Next
+                                    End Sub
+            answer.Start()
+            Dim archive = OpenArchive(host)
+            messages = 0
+            Dim summary = archive.GetSummaryView()
+            Dim customize = Function() As Form
+                                archive.ClearButton.PerformClick()
+                                Return Application.OpenForms.Cast(Of Form)().Last(Function(f) f.Controls.OfType(Of CheckedListBox)().Any())
+                            End Function
+            Dim list = customize()
+            Dim items = list.Controls.OfType(Of CheckedListBox)().Single()
+            Assert.Equal(summary.Columns.Select(Function(c) c.Caption), items.Items.Cast(Of String)())
+            items.SetItemChecked(items.Items.IndexOf(archive.PivotColumn3.Caption), False)
+            list.Close()
+            Assert.False(archive.PivotColumn3.Visible)
+            Assert.True(archive.PivotColumn1.Visible)
+            customize().Close()
+            Assert.Equal(2, messages)
+        End Using
+    End Sub
+
     ' Job: reprinting an invoice from the sales archive (its first tab chosen again) previews the invoice with its rows and
     ' total, on the invoice report's own layout (no layout file is stored), and its VAT summary: a line for each VAT code
     ' (its description, the net taxable amount, the rate, the tax) and the totals of both.
