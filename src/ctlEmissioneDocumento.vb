@@ -17,10 +17,10 @@ Partial Public Class ctlEmissioneDocumento
     Private _clientLoaded As Boolean
     Private _isSaving As Boolean
     ''' <summary>
-    ''' Shared, so one data layer serves every instance of this control. Disposing any one instance
-    ''' disposes it and sets it to Nothing for all the other instances as well.
+    ''' Each instance keeps the data layer of its own sale; its Dispose disposes it and sets it to
+    ''' Nothing.
     ''' </summary>
-    Private Shared _dataLayer As IDataLayer
+    Private _dataLayer As IDataLayer
     Private _resultItems As XPCollection(Of testClass)
     Private CurrentQuantity As Decimal
     Private _articleCount As Int32
@@ -104,8 +104,8 @@ Partial Public Class ctlEmissioneDocumento
             If Not (_components Is Nothing) Then
                 _components.Dispose()
             End If
-            ' Clearing the shared field after disposal makes a later Dispose, from this or another
-            ' instance, skip it instead of disposing it a second time.
+            ' Clearing the field after disposal makes a later Dispose skip it instead of disposing it a
+            ' second time.
             If Not _dataLayer Is Nothing Then
                 _dataLayer.Dispose()
                 _dataLayer = Nothing

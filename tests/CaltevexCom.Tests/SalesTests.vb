@@ -170,6 +170,21 @@ Public Class SalesTests
         End Sub)
     End Sub
 
+    ' Job: a document opened in a window of its own (as the sales archive opens one) and closed again leaves the till's sale as
+    ' it was: its line is still read where the payment and saved documents windows read it, the main window's till.
+    <Fact>
+    Public Sub ClosingADocumentWindowKeepsTheTillsSale()
+        WithTill(Sub(till, dir)
+            AddLine(till, "A1")
+            Dim customer = New XPCollection(Of cliente)(till.GetMainSession()).Single(Function(c) c.idCliente = 105).gid
+            Using other As New DocumentIssueForm(Guid.NewGuid(), DocumentBuilder.eTipoDocumento.FATTURA, customer)
+            End Using
+            Using s As New Session(Startup.GetMainForm().GetDashboard().GetDataLayer())
+                Assert.Equal({"A1"}, New XPCollection(Of tmp.tmpDoc)(s).Select(Function(t) t.idArticolo))
+            End Using
+        End Sub)
+    End Sub
+
     ' Job: parking a receipt at the till keeps its rows and customer aside and empties the till; recalling it (the import
     ' button, the parked receipt picked) brings them back.
     <Fact>
