@@ -125,6 +125,7 @@ Public NotInheritable Class UnitOfMeasureForm2
 			Using dlg As New UnitOfMeasureForm(dato, AddressOf SaveRecord)
 				If dlg.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 					Try
+                        GetDataSession().DropIdentityMap()
                         Me.GetUnits.Reload()
 
 					Catch ex As Exception
