@@ -170,6 +170,21 @@ Public Class SalesTests
         End Sub)
     End Sub
 
+    ' Job: a document opened in a window of its own (as the sales archive opens one) and closed again leaves the till's sale as
+    ' it was: its line is still read where the payment and saved documents windows read it, the main window's till.
+    <Fact>
+    Public Sub ClosingADocumentWindowKeepsTheTillsSale()
+        WithTill(Sub(till, dir)
+            AddLine(till, "A1")
+            Dim customer = New XPCollection(Of cliente)(till.GetMainSession()).Single(Function(c) c.idCliente = 105).gid
+            Using other As New DocumentIssueForm(Guid.NewGuid(), DocumentBuilder.eTipoDocumento.FATTURA, customer)
+            End Using
+            Using s As New Session(Startup.GetMainForm().GetDashboard().GetDataLayer())
+                Assert.Equal({"A1"}, New XPCollection(Of tmp.tmpDoc)(s).Select(Function(t) t.idArticolo))
+            End Using
+        End Sub)
+    End Sub
+
     ' Job: parking a receipt at the till keeps its rows and customer aside and empties the till; recalling it (the import
     ' button, the parked receipt picked) brings them back.
     <Fact>
@@ -888,6 +903,40 @@ Public Class SalesTests
             archive.SummaryButton1.PerformClick()
             Assert.Equal({"ART1 x2"}, rows)
             Assert.True(IO.Directory.Exists(AppPaths.GetCompanyDataPath()))
+        End Using
+    End Sub
+
+    ' Job: the sales archive's layout customization (the button beside the summary) lists the summary grid's columns, and one
+    ' the user unticks leaves the summary grid once the list is closed; each closing then checks the licence once (the
+    ' message it shows), however often the list was opened.
+    <Fact>
+    Public Sub ArchiveSummaryCustomizationHidesASummaryColumn()
+        UseFreshStore()
+        Dim messages = 0
+        Using answer As New Windows.Forms.Timer With {.Interval = 50}, host As New Windows.Forms.Form()
+            AddHandler answer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                                            messages += 1
+                                            box.DialogResult = DialogResult.OK
+                                        Next
+                                    End Sub
+            answer.Start()
+            Dim archive = OpenArchive(host)
+            messages = 0
+            Dim summary = archive.GetSummaryView()
+            Dim customize = Function() As Form
+                                archive.ClearButton.PerformClick()
+                                Return Application.OpenForms.Cast(Of Form)().Last(Function(f) f.Controls.OfType(Of CheckedListBox)().Any())
+                            End Function
+            Dim list = customize()
+            Dim items = list.Controls.OfType(Of CheckedListBox)().Single()
+            Assert.Equal(summary.Columns.Select(Function(c) c.Caption), items.Items.Cast(Of String)())
+            items.SetItemChecked(items.Items.IndexOf(archive.PivotColumn3.Caption), False)
+            list.Close()
+            Assert.False(archive.PivotColumn3.Visible)
+            Assert.True(archive.PivotColumn1.Visible)
+            customize().Close()
+            Assert.Equal(2, messages)
         End Using
     End Sub
 
