@@ -912,17 +912,10 @@ Public Class SalesTests
     <Fact>
     Public Sub ArchiveSummaryCustomizationHidesASummaryColumn()
         UseFreshStore()
-        Dim messages = 0
-        Using answer As New Windows.Forms.Timer With {.Interval = 50}, host As New Windows.Forms.Form()
-            AddHandler answer.Tick, Sub()
-                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
-                                            messages += 1
-                                            box.DialogResult = DialogResult.OK
-                                        Next
-                                    End Sub
-            answer.Start()
+        Dim messages As New List(Of String)
+        Using answer = AnswerMessages(DialogResult.OK, messages), host As New Windows.Forms.Form()
             Dim archive = OpenArchive(host)
-            messages = 0
+            messages.Clear()
             Dim summary = archive.GetSummaryView()
             Dim customize = Function() As Form
                                 archive.ClearButton.PerformClick()
@@ -936,7 +929,7 @@ Public Class SalesTests
             Assert.False(archive.PivotColumn3.Visible)
             Assert.True(archive.PivotColumn1.Visible)
             customize().Close()
-            Assert.Equal(2, messages)
+            Assert.Equal(2, messages.Count)
         End Using
     End Sub
 

@@ -11,20 +11,6 @@ Public Class SettingsTests
         Application.DoEvents()
     End Sub
 
-    ' Answers the message boxes shown until disposed with answer, keeping their captions.
-    Private Shared Function AnswerMessages(answer As DialogResult, texts As List(Of String)) As IDisposable
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
-                                     texts.Add(f.Text)
-                                     f.DialogResult = answer
-                                     f.Close()
-                                 Next
-                             End Sub
-        tmr.Start()
-        Return tmr
-    End Function
-
     ' The configuration window as the main window's tile opens it, on settings and a database of the test's own.
     Private Shared Sub WithConfiguration(act As Action(Of ConfigurationForm))
         UseFreshStore()

@@ -85,6 +85,20 @@ Friend Module TestData
         Return New Restore(AddressOf tmr.Dispose)
     End Function
 
+    ' Answers the message boxes shown until disposed with answer, keeping their captions.
+    Friend Function AnswerMessages(answer As DialogResult, texts As List(Of String)) As IDisposable
+        Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                                     texts.Add(f.Text)
+                                     f.DialogResult = answer
+                                     f.Close()
+                                 Next
+                             End Sub
+        tmr.Start()
+        Return tmr
+    End Function
+
     ' Answers the next file dialog (to open or to save) with the path, as the user types it in and confirms.
     Friend Sub ChooseFile(path As String)
         Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
