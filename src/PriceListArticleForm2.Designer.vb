@@ -43,6 +43,7 @@ Partial Class PriceListArticleForm2
         Me.DepartmentColumn = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.DepartmentEdit = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit()
         Me.Departments = New DevExpress.Xpo.XPCollection(Me.components)
+        Me.PreferredCheckEdit = New DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit()
         Me.CategoryColumn = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.CategoryEdit = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit()
         Me.Categories = New DevExpress.Xpo.XPCollection(Me.components)
@@ -78,7 +79,7 @@ Partial Class PriceListArticleForm2
         Me.ArticleGrid.Location = New System.Drawing.Point(0, 59)
         Me.ArticleGrid.MainView = Me.ArticleView
         Me.ArticleGrid.Name = "GridControl1"
-        Me.ArticleGrid.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.ProducerEdit, Me.IvaEdit, Me.DepartmentEdit, Me.CategoryEdit})
+        Me.ArticleGrid.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.ProducerEdit, Me.IvaEdit, Me.DepartmentEdit, Me.CategoryEdit, Me.PreferredCheckEdit})
         Me.ArticleGrid.Size = New System.Drawing.Size(1003, 355)
         Me.ArticleGrid.TabIndex = 1
         Me.ArticleGrid.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.ArticleView})
@@ -222,7 +223,7 @@ Partial Class PriceListArticleForm2
         'DepartmentColumn
         '
         Me.DepartmentColumn.Caption = "Preferito"
-        Me.DepartmentColumn.ColumnEdit = Me.DepartmentEdit
+        Me.DepartmentColumn.ColumnEdit = Me.PreferredCheckEdit
         Me.DepartmentColumn.FieldName = "articoloPreferito"
         Me.DepartmentColumn.Name = "colMerceologica1"
         Me.DepartmentColumn.Visible = True
@@ -314,6 +315,7 @@ Partial Class PriceListArticleForm2
     Friend WithEvents Departments As DevExpress.Xpo.XPCollection
     Friend WithEvents DepartmentColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents DepartmentEdit As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents PreferredCheckEdit As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
     Friend WithEvents CategoryColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents CategoryEdit As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Friend WithEvents TotalColumn As DevExpress.XtraGrid.Columns.GridColumn

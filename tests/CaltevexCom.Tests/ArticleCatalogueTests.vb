@@ -400,4 +400,41 @@ Public Class ArticleCatalogueTests
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
     End Function
 
+    ' Prices page of a price list (the prices button, the edit switch off): a price marked preferred shows a ticked box in
+    ' its Preferito column, and the box unticked there is saved.
+    <Fact>
+    Public Sub PreferredPriceShowsTickedAndIsUntickedOnThePricesPage()
+        Dim linkGid = OnePriceInAList()
+        Using main = UseMainWindow(), answers = AnswerMessages()
+            Dim prices = PricesPageOfTheFocusedList()
+            Dim table = AllControls(prices.ArticleGrid).OfType(Of DataGridView)().First()
+            Dim cell = TryCast(table.Rows(0).Cells(table.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Tag Is prices.DepartmentColumn).Index), DataGridViewCheckBoxCell)
+            Assert.Equal(True, cell?.FormattedValue)
+            table.CurrentCell = cell
+            table.BeginEdit(False)
+            cell.EditingCellFormattedValue = False
+            table.EndEdit()
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.False(uow.GetObjectByKey(Of listinoArticolo)(linkGid).articoloPreferito)
+        End Using
+    End Sub
+
+    Private Shared Function OnePriceInAList() As Guid
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim list As New listino(uow) With {.gid = Guid.NewGuid, .descrizione = "Ingrosso"}
+            Dim link As New listinoArticolo(uow) With {.gid = Guid.NewGuid, .idListino = list, .idArticolo = New articolo(uow) With {.gid = Guid.NewGuid, .idArticolo = "MAG01"}, .articoloPreferito = True}
+            uow.CommitChanges()
+            Return link.gid
+        End Using
+    End Function
+
+    Private Shared Function PricesPageOfTheFocusedList() As PriceListArticleForm2
+        OnPage(New PriceListForm(), Sub(bar) bar.FifthButton.PerformClick())
+        Dim prices = CType(Startup.GetMainForm().GetWindowsUIView().ActiveDocument.Control, PriceListArticleForm2)
+        prices.GetTopPanel().CheckButton.Checked = False
+        Return prices
+    End Function
+
 End Class
