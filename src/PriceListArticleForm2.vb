@@ -155,11 +155,12 @@ Public NotInheritable Class PriceListArticleForm2
     Private Sub GridView1_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles ArticleView.CellValueChanged
         Dim obj As listinoArticolo = ViewHelpers.GetFocusedRow(Of listinoArticolo)(ArticleView)
 
+        If obj Is Nothing Then Return
+
         'identifies changes made by the user to the underlying data reposit
         Select Case ArticleView.FocusedColumn.Name
             ' Here ivato is only recalculated in memory; this branch does not call Save.
             Case NettoColumn.Name
-                If obj Is Nothing Then Return
                 If obj.idIva Is Nothing Then
                     DevExpress.XtraEditors.XtraMessageBox.Show("A VAT must be selected for the calculation", "not possible", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Return

@@ -420,6 +420,17 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
+    ' Prices page: a cell value that changes while no price row is focused (as in the filter row) is left alone.
+    <Fact>
+    Public Sub PricesPageLeavesAChangeWithNoFocusedRowAlone()
+        OnePriceInAList()
+        Using main = UseMainWindow(), answers = AnswerMessages()
+            Dim prices = PricesPageOfTheFocusedList()
+            prices.ArticleView.FocusedRowHandle = DevExpress.XtraGrid.GridControl.InvalidRowHandle
+            Assert.Null(Record.Exception(Sub() prices.ArticleView.SetRowCellValue(0, prices.TotalColumn, 5D)))
+        End Using
+    End Sub
+
     Private Shared Function OnePriceInAList() As Guid
         UseFreshStore()
         Using uow As New UnitOfWork()
