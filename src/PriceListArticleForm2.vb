@@ -23,8 +23,8 @@ Public NotInheritable Class PriceListArticleForm2
     Dim _error As Boolean = True
 
     ''' <summary>
-    ''' Unit of work shared by EditItem and _SaveManagement. _SaveManagement always disposes it and
-    ''' sets it to Nothing, so each save starts from a fresh unit.
+    ''' Unit of work shared by EditItem and _SaveManagement. _SaveManagement disposes it and sets it
+    ''' to Nothing after a successful save; after a failed one EditItem's unit is kept for a retry.
     ''' </summary>
     Private unit As DevExpress.Xpo.UnitOfWork = Nothing
 
