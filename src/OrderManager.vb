@@ -99,6 +99,9 @@ Partial Friend NotInheritable Class OrderManager
                 ordTmp.codiceFornitore = rigoOrdCli.articolo.codiceFornitore
                 ordTmp.taglia = If(rigoOrdCli.articolo.taglia IsNot Nothing, rigoOrdCli.articolo.taglia.descrizione, String.Empty)
                 ordTmp.colore = If(rigoOrdCli.articolo.colore IsNot Nothing, rigoOrdCli.articolo.colore.descrizione, String.Empty)
+            Else
+                ' A row without an article has nothing to reorder, and its line is never saved.
+                Continue For
             End If
 
             ordTmp.qta = qtaDaRiordinare

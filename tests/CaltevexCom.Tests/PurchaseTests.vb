@@ -569,4 +569,32 @@ Public Class PurchaseTests
         End Using
     End Sub
 
+    ' Reorder lines of a customer order with a row that has no article (first): the article's row still gets its line, and
+    ' the row without an article none.
+    <Fact>
+    Public Sub ReorderLinesPassOverARowWithoutArticle()
+        UseFreshStore()
+        Dim orderGid = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim art As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "A1", .riordinoMinimo = 1D, .listinoVenditaIvato = 12.2D}
+            Dim order As New ordineTes(uow) With {.gid = orderGid}
+            order.ordineRigs.Add(New ordineRig(uow) With {.gid = Guid.NewGuid(), .qtaOrdinata = 3D, .nRiga = 1})
+            order.ordineRigs.Add(New ordineRig(uow) With {.gid = Guid.NewGuid(), .articolo = art, .qtaOrdinata = 2D, .nRiga = 2})
+            uow.CommitChanges()
+        End Using
+        Dim lines As List(Of CaltevexCom.tmp.ordine)
+        Try
+            Using uow As New UnitOfWork(), manager As New OrderManager()
+                manager.GenerateOrders(uow.GetObjectByKey(Of ordineTes)(orderGid), OrderManager.GenerateMode.Evadere)
+            End Using
+        Finally
+            Using store = XpoDefault.GetDataLayer(AppPaths.GetSecondaryConnectionString(), AutoCreateOption.DatabaseAndSchema), s As New Session(store)
+                Dim all As New XPCollection(Of CaltevexCom.tmp.ordine)(s)
+                lines = all.OrderBy(Function(o) o.qta).ToList()
+                s.Delete(all)
+            End Using
+        End Try
+        Assert.Equal({("A1", 2D, 24.4D)}, lines.Select(Function(o) (o.idArticolo, o.qta, o.totaleIvato)))
+    End Sub
+
 End Class
