@@ -155,8 +155,8 @@ Partial Friend NotInheritable Class OrderManager
                 For Each rigoOrdCli As ordineRig In ordCliente.ordineRigs
                     Dim artTmp As articolo = rigoOrdCli.articolo
                     ' An article that appears in several rows or orders gets the sum of all their
-                    ' quantities.
-                    artTmp.ordinato += rigoOrdCli.qtaOrdinata
+                    ' quantities. A row without an article counts for none.
+                    If artTmp IsNot Nothing Then artTmp.ordinato += rigoOrdCli.qtaOrdinata
                 Next
 
             Next

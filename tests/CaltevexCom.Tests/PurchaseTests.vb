@@ -597,4 +597,24 @@ Public Class PurchaseTests
         Assert.Equal({("A1", 2D, 24.4D)}, lines.Select(Function(o) (o.idArticolo, o.qta, o.totaleIvato)))
     End Sub
 
+    ' The database upgrade's recount with an order row that has no article: the article of the other row is still counted.
+    <Fact>
+    Public Sub OrderedQuantitiesPassOverARowWithoutArticle()
+        UseFreshStore()
+        Dim artGid = Guid.NewGuid()
+        Using uow As New UnitOfWork()
+            Dim art As New articolo(uow) With {.gid = artGid, .idArticolo = "A1"}
+            Dim order As New ordineTes(uow) With {.gid = Guid.NewGuid()}
+            order.ordineRigs.Add(New ordineRig(uow) With {.gid = Guid.NewGuid(), .qtaOrdinata = 3D})
+            order.ordineRigs.Add(New ordineRig(uow) With {.gid = Guid.NewGuid(), .articolo = art, .qtaOrdinata = 2D})
+            uow.CommitChanges()
+        End Using
+        Using uow As New UnitOfWork()
+            OrderManager.UpdateOrderedQuantities(uow)
+        End Using
+        Using uow As New UnitOfWork()
+            Assert.Equal(2D, uow.GetObjectByKey(Of articolo)(artGid).ordinato)
+        End Using
+    End Sub
+
 End Class
