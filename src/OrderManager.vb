@@ -175,8 +175,8 @@ Partial Friend NotInheritable Class OrderManager
 
             For Each rigoOrd As ordineRig In ordFor.ordineRigs
                 xmlWrite.WriteStartElement("ordRig")
-                DocumentXml.WriteElement(xmlWrite, "gidArticolo", rigoOrd.articolo.gid)
-                DocumentXml.WriteElement(xmlWrite, "idArticolo", rigoOrd.articolo.idArticolo)
+                DocumentXml.WriteElement(xmlWrite, "gidArticolo", rigoOrd.articolo?.gid)
+                DocumentXml.WriteElement(xmlWrite, "idArticolo", rigoOrd.articolo?.idArticolo)
                 DocumentXml.WriteElement(xmlWrite, "qta", rigoOrd.qtaOrdinata)
                 xmlWrite.WriteEndElement()
             Next

@@ -178,4 +178,23 @@ Public Class ExportTests
         End Try
     End Sub
 
+    ' A supplier order's XML with a row whose article is gone: each row is written, that one with its quantity and no article.
+    <Fact>
+    Public Sub SupplierOrderXmlKeepsARowWithoutArticle()
+        UseFreshStore()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xml")
+        Using uow As New UnitOfWork()
+            Dim order As New ordineTes(uow) With {.gid = Guid.NewGuid()}
+            Dim row1 As New ordineRig(uow) With {.gid = Guid.NewGuid(), .articolo = New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "ART9"}, .qtaOrdinata = 12D, .ordine = order, .nRiga = 1}
+            Dim row2 As New ordineRig(uow) With {.gid = Guid.NewGuid(), .qtaOrdinata = 3D, .ordine = order, .nRiga = 2}
+            OrderManager.ExportOrderToXml(order, file)
+        End Using
+        Try
+            Dim rows = System.Xml.Linq.XDocument.Load(file).Root.Elements("ordRig")
+            Assert.Equal({("", 3D), ("ART9", 12D)}, rows.Select(Function(r) (r.Element("idArticolo").Value, CDec(Val(r.Element("qta").Value)))).OrderBy(Function(r) r.Item1))
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
 End Class
