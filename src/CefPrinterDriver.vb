@@ -155,6 +155,7 @@ Public NotInheritable Class CefPrinterDriver
                     If riga.idArticolo Is Nothing Then
 
                         __TotaleScontrino = String.Format(ResourceStringResolver.GetString(358646747), sl, s)
+                        ris = VbCEFWrite(__TotaleScontrino, handle)
 
                         Continue For
                     End If
