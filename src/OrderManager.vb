@@ -99,6 +99,9 @@ Partial Friend NotInheritable Class OrderManager
                 ordTmp.codiceFornitore = rigoOrdCli.articolo.codiceFornitore
                 ordTmp.taglia = If(rigoOrdCli.articolo.taglia IsNot Nothing, rigoOrdCli.articolo.taglia.descrizione, String.Empty)
                 ordTmp.colore = If(rigoOrdCli.articolo.colore IsNot Nothing, rigoOrdCli.articolo.colore.descrizione, String.Empty)
+            Else
+                ' A row without an article has nothing to reorder, and its line is never saved.
+                Continue For
             End If
 
             ordTmp.qta = qtaDaRiordinare
@@ -152,8 +155,8 @@ Partial Friend NotInheritable Class OrderManager
                 For Each rigoOrdCli As ordineRig In ordCliente.ordineRigs
                     Dim artTmp As articolo = rigoOrdCli.articolo
                     ' An article that appears in several rows or orders gets the sum of all their
-                    ' quantities.
-                    artTmp.ordinato += rigoOrdCli.qtaOrdinata
+                    ' quantities. A row without an article counts for none.
+                    If artTmp IsNot Nothing Then artTmp.ordinato += rigoOrdCli.qtaOrdinata
                 Next
 
             Next
@@ -172,8 +175,8 @@ Partial Friend NotInheritable Class OrderManager
 
             For Each rigoOrd As ordineRig In ordFor.ordineRigs
                 xmlWrite.WriteStartElement("ordRig")
-                DocumentXml.WriteElement(xmlWrite, "gidArticolo", rigoOrd.articolo.gid)
-                DocumentXml.WriteElement(xmlWrite, "idArticolo", rigoOrd.articolo.idArticolo)
+                DocumentXml.WriteElement(xmlWrite, "gidArticolo", rigoOrd.articolo?.gid)
+                DocumentXml.WriteElement(xmlWrite, "idArticolo", rigoOrd.articolo?.idArticolo)
                 DocumentXml.WriteElement(xmlWrite, "qta", rigoOrd.qtaOrdinata)
                 xmlWrite.WriteEndElement()
             Next
