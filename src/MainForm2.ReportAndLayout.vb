@@ -201,9 +201,13 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub OnReportWorkCompleted(a As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        ' A failed worker shows its error, since reading e.Result would throw it again.
         ' A Nothing result shows no dialog. A result of another type fails the cast, and the empty
         ' Catch hides that.
-        If Not e.Result Is Nothing Then
+        If e.Error IsNot Nothing Then
+            Dim _errDlg As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358631374), e.Error, ResourceStringResolver.GetString(358631190))
+            _errDlg.ShowErrorDialog(True)
+        ElseIf Not e.Result Is Nothing Then
             Try
                 Dim elaborData As ImportSettings = CType(e.Result, ImportSettings)
                 If Not elaborData.GetIsEnabled Then
