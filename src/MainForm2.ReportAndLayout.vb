@@ -350,7 +350,7 @@ Partial Public NotInheritable Class MainForm2
                     strmOut.Seek(0, SeekOrigin.Begin)
 
                     ' This is the same key the reset branch deletes.
-                    ValueStore.SaveValueForStation(ResourceStringResolver.GetString(358631246), strmOut.GetBuffer(), New Guid(AppPaths.LoadStoredAppId))
+                    ValueStore.SaveValueForStation(ResourceStringResolver.GetString(358631246), strmOut.ToArray(), New Guid(AppPaths.LoadStoredAppId))
                     GetNavigationPanel().Hide()
                 End Using
             End If
@@ -407,7 +407,7 @@ Partial Public NotInheritable Class MainForm2
                 Using strmOut As New MemoryStream
                     GetWindowsUIView().SaveLayoutToStream(strmOut)
                     strmOut.Seek(0, SeekOrigin.Begin)
-                    ValueStore.SaveValueForStation(ResourceStringResolver.GetString(358631079), strmOut.GetBuffer(), New Guid(AppPaths.LoadStoredAppId))
+                    ValueStore.SaveValueForStation(ResourceStringResolver.GetString(358631079), strmOut.ToArray(), New Guid(AppPaths.LoadStoredAppId))
                 End Using
             Catch ex As Exception
                 ' The error is sent through ErrorReporter instead of being thrown to the caller.

@@ -46,7 +46,7 @@ Public Class MainWindowScreensTests
     ' Job: tiles checked on the home page (a right click) show the layout panel: its first button flips the checked tiles' size,
     ' its second saves the tile layout, with the new size, as this workstation's value and hides the panel; opening a screen
     ' then saves the view's layout, with the new size, as the value the next start restores (reading it back rests on the
-    ' hidden criterion of ValueStore's lookup).
+    ' hidden criterion of ValueStore's lookup). Each value holds the layout written and no unused bytes after it.
     <Fact>
     Public Sub CheckedTilesAreResizedAndTheLayoutSaved()
         StartBehindTheLicence()
@@ -73,6 +73,8 @@ Public Class MainWindowScreensTests
                     Assert.Contains($"Name=""{items(1).Name}"" Size=""{items(1).ItemSize}""", saved(ResourceStringResolver.GetString(358631246)))
                     Dim large = If(items(1).ItemSize = DevExpress.XtraEditors.TileItemSize.Wide, "+", "")
                     Assert.Contains($"{vbTab}{items(1).Name}{large}{vbTab}", saved(ResourceStringResolver.GetString(358631079)))
+                    Assert.DoesNotContain(vbNullChar, saved(ResourceStringResolver.GetString(358631246)))
+                    Assert.DoesNotContain(vbNullChar, saved(ResourceStringResolver.GetString(358631079)))
                 End Using
             Finally
                 main.Hide()
