@@ -249,7 +249,7 @@ Public NotInheritable Class PriceUpdateView : Implements IActivatable
             If notFound.Count > 0 Then
                 ' Unmatched rows go to a temporary workbook with the original header so they can
                 ' be checked; the file is deleted once the viewer closes.
-                Dim exportPath = Path.Combine(FileUtilities.CreateTempDirectory(), Path.GetRandomFileName())
+                Dim exportPath = Path.Combine(FileUtilities.CreateTempDirectory(), Path.ChangeExtension(Path.GetRandomFileName(), ABConstants.MODELLO_XLS_EXT))
                 Using workbook = New Workbook
                     Dim sheet = workbook.Worksheets(0)
                     sheet.Name = ResourceStringResolver.GetString(358763586)

@@ -19,7 +19,7 @@ Public Class ExportTests
     End Function
 
     ' Price update (the main window shows it as a page): on a small .xlsx, with the code column as key and a selling price column,
-    ' the run goes through the review to the rows it did not match, shown in a spreadsheet window (kept under a random file name),
+    ' the run goes through the review to the rows it did not match, shown in a spreadsheet window (kept as an .xlsx workbook under a random name),
     ' and the summary. Each article is matched by the hidden criterion 358650635, which selects nothing, so both rows are unmatched.
     <Fact>
     Public Sub PriceUpdateShowsTheRowsItDidNotMatch()
@@ -36,10 +36,11 @@ Public Class ExportTests
                 ws(2, 0).Value = "ART9" : ws(2, 1).Value = 8
                 wb.SaveDocument(file)
             End Using
-            Dim unmatched As New List(Of String), errors As New List(Of String), answer = AnswerWindows(errors)
+            Dim unmatched As New List(Of String), errors As New List(Of String), answer = AnswerWindows(errors), shownFile As String = Nothing
             Dim readUnmatched As EventHandler = Sub()
                                                     For Each d In Application.OpenForms.OfType(Of SpreadsheetDialog)().Where(Function(x) x.Visible AndAlso unmatched.Count = 0)
                                                         unmatched.AddRange({1, 2}.Select(Function(r) d.Spreadsheet.ActiveWorksheet(r, 0).Value.ToString()))
+                                                        shownFile = CStr(GetType(SpreadsheetDialog).GetField("_modello", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d))
                                                     Next
                                                 End Sub
             AddHandler Application.Idle, readUnmatched
@@ -61,6 +62,7 @@ Public Class ExportTests
             End Try
             Assert.Empty(errors)
             Assert.Equal({"ART1", "ART9"}, unmatched)
+            Assert.Equal(".xlsx", IO.Path.GetExtension(shownFile))
         End Using
     End Sub
 
