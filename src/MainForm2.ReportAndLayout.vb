@@ -201,9 +201,13 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     Private Sub OnReportWorkCompleted(a As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        ' A failed worker shows its error, since reading e.Result would throw it again.
         ' A Nothing result shows no dialog. A result of another type fails the cast, and the empty
         ' Catch hides that.
-        If Not e.Result Is Nothing Then
+        If e.Error IsNot Nothing Then
+            Dim _errDlg As ErrorReporter = New ErrorReporter(ResourceStringResolver.GetString(358631374), e.Error, ResourceStringResolver.GetString(358631190))
+            _errDlg.ShowErrorDialog(True)
+        ElseIf Not e.Result Is Nothing Then
             Try
                 Dim elaborData As ImportSettings = CType(e.Result, ImportSettings)
                 If Not elaborData.GetIsEnabled Then
@@ -346,7 +350,7 @@ Partial Public NotInheritable Class MainForm2
                     strmOut.Seek(0, SeekOrigin.Begin)
 
                     ' This is the same key the reset branch deletes.
-                    ValueStore.SaveValueForStation(ResourceStringResolver.GetString(358631246), strmOut.GetBuffer(), New Guid(AppPaths.LoadStoredAppId))
+                    ValueStore.SaveValueForStation(ResourceStringResolver.GetString(358631246), strmOut.ToArray(), New Guid(AppPaths.LoadStoredAppId))
                     GetNavigationPanel().Hide()
                 End Using
             End If
@@ -403,7 +407,7 @@ Partial Public NotInheritable Class MainForm2
                 Using strmOut As New MemoryStream
                     GetWindowsUIView().SaveLayoutToStream(strmOut)
                     strmOut.Seek(0, SeekOrigin.Begin)
-                    ValueStore.SaveValueForStation(ResourceStringResolver.GetString(358631079), strmOut.GetBuffer(), New Guid(AppPaths.LoadStoredAppId))
+                    ValueStore.SaveValueForStation(ResourceStringResolver.GetString(358631079), strmOut.ToArray(), New Guid(AppPaths.LoadStoredAppId))
                 End Using
             Catch ex As Exception
                 ' The error is sent through ErrorReporter instead of being thrown to the caller.
