@@ -308,7 +308,7 @@ Public NotInheritable Class PurchaseImportForm
             Startup.GetMainForm().CloseWaitForm()
             If notFoundList.Count > 0 Then
                 Dim tempPath As String = System.IO.Path.Combine(FileUtilities.CreateTempDirectory(),
-                                                                Path.GetRandomFileName())
+                                                                Path.ChangeExtension(Path.GetRandomFileName(), ABConstants.MODELLO_XLS_EXT))
                 Using myWorkbook As New DevExpress.Spreadsheet.Workbook()
                     Dim worksheet1 As DevExpress.Spreadsheet.Worksheet = myWorkbook.Worksheets(0)
                     worksheet1.Name = "Articoli non trovati"
