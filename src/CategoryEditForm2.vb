@@ -101,7 +101,7 @@ Partial Public NotInheritable Class CategoryEditForm2
 
         Dim ofd As New OpenFileDialog
         Try
-            ofd.Filter = ViewHelpers.GetLabelText() & "custom_categorie_extensions"
+            ofd.Filter = ViewHelpers.GetLabelText() & "custom_categorie_extensions|*.*"
             ofd.Multiselect = False
             ofd.CheckFileExists = True
             '

@@ -396,6 +396,29 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
+    ' Web categories page (New): the picture browsed for in the category window is kept with the new category.
+    <Fact>
+    Public Sub WebCategoryKeepsThePictureBrowsedForIt()
+        UseFreshStore()
+        Dim picture = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
+        Using b As New Drawing.Bitmap(8, 8)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        OnPage(New CategoryManagerForm(), Sub(bar)
+                                              OnDialog(Of CategoryEditForm2)(Sub(f)
+                                                                                 EditWindowFieldsTests.Typed(f.TitleEdit, "Uomo")
+                                                                                 ChooseFile(picture)
+                                                                                 f.BrowseButton.PerformClick()
+                                                                                 f.ConfirmDialog()
+                                                                             End Sub)
+                                              bar.FirstButton.PerformClick()
+                                          End Sub)
+        IO.File.Delete(picture)
+        Using uow As New UnitOfWork()
+            Assert.Equal(IO.Path.GetFileName(picture), Assert.Single(New XPCollection(Of categoriaWeb)(uow)).imageFileName)
+        End Using
+    End Sub
+
     Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
     End Function
