@@ -511,7 +511,7 @@ Partial Public NotInheritable Class ArticleWebEditor
     Private Sub OnImageBrowse(sender As System.Object, e As System.EventArgs)
 
         Using f As New OpenFileDialog
-            f.Filter = ViewHelpers.GetLabelText
+            f.Filter = ViewHelpers.GetLabelText & "|*.*"
             f.CheckFileExists = True
             If f.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 ' The thumbnail on the entity is set in both branches, before the article is

@@ -419,6 +419,34 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
+    ' Families page (Edit): the picture browsed for in the family window becomes the family's thumbnail.
+    <Fact>
+    Public Sub FamilyKeepsThePictureBrowsedInItsWindow()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim family As New famiglia(uow) With {.gid = Guid.NewGuid, .descrizione = "Maglie"}
+            uow.CommitChanges()
+        End Using
+        Dim picture = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
+        Using b As New Drawing.Bitmap(8, 8)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim page As New FamilyForm()
+        OnPage(page, Sub(bar)
+                         page.FamilyView.FocusedRowHandle = 0
+                         OnDialog(Of ArticleWebEditor)(Sub(f)
+                                                           ChooseFile(picture)
+                                                           AllControls(f).OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Name = "ImageBrowse").PerformClick()
+                                                           f.ConfirmDialog()
+                                                       End Sub)
+                         bar.ThirdButton.PerformClick()
+                     End Sub)
+        IO.File.Delete(picture)
+        Using uow As New UnitOfWork()
+            Assert.NotNull(Assert.Single(New XPCollection(Of famiglia)(uow)).imgThumb)
+        End Using
+    End Sub
+
     Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
     End Function
