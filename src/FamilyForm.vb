@@ -544,9 +544,10 @@ Public NotInheritable Class FamilyForm
     End Sub
 
     Private Sub ee_VaiAlProdotto() Handles TopPanel.FifthButtonClicked
-        Dim fo As New ArticleVariantForm(ViewHelpers.GetFocusedRow(Of articolo)(FamilyView))
+        Dim fo As New ArticleVariantForm(ViewHelpers.GetFocusedRow(Of articolo)(ArticleView))
         Try
-            If fo.ShowDialog(Startup.GetMainForm()) = DialogResult.OK Then
+            ' With no article the variant form says so and closes itself, so it is not shown.
+            If Not fo.IsDisposed AndAlso fo.ShowDialog(Startup.GetMainForm()) = DialogResult.OK Then
                 ' Refreshes only when the variant form returns OK.
                 GetDataSession().DropIdentityMap()
                 NeedRefreshEntityData()

@@ -447,6 +447,34 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
+    ' Families page (go to the product): the variant window opens on the article focused in the family's article list; for a
+    ' family with no articles it says so and does not open.
+    <Fact>
+    Public Sub FamilyOpensTheVariantWindowOnTheFocusedArticle()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim family As New famiglia(uow) With {.gid = Guid.NewGuid, .descrizione = "Maglie"}
+            Dim article As New articolo(uow) With {.gid = Guid.NewGuid, .idArticolo = "MAG1", .descrizione = "Maglia", .famiglia = family}
+            Dim empty As New famiglia(uow) With {.gid = Guid.NewGuid, .descrizione = "Vuota"}
+            uow.CommitChanges()
+        End Using
+        Dim opened As String = Nothing
+        Dim page As New FamilyForm()
+        Using main = UseMainWindow(), answers = AnswerMessages()
+            OnPage(page, Sub(bar)
+                             page.FamilyView.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(i) CType(page.FamilyView.GetRow(i), famiglia).descrizione = "Vuota")
+                             bar.FifthButton.PerformClick()
+                             page.FamilyView.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(i) CType(page.FamilyView.GetRow(i), famiglia).descrizione = "Maglie")
+                             OnDialog(Of ArticleVariantForm)(Sub(f)
+                                                                 opened = f.ArticleIdEdit.Text
+                                                                 f.DialogResult = DialogResult.Cancel
+                                                             End Sub)
+                             bar.FifthButton.PerformClick()
+                         End Sub)
+        End Using
+        Assert.Equal("MAG1", opened)
+    End Sub
+
     Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
     End Function
