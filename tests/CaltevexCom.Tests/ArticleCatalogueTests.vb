@@ -396,6 +396,85 @@ Public Class ArticleCatalogueTests
         End Using
     End Sub
 
+    ' Web categories page (New): the picture browsed for in the category window is kept with the new category.
+    <Fact>
+    Public Sub WebCategoryKeepsThePictureBrowsedForIt()
+        UseFreshStore()
+        Dim picture = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
+        Using b As New Drawing.Bitmap(8, 8)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        OnPage(New CategoryManagerForm(), Sub(bar)
+                                              OnDialog(Of CategoryEditForm2)(Sub(f)
+                                                                                 EditWindowFieldsTests.Typed(f.TitleEdit, "Uomo")
+                                                                                 ChooseFile(picture)
+                                                                                 f.BrowseButton.PerformClick()
+                                                                                 f.ConfirmDialog()
+                                                                             End Sub)
+                                              bar.FirstButton.PerformClick()
+                                          End Sub)
+        IO.File.Delete(picture)
+        Using uow As New UnitOfWork()
+            Assert.Equal(IO.Path.GetFileName(picture), Assert.Single(New XPCollection(Of categoriaWeb)(uow)).imageFileName)
+        End Using
+    End Sub
+
+    ' Families page (Edit): the picture browsed for in the family window becomes the family's thumbnail.
+    <Fact>
+    Public Sub FamilyKeepsThePictureBrowsedInItsWindow()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim family As New famiglia(uow) With {.gid = Guid.NewGuid, .descrizione = "Maglie"}
+            uow.CommitChanges()
+        End Using
+        Dim picture = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
+        Using b As New Drawing.Bitmap(8, 8)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim page As New FamilyForm()
+        OnPage(page, Sub(bar)
+                         page.FamilyView.FocusedRowHandle = 0
+                         OnDialog(Of ArticleWebEditor)(Sub(f)
+                                                           ChooseFile(picture)
+                                                           AllControls(f).OfType(Of DevExpress.XtraEditors.SimpleButton)().Single(Function(b) b.Name = "ImageBrowse").PerformClick()
+                                                           f.ConfirmDialog()
+                                                       End Sub)
+                         bar.ThirdButton.PerformClick()
+                     End Sub)
+        IO.File.Delete(picture)
+        Using uow As New UnitOfWork()
+            Assert.NotNull(Assert.Single(New XPCollection(Of famiglia)(uow)).imgThumb)
+        End Using
+    End Sub
+
+    ' Families page (go to the product): the variant window opens on the article focused in the family's article list; for a
+    ' family with no articles it says so and does not open.
+    <Fact>
+    Public Sub FamilyOpensTheVariantWindowOnTheFocusedArticle()
+        UseFreshStore()
+        Using uow As New UnitOfWork()
+            Dim family As New famiglia(uow) With {.gid = Guid.NewGuid, .descrizione = "Maglie"}
+            Dim article As New articolo(uow) With {.gid = Guid.NewGuid, .idArticolo = "MAG1", .descrizione = "Maglia", .famiglia = family}
+            Dim empty As New famiglia(uow) With {.gid = Guid.NewGuid, .descrizione = "Vuota"}
+            uow.CommitChanges()
+        End Using
+        Dim opened As String = Nothing
+        Dim page As New FamilyForm()
+        Using main = UseMainWindow(), answers = AnswerMessages()
+            OnPage(page, Sub(bar)
+                             page.FamilyView.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(i) CType(page.FamilyView.GetRow(i), famiglia).descrizione = "Vuota")
+                             bar.FifthButton.PerformClick()
+                             page.FamilyView.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(i) CType(page.FamilyView.GetRow(i), famiglia).descrizione = "Maglie")
+                             OnDialog(Of ArticleVariantForm)(Sub(f)
+                                                                 opened = f.ArticleIdEdit.Text
+                                                                 f.DialogResult = DialogResult.Cancel
+                                                             End Sub)
+                             bar.FifthButton.PerformClick()
+                         End Sub)
+        End Using
+        Assert.Equal("MAG1", opened)
+    End Sub
+
     Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
     End Function
