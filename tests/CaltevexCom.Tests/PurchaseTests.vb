@@ -22,6 +22,8 @@ Public Class PurchaseTests
                 Dim r As New ordineRig(uow) With {.gid = Guid.NewGuid(), .articolo = art, .qtaOrdinata = q.Item1, .qtaConsegnata = q.Item2}
                 order.ordineRigs.Add(r)
             Next
+            ' A row without an article gets no line.
+            order.ordineRigs.Add(New ordineRig(uow) With {.gid = Guid.NewGuid(), .qtaOrdinata = 5D})
             uow.CommitChanges()
         End Using
 
@@ -58,6 +60,8 @@ Public Class PurchaseTests
             For Each q In {3D, 2D}
                 order.ordineRigs.Add(New ordineRig(uow) With {.gid = Guid.NewGuid(), .articolo = art, .qtaOrdinata = q})
             Next
+            ' A row without an article counts for none.
+            order.ordineRigs.Add(New ordineRig(uow) With {.gid = Guid.NewGuid(), .qtaOrdinata = 4D})
             uow.CommitChanges()
         End Using
         For run = 1 To 2
@@ -566,54 +570,6 @@ Public Class PurchaseTests
         End Using
         Using uow As New UnitOfWork()
             Assert.Equal({91.5D, 52D}, New XPCollection(Of documentoDiSpesa_Scadenza)(uow).OrderBy(Function(d) d.nScadenza).Select(Function(d) d.importoIvato))
-        End Using
-    End Sub
-
-    ' Reorder lines of a customer order with a row that has no article (first): the article's row still gets its line, and
-    ' the row without an article none.
-    <Fact>
-    Public Sub ReorderLinesPassOverARowWithoutArticle()
-        UseFreshStore()
-        Dim orderGid = Guid.NewGuid()
-        Using uow As New UnitOfWork()
-            Dim art As New articolo(uow) With {.gid = Guid.NewGuid(), .idArticolo = "A1", .riordinoMinimo = 1D, .listinoVenditaIvato = 12.2D}
-            Dim order As New ordineTes(uow) With {.gid = orderGid}
-            order.ordineRigs.Add(New ordineRig(uow) With {.gid = Guid.NewGuid(), .qtaOrdinata = 3D, .nRiga = 1})
-            order.ordineRigs.Add(New ordineRig(uow) With {.gid = Guid.NewGuid(), .articolo = art, .qtaOrdinata = 2D, .nRiga = 2})
-            uow.CommitChanges()
-        End Using
-        Dim lines As List(Of CaltevexCom.tmp.ordine)
-        Try
-            Using uow As New UnitOfWork(), manager As New OrderManager()
-                manager.GenerateOrders(uow.GetObjectByKey(Of ordineTes)(orderGid), OrderManager.GenerateMode.Evadere)
-            End Using
-        Finally
-            Using store = XpoDefault.GetDataLayer(AppPaths.GetSecondaryConnectionString(), AutoCreateOption.DatabaseAndSchema), s As New Session(store)
-                Dim all As New XPCollection(Of CaltevexCom.tmp.ordine)(s)
-                lines = all.OrderBy(Function(o) o.qta).ToList()
-                s.Delete(all)
-            End Using
-        End Try
-        Assert.Equal({("A1", 2D, 24.4D)}, lines.Select(Function(o) (o.idArticolo, o.qta, o.totaleIvato)))
-    End Sub
-
-    ' The database upgrade's recount with an order row that has no article: the article of the other row is still counted.
-    <Fact>
-    Public Sub OrderedQuantitiesPassOverARowWithoutArticle()
-        UseFreshStore()
-        Dim artGid = Guid.NewGuid()
-        Using uow As New UnitOfWork()
-            Dim art As New articolo(uow) With {.gid = artGid, .idArticolo = "A1"}
-            Dim order As New ordineTes(uow) With {.gid = Guid.NewGuid()}
-            order.ordineRigs.Add(New ordineRig(uow) With {.gid = Guid.NewGuid(), .qtaOrdinata = 3D})
-            order.ordineRigs.Add(New ordineRig(uow) With {.gid = Guid.NewGuid(), .articolo = art, .qtaOrdinata = 2D})
-            uow.CommitChanges()
-        End Using
-        Using uow As New UnitOfWork()
-            OrderManager.UpdateOrderedQuantities(uow)
-        End Using
-        Using uow As New UnitOfWork()
-            Assert.Equal(2D, uow.GetObjectByKey(Of articolo)(artGid).ordinato)
         End Using
     End Sub
 
