@@ -400,10 +400,7 @@ Public Class ArticleCatalogueTests
     <Fact>
     Public Sub WebCategoryKeepsThePictureBrowsedForIt()
         UseFreshStore()
-        Dim picture = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
-        Using b As New Drawing.Bitmap(8, 8)
-            b.Save(picture, Drawing.Imaging.ImageFormat.Png)
-        End Using
+        Dim picture = NewPicture()
         OnPage(New CategoryManagerForm(), Sub(bar)
                                               OnDialog(Of CategoryEditForm2)(Sub(f)
                                                                                  EditWindowFieldsTests.Typed(f.TitleEdit, "Uomo")
@@ -427,10 +424,7 @@ Public Class ArticleCatalogueTests
             Dim family As New famiglia(uow) With {.gid = Guid.NewGuid, .descrizione = "Maglie"}
             uow.CommitChanges()
         End Using
-        Dim picture = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
-        Using b As New Drawing.Bitmap(8, 8)
-            b.Save(picture, Drawing.Imaging.ImageFormat.Png)
-        End Using
+        Dim picture = NewPicture()
         Dim page As New FamilyForm()
         OnPage(page, Sub(bar)
                          page.FamilyView.FocusedRowHandle = 0
@@ -474,6 +468,15 @@ Public Class ArticleCatalogueTests
         End Using
         Assert.Equal("MAG1", opened)
     End Sub
+
+    ' A small .png in the temp folder, for a window's picture browse.
+    Private Shared Function NewPicture() As String
+        Dim picture = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
+        Using b As New Drawing.Bitmap(8, 8)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Return picture
+    End Function
 
     Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
